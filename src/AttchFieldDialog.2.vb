@@ -1,0 +1,606 @@
+Option Compare Text
+
+Partial Friend Class AttchFieldDialog
+    Inherits ObtaTor.BaseDialogForm
+
+    Private Sub LoadTable(ByRef b As ESRtTable, Optional ByRef c As Boolean = True)
+        TableNameTextBox.Text = b.Name
+        TableNameTextBox.Enabled = Not b.InLinkServer
+
+        CreatedCheckBox.Checked = b.Created
+
+        SheetCombo.ItemData = b.SheetId
+        ' Style is 1-based while the combo index is 0-based.
+        StyleComboBox.SelectedIndex = b.Style - 1
+        ExtDownCheckBox.Enabled = (b.Style = CESEnum_TabStyle.ExpandZone Or b.Style = CESEnum_TabStyle.TransverseExpandZone)
+        ExtRightCheckBox.Enabled = (b.Style = CESEnum_TabStyle.CrossTab Or b.Style = CESEnum_TabStyle.TransverseExpandZone)
+
+        ExtDownCheckBox.Checked = b.ExtDownward
+        ExtRightCheckBox.Checked = b.ExtRightward
+        ShowTablesRadio.Checked = b.Hidden
+        ShowFieldsRadio.Checked = Not b.Hidden
+        SearchTextBox.Text = b.Alias
+        FilterTextBox.BackColor = Color.FromArgb(b.LabelColor)
+
+        LeftGroup.Visible = (b.Style = CESEnum_TabStyle.TransverseExpandZone)
+
+        ShowSelectedRadio.Checked = (b.ShowType = CESEnum_CrossTabShowType.OneData)
+        ShowAllRadio.Checked = (b.ShowType = CESEnum_CrossTabShowType.OneGroup)
+        ScopeCurrentRadio.Checked = (b.StatisticPos = CESEnum_StatisticPos.Right)
+        ScopeAllRadio.Checked = (b.StatisticPos = CESEnum_StatisticPos.Down)
+        ShowSystemCheck.Checked = (b.StatisticType = CESEnum_StatisticType.RowCol Or b.StatisticType = CESEnum_StatisticType.RowOnly)
+        SelectAllCheck.Checked = (b.StatisticType = CESEnum_StatisticType.RowCol Or b.StatisticType = CESEnum_StatisticType.ColOnly)
+
+        MatchCaseCheck.Visible = (b.Style = CESEnum_TabStyle.TransverseExpandZone)
+        MatchCaseCheck.Checked = b.NotSaveEmptyVal
+
+        If b.Style = CESEnum_TabStyle.ExcelRange Then
+            OptionsGroup.Visible = False
+            IncludeAttachCheck.Checked = False
+        Else
+            OptionsGroup.Visible = True
+            IncludeAttachCheck.Checked = b.Required
+        End If
+
+        SelectRowById(b.Id)
+
+        ' When c is False, only the header controls are refreshed, and the field grid, sort combos
+        ' and group grid keep their contents.
+        If c Then
+            ' Both arrays get three slots, indexes 0 to 2, one per sort combo. They must be reset
+            ' before LoadFields, because FillFieldRow writes into them. LoadSortCombos must then
+            ' run after LoadFields.
+            ReDim _orderFieldIds(2)
+            ReDim _columnIndexes(2)
+            ConfigureGridColumns(b)
+            LoadFields(b)
+            LoadSortCombos(b)
+            SetupGroupColumns(b)
+        End If
+    End Sub
+
+    Private Sub LoadFields(ByRef b As ESRtTable)
+        On Error GoTo L1
+
+        TitleLabel2.Text = FormatTableCaption(b.Name)
+        Dim c As List(Of Integer)
+        Dim d As String = ""
+
+        ' The name in column 24 of the current row is kept so the same field can be reselected
+        ' after the grid is rebuilt.
+        If Me.FieldGrid.CurrentRowIndex >= 0 Then
+            d = Me.FieldGrid.Text(Me.FieldGrid.CurrentRowIndex, 24)
+        End If
+
+        c = _currentTable.AllFldIds
+
+        Me.FieldGrid.RowCount = c.Count
+
+        Dim i As Integer
+
+        For i = 0 To c.Count - 1
+            Dim e As Integer = c(i)
+
+            If b.Fields.ContainsId(e) Then
+                FillFieldRow(i, b.Fields.ItemById(e))
+            Else
+                FillAttachRow(i, b, e)
+            End If
+        Next
+
+        SyncAttachFields(_currentTable)
+
+        Me.FieldGrid.AutoResizeColumns()
+
+        If d = "" Then
+            Me.GroupTree.Focus()
+            Me.FieldGrid.SelectedRow(0)
+        Else
+            Me.FieldGrid.SelectedRow(Me.FieldGrid.FindRow(24, d, 0))
+        End If
+
+        Me.FieldGrid.RowHeadersWidth = 40
+L0:
+        Exit Sub
+L1:
+        ' Any error shows a message and leaves the rest of the load, including the reselection,
+        ' undone.
+        ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
+        Resume L0
+    End Sub
+
+    Private Sub SyncAttachFields(ByVal b As ESRtTable)
+        Dim c As ESAttchField
+        Dim d As New List(Of ESAttchField)
+
+        d.AddRange(b.AttchFields)
+
+        Dim a As FieldKeyFilter = Nothing
+
+        ' Rows are walked from the bottom up because attach rows may be removed inside the loop.
+        ' Counting down keeps the indexes of rows not yet visited valid.
+        For i As Integer = Me.FieldGrid.RowCount - 1 To 0 Step -1
+            a = New FieldKeyFilter(a)
+
+            a._fieldKey = Me.FieldGrid.Text(i, 22)
+
+            ' Column 31 is 0 for ordinary field rows, since FillFieldRow writes 0 there. Attach
+            ' rows hold their attach type in it.
+            If Me.FieldGrid.Text(i, 31) = 0 Then
+                Me.FieldGrid.CellReadonly(i, 17) = False
+                Me.FieldGrid.CellReadonly(i, 32) = True
+                Me.FieldGrid.Text(i, 32) = ""
+
+                ' A checked column 17 that matches an attach field by MatchesBindRtfKey makes the
+                ' row show that expression. Column 17 is then locked and column 32 becomes
+                ' editable.
+                If Me.FieldGrid.Text(i, 17) = "True" Then
+                    c = d.Find(AddressOf a.MatchesBindRtfKey)
+
+                    If c IsNot Nothing Then
+                        Me.FieldGrid.CellReadonly(i, 17) = True
+                        Me.FieldGrid.CellReadonly(i, 32) = False
+                        Me.FieldGrid.Text(i, 32) = c.AttchExpr
+                    End If
+                End If
+            Else
+                c = d.Find(AddressOf a.MatchesFieldKey)
+
+                ' An attach row is kept only when an attach field matches it and has a BindRtfId
+                ' of 0. The kept match is taken out of d so it is not inserted a second time.
+                If c Is Nothing OrElse c.BindRtfId <> 0 Then
+                    Me.FieldGrid.Rows.RemoveAt(i)
+                Else
+                    d.Remove(c)
+                End If
+            End If
+        Next
+
+        ' After the loop, d holds only attach fields that matched no row. Entries accepted by
+        ' HasBindRtfId are dropped, and the rest get new rows.
+        d.RemoveAll(New Predicate(Of ESAttchField)(AddressOf HasBindRtfId))
+
+        If d.Count > 0 Then
+            InsertAttachFields(b, d)
+        End If
+
+        RefreshTableFields(_currentTable, True)
+        GroupTree.SelectedNode = GroupTree.GetNode(Me._currentNode._key)
+    End Sub
+
+    Private Sub FillAttachRow(ByVal b As Integer, ByVal c As ESRtTable, ByVal e As Integer)
+        Dim g As New IdFilter
+
+        g._wantedId = e
+
+        Dim h As ESAttchField = c.AttchFields.Find(AddressOf g.MatchesWantedId)
+
+        With Me.FieldGrid
+            .Text(b, 2) = h.Name
+            .Text(b, 22) = h.Id
+            .Text(b, 24) = h.Name
+            .Text(b, 31) = h.AttchType
+            .Text(b, 32) = h.AttchExpr
+            .Text(b, 30) = ParseNumeralClass(h.DataFormat)
+            .Text(b, 21) = GetLinkText(h.LinkType, h.FldLinks)
+        End With
+
+        Dim j As Boolean
+
+        ' Of columns 1 to 30, only 2, 21 and 30 stay editable on attach rows. Columns 31 and 32
+        ' are left as they are.
+        For i As Integer = 1 To 30
+            j = False
+
+            Select Case i
+                Case 2, 21, 30
+                    j = True
+            End Select
+
+            Me.FieldGrid.CellReadonly(b, i) = Not j
+        Next
+    End Sub
+
+    Private Sub InsertAttachFields(ByVal b As ESRtTable, Optional ByVal c As List(Of ESAttchField) = Nothing)
+        Dim e As ESAttchField
+
+        If c Is Nothing Then
+            c = b.AttchFields
+        End If
+
+        Dim d As New List(Of ESAttchField)
+
+        ' Attach fields are inserted from the highest No down.
+        d.AddRange(c.OrderByDescending(AddressOf GetNumber))
+
+        For Each e In d
+            Dim i As Integer = -1
+
+            ' The scan stops at the largest index below e.No - 1, so the row lands at position
+            ' e.No, clipped to the end of the grid. For example, No = 3 in a 5-row grid stops at i
+            ' = 1 and inserts at index 2. If the grid is empty, i ends at -1 and the row goes to
+            ' index 0.
+            For i = Me.FieldGrid.Rows.Count - 1 To 0 Step -1
+                If e.No > i + 1 Then
+                    Exit For
+                End If
+            Next
+
+            i += 1
+
+            Me.FieldGrid.Rows.Insert(i, New Object() {False, e.Name})
+            Me.FieldGrid.Text(i, 22) = e.Id
+            Me.FieldGrid.Text(i, 24) = e.Name
+            Me.FieldGrid.Text(i, 31) = e.AttchType
+            Me.FieldGrid.Text(i, 32) = e.AttchExpr
+
+            For j As Integer = 1 To 30
+                Dim k As Boolean = False
+
+                Select Case j
+                    Case 2, 21, 30
+                        k = True
+                End Select
+
+                Me.FieldGrid.CellReadonly(i, j) = Not k
+            Next
+        Next
+
+    End Sub
+
+    Private Function ValidateRequiredRows() As Boolean
+        For i As Integer = 0 To Me.FieldGrid.RowCount - 1
+            ' Only ordinary field rows are checked here. An empty grid passes.
+            If Me.FieldGrid.Text(i, 31) = "0" AndAlso Not Me.FieldGrid.Checked(i) Then
+                Return False
+            End If
+        Next
+        Return True
+    End Function
+
+    Private Sub FillFieldRow(ByVal b As Integer, ByRef c As ESRtField)
+        Dim d As String = ""
+        Dim e As Boolean
+        Dim h As String
+        Dim k As String
+
+        With c
+            d = GetLinkText(.LinkType, .FldLinks)
+
+            ' When ShowHiddenCheck is on, SetRow runs with multi-select off. The check states are
+            ' saved before it and restored after it.
+            If Me.ShowHiddenCheck.Checked Then
+                SaveOrRestoreChecks(False)
+                Me.FieldGrid.ChkMultiSelect = False
+            End If
+
+            h = ""
+            k = ""
+
+            ' A merge dependency is shown only if that field still exists in the table. Otherwise
+            ' columns 14 and 15 stay empty.
+            If .MergeDependFld <> 0 AndAlso _currentTable.Fields.ContainsId(.MergeDependFld) Then
+                h = .MergeDependFld
+                k = _currentTable.Fields.ItemById(.MergeDependFld).Name
+            End If
+
+            Me.FieldGrid.SetRow( _
+            b, _
+            .IsPk, _
+            .Name, _
+            .DataRng, _
+            IIf(Trim(.DataType) = "", " ", Trim(.DataType)), _
+            .InnerType, _
+            .NotNull, _
+            .NotNullCond.Cond, _
+            .Locked, _
+            .Hidden, _
+            .IsFindFld, _
+            .StdName, _
+            .NoClear, _
+            .IsMerge, h, k, _
+            .FldSpecial, _
+            .IsVirtual, _
+            .DateAutoPopup, _
+            .DataEncrypt, _
+            .DataDecrypt, _
+            d, _
+            .Id, _
+            .BaseType, _
+            .Name, _
+            .StdId, _
+            .Alias, _
+            .Prompt, _
+            .FillPrompt, _
+            .InputFingerPrint, _
+            ParseNumeralClass(.DataFormat), 0, _
+            "" _
+            )
+
+            If Me.ShowHiddenCheck.Checked Then
+                Me.FieldGrid.ChkMultiSelect = True
+                SaveOrRestoreChecks(True)
+            End If
+
+            ' The merge column (13) is editable only for the FillDate, Name, FillDateTime, Number
+            ' and Text base types. In a transverse expand zone it is also locked when HeadMark is
+            ' 0.
+            e = Not (.BaseType = CESEnum_BaseType.FillDate Or .BaseType = CESEnum_BaseType.Name _
+                Or .BaseType = CESEnum_BaseType.FillDateTime Or .BaseType = CESEnum_BaseType.Number _
+                Or .BaseType = CESEnum_BaseType.Text)
+
+            If Not e AndAlso _currentTable.Style = CESEnum_TabStyle.TransverseExpandZone AndAlso .HeadMark = 0 Then
+                e = True
+            End If
+
+            Me.FieldGrid.CellReadonly(b, 13) = e
+
+            ' This reads the value SetRow just wrote to column 13, so it must follow SetRow.
+            Me.FieldGrid.CellReadonly(b, 15) = Not CBool(Me.FieldGrid.EditedFormattedValue(b, 13))
+            Me.FieldGrid.CellReadonly(b, 7) = Not (.NotNull AndAlso Not .IsPk)
+            Me.FieldGrid.CellReadonly(b, 19) = Not (.BaseType = CESEnum_BaseType.FillDate Or .BaseType = CESEnum_BaseType.FillDateTime)
+            Me.FieldGrid.CellReadonly(b, 20) = Not .DataEncrypt
+            Me.FieldGrid.CellReadonly(b, 32) = True
+
+            If c.IsIdentity Then
+                Me.FieldGrid.CellReadonly(b, 4) = True
+            End If
+
+            ' Column 9 is locked only for 其他. For fingerprint input it keeps its earlier state.
+            If .BaseType = CESEnum_BaseType.其他 Or .InputFingerPrint Then
+                Me.FieldGrid.CellReadonly(b, 8) = True
+                Me.FieldGrid.CellReadonly(b, 12) = True
+                Me.FieldGrid.CellReadonly(b, 16) = True
+
+                If .BaseType = CESEnum_BaseType.其他 Then
+                    Me.FieldGrid.CellReadonly(b, 9) = True
+                End If
+            Else
+                Me.FieldGrid.CellReadonly(b, 9) = False
+                Me.FieldGrid.CellReadonly(b, 8) = False
+                Me.FieldGrid.CellReadonly(b, 12) = False
+                Me.FieldGrid.CellReadonly(b, 16) = e
+            End If
+
+            ' OrdNo is a 1-based sort slot, and only three slots exist. OrdType 1 or 2 is stored
+            ' as 0 or 1, which is the order-type combo index (for example, OrdType 2 → 1).
+            If .OrdNo > 0 Then
+                _orderFieldIds(.OrdNo - 1) = .Id
+                _columnIndexes(.OrdNo - 1) = .OrdType - 1
+            End If
+
+            If c.IsPk Then
+                Me.FieldGrid.CellReadonly(b, 6) = True
+            End If
+        End With
+    End Sub
+
+    Private Sub InitComboBoxes()
+        Dim b() As ControlLibrary.MyNoEditCbo = {Me.OrderNoCombo1, Me.OrderNoCombo2, Me.OrderNoCombo3}
+        Dim c() As ControlLibrary.MyNoEditCbo = {Me.OrderTypeCombo1, Me.OrderTypeCombo2, Me.OrderTypeCombo3}
+        Dim i As Integer
+
+        For i = 0 To UBound(b)
+            b(i).Clear()
+            b(i).Items.Add(New ControlLibrary.CboItem(" ", 0))
+            b(i).SelectedIndex = 0
+
+            ' Order-type items are added only once, so repeated loads do not duplicate them.
+            If c(i).Items.Count = 0 Then
+                c(i).AddItem(DpiScaler.LocalizeText("R35960"), "", True)
+                c(i).AddItem(DpiScaler.LocalizeText("R35961"), "", True)
+            End If
+
+            c(i).SelectedIndex = 0
+        Next
+    End Sub
+
+    Private Sub RestoreComboSelections()
+        Dim b() As ControlLibrary.MyNoEditCbo = {Me.OrderNoCombo1, Me.OrderNoCombo2, Me.OrderNoCombo3}
+        Dim c() As ControlLibrary.MyNoEditCbo = {Me.OrderTypeCombo1, Me.OrderTypeCombo2, Me.OrderTypeCombo3}
+
+        For i As Integer = 0 To UBound(b)
+            b(i).SelectedIndex = 0
+            c(i).SelectedIndex = 0
+
+            If _orderFieldIds(i) > 0 Then
+                b(i).ItemData = _orderFieldIds(i)
+
+                ' Any nonzero column index selects the second order type. Slots with negative or
+                ' zero ids keep the blank selection.
+                If _columnIndexes(i) > 0 Then
+                    c(i).SelectedIndex = 1
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Sub LoadGroupGrid(ByRef b As ESRtTable)
+        With Me.ResultGrid
+            .RowCount = 0
+
+            Dim c As Integer = b.Fields.Count, i As Integer
+            Dim d As ESRtField
+
+            For i = 0 To c - 1
+                d = b.Fields.Item(i)
+
+                ' GrpNo is the 1-based row, and the grid grows to the largest GrpNo. If no field
+                ' is grouped, one blank row with id 0 and order 1 is left.
+                If d.GrpNo > 0 Then
+                    If .RowCount < d.GrpNo Then
+                        .RowCount = d.GrpNo
+                    End If
+
+                    .SetRow(d.GrpNo - 1, _
+                    d.Id, CInt(d.GrpOrdType))
+                End If
+            Next
+
+            If Me.ResultGrid.RowCount = 0 Then
+                Me.ResultGrid.RowCount = 1
+                Me.ResultGrid.SetRow(0, 0, 1)
+            End If
+
+            UpdateGridButtons()
+        End With
+    End Sub
+
+    Private Sub LoadSortCombos(ByRef b As ESRtTable)
+        InitComboBoxes()
+
+        Dim c As Integer = b.Fields.Count
+        Dim d() As ControlLibrary.MyNoEditCbo = {Me.OrderNoCombo1, Me.OrderNoCombo2, Me.OrderNoCombo3}
+        Dim e() As ControlLibrary.MyNoEditCbo = {Me.OrderTypeCombo1, Me.OrderTypeCombo2, Me.OrderTypeCombo3}
+        Dim g() As String
+        Dim h() As String
+        Dim k As String
+        Dim j As Integer, i As Integer
+        Dim f As ESRtField
+
+        ' This runs after LoadFields has filled the slots from field OrdNo values. System columns
+        ' named here overwrite those slots.
+        If Not String.IsNullOrEmpty(b.SysFldOrd) Then
+            g = b.SysFldOrd.Split(",")
+
+            For Each k In g
+                h = k.Split(":")
+
+                ' SysFldOrd entries have the form "slot:type:name", for example "1:2:filldate".
+                ' That entry gives slot 0 the id -1 and column index 1. Names are compared without
+                ' case. An unknown name still sets the type but leaves the slot's id unchanged.
+                If h(2).ToLower = "filldate" Then
+                    _orderFieldIds(h(0) - 1) = -1
+                ElseIf h(2).ToLower = "lstfilldate" Then
+                    _orderFieldIds(h(0) - 1) = -2
+                ElseIf h(2).ToLower = "printtime" Then
+                    _orderFieldIds(h(0) - 1) = -3
+                End If
+
+                _columnIndexes(h(0) - 1) = h(1) - 1
+            Next
+
+        End If
+
+        For j = 0 To UBound(d)
+            d(j).Items.Clear()
+            d(j).Items.Add(New ControlLibrary.CboItem(" ", 0))
+
+            For i = 1 To c
+                f = b.Fields.Item(i - 1)
+
+                ' Virtual fields are never offered for sorting.
+                If f.IsVirtual Then
+                    Continue For
+                End If
+
+                d(j).Items.Add(New ControlLibrary.CboItem(f.Name, f.Id))
+
+                If _orderFieldIds(j) = f.Id Then
+                    d(j).SelectedIndex = d(j).Items.Count - 1
+                    e(j).SelectedIndex = _columnIndexes(j)
+                End If
+            Next
+
+            ' The negative ids -1, -2 and -3 stand for fill time, last-modified time and print
+            ' time. They are always appended after the fields.
+            d(j).Items.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R5412", "填报时间"), -1))
+
+            If _orderFieldIds(j) = -1 Then
+                d(j).SelectedIndex = d(j).Items.Count - 1
+                e(j).SelectedIndex = _columnIndexes(j)
+            End If
+
+            d(j).Items.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R5424", "最后修改时间"), -2))
+
+            If _orderFieldIds(j) = -2 Then
+                d(j).SelectedIndex = d(j).Items.Count - 1
+                e(j).SelectedIndex = _columnIndexes(j)
+            End If
+
+            d(j).Items.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R5423", "打印时间"), -3))
+
+            If _orderFieldIds(j) = -3 Then
+                d(j).SelectedIndex = d(j).Items.Count - 1
+                e(j).SelectedIndex = _columnIndexes(j)
+            End If
+        Next
+    End Sub
+
+    Private Sub SetupGroupColumns(ByRef b As ESRtTable)
+        Dim c As New ArrayList
+        c.Add(New ControlLibrary.CboItem("", 0))
+
+        Dim d As Integer = b.Fields.Count
+        Dim e As Integer
+
+        For e = 0 To d - 1
+            Dim f As ESRtField = b.Fields.Item(e)
+
+            If f.IsVirtual Then
+                Continue For
+            End If
+
+            c.Add(New ControlLibrary.CboItem(f.Name, f.Id))
+        Next
+
+        Dim g As New ArrayList
+        ' Order values 1 and 2 match the GrpOrdType values written by LoadGroupGrid.
+        g.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R35960", "升序"), 1))
+        g.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R35961", "降序"), 2))
+
+        With Me.ResultGrid
+            .ClearCols()
+            .AddCol(DpiScaler.LocalizeText("R21306", "分组字段"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.egsDropDownListList _
+            , ControlLibrary.MyGrid.CESEnum_GridColDataType.egdtString, DataGridViewContentAlignment.MiddleCenter _
+            , -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R21307", "排序"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.egsDropDownListList _
+            , ControlLibrary.MyGrid.CESEnum_GridColDataType.egdtString, DataGridViewContentAlignment.MiddleCenter _
+            , -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+
+            .SetDropDown(1, c)
+            .SetDropDown(2, g)
+        End With
+
+        LoadGroupGrid(b)
+    End Sub
+
+    Private Sub SelectRowById(ByVal b As Integer)
+        Dim c As Integer = Me.TableGrid.CurrentRowIndex
+
+        ' Column 10 holds the table id. Reselecting the current row is skipped.
+        If Me.TableGrid.Text(c, 10) = CStr(b) Then Exit Sub
+
+        For i As Integer = 0 To Me.TableGrid.RowCount - 1
+            If Me.TableGrid.Text(i, 10) = CStr(b) Then
+                Me.TableGrid.SelectedRow(i)
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private Sub SelectRowByRtfId(ByVal b As Integer)
+        Dim c As New NumericIdFilter
+
+        c._numericId = b
+
+        Dim d As Integer = Me.FieldGrid.CurrentRowIndex
+
+        If Me.FieldGrid.Text(d, 22) = CStr(c._numericId) Then Exit Sub
+
+        Dim e As ESAttchField = _currentTable.AttchFields.FirstOrDefault(AddressOf c.MatchesNumericId)
+
+        ' An attach field with a nonzero BindRtfId is selected through its bound field's row.
+        If e IsNot Nothing AndAlso e.BindRtfId <> 0 Then
+            c._numericId = e.BindRtfId
+        End If
+
+        For i As Integer = 0 To Me.FieldGrid.RowCount - 1
+            If Me.FieldGrid.Text(i, 22) = CStr(c._numericId) Then
+                Me.FieldGrid.SelectedRow(i)
+                Exit For
+            End If
+        Next
+    End Sub
+
+End Class

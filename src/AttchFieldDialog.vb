@@ -1,0 +1,286 @@
+Option Compare Text
+
+Imports ObtaTor
+
+Partial Friend Class AttchFieldDialog
+    Inherits BaseDialogForm
+
+#Region "界面元素"
+    Private WithEvents MainSplit As System.Windows.Forms.SplitContainer
+    Private WithEvents ShowTablesRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents ShowFieldsRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents SearchTextBox As MetroFramework.Controls.MetroTextBox
+    Private WithEvents StatusLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents SheetCombo As ControlLibrary.MyNoEditCbo
+    Friend WithEvents OptionsGroup As ControlLibrary.MyGroupBox
+    Friend WithEvents IncludeAttachCheck As MetroFramework.Controls.MetroCheckBox
+    Friend WithEvents DescriptionLabel As MetroFramework.Controls.MetroLabel
+
+#End Region
+
+#Region "界面元素 2015-11-12"
+    Private WithEvents RefreshButton As System.Windows.Forms.ToolStripButton
+    Private WithEvents ContextMenu As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents SortAscMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents SortDescMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents HideColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ShowColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents FreezeColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents UnfreezeColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents FilterMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents ClearFilterMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+
+    Friend WithEvents ResultGrid As ControlLibrary.MyGrid
+    Friend WithEvents ConfirmButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents CancelButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents SelectAllButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents ClearButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents SourceBox As ControlLibrary.SearchBoxControl
+    Friend WithEvents TargetBox As ControlLibrary.SearchBoxControl
+    Friend WithEvents ShowHiddenCheck As MetroFramework.Controls.MetroCheckBox
+    Private WithEvents TitleLabel2 As MetroFramework.Controls.MetroLabel
+    Private WithEvents HintLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents CountLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents IconList As System.Windows.Forms.ImageList
+    Private WithEvents MainToolStrip As ControlLibrary.MyToolStrip
+    Private WithEvents ShowAllRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents ShowSelectedRadio As MetroFramework.Controls.MetroRadioButton
+    Friend WithEvents LeftGroup As ControlLibrary.MyGroupBox
+    Friend WithEvents RightGroup As ControlLibrary.MyGroupBox
+    Private WithEvents ScopeAllRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents ScopeCurrentRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents SelectAllCheck As MetroFramework.Controls.MetroCheckBox
+    Private WithEvents ShowSystemCheck As MetroFramework.Controls.MetroCheckBox
+    Friend WithEvents ExportDropDown As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportAllMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportSeparator As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents PathLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents FilterTextBox As MetroFramework.Controls.MetroTextBox
+    Friend WithEvents ColorPicker As System.Windows.Forms.ColorDialog
+    Friend WithEvents MatchCaseCheck As MetroFramework.Controls.MetroCheckBox
+
+#End Region
+
+
+#Region "处理中"
+
+    Public Function ShowAndReturnSelection(ByVal rtName As String, ByRef aliasText As String, ByRef changed As Boolean, Optional ByVal index As Integer = 0) As System.Windows.Forms.DialogResult
+        ' OnFormLoad reads _currentName while the dialog is being shown, so both fields must be
+        ' set before ShowAndReturn.
+        _currentName = rtName
+        _currentIndex = index
+        MyBase.ShowAndReturn()
+        ' These are read only after ShowAndReturn returns, so they hold the state the dialog was
+        ' left in.
+        changed = _isDirty
+        aliasText = _currentAlias
+        ' A DialogResult is an enum, so Nothing returns DialogResult.None every time; callers must
+        ' read the outcome from changed and aliasText, not from this value.
+        Return Nothing
+    End Function
+
+    Private Sub LoadTables()
+        '加载表
+        _tableRepo.Connect(SessionContext.ConnState, "", "")
+        _rtTables = _tableRepo.GetAll(_currentName, True, False, False, True)
+        If _rtTables Is Nothing Then
+            ErrorControl.EchoError(_tableRepo.ErrNumber, _tableRepo.ErrDescription, "getTables", True, 0)
+        End If
+
+
+    End Sub
+
+    Private Sub AddTableNodes()
+        '添加全部表
+        GroupTree.Clear()
+        AddTreeNode(NodeKind.Tables, 0, DpiScaler.LocalizeText("R35939", "全部表"), "", "", False)
+
+        '加载每个表数据
+        Dim r As Integer, rMaxR As Integer
+        ' If LoadTables only reported an error, _rtTables is Nothing and this line throws into
+        ' OnFormLoad's Catch. An empty list gives rMaxR = -1, so only the "all tables" node is
+        ' added.
+        rMaxR = _rtTables.Count - 1
+        For r = 0 To rMaxR
+            AddTableNode(_rtTables.Item(r))
+        Next
+
+    End Sub
+
+    Private Sub AddTableNode(ByRef table As ESRtTable)
+        '添加表
+        AddTreeNode(NodeKind.Table, table.Id, table.Name, "", "", True)
+        Dim tableKey As String
+        tableKey = BuildNodeKey(NodeKind.Table, table.Id)
+
+        '添加字段
+        AddTreeNode(NodeKind.FieldsFolder, table.Id, DpiScaler.LocalizeText("R35940", "字段"), tableKey, "", False)
+        '添加分类
+        AddTreeNode(NodeKind.GroupFolder, table.Id, DpiScaler.LocalizeText("R35941", "分类显示"), tableKey, "", False)
+        '添加排序
+        AddTreeNode(NodeKind.OrderFolder, table.Id, DpiScaler.LocalizeText("R35942", "默认排序"), tableKey, "", False)
+        ' This expands the table node after its three folders exist, so they show at once.
+        GroupTree.GetNode(tableKey).Expand()
+
+        '添加字段
+        RefreshTableFields(table)
+
+    End Sub
+
+    Private Sub RefreshTableFields(ByRef table As ESRtTable, Optional ByVal clearFirst As Boolean = False)
+        Dim r As Integer, rMaxR As Integer
+        Dim currentNode As TreeNode, nextNode As TreeNode
+        Dim folderKey As String
+        folderKey = BuildNodeKey(NodeKind.FieldsFolder, table.Id)
+
+        '清除所有字段
+        If clearFirst Then
+            ' clearFirst expects the fields folder to already hold at least one child node.
+            nextNode = GroupTree.GetNode(folderKey).Nodes(0)
+            While Not nextNode Is Nothing
+                currentNode = nextNode
+                ' The next sibling is taken before removal, because a removed node no longer links
+                ' to its neighbours.
+                nextNode = currentNode.NextNode
+                GroupTree.Remove(currentNode.Name)
+            End While
+            nextNode = Nothing
+            currentNode = Nothing
+        End If
+
+        rMaxR = table.Fields.Count - 1
+        For r = 0 To rMaxR
+            With table.Fields.Item(r)
+                AddTreeNode(NodeKind.Field, .Id, .Name, folderKey, "", False)
+            End With
+        Next
+
+        '添加附加字段
+        If table.AttchFields.Count > 0 Then
+            '添加字段
+            AddTreeNode(NodeKind.AttchFlds, table.Id & "_ATTCH", DpiScaler.LocalizeText("R21334", "附加字段"), folderKey, "", False)
+
+            ' From here on, folderKey points at the attached folder, so attached fields nest under
+            ' it rather than beside the plain fields. For table id 12, the folder id is
+            ' "12_ATTCH".
+            folderKey = BuildNodeKey(NodeKind.AttchFlds, table.Id & "_ATTCH")
+
+            For Each attchField As ESAttchField In table.AttchFields
+                AddTreeNode(NodeKind.AttchFld, attchField.Id, attchField.Name, folderKey, "", False)
+            Next
+
+        End If
+
+    End Sub
+
+
+    Private Sub OnCriteriaChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        MarkDirty()
+    End Sub
+
+    Private Sub OnComboIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Index 0 and -1 (no selection) do not mark the dialog changed. sender is late-bound, so
+        ' any control wired here must expose SelectedIndex.
+        If sender.SelectedIndex > 0 Then
+            MarkDirty()
+        End If
+
+    End Sub
+
+    Private Sub OnOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionCombo1.SelectedIndexChanged, OptionCombo2.SelectedIndexChanged, OptionCombo3.SelectedIndexChanged
+        MarkDirty()
+    End Sub
+
+    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilterCombo1.SelectedIndexChanged, FilterCombo2.SelectedIndexChanged, FilterCombo3.SelectedIndexChanged
+        MarkDirty()
+    End Sub
+
+    Private Sub OnCheckChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionCheck.CheckStateChanged
+        MarkDirty()
+    End Sub
+
+    Private Sub OnScopeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScopeCheck.CheckStateChanged
+        MarkDirty()
+    End Sub
+
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Try
+            ' Finally re-enables redraw, so a failed load does not leave the panel frozen.
+            ControlHelper.RedrawHelper.DisableRedraw(Me.MainSplit.Panel2)
+
+            SettingXmlHelper.LoadFormSettingsXml(Me, _currentName, 0)
+
+            '调整数据表名称
+            Dim r As Integer
+            ' MainTabs must have at least five pages, or indexing throws.
+            For r = 0 To 4
+                MainTabs.TabPages(r).Text = ""
+            Next
+            MainTabs.Top = MainToolStrip.Height
+
+            '类型下拉框
+            For r = 1 To 4
+                ' The key is built as the sum first, then joined to "R": r = 1 gives "R35981" and
+                ' r = 4 gives "R35984". The stored value runs from 1 to 4.
+                StyleComboBox.Items.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R" & 35981 + r - 1), r))
+            Next
+            LoadDataDomains()
+
+            InitToolbarData()
+
+            '加载报表和类型
+            _tableRepo.Connect(SessionContext.ConnState, "", "")
+            _fieldRepo.Connect(SessionContext.ConnState, "", "")
+            LoadTables()
+            LoadSheets()
+            AddTableNodes()
+            InitializeGridColumns()
+            ' Node 0 is the "all tables" node, because AddTableNodes clears the tree and adds it
+            ' first.
+            SelectTreeNode(GroupTree.Nodes(0).Name)
+            BindGrids()
+            ' This is reached only if every loading step above succeeded; if any of them throws,
+            ' the flag is not set here.
+            _changeTrackingEnabled = True
+
+        Catch ex As Exception
+            ErrorControl.EchoError(ex, -1, "", 0)
+        Finally
+            ControlHelper.RedrawHelper.EnableRedraw(Me.MainSplit.Panel2)
+        End Try
+
+    End Sub
+
+    Private Sub LoadSheets()
+        '加载表
+        SheetCombo.Clear()
+
+        Dim tmp As New cTmp
+        Dim repo As New cTmpRepo
+        repo.Connect(SessionContext.ConnState, "", "")
+
+        tmp.RtId = _currentName
+        If Not repo.GetSheets(tmp) Then
+            ' This throws, so OnFormLoad's Catch reports it and the tree and grid steps after
+            ' LoadSheets are skipped.
+            Err.Raise(repo.ErrNumber, , repo.ErrDescription)
+        End If
+
+        Dim r As Integer
+        For r = 0 To tmp.Sheets.Count - 1
+            With tmp.Sheets.Item(r)
+                SheetCombo.AddItem(.Id, .Name, True)
+            End With
+        Next
+        tmp = Nothing
+
+    End Sub
+
+
+#End Region
+
+
+End Class

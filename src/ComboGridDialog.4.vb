@@ -1,0 +1,646 @@
+Option Compare Text
+
+Partial Friend Class ComboGridDialog
+    Inherits ObtaTor.BaseDialogForm
+
+
+#Region "====表格相关函数===="
+
+    Private _listCache As Dictionary(Of String, ESStdList)
+    Private _comboEditingControl As DataGridViewComboBoxEditingControl
+    Private _popButtonEditingControl As ControlLibrary.DataGridViewPopButtonEditingControl
+
+    ''' <summary>
+    ''' 新创建一个控件，显示出来。
+    ''' </summary>
+    Private Sub DataGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DataGrid.EditingControlShowing
+        Me.ShowPopButtonEditingControl(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Lays a pop-button control over the grid's text box in the same panel. e.Control must be a
+    ''' TextBox inside a Panel, or the casts throw. Read-only cells keep the plain editor.
+    ''' </summary>
+    Private Sub ShowPopButtonEditingControl(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
+        If Me.DataGrid.CurrentCell.ReadOnly Then Exit Sub
+        Dim tbc As TextBox = CType(e.Control, TextBox)
+        Dim whdt As Panel = CType(tbc.Parent, Panel)
+        ' Clear also removes the text box, so it is added back after the pop button, which
+        ' BringToFront keeps on top.
+        whdt.Controls.Clear()
+        whdt.Dock = DockStyle.Fill
+        Me._popButtonEditingControl = New ControlLibrary.DataGridViewPopButtonEditingControl
+        Me._popButtonEditingControl.EditingControlFormattedValue = tbc.Text
+        whdt.Controls.Add(Me._popButtonEditingControl)
+        Me._popButtonEditingControl.EditingControlDataGridView = CType(sender, DataGridView)
+        AddHandler Me._popButtonEditingControl.Popup, AddressOf Me.DataGrid_Popup
+        AddHandler Me._popButtonEditingControl.popClear, AddressOf Me.DataGrid_PopClear
+        Me._popButtonEditingControl.Dock = DockStyle.Fill
+        Me._popButtonEditingControl.BringToFront()
+        whdt.Controls.Add(tbc)
+        tbc.Dock = DockStyle.Fill
+    End Sub
+
+    ''' <summary>
+    ''' 将弹出控件中的值放到表格中，另外删除弹出的控件
+    ''' </summary>
+    Private Sub CommitPopButtonValue()
+        If Not Me._popButtonEditingControl Is Nothing Then
+            Dim i As Integer
+            i = Me.DataGrid.RealColumnIndex(Me.DataGrid.CurrentCell.ColumnIndex)
+            Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, i) = Me._popButtonEditingControl.EditingControlFormattedValue
+            Dim pan As Panel = CType(Me._popButtonEditingControl.Parent, Panel)
+            pan.Controls.Remove(Me._popButtonEditingControl)
+            Me._comboEditingControl = Nothing
+        End If
+
+    End Sub
+
+    ''' <summary>
+    ''' Columns 8 and 9 depend on the column 3 condition, and column 13 on the column 4 condition,
+    ''' so they are emptied along with it.
+    ''' </summary>
+    Private Sub DataGrid_PopClear(ByVal rowIndex As Integer, ByVal columnIndex As Integer) Handles DataGrid.popClear
+        Me.DataGrid.Text(rowIndex, Me.DataGrid.RealColumnIndex(columnIndex)) = ""
+        If Me.DataGrid.RealColumnIndex(columnIndex) = 3 Then
+            Me.DataGrid.Text(rowIndex, 8) = ""
+            Me.DataGrid.Text(rowIndex, 9) = ""
+            Me.ResetConditionCheckBoxes()
+        ElseIf Me.DataGrid.RealColumnIndex(columnIndex) = 4 Then
+            Me.DataGrid.Text(rowIndex, 13) = ""
+        End If
+    End Sub
+
+
+#End Region
+
+
+    Private Sub DataGrid_Popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles DataGrid.popup
+        Dim rtfid As String = ""
+        Dim sCptFmla As String
+        Dim tmpFmla As String
+        Dim cptDesc As String = ""
+
+        sCptFmla = Me.DataGrid.Text(e.RowIndex, Me.DataGrid.RealColumnIndex(e.ColumnIndex))
+        ' The value before editing is kept so that the grid and its dependent columns change only
+        ' when the editor actually changed the formula.
+        tmpFmla = sCptFmla
+        If Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
+            cptDesc = DpiScaler.LocalizeText("R25649")
+            ' Only the column 3 condition passes the row's column 7 value; column 4 is edited with
+            ' an empty one.
+            rtfid = Me.DataGrid.Text(e.RowIndex, 7)
+        ElseIf Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
+            cptDesc = DpiScaler.LocalizeText("R25688", "应用条件")
+        End If
+
+        RuleFormulaHelper.ShowExpressionEditor(sCptFmla, False, Enum_ExpDataType.BOOL_EXPR, Enum_esExpUseFor.ForCRtFldCondition, Enum_ExpDataType.BOOL_EXPR, rtfid, Me._currentTable.RtId, cptDesc, False, 0, "", "")
+
+        If tmpFmla <> sCptFmla Then
+            Me.DataGrid.Text(e.RowIndex, Me.DataGrid.RealColumnIndex(e.ColumnIndex)) = sCptFmla
+            If Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
+                Me.DataGrid.Text(e.RowIndex, 8) = ""
+                Me.DataGrid.Text(e.RowIndex, 9) = ""
+                ' An empty condition unchecks and disables the dependent checkbox in whichever
+                ' group is visible. A non-empty one only re-enables it.
+                If sCptFmla = "" Then
+                    If Me.FourthGroupBox.Visible = True Then
+                        Me.ThirteenthCheckBox.Checked = False
+                        Me.ThirteenthCheckBox.Enabled = False
+                    End If
+                    If Me.ThirdGroupBox.Visible = True Then
+                        Me.SeventhCheckBox.Checked = False
+                        Me.SeventhCheckBox.Enabled = False
+                    End If
+                Else
+                    If Me.FourthGroupBox.Visible = True Then
+                        Me.ThirteenthCheckBox.Enabled = True
+                    End If
+                    If Me.ThirdGroupBox.Visible = True Then
+                        Me.SeventhCheckBox.Enabled = True
+                    End If
+                End If
+            ElseIf Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
+                Me.DataGrid.Text(e.RowIndex, 13) = ""
+            End If
+        End If
+
+    End Sub
+
+
+    Private Sub DataGrid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DataGrid.CellMouseClick
+        Me.LoadRowProperties(Me.DataGrid.CurrentRowIndex)
+    End Sub
+
+    Private Sub LoadRowProperties(ByVal rowIndex As Integer)
+
+        ' The panel still shows the previously loaded row, and _currentRow only moves to rowIndex
+        ' at the end, so this save writes the old row back before its controls are overwritten.
+        ' Moving either step loses the edits.
+        Me.SaveRowProperties()
+        Dim fType As CESEnum_StdType
+        ' Column 6 holds the numeric field type; a non-numeric value makes CInt throw.
+        fType = CInt(Me.DataGrid.Text(rowIndex, 6))
+        Me.UpdateRadioPanels(fType)
+        If fType = CESEnum_StdType.SrtpTableCell Then
+
+            '修改字段，主要重新设置一下各种属性
+            If Me._currentTable.Style = CESEnum_TabStyle.SrtsMaster Then
+                Me.ThirdRadioButton.Checked = True
+            Else
+                If Me.DataGrid.Text(rowIndex, 10) Then
+                    Me.FourthRadioButton.Checked = True
+                Else
+                    Me.ThirdRadioButton.Checked = True
+                End If
+                '单元格的属性
+
+                If Me.DataGrid.Text(rowIndex, 15) = "1" Then
+                    Me.ThirteenthCheckBox.Checked = True
+                    Me.ThirteenthCheckBox.Enabled = True
+                Else
+                    Me.ThirteenthCheckBox.Checked = False
+                    If Me.DataGrid.Text(rowIndex, 3) = "" Then
+                        Me.ThirteenthCheckBox.Enabled = False
+                    Else
+                        Me.ThirteenthCheckBox.Enabled = True
+                    End If
+                End If
+            End If
+
+            '单元格属性
+            Select Case Me.GetTreeStyle(CInt(Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, 5)))
+                Case CESEnum_TreeStyle.StdTreeName
+                    Me.SixthGroupBox.Visible = False
+                Case CESEnum_TreeStyle.StdCodeDivide
+                    Me.SixthGroupBox.Visible = True
+                    Me.FifthRadioButton.Text = DpiScaler.LocalizeText("54363", "编码字段:")
+                    Me.FifthRadioButton.Checked = (Me.DataGrid.Text(rowIndex, 16) = "1")
+                    Me.SixthRadioButton.Checked = Not (Me.DataGrid.Text(rowIndex, 16) = "1")
+                Case CESEnum_TreeStyle.StdListFldValue
+                    Me.SixthGroupBox.Visible = True
+                    Me.FifthRadioButton.Text = DpiScaler.LocalizeText("R54362", "关键字段:")
+                    Me.FifthRadioButton.Checked = (Me.DataGrid.Text(rowIndex, 16) = "1")
+                    Me.SixthRadioButton.Checked = Not (Me.DataGrid.Text(rowIndex, 16) = "1")
+            End Select
+
+            Me.TwelfthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 11))
+
+            Me.TenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 19))
+            Me.SecondNoEditComboBox.ItemData = Me.DataGrid.Text(rowIndex, 20)
+            '设置补下限和自动补0
+            If Me.TwelfthCheckBox.Checked Then
+                Me.EleventhCheckBox.Enabled = True
+                ' Any column 18 value other than "0" counts as checked.
+                Me.EleventhCheckBox.Checked = Not (Me.DataGrid.Text(rowIndex, 18) = "0")
+                Me.SeventeenthCheckBox.Enabled = True
+                Me.SeventeenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 24))
+            Else
+                Me.EleventhCheckBox.Checked = False
+                Me.EleventhCheckBox.Enabled = False
+                Me.SeventeenthCheckBox.Checked = False
+                Me.SeventeenthCheckBox.Enabled = False
+            End If
+        Else
+            '单元格的属性
+            If Me.DataGrid.Text(rowIndex, 15) = "1" Then
+                Me.SeventhCheckBox.Checked = True
+                Me.SeventhCheckBox.Enabled = True
+            Else
+                Me.SeventhCheckBox.Checked = False
+                If Me.DataGrid.Text(rowIndex, 3) = "" Then
+                    Me.SeventhCheckBox.Enabled = False
+                Else
+                    Me.SeventhCheckBox.Enabled = True
+                End If
+            End If
+            Me.NinthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 11))
+            ' Columns 17 and 26 are read as numbers, with nonzero meaning checked. An empty value
+            ' makes CDbl throw.
+            Me.SixthCheckBox.Checked = Not (CDbl(Me.DataGrid.Text(rowIndex, 17)) = 0)
+            Me.EighthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 19))
+            Me.NoEditComboBox.ItemData = Me.DataGrid.Text(rowIndex, 20)
+            Me.FourteenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 21))
+            Me.SixteenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 22))
+            Me.SecondTextBox.Text = Me.DataGrid.Text(rowIndex, 23)
+            Me.ListDropdownCheck.Checked = CBool(Me.DataGrid.Text(rowIndex, 25))
+            Me.FillDirectRightCheck.Checked = Not (CDbl(Me.DataGrid.Text(rowIndex, 26)) = 0)
+            Me.LoadKeySetMapping(rowIndex)
+        End If
+        Me._currentRow = rowIndex
+    End Sub
+
+    ''' <summary>
+    ''' Looks the tree up through TemplateService on every call; nothing is cached here.
+    ''' </summary>
+    Private Function GetTreeStyle(ByVal streeId As Integer) As CESEnum_TreeStyle
+        Dim eTree As New ESStdTree
+        eTree = TemplateService.GetOneStdTree(streeId)
+        Return eTree.Style
+    End Function
+
+
+    '将界面上的属性拷贝到表格中
+    Private Sub SaveRowProperties()
+        ' Only table-cell and later types are saved, which relies on the enum order. SrtpElseFld
+        ' and SrtpDot have nothing to store here. A negative _currentRow means no row has been
+        ' loaded yet.
+        If Me._stdType >= CESEnum_StdType.SrtpTableCell Then
+            If Me._stdType = CESEnum_StdType.SrtpElseFld Then   '未知数据项
+                Exit Sub
+            ElseIf Me._stdType = CESEnum_StdType.SrtpDot Then   '停泊
+                Exit Sub
+            End If
+            If Me._currentRow < 0 Then Exit Sub
+            Dim fType As CESEnum_StdType = CInt(Me.DataGrid.Text(Me._currentRow, 6))
+            If fType = CESEnum_StdType.SrtpTableCell Then
+                Dim fldForList As Integer = 0
+                If Me.FourthRadioButton.Checked Then fldForList = 1
+                ' Column 10 holds 1 when FourthRadioButton is selected and 0 otherwise.
+                ' LoadRowProperties reads it back as a Boolean.
+                Me.DataGrid.Text(Me._currentRow, 10) = fldForList
+                '更新单元格的属性
+                Me.ThirteenthCheckBox.Checked = IIf(Me.DataGrid.Text(Me._currentRow, 15) = "1", True, False)
+                Me.DataGrid.Text(Me._currentRow, 11) = Me.TwelfthCheckBox.Checked
+                Me.DataGrid.Text(Me._currentRow, 19) = Me.TenthCheckBox.Checked
+                Me.DataGrid.Text(Me._currentRow, 20) = Me.SecondNoEditComboBox.ItemData
+                Me.DataGrid.Text(Me._currentRow, 24) = Me.SeventeenthCheckBox.Checked
+            Else
+                Me.DataGrid.Text(Me._currentRow, 11) = Me.NinthCheckBox.Checked
+                '条件
+                Dim conTag As String = Me.BuildKeySetFormula()
+                Me.DataGrid.Text(Me._currentRow, 12) = conTag
+                Me.DataGrid.Text(Me._currentRow, 19) = Me.EighthCheckBox.Checked
+                Me.SeventhCheckBox.Checked = IIf(Me.DataGrid.Text(Me._currentRow, 15) = "1", True, False)
+                Me.DataGrid.Text(Me._currentRow, 20) = Me.NoEditComboBox.ItemData
+                Me.DataGrid.Text(Me._currentRow, 21) = Me.FourteenthCheckBox.Checked
+                Me.DataGrid.Text(Me._currentRow, 22) = Me.SixteenthCheckBox.Checked
+                Me.DataGrid.Text(Me._currentRow, 23) = Me.SecondTextBox.Text
+                Me.DataGrid.Text(Me._currentRow, 25) = Me.ListDropdownCheck.Checked
+                ' Stored as 1 or 0 and read back by comparing the number with 0.
+                Me.DataGrid.Text(Me._currentRow, 26) = IIf(Me.FillDirectRightCheck.Checked, 1, 0)
+            End If
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' Builds the comma-separated key mapping kept in column 12, one "listFieldId[:1]-&gt;fieldId"
+    ''' entry per mapped grid row. For example, list field 12 to field 305 with column 6 checked,
+    ''' plus list field 14 to the current field 40, gives "12:1-&gt;305,14-&gt;40". An empty grid
+    ''' returns "".
+    ''' </summary>
+    Private Function BuildKeySetFormula() As String
+        Dim result As String = ""
+        Dim i As Integer
+        Dim rowCount As Integer
+        Dim sFmla As String = ""
+        rowCount = Me.KeyedPopupGrid.RowCount
+        If rowCount = 0 Then
+            Return result
+        End If
+        Dim sdl As ESStdList = Me.GetStdList(CInt(Me.DataGrid.Text(Me._currentRow, 5)))
+
+        For i = 0 To rowCount - 1
+            ' Rows whose list field is "0", empty, or no longer in the dictionary add nothing.
+            If Not Me.KeyedPopupGrid.Text(i, 1) = "0" AndAlso Not Me.KeyedPopupGrid.Text(i, 1) = "" AndAlso Not IsNothing(sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1))) Then
+                ' Grid row i is checked against field i of the current table, so the grid rows
+                ' must stay in the same order as _currentTable.Fields.
+                If Me._currentTable.Fields.Item(i).BaseType <> CESEnum_BaseType.SbtBool AndAlso sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1)).BaseType = CESEnum_BaseType.SbtBool Then
+                    '停泊字段是普通的数据类型，而该字典的字段为BOOL
+                    ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.ErrMsg(25690, New Object() {Me.KeyedPopupGrid.Text(i, 4)}), Me.Text)
+                    sFmla = sFmla & "0->" & Me.KeyedPopupGrid.Text(i, 5)
+                Else
+                    If Me._currentTable.Fields.Item(i).BaseType = CESEnum_BaseType.SbtNumber AndAlso sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1)).BaseType <> CESEnum_BaseType.SbtNumber Then
+                        Dim sTmp As String = DpiScaler.LocalizeText(CStr(29456), "@ 只能与数据类型为数字的字段绑定")
+                        ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.GetErrMsg(sTmp, New Object() {Me._currentTable.Fields.Item(i).Name}), Me.Text)
+                        sFmla = sFmla & "0->" & Me.KeyedPopupGrid.Text(i, 5)
+                    Else
+                        If Len(sFmla) > 0 Then
+                            sFmla = sFmla & ","
+                        End If
+                        sFmla = sFmla & Me.KeyedPopupGrid.Text(i, 1)
+                        ' The ":1" flag is written only for rows other than the current field.
+                        ' That field's column 6 is set from EighthCheckBox when the mapping is
+                        ' loaded.
+                        If Not CDbl(Me.KeyedPopupGrid.Text(i, 5)) = Me._currentField.Id AndAlso CBool(Me.KeyedPopupGrid.Text(i, 6)) Then
+                            sFmla = sFmla & ":1"
+                        End If
+                        sFmla = sFmla & "->" & Me.KeyedPopupGrid.Text(i, 5)
+                    End If
+                End If
+
+            End If
+        Next
+        result = sFmla
+        Return result
+    End Function
+
+
+    ''' <summary>
+    ''' Reads the column 12 mapping back into KeyedPopupGrid and rebuilds column 14 from the
+    ''' dictionary's return-text field.
+    ''' </summary>
+    Private Sub LoadKeySetMapping(ByVal rowIndex As Integer)
+        Dim cellFlds() As String
+        Dim dctFld As Dictionary(Of String, String)
+        Dim i As Integer
+        Dim iFld As Integer = 0
+        Dim retFld As String = ""
+        Dim crIdx As Integer
+        Dim colsCnt As Integer
+        '修改字典串
+        Dim vsd As ESStdList = Me.GetStdList(CInt(Me.DataGrid.Text(rowIndex, 5)))
+        colsCnt = vsd.CountListFld
+        Dim tmpSet As String
+        Dim sRetFormat As String = Me.DataGrid.Text(rowIndex, 12)
+        tmpSet = ""
+
+        Dim strCols As String = "0:"
+        Dim listFld As CESType_ListFld
+        For i = 0 To colsCnt - 1
+            listFld = vsd.ListFld(i)
+            strCols = strCols & "," & CStr(vsd.ListFld(i).FldId) & ":" & vsd.ListFld(i).DispName
+            ' If several list fields are marked as return text, the last one wins. With none,
+            ' column 14 is set to "".
+            If listFld.IsReturnText Then
+                iFld = listFld.FldId
+                retFld = listFld.DispName
+                tmpSet = listFld.FldId & "->" & Me._currentField.Id
+            End If
+            listFld = Nothing
+        Next
+
+        Me.DataGrid.Text(rowIndex, 14) = tmpSet    '表中的语法作为副表的父关联
+
+        '获取同步列
+        dctFld = New Dictionary(Of String, String)
+        If Len(sRetFormat) > 0 Then
+            cellFlds = Split(sRetFormat, ",")
+            '生成字典
+            For i = 0 To UBound(cellFlds)
+                ' Keys are target field ids and values keep the "listFieldId[:1]" part. A repeated
+                ' target id makes Add throw, and an entry without "->" fails on index 1.
+                dctFld.Add(Split(cellFlds(i), "->")(1), Split(cellFlds(i), "->")(0))
+            Next
+        End If
+
+        '对停泊设置属性(字典串的值)
+        For i = 0 To Me.KeyedPopupGrid.RowCount - 1
+            '重置字典串的填充
+            Me.KeyedPopupGrid.Text(i, 6) = False
+            Me.KeyedPopupGrid.Value(i, 1) = 0
+            Me.KeyedPopupGrid.Value(i, 2) = ""
+            If Not CDbl(Me.KeyedPopupGrid.Text(i, 5)) = Me._currentField.Id Then
+                Me.KeyedPopupGrid.Text(i, 6) = False
+            Else
+                Me.KeyedPopupGrid.Text(i, 6) = Not Me.EighthCheckBox.Checked
+                Me.KeyedPopupGrid.CellReadonly(i, 6) = True
+            End If
+        Next
+
+        ' With no stored mapping, only the current field's row is filled, using the return-text
+        ' field.
+        If Len(sRetFormat) = 0 Then
+            For i = 0 To Me.KeyedPopupGrid.RowCount - 1
+                If CDbl(Me.KeyedPopupGrid.Text(i, 5)) = Me._currentField.Id Then
+                    '最后一定填充
+                    Me.KeyedPopupGrid.Value(i, 1) = CLng(iFld)
+                    Me.KeyedPopupGrid.Value(i, 2) = retFld
+                    Exit Sub
+                End If
+            Next
+        Else
+            crIdx = 0
+            For i = 0 To Me.KeyedPopupGrid.RowCount - 1
+                ' Dictionary lookup is ordinal and ignores Option Compare Text, so column 5 must
+                ' hold the id exactly as it was written into the formula.
+                If dctFld.ContainsKey(Me.KeyedPopupGrid.Text(i, 5)) Then
+                    cellFlds = Split(dctFld.Item(Me.KeyedPopupGrid.Text(i, 5)), ":")
+                    '由于可能列被合并掉，所以要增加检查
+                    If Not IsNothing(vsd.ListFld(cellFlds(0))) Then
+                        Me.KeyedPopupGrid.Value(i, 1) = CLng(cellFlds(0))
+                        Me.KeyedPopupGrid.Value(i, 2) = vsd.ListFld(cellFlds(0)).DispName
+                        '设置停泊分栏的值
+                        If CDbl(Me.KeyedPopupGrid.Text(i, 5)) <> Me._currentField.Id Then
+                            ' A ":1" suffix sets column 6: "listFieldId:1" gives True, and a bare
+                            ' id gives False.
+                            If UBound(cellFlds) = 1 Then
+                                Me.KeyedPopupGrid.Text(i, 6) = CDbl(cellFlds(1)) = 1
+                            Else
+                                Me.KeyedPopupGrid.Text(i, 6) = False
+                            End If
+                        End If
+                    End If
+                    crIdx = crIdx + 1
+                    ' Stops once every stored entry has been matched to a grid row.
+                    If crIdx = dctFld.Count Then
+                        Exit Sub
+                    End If
+                End If
+            Next
+        End If
+
+        Me.KeyedPopupGrid.AutoResizeColumns()
+
+    End Sub
+
+    ''' <summary>
+    ''' Each dictionary list is loaded once per dialog and cached under its id as a string. A failed
+    ''' load raises the repository's error, so Nothing is never cached.
+    ''' </summary>
+    Private Function GetStdList(ByVal streeId As Integer) As ESStdList
+        Dim vsd As ESStdList
+        Dim sdlr As New ESStdListRepo
+        If Me._listCache.ContainsKey(CStr(streeId)) Then
+            vsd = Me._listCache.Item(CStr(streeId))
+        Else
+            vsd = New ESStdList
+            sdlr.Connect(SessionContext.ConnState, "", "")
+            vsd = sdlr.GetOne(streeId)
+            If vsd Is Nothing Then
+                Err.Raise(sdlr.ErrNumber, , sdlr.ErrDescription)
+            End If
+            Me._listCache.Add(CStr(streeId), vsd)
+        End If
+        Return vsd
+    End Function
+
+    Private Sub AutoIdGenRadio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoIdGenRadioOne.CheckedChanged, AutoIdGenRadioTwo.CheckedChanged, AutoIdGenRadioThree.CheckedChanged
+        Me.UpdateBindChangeCheckBox()
+    End Sub
+
+    Private Sub UpdateBindChangeCheckBox()
+        ' Enabled only for the first two ID options on a field that has a bind field. The check
+        ' state follows HasBindFld alone.
+        Me.NewIdBindChangeCheckBox.Enabled = (Me.AutoIdGenRadioTwo.Checked Or Me.AutoIdGenRadioOne.Checked) AndAlso Not (Me._currentField Is Nothing) AndAlso Me._currentField.HasBindFld
+        Me.NewIdBindChangeCheckBox.Checked = Not (Me._currentField Is Nothing) AndAlso Me._currentField.HasBindFld
+    End Sub
+
+    Private Sub AutoIdGrid_Popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles AutoIdGrid.popup
+        Dim exceptTabs As New List(Of ESRtFields)
+        '选择要修改的栏目
+        Dim retValue As String = ""
+        Dim rIndex As Integer
+        ' The selection form gets every master table's fields, plus the current table's when it is
+        ' not a master, so no table is passed twice.
+        For rIndex = 0 To Me._tables.Count - 1
+            If Me._tables.Item(rIndex).Style = CESEnum_TabStyle.SrtsMaster Then
+                exceptTabs.Add(Me._tables.Item(rIndex).Fields)
+            End If
+        Next
+        If Not Me._currentTable.Style = CESEnum_TabStyle.SrtsMaster Then
+            exceptTabs.Add(Me._currentTable.Fields)
+        End If
+
+        Dim frmSele As New ObtaTor.frmDgn_SelectFields2
+        If frmSele.ShowAndReturn(exceptTabs, retValue, Me._currentField.Id.ToString, False) = DialogResult.OK Then
+            If retValue <> "" Then
+                Dim nwcolidx As Integer
+                nwcolidx = Me.AutoIdGrid.RealColumnIndex(Me.AutoIdGrid.CurrentCell.ColumnIndex)
+                ' The selection returns two parts separated by "|": the first goes to the clicked
+                ' column and the second to column 6. A result without "|" throws.
+                Me.AutoIdGrid.Text(Me.AutoIdGrid.CurrentRowIndex, nwcolidx) = retValue.Split("|"c)(0)
+                Me.AutoIdGrid.Text(Me.AutoIdGrid.CurrentRowIndex, 6) = retValue.Split("|"c)(1)
+
+            End If
+        End If
+    End Sub
+
+    Private Sub AutoIdGrid_PopClear(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles AutoIdGrid.popClear
+        Me.AutoIdGrid.Text(rowIndex, colIndex) = ""
+        Me.AutoIdGrid.Text(rowIndex, 6) = ""
+    End Sub
+
+    '得到不同显示场景中的字典列集合
+    Private Function GetFieldItems(ByVal eStdType As CESEnum_StdType) As System.Collections.ArrayList
+        Dim destCboItems As New System.Collections.ArrayList
+        ' A SrtpDot list draws only on the current table. Other types gather every master table,
+        ' then the current table when it is not a master, so no table is added twice.
+        If eStdType = CESEnum_StdType.SrtpDot Then
+            Me.AddFieldItems(Me._currentTable, eStdType, destCboItems)
+        Else
+            Dim rIndex As Integer
+            For rIndex = 0 To Me._tables.Count - 1
+                If Me._tables.Item(rIndex).Style = CESEnum_TabStyle.SrtsMaster Then
+                    Me.AddFieldItems(Me._tables.Item(rIndex), eStdType, destCboItems)
+                End If
+            Next
+            If Not Me._currentTable.Style = CESEnum_TabStyle.SrtsMaster Then
+                Me.AddFieldItems(Me._currentTable, eStdType, destCboItems)
+            End If
+        End If
+        Return destCboItems
+    End Function
+    '得到不同显示场景中的字典列集合
+    Private Function GetFieldItemsForTable(ByVal flagIndex As Integer, Optional ByVal sFlag As String = "") As System.Collections.ArrayList
+        Dim destCboItems As New System.Collections.ArrayList
+        Dim rIndex As Integer
+        Dim iRT As ESRtTable
+        Dim iRT2 As ESRtTable
+
+        If flagIndex = 0 Then
+            ' sFlag is compared with the localized label, so the caller must pass the same
+            ' localized text to get all master tables.
+            If sFlag = DpiScaler.LocalizeText("R58813", "全部主表") Then
+                For rIndex = 0 To Me._tables.Count - 1
+                    If Me._tables.Item(rIndex).Style = CESEnum_TabStyle.SrtsMaster Then
+                        Me.AddFieldItems(Me._tables.Item(rIndex), CESEnum_StdType.SrmpMainVSCell, destCboItems)
+                    End If
+                Next
+            Else
+                For Each iRT In Me._tables
+                    If iRT.Name = sFlag Then
+                        Me.AddFieldItems(iRT, CESEnum_StdType.SrmpMainVSCell, destCboItems)
+                    End If
+                Next
+            End If
+        ElseIf flagIndex = 1 Then
+            If Me._currentTable.Style = CESEnum_TabStyle.SrtsMaster Then
+                For Each iRT2 In Me._tables
+                    If iRT2.Name = sFlag Then
+                        Me.AddFieldItems(iRT2, CESEnum_StdType.SrmpMainVSCell, destCboItems)
+                    End If
+                Next
+            End If
+        End If
+        Return destCboItems
+    End Function
+
+
+    '添加关键字段
+    Private Sub AddFieldItems(ByVal rTable As ESRtTable, ByVal rtType As CESEnum_StdType, ByRef destCbo As System.Collections.ArrayList)
+        Dim iLop As Integer
+
+        For iLop = 0 To rTable.Fields.Count - 1
+            Dim rtf As ESRtField = rTable.Fields.Item(iLop)
+            Select Case rtType
+                Case CESEnum_StdType.SrtpFldCheckBox
+                    If rtf.Id <> Me._currentField.Id Then
+                        If rtf.BaseType = CESEnum_BaseType.SbtString OrElse rtf.BaseType = CESEnum_BaseType.SbtNumber Then
+                            destCbo.Add(New ControlLibrary.CboItem(rTable.Name & "." & rtf.Name, rtf.Id))
+                        End If
+                    End If
+                Case CESEnum_StdType.SrtpElseFld, CESEnum_StdType.SrmpMainVSCell
+                    If rtf.Id <> Me._currentField.Id Then
+                        If rtf.BaseType = CESEnum_BaseType.SbtString OrElse rtf.BaseType = CESEnum_BaseType.SbtMemo OrElse rtf.BaseType = CESEnum_BaseType.SbtNumber Then
+                            destCbo.Add(New ControlLibrary.CboItem(rTable.Name & "." & rtf.Name, rtf.Id))
+                        End If
+                    End If
+                Case CESEnum_StdType.SrtpDot
+                    If rtf.BaseType = CESEnum_BaseType.SbtString OrElse rtf.BaseType = CESEnum_BaseType.SbtMemo OrElse rtf.BaseType = CESEnum_BaseType.SbtBool Then
+                        destCbo.Add(New ControlLibrary.CboItem(rTable.Name & "." & rtf.Name, rtf.Id))
+                    End If
+            End Select
+            rtf = Nothing
+        Next
+
+        If rtType <> CESEnum_StdType.SrtpFldCheckBox Then
+            destCbo.Add(New ControlLibrary.CboItem("", 0))
+        End If
+
+    End Sub
+
+    Private Function GetFieldBaseType(ByVal lFldId As Integer) As CESEnum_BaseType
+        Dim rtf1 As ESRtField
+        rtf1 = Me._tables.FindFld(lFldId)
+        If Not rtf1 Is Nothing Then
+            Return rtf1.BaseType
+        End If
+        ' Unknown field ids are treated as strings.
+        Return CESEnum_BaseType.SbtString
+    End Function
+
+
+    ''' <summary>
+    ''' A visible group has its checkbox unchecked and disabled; a hidden group's checkbox is only
+    ''' re-enabled.
+    ''' </summary>
+    Private Sub ResetConditionCheckBoxes()
+        If Me.FourthGroupBox.Visible Then
+            Me.ThirteenthCheckBox.Checked = False
+            Me.ThirteenthCheckBox.Enabled = False
+        Else
+            Me.ThirteenthCheckBox.Enabled = True
+        End If
+        If Me.ThirdGroupBox.Visible Then
+            Me.SeventhCheckBox.Checked = False
+            Me.SeventhCheckBox.Enabled = False
+        Else
+            Me.SeventhCheckBox.Enabled = True
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Stores 1 or 0 in column 15, the value LoadRowProperties and SaveRowProperties test against
+    ''' "1".
+    ''' </summary>
+    Private Sub SeventhCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeventhCheckBox.CheckedChanged
+        If DataGrid.CurrentRow Is Nothing Then Exit Sub
+        If Me.SeventhCheckBox.Checked Then
+            Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, 15) = 1
+        Else
+            Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, 15) = 0
+        End If
+    End Sub
+End Class

@@ -1,0 +1,625 @@
+Option Compare Text
+
+Namespace ExcelUI
+Partial Friend Class ComboGridDialog
+    Inherits ExcelUI.BaseDialogForm
+
+#Region " 变量、属性定义 "
+    Private _currentField As ESRtField
+    Private _currentTable As ESRtTable
+    Private _tables As ESRtTables
+    Private _autoNumberCode As String
+    Private _currentRow As Integer
+
+    Private _autoId As ESStdAutoId
+    Private _autoIdRepo As ESStdAutoIdRepo
+
+    Private _currentTemplateId As String '当前配置的编号内容下拉列表填充至grid中的模板
+    Private _fieldLookup As Dictionary(Of String, String)
+
+#End Region
+
+#Region "--自动编号配置（添加行）"
+    Private Sub OnFlagBoxChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirteenthCheckBox.CheckedChanged
+        If DataGrid.CurrentRow Is Nothing Then Return
+        If ThirteenthCheckBox.Checked Then
+            ' Column 15 holds the flag as 1 or 0. The guard skips the write when no row is
+            ' current.
+            DataGrid.[Text](DataGrid.CurrentRowIndex, 15) = 1
+        Else
+            DataGrid.[Text](DataGrid.CurrentRowIndex, 15) = 0
+        End If
+
+    End Sub
+
+    Private Sub OnRadioChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SixthRadioButton.CheckedChanged
+        ' The value is inverted: checked stores "0" and unchecked stores "1".
+        DataGrid.Text(DataGrid.CurrentRowIndex, 16) = CStr(IIf(SixthRadioButton.Checked, 0, 1))
+    End Sub
+    ''' <summary>
+    ''' 清空设置
+    ''' </summary>
+    Private Sub ResetRowValues(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles PopupGrid.popClear
+        PopupGrid.Text(rowIndex, colIndex) = ""
+        ' Clearing any column also resets the id in column 4 to 0.
+        PopupGrid.Text(rowIndex, 4) = 0
+    End Sub
+
+    ''' <summary>
+    ''' 字段选择
+    ''' </summary>
+    Private Sub OnFieldPickerPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles PopupGrid.popup
+        Dim flds As List(Of ESRtFields)
+        Dim selectFldForm As frmDgn_SelectFields2
+        Dim stid As String = ""
+        Dim tab As ESRtTable
+        flds = New List(Of ESRtFields)
+        For i As Integer = 0 To _tables.Count - 1
+            tab = _tables.Item(i)
+            If tab.Style = CESEnum_TabStyle.List Then
+                Dim templFlds As New ESRtFields
+                For j As Integer = 0 To tab.Fields.Count - 1
+                    Dim pfld As ESRtField = tab.Fields.Item(j)
+                    If pfld.Id <> _currentField.Id Then
+                        '加入判断 只显示单选择和文本输入的填充字段
+                        If pfld.BaseType = CESEnum_BaseType.TextBox OrElse pfld.BaseType = CESEnum_BaseType.TextArea OrElse pfld.BaseType = CESEnum_BaseType.DataBox Then
+                            templFlds.Add(tab.Fields.Item(j))
+                        End If
+
+                    End If
+                Next
+                ' Tables with no matching fields add no group, so the picker never shows an empty
+                ' group.
+                If templFlds.Count > 0 Then flds.Add(templFlds)
+            End If
+        Next
+        If _currentTable.Style <> CESEnum_TabStyle.List Then
+            Dim templFlds As New ESRtFields
+            For j As Integer = 0 To _currentTable.Fields.Count - 1
+                Dim pfld As ESRtField = _currentTable.Fields.Item(j)
+                If pfld.Id <> _currentField.Id Then
+                    '加入判断 只显示单选择和文本输入的填充字段
+                    If pfld.BaseType = CESEnum_BaseType.TextBox OrElse pfld.BaseType = CESEnum_BaseType.TextArea OrElse pfld.BaseType = CESEnum_BaseType.DataBox Then
+                        templFlds.Add(_currentTable.Fields.Item(j))
+                    End If
+
+                End If
+            Next
+            If templFlds.Count > 0 Then flds.Add(templFlds)
+        End If
+        ' With no fields at all, no picker is shown.
+        If flds.Count = 0 Then
+            Return
+        End If
+
+        selectFldForm = New frmDgn_SelectFields2
+        ' The picker gets one group per list-style table and then one for the current non-list
+        ' table. The current field is never offered, and only TextBox, TextArea and DataBox fields
+        ' are included.
+        If selectFldForm.ShowAndReturn(flds, stid, _currentField.Id.ToString, False) <> Windows.Forms.DialogResult.OK Then Return
+        ' The result is split on "|". Part 0 goes into the clicked column and part 1 into column
+        ' 4, so "Name|12" writes "Name" and 12.
+        If stid = "" Then Return
+        ' The current cell's display index is passed through RealColumnIndex before the write.
+        Dim tmpColindex2 As Integer = PopupGrid.RealColumnIndex(PopupGrid.CurrentCell.ColumnIndex)
+        PopupGrid.Text(PopupGrid.CurrentRowIndex, tmpColindex2) = stid.Split("|")(0)
+        PopupGrid.Text(PopupGrid.CurrentRowIndex, 4) = stid.Split("|")(1)
+    End Sub
+
+    Private Sub OnCellValueSet(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles SelectionGrid.SelectedIndexChanged
+        ' Only the column 2 drop-down is handled, and its selected value is copied into column 4.
+        If colIndex <> 2 Then Return
+        SelectionGrid.Text(SelectionGrid.CurrentRowIndex, 4) = vl
+    End Sub
+
+    Private Sub UpdateBindingControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwelfthCheckBox.CheckedChanged
+        ' The two radio buttons are offered only for non-list tables and only while the box is
+        ' checked.
+        If Not (_currentTable.Style = CESEnum_TabStyle.List) And TwelfthCheckBox.Checked Then
+            ThirdRadioButton.Enabled = True
+            FourthRadioButton.Enabled = True
+        Else
+            ThirdRadioButton.Enabled = False
+            FourthRadioButton.Enabled = False
+        End If
+
+        If TwelfthCheckBox.Checked Then
+            EleventhCheckBox.Enabled = True
+            ' Any column 18 value other than "0" counts as checked. Column 24 is converted to
+            ' Boolean implicitly.
+            EleventhCheckBox.Checked = DataGrid.Text(DataGrid.CurrentRowIndex, 18) <> "0"
+            SeventeenthCheckBox.Enabled = True
+            SeventeenthCheckBox.Checked = DataGrid.Text(DataGrid.CurrentRowIndex, 24)
+        Else
+            ' Checked is cleared before Enabled is turned off. Setting it to False raises
+            ' OnCheckBox18Changed, which writes "0" into column 18.
+            EleventhCheckBox.Checked = False
+            EleventhCheckBox.Enabled = False
+            SeventeenthCheckBox.Checked = False
+            SeventeenthCheckBox.Enabled = False
+        End If
+
+    End Sub
+
+    Private Sub OnSourceModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstRadioButton.CheckedChanged, SecondRadioButton.CheckedChanged
+        ' Both radio buttons share this handler. RefreshCheckBox is usable only in the first mode.
+        ' Each mode clears and disables the check box that belongs to the other mode.
+        RefreshCheckBox.Enabled = FirstRadioButton.Checked
+        If SecondRadioButton.Checked Then
+            RefreshCheckBox.Checked = False
+            FirstCheckBox.Enabled = True
+            FifthCheckBox.Enabled = False
+            FifthCheckBox.Checked = False
+        Else
+            FirstCheckBox.Enabled = False
+            FirstCheckBox.Checked = False
+            FifthCheckBox.Enabled = True
+        End If
+    End Sub
+    ''' <summary>全库自动编号配置</summary>
+    Private Sub OnGenerateAutoNumber(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoNumberButton.Click
+        Try
+            ' Throwing here sends the localized message through the same Catch as other errors, so
+            ' the auto-number dialog opens only when CheckBeenUsed reports false.
+            If Not IsAutoNumberUnused() Then Throw New Exception(DpiScaler.LocalizeText("R58803", "该自动编号已被初始化。"))
+            CMControl.ShowAutoIdDialog(_autoNumberCode, CStr(_currentField.Id), _autoId)
+        Catch ex As Exception
+            ErrorControl.EchoError(-1, ex.Message, ex.Source, True, 0)
+        End Try
+    End Sub
+    ''' <summary>确认自动编号是否已被初始化</summary>
+    Private Function IsAutoNumberUnused() As Boolean
+        ' The repository is connected again on every check. A non-numeric _autoNumberCode makes
+        ' CInt throw, and the caller's Catch reports it.
+        _autoIdRepo.Connect(SessionContext.ConnState, "", "")
+        Return Not _autoIdRepo.CheckBeenUsed(CInt(_autoNumberCode))
+    End Function
+
+    Private Sub SetPanelVisible(ByVal visible As Boolean)
+        SixthCheckBox.Visible = visible
+    End Sub
+
+    Private Sub SetPanelEnabled(ByVal enabled As Boolean)
+        SixthCheckBox.Enabled = enabled
+    End Sub
+    Private Sub OnPanelCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SixthCheckBox.CheckedChanged
+
+        Dim rowIndex As Integer
+        rowIndex = DataGrid.CurrentRowIndex
+        ' Column 17 stores the check state as "1" or "0".
+        DataGrid.[Text](rowIndex, 17) = CType(IIf(SixthCheckBox.Checked, "1", "0"), String)
+
+    End Sub
+    Private Sub OnCheckBox18Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EleventhCheckBox.CheckedChanged
+
+        If EleventhCheckBox.Checked Then
+            DataGrid.Text(DataGrid.CurrentRowIndex, 18) = "1"
+        Else
+            DataGrid.Text(DataGrid.CurrentRowIndex, 18) = "0"
+        End If
+
+    End Sub
+    Private Sub PropagateNodeCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DirectoryTreeView.AfterCheck
+        If e.Node.Nodes.Count > 0 Then
+            Dim NewTreeNode As TreeNode
+            If e.Node.Checked = True Then
+                '全选 
+                For Each NewTreeNode In e.Node.Nodes
+                    ' Setting a child's Checked raises AfterCheck again for that child, so the
+                    ' state cascades down to every descendant.
+                    NewTreeNode.Checked = True
+                Next
+            Else
+                '全不选 
+                For Each NewTreeNode In e.Node.Nodes
+                    NewTreeNode.Checked = False
+                Next
+            End If
+        End If
+    End Sub
+    Private Sub ApplyRowFlag(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EighthCheckBox.CheckedChanged
+        Dim myRow As Integer
+        For myRow = 0 To KeyedPopupGrid.RowCount - 1
+            ' Rows are matched on the field id in column 5. Column 6 stores the opposite of the
+            ' check box.
+            If KeyedPopupGrid.Text(myRow, 5) = _currentField.Id Then
+                KeyedPopupGrid.Text(myRow, 6) = Not EighthCheckBox.Checked
+            End If
+        Next
+    End Sub
+
+    Private Sub OnUseCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdCheckBox.CheckedChanged
+        If ThirdCheckBox.Checked Then
+            FourthCheckBox.Enabled = True
+        Else
+            FourthCheckBox.Enabled = False
+            ' Unchecking also clears FourthCheckBox, so a disabled box is never left checked.
+            FourthCheckBox.Checked = False
+        End If
+    End Sub
+
+    ''' <summary>设置填充值</summary>
+    Private Sub ResolveFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResolveFieldsButton.Click
+        Dim lst As ESStdList = Me.GetStdList(DataGrid.Text(DataGrid.CurrentRowIndex, 5))
+        Dim myRow, iRow As Integer
+
+        For myRow = 0 To KeyedPopupGrid.Rows.Count - 1
+            ' Only rows with an empty or "0" id in column 1 are filled. They are matched by the
+            ' display name in column 4, and the first match wins.
+            If KeyedPopupGrid.Text(myRow, 1) = "" OrElse KeyedPopupGrid.Text(myRow, 1) = "0" Then
+
+                For iRow = 0 To lst.CountListFld - 1
+                    If lst.ListFld(iRow).DispName = KeyedPopupGrid.Text(myRow, 4) Then
+                        KeyedPopupGrid.Text(myRow, 1) = lst.ListFld(iRow).FldId
+                        KeyedPopupGrid.Text(myRow, 2) = lst.ListFld(iRow).DispName
+                        Exit For
+                    End If
+                Next
+            End If
+        Next
+    End Sub
+
+    Private Sub ResolveTableFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResolveTableFieldsButton.Click
+        Dim cboItmLst As ArrayList = Me.GetStdItems(CESEnum_StdType.Stdlist)
+        If cboItmLst.Count = 0 Then Return
+        Dim i, iItem, bkLstFldId As Integer
+        Dim bkLstFld As String
+        Dim cboItmCur As ControlLibrary.CboItem
+
+        For i = 0 To PopupGrid.Rows.Count - 1
+            ' Only rows with an empty column 2 are filled.
+            If PopupGrid.Text(i, 2) <> "" Then Continue For
+            For iItem = 0 To cboItmLst.Count - 1
+                cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
+                If cboItmCur.Text = "" Then Continue For
+                ' Items are compared on the segment after the first "." ("T.Name.X" gives "Name").
+                bkLstFld = cboItmCur.Text.Split(".")(1)
+                bkLstFldId = CType(cboItmCur.Item, Integer)
+                If bkLstFld = PopupGrid.Text(i, 1) Then
+                    PopupGrid.Text(i, 2) = bkLstFld
+                    PopupGrid.Text(i, 4) = bkLstFldId
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub LoadSourceDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstComboBox.TextChanged
+        Dim cboItmLst As New ArrayList
+        cboItmLst = GetDropDownItems(0, FirstComboBox.Text)
+        SecondGrid.SetDropDown(3, cboItmLst)
+    End Sub
+
+    Private Sub LoadTargetDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondComboBox.TextChanged
+        Dim cboItmLst As New ArrayList
+        cboItmLst = GetDropDownItems(1, SecondComboBox.Text)
+        ThirdGrid.SetDropDown(3, cboItmLst)
+    End Sub
+
+    Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillTargetButton.Click
+        Dim cboItmLst As New ArrayList
+        cboItmLst = GetDropDownItems(1, SecondComboBox.Text)
+        If cboItmLst.Count = 0 Then Return
+        Dim i, iItem As Integer
+        Dim bkLstFld As String
+        Dim cboItmCur As ControlLibrary.CboItem
+        For i = 0 To ThirdGrid.Rows.Count - 1
+            ' Only rows whose column 3 is still "0" are filled. The Delete handlers reset that
+            ' column to "0", so cleared rows become fillable again.
+            If ThirdGrid.Text(i, 3) <> "0" Then Continue For
+            For iItem = 0 To cboItmLst.Count - 1
+                cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
+                If cboItmCur.Text = "" Then Continue For
+                bkLstFld = cboItmCur.Text.Split(".")(1)
+                If bkLstFld = ThirdGrid.Text(i, 2) Then
+                    With ThirdGrid
+                        ' The item value goes into column 3 and also into column 6, the same
+                        ' pairing that OnTargetCellEdited keeps.
+                        .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
+                    End With
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillSourceButton.Click
+        Dim cboItmLst As New ArrayList
+        cboItmLst = GetDropDownItems(0, FirstComboBox.Text)
+        If cboItmLst.Count = 0 Then Return
+        Dim i, iItem As Integer
+        Dim bkLstFld As String
+        Dim cboItmCur As ControlLibrary.CboItem
+        For i = 0 To SecondGrid.Rows.Count - 1
+            If SecondGrid.Text(i, 3) <> "0" Then Continue For
+            For iItem = 0 To cboItmLst.Count - 1
+                cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
+                If cboItmCur.Text = "" Then Continue For
+                bkLstFld = cboItmCur.Text.Split(".")(1)
+                ' Full-width parentheses are stripped from the source name before comparing, so
+                ' "（Name）" matches "T.Name".
+                If bkLstFld = SecondGrid.Text(i, 1).Replace("（", "").Replace("）", "") Then
+                    With SecondGrid
+                        .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
+                    End With
+                    Exit For
+                End If
+            Next
+        Next
+    End Sub
+
+    Private Sub OnSourceCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles SecondGrid.SelectedIndexChanged
+        If colIndex = 3 Then
+            ' Column 6 mirrors the value chosen in column 3.
+            SecondGrid.Text(SecondGrid.CurrentRowIndex, 6) = vl
+        End If
+    End Sub
+
+    Private Sub OnTargetCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles ThirdGrid.SelectedIndexChanged
+        If colIndex = 3 Then
+            ThirdGrid.Text(ThirdGrid.CurrentRowIndex, 6) = vl
+        End If
+    End Sub
+
+    Private Sub OnRefGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KeyedPopupGrid.KeyDown
+        ' 46 is Keys.Delete. The key clears the link columns of each selected row but keeps the
+        ' rows.
+        If CType(e.KeyCode, System.Int32) = 46 Then
+
+            Dim iRow As Integer
+            For iRow = 0 To CType(KeyedPopupGrid.SelectedRows.Count - 1, Integer)
+                KeyedPopupGrid.Text(CType(KeyedPopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 1) = ""
+                KeyedPopupGrid.Text(CType(KeyedPopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
+            Next
+
+        End If
+    End Sub
+
+    Private Sub OnTableGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PopupGrid.KeyDown
+        If CType(e.KeyCode, System.Int32) = 46 Then
+
+            Dim iRow As Integer
+            For iRow = 0 To CType(PopupGrid.SelectedRows.Count - 1, Integer)
+                PopupGrid.Text(CType(PopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
+                PopupGrid.Text(CType(PopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 4) = 0
+            Next
+
+        End If
+    End Sub
+
+    Private Sub OnSourceGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SecondGrid.KeyDown
+        If CType(e.KeyCode, System.Int32) = 46 Then
+
+            Dim iRow As Integer
+            For iRow = 0 To CType(SecondGrid.SelectedRows.Count - 1, Integer)
+                ' A cleared row gets "0" in columns 3 and 6, the marker FillSourceRows treats as
+                ' unset.
+                SecondGrid.Text(CType(SecondGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
+                SecondGrid.Text(CType(SecondGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
+            Next
+
+        End If
+    End Sub
+
+    Private Sub OnTargetGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ThirdGrid.KeyDown
+        If CType(e.KeyCode, System.Int32) = 46 Then
+
+            Dim iRow As Integer
+            For iRow = 0 To CType(ThirdGrid.SelectedRows.Count - 1, Integer)
+                ThirdGrid.Text(CType(ThirdGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
+                ThirdGrid.Text(CType(ThirdGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
+            Next
+
+        End If
+    End Sub
+
+    Private Sub OnRowCleared(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles KeyedPopupGrid.popClear
+        If colIndex <> 2 Then Return
+        KeyedPopupGrid.Text(rowIndex, 1) = ""
+        KeyedPopupGrid.Text(rowIndex, 2) = ""
+    End Sub
+
+    Private Sub OnFieldSearchPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles KeyedPopupGrid.popup
+        ' state outlives this method through the OkHandler subscription, which copies the chosen
+        ' row back when the search form confirms.
+        Dim state As New FieldSearchState
+        state.Owner = Me
+        If e.ColumnIndex <> 2 Then Exit Sub
+        Dim tabs As New DataTable
+        tabs.Columns.Add(DpiScaler.LocalizeText("R29460", "填充字段"))
+        Dim selectStdFrm As ExcelUI.frmPub_SearchGrid
+        ' The list is taken from column 5 of row _currentRow, not from the grid's current row.
+        Dim tab As ESStdList = GetStdList(DataGrid.Text(_currentRow, 5))
+        state.LookupMap = New Dictionary(Of String, String)
+        For i As Integer = 0 To tab.CountListFld - 1
+            Dim listFld As CESType_ListFld
+            listFld = tab.ListFld(i)
+            tabs.Rows.Add(listFld.DispName)
+            ' Display names must be unique within the list, because Dictionary.Add throws on a
+            ' repeated key.
+            state.LookupMap.Add(listFld.DispName, listFld.FldId)
+        Next
+
+        selectStdFrm = New ExcelUI.frmPub_SearchGrid
+        AddHandler selectStdFrm.OkHandler, AddressOf state.CopyRowFromGrid
+        selectStdFrm.ShowAndReturn(tabs, "", False)
+    End Sub
+
+    Private Sub LoadBindingRows()
+        ' RowCount is reset to 0 first, so rows from a previous field are dropped before resizing.
+        FilterPopupGrid.RowCount = 0
+        FilterPopupGrid.RowCount = _currentField.FldIdBinds.Count
+        For i As Integer = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
+                ' Columns are filled as bound name, bound id, arrow, content and part id.
+                FilterPopupGrid.SetRow(i, .BindRtfName, .BindRtfId, "-->", .Content, .PartId)
+            End With
+        Next
+    End Sub
+
+    Private Sub OnLoadTemplate(ByVal b As Object, ByVal e As System.EventArgs) Handles LoadTemplateButton.Click
+
+        Try
+            Dim isAuto As Boolean
+            Dim tmpls As TemplateList
+            Dim uRecent As String
+            Dim eppTId As String = ""
+            Dim eppName As String = ""
+            isAuto = False
+            tmpls = TemplateService.GetTemplates(SessionContext.ConnState.loginInfo.userId, False, True, False, False, True, False)
+            If tmpls.Count = 0 Then
+                ErrorControl.EchoMsg(DpiScaler.LocalizeText(CStr(25650)))
+                Return
+            End If
+            uRecent = SessionContext.Esm.GetURecent(SessionContext.ConnState.loginInfo.userId, Enum_URecType.Tmpls_UrlId) ' 历史最近一次选择的模板。
+            If Not CMControl.ShowForm_SelectTmpToFill(tmpls, uRecent, eppTId, eppName, isAuto) Then Return
+
+            ' 改变当前模板ID时，清除当前已配置好的 设置内容。
+            If _currentTemplateId <> eppTId Then ClearTemplateFields()
+
+            _currentTemplateId = eppTId '' 保存当前操作的模板ID
+            FirstTextBox.Text = eppName
+            ' The choice is saved so the next GetURecent call returns it as the preselected
+            ' template.
+            SessionContext.Esm.SaveURecent(SessionContext.ConnState.loginInfo.userId, Enum_URecType.Tmpls_UrlId, eppTId, 10)
+
+            ' The lookup is rebuilt for the newly chosen template, and batch add uses it to
+            ' prefill columns 4 and 5.
+            LoadFieldLookup(eppTId)
+
+        Catch ex As Exception
+            ErrorControl.EchoError(Err.Number, ex.Message, Me.Text, True, 0)
+        End Try
+
+    End Sub
+
+    ''' <summary>
+    ''' 清除grid列表中已设置好的 内容，不能清楚标签名和显示按钮，以便重新设置内容
+    ''' </summary>
+    Private Sub ClearTemplateFields()
+        Dim i As Integer
+
+        For i = 0 To FilterPopupGrid.Rows.Count
+            FilterPopupGrid.Text(i, 5) = ""
+            FilterPopupGrid.Text(i, 4) = ""
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 批量添加
+    ''' </summary>
+    Private Sub OnBatchAddClicked(ByVal sender As Object, ByVal e As EventArgs) Handles BatchAddButton.Click
+        Dim objDic As New Dictionary(Of String, String)
+        Dim intNum As Integer = 0
+        Dim frmCombox2Grid As frmPub_ComboToGrid
+        Dim tabCur As ESRtTable
+        Dim tabFldName As String
+
+        For intNum = 0 To _tables.Count - 1
+            tabCur = _tables.Item(intNum)
+            If tabCur.Style = CESEnum_TabStyle.List Then
+                For itemnum As Integer = 0 To tabCur.Fields.Count - 1
+                    If tabCur.Fields.Item(itemnum).Id <> _currentField.Id Then
+
+                        If tabCur.Fields.Item(itemnum).BaseType = CESEnum_BaseType.TextBox _
+                            OrElse tabCur.Fields.Item(itemnum).BaseType = CESEnum_BaseType.TextArea _
+                            OrElse tabCur.Fields.Item(itemnum).BaseType = CESEnum_BaseType.DataBox Then
+                            objDic.Add(tabCur.Fields.Item(itemnum).Id, tabCur.Fields.Item(itemnum).FullName)
+                        End If
+                    End If
+                Next
+
+            End If
+        Next
+
+        If _currentTable.Style <> CESEnum_TabStyle.List Then
+            For itemnum As Integer = 0 To _currentTable.Fields.Count - 1
+                If _currentTable.Fields.Item(itemnum).Id <> _currentField.Id Then
+                    If _currentTable.Fields.Item(itemnum).BaseType = CESEnum_BaseType.TextBox _
+                        OrElse _currentTable.Fields.Item(itemnum).BaseType = CESEnum_BaseType.TextArea _
+                        OrElse _currentTable.Fields.Item(itemnum).BaseType = CESEnum_BaseType.DataBox Then
+                        objDic.Add(_currentTable.Fields.Item(itemnum).Id, _currentTable.Fields.Item(itemnum).FullName)
+                    End If
+                End If
+            Next
+        End If
+
+        If objDic.Count = 0 Then Return
+        ' The lookup is loaded lazily. With no template id it stays empty and added rows get no
+        ' prefill.
+        If _fieldLookup.Count = 0 Then LoadFieldLookup(_currentTemplateId)
+
+        frmCombox2Grid = New frmPub_ComboToGrid
+        Dim strname As String = ""
+
+        If frmCombox2Grid.ShowAndReturn(DpiScaler.LocalizeText("R53963", "批量添加"), "", objDic, strname, True) = DialogResult.OK Then
+            If String.IsNullOrEmpty(strname) Then Return
+            ' strname holds comma-separated field ids, which are keys of objDic.
+            Dim strfld() As String = strname.Split(",")
+            '遍历添加表格数据
+            For itran As Integer = 0 To strfld.Length - 1
+                Dim ishave As Boolean = False
+                For ivar As Integer = 0 To FilterPopupGrid.Rows.Count - 1
+                    ' An id already present in column 2 is skipped, so repeated batch adds do not
+                    ' create duplicate rows.
+                    If strfld(itran) = FilterPopupGrid.GetText(ivar, 2) Then '有相同的则跳出循环
+                        ishave = True
+                        Exit For
+                    End If
+                Next
+
+
+                If ishave = True Then Continue For
+                FilterPopupGrid.Rows.Add()
+                ' The row's name is the part of FullName after the first ".".
+                FilterPopupGrid.SetRow(FilterPopupGrid.RowCount - 1, objDic(strfld(itran)).Split(".")(1), strfld(itran), "-->", "", "")
+                tabFldName = ""
+                For Each tabfldid As String In _fieldLookup.Keys
+                    ' Template fields are matched on the field-name suffix, so "Order.Qty" matches
+                    ' "Lines.Qty". The first key in enumeration order wins.
+                    If _fieldLookup(tabfldid).EndsWith("." & objDic(strfld(itran)).Split(".")(1)) Then
+                        FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 5) = tabfldid
+
+                        FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 4) = _fieldLookup(tabfldid).Split(".")(1)
+                        Exit For
+                    End If
+                Next
+            Next
+        End If
+
+    End Sub
+    ''' <summary>
+    ''' 删除行
+    ''' </summary>
+    Private Sub OnRemoveRowClicked(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveRowButton.Click
+        ' Removal needs a current row. Without one the click does nothing.
+        If FilterPopupGrid.CurrentRow Is Nothing Then Exit Sub
+        FilterPopupGrid.Rows.Remove(FilterPopupGrid.CurrentRow)
+    End Sub
+
+    Private Sub LoadFieldLookup(ByVal templateId As String)
+        ' The lookup is cleared first, so an empty template id leaves it empty rather than stale.
+        _fieldLookup.Clear()
+        If String.IsNullOrEmpty(templateId) Then Return
+        Dim tabRepo As New ESRtTableRepo
+        tabRepo.Connect(SessionContext.ConnState, "", "")
+        Dim tabs As ESRtTables = tabRepo.GetAll(templateId, True, False, False, False)
+        ' Err.Raise carries the repository's error to the caller. OnLoadTemplate's Catch reports
+        ' it.
+        If tabs Is Nothing Then Err.Raise(tabRepo.ErrNumber, , tabRepo.ErrDescription)
+        Dim tab As ESRtTable
+        Dim i As Integer
+        For Each tab In tabs
+            If tab.Style = CESEnum_TabStyle.List Then
+                For i = 0 To tab.Fields.Count - 1
+                    ' Keys are field ids as strings and values are "TableName.FieldName". Only
+                    ' list-style tables are included.
+                    _fieldLookup.Add(CStr(tab.Fields.Item(i).Id), tab.Name & "." & tab.Fields.Item(i).Name)
+                Next
+            End If
+        Next
+    End Sub
+#End Region
+
+End Class
+End Namespace
