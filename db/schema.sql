@@ -1,0 +1,1 @@
+-- Schema of the system database (MariaDB). Each area adds its tables here.
