@@ -98,7 +98,7 @@ Partial Friend Class AttchFieldDialog
 		For i = 0 To _dataDomains.Count - 1
 			With _dataDomains(i)
 				'签名域只有在M4上才能使用
-				If .IsSignature And SessionContext.Connection.loginInfo.feature < 5 Then
+				If .IsSignature And SessionContext.ConnState.loginInfo.feature < 5 Then
 					Continue For
 				End If
 
@@ -288,7 +288,7 @@ Partial Friend Class AttchFieldDialog
 
 		Dim repo As ESAttchFieldRepo
 		repo = New ESAttchFieldRepo
-		repo.Connect(SessionContext.Connection)
+		repo.Connect(SessionContext.ConnState)
 		' The stored record is deleted first. If that fails, the raised error leaves the in-memory
 		' list and the tree node untouched.
 		If Not repo.Delete(aAttchField.Id) Then

@@ -56,7 +56,7 @@ Friend Class NotNullCondDialog
     Private Sub frmDgn_NotNullCond_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' The repository exists only after Load, so Ok depends on the form having loaded.
         _rep = New ESRtFieldRepo
-        _rep.Connect(SessionContext.Connection, "", "")
+        _rep.Connect(SessionContext.ConnState, "", "")
         Me.ExpressionTextBox.Text = _expF.NotNullCond.Cond
         Me.DistinctCheckBox.Checked = _expF.NotNullCond.Distinct
     End Sub

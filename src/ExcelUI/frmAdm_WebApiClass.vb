@@ -30,7 +30,7 @@ Public Class frmAdm_WebApiClass
             ''输入校验
             If Not Valid() Then Exit Sub
             ''保存代码
-            gobjClass.Connect(AppConnections.ConnState, "", "")
+            gobjClass.Connect(SessionContext.ConnState, "", "")
             objItem = gobjClass.GetOne(mClassId)
             ' When no stored item is found, a new one is filled in with the current mClassId.
             If objItem Is Nothing Then objItem = New ESWebApiClassItem
@@ -73,7 +73,7 @@ Public Class frmAdm_WebApiClass
         Try
             mSuperId = superId
             mClassId = classId
-            gobjClass.Connect(AppConnections.ConnState, "", "")
+            gobjClass.Connect(SessionContext.ConnState, "", "")
             ' A nonzero classId means editing. The name and parent come from the stored item,
             ' overriding the superId argument, and the originals are kept for the unchanged check
             ' in Valid.
@@ -143,11 +143,11 @@ Public Class frmAdm_WebApiClass
             ''消除空格
             Me.NameTextBox.Text = TrimAll(Me.NameTextBox.Text)
             If Me.NameTextBox.Text = "" Then
-                Err.Raise(-1, , ResourceText.LocalizeText("R51910", "分类名称不能为空"))
+                Err.Raise(-1, , DpiScaler.LocalizeText("R51910", "分类名称不能为空"))
             End If
             ' Commas are rejected because they separate the levels of the full name.
             If InStr(1, NameTextBox.Text, ",") > 0 Then
-                Err.Raise(-1, , ResourceText.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), NameTextBox.Text)
+                Err.Raise(-1, , DpiScaler.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), NameTextBox.Text)
             End If
             ' Skips the uniqueness check when neither the name nor the parent has changed, so
             ' saving an unedited item does not clash with itself. Option Compare Text makes this

@@ -113,10 +113,10 @@ Public Class frmDgn_TmpWordSaveAs
 
     Private Sub cmdOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdOK.Click
         Try
-            Dim strTitle As String = ResourceText.LocalizeText("R27222")
+            Dim strTitle As String = DpiScaler.LocalizeText("R27222")
             Dim strErrMsg As String
             If Not bolExit Then
-                strErrMsg = ResourceText.LocalizeText("R27223")
+                strErrMsg = DpiScaler.LocalizeText("R27223")
                 If MsgBox(strErrMsg, CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + 0, MsgBoxStyle), strTitle) = MsgBoxResult.Yes Then
                     ' Keeping bolExit False makes ShowAndReturn return Cancel.
                     bolExit = False
@@ -175,16 +175,16 @@ Public Class frmDgn_TmpWordSaveAs
         End Select
 
         ' The title shows the page as 1-based, so index 1 reads as page 2.
-        Me.Text = ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27225"), mintPageNo + 1)
+        Me.Text = ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27225"), mintPageNo + 1)
         ' Finishing is allowed on the rules page, or on the tables page when chkRule is off.
         ' bolExit switches cmdOK between Finish and Cancel and disables Next, so the rules page is
         ' never reached when no rules are copied. Page 0 can never finish.
         If mintPageNo = 2 OrElse (mintPageNo = 1 AndAlso Not chkRule.Checked) Then
             bolExit = True
-            cmdOK.Text = ResourceText.LocalizeText("R27226")
+            cmdOK.Text = DpiScaler.LocalizeText("R27226")
         Else
             bolExit = False
-            cmdOK.Text = ResourceText.LocalizeText("R27208") '取消
+            cmdOK.Text = DpiScaler.LocalizeText("R27208") '取消
         End If
 
         cmdBack.Enabled = mintPageNo > 0
@@ -217,7 +217,7 @@ Public Class frmDgn_TmpWordSaveAs
         Try
             GridTab_Init()
 
-            clsRtTbRepo.Connect(AppConnections.ConnState, "", "")
+            clsRtTbRepo.Connect(SessionContext.ConnState, "", "")
             clsRtTbs = clsRtTbRepo.GetAll(strOldTmpId, True, False, True, False)
             ' On failure the grid keeps its columns but has no rows, so the later renaming steps
             ' loop over nothing.
@@ -242,9 +242,9 @@ Public Class frmDgn_TmpWordSaveAs
     Private Sub GridTab_Init()
         With gridTab
             .ClearCols()
-            .AddCol(ResourceText.LocalizeText("R27228"), 160, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '数据表名称
-            .AddCol(ResourceText.LocalizeText("R27229"), 160, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecEditable, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) ' 新数据表名称
-            .AddCol(ResourceText.LocalizeText("R27230"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecCheck, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) ' 是否新建
+            .AddCol(DpiScaler.LocalizeText("R27228"), 160, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '数据表名称
+            .AddCol(DpiScaler.LocalizeText("R27229"), 160, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecEditable, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) ' 新数据表名称
+            .AddCol(DpiScaler.LocalizeText("R27230"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecCheck, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) ' 是否新建
         End With
     End Sub
 
@@ -278,24 +278,24 @@ Public Class frmDgn_TmpWordSaveAs
                 Else
                     For i As Int32 = 1 To intRow - 1
                         If strTable_NewName = gridTab.Text(i - 1, 2) Then
-                            ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27211"), intRow, strTable_NewName, i), Me.Text, True, 0) '第 # 行的表名称与第 * 行重复
+                            ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27211"), intRow, strTable_NewName, i), Me.Text, True, 0) '第 # 行的表名称与第 * 行重复
                             Exit Function
                         End If
                     Next
                     If Not NameValidator.ValidateTableName(strTable_NewName, strWrong) Then
                         gridTab.SelectedRow(intRow - 1)
-                        ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27218"), intRow, strTable_NewName) & strWrong, Me.Text, True, 0)
+                        ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27218"), intRow, strTable_NewName) & strWrong, Me.Text, True, 0)
                         Exit Function
                     End If
                     If DeptQuery.ContainsKey(strTable_NewName) Then
                         gridTab.SelectedRow(intRow - 1)
-                        ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27219"), intRow, strTable_NewName), Me.Text, True, 0)
+                        ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27219"), intRow, strTable_NewName), Me.Text, True, 0)
                         Exit Function
                     End If
                 End If
             Next
             If strTableNames <> "" Then
-                ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("27243", "第 @ 行的数据表名称不能与原名称一致，需要重新命名"), strTableNames), Me.Text, True, 0)
+                ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("27243", "第 @ 行的数据表名称不能与原名称一致，需要重新命名"), strTableNames), Me.Text, True, 0)
                 Exit Function
             End If
             Return True
@@ -312,13 +312,13 @@ Public Class frmDgn_TmpWordSaveAs
 
         With grdRules
             .ClearCols()
-            .AddCol(ResourceText.LocalizeText("R27232"), 120, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '表间公式名称
-            .AddCol(ResourceText.LocalizeText("R27233"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R27234"), 150, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27232"), 120, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '表间公式名称
+            .AddCol(DpiScaler.LocalizeText("R27233"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27234"), 150, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("ruleId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ecNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.ecString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
         End With
 
-        clsRuleRepo.Connect(AppConnections.ConnState, "", "")
+        clsRuleRepo.Connect(SessionContext.ConnState, "", "")
         clsReNewRule = New CESType_FilterRule
         With clsReNewRule
             .SuperRuleType = 0
@@ -344,7 +344,7 @@ Public Class frmDgn_TmpWordSaveAs
                     ' "R36317". The rule id goes into the zero-width column 4, which SaveRule uses
                     ' to drop unchecked rows.
                     .SetRow(intRow, clsSelectRules(intRow).RuleName, _
-                            ResourceText.LocalizeText("R" & CStr(36315 + (clsSelectRules(intRow).RuleType))), _
+                            DpiScaler.LocalizeText("R" & CStr(36315 + (clsSelectRules(intRow).RuleType))), _
                             ReportDialogHelpers.ConvertCodesToNames(clsSelectRules(intRow).Op), clsSelectRules(intRow).RuleId)
                     .Checked(intRow) = True
                 Next
@@ -384,9 +384,9 @@ Public Class frmDgn_TmpWordSaveAs
 
         Try
             objTmp = New ESTmpWord
-            objTmpRepo.Connect(AppConnections.ConnState, "", "")
+            objTmpRepo.Connect(SessionContext.ConnState, "", "")
 
-            strTempDir = DBHelper.GetKKWkDir(AppConnections.ConnState, "")
+            strTempDir = DBHelper.GetKKWkDir(SessionContext.ConnState, "")
             strTmpXml = objTmpOri.ToXml(strTempDir)
 
             objDOM_Temp.LoadXml(strTmpXml)
@@ -399,20 +399,20 @@ Public Class frmDgn_TmpWordSaveAs
             strNewTmpId = Trim(txtRepNo.Text)
             strOldTmpId = Trim(txtRepName.Text)
             If strNewTmpId = "" Then
-                ErrorControl.EchoError(-1, ResourceText.LocalizeText("36707"), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("36707"), "", True, 0)
                 Exit Function
             End If
             ' After trimming, numbers and names longer than 50 characters are rejected.
             If Len(strNewTmpId) > 50 Then
-                ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50), "", True, 0)
+                ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50), "", True, 0)
                 Exit Function
             End If
             If strOldTmpId = "" Then
-                ErrorControl.EchoError(-1, ResourceText.LocalizeText("36708"), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("36708"), "", True, 0)
                 Exit Function
             End If
             If Len(strOldTmpId) > 50 Then
-                ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符。"), 50), "", True, 0)
+                ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符。"), 50), "", True, 0)
                 Exit Function
             End If
 
@@ -420,9 +420,9 @@ Public Class frmDgn_TmpWordSaveAs
             objTmpRepo.isUnique(Trim(txtRepName.Text), Trim(txtRepNo.Text), bolUniqueID, bolUnique, "")
             ' When both are taken, the name message overwrites the number message.
             If Not bolUnique OrElse Not bolUniqueID Then
-                strMsg = ErrorControl.GetErrMsg(ResourceText.LocalizeText("36710", "模板编号 @ 已被使用，请重新输入。"), txtRepNo.Text)
+                strMsg = ErrorControl.GetErrMsg(DpiScaler.LocalizeText("36710", "模板编号 @ 已被使用，请重新输入。"), txtRepNo.Text)
                 If bolUnique = False Then
-                    strMsg = ErrorControl.GetErrMsg(ResourceText.LocalizeText("36711", "模板名称 @ 已被使用，请重新输入。"), txtRepName.Text)
+                    strMsg = ErrorControl.GetErrMsg(DpiScaler.LocalizeText("36711", "模板名称 @ 已被使用，请重新输入。"), txtRepName.Text)
                 End If
                 ErrorControl.EchoError(-1, strMsg, "", True, 0)
                 Exit Function
@@ -500,7 +500,7 @@ Public Class frmDgn_TmpWordSaveAs
             clsFtTbWords.rtId = objTmpOri.RtId
 
             objRtTabRepo = New ESDBTableWordRepo
-            objRtTabRepo.Connect(AppConnections.ConnState, "", "")
+            objRtTabRepo.Connect(SessionContext.ConnState, "", "")
             clsRtTbsStd = objRtTabRepo.GetAll(clsFtTbWords, True, False, True)
             If Not clsRtTbsStd Is Nothing Then
                 strTableXml = clsRtTbsStd.ToXml_Std()
@@ -684,7 +684,7 @@ Public Class frmDgn_TmpWordSaveAs
                 End If
             End If
         Catch ex As Exception
-            ErrorControl.EchoError(-1, ResourceText.LocalizeText(27227) & ex.Message, Me.Text, True, 0)
+            ErrorControl.EchoError(-1, DpiScaler.LocalizeText(27227) & ex.Message, Me.Text, True, 0)
         End Try
     End Sub
 
@@ -744,7 +744,7 @@ Public Class frmDgn_TmpWordSaveAs
             End If
 
         Catch ex As Exception
-            ErrorControl.EchoError(-1, ResourceText.LocalizeText(27237) & ex.Message, Me.Text, True, 0)
+            ErrorControl.EchoError(-1, DpiScaler.LocalizeText(27237) & ex.Message, Me.Text, True, 0)
         End Try
     End Sub
 
@@ -752,7 +752,7 @@ Public Class frmDgn_TmpWordSaveAs
         Try
             ' Load reads objTmpOri, so it is fetched before ShowDialog.
             strOldTmpId = rtId
-            objTmpRepo.Connect(AppConnections.ConnState, "", "")
+            objTmpRepo.Connect(SessionContext.ConnState, "", "")
             objTmpOri = objTmpRepo.GetOne(strOldTmpId, Global.CESEnum_KeyName.ekId, False, "", True, False)
             If objTmpOri Is Nothing Then
                 ErrorControl.EchoError(objTmpRepo.ErrNumber, objTmpRepo.ErrDescription, Me.Text, True, 0)

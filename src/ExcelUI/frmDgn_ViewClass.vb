@@ -36,7 +36,7 @@ Public Class frmDgn_ViewClass
         mSuperId = superId
         mId = classId
 
-        mViewClass.Connect(AppConnections.Connection, "", "")
+        mViewClass.Connect(SessionContext.ConnState, "", "")
         Me.ShowDialog()
 
         ' The ByRef values are written back even on Cancel, so callers must check the return
@@ -54,7 +54,7 @@ Public Class frmDgn_ViewClass
         Dim bSet As New ESViewClassRepo
         Dim bItem As ESViewClassItem
 
-        bSet.Connect(AppConnections.Connection, "", "")
+        bSet.Connect(SessionContext.ConnState, "", "")
 
         '编辑已有的分类
         If mId <> 0 Then
@@ -150,12 +150,12 @@ Public Class frmDgn_ViewClass
 
             '检查名称不能为空
             If Me.NameTextBox.Text = "" Then
-                Err.Raise(-1, , ResourceText.LocalizeText("R51910", "分类名称不能为空"))
+                Err.Raise(-1, , DpiScaler.LocalizeText("R51910", "分类名称不能为空"))
             End If
 
             '分类名称不能包含逗号
             If InStr(1, Me.NameTextBox.Text, ",", CompareMethod.Text) > 0 Then
-                Err.Raise(-1, , ResourceText.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), Me.NameTextBox.Text)
+                Err.Raise(-1, , DpiScaler.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), Me.NameTextBox.Text)
             End If
 
             '修改时没有改名称的不检查是否有重名

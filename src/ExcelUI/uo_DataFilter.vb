@@ -146,19 +146,19 @@ Public Class uo_DataFilter
 			'隐藏COLUMNS  FColName=>中文字段名,FRtTName=>表名,FRtfName=>字段名,FRttId=>表Id,FRtfId=>字段Id
 			' FDataType=>字段数据类型(R28053等),FItemData=>不同数据类型附加信息:如在日期型字段中表示日期类型如本月,今年等
 			.AddCol("(", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NumBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)	'左括号
-			.AddCol(ResourceText.swl(27509), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '表名
-			.AddCol(ResourceText.swl(27510), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '字段
-			.AddCol(ResourceText.swl(27510), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '全名
-			.AddCol(ResourceText.swl(27511), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NumBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)  '比较值
-			.AddCol(ResourceText.swl(27512), 180, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.PopupCalendar, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   'Value1
-			.AddCol(ResourceText.swl(27513), 150, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) 'Value2
+			.AddCol(DpiScaler.LocalizeText(27509), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '表名
+			.AddCol(DpiScaler.LocalizeText(27510), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '字段
+			.AddCol(DpiScaler.LocalizeText(27510), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '全名
+			.AddCol(DpiScaler.LocalizeText(27511), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NumBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)  '比较值
+			.AddCol(DpiScaler.LocalizeText(27512), 180, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.PopupCalendar, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   'Value1
+			.AddCol(DpiScaler.LocalizeText(27513), 150, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) 'Value2
 			.AddCol(")", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NumBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)	'右括号
-			.AddCol(ResourceText.swl("R27552", "逻辑"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NumBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '逻辑
-			.AddCol(ResourceText.swl(27514), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '得到表数据的tabId
-			.AddCol(ResourceText.swl(27515), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '得到字段数据的fldId
-			.AddCol(ResourceText.swl(27516), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '数据来源
-			.AddCol(ResourceText.swl(27517), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '字段数据类型
-			.AddCol(ResourceText.swl(27518), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '字段.ItemData表示日期类型如本月,今年等
+			.AddCol(DpiScaler.LocalizeText("R27552", "逻辑"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NumBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '逻辑
+			.AddCol(DpiScaler.LocalizeText(27514), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '得到表数据的tabId
+			.AddCol(DpiScaler.LocalizeText(27515), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '得到字段数据的fldId
+			.AddCol(DpiScaler.LocalizeText(27516), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '数据来源
+			.AddCol(DpiScaler.LocalizeText(27517), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '字段数据类型
+			.AddCol(DpiScaler.LocalizeText(27518), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.Edit, ControlLibrary.MyGrid.CESEnum_GridColDataType.String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)   '字段.ItemData表示日期类型如本月,今年等
 		End With
 		grd.Columns(0).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleRight
 
@@ -171,19 +171,19 @@ Public Class uo_DataFilter
         ' Period item i shows resource 27523 + i - 1 and carries value i: i = 1 gives 27523, i = 6
         ' gives 27528. Blank carries -1, 27548 carries 7 and 27529 carries 0.
         For i = cboXmlb To 6
-            p = New ControlLibrary.CboItem(ResourceText.swl(27523 + i - cboXmlb), i)
+            p = New ControlLibrary.CboItem(DpiScaler.LocalizeText(27523 + i - cboXmlb), i)
             mItemsDateBetween.Add(p)
         Next
-        p = New ControlLibrary.CboItem(ResourceText.swl(27548, "明天"), 7)
+        p = New ControlLibrary.CboItem(DpiScaler.LocalizeText(27548, "明天"), 7)
         mItemsDateBetween.Add(p)
-        p = New ControlLibrary.CboItem(ResourceText.swl(27529), 0)
+        p = New ControlLibrary.CboItem(DpiScaler.LocalizeText(27529), 0)
         mItemsDateBetween.Add(p)
         mlsLockState = New ArrayList
 		' Display texts map to the same code lists StateCrl uses: "1 2" for locked, "0 3 4" for
 		' unlocked.
 		mlsLockState.Add(New ControlLibrary.CboItem(" ", ""))
-		mlsLockState.Add(New ControlLibrary.CboItem(ResourceText.swl("R27550", "锁定"), "1 2"))
-		mlsLockState.Add(New ControlLibrary.CboItem(ResourceText.swl("R27551", "未锁"), "0 3 4"))
+		mlsLockState.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R27550", "锁定"), "1 2"))
+		mlsLockState.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R27551", "未锁"), "0 3 4"))
 
 		mlsBrackets = New ArrayList
 		mlsBrackets.Add(New ControlLibrary.CboItem(""))
@@ -200,8 +200,8 @@ Public Class uo_DataFilter
 		grd.SetDropDown(8, mlsBrackets2)
 
 		mlsLogic = New ArrayList
-		mlsLogic.Add(New ControlLibrary.CboItem(ResourceText.swl("R27502", "并且"), "and"))
-		mlsLogic.Add(New ControlLibrary.CboItem(ResourceText.swl("R27503", "或者"), "or"))
+		mlsLogic.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R27502", "并且"), "and"))
+		mlsLogic.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R27503", "或者"), "or"))
 		grd.SetDropDown(9, mlsLogic)
 	End Sub
 
@@ -228,7 +228,7 @@ Public Class uo_DataFilter
 					grd.RowCount = NewNode.ChildNodes.Count
 					j = 0
 					Dim fldName As String
-					Dim s2 As String = ResourceText.swl(25704)
+					Dim s2 As String = DpiScaler.LocalizeText(25704)
 					Dim tabName As String
 					Dim v1 As String = ""
 					Dim v2 As String = ""
@@ -435,10 +435,10 @@ Public Class uo_DataFilter
 		Dim NewNode As XmlElement
         Dim opCnt As Integer
 		Dim sFullName As String
-        sOp = ResourceText.swl(27543)
+        sOp = DpiScaler.LocalizeText(27543)
         ' 27502 is the and text and 27503 the or text, the same resources as the rdoAnd and rdoOr
         ' tags.
-        Dim s1 As String = ResourceText.swl(27502 + IIf(rdoOr.Checked, 1, 0))
+        Dim s1 As String = DpiScaler.LocalizeText(27502 + IIf(rdoOr.Checked, 1, 0))
         rtn = ""
         retHtml = ""
         Dim XmlNodeTree As New XmlDocument
@@ -471,8 +471,8 @@ Public Class uo_DataFilter
                     Else
                         GoTo nextj
                     End If
-                    Dim msg1 As String = ErrorControl.GetErrMsg(ResourceText.swl(27531), grd.Text(i, 4), ResourceText.swl(27532))
-                    ErrorControl.EchoMsg(msg1, True, ResourceText.swl(14))
+                    Dim msg1 As String = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(27531), grd.Text(i, 4), DpiScaler.LocalizeText(27532))
+                    ErrorControl.EchoMsg(msg1, True, DpiScaler.LocalizeText(14))
                     GoTo exithere
                 End If
 nextj:
@@ -480,7 +480,7 @@ nextj:
                     ' V1 must be a comparison sign followed directly by an integer: ">=3" and
                     ' "<>0" pass, "3" and ">= 3" do not.
                     If Not Regex.IsMatch(v1, "^(=|<>|<|<=|>|>={1})(\d+)$") Then
-                        Dim msg1 As String = ErrorControl.GetErrMsg(ResourceText.swl(27531), grd.Text(i, 4), ResourceText.swl("R27560", "=n或<>n或<n或<=n或>n或>=n(n为整数，例：>0)"))
+                        Dim msg1 As String = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(27531), grd.Text(i, 4), DpiScaler.LocalizeText("R27560", "=n或<>n或<n或<=n或>n或>=n(n为整数，例：>0)"))
                         ErrorControl.EchoMsg(msg1)
                         GoTo exithere
                     End If
@@ -575,7 +575,7 @@ nextj:
             Else
 nexti:
                 If advChecked Then
-                    ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.swl("R27553", "请输入 @ 的查询数值"), grd.Text(i, 4)), "", True, 0)
+                    ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27553", "请输入 @ 的查询数值"), grd.Text(i, 4)), "", True, 0)
                     GoTo exithere
                 End If
             End If
@@ -596,7 +596,7 @@ exithere:
 			s = s & grd.Text(i, FilterColumn.LeftBracket) & grd.Text(i, FilterColumn.RightBracket)
 		Next
 		If Not PubFunc.AreBracketMatched(s) Then
-			ErrorControl.EchoError(-1, ResourceText.swl("R27555", "括号不匹配"), "", True, 0)
+			ErrorControl.EchoError(-1, DpiScaler.LocalizeText("R27555", "括号不匹配"), "", True, 0)
 			Return False
 		End If
 		Return True
@@ -842,7 +842,7 @@ exithere:
 				' resource 27523.
 				If grd.Text(rowIndex, FilterColumn.ItemData) = "" Then		'如果ItemData为空,表示新添加的字段,设置默认值
 					grd.Text(rowIndex, FilterColumn.ItemData) = CStr(1)
-					grd.Text(rowIndex, FilterColumn.V1) = ResourceText.swl(27523)	'本月份
+					grd.Text(rowIndex, FilterColumn.V1) = DpiScaler.LocalizeText(27523)	'本月份
 				End If
 			ElseIf op = CESEnum_CompOp.CS_Between_Equal Then	'日期范围选择
 				If Not IsDate(grd.Text(rowIndex, FilterColumn.V1)) Then grd.Text(rowIndex, FilterColumn.V1) = Date.Today.ToShortDateString()
@@ -884,16 +884,16 @@ exithere:
 			' Accepts a single code as well as the full list. With t False only the two display
 			' texts map back, and anything else gives "".
 			If s = "1" OrElse s = "2" OrElse s = "1 2" Then
-				rtn = ResourceText.swl("R27550", "锁定")
+				rtn = DpiScaler.LocalizeText("R27550", "锁定")
 			ElseIf s = "0" OrElse s = "3" OrElse s = "4" OrElse s = "0 3 4" Then
-				rtn = ResourceText.swl("R27551", "未锁")
+				rtn = DpiScaler.LocalizeText("R27551", "未锁")
 			Else
 				rtn = ""
 			End If
 		Else
-			If s = ResourceText.swl("R27550", "锁定") Then
+			If s = DpiScaler.LocalizeText("R27550", "锁定") Then
 				rtn = "1 2"
-			ElseIf s = ResourceText.swl("R27551", "未锁") Then
+			ElseIf s = DpiScaler.LocalizeText("R27551", "未锁") Then
 				rtn = "0 3 4"
 			Else
 				rtn = ""

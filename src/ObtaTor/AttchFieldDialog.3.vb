@@ -366,7 +366,7 @@ StepCtn1:
             End If
 
             m = New FieldStore()
-            m.Connect(SessionContext.Connection, "", "")
+            m.Connect(SessionContext.ConnState, "", "")
             CesControl.ShowWaiting(DpiScaler.LocalizeText("50293", "正在执行, 请稍后..."), 0, True, 3000)
 
             ' The waiting box is closed on both branches before any error is raised.
@@ -484,7 +484,7 @@ StepCtn1:
         Next
 
         Dim repo As New ESAttchFieldRepo()
-        repo.Connect(SessionContext.Connection, "", "")
+        repo.Connect(SessionContext.ConnState, "", "")
         If Not repo.UpdateNameNos(_currentTable.AttchFields) Then
             ErrorControl.EchoError(repo, 0)
         End If

@@ -241,7 +241,7 @@ Public Class DataKey
 		' Errors before this line, such as a path without "|" or a non-numeric id, reach the
 		' caller. From here on a failure clears st.Filters and is reported through EchoError.
 		On Error GoTo ErrHand
-		fltsRepo.Connect(AppConnections.gServerConn, "", "")
+		fltsRepo.Connect(SessionContext.ConnState, "", "")
 		flts = fltsRepo.GetFilters(fid)
 		' Repo failures reported only through ErrNumber are raised so they reach the same handler.
 		If fltsRepo.ErrNumber <> 0 Then

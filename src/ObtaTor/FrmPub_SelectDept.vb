@@ -52,8 +52,8 @@ Public Class FrmPub_SelectDept
 
         ' A department administrator who is not a full administrator is limited to the branch they
         ' are in charge of, unless allDepts asks for everything.
-        If AppConnections.User IsNot Nothing AndAlso AppConnections.User.IsDeptAdmin And Not AppConnections.User.IsAdministrator And Not myAllDepts Then
-            Me.myRootId = AppConnections.ConnState.loginInfo.chargeDeptId
+        If SessionContext.User IsNot Nothing AndAlso SessionContext.User.IsDeptAdmin And Not SessionContext.User.IsAdministrator And Not myAllDepts Then
+            Me.myRootId = SessionContext.ConnState.loginInfo.chargeDeptId
         End If
 
         Me.ShowDialog()
@@ -190,7 +190,7 @@ Public Class FrmPub_SelectDept
                 ' With single select, more than one checked node keeps the dialog open and shows a
                 ' message instead.
                 If i > 1 And Me.myMultiSelect = False Then
-                    ErrorControl.EchoMsg(ResourceText.LocalizeText("R51306", "只能选择一个节点。"))
+                    ErrorControl.EchoMsg(DpiScaler.LocalizeText("R51306", "只能选择一个节点。"))
                     Exit Sub
                 End If
             End If

@@ -239,7 +239,7 @@ Public Class FrmPub_SelectUser
                 objDept = Nothing
             Next
             objUser = New ESUserRepo
-            objUser.Connect(AppConnections.Connection, "", "")
+            objUser.Connect(SessionContext.ConnState, "", "")
             ' sameRoleUid must be numeric text, since CInt of the default empty string throws.
             rs = objUser.GetUserLists(CInt(mSameRoleUId), mRootDeptId, mExceptUsers, False, False)
             If rs Is Nothing Then

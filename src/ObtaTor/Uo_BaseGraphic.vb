@@ -1026,7 +1026,7 @@ Partial Public Class Uo_BaseGraphic
                 ' one. The message box is shown here, before AddLine returns "". If the check
                 ' throws, the Catch returns False and AddLine goes on.
                 If clnk.StartKey = startS And clnk.EndKey = endS Then
-                    MsgBox(ErrorControl.GetErrMsg(ResourceText.LocalizeText("R34630", "任务 @ 与 @ 间已存在流程连线，请重新选择需要连线的任务。"), CType(mShapes(startS), CShape).Text, CType(mShapes(endS), CShape).Text), MsgBoxStyle.Information, ResourceText.LocalizeText("R14", "提示"))
+                    MsgBox(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R34630", "任务 @ 与 @ 间已存在流程连线，请重新选择需要连线的任务。"), CType(mShapes(startS), CShape).Text, CType(mShapes(endS), CShape).Text), MsgBoxStyle.Information, DpiScaler.LocalizeText("R14", "提示"))
                     HasLink = True
                     Exit Function
                 End If

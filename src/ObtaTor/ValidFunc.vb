@@ -39,7 +39,7 @@ Public Class ValidFunc
 
             ' 判断是否是特殊字符
             If InStr(1, cstInValidChar, l_strChar, vbTextCompare) > 0 Then
-                errDesc = ErrorControl.GetErrMsg(ResourceText.LocalizeText(CStr(52)), name, l_strChar)
+                errDesc = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(CStr(52)), name, l_strChar)
                 Exit Function
             End If
 
@@ -49,10 +49,10 @@ Public Class ValidFunc
             ' Only ASCII digits 48-57 and the underscore are refused first; a one-character "_"
             ' reports error 53, not 54.
             If i = 1 AndAlso (l_lngCharCode = 95 Or (l_lngCharCode >= 48 And l_lngCharCode <= 57)) Then
-                errDesc = ErrorControl.GetErrMsg(ResourceText.LocalizeText(CStr(53)), name)
+                errDesc = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(CStr(53)), name)
                 Exit Function
             ElseIf i = l_lngQty And l_lngCharCode = 95 Then
-                errDesc = ErrorControl.GetErrMsg(ResourceText.LocalizeText(CStr(54)), name)
+                errDesc = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(CStr(54)), name)
                 Exit Function
             End If
 
@@ -71,9 +71,9 @@ Public Class ValidFunc
         Next i
 
         If l_lngLen > 256 Then
-            errDesc = ErrorControl.GetErrMsg(ResourceText.LocalizeText(CStr(51)), name)
+            errDesc = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(CStr(51)), name)
         ElseIf HitPreservedWord(name) Then
-            errDesc = ErrorControl.GetErrMsg(ResourceText.LocalizeText(CStr(55)), name)
+            errDesc = ErrorControl.GetErrMsg(DpiScaler.LocalizeText(CStr(55)), name)
         Else
             Valid_ObjName = True
         End If

@@ -32,7 +32,7 @@ Public Class frmAdm_StdClass
                 Exit Sub
             End If
 
-            mStdClassRepo.Connect(AppConnections.Connection, "", "")
+            mStdClassRepo.Connect(SessionContext.ConnState, "", "")
 
             Dim aClass As ESStdClassItem = mStdClassRepo.GetOne(Me.mStdClassId)
 
@@ -76,7 +76,7 @@ Public Class frmAdm_StdClass
             mStdType = stdType
             mStdClassId = classId
 
-            mStdClassRepo.Connect(AppConnections.Connection, "", "")
+            mStdClassRepo.Connect(SessionContext.ConnState, "", "")
             ' A nonzero id means editing. The stored record's parent and type then replace the
             ' superId and stdType passed in.
             If mStdClassId <> 0 Then
@@ -112,17 +112,17 @@ Public Class frmAdm_StdClass
 
             Select Case mStdType
                 Case CESEnum_pathType.SaveRep2Local
-                    Me.Text = ResourceText.LocalizeText("R58605")
+                    Me.Text = DpiScaler.LocalizeText("R58605")
                 Case CESEnum_pathType.ExportForm
-                    Me.Text = ResourceText.LocalizeText("R58606")
+                    Me.Text = DpiScaler.LocalizeText("R58606")
                 Case CESEnum_pathType.ImportData
-                    Me.Text = ResourceText.LocalizeText("R58607")
+                    Me.Text = DpiScaler.LocalizeText("R58607")
                 Case CESEnum_pathType.ExportData
-                    Me.Text = ResourceText.LocalizeText("R58608")
+                    Me.Text = DpiScaler.LocalizeText("R58608")
                 Case CESEnum_pathType.ExportTmpWordPath
-                    Me.Text = ResourceText.LocalizeText("R58609", "定义二维码模型分类")
+                    Me.Text = DpiScaler.LocalizeText("R58609", "定义二维码模型分类")
                 Case CESEnum_pathType.DefCheckedListBoxer
-                    Me.Text = ResourceText.LocalizeText("R58612", "定义选择框控件分类")
+                    Me.Text = DpiScaler.LocalizeText("R58612", "定义选择框控件分类")
                 Case Else
                     ' An unhandled type throws before the form is shown.
                     Throw New Exception("unknown type" & CInt(mStdType))
@@ -160,11 +160,11 @@ Public Class frmAdm_StdClass
             'Lookup code to assure it's unique
             Me.NameBox.Text = DoCheck(Me.NameBox.Text)
             If (Me.NameBox.Text = "") Then
-                Err.Raise(-1, , ResourceText.LocalizeText("R51910", "分类名称不能为空"))
+                Err.Raise(-1, , DpiScaler.LocalizeText("R51910", "分类名称不能为空"))
             End If
 
             If InStr(1, Me.NameBox.Text, ",") > 0 Then
-                Err.Raise(-1, , ResourceText.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), Me.NameBox.Text)
+                Err.Raise(-1, , DpiScaler.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), Me.NameBox.Text)
             End If
 
             ' Option Compare Text makes this comparison case-insensitive, so an edit that keeps

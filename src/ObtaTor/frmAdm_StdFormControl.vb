@@ -30,7 +30,7 @@ Public Class frmAdm_StdFormControl
             Dim classRepo As New ESStdClassRepo
             Dim classitem As New ESStdClassItem
 
-            classRepo.Connect(AppConnections.ConnState, "", "")
+            classRepo.Connect(SessionContext.ConnState, "", "")
             classitem = classRepo.GetOne(m_classId)
             m_classFullName = classitem.FullName
         Else
@@ -54,12 +54,12 @@ Public Class frmAdm_StdFormControl
             CheckSingleRow = False
 
             If PubFunc.ClearSpecChar(txtName.Text) = "" Then
-                ErrorControl.EchoError(-1, ResourceText.LocalizeText("24014", "请输入数据规范名称"), Me.Text, True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("24014", "请输入数据规范名称"), Me.Text, True, 0)
                 Exit Function
             End If
 
             If optDs0.Checked And grdval.RowCount = 0 Then
-                ErrorControl.EchoError(-1, ResourceText.LocalizeText("24015", "请输入标准取值"), Me.Text, True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("24015", "请输入标准取值"), Me.Text, True, 0)
                 Exit Function
             End If
 
@@ -73,7 +73,7 @@ Public Class frmAdm_StdFormControl
                     ' List.Contains compares exactly, ignoring Option Compare Text. So "A" and "a"
                     ' are both accepted, while two blank rows count as duplicates.
                     If values.Contains(curVal) Then
-                        ErrorControl.EchoError(-1, ResourceText.LocalizeText("R86000", "选项不能重复"), Me.Text, True, 0)
+                        ErrorControl.EchoError(-1, DpiScaler.LocalizeText("R86000", "选项不能重复"), Me.Text, True, 0)
                         Exit Function
                     Else
                         values.Add(curVal)
@@ -83,7 +83,7 @@ Public Class frmAdm_StdFormControl
 
             ' In table mode only the value field is required. The order field may stay blank.
             If optDs1.Checked AndAlso cboFields.SelectedIndex = -1 Then
-                ErrorControl.EchoError(-1, ResourceText.LocalizeText("R86001", "选项不能为空"), Me.Text, True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("R86001", "选项不能为空"), Me.Text, True, 0)
                 Exit Function
             End If
 
@@ -113,7 +113,7 @@ Public Class frmAdm_StdFormControl
                 '初始化变量
                 sfc = New ESStdFormControl()
                 '设定连接缓冲区
-                Repo.Connect(AppConnections.ConnState, "", "")
+                Repo.Connect(SessionContext.ConnState, "", "")
             End If
 
             errInfo = ""
@@ -298,7 +298,7 @@ Public Class frmAdm_StdFormControl
             If strName <> "" Then
                 txtName.Text = strName
 
-                Repo.Connect(AppConnections.ConnState, "", "")
+                Repo.Connect(SessionContext.ConnState, "", "")
                 sfc = Repo.GetOne(Trim(strName))
 
                 With sfc
@@ -336,7 +336,7 @@ Public Class frmAdm_StdFormControl
                         cboDatatables.Text = .Ds.DtName
                         If cboDatatables.Text <> .Ds.DtName Then
                             btnOK.Enabled = False
-                            Err.Raise(24027, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R86002", "您对该选择框控件数据项所使用的数据表@没有操作权限，将无法对该选择框控件数据项进行修改。"), .Ds.DtName))
+                            Err.Raise(24027, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R86002", "您对该选择框控件数据项所使用的数据表@没有操作权限，将无法对该选择框控件数据项进行修改。"), .Ds.DtName))
                         End If
                         LoadOrderFlds(.VFldId, .OrderFldId)
                         If .OrderType = CESEnum_OrdType.Desc Then
@@ -409,7 +409,7 @@ Public Class frmAdm_StdFormControl
             cboDatatables.Clear()
             ' The table list is fetched for the logged-in user's id. An empty result leaves the
             ' combo empty with nothing selected.
-            g_DBTables = DeptQuery.GetDicTbs(AppConnections.ConnState.loginInfo.userId, True, False, False)
+            g_DBTables = DeptQuery.GetDicTbs(SessionContext.ConnState.loginInfo.userId, True, False, False)
             cnt = g_DBTables.Count
             If cnt = 0 Then
                 Exit Sub
@@ -448,7 +448,7 @@ Public Class frmAdm_StdFormControl
             Dim dtRepo As New ESDBTableRepo
             Dim devalFields As New ESDBFields
 
-            dtRepo.Connect(AppConnections.ConnState, "", "")
+            dtRepo.Connect(SessionContext.ConnState, "", "")
 
             dt = dtRepo.GetOne(dtId, True, False, False)
             ' A missing table is raised with the repository's error. The Catch shows it and the
@@ -508,15 +508,15 @@ Public Class frmAdm_StdFormControl
         With grdval
             .ClearCols()
             .MultiSelect = True
-            .AddCol(ResourceText.LocalizeText(CStr(24017)), 300, MyGrid.CESEnum_GridColEditStyle.TextBox, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText(CStr(24017)), 300, MyGrid.CESEnum_GridColEditStyle.TextBox, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .RowCount = 1
         End With
         cmdDelete.Enabled = True
 
         cmdUp.Enabled = False
         cmdDown.Enabled = False
-        cboControlType.AddItem(0, ResourceText.LocalizeText("R86003", "复选框"), True)
-        cboControlType.AddItem(1, ResourceText.LocalizeText("R86004", "单选框"), True)
+        cboControlType.AddItem(0, DpiScaler.LocalizeText("R86003", "复选框"), True)
+        cboControlType.AddItem(1, DpiScaler.LocalizeText("R86004", "单选框"), True)
         cboControlType.SelectedIndex = 0
     End Sub
     ''' <summary>

@@ -44,13 +44,13 @@ Partial Public Class frmAdm_StdList
     Private Sub ValidCtrl()
         '规范名称
         If PubFunc.ClearSpecChar(txtName.Text) = "" Then
-            Err.Raise(36111, , ResourceText.LocalizeText("R36111"))
+            Err.Raise(36111, , DpiScaler.LocalizeText("R36111"))
         End If
 
         Dim i As Integer
         '格式检查
         If grd.RowCount = 0 Then
-            Err.Raise(36116, , ResourceText.LocalizeText("R36116"))
+            Err.Raise(36116, , DpiScaler.LocalizeText("R36116"))
         End If
 
         Dim NeedOrd As Boolean
@@ -70,11 +70,11 @@ Partial Public Class frmAdm_StdList
             End If
 
             If grd.Text(i, GridColumn.DisplayName) = "" Then
-                Err.Raise(36112, , ResourceText.LocalizeText("R36112"))
+                Err.Raise(36112, , DpiScaler.LocalizeText("R36112"))
             End If
 
             If FldNames <> "," And InStr(FldNames, "," & grd.Text(i, GridColumn.DisplayName) & ",", CompareMethod.Text) > 0 Then
-                Err.Raise(36113, , ResourceText.LocalizeText("R36113"))
+                Err.Raise(36113, , DpiScaler.LocalizeText("R36113"))
             End If
             FldNames = FldNames & grd.Text(i, GridColumn.DisplayName) & ","
 
@@ -93,22 +93,22 @@ nextone:
 
         If optShowClass2.Checked Then
             If cntOrd <> 1 Then
-                Err.Raise(36138, , ResourceText.LocalizeText("R36138"))
+                Err.Raise(36138, , DpiScaler.LocalizeText("R36138"))
             End If
         End If
 
         ' A grid whose rows are all empty is rejected with the same message as a grid with no
         ' rows.
         If cntHid = grd.RowCount Then
-            Err.Raise(36116, , ResourceText.LocalizeText("R36116"))
+            Err.Raise(36116, , DpiScaler.LocalizeText("R36116"))
         End If
         ' Self classification needs one row marked as the group field.
         If optShowClass1.Checked And Not NeedOrd Then
-            Err.Raise(36147, , ResourceText.LocalizeText("R36147"))
+            Err.Raise(36147, , DpiScaler.LocalizeText("R36147"))
         End If
 
         If chkByPage.Checked And PubFunc.ClearSpecChar(txtPageSize.Text) = "" Then
-            Err.Raise(37671, , ResourceText.LocalizeText("R37671"))
+            Err.Raise(37671, , DpiScaler.LocalizeText("R37671"))
         End If
     End Sub
 
@@ -183,8 +183,8 @@ nextone:
                     .AddListFld(newFd)
                 End If
             Next
-            .UpdUid = AppConnections.ConnState.loginInfo.userId
-            .UpdUName = AppConnections.ConnState.loginInfo.userName
+            .UpdUid = SessionContext.ConnState.loginInfo.userId
+            .UpdUName = SessionContext.ConnState.loginInfo.userName
             .UpdTime = Now
         End With
 
@@ -240,7 +240,7 @@ ErrorHandler:
         bUseSysFld = mds.Item(cboDatatables.Text).DsId > 0
         Fds = New ESDBFields
 
-        rptFds.Connect(AppConnections.ConnState, "", "")
+        rptFds.Connect(SessionContext.ConnState, "", "")
         Fds = rptFds.GetAllSimple(dtId)
         If Fds Is Nothing Then Err.Raise(rptFds.ErrNumber, , rptFds.ErrDescription)
 
@@ -369,7 +369,7 @@ ErrorHandler:
         ' work on.
         InitGrid()
         LoadDataTables()
-        mrpt.Connect(AppConnections.ConnState, "", "")
+        mrpt.Connect(SessionContext.ConnState, "", "")
 
         If strName = "" Then
             SwitchGridClass(0)
@@ -399,7 +399,7 @@ ErrorHandler:
             ' Saving is then disabled and the load stops with R36154.
             If cboDatatables.Text <> .Ds.DtName Then
                 btnOK.Enabled = False
-                Err.Raise(36154, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R36154"), .Ds.DtName))
+                Err.Raise(36154, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36154"), .Ds.DtName))
             End If
             txtcondition.Text = .Ds.DtFilter
             chkOtherCanUpd.Checked = .OtherCanDesign
@@ -506,15 +506,15 @@ ErrorHandler:
                 .ClearCols()
                 ' The group, tree name, tree field name and both id columns start at width 0.
                 ' SwitchGridClass shows the ones the classification needs.
-                .AddCol(ResourceText.LocalizeText("R36115"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36105"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ComboBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36106"), 50, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ComboBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36107"), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36108"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, False, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36109"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.TextBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36148"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36136"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.PopButton, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-                .AddCol(ResourceText.LocalizeText("R36137"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NoEdit, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36115"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36105"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ComboBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36106"), 50, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.ComboBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36107"), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36108"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, False, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36109"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.TextBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36148"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.CheckBox, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36136"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.PopButton, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText("R36137"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NoEdit, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
                 .AddCol("TreeId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NoEdit, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
                 .AddCol("TreeFldId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.NoEdit, ControlLibrary.MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
                 .RowCount = 0
@@ -524,8 +524,8 @@ ErrorHandler:
             ' Sort order values are 0 for none, 1 for ascending and 2 for descending; an empty
             ' cell is saved as 0.
             RecSet.Add(New ControlLibrary.CboItem(" ", 0))
-            RecSet.Add(New ControlLibrary.CboItem(ResourceText.LocalizeText("R54333", "升序"), 1))
-            RecSet.Add(New ControlLibrary.CboItem(ResourceText.LocalizeText("R54334", "降序"), 2))
+            RecSet.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R54333", "升序"), 1))
+            RecSet.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R54334", "降序"), 2))
             ' The field column keeps this list only until ReSetFldCffe installs the table's
             ' fields.
             grd.SetDropDown(GridColumn.FldName, RecSet)
@@ -546,13 +546,13 @@ ErrorHandler:
         Dim i As Integer
         Try
             filter = New CESType_FilterTable
-            rpt.Connect(AppConnections.ConnState, "", "")
+            rpt.Connect(SessionContext.ConnState, "", "")
             With filter
                 .simpleInfo = True
             End With
 
             cboDatatables.Clear()
-            mds = DeptQuery.GetUserTables(AppConnections.ConnState.loginInfo.userId, True, False, False)
+            mds = DeptQuery.GetUserTables(SessionContext.ConnState.loginInfo.userId, True, False, False)
             If mds Is Nothing Then Err.Raise(rpt.ErrNumber, , rpt.ErrDescription)
 
             For i = 0 To mds.Count - 1
@@ -699,7 +699,7 @@ ErrorHandler:
         If Me.classId <> 0 Then
             Dim _classR As New ESStdClassRepo
             Dim _class As New ESStdClassItem
-            _classR.Connect(AppConnections.ConnState, "", "")
+            _classR.Connect(SessionContext.ConnState, "", "")
             _class = _classR.GetOne(Me.classId)
             Me.strClassName = _class.FullName
         Else
@@ -774,7 +774,7 @@ ErrorHandler:
 
         'outParam - 结果集.用逗号分隔.比如 1,2,3,5
         Dim outParam As String = ""
-        If frm.ShowAndReturn(ResourceText.LocalizeText("R53963", "批量添加"), "", vDicField, outParam, True) = Windows.Forms.DialogResult.OK Then
+        If frm.ShowAndReturn(DpiScaler.LocalizeText("R53963", "批量添加"), "", vDicField, outParam, True) = Windows.Forms.DialogResult.OK Then
             If String.IsNullOrEmpty(outParam) Then
                 Exit Sub
             End If

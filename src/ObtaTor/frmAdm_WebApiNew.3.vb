@@ -30,12 +30,12 @@ Partial Public Class frmAdm_WebApiNew
             ' The name is tested after ClearSpecChar, so a name made only of special characters
             ' counts as empty.
             If PubFunc.ClearSpecChar(NameBox.Text) = "" Then
-                Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85620", "请输入WebApi名称"), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85620", "请输入WebApi名称"), "", True, 0)
                 Return False
             End If
 
             If String.IsNullOrEmpty(ApiUrlBox.Text) Then
-                Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85621", "请输入请求地址"), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85621", "请输入请求地址"), "", True, 0)
                 Return False
             End If
 
@@ -47,7 +47,7 @@ Partial Public Class frmAdm_WebApiNew
             If matchCol.Count > 0 Then
                 For Each m As Match In matchCol
                     If m.Value.Length > 100 Then
-                        Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85671", "Path变量 @ 的长度不能大于 @"), New Object() {m.Value, 100}), "", True, 0)
+                        ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85671", "Path变量 @ 的长度不能大于 @"), New Object() {m.Value, 100}), "", True, 0)
                         Return False
                     End If
                 Next
@@ -56,7 +56,7 @@ Partial Public Class frmAdm_WebApiNew
             ' This test runs on the raw text, so a dot is rejected even if ClearSpecChar would
             ' strip it.
             If (NameBox.Text.Contains(".")) Then
-                Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85624", "WebApi名称中不能包含 @"), New Object() {"."}), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85624", "WebApi名称中不能包含 @"), New Object() {"."}), "", True, 0)
                 Return False
             End If
         End If
@@ -73,12 +73,12 @@ Partial Public Class frmAdm_WebApiNew
                 Dim defaultVal As String = RequestGrid.Text(i, 5)
 
                 If String.IsNullOrEmpty(tabName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85638", "请输入子集名称"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85638", "请输入子集名称"), "", True, 0)
                     Return False
                 End If
 
                 If tabName.Length > 200 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {tabName, 200}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {tabName, 200}), "", True, 0)
                     Return False
                 End If
 
@@ -87,7 +87,7 @@ Partial Public Class frmAdm_WebApiNew
                 ' duplicate. Under Option Compare Text the <> here ignores case, while the
                 ' dictionary key lookup does not.
                 If flds.ContainsKey(tabName) AndAlso flds.Item(tabName) <> fldPath Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {tabName}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {tabName}), "", True, 0)
                     Return False
                 End If
 
@@ -96,30 +96,30 @@ Partial Public Class frmAdm_WebApiNew
                 End If
 
                 If String.IsNullOrEmpty(fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
                     Return False
                 End If
 
                 If fldName.Length > 100 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
                 ' Uniqueness is scoped per path by keying on path & name. For example, "data" with
                 ' "id" gives "dataid", so the same display name is allowed under different paths.
                 If fldNamesForRequestParams.Contains(fldPath & fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
                 fldNamesForRequestParams.Add(fldPath & fldName)
 
                 If fldNameForRequestParamAlias.Contains(fldPath & fldAlias) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
                     Return False
                 End If
                 fldNameForRequestParamAlias.Add(fldPath & fldAlias)
 
                 If defaultVal.Length > 200 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
                     Return False
                 End If
             Next
@@ -141,28 +141,28 @@ Partial Public Class frmAdm_WebApiNew
                 Dim defaultVal As String = RequestHeadersGrid.Text(i, 5)
 
                 If String.IsNullOrEmpty(fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
                     Return False
                 End If
 
                 If fldName.Length > 100 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
                 If fldNamesForRequestParams.Contains(fldPath & fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
                 fldNamesForRequestParams.Add(fldPath & fldName)
 
                 If fldNameForRequestParamAlias.Contains(fldPath & fldAlias) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
                     Return False
                 End If
                 fldNameForRequestParamAlias.Add(fldPath & fldAlias)
 
                 If defaultVal.Length > 200 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
                     Return False
                 End If
             Next
@@ -179,28 +179,28 @@ Partial Public Class frmAdm_WebApiNew
                 Dim defaultVal As String = RequestQueryGrid.Text(i, 5)
 
                 If String.IsNullOrEmpty(fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
                     Return False
                 End If
 
                 If fldName.Length > 100 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
                 If fldNamesForRequestParams.Contains(fldPath & fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
                 fldNamesForRequestParams.Add(fldPath & fldName)
 
                 If fldNameForRequestParamAlias.Contains(fldPath & fldAlias) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
                     Return False
                 End If
                 fldNameForRequestParamAlias.Add(fldPath & fldAlias)
 
                 If defaultVal.Length > 200 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
                     Return False
                 End If
             Next
@@ -220,17 +220,17 @@ Partial Public Class frmAdm_WebApiNew
                 Dim succeCode As String = ResponseGrid.Text(i, 5)
 
                 If String.IsNullOrEmpty(tabName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85638", "请输入子集名称"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85638", "请输入子集名称"), "", True, 0)
                     Return False
                 End If
 
                 If tabName.Length > 200 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {tabName, 200}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {tabName, 200}), "", True, 0)
                     Return False
                 End If
 
                 If flds.ContainsKey(tabName) AndAlso flds.Item(tabName) <> fldPath Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {tabName}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {tabName}), "", True, 0)
                     Return False
                 End If
 
@@ -239,16 +239,16 @@ Partial Public Class frmAdm_WebApiNew
                 End If
 
                 If String.IsNullOrEmpty(fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
                     Return False
                 End If
 
                 If fldName.Length > 100 Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
                 If fldNames.Contains(fldPath & fldName) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.FormatPlaceholders(ResourceText.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
                 fldNames.Add(fldPath & fldName)
@@ -256,7 +256,7 @@ Partial Public Class frmAdm_WebApiNew
                 ' At most one response field may carry a success condition. The first non-empty
                 ' one sets the flag, and any later one fails.
                 If hasSucceCodeFld AndAlso Not String.IsNullOrEmpty(succeCode) Then
-                    Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85629", "只能有一个字段设置成功条件"), "", True, 0)
+                    ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85629", "只能有一个字段设置成功条件"), "", True, 0)
                     Return False
                 End If
                 If Not String.IsNullOrEmpty(succeCode) Then
@@ -266,7 +266,7 @@ Partial Public Class frmAdm_WebApiNew
             ' A success condition is required only when the response grid has rows. An empty
             ' response grid passes.
             If ResponseGrid.RowCount > 0 AndAlso Not hasSucceCodeFld Then
-                Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85630", "请设置成功条件"), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85630", "请设置成功条件"), "", True, 0)
                 Return False
             End If
         End If
@@ -305,7 +305,7 @@ Partial Public Class frmAdm_WebApiNew
             End With
 
             If Not _webApiRepo.CheckUnique(_currentApi, msg) Then
-                Helper.ErrorControl.EchoError(-1, msg, "", True, 0)
+                ErrorControl.EchoError(-1, msg, "", True, 0)
                 Return
             End If
 
@@ -313,12 +313,12 @@ Partial Public Class frmAdm_WebApiNew
             ' updated.
             If _originalName = "" Then
                 If Not Me._webApiRepo.Add(_currentApi, False) Then
-                    Helper.ErrorControl.EchoError(_webApiRepo.ErrInfo, 0)
+                    ErrorControl.EchoError(_webApiRepo.ErrInfo, 0)
                     Return
                 End If
             Else
                 If Not Me._webApiRepo.Update(_currentApi) Then
-                    Helper.ErrorControl.EchoError(_webApiRepo.ErrInfo, 0)
+                    ErrorControl.EchoError(_webApiRepo.ErrInfo, 0)
                     Return
                 End If
             End If
@@ -330,7 +330,7 @@ Partial Public Class frmAdm_WebApiNew
             Me.Close()
 
         Catch ex As Exception
-            Helper.ErrorControl.EchoError(-1, ex.Message, ex.Source, True, 0)
+            ErrorControl.EchoError(-1, ex.Message, ex.Source, True, 0)
         End Try
     End Sub
 
@@ -694,7 +694,7 @@ Partial Public Class frmAdm_WebApiNew
 
     Private Function ApplyDataText(isRequestData As Boolean, jsonValueText As String) As Boolean
         If PubFunc.ClearSpecChar(NameBox.Text) = "" Then
-            Helper.ErrorControl.EchoError(-1, ResourceText.LocalizeText("85620", "请输入WebApi名称"), "", True, 0)
+            ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85620", "请输入WebApi名称"), "", True, 0)
             Return False
         End If
 
@@ -706,7 +706,7 @@ Partial Public Class frmAdm_WebApiNew
                 If Me._currentApi.JsonValueTraverse(jsonValueText, True) Then
                     Me.FillRequestGrid()
                 Else
-                    Helper.ErrorControl.EchoError(_currentApi.ErrInfo, 0)
+                    ErrorControl.EchoError(_currentApi.ErrInfo, 0)
                     Return False
                 End If
             End If
@@ -716,7 +716,7 @@ Partial Public Class frmAdm_WebApiNew
                 If Me._currentApi.JsonValueTraverse(Me.ResponseText.Text, False) Then
                     Me.FillResponseGrid()
                 Else
-                    Helper.ErrorControl.EchoError(_currentApi.ErrInfo, 0)
+                    ErrorControl.EchoError(_currentApi.ErrInfo, 0)
                     Return False
                 End If
             End If

@@ -83,7 +83,7 @@ Partial Public Class frmAdm_WebApiNew
         If Me._classId <> 0 Then
             Dim rpt As New ESWebApiClassRepo
             Dim itm As New ESWebApiClassItem
-            rpt.Connect(AppConnections.Connection, "", "")
+            rpt.Connect(SessionContext.ConnState, "", "")
             itm = rpt.GetOne(Me._classId)
             Me._className = itm.FullName
         Else
@@ -123,7 +123,7 @@ Partial Public Class frmAdm_WebApiNew
                 Exit Sub
             End If
 
-            Me._webApiRepo.Connect(AppConnections.Connection, "", "")
+            Me._webApiRepo.Connect(SessionContext.ConnState, "", "")
 
             ' An empty name means a new definition, so the fields keep their initial values.
             If Me._originalName <> "" Then

@@ -89,7 +89,7 @@ Public Class frmDgn_AttchFldCompute
         If rboAttch.Checked Then
             bOk = Not String.IsNullOrWhiteSpace(txtName.Text)
             If Not bOk Then
-                ErrorControl.EchoMsg(ResourceText.LocalizeText("R87204", "请输入字段名"))
+                ErrorControl.EchoMsg(DpiScaler.LocalizeText("R87204", "请输入字段名"))
                 Me.txtName.Focus()
                 Return False
             Else
@@ -107,14 +107,14 @@ Public Class frmDgn_AttchFldCompute
             Dim bindId As Integer = cboFlds.ItemData
             ' An ItemData of 0 means no field is chosen.
             If bindId = 0 Then
-                ErrorControl.EchoMsg(ResourceText.LocalizeText("R87219", "请选择绑定字段"))
+                ErrorControl.EchoMsg(DpiScaler.LocalizeText("R87219", "请选择绑定字段"))
                 Me.cboFlds.Focus()
                 Return False
             End If
         End If
         bOk = Not String.IsNullOrWhiteSpace(txtExpr.Text)
         If Not bOk Then
-            ErrorControl.EchoMsg(ResourceText.LocalizeText("R87205", "请输入计算公式"))
+            ErrorControl.EchoMsg(DpiScaler.LocalizeText("R87205", "请输入计算公式"))
             Me.txtExpr.Focus()
             Return False
         End If
@@ -146,7 +146,7 @@ Public Class frmDgn_AttchFldCompute
             mrtFld.AttchExpr = Me.txtExpr.Text.Trim
             If rboAttch.Checked Then
                 If Not mrtTable.Fields.FindByNameOrAlias(mrtFld.Name) Is Nothing Then
-                    ErrorControl.EchoMsg(ResourceText.FormatPlaceholders(ResourceText.LocalizeText("R25673", "字段名 @ 在数据表 @ 上已定义成其他字段或者别名，请重新输入名称。"),
+                    ErrorControl.EchoMsg(DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R25673", "字段名 @ 在数据表 @ 上已定义成其他字段或者别名，请重新输入名称。"),
                                New Object() {mrtFld.Name, mrtTable.Name}))
                     Return
                 End If
@@ -154,12 +154,12 @@ Public Class frmDgn_AttchFldCompute
             ' Under Option Compare Text this comparison ignores case. The Id test skips the field
             ' being edited.
             If mrtTable.AttchFields.Exists(Function(aft) aft.Name = mrtFld.Name AndAlso aft.Id <> mrtFld.Id) Then
-                ErrorControl.EchoMsg(ResourceText.FormatPlaceholders(ResourceText.LocalizeText("R25673", "字段名 @ 在数据表 @ 上已定义成其他字段或者别名，请重新输入名称。"),
+                ErrorControl.EchoMsg(DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R25673", "字段名 @ 在数据表 @ 上已定义成其他字段或者别名，请重新输入名称。"),
                            New Object() {mrtFld.Name, mrtTable.Name}))
                 Return
             End If
             Dim svr As New ESAttchFieldRepo
-            svr.Connect(AppConnections.ConnState, "", "")
+            svr.Connect(SessionContext.ConnState, "", "")
             If Not svr.Save(mrtFld) Then
                 ErrorControl.EchoError(svr, 0)
                 Return

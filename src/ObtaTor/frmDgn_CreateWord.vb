@@ -77,11 +77,11 @@ Public Class frmDgn_CreateWord
     ''' </summary>
     Private Sub frmDgn_CreateWord_Load(ByVal sender As Object, e As EventArgs) Handles MyBase.Load
         On Error GoTo L0
-        _rtRpo.Connect(AppConnections.ConnState, "", "")
+        _rtRpo.Connect(SessionContext.ConnState, "", "")
         Dim flt As New CESType_FilterRule
         flt.rtIds = _rtId
         flt.SuperRuleType = 1
-        _cRuleQryRepo.Connect(AppConnections.ConnState, "", "")
+        _cRuleQryRepo.Connect(SessionContext.ConnState, "", "")
         _cRuleQrys = _cRuleQryRepo.GetAll(flt)
 
         _timeFmts = DeptQuery.GetTimeFormats()
@@ -92,13 +92,13 @@ Public Class frmDgn_CreateWord
         getRt()
 
         ' This log is written even when getRt has already generated the file and closed the form.
-        Dim rtLogTmp As ESLogItem = New ESLogItem(ResourceText.LocalizeText("R61013", "新建Word文件"), ResourceText.LocalizeText("R1714", "使用模板") & ":" & _rt.RtName & "," & ResourceText.LocalizeText("R61013", "新建Word文件"), CESEnum_AppNo.WordApp, CESEnum_LogType.Operation, "")
+        Dim rtLogTmp As ESLogItem = New ESLogItem(DpiScaler.LocalizeText("R61013", "新建Word文件"), DpiScaler.LocalizeText("R1714", "使用模板") & ":" & _rt.RtName & "," & DpiScaler.LocalizeText("R61013", "新建Word文件"), CESEnum_AppNo.WordApp, CESEnum_LogType.Operation, "")
         rtLogTmp.RtId = _rt.RtId
         rtLogTmp.RtName = _rt.RtName
 
         Dim eslog As New ESLogRepo
 
-        eslog.Connect(AppConnections.ConnState, "", "")
+        eslog.Connect(SessionContext.ConnState, "", "")
         eslog.Add(rtLogTmp, Nothing)
         Exit Sub
 L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
@@ -107,7 +107,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     Private Sub getRt()
         _rt = _rtRpo.GetOne(_rtId, CESEnum_KeyName.ID, True, "", False, True)
         If _rt Is Nothing Then
-            Err.Raise(-1, , ResourceText.LocalizeText("R61004", "模板不存在。"))
+            Err.Raise(-1, , DpiScaler.LocalizeText("R61004", "模板不存在。"))
             Exit Sub
         End If
         ' The folder dialog opens at the last folder used; saveFile stores the new choice back.
@@ -138,10 +138,10 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             '"名称","参数类型","取值","说明","参数类型","参数标识","参数编号","标准ID","标准类型","标准名称","表单名称","是否多行 ","列表值填充范围", "字段ID"
             .ClearCols()
             ' Width 0 hides the bookkeeping columns; only name, value and description are shown.
-            .AddCol(ResourceText.LocalizeText("R61011", "名称"), 80, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R61011", "名称"), 80, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("ParamTypeName", 0, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R61012", "取值"), 100, MyGrid.CESEnum_GridColEditStyle.TextBox, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R60910", "说明"), 190, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R61012", "取值"), 100, MyGrid.CESEnum_GridColEditStyle.TextBox, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R60910", "说明"), 190, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("ParamType", 0, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("ParamId", 0, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("ParamNo", 0, MyGrid.CESEnum_GridColEditStyle.None, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
@@ -180,11 +180,11 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
                 .RowCount += 1
                 Select Case tmp.ParamType
                     Case CESEnum_ParamType.Date
-                        tmp_typeName = ResourceText.LocalizeText("R21665", "日期")
+                        tmp_typeName = DpiScaler.LocalizeText("R21665", "日期")
                     Case CESEnum_ParamType.Number
-                        tmp_typeName = ResourceText.LocalizeText("R21664", "数字")
+                        tmp_typeName = DpiScaler.LocalizeText("R21664", "数字")
                     Case CESEnum_ParamType.String
-                        tmp_typeName = ResourceText.LocalizeText("R21663", "文字")
+                        tmp_typeName = DpiScaler.LocalizeText("R21663", "文字")
                 End Select
                 tmp_Val = getInputVal(tmp.ParamName)
                 If tmp.StdId <> 0 AndAlso Not String.IsNullOrEmpty(tmp.StdName) Then
@@ -205,7 +205,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     Sub getTables()
         Dim _rtTableRepo As ESRtTableWordRepo = New ESRtTableWordRepo
         Try
-            _rtTableRepo.Connect(AppConnections.ConnState, "", "")
+            _rtTableRepo.Connect(SessionContext.ConnState, "", "")
             _rtTables = _rtTableRepo.GetRtTablesOnRt(_rtId)
 
         Catch ex As Exception
@@ -215,7 +215,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
 
     Private Sub getDBTables()
         Dim dbTabRepo As New ESDBTableWordRepo
-        dbTabRepo.Connect(AppConnections.ConnState, "", "")
+        dbTabRepo.Connect(SessionContext.ConnState, "", "")
         Dim fltDbTab As New CESType_FilterTable
         fltDbTab.rtId = _rtId
         _dbTable = dbTabRepo.GetAll(fltDbTab, True, False, False)
@@ -306,7 +306,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             paramVal = Grid.Text(rowIdx, GridColumn.ParamVal)
             If paramVal = "" Then
                 Grid.SelectedRow(rowIdx)
-                ErrorControl.EchoError(-1, ResourceText.LocalizeText("R61007", "请为参数设置内容。"), "", True, 0)
+                ErrorControl.EchoError(-1, DpiScaler.LocalizeText("R61007", "请为参数设置内容。"), "", True, 0)
                 Return False
             End If
             paramType = Grid.Text(rowIdx, GridColumn.ParamType)
@@ -316,12 +316,12 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
                 ' IsDate accepts any date the current culture can parse; yyyy/MM/dd is only the
                 ' hint in the message.
                 If Not IsDate(paramVal) Then
-                    ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R61008", "参数@ 数据类型不匹配，期待 @"), Grid.Text(rowIdx, GridColumn.ParamName), ResourceText.LocalizeText("R21665", "日期") & ":yyyy/MM/dd"), "", True, 0)
+                    ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R61008", "参数@ 数据类型不匹配，期待 @"), Grid.Text(rowIdx, GridColumn.ParamName), DpiScaler.LocalizeText("R21665", "日期") & ":yyyy/MM/dd"), "", True, 0)
                     Return False
                 End If
             ElseIf paramType = CStr(CESEnum_ParamType.Number) Then
                 If Not IsNumeric(paramVal) Then
-                    ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(ResourceText.LocalizeText("R61008", "参数@ 数据类型不匹配，期待 @"), Grid.Text(rowIdx, GridColumn.ParamName), ResourceText.LocalizeText("R21664", "数字")), "", True, 0)
+                    ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R61008", "参数@ 数据类型不匹配，期待 @"), Grid.Text(rowIdx, GridColumn.ParamName), DpiScaler.LocalizeText("R21664", "数字")), "", True, 0)
                     Return False
                 End If
             End If
@@ -389,7 +389,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
                     ShowviewWnd(sender, e)
                 Case Else
                     '日期型参数
-                    If Grid.Text(rowIdx, GridColumn.ParamTypeName) = ResourceText.LocalizeText("R21665", "日期") Then
+                    If Grid.Text(rowIdx, GridColumn.ParamTypeName) = DpiScaler.LocalizeText("R21665", "日期") Then
                         showDatePanel(sender, e)
                     End If
             End Select
@@ -411,7 +411,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             Case CESEnum_StdType.CpxCodeTree, CESEnum_StdType.FreeTree
                 _grdStdValuestr_ViewClosed()
             Case Else
-                If Grid.Text(rowIdx, GridColumn.ParamTypeName) = ResourceText.LocalizeText("R21665", "日期") Then
+                If Grid.Text(rowIdx, GridColumn.ParamTypeName) = DpiScaler.LocalizeText("R21665", "日期") Then
                     HideCalendarPanel()
                 Else
                     DataTextBox.Text = Grid.Text(rowIdx, GridColumn.ParamVal)
@@ -527,7 +527,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Dim stdDdownRepo As New ESStdDropdownRepo
         Dim rcs As CLDBCommon.IESRecordset
         Dim cboList As ArrayList
-        stdDdownRepo.Connect(AppConnections.ConnState, "", "")
+        stdDdownRepo.Connect(SessionContext.ConnState, "", "")
         stdDdown = stdDdownRepo.GetOne(CInt(Grid.Text(rowIndex, GridColumn.StdId)))
         If stdDdown Is Nothing Then Err.Raise(stdDdownRepo.ErrNumber, Description:=stdDdownRepo.ErrDescription)
         rcs = stdDdownRepo.Execute(stdDdown)
@@ -664,7 +664,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     Private Sub getDefaultPath()
         Dim UserDir As New ESFolderBrowserDialog
 
-        UserDir.Description = ResourceText.LocalizeText("R28633", "word文件保存目录")
+        UserDir.Description = DpiScaler.LocalizeText("R28633", "word文件保存目录")
 
         If Not String.IsNullOrEmpty(_SaveDirPath) Then
             UserDir.DirectoryPath = _SaveDirPath
@@ -701,7 +701,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             Dim rtTmp As CESType_FilterRtTable = New CESType_FilterRtTable
             rtTmp.RtId = _rt.RtId
             Dim rtTableRepo As ESRtTableRepo = New ESRtTableRepo
-            rtTableRepo.Connect(AppConnections.ConnState, "", "")
+            rtTableRepo.Connect(SessionContext.ConnState, "", "")
             Dim rtTmpTables As ESRtTables = rtTableRepo.GetAll(rtTmp, True, False, False)
 
             Dim fileExt As String = ""
@@ -716,14 +716,14 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             ' and pdf leave the extension empty.
             Dim _tmpWordDirName As String = _rt.MakeFileName(CESEnum_TmpWordNamingRule.Date_SNo, wordData, "", rtTmpTables) & "." & fileExt
             _tmpWordDirName = _SaveDirPath & _tmpWordDirName
-            result = XmlWord.FillDataToWord(_rt, wordData, _tmpWordDirName, AppConnections.ConnState, True)
+            result = XmlWord.FillDataToWord(_rt, wordData, _tmpWordDirName, SessionContext.ConnState, True)
             ' Negative results -1 and -2 raise a message. Other negative values raise nothing and
             ' skip the log and the open prompt.
             If result < 0 Then
                 If result = -1 Then
-                    Throw New Exception(ResourceText.LocalizeText("60942", "不支持doc文件模板，请转换成docx再试。"))
+                    Throw New Exception(DpiScaler.LocalizeText("60942", "不支持doc文件模板，请转换成docx再试。"))
                 ElseIf result = -2 Then
-                    Throw New Exception(ResourceText.LocalizeText("60943", "当前的Word版本不支持导出Pdf文件。"))
+                    Throw New Exception(DpiScaler.LocalizeText("60943", "当前的Word版本不支持导出Pdf文件。"))
                 End If
             Else
 
@@ -731,19 +731,19 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
                 If FileIO.FileSystem.DirectoryExists(_tmpWordDir) Then
                     FileIO.FileSystem.DeleteDirectory(_tmpWordDir, FileIO.DeleteDirectoryOption.DeleteAllContents)
                 End If
-                Dim rtLogTmp As ESLogItem = New ESLogItem(ResourceText.LocalizeText("R61001", "生成Word 文件"), ResourceText.LocalizeText("R1714", "使用模板") & ":" & _rt.RtName & "," & ResourceText.LocalizeText("R61001", "生成Word 文件"), CESEnum_AppNo.WordApp, CESEnum_LogType.Operation, "")
+                Dim rtLogTmp As ESLogItem = New ESLogItem(DpiScaler.LocalizeText("R61001", "生成Word 文件"), DpiScaler.LocalizeText("R1714", "使用模板") & ":" & _rt.RtName & "," & DpiScaler.LocalizeText("R61001", "生成Word 文件"), CESEnum_AppNo.WordApp, CESEnum_LogType.Operation, "")
                 rtLogTmp.RtId = _rt.RtId
                 rtLogTmp.RtName = _rt.RtName
 
                 Dim eslog As New ESLogRepo
 
-                eslog.Connect(AppConnections.ConnState, "", "")
+                eslog.Connect(SessionContext.ConnState, "", "")
                 eslog.Add(rtLogTmp, Nothing)
 
                 ' Only doc and docx output is offered for opening; Process.Start uses the shell's
                 ' file association.
                 If _rt.ExportFileType = CESEnum_ExportFileType.Docx OrElse _rt.ExportFileType = CESEnum_ExportFileType.Doc Then
-                    If (MsgBox(ResourceText.LocalizeText("R61009", "生成成功，是否立刻打开编辑？"), CType(MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, MsgBoxStyle), ResourceText.LocalizeText("R14")) = MsgBoxResult.Yes) Then
+                    If (MsgBox(DpiScaler.LocalizeText("R61009", "生成成功，是否立刻打开编辑？"), CType(MsgBoxStyle.YesNo + MsgBoxStyle.DefaultButton2, MsgBoxStyle), DpiScaler.LocalizeText("R14")) = MsgBoxResult.Yes) Then
                         System.Diagnostics.Process.Start(_tmpWordDirName)
                     End If
                 End If
@@ -786,7 +786,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         If picIds <> "" Then
             ' Pictures are copied locally first so that the value can be swapped for a file path
             ' below.
-            _tmpWordDir = DBHelper.GetKKWkDir(AppConnections.ConnState, "") & "\wordPic"
+            _tmpWordDir = DBHelper.GetKKWkDir(SessionContext.ConnState, "") & "\wordPic"
             tmpPath = _rtRpo.GetPicsToLocal(picIds, _tmpWordDir)
         End If
 
@@ -858,7 +858,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         If String.IsNullOrEmpty(_stdIds) Then Exit Sub
 
         Dim fillStdsRepo As New ESFillStdRepo
-        fillStdsRepo.Connect(AppConnections.ConnState, "", "")
+        fillStdsRepo.Connect(SessionContext.ConnState, "", "")
         Dim fillFlt As New CESType_FilterDropdown
         fillFlt.stdType = CESEnum_StdType.CodeBook
         fillFlt.Ids = _stdIds
@@ -866,7 +866,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         If fillStds Is Nothing Then Exit Sub
 
         Dim _curUserInfo As New Dictionary(Of String, Object)
-        AppConnections.Esm.getUserInfo(_curUserInfo, AppConnections.User.Id, True)
+        SessionContext.Esm.getUserInfo(_curUserInfo, SessionContext.User.Id, True)
 
         Dim stdVal As Object, idxStr As String, idxstyle As String
         Dim tblStyle As CESEnum_TabStyle
@@ -877,7 +877,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         For Each _fillStd As StdBase In fillStds
             ' getUserInfoKey must name a key that is present in _curUserInfo, because the
             ' Dictionary indexer throws otherwise.
-            stdVal = _curUserInfo(AppConnections.Esm.getUserInfoKey(_fillStd.BuiltInId))
+            stdVal = _curUserInfo(SessionContext.Esm.getUserInfoKey(_fillStd.BuiltInId))
             For Each dbTab As ESDBTableWord In _dbTable
                 For Each dbFd As ESDBFieldWord In dbTab.Fields
                     ' The same user value goes to every field that uses this standard.
@@ -934,7 +934,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Dim crBr As cRuleAgent = New cRuleAgent
         With crBr
             '取值连接管理器
-            .Connect(AppConnections.ConnState, "", "")
+            .Connect(SessionContext.ConnState, "", "")
 
             Try
                 ' All queries are queued on the agent first and then taken back one at a time by
@@ -998,7 +998,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Dim wrdFileIds As String = ""
         ' Set even when no picture is found, so saveFile tests that the folder exists before
         ' deleting it.
-        _tmpWordDir = DBHelper.GetKKWkDir(AppConnections.ConnState, "") & "\wordPic"
+        _tmpWordDir = DBHelper.GetKKWkDir(SessionContext.ConnState, "") & "\wordPic"
         colCnt = rcs.fieldCount
         rowCnt = rcs.rowCount
         ' A query with no records adds nothing to retData.
@@ -1257,7 +1257,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     Private Sub validParam()
         Dim cRule As cRuleQry
         Dim cRuleBr As cRuleAgent = New cRuleAgent
-        cRuleBr.Connect(AppConnections.ConnState, "", "")
+        cRuleBr.Connect(SessionContext.ConnState, "", "")
         For i As Integer = 0 To _cRuleQrys.Count - 1
             cRule = _cRuleQrys(i)
             Dim m As String

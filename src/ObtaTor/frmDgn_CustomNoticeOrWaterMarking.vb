@@ -44,9 +44,9 @@ Partial Public Class frmDgn_CustomNotice
     Private Sub frmDgn_CustomNotice_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' The caption suffix resource id is offset by the notice type. For example, type 2 reads
         ' text 34967.
-        Me.Text = Me.Text & "---" & ResourceText.LocalizeText(34965 + mNoticeType)
+        Me.Text = Me.Text & "---" & DpiScaler.LocalizeText(34965 + mNoticeType)
         Dim l_Clr As System.Drawing.Color
-        Me.Tree.AddNode("S0", ResourceText.LocalizeText(34954), "", "", True, False, False, False, l_Clr, -1)
+        Me.Tree.AddNode("S0", DpiScaler.LocalizeText(34954), "", "", True, False, False, False, l_Clr, -1)
         Dim I As Integer
         Dim N As Integer = UBound(mSysVarNames)
         ' Unless the notice type is 3, the last three system variables are not listed. For
@@ -152,7 +152,7 @@ Partial Public Class frmDgn_CustomWaterMarking
     End Sub
     Private Sub DrawTree()
         Dim l_Clr As System.Drawing.Color
-        Me.Tree.AddNode("S0", ResourceText.LocalizeText(34954), "", "", True, False, False, False, l_Clr, -1)
+        Me.Tree.AddNode("S0", DpiScaler.LocalizeText(34954), "", "", True, False, False, False, l_Clr, -1)
         Dim I As Integer
         ' Index 0 of the system variable array is never shown.
         For I = 1 To UBound(mSysVarNames)

@@ -117,7 +117,7 @@ Partial Public Class frmDgn_Exp
     '---------------------------------------
 
     Private Sub Function_Exp_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Me.Text = ResourceText.LocalizeText("R2700", "输入表达式")
+        Me.Text = DpiScaler.LocalizeText("R2700", "输入表达式")
         If Len(mFormTitle) > 0 Then
             ' A non-empty caller title replaces the localized default.
             Me.Text = mFormTitle
@@ -125,7 +125,7 @@ Partial Public Class frmDgn_Exp
 
         ' The connection is made outside the Try. If setting the form, tables or CAX definition
         ' fails, the message is shown and Load stops before any tree is filled.
-        mExpWrapper.Conn(AppConnections.g_db)              ' 连接数据库
+        mExpWrapper.Conn(SessionContext.ConnState)              ' 连接数据库
         Try
             If mHostRtId <> "" Then mExpWrapper.setRt(mHostRtId)
             If Len(mSourceTables) > 0 Then mExpWrapper.setDts(mSourceTables)
@@ -456,20 +456,20 @@ NextLoop:
         strSource = strSyntax
         ' "and" and "or" (texts 6306 and 6307) start on a new line, the same as the and/or
         ' buttons.
-        If strSource = ResourceText.LocalizeText(6306) Or strSource = ResourceText.LocalizeText(6307) Then
+        If strSource = DpiScaler.LocalizeText(6306) Or strSource = DpiScaler.LocalizeText(6307) Then
             strSource = vbCrLf & strSource
         End If
         '---------------如果是日期两个以上的函数
-        If InStr(strSource, ResourceText.LocalizeText(2722), CompareMethod.Text) > 0 And InStr(strSource, ResourceText.LocalizeText(2723), CompareMethod.Text) > 0 Then
+        If InStr(strSource, DpiScaler.LocalizeText(2722), CompareMethod.Text) > 0 And InStr(strSource, DpiScaler.LocalizeText(2723), CompareMethod.Text) > 0 Then
             Dim fx As New frmDgn_Exp_DateStyle
             Dim ptrX As Integer = 0
             Dim strMsg As String = ""
             If fx.ShowAndReturn(ptrX, strMsg) = Windows.Forms.DialogResult.OK Then
                 Dim ptrt As Integer = InStrRev(strSource, ",", -1, CompareMethod.Text)
                 If ptrX = 0 Then
-                    strSource = Strings.Left(strSource, ptrt - 1) & Replace(strSource, "," & ResourceText.LocalizeText(2723), "," & strMsg, ptrt, -1, CompareMethod.Text)
+                    strSource = Strings.Left(strSource, ptrt - 1) & Replace(strSource, "," & DpiScaler.LocalizeText(2723), "," & strMsg, ptrt, -1, CompareMethod.Text)
                 Else
-                    strSource = Strings.Left(strSource, ptrt - 1) & Replace(strSource, "," & ResourceText.LocalizeText(2723), "", ptrt, -1, CompareMethod.Text)
+                    strSource = Strings.Left(strSource, ptrt - 1) & Replace(strSource, "," & DpiScaler.LocalizeText(2723), "", ptrt, -1, CompareMethod.Text)
                 End If
             End If
         End If
@@ -565,7 +565,7 @@ NextLoop:
         ' The text sent for verification has line breaks replaced by single spaces.
         If mExpWrapper.Verify(mTypeRequired, Replace(Me.txtExp.Text, vbNewLine, " "), ss, mExpIsFld, mExpType) = True Then
             '------并无出错------------
-            ErrorControl.EchoMsg(ResourceText.LocalizeText("2711", ""))
+            ErrorControl.EchoMsg(DpiScaler.LocalizeText("2711", ""))
             Me.cmdOk.Enabled = True
         Else
             ErrorControl.EchoMsg(mExpWrapper.ErrDescription)
@@ -712,7 +712,7 @@ NextLoop:
             strLeftRm = PubFunc.SetMinus(strOld, mSourceTables, ",")
             If Me.txtExp.Text <> "" Then
                 Dim cwTemp As New cExpressionWrapper
-                cwTemp.Conn(AppConnections.g_db)
+                cwTemp.Conn(SessionContext.ConnState)
                 cwTemp.setRt(Me.mHostRtId)
                 Dim strE As String = Me.txtExp.Text
                 cwTemp.removeDt(strLeftRm, strE, 4)

@@ -20,9 +20,9 @@ Public Class frmDgn_Exp_Input
 #End Region
 
 	Private Sub frmDgn_Exp_Input_Load(sender As Object, e As EventArgs) Handles Me.Load
-		cboType.AddItem(ResourceText.LocalizeText(3604), "", True) '字符
-		cboType.AddItem(ResourceText.LocalizeText(3605), "", True) '数字
-		cboType.AddItem(ResourceText.LocalizeText(3606), "", True) '日期
+		cboType.AddItem(DpiScaler.LocalizeText(3604), "", True) '字符
+		cboType.AddItem(DpiScaler.LocalizeText(3605), "", True) '数字
+		cboType.AddItem(DpiScaler.LocalizeText(3606), "", True) '日期
 
 		cboType.SelectedIndex = 0
 	End Sub
@@ -40,15 +40,15 @@ Public Class frmDgn_Exp_Input
 
 			' DoValid resets mName from the text box on every OK click, so the prefix and type tag
 			' are never applied twice after a failed attempt.
-			mName = ResourceText.LocalizeText(3607) & "." & mName
+			mName = DpiScaler.LocalizeText(3607) & "." & mName
 
 			' Option Compare Text makes these matches case-insensitive; if the selected text
 			' matches none of the three, no type tag is added.
-			If cboType.Text = ResourceText.LocalizeText(3604) Then
+			If cboType.Text = DpiScaler.LocalizeText(3604) Then
 				mName &= "[S]"
-			ElseIf cboType.Text = ResourceText.LocalizeText(3605) Then
+			ElseIf cboType.Text = DpiScaler.LocalizeText(3605) Then
 				mName &= "[N]"
-			ElseIf cboType.Text = ResourceText.LocalizeText(3606) Then
+			ElseIf cboType.Text = DpiScaler.LocalizeText(3606) Then
 				mName &= "[D]"
 			End If
 
@@ -63,7 +63,7 @@ Public Class frmDgn_Exp_Input
 	Private Function DoValid() As Boolean
 		mName = PubFunc.ClearSpecChar(TextBox1.Text)
 		If Len(mName) = 0 Then
-			ErrorControl.GetErrMsg(ResourceText.LocalizeText("3608", ""))
+			ErrorControl.GetErrMsg(DpiScaler.LocalizeText("3608", ""))
 			Return False
 		End If
 

@@ -56,7 +56,7 @@ Public Class frmDgn_RuleQry_SortFlds
 
         Try
             Dim repoT As New ESDBTableRepo
-            repoT.Connect(AppConnections.ConnState, "", "")
+            repoT.Connect(SessionContext.ConnState, "", "")
             ' With no table names the table list stays empty, and the table column then gets no
             ' drop-down.
             If String.IsNullOrEmpty(Me.dts) Then
@@ -81,9 +81,9 @@ Public Class frmDgn_RuleQry_SortFlds
         ' Grid sorting is switched off above so rows keep the order the user sets. Text and
         ' SetDropDown address these columns as 1 table, 2 column and 3 order.
         With grd
-            .AddCol(ResourceText.LocalizeText("R59917", "表名"), 150, MyGrid.CESEnum_GridColEditStyle.CboList, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R59918", "列名"), 150, MyGrid.CESEnum_GridColEditStyle.BtnPopup, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R39967", "排序"), 80, MyGrid.CESEnum_GridColEditStyle.CboList, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R59917", "表名"), 150, MyGrid.CESEnum_GridColEditStyle.CboList, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R59918", "列名"), 150, MyGrid.CESEnum_GridColEditStyle.BtnPopup, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R39967", "排序"), 80, MyGrid.CESEnum_GridColEditStyle.CboList, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("t", 0, MyGrid.CESEnum_GridColEditStyle.Input, MyGrid.CESEnum_GridColDataType.Text, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' Start with one blank row so an empty list still has a row to fill.
             .RowCount = 1
@@ -91,8 +91,8 @@ Public Class frmDgn_RuleQry_SortFlds
         End With
         Dim cbo As ArrayList
         cbo = New ArrayList
-        cbo.Add(New CboItem(ResourceText.LocalizeText("R39968", "升序"), 0))
-        cbo.Add(New CboItem(ResourceText.LocalizeText("R39969", "降序"), 1))
+        cbo.Add(New CboItem(DpiScaler.LocalizeText("R39968", "升序"), 0))
+        cbo.Add(New CboItem(DpiScaler.LocalizeText("R39969", "降序"), 1))
         grd.SetDropDown(3, cbo)
         cbo = New ArrayList
         For Each table As ESDBTable In Me.tables
@@ -200,7 +200,7 @@ Public Class frmDgn_RuleQry_SortFlds
                 End If
             Next
             Dim tableFlds As New DataTable
-            tableFlds.Columns.Add(ResourceText.LocalizeText("R59918", "列名"))
+            tableFlds.Columns.Add(DpiScaler.LocalizeText("R59918", "列名"))
             Dim dr As DataRow
             '自定义字段
             Dim table As ESDBTable = Me.tables.Item(tblName)
@@ -222,7 +222,7 @@ Public Class frmDgn_RuleQry_SortFlds
             ' when MapByRtIds is set. With nothing to choose, no picker opens.
             If tableFlds.Rows.Count = 0 Then Exit Sub
             Dim frm As New frmPub_SearchGrid
-            frm.SetHeader(ResourceText.LocalizeText("R59919", "选择字段"))
+            frm.SetHeader(DpiScaler.LocalizeText("R59919", "选择字段"))
             AddHandler frm.OkHandler, AddressOf OkHandler
             frm.ShowAndReturn(tableFlds, "", False)
         Catch ex As Exception

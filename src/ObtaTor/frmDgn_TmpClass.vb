@@ -127,7 +127,7 @@ Partial Public Class frmDgn_TmpClass
     Private Sub LoadData()
         Dim itemEntity As ESTmpClass
         Try
-            tmpClassRepro.Connect(AppConnections.Connection, "", "")
+            tmpClassRepro.Connect(SessionContext.ConnState, "", "")
 
             ' lInitSuperId and lastNameInput are the baseline for the uniqueness check when OK is
             ' pressed.
@@ -167,12 +167,12 @@ Partial Public Class frmDgn_TmpClass
         ' sees it. Both checks always run, so two messages can appear.
         txtSortName.Text = replaceNewLine(txtSortName.Text)
         If txtSortName.Text = "" Then
-            ErrorControl.EchoMsg(ResourceText.LocalizeText("R51910", "分类名称不能为空"))
+            ErrorControl.EchoMsg(DpiScaler.LocalizeText("R51910", "分类名称不能为空"))
             returnVal = False
         End If
 
         If InStr(1, txtSortName.Text, ",") > 0 Then
-            ErrorControl.EchoMsg(ResourceText.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), txtSortName.Text)
+            ErrorControl.EchoMsg(DpiScaler.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), txtSortName.Text)
             returnVal = False
         End If
 

@@ -105,7 +105,7 @@ Public Class frmDgn_TmpDesigner
             ' At least one row must hold all three rights. Otherwise nothing is saved and the
             ' dialog stays open.
             If cnt = 0 Then
-                ErrorControl.EchoMsg(ResourceText.LocalizeText("R48355", "请至少选择一个模板设计者。"), Me.Text)
+                ErrorControl.EchoMsg(DpiScaler.LocalizeText("R48355", "请至少选择一个模板设计者。"), Me.Text)
                 Exit Sub
             End If
 
@@ -139,14 +139,14 @@ Public Class frmDgn_TmpDesigner
     Private Sub initGrd()
         With grd
             .ClearCols()
-            .AddCol(ResourceText.LocalizeText("R48350"), 80, MyGrid.CESEnum_GridColEditStyle.CES_ReadOnly, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R48351"), 60, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R48350"), 80, MyGrid.CESEnum_GridColEditStyle.CES_ReadOnly, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R48351"), 60, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' For Word templates the three rights columns keep their indices but have zero width,
             ' so only the Dgn box is usable and it sets all three.
             Dim width As Integer = IIf(_isWordTmp, 0, 120)
-            .AddCol(ResourceText.LocalizeText("R48352"), width, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R48353"), width, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R48354"), width, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R48352"), width, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R48353"), width, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R48354"), width, MyGrid.CESEnum_GridColEditStyle.CES_CheckBox, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' This column has zero width and holds the id used to find existing rows and to save.
             .AddCol("userId", 0, MyGrid.CESEnum_GridColEditStyle.CES_ReadOnly, MyGrid.CESEnum_GridColDataType.CES_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AutoResizeColumns()
@@ -165,10 +165,10 @@ Public Class frmDgn_TmpDesigner
 
         initGrd()
         If Not _isWordTmp Then
-            _TmpRepo.Connect(AppConnections.ConnState, "", "")
+            _TmpRepo.Connect(SessionContext.ConnState, "", "")
             _TmpRepo.GetDesigners(_Tmp, _tmpName)
         Else
-            _WordTmpRepo.Connect(AppConnections.ConnState, "", "")
+            _WordTmpRepo.Connect(SessionContext.ConnState, "", "")
             _WordTmpRepo.GetDesigners(_WordTmp, _tmpName)
         End If
 

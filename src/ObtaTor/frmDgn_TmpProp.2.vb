@@ -100,7 +100,7 @@ Partial Public Class frmDgn_TmpProp
         ' This page is removed whatever tabIndex is, so it is never shown.
         MainTabControl.TabPages.Remove(_tabPage8)
         ' Feature levels of 3 or below never get the advanced tab.
-        If AppConnections.ConnState.loginInfo.feature <= 3 Then
+        If SessionContext.ConnState.loginInfo.feature <= 3 Then
             MainTabControl.TabPages.Remove(Me.DetailsTab)
         End If
 

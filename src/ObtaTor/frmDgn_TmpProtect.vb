@@ -61,8 +61,8 @@ Public Class frmDgn_TmpProtect
     Private Sub InitGrid()
         With grdProtect
             .ClearCols()
-            .AddCol(ResourceText.LocalizeText("R58302", "工作表名称"), 150, CESEnum_GridColEditStyle.STATIC, CESEnum_GridColDataType.STRING, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R58303", "保护"), 100, CESEnum_GridColEditStyle.CHECK_BOX, CESEnum_GridColDataType.STRING, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R58302", "工作表名称"), 150, CESEnum_GridColEditStyle.STATIC, CESEnum_GridColDataType.STRING, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R58303", "保护"), 100, CESEnum_GridColEditStyle.CHECK_BOX, CESEnum_GridColDataType.STRING, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
         End With
 
     End Sub
@@ -70,7 +70,7 @@ Public Class frmDgn_TmpProtect
     Private Sub LoadData()
         Dim l_Iter As Integer
 
-        m_TmpRepo.Connect(AppConnections.Connection, "", "")
+        m_TmpRepo.Connect(SessionContext.ConnState, "", "")
         m_Tmp.RtId = m_RtId
         If Not m_TmpRepo.GetSheets(m_Tmp) Then
             ErrorControl.EchoError(m_TmpRepo, 0)

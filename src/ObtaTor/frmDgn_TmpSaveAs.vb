@@ -214,17 +214,17 @@ CtlError:
                         ' Each name is compared with earlier rows only, so a duplicate pair is
                         ' reported once, at the later row. Row numbers in messages are 1-based.
                         For nRow = 1 To iRow - 1
-                            If strNewTableName = .Text(nRow - 1, 2) Then Err.Raise(-2147194293, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27211"), iRow, strNewTableName, nRow))
+                            If strNewTableName = .Text(nRow - 1, 2) Then Err.Raise(-2147194293, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27211"), iRow, strNewTableName, nRow))
                         Next
 
                         If NameValidator.ValidateTableName(strNewTableName, strErrMsg) = False Then
                             gridTab.SelectedRow(iRow - 1)
-                            Err.Raise(-2147194286, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27218"), iRow, strNewTableName) & strErrMsg)
+                            Err.Raise(-2147194286, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27218"), iRow, strNewTableName) & strErrMsg)
                         End If
 
                         If DeptQuery.TableNameExists(strNewTableName) = True Then
                             gridTab.SelectedRow(iRow - 1)
-                            Err.Raise(-2147194285, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27219"), iRow, strNewTableName))
+                            Err.Raise(-2147194285, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27219"), iRow, strNewTableName))
                             Exit Function
                         End If
                     End If
@@ -235,7 +235,7 @@ CtlError:
         ' "1,3".
         If strSameRows <> "" Then
 
-            If MsgBox(ErrorControl.GetErrMsg(ResourceText.LocalizeText(27220), strSameRows) & vbCrLf & ResourceText.LocalizeText("R27221"), MsgBoxStyle.OkCancel, ResourceText.LocalizeText("R27222")) = MsgBoxResult.Ok Then
+            If MsgBox(ErrorControl.GetErrMsg(DpiScaler.LocalizeText(27220), strSameRows) & vbCrLf & DpiScaler.LocalizeText("R27221"), MsgBoxStyle.OkCancel, DpiScaler.LocalizeText("R27222")) = MsgBoxResult.Ok Then
                 Return True
             Else
                 Return False
@@ -254,11 +254,11 @@ CtlError:
     Private Sub cmdOK_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles cmdOK.Click
         On Error GoTo CtlError
         Dim strChangeInfo As String
-        Dim strCapt As String = ResourceText.LocalizeText("R27222")
+        Dim strCapt As String = DpiScaler.LocalizeText("R27222")
 
 
         If mblResult = False Then
-            strChangeInfo = ResourceText.LocalizeText("R27223")
+            strChangeInfo = DpiScaler.LocalizeText("R27223")
             If MsgBox(strChangeInfo, MsgBoxStyle.YesNo + MsgBoxStyle.Question, strCapt) = MsgBoxResult.Yes Then
                 mblResult = False
                 Me.Close()
@@ -271,7 +271,7 @@ CtlError:
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
             SaveAsTemplate()
             If mblResult = True Then
-                strChangeInfo = ResourceText.LocalizeText("R27224")
+                strChangeInfo = DpiScaler.LocalizeText("R27224")
                 ErrorControl.EchoMsg(strChangeInfo)
                 Me.Close()
                 Exit Sub
@@ -289,7 +289,7 @@ CtlError:
 
     Private Sub frmDgn_TmpSaveAs_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
         On Error GoTo CtlError
-        Label2.Text = ResourceText.LocalizeText(Label2.Tag)
+        Label2.Text = DpiScaler.LocalizeText(Label2.Tag)
         mblResult = False
         mblHaveWorkFlow = False
         ' All four pages share page 0's bounds, and showTag makes one visible at a time.
@@ -346,7 +346,7 @@ CtlError:
         End Select
         ' The shown page number drops by one on page 3 when the rule page was skipped. For
         ' example, step 3 without rules reads as page 3, not 4.
-        Me.Text = ErrorControl.GetErrMsg(ResourceText.LocalizeText("R27225"), mintStep + 1 - IIf(mintStep = 3 AndAlso chkRule.Checked = False, 1, 0))
+        Me.Text = ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27225"), mintStep + 1 - IIf(mintStep = 3 AndAlso chkRule.Checked = False, 1, 0))
 
         ' mblResult doubles as a "last page" flag before any save. True turns the right-hand
         ' button into Finish (R27226) and disables Next. False makes it Cancel (R27208).
@@ -356,10 +356,10 @@ CtlError:
             (mintStep = 1 And chkRule.Checked = False And chkWorkFlow.Checked = False) Or
             (mintStep = 2 And chkWorkFlow.Checked = False) Then
             mblResult = True
-            cmdOK.Text = ResourceText.LocalizeText("R27226")
+            cmdOK.Text = DpiScaler.LocalizeText("R27226")
         Else
             mblResult = False
-            cmdOK.Text = ResourceText.LocalizeText("R27208")
+            cmdOK.Text = DpiScaler.LocalizeText("R27208")
         End If
 
         cmdBack.Enabled = (mintStep > 0)
@@ -417,7 +417,7 @@ CtlError:
         On Error GoTo CtlError
 
         setTabSubTitle()
-        mprRtTable.Connect(AppConnections.ConnState, "", "")
+        mprRtTable.Connect(SessionContext.ConnState, "", "")
         mtltbSource = mprRtTable.GetAll(input_rtId, True, False, True, False)
         If mtltbSource Is Nothing Then
             ErrorControl.EchoError(mprRtTable.ErrNumber, mprRtTable.ErrDescription, "", True, 0)
@@ -454,14 +454,14 @@ CtlError:
 
         With gridTab
             .ClearCols()
-            .AddCol(ResourceText.LocalizeText("R27228"), 140, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R27229"), 140, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textEdit, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R27230"), 60, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27228"), 140, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27229"), 140, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textEdit, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27230"), 60, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' Column 4 is hidden (width 0) and holds the table's DsName.
-            .AddCol(ResourceText.LocalizeText("R27231"), 0, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27231"), 0, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' Column 5 is the map flag. Checked means the new name equals the old one; see map and
             ' gridTab_CellValueChanged.
-            .AddCol(ResourceText.LocalizeText("R38119", "映射"), 60, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R38119", "映射"), 60, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
         End With
 
     End Sub
@@ -471,13 +471,13 @@ CtlError:
         Dim RuleType As CESType_FilterRule
         With grdRules
             .ClearCols()
-            .AddCol(ResourceText.LocalizeText("R27232"), 120, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R27233"), 100, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(ResourceText.LocalizeText("R27234"), 150, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27232"), 120, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27233"), 100, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27234"), 150, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("ruleId", 0, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
         End With
 
-        mcRuleDs.Connect(AppConnections.ConnState, "", "")
+        mcRuleDs.Connect(SessionContext.ConnState, "", "")
         RuleType = New CESType_FilterRule
         With RuleType
             .SuperRuleType = Enum_SuperRuleType.SRT_undefined
@@ -513,22 +513,22 @@ CtlError:
     Private Function getRuleTypeName(tp As Enum_RuleType) As String
         Dim strTypeName As String = ""
         Select Case tp
-            Case Enum_RuleType.RT_GetData : strTypeName = ResourceText.LocalizeText("R36343", "提数")
-            Case Enum_RuleType.RT_ModiData : strTypeName = ResourceText.LocalizeText("R36345", "修改")
-            Case Enum_RuleType.RT_NewRtf : strTypeName = ResourceText.LocalizeText("R36348", "新建报表")
-            Case Enum_RuleType.RT_AppendDt : strTypeName = ResourceText.LocalizeText("R36346", "补充明细")
-            Case Enum_RuleType.RT_DeleteDt : strTypeName = ResourceText.LocalizeText("R36347", "删除明细")
-            Case Enum_RuleType.RT_NewSMS : strTypeName = ResourceText.LocalizeText("R36350", "新建短信")
-            Case Enum_RuleType.RT_NewEMail : strTypeName = ResourceText.LocalizeText("R36351", "新建邮件")
-            Case Enum_RuleType.RT_Clear : strTypeName = ResourceText.LocalizeText("R36349", "删除表单")
-            Case Enum_RuleType.RT_GetApproval : strTypeName = ResourceText.LocalizeText("R36354", "新建消息")
+            Case Enum_RuleType.RT_GetData : strTypeName = DpiScaler.LocalizeText("R36343", "提数")
+            Case Enum_RuleType.RT_ModiData : strTypeName = DpiScaler.LocalizeText("R36345", "修改")
+            Case Enum_RuleType.RT_NewRtf : strTypeName = DpiScaler.LocalizeText("R36348", "新建报表")
+            Case Enum_RuleType.RT_AppendDt : strTypeName = DpiScaler.LocalizeText("R36346", "补充明细")
+            Case Enum_RuleType.RT_DeleteDt : strTypeName = DpiScaler.LocalizeText("R36347", "删除明细")
+            Case Enum_RuleType.RT_NewSMS : strTypeName = DpiScaler.LocalizeText("R36350", "新建短信")
+            Case Enum_RuleType.RT_NewEMail : strTypeName = DpiScaler.LocalizeText("R36351", "新建邮件")
+            Case Enum_RuleType.RT_Clear : strTypeName = DpiScaler.LocalizeText("R36349", "删除表单")
+            Case Enum_RuleType.RT_GetApproval : strTypeName = DpiScaler.LocalizeText("R36354", "新建消息")
             Case Enum_RuleType.RT_CADReader : strTypeName = "CADReader"
-            Case Enum_RuleType.RT_NewWord : strTypeName = ResourceText.LocalizeText("R36362", "新建word")
-            Case Enum_RuleType.RT_OpenApi_Get : strTypeName = ResourceText.LocalizeText("36376", "OpenApi 查询")
-            Case Enum_RuleType.RT_OpenApi_Call : strTypeName = ResourceText.LocalizeText("36377", "OpenApi 调用")
-            Case Enum_RuleType.RT_SetUser : strTypeName = ResourceText.LocalizeText("25228", "设置用户")
-            Case Enum_RuleType.RT_GetSqlData : strTypeName = ResourceText.LocalizeText("R86900", "存储过程/函数查询")
-            Case Enum_RuleType.RT_ExecSql : strTypeName = ResourceText.LocalizeText("R86901", "执行存储过程/函数")
+            Case Enum_RuleType.RT_NewWord : strTypeName = DpiScaler.LocalizeText("R36362", "新建word")
+            Case Enum_RuleType.RT_OpenApi_Get : strTypeName = DpiScaler.LocalizeText("36376", "OpenApi 查询")
+            Case Enum_RuleType.RT_OpenApi_Call : strTypeName = DpiScaler.LocalizeText("36377", "OpenApi 调用")
+            Case Enum_RuleType.RT_SetUser : strTypeName = DpiScaler.LocalizeText("25228", "设置用户")
+            Case Enum_RuleType.RT_GetSqlData : strTypeName = DpiScaler.LocalizeText("R86900", "存储过程/函数查询")
+            Case Enum_RuleType.RT_ExecSql : strTypeName = DpiScaler.LocalizeText("R86901", "执行存储过程/函数")
             ' An unknown type throws out of setRuleSubTitle, which has no handler of its own. The
             ' error therefore reaches the Load handler, which disables Back and Next.
             Case Else : Throw New Exception("Unknown type")
@@ -540,7 +540,7 @@ CtlError:
         On Error GoTo ctlError
         txtProcName.Text = ""
         txtProcDesc.Text = ""
-        mcWorkFlowRepo.Connect(AppConnections.ConnState, "", "")
+        mcWorkFlowRepo.Connect(SessionContext.ConnState, "", "")
         mcWorkFlow = mcWorkFlowRepo.GetOne(input_rtId, False, True, False, False)
         If (mcWorkFlowRepo.ErrNumber <> 0) Then
             Err.Raise(mcWorkFlowRepo.ErrNumber, , mcWorkFlowRepo.ErrDescription)
@@ -584,9 +584,9 @@ ctlError:
         On Error GoTo CtlError
 
         mcTmpNew = New cTmp
-        mcTmpRepo.Connect(AppConnections.ConnState, "", "")
+        mcTmpRepo.Connect(SessionContext.ConnState, "", "")
 
-        strTmplocalPath = DBHelper.GetKKWkDir(AppConnections.ConnState, "")
+        strTmplocalPath = DBHelper.GetKKWkDir(SessionContext.ConnState, "")
 
         Dim MyXml As String
         MyXml = mcTmp.ToXml(strTmplocalPath)
@@ -600,12 +600,12 @@ ctlError:
         strRtNo = Trim(txtRepNo.Text)
         strRtName = Trim(txtRepName.Text)
 
-        If strRtNo = "" Then Err.Raise(-2147184797, , ResourceText.LocalizeText("36707"))
+        If strRtNo = "" Then Err.Raise(-2147184797, , DpiScaler.LocalizeText("36707"))
         ' Both limits match the MaxLength of 49 set on the two text boxes.
-        If Len(strRtNo) > 49 Then Err.Raise(-2147184792, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50))
+        If Len(strRtNo) > 49 Then Err.Raise(-2147184792, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50))
 
-        If strRtName = "" Then Err.Raise(-2147184796, , ResourceText.LocalizeText(36708))
-        If Len(strRtName) > 49 Then Err.Raise(-2147184791, , ErrorControl.GetErrMsg(ResourceText.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符"), 50))
+        If strRtName = "" Then Err.Raise(-2147184796, , DpiScaler.LocalizeText(36708))
+        If Len(strRtName) > 49 Then Err.Raise(-2147184791, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符"), 50))
 
         strUniqueMsg = ""
         If mcTmpRepo.IsUnique(mcTmpNew, Trim(txtRepName.Text), Trim(txtRepNo.Text), "") = False Then ErrorControl.EchoMsg(strUniqueMsg, True)
@@ -723,7 +723,7 @@ CtlExit:
         xmlNoderoot = Nothing
         Exit Function
 CtlError:
-        Call ErrorControl.EchoError(Err.Number, ResourceText.LocalizeText("R27235") & Err.Description & vbCrLf, "", True, 0)
+        Call ErrorControl.EchoError(Err.Number, DpiScaler.LocalizeText("R27235") & Err.Description & vbCrLf, "", True, 0)
         Resume CtlExit
     End Function
 
@@ -1179,7 +1179,7 @@ CtlExit:
         Exit Sub
 
 CtlError:
-        ErrorControl.EchoError(Err.Number, ResourceText.LocalizeText(27227) & Err.Description, Me.Text, True, 0)
+        ErrorControl.EchoError(Err.Number, DpiScaler.LocalizeText(27227) & Err.Description, Me.Text, True, 0)
         Resume CtlExit
     End Sub
 
@@ -1421,7 +1421,7 @@ CtlExit:
         Exit Sub
 
 CtlError:
-        ErrorControl.EchoError(Err.Number, ResourceText.LocalizeText(27237) & Err.Description, Me.Text, True, 0)
+        ErrorControl.EchoError(Err.Number, DpiScaler.LocalizeText(27237) & Err.Description, Me.Text, True, 0)
         Resume CtlExit
     End Sub
 
@@ -1469,7 +1469,7 @@ CtlError:
     Public Overloads Function ShowAndReturn(ByRef rtId As String, ByRef rtIdNew As String) As DialogResult
         On Error GoTo CtlError
         input_rtId = rtId
-        mcTmpRepo.Connect(AppConnections.ConnState, "", "")
+        mcTmpRepo.Connect(SessionContext.ConnState, "", "")
         mcTmp = mcTmpRepo.GetOne(input_rtId, CESEnum_KeyName.idKey, False, False)
         If mcTmp Is Nothing Then Err.Raise(mcTmpRepo.ErrNumber, , mcTmpRepo.ErrDescription)
         If mcTmp.CheckOuted Then

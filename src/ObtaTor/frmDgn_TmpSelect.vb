@@ -108,15 +108,15 @@ Public Class frmDgn_TmpSelect
 
         With grd
             ' A width of 0 hides a column; the Id column is always hidden.
-            .AddCol(ResourceText.LocalizeText("48250"), IIf(_notMultiEditable, 0, 120))
-            .AddCol(ResourceText.LocalizeText("48251"), IIf(_notMultiEditable, 0, 204))
+            .AddCol(DpiScaler.LocalizeText("48250"), IIf(_notMultiEditable, 0, 120))
+            .AddCol(DpiScaler.LocalizeText("48251"), IIf(_notMultiEditable, 0, 204))
             .AddCol("Id", 0)
         End With
 
         With SelectGrid
             .AddCol("", 30, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.DataGridViewCheckBoxColumn)
-            .AddCol(ResourceText.LocalizeText("48250"), IIf(_notMultiEditable, 0, 120))
-            .AddCol(ResourceText.LocalizeText("48251"), IIf(_notMultiEditable, 0, 204))
+            .AddCol(DpiScaler.LocalizeText("48250"), IIf(_notMultiEditable, 0, 120))
+            .AddCol(DpiScaler.LocalizeText("48251"), IIf(_notMultiEditable, 0, 204))
             .AddCol("Id", 0)
         End With
 
@@ -158,9 +158,9 @@ Public Class frmDgn_TmpSelect
     '初始化列表
     Private Sub InitTmpList()
         '树形菜单初始化
-        tv.AddNode("N_", ResourceText.LocalizeText("48252"), , "folder")
-        tv.AddNode("A_", ResourceText.LocalizeText("48253"), , "folder")
-        tv.AddNode("O_", ResourceText.LocalizeText("48254"), , "folder")
+        tv.AddNode("N_", DpiScaler.LocalizeText("48252"), , "folder")
+        tv.AddNode("A_", DpiScaler.LocalizeText("48253"), , "folder")
+        tv.AddNode("O_", DpiScaler.LocalizeText("48254"), , "folder")
 
         Dim i As Integer, Length As Integer
         Dim tmpClass As String

@@ -71,7 +71,7 @@ Public Class frmDgn_WaterMarkingSetting
         Next
         Dim PCTableName As String = ""
         Dim fs As New frmPub_ComboToGrid
-        If fs.ShowAndReturn(ResourceText.LocalizeText(62809, "选择字体"), ResourceText.LocalizeText(62810, "字体名称"), dicFont, PCTableName) = Windows.Forms.DialogResult.OK Then
+        If fs.ShowAndReturn(DpiScaler.LocalizeText(62809, "选择字体"), DpiScaler.LocalizeText(62810, "字体名称"), dicFont, PCTableName) = Windows.Forms.DialogResult.OK Then
             FontNameTextBox.Text = PCTableName
         End If
     End Sub
@@ -181,7 +181,7 @@ Public Class frmDgn_WaterMarkingSetting
         Else
             ' With no image chosen, the method returns before the image fields and ImagePath are
             ' written. Angle, opacity, type and position are already stored by then.
-            If PreviewPictureBox.Image Is Nothing Then EchoMsg(ResourceText.LocalizeText("R63412", "请选择图片")) : Return
+            If PreviewPictureBox.Image Is Nothing Then EchoMsg(DpiScaler.LocalizeText("R63412", "请选择图片")) : Return
             WaterMarkTmp.WaterMarking.Image = PreviewPictureBox.Image
             ' An empty box stores 0. Otherwise the digits-only text of up to four characters
             ' converts to a number, at most 9999.
@@ -220,7 +220,7 @@ Public Class frmDgn_WaterMarkingSetting
         If Not String.IsNullOrEmpty(strRtName) Then
             Dim rting As ESRtTableRepo
             rting = New ESRtTableRepo
-            rting.Connect(AppConnections.Connection)
+            rting.Connect(SessionContext.ConnState)
             objRTs = rting.GetAll(strRtName)
             If objRTs Is Nothing Then
                 EchoError(rting.ErrNumber, rting.ErrDescription)
@@ -251,7 +251,7 @@ Public Class frmDgn_WaterMarkingSetting
         VerifyRtNameAndRtField = ""
         If Len(strSource) = 0 Then Exit Function
         strDesc = strSource
-        Dim rtl As String = ResourceText.LocalizeText(34954)
+        Dim rtl As String = DpiScaler.LocalizeText(34954)
         With Me
             '先将表名称转成水印
             For i = 1 To UBound(strFldName)    ' 设置字段名称
@@ -306,7 +306,7 @@ Public Class frmDgn_WaterMarkingSetting
             Call RefreshData() '刷新数据
             Dim sv As New frmPub_ImagePreview
             sv.SetSize(500, 500)
-            Dim strFile As String = AppConnections.Connection.loginInfo.workDir & "\wmPreview.png"
+            Dim strFile As String = SessionContext.ConnState.loginInfo.workDir & "\wmPreview.png"
             ' Any earlier preview file is removed before CreatePic writes a new one to the same
             ' path.
             If IO.File.Exists(strFile) Then IO.File.Delete(strFile)

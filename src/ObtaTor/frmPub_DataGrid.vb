@@ -24,7 +24,7 @@ Public Class frmPub_DataGrid
             Cnt = dt.Rows.Count
         End If
         ' "@" takes the row count, so 120 rows gives "共 120 条".
-        CountLabel.Text = ResourceText.FormatPlaceholders(ResourceText.LocalizeText("R70300", "共 @ 条"), Cnt)
+        CountLabel.Text = DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R70300", "共 @ 条"), Cnt)
         Grid.AutoResizeColumns()
     End Sub
 

@@ -334,7 +334,7 @@ Public Class frmPub_SelectRole
             '设置已选择和未选择列标题
             '=============================================================================================================
             With Me.grdLeft
-                .AddCol(ResourceText.LocalizeText(CStr(26901)), 150, MyGrid.CESEnum_GridColEditStyle.esgEdtNone, MyGrid.CESEnum_GridColDataType.esgDateNone,
+                .AddCol(DpiScaler.LocalizeText(CStr(26901)), 150, MyGrid.CESEnum_GridColEditStyle.esgEdtNone, MyGrid.CESEnum_GridColDataType.esgDateNone,
                   DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
                 ' The id and path columns have width 0, so they stay hidden but can still be read
                 ' by Text.
@@ -345,7 +345,7 @@ Public Class frmPub_SelectRole
             End With
 
             With Me.grdRight
-                .AddCol(ResourceText.LocalizeText(CStr(26902)), 150, MyGrid.CESEnum_GridColEditStyle.esgEdtNone, MyGrid.CESEnum_GridColDataType.esgDateNone,
+                .AddCol(DpiScaler.LocalizeText(CStr(26902)), 150, MyGrid.CESEnum_GridColEditStyle.esgEdtNone, MyGrid.CESEnum_GridColDataType.esgDateNone,
                   DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
                 .AddCol("roleId", 0, MyGrid.CESEnum_GridColEditStyle.esgEdtNone, MyGrid.CESEnum_GridColDataType.esgDateNone,
                   DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
@@ -399,7 +399,7 @@ Public Class frmPub_SelectRole
         Try
             ' The root node has key 0. LoadRoleList treats a selected node named 0 as "show all
             ' roles".
-            Call RoleTree.AddNode(0, ResourceText.LocalizeText(CStr(50003)), "", "folder", "", False, False, False, Nothing, -1)
+            Call RoleTree.AddNode(0, DpiScaler.LocalizeText(CStr(50003)), "", "folder", "", False, False, False, Nothing, -1)
             Dim roleClasses As New ESRoleClasses()
             roleClasses = DeptQuery.GetAllRoleClass()
             ' With no role classes the tree is hidden. RemoveSelect and RemoveAll then skip the

@@ -123,7 +123,7 @@ Partial Public Class frmRun_ListDropdown
 
     Private Sub Form_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         '所有自定义Repository，必须先connect否则使用时解析不到svc地址
-        m_repo.Connect(AppConnections.skd, "", "")
+        m_repo.Connect(SessionContext.ConnState, "", "")
         If m_list Is Nothing Then
             m_list = m_repo.GetOne(m_stdName)
             If m_list Is Nothing Then Err.Raise(m_repo.ErrNumber, Nothing, m_repo.ErrDescription)
@@ -262,8 +262,8 @@ L1:
 
         If Not String.IsNullOrEmpty(strKeys) Then
             Dim picSvc = New ESCasePic()
-            picSvc.Connect(AppConnections.skd, "", "")
-            Dim tuple = picSvc.GetThumbAndOriToLocal(strKeys, AppConnections.skd.loginInfo.workDir & "\" & AppConnections.skd.loginInfo.sesId, m_list.MouseEnterShowPic)
+            picSvc.Connect(SessionContext.ConnState, "", "")
+            Dim tuple = picSvc.GetThumbAndOriToLocal(strKeys, SessionContext.ConnState.loginInfo.workDir & "\" & SessionContext.ConnState.loginInfo.sesId, m_list.MouseEnterShowPic)
             If tuple IsNot Nothing AndAlso tuple.Count > 0 Then
                 For Each key In tuple.Keys
                     If Not tuple.ContainsKey(key) Then Continue For
@@ -550,7 +550,7 @@ L1:
     Private Sub GetDsMaps()
         '取数据集字段，应用结构库字段到标准引用
         Dim DTsvc As ESDBTableRepo = New ESDBTableRepo
-        DTsvc.Connect(AppConnections.skd, "", "")
+        DTsvc.Connect(SessionContext.ConnState, "", "")
         Dim ds As ESDBTable = DTsvc.GetOne(m_list.Ds.DtId, False, True, False)
         Dim mapByRtIds = ds.MapByRtIds
         ' Without a mapping to runtime tables, no display formats are applied.
@@ -560,7 +560,7 @@ L1:
         filter.CreatedOnly = True
         filter.RtId = mapByRtIds
         Dim sbRtTblsvc As ESRtTableRepo = New ESRtTableRepo
-        sbRtTblsvc.Connect(AppConnections.skd, "", "")
+        sbRtTblsvc.Connect(SessionContext.ConnState, "", "")
         Dim rts As ESRtTables = sbRtTblsvc.GetAll(filter, True, False, False)
         If rts.Count = 0 Then Return
 

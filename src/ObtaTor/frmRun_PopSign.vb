@@ -62,7 +62,7 @@ Public Class frmRun_PopSign
             ' time of 9:05:03 adds "953" to the name.
             Dim frm As New ESSignPad.frmHWSignPad
             '获取签章图片保存的地址
-            imageSignFilePath = AppConnections.skd.loginInfo.workDir + "\" + AppConnections.skd.loginInfo.sesId + "\Sign" _
+            imageSignFilePath = SessionContext.ConnState.loginInfo.workDir + "\" + SessionContext.ConnState.loginInfo.sesId + "\Sign" _
                                     + Date.Now.Year.ToString + Date.Now.Month.ToString + Date.Now.Day.ToString _
                                     + Date.Now.Hour.ToString + Date.Now.Minute.ToString + Date.Now.Second.ToString + ".bmp"
 
@@ -89,8 +89,8 @@ Public Class frmRun_PopSign
         End If
 
         With sh
-            .Connect(AppConnections.skd, "", "")
-            ess = .GetUserSign(AppConnections.skd.loginInfo.userId)
+            .Connect(SessionContext.ConnState, "", "")
+            ess = .GetUserSign(SessionContext.ConnState.loginInfo.userId)
         End With
 
         For Each es As ESSignature In ess
@@ -117,7 +117,7 @@ Public Class frmRun_PopSign
     '调用电子印章
     Private Sub picSign_Click(sender As Object, e As EventArgs) Handles SignButton.Click
         '获取签章图片保存的地址
-        Me.imageSignFilePath = AppConnections.skd.loginInfo.workDir + "\" + AppConnections.skd.loginInfo.sesId + "\Sign" _
+        Me.imageSignFilePath = SessionContext.ConnState.loginInfo.workDir + "\" + SessionContext.ConnState.loginInfo.sesId + "\Sign" _
                                 + Date.Now.Year.ToString + Date.Now.Month.ToString + Date.Now.Day.ToString _
                                 + Date.Now.Hour.ToString + Date.Now.Minute.ToString + Date.Now.Second.ToString + ".bmp"
 

@@ -100,7 +100,7 @@ Partial Public Class frmRun_PrePrint
                 Dim nEnd As Integer
                 nEnd = CInt(TextRangeEnd.Text)
                 If nEnd < nStart Then
-                    LabelWarning.Text = ResourceText.LocalizeText("R33211")
+                    LabelWarning.Text = DpiScaler.LocalizeText("R33211")
                     TextRangeStart.Text = 0
                     CheckInput = True
                 End If
