@@ -1,5 +1,6 @@
 Option Compare Text
 
+Namespace ObtaTor
 Partial Friend Class AttchFieldDialog
     Inherits ObtaTor.BaseDialogForm
 
@@ -165,7 +166,7 @@ L1:
         End If
 
         RefreshTableFields(_currentTable, True)
-        GroupTree.SelectedNode = GroupTree.GetNode(Me._currentNode._key)
+        GroupTree.SelectedNode = GroupTree.GetNode(Me._currentNode.NodeKey)
     End Sub
 
     Private Sub FillAttachRow(ByVal b As Integer, ByVal c As ESRtTable, ByVal e As Integer)
@@ -604,3 +605,4 @@ L1:
     End Sub
 
 End Class
+End Namespace

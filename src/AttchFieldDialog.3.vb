@@ -3,6 +3,7 @@ Option Compare Text
 Imports ControlLibrary
 Imports ObtaTor
 
+Namespace ObtaTor
 Partial Friend Class AttchFieldDialog
 	Inherits BaseDialogForm
 
@@ -166,7 +167,7 @@ Partial Friend Class AttchFieldDialog
 				' Node keys are built from kind and id, so a rename changes only the node text,
 				' not its key.
 				Me.GroupTree.GetNode(BuildNodeKey(NodeKind.Field, dsp.Id)).Text = dsp.Name
-				If Me._currentNode.SelectedKey = BuildNodeKey(NodeKind.Field, dsp.Id) Then
+				If Me._currentNode.NodeKey = BuildNodeKey(NodeKind.Field, dsp.Id) Then
 					Me._currentNode.SelectedName = dsp.Name
 				End If
 
@@ -314,3 +315,4 @@ L0:
 
 
 End Class
+End Namespace

@@ -7,6 +7,7 @@ Imports EsBarcode
 Imports CLDBCommon
 Imports ObtaTor
 
+Namespace ObtaTor
 Partial Friend Class AttchFieldDialog
     Inherits BaseDialogForm
 #Region "dgn-控件"
@@ -65,10 +66,10 @@ Partial Friend Class AttchFieldDialog
     End Enum
 
     Private Structure FormState
-        Dim _kind As NodeKind
-        Dim _key As String
-        Dim _label As String
-        Dim _path As String
+        Dim Kind As NodeKind
+        Dim NodeKey As String
+        Dim SelectedKey As String
+        Dim SelectedName As String
     End Structure
 
     Private Enum NodeKind
@@ -91,8 +92,8 @@ Partial Friend Class AttchFieldDialog
     End Enum
 
     Private Structure FieldDependency
-        Dim _index As Integer
-        Dim _slot As Integer
+        Dim FieldId As Integer
+        Dim DependFieldId As Integer
     End Structure
 
     Private Function SaveTableFields() As Boolean
@@ -432,7 +433,7 @@ Partial Friend Class AttchFieldDialog
 
 #Region "dgn-event"
 
-    Private Sub OnStatisticCheckChanged(sender As System.Object, e As System.EventArgs) Handles StatisticCheck.CheckedChanged
+    Private Sub OnStatisticCheckChanged(sender As System.Object, e As System.EventArgs) Handles ScopeAllRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         ' Checking marks the dialog dirty only when the stored position is 0. The dependent checks
         ' follow this box either way.
@@ -443,7 +444,7 @@ Partial Friend Class AttchFieldDialog
         SelectAllCheck.Enabled = sender.Checked
     End Sub
 
-    Private Sub OnSecondStatisticChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SecondStatisticCheck.CheckedChanged
+    Private Sub OnSecondStatisticChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ScopeCurrentRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         If Not sender.Checked Then Exit Sub
         ' The dialog is marked dirty only when this box is checked while the stored position is 1.
@@ -476,7 +477,7 @@ Partial Friend Class AttchFieldDialog
         ShowFieldsRadio.Focus()  '使聚焦到一个不可操作的位置
     End Sub
 
-    Private Sub OpenComputeDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ComputeButton.Click
+    Private Sub OpenComputeDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ExportMenuItem.Click
         Try
             Dim tmp As New frmDgn_AttchFldCompute
             ' On OK the attached fields are resynced from the table. Any error is shown and not
@@ -489,7 +490,7 @@ Partial Friend Class AttchFieldDialog
         End Try
     End Sub
 
-    Private Sub OpenJoinDialog(ByVal sender As Object, ByVal e As EventArgs) Handles JoinButton.Click
+    Private Sub OpenJoinDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ExportAllMenuItem.Click
         Try
             Dim tmp As New frmDgn_AttchFldJoin
             If tmp.ShowAndReturn(_currentTable, Nothing)= Windows.Forms.DialogResult.OK Then
@@ -555,7 +556,7 @@ Partial Friend Class AttchFieldDialog
         End If
     End Sub
 
-    Private Sub OnEditorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EditorCheck.CheckedChanged
+    Private Sub OnEditorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MatchCaseCheck.CheckedChanged
         MarkDirty()
     End Sub
 
@@ -579,3 +580,4 @@ Partial Friend Class AttchFieldDialog
 #End Region
 
 End Class
+End Namespace

@@ -2,6 +2,7 @@ Option Compare Text
 
 Imports ObtaTor
 
+Namespace ObtaTor
 Partial Friend Class AttchFieldDialog
     Inherits BaseDialogForm
 
@@ -190,19 +191,19 @@ Partial Friend Class AttchFieldDialog
 
     End Sub
 
-    Private Sub OnOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionCombo1.SelectedIndexChanged, OptionCombo2.SelectedIndexChanged, OptionCombo3.SelectedIndexChanged
+    Private Sub OnOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderNoCombo1.SelectedIndexChanged, OrderNoCombo2.SelectedIndexChanged, OrderNoCombo3.SelectedIndexChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FilterCombo1.SelectedIndexChanged, FilterCombo2.SelectedIndexChanged, FilterCombo3.SelectedIndexChanged
+    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderTypeCombo1.SelectedIndexChanged, OrderTypeCombo2.SelectedIndexChanged, OrderTypeCombo3.SelectedIndexChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnCheckChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OptionCheck.CheckStateChanged
+    Private Sub OnCheckChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtDownCheckBox.CheckStateChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnScopeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ScopeCheck.CheckStateChanged
+    Private Sub OnScopeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtRightCheckBox.CheckStateChanged
         MarkDirty()
     End Sub
 
@@ -240,7 +241,7 @@ Partial Friend Class AttchFieldDialog
             InitializeGridColumns()
             ' Node 0 is the "all tables" node, because AddTableNodes clears the tree and adds it
             ' first.
-            SelectTreeNode(GroupTree.Nodes(0).Name)
+            SelectTreeNode2(GroupTree.Nodes(0).Name)
             BindGrids()
             ' This is reached only if every loading step above succeeded; if any of them throws,
             ' the flag is not set here.
@@ -284,3 +285,4 @@ Partial Friend Class AttchFieldDialog
 
 
 End Class
+End Namespace

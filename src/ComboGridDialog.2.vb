@@ -1,10 +1,9 @@
 Option Compare Text
 
+Namespace ObtaTor
 Partial Class ComboGridDialog
     Inherits ObtaTor.BaseDialogForm
 
-    Private _lastLinkText As String
-    Private _dtNameList As String
 
 
     Private Sub OnStdTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SelectStdButton.Click
@@ -643,3 +642,4 @@ err_doing:
     End Function
 
 End Class
+End Namespace

@@ -3,6 +3,7 @@ Option Compare Text
 Imports ESCommonLB
 Imports ControlLibrary
 
+Namespace ObtaTor
 Partial Friend Class ComboGridDialog
     Inherits ObtaTor.BaseDialogForm
 
@@ -192,3 +193,4 @@ Partial Friend Class ComboGridDialog
 
 
 End Class
+End Namespace

@@ -1,14 +1,12 @@
 Option Compare Text
 
+Namespace ObtaTor
 Partial Friend Class ComboGridDialog
     Inherits ObtaTor.BaseDialogForm
 
 
 #Region "====表格相关函数===="
 
-    Private _listCache As Dictionary(Of String, ESStdList)
-    Private _comboEditingControl As DataGridViewComboBoxEditingControl
-    Private _popButtonEditingControl As ControlLibrary.DataGridViewPopButtonEditingControl
 
     ''' <summary>
     ''' 新创建一个控件，显示出来。
@@ -466,7 +464,7 @@ Partial Friend Class ComboGridDialog
         Return vsd
     End Function
 
-    Private Sub AutoIdGenRadio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoIdGenRadioOne.CheckedChanged, AutoIdGenRadioTwo.CheckedChanged, AutoIdGenRadioThree.CheckedChanged
+    Private Sub AutoIdGenRadio_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoIdGenRadioOne.CheckedChanged, AutoIdGenRadioTwo.CheckedChanged, AutoIdGenRadioZero.CheckedChanged
         Me.UpdateBindChangeCheckBox()
     End Sub
 
@@ -644,3 +642,4 @@ Partial Friend Class ComboGridDialog
         End If
     End Sub
 End Class
+End Namespace

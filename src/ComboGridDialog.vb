@@ -2,30 +2,15 @@ Option Compare Text
 
 Imports ObtaTor
 
+Namespace ObtaTor
 Partial Friend Class ComboGridDialog
 
     Inherits BaseDialogForm
 
-    Friend WithEvents ListDropdownCheck As MetroFramework.Controls.MetroCheckBox
 
-    Private WithEvents FillDirectRightCheck As MetroFramework.Controls.MetroCheckBox
 
 #Region "Variant"
-    Private _currentField As ESRtField
-    Private _currentTable As ESRtTable
-    Private _tables As ESRtTables
-    Private _fieldRepo As ESRtFieldRepo
-    Private _stdType As CESEnum_StdType
-    Private _stdName As String
-    Private _autoNumberCode As String
-    Private _currentRow As Integer
 
-    Private _autoId As ESStdAutoId
-    Private _autoIdRepo As ESStdAutoIdRepo
-    Private _bindRtfIds As String
-    Private _hasOtherTables As Boolean
-    Private _isBuiltInBarcode As Boolean
-    Private _currentTemplateId As String
 #End Region
 
     Private Sub UpdateStdPanels(ByVal bType As CESEnum_StdType)
@@ -169,7 +154,7 @@ Partial Friend Class ComboGridDialog
         FillDirectRightCheck.Visible = (_currentTable.Style = CESEnum_TabStyle.PanelMain) AndAlso _currentField.HeadMark = 0
     End Sub
 
-    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelActionButton.Click
+    Private Sub OnCancelClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
 
         DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
@@ -180,7 +165,7 @@ Partial Friend Class ComboGridDialog
     ''' Runs when Reset is clicked. Clearing _autoNumberCode makes a later Save do nothing until a
     ''' standard is chosen again.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetActionButton.Click
+    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearStdButton.Click
         _stdType = 0
         _stdName = ""
         _autoNumberCode = ""
@@ -189,7 +174,7 @@ Partial Friend Class ComboGridDialog
 
     End Sub
 
-    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveActionButton.Click
+    Private Sub OnSaveClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
 
         Dim opFldStds As New ESRtFldStds
         Dim opStd As ESRtFldStd
@@ -659,3 +644,4 @@ SaveError:
     End Sub
 
 End Class
+End Namespace

@@ -1,6 +1,6 @@
 Option Compare Text
 
-Imports MetroFramework
+Imports DpiHelper = MetroFramework.DpiHelper
 Imports ES.Core
 Imports System.Runtime.CompilerServices
 Imports MetroFramework.Controls

@@ -110,7 +110,7 @@ Friend Module ExcelFileHelper
         Dim s4defaultReturn As String
 
         If T = 1 Then
-            YMD = Format(Year(FDay) & "-" & Month(FDay) & "-" & Day(FDay), "yyyy-MM-dd")
+            YMD = Format(Year(FDay) & "-" & Month(FDay) & "-" & DateAndTime.Day(FDay), "yyyy-MM-dd")
         Else
             YMD = Format(FDay, "yyyy-MM-dd")
         End If

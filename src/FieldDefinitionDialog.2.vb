@@ -5,6 +5,7 @@ Imports ObtaTor.ErrorControl
 Imports MetroFramework.Controls
 Imports ControlLibrary
 
+Namespace ObtaTor
 Partial Friend Class FieldDefinitionDialog
     Inherits BaseDialogForm
 
@@ -33,8 +34,6 @@ Partial Friend Class FieldDefinitionDialog
 
 #Region "成员变量"
 
-    Private _hasChanges As Boolean
-    Private _fillStandards As ESFillStds
 
 #End Region
 
@@ -91,7 +90,7 @@ Partial Friend Class FieldDefinitionDialog
         ' row (byRow), more than one column (byCol), or both (cross).
         If Me._tabStyle <> ObtaTor.CESEnum_TabStyle.simple Then
             Dim errText As String = ""
-            CellAddressHelper.TryParseRange(Me.CellsBox1.Text, rowFrom, colFrom, rowTo, colTo, errText)
+            CellAddressHelper.TryParseRange(rangeBox.Text, rowFrom, colFrom, rowTo, colTo, errText)
             If Me._tabStyle = ObtaTor.CESEnum_TabStyle.byRow Then
                 If rowTo = rowFrom Then
                     RaiseError(35753, "")
@@ -141,7 +140,7 @@ L1:
             End If
 
             ' A new table name already in use is rejected.
-            If TemplateService.hmd(Me.TableNameBox.Text) Then
+            If TemplateService.TableNameExists(Me.TableNameBox.Text) Then
                 EchoMsg(ErrMsg(35726, Me.TableNameBox.Text))
                 Me.TableNameBox.Focus()
                 Return result
@@ -504,7 +503,7 @@ errHand:
         Dim b As ArrayList = New ArrayList
 
         Try
-            Me._dataDomains = TemplateService.hma()
+            Me._dataDomains = TemplateService.GetDataDomains()
         Catch ee As Exception
             EchoError(ee, -1, "", 0)
             Return b
@@ -533,7 +532,7 @@ errHand:
     '显示标准列表
     Private Function LoadStandards() As ArrayList
         Dim DomainsList As ArrayList = New ArrayList
-        Me._fillStandards = TemplateService.hmp(CESEnum_StdType.All, False, 0, "", "")
+        Me._fillStandards = TemplateService.LoadStds(CESEnum_StdType.All, False, 0, "", "")
         Dim i As Integer
         Dim iDomainCount As Integer = Me._fillStandards.Count
         If iDomainCount > 0 Then
@@ -641,3 +640,4 @@ errHand:
 
 
 End Class
+End Namespace

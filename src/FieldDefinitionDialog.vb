@@ -1,45 +1,11 @@
 Option Compare Text
 
+Namespace ObtaTor
 Partial Friend Class FieldDefinitionDialog
     Inherits ObtaTor.BaseDialogForm
 
 
-#Region "属性、成员"
 
-    '传入的XML字符串
-    Dim _sheetXml, _rtId As String
-    '为Rt创建或配置的Sheet，以后改名不再查找
-    Dim _sheetId As Integer
-    '声明表格模型
-    Dim _configDocument As System.Xml.XmlDocument
-    Dim _configElement As System.Xml.XmlElement
-
-    Dim _tabStyle As ObtaTor.CESEnum_TabStyle
-    '本地实体表
-    Dim _tableRepo As ESRtTableRepo
-    '所有实体表的集合
-    Dim _rtTables As ESRtTables
-    '考察中的实体表
-    Dim _currentRtTable As ESRtTable
-    Dim _dbTable As ESDBTable
-    ''' <summary>
-    ''' Item 0 serves as the fallback domain when no MatchPattern fits.
-    ''' </summary>
-    Dim _dataDomains As ESDataDomains
-
-    Dim _baseTypeNames, _domainNames As ArrayList
-    ''' <summary>
-    ''' Count of stored read-only rows at the top of the grid. Next stays off until there are more
-    ''' rows.
-    ''' </summary>
-    Dim _minRowCount As Integer
-    ''' <summary>
-    ''' Attribute name that supplies field names for simple layouts. An empty name leaves the names
-    ''' blank.
-    ''' </summary>
-    Dim _directionName As String
-
-#End Region
 
     ''' <summary>
     ''' The rest of the dialog uses fixed column numbers: 1 address, 2 field name, 3 table field, 4
@@ -330,7 +296,7 @@ LocErr:
         End With
 
         Dim nRow, nMax As Integer
-        Dim ibk As Integer = -1
+        Dim ibk As Integer = b - 1
         Grid.RowCount = b + iRows + iCols + 1
         ' Row headers: nMax is iCols capped at the nC1 - 1 columns left of the data. Example: nC1
         ' 5 and iCols 2 give columns 3 and 4, each spanning rows nR1 to nR2, with head mark 1.
@@ -339,9 +305,9 @@ LocErr:
         Else
             nMax = nC1 - 1
         End If
-        ' This replaces the count set just above. Each header block then appends rows by raising
-        ' RowCount, and ibk runs on from -1.
-        Grid.RowCount = nMax
+        ' This replaces the count set just above, keeping the b stored rows. Each header block then
+        ' appends rows by raising RowCount, and ibk runs on after the stored rows.
+        Grid.RowCount = b + nMax
         For nRow = 1 To nMax
             nCol = nC1 - nMax + nRow - 1
             sAdr = CellAddressHelper.FormatRange(nR1, nCol, nR2, nCol)
@@ -540,7 +506,7 @@ LocErr:
         End If
     End Sub
 
-    Private Sub OnModeOneChecked(sender As Object, e As EventArgs) Handles NewModeButton.Click
+    Private Sub OnModeOneChecked(sender As Object, e As EventArgs) Handles NewOption.Click
         ApplyMode(0)
     End Sub
 
@@ -672,3 +638,4 @@ LocErr:
     End Sub
 
 End Class
+End Namespace

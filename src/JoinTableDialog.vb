@@ -158,7 +158,7 @@ Partial Friend Class JoinTableDialog
   Private newFilter As String
 
   Private allDataTables As ESDBTables
-  Private outDataTables As ESDBTables
+  Private outDataTables As New ESDBTables
   Private tmpMenuIds As String
 
   '菜单按系统分级
@@ -1028,7 +1028,7 @@ EH:
     Try
       xmlClasses = New ESViewClass
       ' On failure the error is shown and the tree keeps the classes added before it.
-      xmlClasses = TemplateService.ESViewClass_Menus()
+      xmlClasses = TemplateService.GetViewClass()
       For i As Integer = 0 To xmlClasses.Count - 1
         With xmlClasses.Item(i)
           appendClassMenu(.Id, .Name, .SuperId)
@@ -1058,7 +1058,7 @@ EH:
     Dim xmlClasses As ESWebApiClass
     Try
       xmlClasses = New ESWebApiClass
-      xmlClasses = TemplateService.ESWebApiClass_Menus()
+      xmlClasses = TemplateService.GetWebApiClass()
       For i As Integer = 0 To xmlClasses.Count - 1
         With xmlClasses.Item(i)
           appendWebApiMenu(.Id, .Name, .SuperId)

@@ -179,7 +179,7 @@ Friend Module RuleFormulaHelper
             Arow = Split(selectedTasks, ",")
             For i = 0 To UBound(Arow)
                 Dim w As CLDBCommon.cWfTask
-                w = tasks.Item(Arow(i))
+                w = tasks.Find(Function(t) CStr(t.TId) = Arow(i))
                 If Not w Is Nothing Then
                     With w
                         grid.SetRow(i, .TName, .TId)
@@ -201,7 +201,7 @@ Friend Module RuleFormulaHelper
             Dim w As CLDBCommon.cWfTask
             w = tasks.Item(i)
             If Len(selectedTasks) > 0 Then
-                blbo = Not ObtaTor.PubFunc.ItemExists(w.TName, selectedTasks, ",")
+                blbo = Not ObtaTor.PubFunc.ItemExists(CStr(w.TId), selectedTasks, ",")
             End If
             If blbo = True Then
                 indx = indx + 1
@@ -222,9 +222,8 @@ Friend Module RuleFormulaHelper
         vFrm = New frmDgn_Exp
         vStr = "" : l_rltvExp = ""
         vI = vFrm.ShowAndReturn(expression, isClassic, outDataType, useFor, dataType, sAlias, objIdList, attrIdList, multiSelect, maxSelections, title, instruction, vStr, l_rltvExp, False)
-        ' Any non-zero result from the dialog counts as confirmed. Errors report under "inputExp"
-        ' and return False.
-        If vI Then
+        ' Only OK counts as confirmed. Errors report under "inputExp" and return False.
+        If vI = DialogResult.OK Then
             ShowExpressionEditor = True
         End If
 L0:
@@ -547,7 +546,7 @@ Namespace ObtaTor
             Public ShowTime As Boolean
             Public Owner As System.Windows.Forms.Form
             Public Sub RunWaitingForm()
-                Dim waitForm As New frm_WaitingMessage
+                Dim waitForm As New frmPub_WaitingMessage
                 waitForm.Init(Message, Delay, ShowTime, DelayShowTime, Owner)
                 frmWaiting = waitForm
                 ' The form runs its own message loop on this thread, so it keeps painting while
@@ -557,7 +556,7 @@ Namespace ObtaTor
             End Sub
         End Class
 
-        Private Shared frmWaiting As frm_WaitingMessage
+        Private Shared frmWaiting As frmPub_WaitingMessage
 
         Friend Shared Function TryMarkOpen(ByVal key As String, ByVal name As String, ByVal exclusive As Boolean, ByVal showError As Boolean, Optional ByRef isOpened As Boolean = False, Optional ByVal echoError As Boolean = True) As Boolean
             On Error GoTo L1
@@ -626,7 +625,7 @@ L1:
             Control.CheckForIllegalCrossThreadCalls = True
             ' If the waiting form is itself in front, its owner is used, so a new waiting form is
             ' never owned by the one about to be closed.
-            If TypeOf vParam.Owner Is frm_WaitingMessage Then vParam.Owner = vParam.Owner.Owner
+            If TypeOf vParam.Owner Is frmPub_WaitingMessage Then vParam.Owner = vParam.Owner.Owner
             ' Only one waiting form is kept, so any previous one is closed before a new thread
             ' starts.
             EndWaiting()

@@ -45,11 +45,11 @@ Module ReportDialogHelpers
         Else
             If bNameUniq = False Then
                 rtnCode = 4
-                ErrorControl.RaiseError(36710, , vTmpNameID)
+                ErrorControl.RaiseError(36710, "", vTmpNameID)
             End If
             If bNewTmpNameUniq = False Then
                 rtnCode = 5
-                ErrorControl.RaiseError(36711, , newTmpName)
+                ErrorControl.RaiseError(36711, "", newTmpName)
             End If
         End If
 L0:

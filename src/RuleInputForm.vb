@@ -151,7 +151,7 @@ Partial Friend Class RuleInputForm
                         ' The built-in standard list and the user's profile are each fetched at
                         ' most once per dialog and reused for every built-in field.
                         If lFillStds.Count = 0 Then
-                            lFillStds = TemplateService.hmp(CESEnum_StdType.BuiltIn, False, 0, "", "")
+                            lFillStds = TemplateService.LoadStds(CESEnum_StdType.BuiltIn, False, 0, "", "")
                         End If
 
                         ' 利用登录用户信息缺省值 开始
@@ -464,7 +464,7 @@ ErrHandler:
                         lParts = Split(lFillItems(lIndex), "->")
                         lFieldId = CInt(lParts(1))
                         lFoundRow = Me.grd.FindRow(GridColumn.RtfId, lFieldId, 0)
-                        If lFoundRow > 0 Then
+                        If lFoundRow >= 0 Then
                             Me.grd.Text(lFoundRow, GridColumn.Value) = lResult(lIndex, 0)
                         End If
                     Next

@@ -350,9 +350,9 @@ LabOut:
             esus = TemplateService.getESUsers("", 0, -1, "", False, mstrUserId, True, 0, True)
         End If
         '取所有部门
-        esd = TemplateService.getESDepts(mstrDeptFilter)
+        esd = DeptQuery.GetDeptList(mstrDeptFilter)
         ''取所有角色
-        esr = TemplateService.getESRoles(mstrRoleFilter)
+        esr = DeptQuery.GetAllRole(False, mstrRoleFilter, False)
 
         '初始化部门
         With DeptCombo

@@ -385,7 +385,7 @@ L1:
         Dim oldTables As String = m_View.BaseTables
         Dim removedTables As String
         Dim root As System.Xml.XmlElement, node As System.Xml.XmlElement
-        If joinDialog.ShowJoinDialog(m_View.BaseTables, m_View.JoinCond, "", CStr(IIf(m_View.Id = 0, "", m_View.Id.ToString())), True, 0) Then
+        If joinDialog.ShowJoinDialog(m_View.BaseTables, m_View.JoinCond, "", CStr(IIf(m_View.Id = 0, "", m_View.Id.ToString())), True, 0) = DialogResult.OK Then
             m_BaseTables = m_View.BaseTables
             ' With no source tables left, the filter and field text refer to nothing and are
             ' cleared.
@@ -602,7 +602,7 @@ L1:
     Private Sub LoadDesigners()
         On Error GoTo L1
         Dim users As New ESUsers
-        users = TemplateService.GetUsers()
+        users = TemplateService.getESUsers()
         If users.Count = 0 Then
             Exit Sub
         End If
@@ -794,7 +794,7 @@ L1:
             End If
             For Each table As ESDBTable In tables
                 If Not m_Tables.ContainsKey(table.Name) Then
-                    m_Tables.Add(table.Name, table, table.Id)
+                    m_Tables.Add(table)
                 End If
             Next
         Catch ex As Exception
@@ -1181,7 +1181,7 @@ L1:
 
     Private Sub BatchAddButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BatchAddButton.Click
         Dim parts() As String, items() As String
-        Dim selectForm As ObtaTor.frmDgn_SelectViewFldUnion
+        Dim selectForm As ExcelUI.frmDgn_SelectViewFldUnion
         Dim existing As Dictionary(Of String, String)
         Dim colIndex As Integer
         Dim colName As String, selected As String, tableName As String
@@ -1206,7 +1206,7 @@ L1:
             End If
             tableName = ""
             selected = ""
-            selectForm = New ObtaTor.frmDgn_SelectViewFldUnion
+            selectForm = New ExcelUI.frmDgn_SelectViewFldUnion
             If selectForm.ShowAndReturn(DataSourceTextBox.Text, Enum_ExpDataType.Any, selected, tableName, existing) <> DialogResult.OK Then
                 Exit Sub
             End If

@@ -2,6 +2,7 @@ Option Compare Text
 
 Imports ObtaTor
 
+Namespace ObtaTor
 Partial Friend Class WorkflowTaskDialog
     Inherits BaseDialogForm
 
@@ -331,7 +332,7 @@ Partial Friend Class WorkflowTaskDialog
                     ' must have an empty or numeric column 8; column 3 names the row in the
                     ' message.
                     If Me.TaskGrid.Text(i, 9) = 1 AndAlso (Not String.IsNullOrEmpty(Me.TaskGrid.Text(i, 8)) AndAlso Not IsNumeric(Me.TaskGrid.Text(i, 8))) Then
-                        ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), Me.TaskGrid.Text(i, 3), DpiScaler.LocalizeText("R27532"), True, DpiScaler.LocalizeText("R14")))
+                        ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), Me.TaskGrid.Text(i, 3), DpiScaler.LocalizeText("R27532")), True, DpiScaler.LocalizeText("R14"))
                         Return False
                     End If
                 Next
@@ -343,7 +344,7 @@ Partial Friend Class WorkflowTaskDialog
     ''' <summary>
     ''' 取消
     ''' </summary>
-    Private Sub OnCancelClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelDialogButton.Click
+    Private Sub OnCancelClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondaryButton.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
@@ -351,7 +352,7 @@ Partial Friend Class WorkflowTaskDialog
     ''' <summary>
     ''' 插入系统变量
     ''' </summary>
-    Private Sub OnInsertTextClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles InsertVariableButton.Click
+    Private Sub OnInsertTextClicked(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         Dim n As New SystemVariableDialog()
         Dim strMsg As String = ""
         Dim intSel As Integer
@@ -497,7 +498,7 @@ Partial Friend Class WorkflowTaskDialog
         Dim lcTmpRepo As New cTmpRepo
         lcTmpRepo.Connect(SessionContext.ConnState, "", "")
 
-        Dim lcObj As cTmp = lcTmpRepo.GetOne(_rtId, CESEnum_KeyName.EntDName, False, False)
+        Dim lcObj As cTmp = lcTmpRepo.GetOne(_rtId, CESEnum_KeyName.esById, False, False)
         ' Print-read can be switched on only if the template's UseWfPrintRead allows it and the
         ' mode is not 2.
         CheckBox8.Enabled = lcObj.Prop.UseWfPrintRead AndAlso Not _editMode = 2
@@ -541,3 +542,4 @@ Partial Friend Class WorkflowTaskDialog
     End Sub
 
 End Class
+End Namespace

@@ -3,6 +3,7 @@ Imports ESCOMM
 Imports ESBASE
 Imports ControlLibrary
 
+Namespace ObtaTor
 Partial Class WorkflowTaskDialog
     Inherits ObtaTor.BaseDialogForm
 
@@ -200,6 +201,39 @@ WfAFound:
 
             MasterCheckBox.Checked = .AutoCommit
             VisibleCheckBox2.Checked = .AutoCommitExecRuleQry
+        End With
+    End Sub
+    ''' <summary>
+    ''' Writes the deadline and reminder back into the task, the reverse of LoadDeadLine.
+    ''' </summary>
+    Private Sub SaveDeadLine()
+        With _currentTask.DLType
+            If RadioOption1.Checked Then
+                .IfDeadLine = CESEnum_wfdlType.WfdlType_TmFromR
+                .TdUnit = ComboBox5.ItemData : .TdNum = Val(TextBox2.Text)
+            ElseIf RadioOption3.Checked Then
+                .IfDeadLine = CESEnum_wfdlType.WfdlType_Tm
+                .DlTime = DatePicker2.Value.Date + DatePicker1.Value.TimeOfDay
+            ElseIf RadioOption4.Checked Then
+                .IfDeadLine = CESEnum_wfdlType.WfdlType_TmFromTm
+                .TdUnit = ComboBox1.ItemData : .TdNum = Val(TextBox1.Text) : .DlTime = DatePicker3.Value
+                .DlDay = ComboBox2.ItemData : .DlWk = ComboBox3.ItemData
+            ElseIf RadioOption8.Checked Then
+                .IfDeadLine = CESEnum_wfdlType.WfdlType_Field
+                .DlRtfId = ComboBox4.ItemData
+            Else
+                .IfDeadLine = CESEnum_wfdlType.WfdlType_NoM
+            End If
+            .IfRemind = IIf(Not TriStateCheckBox.Checked, CESEnum_wfrmdManner.NoReminded, IIf(PrimaryRadioButton.Checked, CESEnum_wfrmdManner.RepeatReminded, CESEnum_wfrmdManner.Reminded))
+            .RmdUnit = SourceComboBox.ItemData : .RmdNum = Val(PathTextBox.Text)
+            .ReUnit = ViewComboBox.ItemData : .ReNum = Val(SearchTextBox.Text)
+            .IfRmdTime = .IfRemind <> CESEnum_wfrmdManner.NoReminded AndAlso RepeatCheckBox.Checked
+            If .IfRmdTime Then
+                .RmdStartTime = EndDatePicker.Value
+                .RmdEndTime = StartDatePicker.Value
+            End If
+            .AutoCommit = MasterCheckBox.Checked
+            .AutoCommitExecRuleQry = VisibleCheckBox2.Checked
         End With
     End Sub
     Private Sub LoadLinkedWorkflow()
@@ -526,3 +560,4 @@ WfAFound:
         rtFlds = Nothing
     End Sub
 End Class
+End Namespace

@@ -4,6 +4,7 @@ Imports CDBN
 Imports CommonLib
 Imports ControlLibrary
 
+Namespace ObtaTor
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class WorkflowTaskDialog
     Inherits ObtaTor.BaseDialogForm
@@ -20,8 +21,6 @@ Partial Class WorkflowTaskDialog
     ''' </summary>
     Friend WithEvents cmdCancel As MetroFramework.Controls.MetroButton
     Friend WithEvents CmdOk As MetroFramework.Controls.MetroButton
-    Friend WithEvents Label1 As MetroFramework.Controls.MetroLabel
-    Friend WithEvents Label11 As MetroFramework.Controls.MetroLabel
     Friend WithEvents cboTaskType As ControlLibrary.MyNoEditCbo
     Friend WithEvents chkTempSave As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents chkBackData As MetroFramework.Controls.MetroCheckBox
@@ -32,8 +31,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents Frame5 As ControlLibrary.MyGroupBox
     Friend WithEvents chkQuickOpen As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents cboTransTask As ControlLibrary.MyNoEditCbo
-    Friend WithEvents Label12 As MetroFramework.Controls.MetroLabel
-    Friend WithEvents Label13 As MetroFramework.Controls.MetroLabel
     Friend WithEvents frTrans As ControlLibrary.MyGroupBox
     Friend WithEvents txtTaskName As MetroFramework.Controls.MetroTextBox
     Friend WithEvents P0 As System.Windows.Forms.TabPage
@@ -61,11 +58,8 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents _chkAuthType_0 As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents cmdSelectJob As MetroFramework.Controls.MetroButton
     Friend WithEvents CboMean As ControlLibrary.MyNoEditCbo
-    Friend WithEvents Label5 As MetroFramework.Controls.MetroLabel
-    Friend WithEvents Label7 As MetroFramework.Controls.MetroLabel
     Friend WithEvents FrmAuths As ControlLibrary.MyGroupBox
     Friend WithEvents Frame4 As ControlLibrary.MyGroupBox
-    Friend WithEvents Label2 As MetroFramework.Controls.MetroLabel
     Friend WithEvents P1 As System.Windows.Forms.TabPage
     Friend WithEvents chkAutoSubmit As MetroFramework.Controls.MetroCheckBox
     ''' <summary>
@@ -86,8 +80,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents txtData As MetroFramework.Controls.MetroTextBox
     Friend WithEvents cmdMultiFill As MetroFramework.Controls.MetroButton
     Friend WithEvents P3 As System.Windows.Forms.TabPage
-    Friend WithEvents Label6 As MetroFramework.Controls.MetroLabel
-    Friend WithEvents Label9 As MetroFramework.Controls.MetroLabel
     Friend WithEvents grdRuleRead As ControlLibrary.MyGrid
     Friend WithEvents grdRuleWrite As ControlLibrary.MyGrid
     Friend WithEvents P4 As System.Windows.Forms.TabPage
@@ -101,7 +93,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents chkSaveCaption As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents P6 As System.Windows.Forms.TabPage
     Friend WithEvents SSTab1 As System.Windows.Forms.TabControl
-    Friend WithEvents Label8 As MetroFramework.Controls.MetroLabel
     Friend WithEvents Line1 As MetroFramework.Controls.MetroLabel
     Friend WithEvents cboDlUnit As ControlLibrary.MyNoEditCbo
     Friend WithEvents cboRemind As ControlLibrary.MyNoEditCbo
@@ -133,7 +124,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents dtDlTime As DateTimePicker
     Friend WithEvents dtDlDay As DateTimePicker
     Friend WithEvents dtDlTime1 As DateTimePicker
-    Friend WithEvents Label10 As MetroFramework.Controls.MetroLabel
     Friend WithEvents cboDlDay As ControlLibrary.MyNoEditCbo
     Friend WithEvents cboDlWk As ControlLibrary.MyNoEditCbo
     ''' <summary>
@@ -150,7 +140,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents _Label8_0 As MetroFramework.Controls.MetroLabel
     Friend WithEvents chkPrint As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents P7 As System.Windows.Forms.TabPage
-    Friend WithEvents Label4 As MetroFramework.Controls.MetroLabel
     Friend WithEvents tv As ControlLibrary.MyTree
     Friend WithEvents cmdDefault1 As MetroFramework.Controls.MetroButton
     Friend WithEvents chkIfMsg1 As MetroFramework.Controls.MetroCheckBox
@@ -200,7 +189,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents cmdFlds As MetroFramework.Controls.MetroButton
     Friend WithEvents txtFlds As MetroFramework.Controls.MetroTextBox
     Friend WithEvents spt As System.Windows.Forms.SplitContainer
-    Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents cboCol As ControlLibrary.MyNoEditCbo
     Friend WithEvents cboTab As ControlLibrary.MyNoEditCbo
     Friend WithEvents chkBatchDealWi As MetroFramework.Controls.MetroCheckBox
@@ -217,12 +205,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents GroupBox2 As ControlLibrary.MyGroupBox
     Friend WithEvents chkSubmitByMail As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents tabMessage As System.Windows.Forms.TabControl
-    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
     Friend WithEvents pnlInner As System.Windows.Forms.Panel
     Friend WithEvents MetroLabel1 As MetroFramework.Controls.MetroLabel
     Friend WithEvents cmdDefault2 As MetroFramework.Controls.MetroButton
@@ -232,7 +214,6 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents cmdDefault6 As MetroFramework.Controls.MetroButton
     Friend WithEvents chkOtherVisible As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents chkAll As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents Label3 As MetroFramework.Controls.MetroLabel
     Friend WithEvents btnSelectProc As MetroFramework.Controls.MetroButton
     Friend WithEvents txtTransProc As MetroFramework.Controls.MetroTextBox
     Friend WithEvents rdoSelectTask As MetroFramework.Controls.MetroRadioButton
@@ -280,35 +261,5 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents chkAutoSubmitExecRuleQry As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents chkCommitByDataExecRuleQry As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents chkSenderIsSelfAutoCommit As MetroFramework.Controls.MetroCheckBox
-
-    ''' <summary>
-    ''' The String fields start as Nothing. Calling a String method on one throws until it is
-    ''' assigned, while VB's = operator treats Nothing as equal to "". Option Compare Text applies
-    ''' to this file only, so = and &lt;&gt; here ignore case, but other partial files of this class
-    ''' compare by their own setting.
-    ''' </summary>
-    Private _rtId As String
-    Private _contextName As String
-    Private _currentTask As cWfTask
-    Private _workflowRepo As cWorkflowRepo
-    ''' <summary>
-    ''' Until assigned, this field is 0 and the Boolean fields are False.
-    ''' </summary>
-    Private _editMode As Int32
-    Private _defaultNoticeEnabled As Boolean
-    ''' <summary>
-    ''' The array fields are declared without a size, so they are Nothing until assigned. Length,
-    ''' indexing or For Each on them throws NullReferenceException before then.
-    ''' </summary>
-    Private _delimitedNames() As String
-    Private _isModified As Boolean
-    Private _authTypes() As String
-    Private _placeholderTokens() As String
-    Private _actorNames() As String
-    Private _workflowFields As WorkflowFields
-    Private _selectedField As String
-    Private _rtTables As ESRtTables
-    Private _executorId As String
-    Private _startUserId As String
-    Private _inputValue As String
 End Class
+End Namespace

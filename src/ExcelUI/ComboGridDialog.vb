@@ -1,21 +1,12 @@
 Option Compare Text
 
-Namespace ExcelUI
+Namespace ObtaTor
 Partial Friend Class ComboGridDialog
-    Inherits ExcelUI.BaseDialogForm
+    Inherits ObtaTor.BaseDialogForm
 
 #Region " 变量、属性定义 "
-    Private _currentField As ESRtField
-    Private _currentTable As ESRtTable
-    Private _tables As ESRtTables
-    Private _autoNumberCode As String
-    Private _currentRow As Integer
 
-    Private _autoId As ESStdAutoId
-    Private _autoIdRepo As ESStdAutoIdRepo
 
-    Private _currentTemplateId As String '当前配置的编号内容下拉列表填充至grid中的模板
-    Private _fieldLookup As Dictionary(Of String, String)
 
 #End Region
 
@@ -157,7 +148,7 @@ Partial Friend Class ComboGridDialog
         End If
     End Sub
     ''' <summary>全库自动编号配置</summary>
-    Private Sub OnGenerateAutoNumber(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoNumberButton.Click
+    Private Sub OnGenerateAutoNumber(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton.Click
         Try
             ' Throwing here sends the localized message through the same Catch as other errors, so
             ' the auto-number dialog opens only when CheckBeenUsed reports false.
@@ -199,7 +190,7 @@ Partial Friend Class ComboGridDialog
         End If
 
     End Sub
-    Private Sub PropagateNodeCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles DirectoryTreeView.AfterCheck
+    Private Sub PropagateNodeCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles CheckTree.AfterCheck
         If e.Node.Nodes.Count > 0 Then
             Dim NewTreeNode As TreeNode
             If e.Node.Checked = True Then
@@ -239,7 +230,7 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     ''' <summary>设置填充值</summary>
-    Private Sub ResolveFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResolveFieldsButton.Click
+    Private Sub ResolveFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FifthButton.Click
         Dim lst As ESStdList = Me.GetStdList(DataGrid.Text(DataGrid.CurrentRowIndex, 5))
         Dim myRow, iRow As Integer
 
@@ -259,7 +250,7 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub ResolveTableFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResolveTableFieldsButton.Click
+    Private Sub ResolveTableFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
         Dim cboItmLst As ArrayList = Me.GetStdItems(CESEnum_StdType.Stdlist)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem, bkLstFldId As Integer
@@ -296,7 +287,7 @@ Partial Friend Class ComboGridDialog
         ThirdGrid.SetDropDown(3, cboItmLst)
     End Sub
 
-    Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillTargetButton.Click
+    Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FourthButton.Click
         Dim cboItmLst As New ArrayList
         cboItmLst = GetDropDownItems(1, SecondComboBox.Text)
         If cboItmLst.Count = 0 Then Return
@@ -323,7 +314,7 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FillSourceButton.Click
+    Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdButton.Click
         Dim cboItmLst As New ArrayList
         cboItmLst = GetDropDownItems(0, FirstComboBox.Text)
         If cboItmLst.Count = 0 Then Return
@@ -427,7 +418,7 @@ Partial Friend Class ComboGridDialog
         If e.ColumnIndex <> 2 Then Exit Sub
         Dim tabs As New DataTable
         tabs.Columns.Add(DpiScaler.LocalizeText("R29460", "填充字段"))
-        Dim selectStdFrm As ExcelUI.frmPub_SearchGrid
+        Dim selectStdFrm As ObtaTor.frmPub_SearchGrid
         ' The list is taken from column 5 of row _currentRow, not from the grid's current row.
         Dim tab As ESStdList = GetStdList(DataGrid.Text(_currentRow, 5))
         state.LookupMap = New Dictionary(Of String, String)
@@ -440,7 +431,7 @@ Partial Friend Class ComboGridDialog
             state.LookupMap.Add(listFld.DispName, listFld.FldId)
         Next
 
-        selectStdFrm = New ExcelUI.frmPub_SearchGrid
+        selectStdFrm = New ObtaTor.frmPub_SearchGrid
         AddHandler selectStdFrm.OkHandler, AddressOf state.CopyRowFromGrid
         selectStdFrm.ShowAndReturn(tabs, "", False)
     End Sub
@@ -457,7 +448,7 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub OnLoadTemplate(ByVal b As Object, ByVal e As System.EventArgs) Handles LoadTemplateButton.Click
+    Private Sub OnLoadTemplate(ByVal b As Object, ByVal e As System.EventArgs) Handles EighthButton.Click
 
         Try
             Dim isAuto As Boolean
@@ -499,7 +490,7 @@ Partial Friend Class ComboGridDialog
     Private Sub ClearTemplateFields()
         Dim i As Integer
 
-        For i = 0 To FilterPopupGrid.Rows.Count
+        For i = 0 To FilterPopupGrid.Rows.Count - 1
             FilterPopupGrid.Text(i, 5) = ""
             FilterPopupGrid.Text(i, 4) = ""
         Next
@@ -508,7 +499,7 @@ Partial Friend Class ComboGridDialog
     ''' <summary>
     ''' 批量添加
     ''' </summary>
-    Private Sub OnBatchAddClicked(ByVal sender As Object, ByVal e As EventArgs) Handles BatchAddButton.Click
+    Private Sub OnBatchAddClicked(ByVal sender As Object, ByVal e As EventArgs) Handles SeventhButton.Click
         Dim objDic As New Dictionary(Of String, String)
         Dim intNum As Integer = 0
         Dim frmCombox2Grid As frmPub_ComboToGrid
@@ -591,7 +582,7 @@ Partial Friend Class ComboGridDialog
     ''' <summary>
     ''' 删除行
     ''' </summary>
-    Private Sub OnRemoveRowClicked(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveRowButton.Click
+    Private Sub OnRemoveRowClicked(ByVal sender As Object, ByVal e As EventArgs) Handles SixthButton.Click
         ' Removal needs a current row. Without one the click does nothing.
         If FilterPopupGrid.CurrentRow Is Nothing Then Exit Sub
         FilterPopupGrid.Rows.Remove(FilterPopupGrid.CurrentRow)

@@ -1,4 +1,4 @@
-Namespace ExcelUI
+Namespace ObtaTor
 Partial Friend Class WorkflowTaskDialog
     Inherits BaseDialogForm
 

@@ -68,7 +68,7 @@ ErrorHandler:
         ' The FindRow below depends on that, so the grid must not be searched before LoadTv runs.
         LoadTv()
         Dim idx As Integer = grdSelTable.FindRow(2, msTId, 0)
-        If idx > 0 Then
+        If idx >= 0 Then
             grdSelTable.SelectedRow(idx)
         End If
         ' In map mode the Views category is not built and new views cannot be created.
@@ -453,12 +453,12 @@ ErrorHandler:
     End Sub
     Private Sub LoadTreeListItem(ByVal id As Integer, ByVal name As String, ByVal superId As Integer)
         Dim iSuperT As String
-        Dim iT As String = TvNodeKey.Okey(TreeNodeKind.NodView, id)
+        Dim iT As String = TvNodeKey.GetKey(TreeNodeKind.NodView, id)
         ' A superId of 0 places the class directly under the Views category node.
         If superId = 0 Then
-            iSuperT = TvNodeKey.Okey(TreeNodeKind.NodView)
+            iSuperT = TvNodeKey.GetKey(TreeNodeKind.NodView)
         Else
-            iSuperT = TvNodeKey.Okey(TreeNodeKind.NodView, superId)
+            iSuperT = TvNodeKey.GetKey(TreeNodeKind.NodView, superId)
         End If
         Dim iFont As Color = Nothing
         tv.AddNode(iT, name, iSuperT, DesignKey.GetNodeKind(19), "", False, False, False, iFont, -1)
@@ -479,12 +479,12 @@ ErrorHandler:
     End Sub
     Private Sub LoadTreeWebApiItem(ByVal id As Integer, ByVal name As String, ByVal superId As Integer)
         Dim iSuperT As String
-        Dim iT As String = TvNodeKey.Okey(TreeNodeKind.NodWebApi, id)
+        Dim iT As String = TvNodeKey.GetKey(TreeNodeKind.NodWebApi, id)
         ' A superId of 0 places the class directly under the WebApi category node.
         If superId = 0 Then
-            iSuperT = TvNodeKey.Okey(TreeNodeKind.NodWebApi)
+            iSuperT = TvNodeKey.GetKey(TreeNodeKind.NodWebApi)
         Else
-            iSuperT = TvNodeKey.Okey(TreeNodeKind.NodWebApi, superId)
+            iSuperT = TvNodeKey.GetKey(TreeNodeKind.NodWebApi, superId)
         End If
         Dim iFont As Color = Nothing
         tv.AddNode(iT, name, iSuperT, DesignKey.GetNodeKind(31), "", False, False, False, iFont, -1)

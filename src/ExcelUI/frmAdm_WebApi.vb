@@ -228,7 +228,7 @@ Public Class frmAdm_WebApi
 
     Private Sub IniDataTypeCboData()
         Try
-            m_DataDomainLst = TemplateService.hma()
+            m_DataDomainLst = TemplateService.GetDataDomains()
         Catch ex As Exception
             Call EchoError(ex, -1, "", 0)
             Return

@@ -8,7 +8,7 @@ Imports ESBase.Schema
 Imports ESBase
 Imports ControlLibrary
 
-Namespace ExcelUI
+Namespace ObtaTor
     Partial Public Class frmAdm_WebApiNew
         Inherits BaseDialogForm
 
@@ -152,7 +152,7 @@ Namespace ExcelUI
         ''' <summary>
         ''' Ignored while _isBusy. Otherwise it clears the dirty flag, which disables OK.
         ''' </summary>
-        Private Sub OnWizardPageChanged(sender As Object, e As EventArgs) Handles toi.TextChanged
+        Private Sub OnWizardPageChanged(sender As Object, e As EventArgs) Handles WizardBar.TextChanged
             If _isBusy Then
                 Exit Sub
             End If
@@ -376,13 +376,13 @@ Namespace ExcelUI
 
         End Sub
 
-        Private Sub OnAddHeaderClick(sender As Object, e As EventArgs) Handles tov.Click
+        Private Sub OnAddHeaderClick(sender As Object, e As EventArgs) Handles AddHeaderRowButton.Click
             RequestHeadersGrid.Rows.Add()
             RequestHeadersGrid.SetRow(RequestHeadersGrid.RowCount - 1, "headers", "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", 0, 0, 0, "headers")
 
         End Sub
 
-        Private Sub OnDeleteHeaderClick(sender As Object, e As EventArgs) Handles tow.Click
+        Private Sub OnDeleteHeaderClick(sender As Object, e As EventArgs) Handles DeleteHeaderRowButton.Click
             ' Walk backwards so RemoveAt does not shift rows not yet visited.
             For i = RequestHeadersGrid.Rows.Count - 1 To 0 Step -1
                 If RequestHeadersGrid.Checked(i) Then
@@ -410,12 +410,12 @@ Namespace ExcelUI
             End If
         End Sub
 
-        Private Sub OnAddQueryClick(sender As Object, e As EventArgs) Handles tpa.Click
+        Private Sub OnAddQueryClick(sender As Object, e As EventArgs) Handles AddQueryRowButton.Click
             RequestQueryGrid.Rows.Add()
             RequestQueryGrid.SetRow(RequestQueryGrid.RowCount - 1, "urlParam", "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", 0, 0, 0, "urlParam")
         End Sub
 
-        Private Sub OnDeleteQueryClick(sender As Object, e As EventArgs) Handles tpb.Click
+        Private Sub OnDeleteQueryClick(sender As Object, e As EventArgs) Handles DeleteQueryRowButton.Click
             For i = RequestQueryGrid.Rows.Count - 1 To 0 Step -1
                 If RequestQueryGrid.Checked(i) Then
                     RequestQueryGrid.Rows.RemoveAt(i)
@@ -430,7 +430,7 @@ Namespace ExcelUI
             _currentApi.Name = NameBox.Text
         End Sub
 
-        Private Sub OnInsertVariableClick(sender As Object, e As EventArgs) Handles tpg.Click
+        Private Sub OnInsertVariableClick(sender As Object, e As EventArgs) Handles AddParamButton.Click
             Dim as1 = ApiUrlBox.Text
             ' Splitting on "{" gives one more piece than there are placeholders: "/a/{x}/{y}"
             ' gives 3, so the suggested name ends in 3.
@@ -448,7 +448,7 @@ Namespace ExcelUI
 
         End Sub
 
-        Private Sub OnAddBodyClick(sender As Object, e As EventArgs) Handles tpi.Click
+        Private Sub OnAddBodyClick(sender As Object, e As EventArgs) Handles AddParamRowButton.Click
             ' _isLoading keeps the value-change events raised by this insert from flagging the
             ' body.
             _isLoading = True
@@ -460,7 +460,7 @@ Namespace ExcelUI
             _isLoading = False
         End Sub
 
-        Private Sub OnDeleteBodyClick(sender As Object, e As EventArgs) Handles tpj.Click
+        Private Sub OnDeleteBodyClick(sender As Object, e As EventArgs) Handles DeleteParamRowButton.Click
             For i = RequestGrid.RowCount - 1 To 0 Step -1
                 If RequestGrid.Checked(i) Then
 
@@ -475,7 +475,7 @@ Namespace ExcelUI
 
         End Sub
 
-        Private Sub OnAddResponseClick(sender As Object, e As EventArgs) Handles tpk.Click
+        Private Sub OnAddResponseClick(sender As Object, e As EventArgs) Handles AddParamRespRowButton.Click
             _isLoading = True
             Dim li_seq As Integer = IIf(ResponseGrid.RowCount = 0, 0, ResponseGrid.CurrentRowIndex + 1)
             ResponseGrid.Rows.Insert(li_seq, False, IIf(ResponseGrid.RowCount > 1, ResponseGrid.Text(ResponseGrid.CurrentRowIndex, 1), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", "", 0, 0, 0, "", 0, 1)
@@ -483,7 +483,7 @@ Namespace ExcelUI
             _isLoading = False
         End Sub
 
-        Private Sub OnDeleteResponseClick(sender As Object, e As EventArgs) Handles tpl.Click
+        Private Sub OnDeleteResponseClick(sender As Object, e As EventArgs) Handles DeleteParamRespRowButton.Click
             For i = ResponseGrid.RowCount - 1 To 0 Step -1
                 If ResponseGrid.Checked(i) Then
                     If ResponseGrid.Text(i, ResponseGridColumn.Manual) = 0 Then

@@ -49,13 +49,13 @@ Public Class frmDgn_TmpActionAll
     End Sub
     Private Function GetRuleName(ByVal ruleId As String) As String
         ' Loaded once per dialog on first need and cached. An unknown rule id gives an empty name.
-        If rules Is Nothing Then rules = TemplateService.hoa(rtId, "")
+        If rules Is Nothing Then rules = TemplateService.GetUsrRule(rtId, "")
         If Not rules.ContainsKey(ruleId) Then Return String.Empty
         Return rules.Item(ruleId).RuleName
     End Function
     Private Function GetOpGrpName(ByVal groupId As Integer) As String
         ' Loaded once on first need. A group id with no match gives an empty name.
-        If opGrps Is Nothing Then opGrps = TemplateService.hnz(rtId)
+        If opGrps Is Nothing Then opGrps = TemplateService.GetTmpOpGroup(rtId)
         Dim grp = opGrps.Find(Function(g) g.OpGroupId = groupId)
         If grp Is Nothing Then Return String.Empty
         Return grp.OpGroupName
@@ -199,7 +199,7 @@ Public Class frmDgn_TmpActionAll
         Else
             If action.Type = CESEnum_TmpActType.NewSheet Then
                 ' The result of hob for Target replaces the @ placeholder in the localized text.
-                s.AppendLine(DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R70925", "新建 @"), New Object() {TemplateService.hob(action.Target)}))
+                s.AppendLine(DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R70925", "新建 @"), New Object() {TemplateService.GetTmpName(action.Target)}))
             ElseIf action.Type = CESEnum_TmpActType.ExecIntersheetRule Then
                 s.AppendLine(GetRuleName(action.Target))
             ElseIf action.Type = CESEnum_TmpActType.OpGroup Then

@@ -4,17 +4,9 @@ Imports System.Xml
 Imports ControlLibrary
 
 
-Namespace ExcelUI
+Namespace ObtaTor
 Partial Public Class frmDgn_TmpProp
     Inherits BaseDialogForm
-
-    ''' <summary>
-    ''' The tab pages are kept in fields so they can be removed and added back.
-    ''' </summary>
-    Private _bindDocTypeGroup As ControlLibrary.MyGroupBox
-    Private _docMatchGroup As ControlLibrary.MyGroupBox
-    Private _queryTab As TabPage
-    Private _lockExpTab As TabPage
 
     ''' <summary>
     ''' Values are the item data of the fill cycle list. Item 0 (CycleNo) is selected by default.
@@ -189,7 +181,7 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
 
-    Private Sub OnProtectTypeClick(sender As System.Object, e As System.EventArgs) Handles ProtectTypeButton.Click
+    Private Sub OnProtectTypeClick(sender As System.Object, e As System.EventArgs) Handles ActionButton03.Click
         '这个是添加的时候预先设置模板的范围。
 
         Dim frm As New frmDgn_TmpProtect
@@ -203,7 +195,7 @@ Partial Public Class frmDgn_TmpProp
                 Case CESEnum_ProtectType.Protect_Unlimited
                     ChoiceRadioButton03.Checked = True
             End Select
-            _template.PrtType = lep
+            _template.Prop.ProtectType = lep
         End If
     End Sub
 
@@ -370,7 +362,7 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
 
-    Private Sub OnCopyAuthClick(sender As System.Object, e As System.EventArgs) Handles CopyAuthButton.Click
+    Private Sub OnCopyAuthClick(sender As System.Object, e As System.EventArgs) Handles FirstActionButton.Click
         Try
             ' Unsaved permission edits must be confirmed and saved before copying, because
             ' CopyAuth copies from _template. Cancel aborts the copy.
@@ -601,7 +593,7 @@ Partial Public Class frmDgn_TmpProp
     End Function
 
 
-    Private Sub OnSelectImageClick(sender As System.Object, e As System.EventArgs) Handles SelectImageButton.Click
+    Private Sub OnSelectImageClick(sender As System.Object, e As System.EventArgs) Handles ThirdActionButton.Click
         Dim lepFilePath As String
         ' The list becomes "ico;*.jpg;*.bmp;...". Only the separators gain "*.".
         Dim lepFilter As String = "ico,jpg,bmp,gif,jpeg,png,emf,wmf,jfif,dib,rle,bmz,gfa,emz,wmz,pcz,pct,pict,cdr,cgm,eps,wpg,pcd,pcx,mix,tif,tiff,fpx"
@@ -628,7 +620,7 @@ Partial Public Class frmDgn_TmpProp
 
     End Sub
 
-    Private Sub OnClearImageClick(sender As System.Object, e As System.EventArgs) Handles ClearImageButton.Click
+    Private Sub OnClearImageClick(sender As System.Object, e As System.EventArgs) Handles FourthActionButton.Click
         _imagePath = ""
         LogoPicture.Image = Nothing
     End Sub
@@ -670,7 +662,7 @@ Partial Public Class frmDgn_TmpProp
         ' The key is "tableId.fieldId" and the value is the alias or, if empty, the name of each
         ' part. Only General tables are listed, and a repeated key makes Add throw.
         For Each tablex In _rtTables
-            If tablex.Style = Global.CESEnum_TabStyle.General Then
+            If tablex.Style = CESEnum_TabStyle.simple Then
                 For Each fieldx In tablex.Fields
                     lep.Add(tablex.Id & "." & fieldx.Id, IIf(String.IsNullOrEmpty(tablex.Alias), tablex.Name, tablex.Alias) & "." & IIf(String.IsNullOrEmpty(fieldx.Alias), fieldx.Name, fieldx.Alias))
                 Next
@@ -726,7 +718,7 @@ Partial Public Class frmDgn_TmpProp
         Dim tablex As ESRtTable
         Dim fieldx As ESRtField
         For Each tablex In _rtTables
-            If tablex.Style = Global.CESEnum_TabStyle.General Then
+            If tablex.Style = CESEnum_TabStyle.simple Then
                 For Each fieldx In tablex.Fields
                     '生成：XX.XX
                     idText = tablex.Id & "." & fieldx.Id
@@ -752,10 +744,10 @@ Partial Public Class frmDgn_TmpProp
 
 
 
-    Private Sub OnSpareChanged1(sender As System.Object, e As System.EventArgs) Handles SpareCheckBox1.CheckedChanged
+    Private Sub OnSpareChanged1(sender As System.Object, e As System.EventArgs)
     End Sub
 
-    Private Sub OnSpareChanged2(sender As System.Object, e As System.EventArgs) Handles SpareCheckBox2.CheckedChanged
+    Private Sub OnSpareChanged2(sender As System.Object, e As System.EventArgs)
     End Sub
 
 

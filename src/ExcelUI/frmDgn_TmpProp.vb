@@ -1,19 +1,14 @@
 Option Compare Text
 
-Namespace ExcelUI
+Namespace ObtaTor
 Partial Public Class frmDgn_TmpProp
     Inherits BaseDialogForm
 
-    Private _groupBox7 As ControlLibrary.MyGroupBox
-
-    Private _isDirty As Boolean
-    Private _currentTemplateId As String
-    Private _currentTemplateCode As String
     ''' <summary>
     ''' Keeps SecondaryNoteTextBox as a comma-separated list of "&lt;Parent.Child&gt;" entries for
     ''' the checked leaf nodes. It also keeps _fieldDisplayNames in step, keyed by node name.
     ''' </summary>
-    Private Sub UpdateSelectedNodes(ByVal treeNode As System.Windows.Forms.TreeNode) Handles treeDepts.NodeCheckChanged
+    Private Sub UpdateSelectedNodes(ByVal treeNode As System.Windows.Forms.TreeNode) Handles TreeView.NodeCheckChanged
         ''根据选中情况，把部门名-部门Id加入/加出SecondaryNoteTextBox
         Dim i As Integer
         Dim tmpParent As TreeNode
@@ -135,7 +130,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
     ''追加角色
-    Private Sub OnAddUserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAppUser.Click
+    Private Sub OnAddUserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OctonaryButton.Click
         Dim sExistsList As String
         Dim sNewList As String = ""
         Dim us As UserSimples = Nothing
@@ -170,7 +165,7 @@ Partial Public Class frmDgn_TmpProp
             ' added without this check.
             If (iType = 1) Then
                 ''iAuthBy=0才是角色
-                For iRowN = 1 To DataGrid.Rows.Count
+                For iRowN = 0 To DataGrid.Rows.Count - 1
                     ''检测
                     If (CStr(Me.DataGrid.Text(iRowN, 29)) = tmpAcis(i)) _
                         And (CDbl(Me.DataGrid.Text(iRowN, 34)) = iType) _
@@ -237,7 +232,7 @@ Partial Public Class frmDgn_TmpProp
         CollectRowIds = sList
     End Function
     ''追加人员
-    Private Sub OnAddGlobalClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAppDept.Click
+    Private Sub OnAddGlobalClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeptenaryButton.Click
         Dim sExistGl As Boolean
         Dim iGlUserId As Integer
         Dim iAdminUserId As Integer
@@ -268,7 +263,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
     ''屏蔽模板
-    Private Sub OnRemoveRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDeleteUser.Click
+    Private Sub OnRemoveRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SenaryButton.Click
         If (Me.DataGrid.CurrentRow Is Nothing) Then Exit Sub
         Me.DataGrid.Rows.Remove(Me.DataGrid.CurrentRow)
         Me._isDirty = True
@@ -310,7 +305,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnCopyFromClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAppFromCurAuth.Click
+    Private Sub OnCopyFromClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TertiaryButton.Click
         ''授权同样美格式
         Dim tmpSeltmps As TemplateList
         tmpSeltmps = New TemplateList
@@ -347,13 +342,13 @@ Partial Public Class frmDgn_TmpProp
             Me._isDirty = False
         End If
     End Sub
-    Private Sub OnDesignClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTmpDesign.Click
+    Private Sub OnDesignClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles QuaternaryButton.Click
         Dim frmDd As frmDgn_TmpDesigner
         frmDd = New frmDgn_TmpDesigner
         frmDd.ShowAndReturn(Me._currentTemplateId, Me._currentTemplateCode, False)
     End Sub
 
-    Private Sub OnAuthClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAuth.Click
+    Private Sub OnAuthClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuinaryButton.Click
         Me.RebuildAcl()
 
         Dim frmA As frmDgn_TmpAuth

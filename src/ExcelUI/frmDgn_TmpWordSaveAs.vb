@@ -753,7 +753,7 @@ Public Class frmDgn_TmpWordSaveAs
             ' Load reads objTmpOri, so it is fetched before ShowDialog.
             strOldTmpId = rtId
             objTmpRepo.Connect(SessionContext.ConnState, "", "")
-            objTmpOri = objTmpRepo.GetOne(strOldTmpId, Global.CESEnum_KeyName.ekId, False, "", True, False)
+            objTmpOri = objTmpRepo.GetOne(strOldTmpId, CESEnum_KeyName.esById, False, "", True, False)
             If objTmpOri Is Nothing Then
                 ErrorControl.EchoError(objTmpRepo.ErrNumber, objTmpRepo.ErrDescription, Me.Text, True, 0)
             End If

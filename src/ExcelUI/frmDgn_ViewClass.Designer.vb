@@ -24,7 +24,7 @@ Partial Class frmDgn_ViewClass
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.ViewClassGroup = New Ocx11.MyGroupBox(Me.components)
+        Me.ViewClassGroup = New ControlLibrary.MyGroupBox(Me.components)
         Me.BrowseButton = New MetroFramework.Controls.MetroButton()
         Me.SuperTextBox = New MetroFramework.Controls.MetroTextBox()
         Me.NameTextBox = New MetroFramework.Controls.MetroTextBox()
@@ -180,7 +180,7 @@ Partial Class frmDgn_ViewClass
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents ViewClassGroup As Ocx11.MyGroupBox
+    Friend WithEvents ViewClassGroup As ControlLibrary.MyGroupBox
     Friend WithEvents BrowseButton As MetroFramework.Controls.MetroButton
     Friend WithEvents SuperTextBox As MetroFramework.Controls.MetroTextBox
     Friend WithEvents NameTextBox As MetroFramework.Controls.MetroTextBox

@@ -194,10 +194,35 @@ End Enum
 ''' 按行、按列展开
 ''' </summary>
 Public Enum CESEnum_TabStyle
+    Not_Na = 0
     simple = 1
+    ST_Table = 1
+    CESE_Table_Cur = 1
+    one = 1
+    General = 1
+    Normal = 1
+    SingleRow = 1
+    TAB_PUB = 1
+    PanelMain = 1
+    SrtsMaster = 1
+    ExcelRange = 1
+    esCloseTable = 1
     byRow = 2
+    Style_OneNRelation = 2
+    List = 2
+    DtlTable = 2
+    ExpandZone = 2
+    cplTabStyleList = 2
+    esColHead = 2
     byCol = 3
+    CrossTab = 3
+    OneColumn = 3
+    esRowHead = 3
     cross = 4
+    TransverseExpandZone = 4
+    esMultiDataHead = 4
+    overShortTable_Columns = 4
+    YW_Direct = 5
 End Enum
 
 ''' <summary>

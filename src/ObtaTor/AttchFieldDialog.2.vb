@@ -8,8 +8,6 @@ Namespace ObtaTor
 Partial Friend Class AttchFieldDialog
     Inherits BaseDialogForm
 
-    Private _isDirty As Boolean
-    Private _currentNode As FormState
 
     ''' <summary>
     ''' Rows are walked in grid order; each row's table is looked up by the name it had when loaded
@@ -202,19 +200,19 @@ Partial Friend Class AttchFieldDialog
         _currentTable.SheetId = SheetCombo.ItemData
         _currentTable.SheetName = SheetCombo.Text
         _currentTable.Hidden = ShowTablesRadio.Checked
-        _currentTable.ShowType = IIf(ShowSelectedRadio.Checked, ESEnum.CESEnum_CrossTabShowType.etsHeader, ESEnum.CESEnum_CrossTabShowType.etsStatistic)
-        _currentTable.StatisticPos = IIf(ScopeCurrentRadio.Checked, ESEnum.CESEnum_StatisticPos.etspLeft, ESEnum.CESEnum_StatisticPos.etspTop)
+        _currentTable.ShowType = IIf(ShowSelectedRadio.Checked, CESEnum_CrossTabShowType.etsHeader, CESEnum_CrossTabShowType.etsStatistic)
+        _currentTable.StatisticPos = IIf(ScopeCurrentRadio.Checked, CESEnum_StatisticPos.etspLeft, CESEnum_StatisticPos.etspTop)
         ' Both boxes or neither give no statistic; only ShowSystemCheck gives average, only
         ' SelectAllCheck gives sum.
         If ShowSystemCheck.Checked AndAlso SelectAllCheck.Checked Then
-            _currentTable.StatisticType = ESEnum.CESEnum_StatisticType.etstNone
+            _currentTable.StatisticType = CESEnum_StatisticType.etstNone
         ElseIf Not ShowSystemCheck.Checked AndAlso Not SelectAllCheck.Checked Then
-            _currentTable.StatisticType = ESEnum.CESEnum_StatisticType.etstNone
+            _currentTable.StatisticType = CESEnum_StatisticType.etstNone
         Else
             If ShowSystemCheck.Checked Then
-                _currentTable.StatisticType = ESEnum.CESEnum_StatisticType.etstAvg
+                _currentTable.StatisticType = CESEnum_StatisticType.etstAvg
             Else
-                _currentTable.StatisticType = ESEnum.CESEnum_StatisticType.etstSum
+                _currentTable.StatisticType = CESEnum_StatisticType.etstSum
             End If
         End If
 
@@ -236,7 +234,7 @@ Partial Friend Class AttchFieldDialog
 
         If bRename Then
             GroupTree.CurrentNode.Text = strName
-            _currentNode._path = strName
+            _currentNode.SelectedName = strName
             Me.TitleLabel2.Text = FormatTableCaption((strName))
             _isDirty = True
         End If

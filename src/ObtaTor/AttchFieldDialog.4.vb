@@ -26,32 +26,6 @@ Partial Friend Class AttchFieldDialog
     Inherits BaseDialogForm
 
 #Region "变量定义"
-
-
-    ''' <summary>
-    ''' 记录本次删除的表的ID
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private _currentAlias As String
-
-    ''' <summary>
-    ''' 左树节点右键菜单项,按节点类型索引
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private _columnNames As String()
-
-    ''' <summary>
-    ''' 工具栏按钮使能,按节点类型索引
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private _columnTypes As String()
-
-    ''' <summary>
-    ''' 表仓库
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private _tableRepo As ESRtTableRepo
-
 #End Region
 
 #Region "右键菜单点击事件"
@@ -681,7 +655,7 @@ Partial Friend Class AttchFieldDialog
 
         ' The Integer 0 becomes the suffix "0", so this selects "N<kind>_0" and not the bare
         ' "N<kind>" key.
-        SelectTreeNode(BuildNodeKey(NodeKind.Tables, 0))
+        SelectTreeNode2(BuildNodeKey(NodeKind.Tables, 0))
         Exit Function
 ErrHandler:
         Call ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, "deleteTable", True, 0)
@@ -795,7 +769,7 @@ ErrHandler:
                 Next
             End If
 
-            SelectTreeNode(BuildNodeKey(NodeKind.FieldsFolder, Me._currentTable.Id))
+            SelectTreeNode2(BuildNodeKey(NodeKind.FieldsFolder, Me._currentTable.Id))
 
             ' Tracking is off while the sort and group combos are rebuilt, so refilling them does
             ' not mark the form dirty.
@@ -824,7 +798,7 @@ ErrHandler:
         Else
             ' An empty key means the current node. A key that is not found leaves the selection
             ' unchanged.
-            esNode = Me.GroupTree.Nodes.Item(strkey)
+            esNode = Me.GroupTree.GetNode(strkey)
         End If
         If esNode Is Nothing = False Then
             Me.GroupTree.SelectedNode = esNode
@@ -836,11 +810,11 @@ ErrHandler:
 
 #Region "Control事件"
 
-    Private Sub OnNameChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NameBox.TextChanged
+    Private Sub OnNameChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TableNameTextBox.TextChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnDescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DescriptionBox.TextChanged
+    Private Sub OnDescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTextBox.TextChanged
         MarkDirty()
     End Sub
 
@@ -854,11 +828,11 @@ ErrHandler:
 
     End Sub
 
-    Private Sub OnTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TypeCombo.SelectedIndexChanged
+    Private Sub OnTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles StyleComboBox.SelectedIndexChanged
         MarkDirty()
     End Sub
 
-    Private Overloads Sub OnSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SizeCheckBox.CheckedChanged
+    Private Overloads Sub OnSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IncludeAttachCheck.CheckedChanged
         MarkDirty()
     End Sub
 
@@ -866,7 +840,7 @@ ErrHandler:
         RefreshGridState()
     End Sub
 
-    Private Sub OnAddRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddRowButton.Click
+    Private Sub OnAddRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
         Me.ResultGrid.RowCount = Me.ResultGrid.RowCount + 1
         Me.ResultGrid.SetRow(Me.ResultGrid.RowCount - 1, 0, 1)
         UpdateGridButtons()

@@ -7,14 +7,6 @@ Partial Friend Class AttchFieldDialog
     Inherits BaseDialogForm
 
 #Region "Variables"
-    Private _currentName As String
-    Private _dataDomains As ESDataDomains
-    Private _rtTables As ESRtTables
-    Private _currentTable As ESRtTable
-    Private _fieldRepo As ESRtFieldRepo
-    Private _hasUnsavedChanges As Boolean
-    Private _changeTrackingEnabled As Boolean
-    Private _deleteCollected As Boolean
 #End Region
 
 #Region "Structures"

@@ -1142,7 +1142,7 @@ ErrorHandler:
                                  CStr(CSng(mMoveTracker(2).X * zoomFactor).ToString(FormatProvider)) & "," & CStr(CSng(mMoveTracker(2).Y * zoomFactor).ToString(FormatProvider))
 
             Dim xmlSelect As String
-            xmlSelect = "<line key='" & mKey & "'"
+            xmlSelect = "<line key='" & System.Security.SecurityElement.Escape(mKey) & "'"
             xmlSelect = xmlSelect + " selected='" & CStr(False) & "'"
             xmlSelect = xmlSelect + " startKey='" & mStart1 & "'"
             xmlSelect = xmlSelect + " endKey='" & mEnd1 & "'"
@@ -1150,7 +1150,7 @@ ErrorHandler:
             xmlSelect = xmlSelect + " endPId='" & mEndPId & "'"
             xmlSelect = xmlSelect + " movePoint='" & movePointStr & "'"
             xmlSelect = xmlSelect + " style='" & mStyle & "'"
-            xmlSelect = xmlSelect + " desc='" & mDesc & "'"
+            xmlSelect = xmlSelect + " desc='" & System.Security.SecurityElement.Escape(mDesc) & "'"
             xmlSelect = xmlSelect + " lineCap='" & Me.LineCap & "'"
             xmlSelect = xmlSelect + " lWidth='" & mLineWidth & "'"
             xmlSelect = xmlSelect + " lColor='" & mLineColor.ToArgb & "'/>"

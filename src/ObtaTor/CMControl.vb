@@ -54,7 +54,9 @@ Public Class CMControl
     Public Shared Function ShowOperationGroup(ByVal rtId As String, ByVal rtName As String) As Boolean
 
         Dim frm As New frmDgn_OpGrp
+        ' The dialog saves each group at once and has no OK button: closing it ends the job.
         frm.ShowAndReturn(rtId, rtName)
+        ShowOperationGroup = True
         frm = Nothing
 
     End Function
@@ -124,8 +126,8 @@ Public Class CMControl
                                        , Optional ByVal limitNum As Integer = -1, Optional ByVal mergeFill As Boolean = False _
                                        , Optional ByVal separatorChar As String = "") As Boolean
 
-        Dim frm As New PopListForm
-        PopListCore = (frm.ShowSelector(rtId, kk, stdName, v, spec, listFill, multiSelect, grpSpec, conn, list, selectedItems, distinctFromSelf, limitNum, mergeFill, separatorChar) = DialogResult.OK)
+        Dim frm As New frmRun_ListDropdown
+        PopListCore = (frm.ShowAndReturn(0, 0, frm.Width, 0, rtId, kk, stdName, v, spec, listFill, multiSelect, grpSpec, conn, list, selectedItems, limitNum, mergeFill, separatorChar) = DialogResult.OK)
         frm = Nothing
 
     End Function
@@ -240,7 +242,7 @@ Public Class CMControl
     Friend Shared Function ShowWebApiClassDialog(Optional ByRef classId As Integer = 0, Optional ByRef parentClassId As Integer = 0 _
                                                  , Optional ByRef className As String = "") As Boolean
 
-        Dim frm As New frmAdm_WebApiClass
+        Dim frm As New ExcelUI.frmAdm_WebApiClass
         ShowWebApiClassDialog = (frm.ShowAndReturn(classId, parentClassId, className) = DialogResult.OK)
         frm = Nothing
 
@@ -335,16 +337,16 @@ Public Class CMControl
                                                          , Optional ByRef changed As Boolean = False, Optional ByVal filter As String = "" _
                                                          , Optional ByVal isReadOnly As Boolean = False, Optional ByRef fieldNames As String = "") As Boolean
 
-        Dim frm As New frmAdm_StdDropDown_SelTable
+        Dim frm As New ExcelUI.frmAdm_StdDropDown_SelTable
         ShowStdDropDownSelTableDialog = (frm.ShowAndReturn(tableName, showFields, showViews, multiSelect, changed, filter, isReadOnly, fieldNames) = DialogResult.OK)
         frm = Nothing
 
     End Function
 
-    Friend Shared Function ShowTmpSaveAsDialog(ByVal tmpName As String, ByRef newName As String) As Boolean
+    Friend Shared Function ShowTmpSaveAsDialog(ByVal rtId As String, ByRef rtIdNew As String) As Boolean
 
         Dim frm As New frmDgn_TmpSaveAs
-        ShowTmpSaveAsDialog = (frm.ShowAndReturn(tmpName, newName) = DialogResult.OK)
+        ShowTmpSaveAsDialog = (frm.ShowAndReturn(rtId, rtIdNew) = DialogResult.OK)
         frm = Nothing
 
     End Function
@@ -606,7 +608,7 @@ Public Class CMControl
                                     , ByRef tmpChoice As CESEnum_SaveChoice)
         Dim frm As New SaveTemplateDialog
 
-        If frm.ShowAndReturn(tmpName, mustSave, xlVersion, shXml, saveLocal, localFileName, makeWeb, xlFileFormat, tmpChoice) = DialogResult.OK Then
+        If frm.ShowMe(tmpName, mustSave, xlVersion, shXml, saveLocal, localFileName, makeWeb, xlFileFormat, tmpChoice) = DialogResult.OK Then
 
         End If
 
@@ -667,7 +669,7 @@ Public Class CMControl
                                    , ByRef SignPath As String) As Boolean
 
         Dim frm As New frmRun_PopSign
-        PopSign = CBool(frm.ShowAndReturn(useSignPad, useHW, SignId, SignName, SignPath))
+        PopSign = (frm.ShowAndReturn(useSignPad, useHW, SignId, SignName, SignPath) = DialogResult.OK)
         frm = Nothing
 
     End Function
@@ -732,7 +734,9 @@ Public Class CMControl
 
 
         Dim frm As New RuleInputForm()
-        Dim rtn As DialogResult = frm.Prompt(input, inputVals, "")
+        ' A three-part name "template.table.field" is looked up in the tables of its template.
+        Dim rtOfFields As String = (From it In Split(input, ",") Let p = Split(Split(it, ":")(0), ".") Where p.Length = 3 Select p(0)).FirstOrDefault()
+        Dim rtn As DialogResult = frm.Prompt(input, inputVals, If(rtOfFields, ""))
 
         If rtn = Windows.Forms.DialogResult.OK Then
             ShowForm_RuleInput = True

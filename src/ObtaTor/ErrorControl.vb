@@ -161,6 +161,10 @@ Public Class ErrorControl
         End If
         GetErrMsg1 = errStr
     End Function
+    ''' <summary>Raises resource error errNumber with no source.</summary>
+    Public Shared Sub RaiseError(ByVal errNumber As Integer)
+        RaiseError(errNumber, "")
+    End Sub
     Public Shared Sub RaiseError(ByVal errNumber As Integer, ByVal errSource As String, ByVal ParamArray params() As Object)
         Dim i As Integer, si As Integer
         Dim errStr As String = DpiScaler.LocalizeText(errNumber)

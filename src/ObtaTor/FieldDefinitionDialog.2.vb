@@ -111,6 +111,7 @@ Partial Friend Class FieldDefinitionDialog
 		End If
 
 		' Returning here leaves SaveMap at 0, so nothing is mapped and the version is not raised.
+		If Not _rtTables.Contains(oCurRtTab) Then _rtTables.Add(oCurRtTab)
 		If Not FieldOverlapValidator.ValidateFieldOverlaps(_rtTables) Then Exit Function
 		Dim iDBTabId As Integer
 		iDBTabId = _dbTable.Id
@@ -161,7 +162,7 @@ local_err:
 	End Sub
 
 
-	Private Sub ValidateNumericInput(sender As Object, e As EventArgs) Handles MapTabButton.Click
+	Private Sub ValidateNumericInput(sender As Object, e As EventArgs) Handles SelTableButton.Click
 		On Error GoTo local_err
 
 		Dim strRef As String = ""
@@ -476,7 +477,7 @@ local_err:
         LoadTablesForStyle(_tabStyle)
 	End Sub
 
-	Private Sub FillEmptyNames(sender As Object, e As EventArgs) Handles FillNamesButton.Click
+	Private Sub FillEmptyNames(sender As Object, e As EventArgs) Handles SetDataTypeButton.Click
         Dim iRows As Integer, i As Integer
 
 		Dim strFldName As String = DataTypeCombo.Text

@@ -352,7 +352,7 @@ ErrH:
 
         On Error GoTo ErrH
         '取得可选的表单名称
-        _qrTmp = TemplateService.hnh(SessionContext.ConnState.loginInfo.userId, False, True, False, False, True, False)
+        _qrTmp = TemplateService.GetTemplates(SessionContext.ConnState.loginInfo.userId, False, True, False, False, True, False)
         If _qrTmp.Count = 0 Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText(25650))
             Exit Sub

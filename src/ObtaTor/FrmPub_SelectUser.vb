@@ -225,7 +225,7 @@ Public Class FrmPub_SelectUser
             Dim i As Integer
             '取所有部门
             Dim objDepts As ESDepts = New ESDepts
-            objDepts = DeptQuery.Reads(mRootDeptId)
+            objDepts = DeptQuery.GetDeptList(mRootDeptId)
             For i = 0 To objDepts.Count - 1
                 Dim objDept As ESDept = objDepts.Item(i)
                 ' Departments with no parent, or listed in the root id list, become top-level

@@ -28,9 +28,9 @@ Partial Class PaperSelectForm
         Me.txtPaper = New MetroFramework.Controls.MetroTextBox()
         Me.cmdCancel = New MetroFramework.Controls.MetroButton()
         Me.cmdOk = New MetroFramework.Controls.MetroButton()
-        Me.Grid = New Ocx11.MyGrid()
+        Me.Grid = New ControlLibrary.MyGrid()
         Me.Label1 = New MetroFramework.Controls.MetroLabel()
-        Me.SearchBox = New Ocx11.SearchBoxControl()
+        Me.SearchBox = New ControlLibrary.SearchBoxControl()
         CType(Me.Grid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
@@ -215,7 +215,7 @@ Partial Class PaperSelectForm
     Private WithEvents cmdCancel As MetroFramework.Controls.MetroButton
     Private WithEvents cmdOk As MetroFramework.Controls.MetroButton
     Private WithEvents Label1 As MetroFramework.Controls.MetroLabel
-    Private WithEvents Grid As Ocx11.MyGrid
-    Friend WithEvents SearchBox As Ocx11.SearchBoxControl
+    Private WithEvents Grid As ControlLibrary.MyGrid
+    Friend WithEvents SearchBox As ControlLibrary.SearchBoxControl
 End Class
 End Namespace

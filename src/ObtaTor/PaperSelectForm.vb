@@ -99,7 +99,7 @@ L1:
             .ClearCols()
             For i As Integer = PaperColumn.esPaperNo To PaperColumn.esPaperType
                 ' Header text ids run from 23402 to 23406 for columns 1 to 5.
-                .AddCol(DpiScaler.LocalizeText(23401 + i), 300, Ocx11.MyGrid.CESEnum_GridColEditStyle.esNone, Ocx11.MyGrid.CESEnum_GridColDataType.esString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+                .AddCol(DpiScaler.LocalizeText(23401 + i), 300, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.esNone, ControlLibrary.MyGrid.CESEnum_GridColDataType.esString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             Next
             ' The number column is hidden but still read by the OK handler.
             .SetColumnWidth(PaperColumn.esPaperNo, 0)

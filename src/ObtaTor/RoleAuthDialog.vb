@@ -184,7 +184,7 @@ Friend Class RoleAuthDialog
         alTemp.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R35218", "分支机构根据表单内容决定"), 10))
         ' Column 3 is RoleColumn.DeptScope.
         Me.grd.SetDropDown(3, alTemp)
-        Me.m_AllAccessRole = TemplateService.GetAllRole(False, "", False)
+        Me.m_AllAccessRole = DeptQuery.GetAllRole(False, "", False)
         strRoleName = ""
         strMain = ""
         intCon = Me.m_AllRole.Count

@@ -110,7 +110,7 @@ hErr:
             grd.RowCount = grd.RowCount + 1
             ' The description is blanked when hidden, and grd_SelectionChanged then collapses the
             ' formula pane.
-            grd.SetRow(grd.RowCount - 1, o_Rule.RuleName, IIf(mblnHide Or o_Rule.AppHide, "", o_Rule.RuleDesc), o_Rule.RuleId, CInt(o_Rule.RuleType))
+            grd.SetRow(grd.RowCount - 1, False, o_Rule.RuleName, IIf(mblnHide Or o_Rule.AppHide, "", o_Rule.RuleDesc), o_Rule.RuleId, CInt(o_Rule.RuleType))
         Next i
         grd.AutoResizeColumns()
         grd.SelectedRow(0)

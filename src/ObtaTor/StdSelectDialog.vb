@@ -114,9 +114,9 @@ Friend Class StdSelectDialog
                 ' may create models. Below it the click does nothing.
                 If SessionContext.ConnState.loginInfo.feature >= FeatureID.fidBarCode2dDesign Then
                     fm = New frmAdm_Std2dBarcode
-                    ' This form returns Boolean and takes its arguments in another order than the
-                    ' other editors.
-                    Dim ret As Boolean = CType(fm, frmAdm_Std2dBarcode).ShowAndReturn(itemtype, 0, False, stdName)
+                    ' This form returns Boolean and takes the model id (0: a new one) before the
+                    ' class id, in another order than the other editors.
+                    Dim ret As Boolean = CType(fm, frmAdm_Std2dBarcode).ShowAndReturn(0, itemtype, False, stdName)
                     If ret = True Then
                         ShowStds(stdName)
                     End If

@@ -128,7 +128,7 @@ ErrHandle:
         On Error GoTo ErrHandle
 
         If mTreeID Is Nothing Then
-            mTreeID = TemplateService.hmo(mTreeName)
+            mTreeID = TemplateService.GetOneStdTree(mTreeName)
         End If
 
         If mSettingID <> "" Then Call SettingXmlHelper.LoadFormSettingsXml(Me, mSettingID, mTreeID.Id)
@@ -765,10 +765,10 @@ ErrHandle:
         thisVal = theNode.Name
 
         thisVal = Mid(thisVal, 2, Len(thisVal))
-        ' Preselection matches keys in single-column mode and display text otherwise, always split
-        ' on commas.
+        ' Preselection matches keys in single-column mode and display text otherwise, split on
+        ' the tree's SplitChar.
         compareVal = IIf(mSignalColType <> 1, theNode.Text, thisVal)
-        If ItemExists(compareVal, selStr, ",") = True Then
+        If ItemExists(compareVal, selStr, mTreeID.SplitChar) = True Then
             theNode.Checked = True
             If mSignalColType = 1 Then
                 Call AppItemToList(thisVal, mNewSelVal, ",", False)

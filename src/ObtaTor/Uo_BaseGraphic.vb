@@ -1069,7 +1069,7 @@ Partial Public Class Uo_BaseGraphic
                 For j = 1 To k
                     Dim CS As CShape
                     CS = CType(mShapes(j), CShape)
-                    tmpStr = CS._GetString()
+                    tmpStr = CS.Xml()
                     ' LoadXml replaces the document's content on every pass. xGvElmnt was created
                     ' by xDoc but never attached to it, so it survives. Appending the loaded root
                     ' then moves that root out of the document into the shapes element. The lines
@@ -1091,7 +1091,7 @@ Partial Public Class Uo_BaseGraphic
                 For j = 1 To k
                     Dim l As CLine
                     l = CType(mLines(j), CLine)
-                    tmpStr = l._GetString()
+                    tmpStr = l.Xml()
                     xDoc.LoadXml(tmpStr)
                     xNewElmnt = xDoc.DocumentElement
                     xLElmn.AppendChild(xNewElmnt)

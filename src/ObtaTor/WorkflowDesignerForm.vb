@@ -122,7 +122,7 @@ Public Class WorkflowDesignerForm
             Err.Raise(_oWFLRepo.ErrNumber, , _oWFLRepo.ErrDescription)
         End If
         ' PId 0 means no workflow is stored yet. In that case the names are filled in and the
-        ' counters and selection start empty.
+        ' counters, selection and canvas start empty.
         If _oWFL.PId = 0 Then
             _oWFL.PName = _rtName
             _oWFL.PDesc = _rtDesc
@@ -132,6 +132,7 @@ Public Class WorkflowDesignerForm
             _iNodeNo = 0
             _sShapeKey = ""
             _sLineKey = ""
+            picGraphic.Shapes.Clear() : picGraphic.Lines.Clear()
         Else
             ' The stored graphic restores the shapes, lines, both key counters and the selection.
             ' LoadXml throws if Graphic is not well-formed XML.
@@ -441,7 +442,7 @@ ERR_PROC:
                                 ' is left. Each route needs a fresh start from the route button.
                                 TryCast(Shapes(_sShapeKey), CShape).Checked = False
                                 TryCast(Shapes(_sShapeKey), CShape).Selected = False
-                                With picGraphic(TryCast(Shapes(i), CShape).Key)
+                                With picGraphic.Shapes(TryCast(Shapes(i), CShape).Key)
                                     .Checked = False
                                     .Selected = False
                                     .Moved = False
@@ -695,7 +696,7 @@ ERR_FUNC:
         If iItems > 0 Then
             For i = 1 To iItems
                 oS = Shapes(i)
-                sShp = oS.ToXML(fN_ZF)
+                sShp = oS.Xml(fN_ZF)
                 ' Each ToXML fragment is loaded into _xmlT so that its root element belongs to the
                 ' same document as root. AppendChild throws if the node comes from another
                 ' XmlDocument. LoadXml wipes _xmlT's own tree, but root and xShapes are not in
@@ -719,7 +720,7 @@ ERR_FUNC:
                     ' so the stored marker always matches whether the route has a condition.
                     oL.LineCap = CInt(IIf(oRL.HasExp, CESEnum_LineCap.eWithExpression, CESEnum_LineCap.eNoExp))
                 End If
-                sShp = oL.ToXML(fN_ZF)
+                sShp = oL.Xml(fN_ZF)
                 _xmlT.LoadXml(sShp)
                 xTmp = _xmlT.DocumentElement
                 xLines.AppendChild(xTmp)
@@ -1405,7 +1406,7 @@ ERR_PROC:
                     ' "T12.F345".
                     Dim FldName As String = "T" & fldFrom.RttId.ToString & ".F" & fldFrom.RtfId.ToString
                     oNoticeFrom.NoticeSpec = Replace(oNoticeFrom.NoticeSpec, FldName, "")
-                    oNoticeFrom.NoticeTitle = Replace(oNoticeFrom.NoticeSpec, FldName, "")
+                    oNoticeFrom.NoticeTitle = Replace(oNoticeFrom.NoticeTitle, FldName, "")
 
                 End If
             Next
@@ -1473,7 +1474,7 @@ ERR_PROC:
         If iItems > 0 Then
             For i = 1 To iItems
                 oS = Shapes(i)
-                sShp = oS.ToXML(fN_ZF)
+                sShp = oS.Xml(fN_ZF)
                 _xmlT.LoadXml(sShp)
                 xTmp = _xmlT.DocumentElement
                 xShapes.AppendChild(xTmp)
@@ -1486,7 +1487,7 @@ ERR_PROC:
         If iItems > 0 Then
             For i = 1 To iItems
                 oL = Lines(i)
-                sShp = oL.ToXML(fN_ZF)
+                sShp = oL.Xml(fN_ZF)
                 _xmlT.LoadXml(sShp)
                 xTmp = _xmlT.DocumentElement
                 xLines.AppendChild(xTmp)
@@ -1731,9 +1732,9 @@ ERR_FUNC:
             ' Auth admins and users listed in DesignAllUserIds choose from every template. Other
             ' users get the list for their own id.
             If SessionContext.User.IsAuthAdmin OrElse PubFunc.ItemExists(CStr(SessionContext.User.Id), SessionContext.AclRule.DesignAllUserIds, ",") = True Then
-                tmpRepo = TemplateService.GetTmpList(True, 0)
+                tmpRepo = TemplateService.GetTmps(0, True)
             Else
-                tmpRepo = TemplateService.GetTmpList(SessionContext.User.Id, True, False, False, False, False, True)
+                tmpRepo = TemplateService.GetTmps(SessionContext.User.Id, True, False, False, False, False, True)
             End If
 
             If tmpRepo.Count = 0 Then

@@ -39,7 +39,7 @@ Partial Friend Class WorkflowTaskDialog
     ''' Settings are written into _currentTask in place. An error part way through is reported, and
     ''' the dialog stays open with the earlier assignments already applied.
     ''' </summary>
-    Private Sub SaveTask(sender As System.Object, e As System.EventArgs) Handles OkButton.Click
+    Private Sub SaveTask(sender As System.Object, e As System.EventArgs) Handles ActionButton.Click
         On Error GoTo EventErr
 
         If Not ValidateInput() Then Exit Sub
@@ -125,6 +125,7 @@ Partial Friend Class WorkflowTaskDialog
                 SaveRules()
                 '通知JointCond 
                 SaveNotices()
+                SaveDeadLine()
             End If
         End With
 
@@ -198,6 +199,19 @@ EventErr:
             End With
             _currentTask.Notices.Add(notice)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' The fields of detail tables (not the main table) this task may edit, so a joint after it
+    ''' knows which rows the task sends.
+    ''' </summary>
+    Private Sub SaveJointConds()
+        Dim i As Integer, fld As CESType_wftFld
+        For i = 0 To TaskGrid.RowCount - 1
+            fld = _workflowFields.ItemById(CInt(TaskGrid.Text(i, 2)))
+            If fld Is Nothing OrElse fld.Style = CESEnum_TabStyle.ST_Table OrElse TaskGrid.Text(i, 4) = mNullString OrElse TaskGrid.Text(i, 4) = "False" Then Continue For
+            _currentTask.JointConds.Add(New CESType_wftJointCond With {.RtfId = fld.RtfId, .RtfName = fld.RtfName, .DtName = fld.DtName})
+        Next
     End Sub
 
     Private Sub SaveRules()

@@ -190,11 +190,12 @@ Partial Friend Class WorkflowTaskDialog
 
         oTop = TaskGrid.Top : oLeft = TaskGrid.Left
 
-        ' The editor is positioned only when the grid has exactly 8 columns.
-        If TaskGrid.ColumnCount = 8 Then  '普通编辑框
+        ' The editor is shown over the cell only in the auto-commit column (8).
+        If CurrCol = TaskGrid.ColumnIndex(8) Then  '普通编辑框
             AmountTextBox.Text = TaskGrid.Text(Row, 8)
-            AmountTextBox.Top = TaskGrid.Top
-            AmountTextBox.Left = TaskGrid.Left
+            AmountTextBox.Top = TaskGrid.Top + TaskGrid.GetCellDisplayRectangle(CurrCol, Row, False).Top
+            AmountTextBox.Left = TaskGrid.Left + TaskGrid.GetCellDisplayRectangle(CurrCol, Row, False).Left
+            AmountTextBox.Visible = True : AmountTextBox.BringToFront()
         End If
 
         Exit Sub
@@ -204,7 +205,7 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateRuleOptions(sender As Object, e As EventArgs) Handles rdoRepeatBy0.CheckedChanged
+    Private Sub UpdateRuleOptions(sender As Object, e As EventArgs) Handles RadioOption2.CheckedChanged
 
         ' CheckedChanged also fires when a radio button is cleared, so only the newly checked one
         ' applies its state.
@@ -226,11 +227,11 @@ ErrExit:
 
     End Sub
 
-    Private Sub HandleNoOp(sender As Object, e As EventArgs) Handles optDefaultSpan1.CheckedChanged
+    Private Sub HandleNoOp(sender As Object, e As EventArgs) Handles ManualRadioButton.CheckedChanged
 
     End Sub
 
-    Private Sub OnOptionChecked(sender As Object, e As EventArgs) Handles RadioBut1.CheckedChanged
+    Private Sub OnOptionChecked(sender As Object, e As EventArgs) Handles SecondaryRadioButton.CheckedChanged
         If sender.Checked Then
             UpdateSecondaryControls()
         End If
@@ -268,37 +269,35 @@ ErrExit:
     End Function
 
     Private Sub CommitEditorText(sender As Object, e As EventArgs) Handles AmountTextBox.TextChanged
-        TaskGrid.Text(TaskGrid.RowCount - 1, TaskGrid.ColumnCount) = AmountTextBox.Text
+        TaskGrid.Text(TaskGrid.CurrentRowIndex, 8) = AmountTextBox.Text
     End Sub
 
     Private Sub HandleEditorKeyDown(sender As Object, e As KeyEventArgs) Handles AmountTextBox.KeyDown
 
-        Dim bCancel As Boolean
+        Dim bCancel As New System.ComponentModel.CancelEventArgs
+        Dim r As Integer = TaskGrid.CurrentRowIndex, c As Integer = TaskGrid.CurrentCell.ColumnIndex
         Select Case e.KeyCode
 
             Case Keys.Left '左
-                ValidateEditorInput(AmountTextBox, New System.ComponentModel.CancelEventArgs(bCancel))
-                If bCancel Then Exit Sub
+                ValidateEditorInput(AmountTextBox, bCancel)
+                If bCancel.Cancel Then Exit Sub
                 TaskGrid.Focus()
-                TaskGrid.ColumnCount -= 1
-                ShowEditorForCell(TaskGrid, New System.EventArgs)
+                TaskGrid.CurrentCell = TaskGrid.Rows(r).Cells(c - 1)
 
             Case Keys.Up '上
-                ValidateEditorInput(AmountTextBox, New System.ComponentModel.CancelEventArgs(bCancel))
-                If bCancel Then Exit Sub
+                ValidateEditorInput(AmountTextBox, bCancel)
+                If bCancel.Cancel Then Exit Sub
                 TaskGrid.Focus()
-                If TaskGrid.RowCount > 1 Then
-                    TaskGrid.RowCount -= 1
-                    ShowEditorForCell(TaskGrid, New System.EventArgs)
+                If r > 0 Then
+                    TaskGrid.CurrentCell = TaskGrid.Rows(r - 1).Cells(c)
                 End If
 
             Case Keys.Down '下
-                ValidateEditorInput(AmountTextBox, New System.ComponentModel.CancelEventArgs(bCancel))
-                If bCancel Then Exit Sub
+                ValidateEditorInput(AmountTextBox, bCancel)
+                If bCancel.Cancel Then Exit Sub
                 TaskGrid.Focus()
-                If TaskGrid.RowCount < TaskGrid.RowCount - 1 Then
-                    TaskGrid.RowCount += 1
-                    ShowEditorForCell(TaskGrid, New System.EventArgs)
+                If r < TaskGrid.RowCount - 1 Then
+                    TaskGrid.CurrentCell = TaskGrid.Rows(r + 1).Cells(c)
                 End If
         End Select
 
@@ -316,21 +315,21 @@ ErrExit:
 
         If AmountTextBox.Text = "" Then Exit Sub
 
-        RowName = TaskGrid.Text(TaskGrid.RowCount, 3)
-        nDataType = TaskGrid.Text(TaskGrid.RowCount, 9)
+        RowName = TaskGrid.Text(TaskGrid.CurrentRowIndex, 3)
+        nDataType = TaskGrid.Text(TaskGrid.CurrentRowIndex, 9)
 
         Select Case nDataType
             Case 1  '数字型
 
                 If Not IsNumeric(AmountTextBox.Text) Then
-                    ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), RowName, DpiScaler.LocalizeText("R27532"), True, DpiScaler.LocalizeText("R14")))
+                    ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), RowName, DpiScaler.LocalizeText("R27532")), True, DpiScaler.LocalizeText("R14"))
                     Rtn = True
                 End If
 
             Case 3   '时间
 
                 If Not IsDate(AmountTextBox.Text) Then
-                    ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), RowName, DpiScaler.LocalizeText("R27533"), True, DpiScaler.LocalizeText("R14")))
+                    ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), RowName, DpiScaler.LocalizeText("R27533")), True, DpiScaler.LocalizeText("R14"))
                     Rtn = True
                 End If
 

@@ -69,6 +69,25 @@ Partial Friend Class WorkflowTaskDialog
 		SetNoticeTexts(bd, be, bf)
 	End Sub
 
+	Private Sub OnNoticeNodeClick1(ByVal b As Object, ByVal c As System.EventArgs)
+		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Agree)
+	End Sub
+	Private Sub OnNoticeNodeClick2(ByVal b As Object, ByVal c As System.EventArgs)
+		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Against)
+	End Sub
+	Private Sub OnNoticeNodeClick3(ByVal b As Object, ByVal c As System.EventArgs)
+		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Eliminate)
+	End Sub
+	Private Sub OnNoticeNodeClick4(ByVal b As Object, ByVal c As System.EventArgs)
+		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Recede)
+	End Sub
+	Private Sub OnNoticeNodeClick5(ByVal b As Object, ByVal c As System.EventArgs)
+		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Cancel)
+	End Sub
+	Private Sub OnNoticeNodeClick6(ByVal b As Object, ByVal c As System.EventArgs)
+		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Wexin)
+	End Sub
+
 	''' <summary>
 	''' 根据状态获取状态中的提示前端赋值
 	''' </summary>
@@ -161,7 +180,7 @@ Partial Friend Class WorkflowTaskDialog
 		bf = Nothing
 	End Function
 
-	Private Sub EditNotice1Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice1Button.Click
+	Private Sub EditNotice1Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button2.Click
 		Dim bd As String
 
 		bd = TextBox3.Text
@@ -169,7 +188,7 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox3.Text = bd
 	End Sub
 
-	Private Sub EditNotice2Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice2Button.Click
+	Private Sub EditNotice2Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button5.Click
 		Dim bd As String
 
 		bd = TextBox6.Text
@@ -177,7 +196,7 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox6.Text = bd
 	End Sub
 
-	Private Sub EditNotice3Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice3Button.Click
+	Private Sub EditNotice3Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button7.Click
 		Dim bd As String
 
 		bd = TextBox8.Text
@@ -185,7 +204,7 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox8.Text = bd
 	End Sub
 
-	Private Sub EditNotice1ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice1ReverseButton.Click
+	Private Sub EditNotice1ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button3.Click
 		Dim bd As String
 
 		bd = TextBox4.Text
@@ -193,7 +212,7 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox4.Text = bd
 	End Sub
 
-	Private Sub EditNotice2ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice2ReverseButton.Click
+	Private Sub EditNotice2ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button4.Click
 		Dim bd As String
 
 		bd = TextBox5.Text
@@ -201,7 +220,7 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox5.Text = bd
 	End Sub
 
-	Private Sub EditNotice3ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice3ReverseButton.Click
+	Private Sub EditNotice3ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button6.Click
 		Dim bd As String
 
 		bd = TextBox7.Text
@@ -209,7 +228,7 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox7.Text = bd
 	End Sub
 
-	Private Sub EditNotice4Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice4Button.Click
+	Private Sub EditNotice4Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button8.Click
 		Dim bd As String
 
 		bd = TextBox9.Text
@@ -217,14 +236,14 @@ Partial Friend Class WorkflowTaskDialog
 		TextBox9.Text = bd
 	End Sub
 
-	Private Sub EditNotice5Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice5Button.Click
+	Private Sub EditNotice5Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button9.Click
 		Dim bd As String
 
 		bd = TextBox10.Text
 		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Cancel, False, Label12.Text, bd) Then Exit Sub
 		TextBox10.Text = bd
 	End Sub
-	Private Sub EditNotice6Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditNotice6Button.Click
+	Private Sub EditNotice6Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button11.Click
 		Dim bd As String
 
 		bd = TextBox12.Text
@@ -420,7 +439,7 @@ Partial Friend Class WorkflowTaskDialog
 		End If
 	End Sub
 
-	Private Sub ImportWorkflowTemplate(ByVal b As System.Object, ByVal c As System.EventArgs) Handles ImportTemplateButton.Click
+	Private Sub ImportWorkflowTemplate(ByVal b As System.Object, ByVal c As System.EventArgs) Handles ApplyButton.Click
 
 		Dim bd As Integer
 		Dim be As frmPub_ComboToGrid
@@ -612,7 +631,7 @@ Partial Friend Class WorkflowTaskDialog
 		End If
 	End Sub
 
-	Private Sub TestNextExecutor(ByVal b As Object, ByVal c As System.EventArgs) Handles TestExecutorButton.Click
+	Private Sub TestNextExecutor(ByVal b As Object, ByVal c As System.EventArgs) Handles HelpButton.Click
 		Dim bd As cProcInstRepo
 		Dim be As String
 		Try

@@ -125,7 +125,7 @@ Partial Class WorkflowTaskDialog
         Me.LoadDataTransforms(szRtId)
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles RefreshCheckBox.CheckStateChanged
+    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles LimitCheckBox.CheckStateChanged
         Me.UpdateEnabledStates()
     End Sub
 
@@ -269,7 +269,7 @@ Partial Class WorkflowTaskDialog
 
     End Sub
 
-    Private Sub OnNoOp(ByVal sender As Object, ByVal e As EventArgs) Handles SpareButton.Click
+    Private Sub OnNoOp(ByVal sender As Object, ByVal e As EventArgs) Handles BrowseButton.Click
     End Sub
 
     Private Sub EditRoles(ByVal sender As Object, ByVal e As EventArgs) Handles ResetButton.Click

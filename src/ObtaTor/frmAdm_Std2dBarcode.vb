@@ -726,7 +726,7 @@ Public Class frmAdm_Std2dBarcode
     Private Sub btnSelectStdClass_Click(sender As Object, e As EventArgs) Handles btnSelectStdClass.Click
         Try
             Dim s As CESEnum_StdType
-            s = CESEnum_StdType.All
+            s = CESEnum_StdType.E2bBarCode
             Dim createNewUnit As Boolean = False
             If CMControl.ShowSelectStdDialog(s, nClassIdSelect, m_classSelect, "", True, createNewUnit) Then
                 txtClass.Text = m_classSelect

@@ -8,7 +8,7 @@ Public Class frmAdm_StdClass
 
     Private mSuperId As Integer
     Private mSuperFullName As String
-    Private mStdType As CESEnum_pathType
+    Private mStdType As CESEnum_StdType
     Private mOriginalName As String
     Private mOriginalSuperId As Integer
     Private mReturnClass As String
@@ -111,17 +111,17 @@ Public Class frmAdm_StdClass
             End If
 
             Select Case mStdType
-                Case CESEnum_pathType.SaveRep2Local
+                Case CESEnum_StdType.SaveRep2Local
                     Me.Text = DpiScaler.LocalizeText("R58605")
-                Case CESEnum_pathType.ExportForm
+                Case CESEnum_StdType.ExportForm
                     Me.Text = DpiScaler.LocalizeText("R58606")
-                Case CESEnum_pathType.ImportData
+                Case CESEnum_StdType.ImportData
                     Me.Text = DpiScaler.LocalizeText("R58607")
-                Case CESEnum_pathType.ExportData
+                Case CESEnum_StdType.ExportData
                     Me.Text = DpiScaler.LocalizeText("R58608")
-                Case CESEnum_pathType.ExportTmpWordPath
+                Case CESEnum_StdType.ExportTmpWordPath
                     Me.Text = DpiScaler.LocalizeText("R58609", "定义二维码模型分类")
-                Case CESEnum_pathType.DefCheckedListBoxer
+                Case CESEnum_StdType.DefCheckedListBoxer
                     Me.Text = DpiScaler.LocalizeText("R58612", "定义选择框控件分类")
                 Case Else
                     ' An unhandled type throws before the form is shown.

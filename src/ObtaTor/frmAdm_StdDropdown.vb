@@ -157,7 +157,7 @@ errH:
         ''检查规范名称是否唯一
         If Not snr.CheckUnique(sn, sErr) Then
             ' The raised error jumps to errH, so a duplicate name is never added or updated.
-            ErrorControl.RaiseError(24016, , sErr)   ''返回重复的名称
+            ErrorControl.RaiseError(24016, "", sErr)   ''返回重复的名称
         End If
 
         If skey = "" Then
@@ -432,7 +432,7 @@ errH:
             .Clear()
 
             ' sTb is kept as the cache that cmdDropDown_Click searches with FindId.
-            sTb = TemplateService.hmc(SessionContext.ConnState.loginInfo.userId, True)
+            sTb = TemplateService.GetTable(SessionContext.ConnState.loginInfo.userId, True)
 
             Dim c As Integer
             Dim i As Integer

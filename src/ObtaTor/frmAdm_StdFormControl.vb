@@ -409,7 +409,7 @@ Public Class frmAdm_StdFormControl
             cboDatatables.Clear()
             ' The table list is fetched for the logged-in user's id. An empty result leaves the
             ' combo empty with nothing selected.
-            g_DBTables = DeptQuery.GetDicTbs(SessionContext.ConnState.loginInfo.userId, True, False, False)
+            g_DBTables = TemplateService.GetTable(SessionContext.ConnState.loginInfo.userId, True, False, False)
             cnt = g_DBTables.Count
             If cnt = 0 Then
                 Exit Sub

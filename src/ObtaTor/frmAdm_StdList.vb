@@ -378,7 +378,7 @@ ErrorHandler:
             ' New standards default to replacing nulls, and selecting the first table loads its
             ' fields.
             chkUseIsNull.Checked = True
-            If cboDatatables.Items.Count >= 0 Then
+            If cboDatatables.Items.Count > 0 Then
                 cboDatatables.SelectedIndex = 0
             End If
             Exit Sub
@@ -477,7 +477,7 @@ ErrorHandler:
     ''' </summary>
     Private Function GetTreeFldName(ByVal treeId As Integer, ByVal treeFldId As Integer) As String
         Dim tree As New ESStdTree
-        tree = DeptQuery.GetStdTree(treeId)
+        tree = TemplateService.GetOneStdTree(treeId)
         Dim fldName As String = ""
         Dim fldId As Integer, ordType As Integer
 
@@ -552,7 +552,7 @@ ErrorHandler:
             End With
 
             cboDatatables.Clear()
-            mds = DeptQuery.GetUserTables(SessionContext.ConnState.loginInfo.userId, True, False, False)
+            mds = TemplateService.GetTable(SessionContext.ConnState.loginInfo.userId, True, False, False)
             If mds Is Nothing Then Err.Raise(rpt.ErrNumber, , rpt.ErrDescription)
 
             For i = 0 To mds.Count - 1
@@ -781,7 +781,7 @@ ErrorHandler:
             Dim arrItem() As String = outParam.Split(","c)
 
             '增加Grid的行数
-            Dim intCurCnt As Integer
+            Dim intCurCnt As Integer = grd.RowCount
             ' Finds the run of blank rows at the end of the grid so that the picked fields fill
             ' them. Example: rows A, B, blank, blank with three picks give intCurCnt 2, RowCount
             ' 5, and rows 2 to 4 filled.

@@ -21,13 +21,13 @@ Partial Public Class frmAdm_WebApiNew
     Inherits BaseDialogForm
 
 
-    Private _cboItems As ArrayList '平台(字符型)的数据域下拉.
+    Private _cboItems As ArrayList = New ArrayList '平台(字符型)的数据域下拉.
     Private _cboItemIndex As Integer '查找的引用类型，空字符对应的序号.
     ''' <summary>
     ''' Set to True only while FillRequestGrid and FillResponseGrid write rows. The header and query
     ''' fills leave it untouched.
     ''' </summary>
-    Private _isLoading As Object
+    Private _isLoading As Object = False
 
 #Region "Private"
 
@@ -140,7 +140,7 @@ Partial Public Class frmAdm_WebApiNew
         ' On failure the error is shown and the method returns, leaving _dataDomains and _cboItems
         ' as they were. SetupGridColumns still builds the grids with that list.
         Try
-            _dataDomains = DeptQuery.hma()
+            _dataDomains = TemplateService.GetDataDomains()
         Catch ex As Exception
             ErrorControl.EchoError(ex, -1, "", 0)
             Exit Sub
@@ -297,7 +297,7 @@ Partial Public Class frmAdm_WebApiNew
 
     End Sub
 
-    Private Sub CancelDialog() Handles tnk.cancel
+    Private Sub CancelDialog() Handles WizardBar.cancel
         ' Setting DialogResult before Close makes ShowDialog return Cancel to the caller.
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()

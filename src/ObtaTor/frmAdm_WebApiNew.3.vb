@@ -15,8 +15,8 @@ Partial Public Class frmAdm_WebApiNew
     Inherits BaseDialogForm
 
 
-    Private _canUpdate As Boolean
-    Private _isDirty As Boolean
+    Private _canUpdate As Boolean = True
+    Private _isDirty As Boolean = True
     Private _currentStep As Integer
 
 
@@ -669,9 +669,9 @@ Partial Public Class frmAdm_WebApiNew
         End With
     End Sub
 
-    Private Sub OnParseRequestDataClick(sender As System.Object, e As System.EventArgs) Handles ParseRequestDataButton.Click
+    Private Sub OnParseRequestDataClick(sender As System.Object, e As System.EventArgs) Handles ParseRequestButton.Click
         Dim jsonValueText As String = Me._currentApi.RequestData
-        Dim dlg As New frmAdm_WebApiParse
+        Dim dlg As New ExcelUI.frmAdm_WebApiParse
         Dim res As System.Windows.Forms.DialogResult = dlg.ShowAndReturn(jsonValueText)
         If res = Windows.Forms.DialogResult.OK Then
             ' The flag stays False if applying the parsed JSON fails, and ApplyDataText sets it
@@ -683,7 +683,7 @@ Partial Public Class frmAdm_WebApiNew
         End If
     End Sub
 
-    Private Sub OnConfirmResponseDataClick(sender As System.Object, e As System.EventArgs) Handles ConfirmResponseDataButton.Click
+    Private Sub OnConfirmResponseDataClick(sender As System.Object, e As System.EventArgs) Handles ParseResponseButton.Click
         If Not Me.ApplyDataText(False, Me.ResponseText.Text) Then
             Return
         End If

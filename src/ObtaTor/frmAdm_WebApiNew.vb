@@ -63,12 +63,14 @@ Partial Public Class frmAdm_WebApiNew
     Private WithEvents RespTabNameCombo As ControlLibrary.MyNoEditCbo
 
     Dim _originalName As String
-    Dim _currentApi As ESWebApi
-    Dim _webApiRepo As ESWebApiRepo
+    Dim _currentApi As ESWebApi = New ESWebApi
+    Dim _webApiRepo As ESWebApiRepo = New ESWebApiRepo
     Dim _classId As Integer
     Dim _className As String
     Dim _addNewFlag As Boolean
     Private _isBusy As Boolean
+    Private _lastRequestValue As Object = False
+    Private _bodyRequired As Object = False
     Dim _dataDomains As ESDataDomains
 
     ''' <summary>

@@ -141,7 +141,7 @@ Public Partial Class frmDgn_AttchFldJoin
 
     Private Sub ReloadDBDt()
         cboDatatables.Clear()
-        cdDb = TemplateService.hmc(SessionContext.ConnState.loginInfo.userId, True, False, False)
+        cdDb = TemplateService.GetTable(SessionContext.ConnState.loginInfo.userId, True, False, False)
         ' With no tables, rtCdDb stays Nothing and grdFld stays empty.
         If cdDb.Count = 0 Then Exit Sub
 

@@ -105,7 +105,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
 
     Private Sub getRt()
-        _rt = _rtRpo.GetOne(_rtId, CESEnum_KeyName.ID, True, "", False, True)
+        _rt = _rtRpo.GetOne(_rtId, CESEnum_KeyName.esById, True, "", False, True)
         If _rt Is Nothing Then
             Err.Raise(-1, , DpiScaler.LocalizeText("R61004", "模板不存在。"))
             Exit Sub
@@ -121,12 +121,13 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             If Not _SaveDirPath = "" Then
                 Try
                     saveFile()
+                    ' The result is OK once the file is saved; a failure in saveFile is reported
+                    ' and gives Cancel.
+                    DialogResult = Windows.Forms.DialogResult.OK
                 Catch ex As Exception
                     ErrorControl.EchoError(ex, -1, "", 0)
+                    DialogResult = Windows.Forms.DialogResult.Cancel
                 End Try
-                ' The result is OK whenever a folder was chosen; a failure in saveFile is only
-                ' reported.
-                DialogResult = Windows.Forms.DialogResult.OK
             Else
                 DialogResult = Windows.Forms.DialogResult.Cancel
             End If
@@ -1022,7 +1023,7 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         If wrdFileIds <> "" Then
             picData = _rtRpo.GetPicsToLocal(wrdFileIds, _tmpWordDir)
         End If
-        If cq.FillManner.DestTabStyle = CESEnum_TabStyle.one Then
+        If cq.FillManner.DestTabStyle = CESEnum_TabStyle.simple Then
             fillTabDtOfOneStyle(rcs, retData, cq.DestTabLocalName, picData)
         Else
             fillTabDtOfMuliStyle(rcs, retData, cq.DestTabLocalName, picData, cq.FillManner.DestTabStyle)

@@ -63,7 +63,7 @@ Partial Public Class frmDgn_CustomNotice
         For I = 0 To mWftFlds.Count - 1
             l_WftFld = mWftFlds.Item(I)
             With l_WftFld
-                If .Style = CESEnum_TabStyle.ST_Table Then
+                If .Style = CESEnum_TabStyle.simple Then
                     ' A table node is added only when RttId changes from the previous field. A
                     ' table's fields must therefore be consecutive in mWftFlds, or its "T" node is
                     ' added again.
@@ -161,7 +161,7 @@ Partial Public Class frmDgn_CustomWaterMarking
         ' A Nothing table set lists only the system variables.
         If Not mRtts Is Nothing Then
             For Each l_Rtt As ESRtTable In mRtts
-                If l_Rtt.Style = CESEnum_TabStyle.ST_Table Then
+                If l_Rtt.Style = CESEnum_TabStyle.simple Then
                     ' The alias is shown when set; otherwise the name is used.
                     Me.Tree.AddNode("T" & l_Rtt.Id, IIf(String.IsNullOrEmpty(l_Rtt.Alias), l_Rtt.Name, l_Rtt.Alias), "", "", True, False, False, False, l_Clr, -1)
                     For Each l_Rtf As ESRtField In l_Rtt.Fields

@@ -702,12 +702,11 @@ NextLoop:
         Dim strJOldJoinCond As String = ""
         strOld = Me.mSourceTables
         strJOldJoinCond = mJoinCond
-        ' Options are rebuilt only when the join dialog returns OK.
-        If frm.ShowJoinDialog(mSourceTables, mJoinCond, Me.mHostRtId, "", True, 0) = Windows.Forms.DialogResult.OK Then DoReadOption()
+        ' The wrapper takes the new tables and the options are rebuilt only when the join dialog returns OK.
+        If frm.ShowJoinDialog(mSourceTables, mJoinCond, Me.mHostRtId, "", True, 0) = Windows.Forms.DialogResult.OK Then mExpWrapper.setDts(mSourceTables) : DoReadOption()
 
         ' When tables were already set and the list changed, references to the tables that were
-        ' dropped are removed from the expression. A separate wrapper bound to the host form does
-        ' this, so mExpWrapper is not reconfigured here.
+        ' dropped are removed from the expression, by a separate wrapper bound to the host form.
         If strOld <> "" And strOld <> mSourceTables Then
             strLeftRm = PubFunc.SetMinus(strOld, mSourceTables, ",")
             If Me.txtExp.Text <> "" Then
@@ -720,6 +719,22 @@ NextLoop:
             End If
         End If
 
+    End Sub
+
+    Private Sub btnCellSelector_Click(sender As Object, e As EventArgs) Handles btnCellSelector.Click
+        Try
+            ' The dialog is hidden so the spreadsheet window is reachable for picking.
+            Me.Hide()
+            ControlHelper.ActivateWindow(SessionContext.PropSettings.ExcelAppHwnd)
+            Dim sRng As String = ""
+            ObtaTorEvent.RaiseEventOpenCellSelector(sRng)
+            If sRng <> "" Then InsertToExpression(sRng.Replace("$", ""))
+        Catch ex As Exception
+            ErrorControl.EchoError(ex, -1, "", 0)
+        Finally
+            Me.Show()
+            Me.Activate()
+        End Try
     End Sub
 End Class
 End Namespace

@@ -63,7 +63,7 @@ Public Class frmDgn_Exp_Input
 	Private Function DoValid() As Boolean
 		mName = PubFunc.ClearSpecChar(TextBox1.Text)
 		If Len(mName) = 0 Then
-			ErrorControl.GetErrMsg(DpiScaler.LocalizeText("3608", ""))
+			ErrorControl.EchoMsg(DpiScaler.LocalizeText("3608", ""))
 			Return False
 		End If
 

@@ -31,7 +31,7 @@ Public Class frmDgn_SelectStdClass
     Private Sub Init()
         Dim bECEnable As Boolean
         Dim aESStdclasss As New ESStdClass
-        aESStdclasss = DeptQuery.GetESStdClasss(Me.esSC)
+        aESStdclasss = TemplateService.LoadStdClass(Me.esSC)
 
         For iIndex As Integer = 0 To aESStdclasss.Count - 1
             With aESStdclasss.Item(iIndex)

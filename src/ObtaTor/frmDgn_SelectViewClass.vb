@@ -43,7 +43,7 @@ Public Class frmDgn_SelectViewClass
             Dim cls As New ESViewClass
             Dim c As Integer
 
-            cls = ES_GetViewClass()
+            cls = TemplateService.GetViewClass()
             For c = 0 To cls.Count - 1
                 vbz = True  '暂定显示
 
@@ -107,7 +107,7 @@ Public Class frmDgn_SelectViewClass
         Try
             Dim nClass As Integer, path As String = ""
             Dim aNode As TreeNode = ViewTree.CheckedNode, parrentId As Integer
-            Dim nvc As frmDgn_ViewClass
+            Dim nvc As ExcelUI.frmDgn_ViewClass
 
             ' With nothing checked, the new category is added at the root.
             If aNode Is Nothing Then
@@ -116,7 +116,7 @@ Public Class frmDgn_SelectViewClass
                 parrentId = ViewTree.CheckedNode.Name
             End If
 
-            nvc = New frmDgn_ViewClass
+            nvc = New ExcelUI.frmDgn_ViewClass
             If nvc.ShowAndReturn(parrentId, nClass, path) Then
                 If parrentId = 0 Then
                     ViewTree.AddNode(nClass, path, "", "", "", False, True, False, -1)

@@ -44,7 +44,7 @@ Public Class frmDgn_SelectWebApiClass
         Dim flag As Boolean
 
         Dim m_List As New ESWebApiClass
-        m_List = DeptQuery.GetWebApiClassList()
+        m_List = TemplateService.GetWebApiClass()
         For i = 0 To m_List.Count - 1
             flag = True
             With m_List.Item(i)

@@ -204,7 +204,7 @@ Public Class frmDgn_TmpAction
             ' This dialog, and the owner when it is the action list, are hidden so the spreadsheet
             ' window is reachable for picking.
             Me.Hide()
-            If (Me.Owner IsNot Nothing) AndAlso TypeOf (Me.Owner) Is frmDgn_TmpActionAll Then
+            If (Me.Owner IsNot Nothing) AndAlso TypeOf (Me.Owner) Is ExcelUI.frmDgn_TmpActionAll Then
                 Me.Owner.Hide()
             End If
 
@@ -228,7 +228,7 @@ Public Class frmDgn_TmpAction
         Finally
             ' Exit Sub inside Try still runs this, so the windows come back on every path; the
             ' owner is shown before this dialog so the dialog stays on top.
-            If (Me.Owner IsNot Nothing) AndAlso TypeOf (Me.Owner) Is frmDgn_TmpActionAll Then
+            If (Me.Owner IsNot Nothing) AndAlso TypeOf (Me.Owner) Is ExcelUI.frmDgn_TmpActionAll Then
                 Me.Owner.Show()
                 Me.Owner.Activate()
             End If
@@ -245,7 +245,7 @@ Public Class frmDgn_TmpAction
                 ErrorControl.EchoMsg(DpiScaler.LocalizeText(52966))
                 Exit Sub
             End If
-            Dim sRecent As String = SessionContext.Esm.GetURecent(SessionContext.ConnState.loginInfo.userId, Enum_URecType.Tmp)
+            Dim sRecent As String = SessionContext.Esm.GetURecent(SessionContext.ConnState.loginInfo.userId, Enum_URecType.TmpFill)
             Dim sObjId As String = ""
             Dim sObjName As String = ""
             If CMControl.ShowForm_SelectTmpToFill(tmps, sRecent, sObjId, sObjName, False) Then

@@ -379,7 +379,7 @@ Public Class frmDgn_TmpAuth
     Private Sub btnAddRole_Click(sender As Object, e As EventArgs) Handles btnAddRole.Click
         Dim strRole As String = ""
 
-        ' Existing role ids that pass TemplateService.hlv are handed to the role picker.
+        ' Existing role ids that pass TemplateService.CanReadAllData are handed to the role picker.
         Dim strRoses As String = GetRoleIds()
         Dim usS As UserSimples = Nothing
         If SelectionDialogs.SelectRole(strRole, usS, strRoses) Then
@@ -391,7 +391,7 @@ Public Class frmDgn_TmpAuth
         Dim i As Integer
         Dim ids As String = ""
         For i = 0 To grdAuth.RowCount - 1
-            If TemplateService.hlv(grdAuth.Text(i, AuthColumn.RoleId)) Then
+            If TemplateService.CanReadAllData(grdAuth.Text(i, AuthColumn.RoleId)) Then
                 PubFunc.AppItemToList(grdAuth.Text(i, AuthColumn.RoleId), ids, ",", False)
             End If
         Next
@@ -458,9 +458,9 @@ Public Class frmDgn_TmpAuth
         Dim roleId As Integer = 0
         Dim iRoleId As Integer
         Dim bInRole As Boolean
-        ' TemplateService.hno fills iRoleId and bInRole. An iRoleId of -1 is passed to the user
+        ' TemplateService.GetGlobalSafe fills iRoleId and bInRole. An iRoleId of -1 is passed to the user
         ' picker as an empty string.
-        TemplateService.hno(iRoleId, bInRole)
+        TemplateService.GetGlobalSafe(iRoleId, bInRole)
         If bInRole Then
             roleId = SessionContext.ConnState.loginInfo.userId
         End If

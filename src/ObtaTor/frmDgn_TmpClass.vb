@@ -172,7 +172,7 @@ Partial Public Class frmDgn_TmpClass
         End If
 
         If InStr(1, txtSortName.Text, ",") > 0 Then
-            ErrorControl.EchoMsg(DpiScaler.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), txtSortName.Text)
+            ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R51911", "分类名称 @ 不能输入 ','号"), txtSortName.Text))
             returnVal = False
         End If
 

@@ -176,7 +176,7 @@ Public Class frmDgn_TmpDesigner
 
         ' Users already holding rights are listed first; the loop below appends every other
         ' directory user unchecked. Matching on UserId keeps anyone from appearing twice.
-        LdapUsers = DeptQuery.GetESUsers()
+        LdapUsers = TemplateService.getESUsers()
 
         If Not _isWordTmp Then
             refreshGrd(_Tmp.DesignAcl, LdapUsers)

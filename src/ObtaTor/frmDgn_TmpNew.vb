@@ -229,7 +229,8 @@ ErrHandle:
         cmdFile.Enabled = Not optLayout0.Checked
         If optLayout0.Checked = True Then
             txtFileName.Text = ""
-            oTmp.FileFormat = 1
+            ' A blank template takes the host's format again, as on Load.
+            oTmp.FileFormat = IIf(fileFormat = CESEnum_fileFormat.Xls, 1, 0)
         End If
     End Sub
 

@@ -66,5 +66,6 @@ Partial Class frmDgn_TmpProp
     Private WithEvents ToggleCheckBox22 As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents VirtualButton As MetroFramework.Controls.MetroButton
     Friend WithEvents VirtualLabel As MetroFramework.Controls.MetroLabel
+    Friend WithEvents lblMarkTmpClassic As MetroFramework.Controls.MetroLabel
 End Class
 End Namespace

@@ -18,7 +18,7 @@ Partial Public Class frmDgn_TmpProp
         _templateRepo.Connect(SessionContext.ConnState, "", "")
         ' If the template cannot be read, the error is shown and Init stops with the controls
         ' unfilled.
-        _template = _templateRepo.GetOne(_currentTemplateId, Global.CESEnum_KeyName.RtName, False, True)
+        _template = _templateRepo.GetOne(_currentTemplateId, CESEnum_KeyName.esById, False, True)
         If _template Is Nothing Then
             ErrorControl.EchoError(_templateRepo, 0)
             Exit Sub
@@ -26,7 +26,7 @@ Partial Public Class frmDgn_TmpProp
 
         Dim rtTablesCon As New CESType_FilterRtTable
         rtTablesCon.RtId = _template.RtId
-        _rtTables = TemplateService.hnf(rtTablesCon)
+        _rtTables = TemplateService.GetRtTables(rtTablesCon)
         If _template.QryOnly Then
             If (Not Me.MainTabControl.TabPages.Contains(_roleTab)) Then
                 ErrorControl.EchoMsg(DpiScaler.LocalizeText("R59113", "纯查询模板不可设置此项"))
@@ -276,7 +276,7 @@ Partial Public Class frmDgn_TmpProp
         End With
     End Sub
 
-    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOk.Click
+    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrimaryButton.Click
 
         If Not ValidateInput() Then
             Exit Sub
@@ -480,7 +480,7 @@ Partial Public Class frmDgn_TmpProp
         _template.Prop.ShowRelDocMark = TenthPlainCheckBox.Checked
     End Sub
 
-    Private Sub CancelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub CancelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondaryButton.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

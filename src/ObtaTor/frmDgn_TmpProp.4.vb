@@ -112,7 +112,7 @@ Partial Public Class frmDgn_TmpProp
             .Style = 1
             .CreatedOnly = True
         End With
-        ptbs = TemplateService.hnf(pFilter)
+        ptbs = TemplateService.GetRtTables(pFilter)
 
 
         '
@@ -328,7 +328,7 @@ Partial Public Class frmDgn_TmpProp
         End Try
     End Sub
 
-    Private Sub OnClassPickClick(sender As Object, e As EventArgs) Handles ocxBrowser.Click
+    Private Sub OnClassPickClick(sender As Object, e As EventArgs) Handles ActionButton01.Click
         Try
 
             With Me._template

@@ -199,19 +199,6 @@ Partial Public Class frmDgn_TmpProp
     Friend WithEvents chkPasteKeepFormula As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents chkShowRelDocMark As MetroFramework.Controls.MetroCheckBox
 
-    ''' <summary>
-    ''' These state fields start as Nothing, and _isDirty starts as False, until they are assigned.
-    ''' Code that reads them before a template is loaded must allow for Nothing.
-    ''' </summary>
-    Private _template As cTmp
-    Private _templateRepo As cTmpRepo
-
-    ''' <summary>
-    ''' Option Compare Text makes =, &lt;&gt; and Like on strings in this file ignore case, but it
-    ''' does not change Dictionary key lookup. Keys here and in _deleteValues compare by the
-    ''' comparer the dictionary is built with, which is case-sensitive by default.
-    ''' </summary>
-    Private _fieldDisplayNames As Dictionary(Of String, String)
 
     ''' <summary>
     ''' Because this is a Const, the key is fixed at compile time and shared by every instance of
@@ -219,20 +206,14 @@ Partial Public Class frmDgn_TmpProp
     ''' </summary>
     Private Const _sysVarKey As String = "sysVar"
 
-    Private _currentName As String
 
-    Private _currentPath As String
 
-    Private _templateProps As cTmpProp
     Private _isDirty As Boolean
     Private _caxProperties As cTmpCaxProp
 
     Private _currentTemplateId As String
     Private _currentTemplateCode As String
-    Private _deleteValues As Dictionary(Of String, String)
-    Private _imagePath As String
 
-    Private _rtTables As ESRtTables
 
     'Form 重写 Dispose，以清理组件列表。
     <System.Diagnostics.DebuggerNonUserCode()> _

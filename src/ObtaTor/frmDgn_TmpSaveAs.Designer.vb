@@ -72,10 +72,10 @@ Partial Class frmDgn_TmpSaveAs
         Me.Line1 = New MetroFramework.Controls.MetroLabel()
         Me.picPage1 = New System.Windows.Forms.Panel()
         Me.Label2 = New MetroFramework.Controls.MetroLabel()
-        Me.gridTab = New Ocx11.MyGrid()
+        Me.gridTab = New ControlLibrary.MyGrid()
         Me.Label4 = New MetroFramework.Controls.MetroLabel()
         Me.picPage2 = New System.Windows.Forms.Panel()
-        Me.grdRules = New Ocx11.MyGrid()
+        Me.grdRules = New ControlLibrary.MyGrid()
         Me.Label1 = New MetroFramework.Controls.MetroLabel()
         Me.picPage0.SuspendLayout()
         Me.picPage3.SuspendLayout()
@@ -676,10 +676,10 @@ Partial Class frmDgn_TmpSaveAs
 
     Private WithEvents picPage1 As System.Windows.Forms.Panel
     Private WithEvents Label2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents gridTab As Ocx11.MyGrid
+    Private WithEvents gridTab As ControlLibrary.MyGrid
     Private WithEvents Label4 As MetroFramework.Controls.MetroLabel
     Private WithEvents picPage2 As System.Windows.Forms.Panel
-    Private WithEvents grdRules As Ocx11.MyGrid
+    Private WithEvents grdRules As ControlLibrary.MyGrid
     Private WithEvents Label1 As MetroFramework.Controls.MetroLabel
     Friend WithEvents TmpClassTextBox As MetroFramework.Controls.MetroTextBox
     Friend WithEvents TmpClassLabel As MetroFramework.Controls.MetroLabel

@@ -454,14 +454,14 @@ CtlError:
 
         With gridTab
             .ClearCols()
-            .AddCol(DpiScaler.LocalizeText("R27228"), 140, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(DpiScaler.LocalizeText("R27229"), 140, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textEdit, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(DpiScaler.LocalizeText("R27230"), 60, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27228"), 140, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27229"), 140, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textEdit, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27230"), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' Column 4 is hidden (width 0) and holds the table's DsName.
-            .AddCol(DpiScaler.LocalizeText("R27231"), 0, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27231"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' Column 5 is the map flag. Checked means the new name equals the old one; see map and
             ' gridTab_CellValueChanged.
-            .AddCol(DpiScaler.LocalizeText("R38119", "映射"), 60, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R38119", "映射"), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_check, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
         End With
 
     End Sub
@@ -471,10 +471,10 @@ CtlError:
         Dim RuleType As CESType_FilterRule
         With grdRules
             .ClearCols()
-            .AddCol(DpiScaler.LocalizeText("R27232"), 120, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(DpiScaler.LocalizeText("R27233"), 100, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol(DpiScaler.LocalizeText("R27234"), 150, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            .AddCol("ruleId", 0, Ocx11.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, Ocx11.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27232"), 120, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27233"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R27234"), 150, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol("ruleId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.GSEdit_textRO, ControlLibrary.MyGrid.CESEnum_GridColDataType.DType_Char, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
         End With
 
         mcRuleDs.Connect(SessionContext.ConnState, "", "")
@@ -608,7 +608,7 @@ ctlError:
         If Len(strRtName) > 49 Then Err.Raise(-2147184791, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符"), 50))
 
         strUniqueMsg = ""
-        If mcTmpRepo.IsUnique(mcTmpNew, Trim(txtRepName.Text), Trim(txtRepNo.Text), "") = False Then ErrorControl.EchoMsg(strUniqueMsg, True)
+        If mcTmpRepo.IsUnique(mcTmpNew, Trim(txtRepName.Text), Trim(txtRepNo.Text), strUniqueMsg) = False Then Err.Raise(-2147184795, , strUniqueMsg)
         xmlNoderoot.SetAttribute("rtName", PubFunc.ClearSpecChar(txtRepName.Text))
         xmlNoderoot.SetAttribute("rtNo", PubFunc.ClearSpecChar(txtRepNo.Text))
         xmlNoderoot.SetAttribute("classId", CStr(mintClassId))
@@ -1470,7 +1470,7 @@ CtlError:
         On Error GoTo CtlError
         input_rtId = rtId
         mcTmpRepo.Connect(SessionContext.ConnState, "", "")
-        mcTmp = mcTmpRepo.GetOne(input_rtId, CESEnum_KeyName.idKey, False, False)
+        mcTmp = mcTmpRepo.GetOne(input_rtId, CESEnum_KeyName.esById, False, False)
         If mcTmp Is Nothing Then Err.Raise(mcTmpRepo.ErrNumber, , mcTmpRepo.ErrDescription)
         If mcTmp.CheckOuted Then
             ErrorControl.RaiseError(27240, "", mcTmp.RtName, mcTmp.CheckOutBy)

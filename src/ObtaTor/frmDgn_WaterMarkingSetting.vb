@@ -145,6 +145,8 @@ Public Class frmDgn_WaterMarkingSetting
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Call RefreshData()
+        ' An image watermark without an image stays open (RefreshData has asked for one).
+        If Not TextTypeRadio.Checked AndAlso PreviewPictureBox.Image Is Nothing Then Return
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
@@ -269,7 +271,7 @@ Public Class frmDgn_WaterMarkingSetting
             For Each y In objRTs
                 ' Only shared tables take part, so placeholders for other tables are left as
                 ' typed. A missing alias falls back to the table or field name.
-                If y.Style = Global.CESEnum_TabStyle.TAB_PUB Then    '共有表字段
+                If y.Style = CESEnum_TabStyle.simple Then    '共有表字段
                     For Each x In y.Fields
                         If nParam Then    '实体字段
                             strA = IIf(String.IsNullOrEmpty(y.Alias), y.Name, y.Alias) & "." & IIf(String.IsNullOrEmpty(x.Alias), x.Name, x.Alias)

@@ -237,9 +237,9 @@ LErrHand:
             ss = ""
             With grd
                 For i = 0 To .RowCount - 1
-                    ' Collects the id column of every row as a comma-separated list for
+                    ' Collects the role ids of the role rows as a comma-separated list for
                     ' SelectRole.
-                    AppItemToList(.Text(i, GridColumn.RoleId), ss, ",", False)
+                    If .Text(i, GridColumn.AuthBy) = CStr(CInt(CESEnum_WfAuthBy.role)) Then AppItemToList(.Text(i, GridColumn.RoleId), ss, ",", False)
                 Next
             End With
             checkExists = ss

@@ -53,13 +53,13 @@ Public Class frmRun_Date
             ' A year before 1900, or exactly 1900-01-01, counts as no date. Only DateOrTime
             ' unchecks the date picker; other formats keep it checked at today.
             If Year(CDate(Me.sDateTime)) < 1900 OrElse ( _
-                Year(CDate(Me.sDateTime)) = 1900 AndAlso Month(CDate(Me.sDateTime)) = 1 AndAlso Day(CDate(Me.sDateTime)) = 1) Then
+                Year(CDate(Me.sDateTime)) = 1900 AndAlso Month(CDate(Me.sDateTime)) = 1 AndAlso DateAndTime.Day(CDate(Me.sDateTime)) = 1) Then
                 Me.dtPDate.Value = Now
                 If Me.timeFormat = CESEnum_TimeFmt.DateOrTime Then
                     Me.dtPDate.Checked = False
                 End If
             Else
-                Me.dtPDate.Value = DateSerial(Year(CDate(Me.sDateTime)), Month(CDate(Me.sDateTime)), Day(CDate(Me.sDateTime)))
+                Me.dtPDate.Value = DateSerial(Year(CDate(Me.sDateTime)), Month(CDate(Me.sDateTime)), DateAndTime.Day(CDate(Me.sDateTime)))
             End If
             Me.dtPTime.Value = CDate(Me.sDateTime)
             '处理有时分秒，但因没填写这一项，而自动取零点的值-_-

@@ -99,6 +99,7 @@ Partial Public Class frmRun_ListDropdown
         If Not m_list_spec = "" Then
             m_list.ExpSpec = m_list_spec
         End If
+        m_grp_spec = grpSpec
         If Not m_grp_spec = "" Then
             m_list.GrpSpec = m_grp_spec
         End If
@@ -194,12 +195,12 @@ L1:
             Else
                 ' Picture columns shown as thumbnails are kept out of the filter columns, since
                 ' they hold bytes, not text.
-                If Not (m_list.ThumbShowInGrid AndAlso lstFld.BaseType = EnumFldType.ESFT_PICTURE) Then
+                If Not (m_list.ThumbShowInGrid AndAlso lstFld.BaseType = CESEnum_BaseType.Image) Then
                     visibledStdCols.Add(dispName)
                 End If
             End If
 
-            If lstFld.BaseType = EnumFldType.ESFT_PICTURE AndAlso Not lstFld.Hidden Then
+            If lstFld.BaseType = CESEnum_BaseType.Image AndAlso Not lstFld.Hidden Then
                 m_mergeFillColNames.Add(dispName)
             End If
             lstFld = Nothing
@@ -580,6 +581,52 @@ L1:
     End Sub
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         CloseWindows()
+    End Sub
+
+    ''' <summary>
+    ''' Hands back the chosen rows and closes with OK: the checked rows in multi-selection (at
+    ''' most m_limitNum of them when it is above 0), else the current row. selectedItems(i, r) is
+    ''' the value of the list field x of the i-th "x->fieldId" pair of m_listFill in row r; with
+    ''' no listFill, (0, r) is the returned-text field (else the first column). Merge fill joins
+    ''' the rows into (i, 0) with m_separator. With nothing chosen the popup stays open.
+    ''' </summary>
+    Private Sub CloseWindows()
+        Dim rows As New List(Of DataRow)
+        If m_multiSelect Then
+            rows.AddRange(m_checkedRows)
+        ElseIf grd.CurrentRow IsNot Nothing AndAlso grd.CurrentRow.Index >= 0 Then
+            rows.Add(m_data(grd.CurrentRow.Index).Row)
+        ElseIf m_cursorIndex >= 0 AndAlso m_cursorIndex < m_data.Count Then
+            rows.Add(m_data(m_cursorIndex).Row)
+        End If
+        If rows.Count = 0 Then Return
+        If m_limitNum > 0 AndAlso rows.Count > m_limitNum Then rows.RemoveRange(m_limitNum, rows.Count - m_limitNum)
+
+        Dim cols As New List(Of String)
+        For Each pair As String In Split(m_listFill, ",")
+            If pair = "" Then Continue For
+            Dim fld As CESType_ListFld = m_list.ListFld(Split(pair, "->")(0))
+            cols.Add(If(fld Is Nothing, "", IIf(String.IsNullOrEmpty(fld.DispName), fld.FldName, fld.DispName)))
+        Next
+        If cols.Count = 0 Then
+            Dim rtn As CESType_ListFld = m_list.ListFlds.Find(Function(f) f.IsReturnText)
+            cols.Add(If(rtn Is Nothing, m_data.Table.Columns(If(m_data.Table.Columns(0).ColumnName = "_rowNum", 1, 0)).ColumnName, IIf(String.IsNullOrEmpty(rtn.DispName), rtn.FldName, rtn.DispName)))
+        End If
+
+        Dim sep As String = IIf(String.IsNullOrEmpty(m_separator), ",", m_separator)
+        If m_isMergeFill Then ReDim m_selectedItems(cols.Count - 1, 0) Else ReDim m_selectedItems(cols.Count - 1, rows.Count - 1)
+        For i As Integer = 0 To cols.Count - 1
+            For r As Integer = 0 To rows.Count - 1
+                Dim v As String = IIf(m_data.Table.Columns.Contains(cols(i)), GetColName(rows(r)(cols(i))), "")
+                If m_isMergeFill Then
+                    m_selectedItems(i, 0) = IIf(r = 0, v, m_selectedItems(i, 0) & sep & v)
+                Else
+                    m_selectedItems(i, r) = v
+                End If
+            Next
+        Next
+        Me.DialogResult = DialogResult.OK
+        Me.Close()
     End Sub
 
 End Class

@@ -242,7 +242,7 @@ Public Class frmRun_PopFiles
         Dim fZip = New ZipFile(zpath)
         FileGrid.Rows.Clear()
         ' RowCount is set from all entries, but only file entries fill rows. Directory entries are
-        ' skipped without advancing row.
+        ' skipped without advancing row, and the rows they leave are cut off after the loop.
         FileGrid.RowCount = fZip.Count
         For i As Integer = 0 To fZip.Count - 1
             Dim ji = fZip.EntryByIndex(i)
@@ -252,6 +252,7 @@ Public Class frmRun_PopFiles
             FileGrid.SetRow(row, x_save_path & "\" & ji.Name, ji.Name, FormatFileSize(ji.Size), LocalizeText("R63310", "下载"))
             row += 1
         Next
+        FileGrid.RowCount = row
         fZip.Close()
         If FileGrid.CurrentRow IsNot Nothing Then
             ' FileSelected is raised for the initial current row here, once its path has been

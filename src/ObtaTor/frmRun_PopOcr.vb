@@ -124,7 +124,7 @@ Err_Renamed:
                     ' columns of the detail grid.
                     If part.PartType = 0 Then '明显字段
                         MainResultGrid.RowCount += 1
-                        MainResultGrid.SetRow(iField, part.PartName, "", part.PartId)
+                        MainResultGrid.SetRow(MainResultGrid.RowCount - 1, part.PartName, "", part.PartId)
                         Continue For
                     Else
                         DetailResultGrid.AddCol(VatInvoiceOCRHelper.VatDetialTrans(part.PartName), 70, MyGrid.CESEnum_GridColEditStyle.Normal, _

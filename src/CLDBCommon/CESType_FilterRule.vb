@@ -1,0 +1,7 @@
+Namespace CLDBCommon
+    ''' <summary>Which rules a repository reads: those of the forms rtIds (comma list) of one family.</summary>
+    Public Class CESType_FilterRule
+        Public rtIds As String = ""
+        Public SuperRuleType As Enum_SuperRuleType = Enum_SuperRuleType.SRT_undefined
+    End Class
+End Namespace

@@ -1,0 +1,970 @@
+Option Compare Text
+
+Namespace ControlLibrary
+    ''' <summary>
+    ''' 网格控件（DataGridView）。列编号规则：Text、SetRow、FindRow、CellReadonly、ImageValue、
+    ''' EditedFormattedValue 等以 0 为勾选列（ChkMultiSelect 打开时才有），AddCol 加入的列从 1 起编号；
+    ''' Rows.Add 与 Cells() 用 DataGridView 的原始位置，ColumnIndex / RealColumnIndex 在两者间换算。
+    ''' </summary>
+    Public Class MyGrid
+        Inherits DataGridView
+
+        ''' <summary>列的编辑样式；同一样式的各个名称取同一个值。</summary>
+        Public Enum CESEnum_GridColEditStyle
+            ''' <summary>只读文本</summary>
+            None = 0
+            CESEnum_GridEditStyle_none = 0
+            geReadOnly = 0
+            ceeReadOnly = 0
+            EditStyle_Lab = 0
+            EditStyle_None = 0
+            esgEdtNone = 0
+            READ_ONLY = 0
+            GSEdit_textRO = 0
+            ecNone = 0
+            cplReadOnly = 0
+            DgvEdt_None = 0
+            noEditable = 0
+            esLabel = 0
+            [ReadOnly] = 0
+            NoEdit = 0
+            GridNoEdit = 0
+            geNone = 0
+            egcReadOnly = 0
+            eReadTxt = 0
+            S_ReadOnly = 0
+            [Protected] = 0
+            CES_ReadOnly = 0
+            esNone = 0
+            eGridEditNone = 0
+            [STATIC] = 0
+            Lable = 0
+            AutoHeight = 0
+            ESC_Normal = 0
+            OcxText = 0
+            Normal = 0
+            ''' <summary>可编辑文本</summary>
+            TextBox = 1
+            Txt = 1
+            Text = 1
+            Edit = 1
+            EditBox = 1
+            esgcText = 1
+            EditText = 1
+            esTextBox = 1
+            esEdit = 1
+            ceeAllowNull = 1
+            editable = 1
+            ecEditable = 1
+            GSEdit_textEdit = 1
+            EditStyle_Txt = 1
+            ESC_Textbox = 1
+            DgvEdt_Txt = 1
+            Input = 1
+            SingleCellEdit = 1
+            S_String = 1
+            geCustom = 1
+            EArrowEdit = 1
+            ''' <summary>勾选框</summary>
+            CheckBox = 2
+            esCheck = 2
+            CESEnum_GridEditStyle_checkbox_un = 2
+            CES_CheckBox = 2
+            GSEdit_check = 2
+            Chk = 2
+            CHECK_BOX = 2
+            EditCheckbox = 2
+            eGridEditCheckBox = 2
+            ecCheck = 2
+            esgCheckBox = 2
+            geCheckBox = 2
+            lstCheck = 2
+            DataGridViewCheckBoxColumn = 2
+            ''' <summary>下拉列表</summary>
+            ComboBox = 3
+            ceeDropDown = 3
+            EditStyle_Cmb = 3
+            DropDown = 3
+            DropDown_ = 3
+            Cbo = 3
+            CboList = 3
+            geComboList = 3
+            DgvEdt_Cbo = 3
+            OcxDropList = 3
+            CESEnum_GridEditStyle_combo = 3
+            cplDropDown = 3
+            egsDropDownListList = 3
+            egcSelectFromDropDown = 3
+            egcSelectFromDropDownClickDown = 3
+            ''' <summary>文本加弹出按钮（popup / popClear）</summary>
+            PopButton = 4
+            Popup = 4
+            BtnPopup = 4
+            ceeButton = 4
+            EditPopBrowse = 4
+            OcxBtnPopup = 4
+            ESC_PopButton = 4
+            Btn = 4
+            geFile = 4
+            geButton = 4
+            ''' <summary>可输入的下拉</summary>
+            CbEdit = 5
+            EditDropDown = 5
+            ''' <summary>日期</summary>
+            PopupCalendar = 6
+            ''' <summary>按钮</summary>
+            ceeButtonOnly = 7
+            ''' <summary>图片按钮</summary>
+            geButtonImg = 8
+            ''' <summary>超链接</summary>
+            EditStyle_HLk = 9
+            ''' <summary>数字文本</summary>
+            NumBox = 10
+            egcEditWithTextNumber = 10
+        End Enum
+
+        ''' <summary>列的数据类型；各处所用的名称都是字符型。</summary>
+        Public Enum CESEnum_GridColDataType
+            Text = 0
+            geString = 0
+            CESEnum_GridDataType_string = 0
+            Str = 0
+            [String] = 0
+            DataType_Str = 0
+            egcText = 0
+            esString = 0
+            ESGridView_ColDataTypeString = 0
+            DType_Char = 0
+            enumstring = 0
+            ecString = 0
+            FreeText = 0
+            DgvDataType_String = 0
+            esgDateNone = 0
+            cplString = 0
+            CES_String = 0
+            gdString = 0
+            OcxString = 0
+            S_String = 0
+            EST_String = 0
+            ESC_String = 0
+            esgdText = 0
+            cddtStr = 0
+            GridNormalString = 0
+            egdtString = 0
+            eStr = 0
+            eGridStringType = 0
+            EStrType = 0
+        End Enum
+
+        ''' <summary>SetRowColor 的颜色</summary>
+        Public Enum CESEnum_GrdColor
+            Ok = 0
+            Err = 1
+        End Enum
+
+        Friend Const ChkColName As String = "__chk"
+
+        ''' <summary>弹出按钮被点击（列号按 AddCol 编号）</summary>
+        Public Event popup(ByVal sender As Object, ByVal e As BtnPopupEventArgs)
+        ''' <summary>弹出列被清空</summary>
+        Public Event popClear(ByVal row As Integer, ByVal col As Integer)
+        ''' <summary>下拉列选中项改变</summary>
+        Public Event SelectedIndexChanged(ByVal row As Integer, ByVal col As Integer, ByVal value As Object, ByVal text As String)
+        ''' <summary>勾选列列头的勾选框被点击</summary>
+        Public Event CheckBoxHeaderClicked(ByVal sender As Object, ByVal e As DataGridViewCheckBoxHeaderEventArgs)
+        ''' <summary>粘贴到弹出列之后</summary>
+        Public Event AfterPopPaste(ByVal row As Integer, ByVal col As Integer)
+        ''' <summary>网格滚动</summary>
+        Public Event GridScroll(ByVal e As ScrollEventArgs)
+        ''' <summary>点击列头排序（字段名，顺序）</summary>
+        Public Event headerClicked(ByVal sFldName As String, ByVal sort As SortOrder)
+        ''' <summary>列宽改变（原始列号，列名，列头，宽度）</summary>
+        Public Shadows Event ColumnWidthChanged(ByVal index As Integer, ByVal name As String, ByVal headerText As String, ByVal width As Integer)
+        ''' <summary>行头宽度改变</summary>
+        Public Shadows Event RowHeadersWidthChanged(ByVal width As Integer)
+
+        Private _chkMulti As Boolean
+        Private _headerChecks As New Dictionary(Of DataGridViewColumn, Boolean)
+        Private _inputCols As New List(Of DataGridViewColumn)
+        Private _formats As Dictionary(Of String, String)
+        Private _sortName As String = ""
+        Private _sortMode As SortOrder = SortOrder.None
+        Private _canSort As Boolean = True
+        Private _autoSort As Boolean = True
+        Private _comboEditor As ComboBox
+        Private _popEditors As New List(Of DataGridViewPopButtonEditingControl)
+
+        Public Sub New()
+            MyBase.New()
+            AllowUserToAddRows = False
+            AllowUserToDeleteRows = False
+            RowHeadersWidth = 30
+        End Sub
+
+#Region "设计器属性"
+        ''' <summary>是否有首列勾选列（多选）</summary>
+        Public Property ChkMultiSelect As Boolean
+            Get
+                Return _chkMulti
+            End Get
+            Set(ByVal value As Boolean)
+                _chkMulti = value
+                If value AndAlso Not HasCheckCol() Then
+                    Dim c As New DataGridViewCheckBoxColumn()
+                    c.Name = ChkColName
+                    c.HeaderText = ""
+                    c.Width = 30
+                    c.SortMode = DataGridViewColumnSortMode.NotSortable
+                    c.Resizable = DataGridViewTriState.False
+                    Columns.Insert(0, c)
+                    _headerChecks(c) = False
+                ElseIf Not value AndAlso HasCheckCol() Then
+                    _headerChecks.Remove(Columns(0))
+                    Columns.RemoveAt(0)
+                End If
+            End Set
+        End Property
+
+        ''' <summary>列头点击时在网格内排序；关闭时绑定数据的列头点击只发出 headerClicked</summary>
+        Public Property AutoSort As Boolean
+            Get
+                Return _autoSort
+            End Get
+            Set(ByVal value As Boolean)
+                _autoSort = value
+                If value Then Exit Property
+                For Each c As DataGridViewColumn In Columns
+                    If c.SortMode = DataGridViewColumnSortMode.Automatic Then c.SortMode = DataGridViewColumnSortMode.NotSortable
+                Next
+            End Set
+        End Property
+        ''' <summary>可向弹出列粘贴（Ctrl+V），之后发出 AfterPopPaste</summary>
+        Public Property CanPaste2Popup As Boolean
+        ''' <summary>点击任一单元格即切换该行的勾选</summary>
+        Public Property ClickCellToChecked As Boolean
+        ''' <summary>按 Ctrl / Shift 多选行时同时勾选这些行</summary>
+        Public Property CtrlShiftSelectMode As Boolean
+        ''' <summary>允许 SetFilter 过滤</summary>
+        Public Property FilteringEnabled As Boolean = True
+        ''' <summary>勾选一行时同时选中该行</summary>
+        Public Property MultiSelectChecked As Boolean
+        ''' <summary>图片列的默认图片</summary>
+        Public Overloads Property ImageValue As Image
+        ''' <summary>ImageValue 为图标</summary>
+        Public Property ValueIsIcon As Boolean
+
+        ''' <summary>当前单元格的值</summary>
+        Public Property Value As Object
+            Get
+                If CurrentCell Is Nothing Then Return Nothing
+                Return CurrentCell.Value
+            End Get
+            Set(ByVal v As Object)
+                If CurrentCell IsNot Nothing Then CurrentCell.Value = v
+            End Set
+        End Property
+#End Region
+
+#Region "列编号"
+        ''' <summary>首列是勾选列</summary>
+        Friend Function HasCheckCol() As Boolean
+            Return Columns.Count > 0 AndAlso Columns(0).Name = ChkColName
+        End Function
+
+        ''' <summary>AddCol 编号转为 DataGridView 列号</summary>
+        Public Function ColumnIndex(ByVal col As Integer) As Integer
+            Return If(HasCheckCol(), col, col - 1)
+        End Function
+
+        ''' <summary>DataGridView 列号转为 AddCol 编号</summary>
+        Public Function RealColumnIndex(ByVal index As Integer) As Integer
+            Return If(HasCheckCol(), index, index + 1)
+        End Function
+
+        Private Function CellAt(ByVal row As Integer, ByVal col As Integer) As DataGridViewCell
+            Return Rows(row).Cells(ColumnIndex(col))
+        End Function
+#End Region
+
+#Region "列"
+        ''' <summary>清除所有列（保留勾选列）</summary>
+        Public Sub ClearCols()
+            If DataSource IsNot Nothing Then DataSource = Nothing
+            Rows.Clear()
+            Columns.Clear()
+            _headerChecks.Clear()
+            _inputCols.Clear()
+            If _chkMulti Then ChkMultiSelect = True
+        End Sub
+
+        ''' <summary>加一列；宽度 0（或不给）的列隐藏</summary>
+        Public Function AddCol(ByVal caption As String, Optional ByVal width As Integer = 0,
+                               Optional ByVal editStyle As CESEnum_GridColEditStyle = CESEnum_GridColEditStyle.None,
+                               Optional ByVal dataType As CESEnum_GridColDataType = CESEnum_GridColDataType.Text,
+                               Optional ByVal alignment As DataGridViewContentAlignment = DataGridViewContentAlignment.MiddleLeft,
+                               Optional ByVal maxLength As Integer = -1,
+                               Optional ByVal sortMode As DataGridViewColumnSortMode = DataGridViewColumnSortMode.Automatic,
+                               Optional ByVal frozen As Boolean = False,
+                               Optional ByVal headerCheck As Boolean = True,
+                               Optional ByVal wrap As Boolean = False,
+                               Optional ByVal name As String = "",
+                               Optional ByVal imageLayout As DataGridViewImageCellLayout = DataGridViewImageCellLayout.Normal,
+                               Optional ByVal allowInput As Boolean = False,
+                               Optional ByVal decimals As Integer = 0) As Integer
+            Dim c As DataGridViewColumn
+            Select Case editStyle
+                Case CESEnum_GridColEditStyle.CheckBox
+                    c = New DataGridViewCheckBoxColumn()
+                    If headerCheck Then _headerChecks(c) = False
+                Case CESEnum_GridColEditStyle.ComboBox, CESEnum_GridColEditStyle.CbEdit
+                    Dim cb As New DataGridViewComboBoxColumn()
+                    cb.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
+                    cb.FlatStyle = FlatStyle.Flat
+                    cb.DisplayMember = "Text"
+                    cb.ValueMember = "Text"
+                    c = cb
+                    If allowInput OrElse editStyle = CESEnum_GridColEditStyle.CbEdit Then _inputCols.Add(c)
+                Case CESEnum_GridColEditStyle.PopButton
+                    c = New DataGridViewPopButtonColumn()
+                Case CESEnum_GridColEditStyle.ceeButtonOnly
+                    Dim b As New DataGridViewButtonColumn()
+                    b.Text = "..."
+                    c = b
+                Case CESEnum_GridColEditStyle.geButtonImg
+                    Dim im As New DataGridViewImageColumn()
+                    im.ImageLayout = imageLayout
+                    im.DefaultCellStyle.NullValue = Nothing
+                    If ImageValue IsNot Nothing Then im.Image = ImageValue
+                    c = im
+                Case CESEnum_GridColEditStyle.EditStyle_HLk
+                    c = New DataGridViewLinkColumn()
+                Case Else
+                    Dim t As New DataGridViewTextBoxColumn()
+                    If maxLength > 0 Then t.MaxInputLength = maxLength
+                    c = t
+            End Select
+            c.HeaderText = caption
+            If name <> "" Then c.Name = name
+            c.ReadOnly = (editStyle = CESEnum_GridColEditStyle.None)
+            c.DefaultCellStyle.Alignment = alignment
+            If wrap OrElse editStyle = CESEnum_GridColEditStyle.AutoHeight Then c.DefaultCellStyle.WrapMode = DataGridViewTriState.True
+            If editStyle = CESEnum_GridColEditStyle.PopupCalendar Then c.Tag = editStyle
+            If editStyle = CESEnum_GridColEditStyle.NumBox Then
+                c.Tag = editStyle
+                c.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+            End If
+            c.SortMode = If(TypeOf c Is DataGridViewTextBoxColumn AndAlso AutoSort, sortMode, DataGridViewColumnSortMode.NotSortable)
+            If width <= 0 Then
+                c.Visible = False
+            Else
+                c.Width = width
+            End If
+            Columns.Add(c)
+            c.Frozen = frozen
+            Return RealColumnIndex(c.Index)
+        End Function
+
+        ''' <summary>设列宽（AddCol 编号或列名）；0 隐藏该列</summary>
+        Public Sub SetColumnWidth(ByVal col As Object, ByVal width As Integer)
+            Dim c As DataGridViewColumn = FindColumn(col)
+            If c Is Nothing Then Exit Sub
+            If width <= 0 Then
+                c.Visible = False
+            Else
+                c.Visible = True
+                c.Width = width
+            End If
+        End Sub
+
+        Private Function FindColumn(ByVal col As Object) As DataGridViewColumn
+            If TypeOf col Is String AndAlso Not IsNumeric(col) Then
+                For Each c As DataGridViewColumn In Columns
+                    If c.Name = col OrElse c.DataPropertyName = col OrElse c.HeaderText = col Then Return c
+                Next
+                Return Nothing
+            End If
+            Dim i As Integer = ColumnIndex(CInt(col))
+            If i < 0 OrElse i >= Columns.Count Then Return Nothing
+            Return Columns(i)
+        End Function
+
+        ''' <summary>列头文字（AddCol 编号）</summary>
+        Public Function HeaderText(ByVal col As Integer) As String
+            Return Columns(ColumnIndex(col)).HeaderText
+        End Function
+
+        ''' <summary>设下拉列的选项：CboItem（Text/Item）、字符串、二元数组或其他对象</summary>
+        Public Sub SetDropDown(ByVal col As Integer, Optional ByVal items As Object = Nothing)
+            Dim c As DataGridViewComboBoxColumn = TryCast(Columns(ColumnIndex(col)), DataGridViewComboBoxColumn)
+            If c Is Nothing Then Exit Sub
+            Dim lst As New List(Of CboItem)
+            If items IsNot Nothing Then
+                If TypeOf items Is Array AndAlso CType(items, Array).Rank = 2 Then
+                    Dim a As Array = items
+                    For i As Integer = a.GetLowerBound(1) To a.GetUpperBound(1)
+                        lst.Add(New CboItem(CStr(a.GetValue(a.GetLowerBound(0) + 1, i) & ""), a.GetValue(a.GetLowerBound(0), i)))
+                    Next
+                ElseIf TypeOf items Is String Then
+                    For Each s As String In CStr(items).Split(","c)
+                        lst.Add(New CboItem(s, s))
+                    Next
+                Else
+                    For Each o As Object In CType(items, IEnumerable)
+                        lst.Add(CboItem.FromObject(o))
+                    Next
+                End If
+            End If
+            c.Items.Clear()
+            c.Items.AddRange(lst.ToArray())
+            For Each r As DataGridViewRow In Rows
+                EnsureItem(c, CStr(r.Cells(c.Index).Value & ""))
+            Next
+            Dim ed As ComboBox = TryCast(EditingControl, ComboBox)
+            If ed IsNot Nothing AndAlso CurrentCell.OwningColumn Is c Then
+                ed.Items.Clear()
+                For Each o As Object In c.Items
+                    ed.Items.Add(o)
+                Next
+            End If
+        End Sub
+
+        ''' <summary>下拉列中没有这个文字时加一项（单元格值须在列表中才能显示）</summary>
+        Private Shared Sub EnsureItem(ByVal c As DataGridViewComboBoxColumn, ByVal text As String)
+            If text = "" Then Exit Sub
+            For Each it As CboItem In c.Items
+                If it.Text = text Then Exit Sub
+            Next
+            c.Items.Add(New CboItem(text, text))
+        End Sub
+#End Region
+
+#Region "单元格"
+        ''' <summary>单元格文字（AddCol 编号；0 为勾选列）；没有的行读作 ""，写入不做</summary>
+        Public Overloads Property Text(ByVal row As Integer, ByVal col As Integer) As String
+            Get
+                If row < 0 OrElse row >= RowCount Then Return ""
+                Dim v As Object = CellAt(row, col).Value
+                If v Is Nothing OrElse IsDBNull(v) Then Return ""
+                Return CStr(v)
+            End Get
+            Set(ByVal value As String)
+                If row < 0 OrElse row >= RowCount Then Exit Property
+                SetCell(CellAt(row, col), value)
+            End Set
+        End Property
+
+        ''' <summary>当前行的单元格文字</summary>
+        Public Overloads Property Text(ByVal col As Integer) As String
+            Get
+                Return Text(CurrentRowIndex, col)
+            End Get
+            Set(ByVal value As String)
+                Text(CurrentRowIndex, col) = value
+            End Set
+        End Property
+
+        ''' <summary>同 Text</summary>
+        Public Function GetText(ByVal row As Integer, ByVal col As Integer) As String
+            Return Text(row, col)
+        End Function
+
+        Private Sub SetCell(ByVal cell As DataGridViewCell, ByVal value As Object)
+            If TypeOf cell Is DataGridViewCheckBoxCell Then
+                Dim b As Boolean = False
+                If value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso CStr(value) <> "" Then b = CBool(value)
+                cell.Value = b
+            ElseIf TypeOf cell Is DataGridViewComboBoxCell Then
+                Dim s As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
+                Dim cc As DataGridViewComboBoxColumn = TryCast(cell.OwningColumn, DataGridViewComboBoxColumn)
+                If cc IsNot Nothing Then EnsureItem(cc, s)
+                cell.Value = s
+            ElseIf TypeOf cell Is DataGridViewImageCell Then
+                cell.Value = value
+            Else
+                cell.Value = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
+            End If
+        End Sub
+
+        ''' <summary>写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选）；行不够时添行</summary>
+        Public Sub SetRow(ByVal row As Integer, ByVal ParamArray values() As Object)
+            Do While RowCount <= row
+                Rows.Add()
+            Loop
+            For i As Integer = 0 To Math.Min(values.Length, Columns.Count) - 1
+                SetCell(Rows(row).Cells(i), values(i))
+            Next
+        End Sub
+
+        ''' <summary>从 start 行起找 col 列等于 value 的行，找不到返回 -1</summary>
+        Public Function FindRow(ByVal col As Integer, ByVal value As Object, Optional ByVal start As Integer = 0) As Integer
+            Dim s As String = If(value Is Nothing, "", CStr(value))
+            For r As Integer = Math.Max(start, 0) To RowCount - 1
+                If Text(r, col) = s Then Return r
+            Next
+            Return -1
+        End Function
+
+        ''' <summary>单元格只读</summary>
+        Public Property CellReadonly(ByVal row As Integer, ByVal col As Integer) As Boolean
+            Get
+                Return CellAt(row, col).ReadOnly
+            End Get
+            Set(ByVal value As Boolean)
+                CellAt(row, col).ReadOnly = value
+            End Set
+        End Property
+
+        ''' <summary>单元格图片；不是图片单元格时换成图片单元格</summary>
+        Public Overloads Property ImageValue(ByVal row As Integer, ByVal col As Integer) As Image
+            Get
+                Return TryCast(CellAt(row, col).Value, Image)
+            End Get
+            Set(ByVal value As Image)
+                Dim i As Integer = ColumnIndex(col)
+                If Not TypeOf Rows(row).Cells(i) Is DataGridViewImageCell Then
+                    Dim ic As New DataGridViewImageCell()
+                    ic.ImageLayout = DataGridViewImageCellLayout.Zoom
+                    Rows(row).Cells(i) = ic
+                End If
+                Rows(row).Cells(i).Value = value
+            End Set
+        End Property
+
+        ''' <summary>单元格显示值</summary>
+        Public Function FormattedValue(ByVal row As Integer, ByVal col As Integer) As Object
+            Return CellAt(row, col).FormattedValue
+        End Function
+
+        ''' <summary>单元格编辑中的显示值（勾选框点击后、提交前的状态）</summary>
+        Public Function EditedFormattedValue(ByVal row As Integer, ByVal col As Integer) As Object
+            Return CellAt(row, col).EditedFormattedValue
+        End Function
+
+        ''' <summary>勾选型单元格的状态（编辑中取编辑值）</summary>
+        Public Function CheckedCell(ByVal row As Integer, ByVal col As Integer) As Boolean
+            Return CellChecked(CellAt(row, col))
+        End Function
+
+        Private Function CellChecked(ByVal cell As DataGridViewCell) As Boolean
+            Dim v As Object = If(cell.IsInEditMode OrElse (CurrentCell Is cell AndAlso IsCurrentCellDirty), cell.EditedFormattedValue, cell.Value)
+            If v Is Nothing OrElse IsDBNull(v) OrElse CStr(v) = "" Then Return False
+            Return CBool(v)
+        End Function
+
+        ''' <summary>行的勾选（勾选列）</summary>
+        Public Property Checked(ByVal row As Integer) As Boolean
+            Get
+                If Not HasCheckCol() Then Return False
+                Return CellChecked(Rows(row).Cells(0))
+            End Get
+            Set(ByVal value As Boolean)
+                If Not HasCheckCol() Then Exit Property
+                If CurrentCell Is Rows(row).Cells(0) AndAlso IsCurrentCellInEditMode Then CancelEdit() : EndEdit()
+                Rows(row).Cells(0).Value = value
+                If value AndAlso MultiSelectChecked Then Rows(row).Selected = True
+            End Set
+        End Property
+
+        ''' <summary>勾选的行数</summary>
+        Public ReadOnly Property CheckedRowsCount As Integer
+            Get
+                Dim n As Integer = 0
+                For r As Integer = 0 To RowCount - 1
+                    If Checked(r) Then n += 1
+                Next
+                Return n
+            End Get
+        End Property
+
+        ''' <summary>勾选或取消整列（AddCol 编号）；fireEvent 时发出 CheckBoxHeaderClicked</summary>
+        Public Sub CheckedAllCol(ByVal col As Integer, ByVal value As Boolean, Optional ByVal fireEvent As Boolean = False)
+            Dim i As Integer = ColumnIndex(col)
+            If i < 0 OrElse i >= Columns.Count Then Exit Sub
+            EndEdit()
+            Dim changed As New List(Of String)
+            For r As Integer = 0 To RowCount - 1
+                Dim cell As DataGridViewCell = Rows(r).Cells(i)
+                If cell.ReadOnly OrElse Not TypeOf cell Is DataGridViewCheckBoxCell Then Continue For
+                If CellChecked(cell) <> value Then
+                    cell.Value = value
+                    changed.Add(CStr(r))
+                End If
+            Next
+            If _headerChecks.ContainsKey(Columns(i)) Then _headerChecks(Columns(i)) = value
+            InvalidateColumn(i)
+            If fireEvent Then RaiseEvent CheckBoxHeaderClicked(Me, New DataGridViewCheckBoxHeaderEventArgs(col, value, String.Join(",", changed.ToArray())))
+        End Sub
+
+        ''' <summary>设行的颜色：Ok 恢复默认，Err 标红（从 startRow 到 endRow）</summary>
+        Public Sub SetRowColor(ByVal startRow As Integer, ByVal endRow As Integer, ByVal color As CESEnum_GrdColor)
+            If endRow < startRow Then endRow = startRow
+            For r As Integer = Math.Max(startRow, 0) To Math.Min(endRow, RowCount - 1)
+                Rows(r).DefaultCellStyle.BackColor = If(color = CESEnum_GrdColor.Err, Drawing.Color.MistyRose, Drawing.Color.Empty)
+                Rows(r).DefaultCellStyle.ForeColor = If(color = CESEnum_GrdColor.Err, Drawing.Color.Red, Drawing.Color.Empty)
+            Next
+        End Sub
+
+        ''' <summary>数字按列格式或位数格式化（col 为数据列号，从 0 起）</summary>
+        Public Function FormatNumerial(ByVal col As Integer, ByVal value As Double, ByVal digits As Integer) As String
+            Dim dt As DataTable = BoundTable()
+            If dt IsNot Nothing AndAlso _formats IsNot Nothing AndAlso col >= 0 AndAlso col < dt.Columns.Count Then
+                Dim f As String = Nothing
+                If _formats.TryGetValue(dt.Columns(col).ColumnName, f) AndAlso Not String.IsNullOrEmpty(f) Then Return value.ToString(f)
+            End If
+            Return value.ToString("N" & Math.Max(digits, 0))
+        End Function
+#End Region
+
+#Region "行"
+        ''' <summary>当前行号，没有时 -1</summary>
+        Public ReadOnly Property CurrentRowIndex As Integer
+            Get
+                If CurrentCell Is Nothing Then Return -1
+                Return CurrentCell.RowIndex
+            End Get
+        End Property
+
+        ''' <summary>选中一行并设为当前行</summary>
+        Public Sub SelectedRow(ByVal row As Integer)
+            If row < 0 OrElse row >= RowCount Then Exit Sub
+            ClearSelection()
+            For Each cell As DataGridViewCell In Rows(row).Cells
+                If cell.Visible Then
+                    CurrentCell = cell
+                    Exit For
+                End If
+            Next
+            Rows(row).Selected = True
+        End Sub
+
+        ''' <summary>选中行中最小的行号，没有时 -1</summary>
+        Public ReadOnly Property FristSelectedRowIndex As Integer
+            Get
+                Dim n As Integer = -1
+                For Each r As DataGridViewRow In SelectedRows
+                    If n < 0 OrElse r.Index < n Then n = r.Index
+                Next
+                If n < 0 Then n = CurrentRowIndex
+                Return n
+            End Get
+        End Property
+
+        ''' <summary>选中行中最大的行号，没有时 -1</summary>
+        Public ReadOnly Property LastSelectedRowIndex As Integer
+            Get
+                Dim n As Integer = -1
+                For Each r As DataGridViewRow In SelectedRows
+                    If r.Index > n Then n = r.Index
+                Next
+                If n < 0 Then n = CurrentRowIndex
+                Return n
+            End Get
+        End Property
+
+        ''' <summary>行上移一位；row 为 -1 时移当前行</summary>
+        Public Sub UpRow(ByVal row As Integer)
+            If row = -1 Then row = CurrentRowIndex
+            If row <= 0 OrElse row >= RowCount Then Exit Sub
+            MoveRow(row, row - 1)
+            SelectedRow(row - 1)
+        End Sub
+
+        ''' <summary>行下移一位；row 为 -1 时移当前行</summary>
+        Public Sub DownRow(ByVal row As Integer)
+            If row = -1 Then row = CurrentRowIndex
+            If row < 0 OrElse row >= RowCount - 1 Then Exit Sub
+            MoveRow(row, row + 1)
+            SelectedRow(row + 1)
+        End Sub
+
+        Private Sub MoveRow(ByVal from As Integer, ByVal [to] As Integer)
+            EndEdit()
+            Dim r As DataGridViewRow = Rows(from)
+            Rows.RemoveAt(from)
+            Rows.Insert([to], r)
+        End Sub
+
+        ''' <summary>选中的各行一起上移一位</summary>
+        Public Sub UpSelectedRows()
+            Dim idx As List(Of Integer) = SelectedIndexes()
+            If idx.Count = 0 OrElse idx(0) = 0 Then Exit Sub
+            For Each i As Integer In idx
+                MoveRow(i, i - 1)
+            Next
+            ReSelect(idx, -1)
+        End Sub
+
+        ''' <summary>选中的各行一起下移一位</summary>
+        Public Sub DownSelectedRows()
+            Dim idx As List(Of Integer) = SelectedIndexes()
+            If idx.Count = 0 OrElse idx(idx.Count - 1) = RowCount - 1 Then Exit Sub
+            idx.Reverse()
+            For Each i As Integer In idx
+                MoveRow(i, i + 1)
+            Next
+            ReSelect(idx, 1)
+        End Sub
+
+        Private Function SelectedIndexes() As List(Of Integer)
+            Dim idx As New List(Of Integer)
+            For Each r As DataGridViewRow In SelectedRows
+                idx.Add(r.Index)
+            Next
+            If idx.Count = 0 AndAlso CurrentRowIndex >= 0 Then idx.Add(CurrentRowIndex)
+            idx.Sort()
+            Return idx
+        End Function
+
+        Private Sub ReSelect(ByVal idx As List(Of Integer), ByVal d As Integer)
+            ClearSelection()
+            For Each i As Integer In idx
+                Rows(i + d).Selected = True
+            Next
+        End Sub
+#End Region
+
+#Region "数据源"
+        ''' <summary>排序字段</summary>
+        Public ReadOnly Property SortName As String
+            Get
+                Return _sortName
+            End Get
+        End Property
+
+        ''' <summary>排序顺序</summary>
+        Public ReadOnly Property SortMode As SortOrder
+            Get
+                Return _sortMode
+            End Get
+        End Property
+
+        Private Function BoundView() As DataView
+            If TypeOf DataSource Is DataView Then Return DataSource
+            If TypeOf DataSource Is DataTable Then Return CType(DataSource, DataTable).DefaultView
+            Return Nothing
+        End Function
+
+        Private Function BoundTable() As DataTable
+            Dim v As DataView = BoundView()
+            Return If(v Is Nothing, Nothing, v.Table)
+        End Function
+
+        ''' <summary>
+        ''' 绑定数据：hiddenCols 为逗号分隔的列号（数据第一列为 1），formats 为列名到格式串的对照；
+        ''' dv 返回所绑定的视图（网格行号即视图行号）。
+        ''' </summary>
+        Public Sub SetDataSource(ByVal data As Object, ByVal hiddenCols As String, ByVal sortName As String, ByVal sortOrder As SortOrder,
+                                 ByVal formats As Dictionary(Of String, String), ByVal canSort As Boolean, Optional ByRef dv As DataView = Nothing)
+            Dim v As DataView = If(TypeOf data Is DataView, CType(data, DataView), CType(data, DataTable).DefaultView)
+            If DataSource IsNot Nothing Then DataSource = Nothing
+            Rows.Clear()
+            Columns.Clear()
+            _headerChecks.Clear()
+            If _chkMulti Then ChkMultiSelect = True
+            _formats = formats
+            _canSort = canSort
+            _sortName = If(sortName, "")
+            _sortMode = sortOrder
+            v.Sort = If(_sortName <> "" AndAlso sortOrder <> SortOrder.None, _sortName & If(sortOrder = SortOrder.Descending, " DESC", " ASC"), "")
+            AutoGenerateColumns = True
+            DataSource = v
+            Dim hidden As New List(Of String)(If(hiddenCols, "").Split(","c))
+            For Each c As DataGridViewColumn In Columns
+                If c.Name = ChkColName Then Continue For
+                c.SortMode = If(canSort, DataGridViewColumnSortMode.Programmatic, DataGridViewColumnSortMode.NotSortable)
+                If hidden.Contains(CStr(RealColumnIndex(c.Index))) Then c.Visible = False
+                Dim f As String = Nothing
+                If formats IsNot Nothing AndAlso formats.TryGetValue(c.DataPropertyName, f) Then c.DefaultCellStyle.Format = f
+                If c.DataPropertyName = _sortName AndAlso sortOrder <> SortOrder.None Then c.HeaderCell.SortGlyphDirection = sortOrder
+            Next
+            dv = v
+        End Sub
+
+        ''' <summary>按行过滤绑定的数据</summary>
+        Public Sub SetFilter(ByVal filter As String)
+            Dim v As DataView = BoundView()
+            If v IsNot Nothing AndAlso FilteringEnabled Then v.RowFilter = filter
+        End Sub
+
+        ''' <summary>清除排序</summary>
+        Public Sub ClearSort()
+            _sortName = ""
+            _sortMode = SortOrder.None
+            Dim v As DataView = BoundView()
+            If v IsNot Nothing Then v.Sort = ""
+            For Each c As DataGridViewColumn In Columns
+                c.HeaderCell.SortGlyphDirection = SortOrder.None
+            Next
+        End Sub
+#End Region
+
+#Region "事件"
+        Protected Overrides Sub OnColumnHeaderMouseClick(ByVal e As DataGridViewCellMouseEventArgs)
+            Dim c As DataGridViewColumn = Columns(e.ColumnIndex)
+            If _headerChecks.ContainsKey(c) AndAlso e.Button = MouseButtons.Left AndAlso InCheckBox(e) Then
+                CheckedAllCol(RealColumnIndex(e.ColumnIndex), Not _headerChecks(c), True)
+                Exit Sub
+            End If
+            MyBase.OnColumnHeaderMouseClick(e)
+            If BoundView() Is Nothing OrElse Not _canSort OrElse c.DataPropertyName = "" OrElse e.Button <> MouseButtons.Left Then Exit Sub
+            Dim o As SortOrder = If(_sortName = c.DataPropertyName AndAlso _sortMode = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
+            For Each cc As DataGridViewColumn In Columns
+                cc.HeaderCell.SortGlyphDirection = SortOrder.None
+            Next
+            _sortName = c.DataPropertyName
+            _sortMode = o
+            c.HeaderCell.SortGlyphDirection = o
+            If AutoSort Then
+                BoundView().Sort = _sortName & If(o = SortOrder.Descending, " DESC", " ASC")
+            Else
+                RaiseEvent headerClicked(_sortName, o)
+            End If
+        End Sub
+
+        Private Function InCheckBox(ByVal e As DataGridViewCellMouseEventArgs) As Boolean
+            Dim r As Rectangle = HeaderCheckRect(e.ColumnIndex)
+            Dim cellRect As Rectangle = GetCellDisplayRectangle(e.ColumnIndex, -1, False)
+            Return r.Contains(cellRect.X + e.X, cellRect.Y + e.Y) OrElse Columns(e.ColumnIndex).Name = ChkColName
+        End Function
+
+        Private Function HeaderCheckRect(ByVal col As Integer) As Rectangle
+            Dim r As Rectangle = GetCellDisplayRectangle(col, -1, False)
+            Return New Rectangle(r.X + 4, r.Y + (r.Height - 13) \ 2, 13, 13)
+        End Function
+
+        Protected Overrides Sub OnCellPainting(ByVal e As DataGridViewCellPaintingEventArgs)
+            MyBase.OnCellPainting(e)
+            If e.RowIndex = -1 AndAlso e.ColumnIndex >= 0 AndAlso _headerChecks.ContainsKey(Columns(e.ColumnIndex)) Then
+                e.Paint(e.CellBounds, DataGridViewPaintParts.All And Not DataGridViewPaintParts.ContentForeground)
+                Dim st As ButtonState = If(_headerChecks(Columns(e.ColumnIndex)), ButtonState.Checked, ButtonState.Normal)
+                ControlPaint.DrawCheckBox(e.Graphics, New Rectangle(e.CellBounds.X + 4, e.CellBounds.Y + (e.CellBounds.Height - 13) \ 2, 13, 13), st Or ButtonState.Flat)
+                Dim tr As New Rectangle(e.CellBounds.X + 20, e.CellBounds.Y, Math.Max(0, e.CellBounds.Width - 22), e.CellBounds.Height)
+                TextRenderer.DrawText(e.Graphics, CStr(e.FormattedValue & ""), e.CellStyle.Font, tr, e.CellStyle.ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+                e.Handled = True
+            End If
+        End Sub
+
+        Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
+                RaiseEvent popup(Me, New BtnPopupEventArgs(e.RowIndex, RealColumnIndex(e.ColumnIndex)))
+            End If
+            MyBase.OnCellContentClick(e)
+        End Sub
+
+        Protected Overrides Sub OnCellClick(ByVal e As DataGridViewCellEventArgs)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
+                Dim pc As DataGridViewPopButtonCell = TryCast(Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewPopButtonCell)
+                If pc IsNot Nothing AndAlso Not pc.ReadOnly AndAlso pc.ButtonHit(PointToClient(Cursor.Position)) Then
+                    RaisePopup(e.RowIndex, e.ColumnIndex)
+                ElseIf ClickCellToChecked AndAlso HasCheckCol() AndAlso e.ColumnIndex > 0 Then
+                    Checked(e.RowIndex) = Not Checked(e.RowIndex)
+                End If
+                If CtrlShiftSelectMode AndAlso HasCheckCol() AndAlso (ModifierKeys And (Keys.Control Or Keys.Shift)) <> 0 Then
+                    For Each r As DataGridViewRow In SelectedRows
+                        Checked(r.Index) = True
+                    Next
+                End If
+            End If
+            MyBase.OnCellClick(e)
+        End Sub
+
+        ''' <summary>发出 popup（原始列号）</summary>
+        Friend Sub RaisePopup(ByVal row As Integer, ByVal rawCol As Integer)
+            RaiseEvent popup(Me, New BtnPopupEventArgs(row, RealColumnIndex(rawCol)))
+        End Sub
+
+        ''' <summary>发出 popClear（AddCol 编号）</summary>
+        Friend Sub RaisePopClear(ByVal row As Integer, ByVal col As Integer)
+            RaiseEvent popClear(row, col)
+        End Sub
+
+        Protected Overrides Sub OnCellDoubleClick(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellDoubleClick(e)
+            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewPopButtonColumn AndAlso
+               Columns(e.ColumnIndex).ReadOnly Then RaisePopup(e.RowIndex, e.ColumnIndex)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            If CurrentCell IsNot Nothing AndAlso TypeOf CurrentCell Is DataGridViewPopButtonCell AndAlso Not CurrentCell.ReadOnly Then
+                Dim row As Integer = CurrentCell.RowIndex, col As Integer = RealColumnIndex(CurrentCell.ColumnIndex)
+                If e.KeyCode = Keys.Delete OrElse e.KeyCode = Keys.Back Then
+                    CurrentCell.Value = ""
+                    RaiseEvent popClear(row, col)
+                    e.Handled = True
+                ElseIf e.KeyCode = Keys.F4 OrElse (e.KeyCode = Keys.Enter AndAlso e.Alt) Then
+                    RaisePopup(row, CurrentCell.ColumnIndex)
+                    e.Handled = True
+                ElseIf e.Control AndAlso e.KeyCode = Keys.V AndAlso CanPaste2Popup AndAlso Clipboard.ContainsText() Then
+                    CurrentCell.Value = Clipboard.GetText().TrimEnd(ControlChars.Cr, ControlChars.Lf)
+                    RaiseEvent AfterPopPaste(row, col)
+                    e.Handled = True
+                End If
+            End If
+            If Not e.Handled Then MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
+            MyBase.OnCurrentCellDirtyStateChanged(e)
+            If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
+            If _comboEditor IsNot Nothing Then
+                RemoveHandler _comboEditor.SelectionChangeCommitted, AddressOf ComboEditorChanged
+                _comboEditor = Nothing
+            End If
+            Dim pe As DataGridViewPopButtonEditingControl = TryCast(e.Control, DataGridViewPopButtonEditingControl)
+            If pe IsNot Nothing AndAlso Not _popEditors.Contains(pe) Then
+                _popEditors.Add(pe)
+                AddHandler pe.Popup, Sub(s As Object, a As BtnPopupEventArgs) RaiseEvent popup(Me, a)
+                AddHandler pe.popClear, Sub(r As Integer, c As Integer) RaiseEvent popClear(r, c)
+            End If
+            Dim cb As ComboBox = TryCast(e.Control, ComboBox)
+            If cb IsNot Nothing Then
+                _comboEditor = cb
+                cb.DropDownStyle = If(_inputCols.Contains(CurrentCell.OwningColumn), ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+                AddHandler cb.SelectionChangeCommitted, AddressOf ComboEditorChanged
+            End If
+            MyBase.OnEditingControlShowing(e)
+        End Sub
+
+        Private Sub ComboEditorChanged(ByVal sender As Object, ByVal e As EventArgs)
+            If CurrentCell Is Nothing OrElse _comboEditor Is Nothing Then Exit Sub
+            Dim it As CboItem = CboItem.FromObject(_comboEditor.SelectedItem)
+            CurrentCell.Value = it.Text
+            RaiseEvent SelectedIndexChanged(CurrentCell.RowIndex, RealColumnIndex(CurrentCell.ColumnIndex), it.Item, it.Text)
+        End Sub
+
+        Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
+            Dim c As DataGridViewComboBoxColumn = TryCast(Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+            If c IsNot Nothing AndAlso _inputCols.Contains(c) Then
+                Dim s As String = CStr(e.FormattedValue & "")
+                EnsureItem(c, s)
+                Dim ed As ComboBox = TryCast(EditingControl, ComboBox)
+                If ed IsNot Nothing AndAlso ed.FindStringExact(s) < 0 AndAlso s <> "" Then ed.Items.Add(New CboItem(s, s))
+            End If
+            MyBase.OnCellValidating(e)
+        End Sub
+
+        Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
+            e.ThrowException = False
+            MyBase.OnDataError(False, e)
+        End Sub
+
+        Protected Overrides Sub OnScroll(ByVal e As ScrollEventArgs)
+            MyBase.OnScroll(e)
+            RaiseEvent GridScroll(e)
+        End Sub
+
+        Protected Overrides Sub OnColumnWidthChanged(ByVal e As DataGridViewColumnEventArgs)
+            MyBase.OnColumnWidthChanged(e)
+            RaiseEvent ColumnWidthChanged(e.Column.Index, e.Column.Name, e.Column.HeaderText, e.Column.Width)
+        End Sub
+
+        Protected Overrides Sub OnRowHeadersWidthChanged(ByVal e As EventArgs)
+            MyBase.OnRowHeadersWidthChanged(e)
+            RaiseEvent RowHeadersWidthChanged(RowHeadersWidth)
+        End Sub
+#End Region
+    End Class
+End Namespace

@@ -1,0 +1,26 @@
+' Stand-in for MetroFramework (third-party WinForms skin): MetroCheckBox over a WinForms CheckBox.
+Namespace MetroFramework.Controls
+    Public Class MetroCheckBox
+        Inherits CheckBox
+        Private _fontSize As MetroCheckBoxSize = MetroCheckBoxSize.Small
+
+        Public Sub New()
+            Font = MetroFonts.SizeFont(0)
+        End Sub
+
+        Public Property FontSize As MetroCheckBoxSize
+            Get
+                Return _fontSize
+            End Get
+            Set(value As MetroCheckBoxSize)
+                _fontSize = value
+                Font = MetroFonts.SizeFont(value)
+            End Set
+        End Property
+        Public Property UseCustomBackColor As Boolean
+        Public Property UseCustomForeColor As Boolean
+        Public Property UseSelectable As Boolean = True
+        Public Property Style As MetroColorStyle = MetroColorStyle.Blue
+        Public Property Theme As MetroThemeStyle = MetroThemeStyle.Light
+    End Class
+End Namespace

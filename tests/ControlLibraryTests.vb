@@ -1,0 +1,86 @@
+Imports ControlLibrary
+
+''' <summary>
+''' The grid's column numbering (0 = check column, AddCol columns from 1), FindRow, the tree's keys
+''' and the combo's ItemData.
+''' </summary>
+Public Class ControlLibraryTests
+    Private Shared Function NewGrid(ByVal withCheck As Boolean) As MyGrid
+        Dim g As New MyGrid()
+        g.AddCol("name", 80, MyGrid.CESEnum_GridColEditStyle.TextBox)
+        g.AddCol("id", 0)
+        g.ChkMultiSelect = withCheck
+        g.RowCount = 2
+        Return g
+    End Function
+
+    <Fact>
+    Public Sub GridNumbersAddColColumnsFromOneWithoutCheckColumn()
+        Using g As MyGrid = NewGrid(False)
+            g.SetRow(0, "a", 7)
+            Assert.Equal("a", g.Text(0, 1))
+            Assert.Equal("7", g.Text(0, 2))
+            Assert.Equal("7", g.Rows(0).Cells(1).Value)
+            Assert.Equal(1, g.ColumnIndex(2))
+            Assert.Equal(2, g.RealColumnIndex(1))
+            Assert.False(g.Checked(0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GridPutsCheckColumnAtZero()
+        Using g As MyGrid = NewGrid(True)
+            g.SetRow(1, True, "b", 9)
+            Assert.True(g.Checked(1))
+            Assert.False(g.Checked(0))
+            Assert.Equal("b", g.Text(1, 1))
+            Assert.Equal("9", g.Rows(1).Cells(2).Value)
+            Assert.Equal(1, g.FindRow(2, 9))
+            Assert.Equal(1, g.CheckedRowsCount)
+            g.Checked(0) = True
+            Assert.Equal("True", g.Text(0, 0))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FindRowStartsAtStartAndMissesWithMinusOne()
+        Using g As MyGrid = NewGrid(False)
+            g.SetRow(0, "x", 1)
+            g.SetRow(1, "x", 2)
+            Assert.Equal(0, g.FindRow(1, "x"))
+            Assert.Equal(1, g.FindRow(1, "x", 1))
+            Assert.Equal(-1, g.FindRow(1, "y"))
+            Assert.Equal(-1, g.FindRow(2, 1, 1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TreeAddsNodeUnderParentKey()
+        Using t As New MyTree()
+            t.AddNode("R1", "root")
+            t.AddNode("C1", "child", "R1", "", "", False, False, False, Color.Empty, -1)
+            t.AddNode("C0", "first", "R1", "", "", False, False, False, 0)
+            Assert.Same(t.Nodes("R1"), t.GetNode("C1").Parent)
+            Assert.Equal("first", t.GetNode("R1").Nodes(0).Text)
+            Assert.Null(t.GetNode("nope"))
+            t.Remove("C1")
+            Assert.Null(t.GetNode("C1"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ComboItemDataFollowsAddItem()
+        Using c As New MyNoEditCbo()
+            c.AddItem(10, "ten", True)
+            c.AddItem(20, "twenty", True)
+            c.AddItem(20, "again", True)
+            Assert.Equal(2, c.Items.Count)
+            Assert.Null(c.ItemData)
+            c.ItemData = 20
+            Assert.Equal("twenty", c.Text)
+            Assert.Equal(20, c.ItemData)
+            c.ItemData = 99
+            Assert.Equal(-1, c.SelectedIndex)
+        End Using
+    End Sub
+End Class

@@ -1,0 +1,232 @@
+Imports System.Reflection
+Imports CLDBCommon
+
+''' <summary>
+''' The template jobs through their forms' entries (create, properties, save choice, pick,
+''' operation groups, actions), closed with their own buttons, then the repository rules.
+''' </summary>
+Public Class TemplateTests
+
+    Private Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
+        Dim p As PropertyInfo = o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        Return p.GetValue(o, Nothing)
+    End Function
+
+    Private Shared Sub Press(ByVal f As Object, ByVal name As String)
+        CallByName(Ctl(f, name), "PerformClick", CallType.Method)
+    End Sub
+
+    ''' <summary>Runs act on the dialog once it is up (messages it raises are closed), then lets entry return.</summary>
+    Private Shared Sub WhenShown(ByVal frm As Form, ByVal act As Action(Of Form))
+        Dim done As Boolean
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               If Not frm.Visible Then Exit Sub
+                               Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                               If top IsNot frm AndAlso Not top.Modal Then Exit Sub
+                               If top IsNot frm Then top.Close() : Exit Sub
+                               If done Then t.Stop() : Exit Sub
+                               done = True
+                               act(frm)
+                           End Sub
+        t.Start()
+    End Sub
+
+    Private Shared Function NewTmp(Optional ByVal withAcl As Boolean = False) As cTmp
+        Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim t As New cTmp With {.RtNo = "N" & k, .RtName = "T" & k}
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Add(t), r.ErrDescription)
+        If withAcl Then
+            t.Acl.Add(New AclEntry With {.AuthBy = 1, .UserId = SessionContext.User.Id, .C = True, .R = True})
+            Assert.True(r.SetAcl(t), r.ErrDescription)
+        End If
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TmpNew_StoresTemplateAndRecent()
+        TestSession.SignIn()
+        Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim rtId As String = "", rtName As String = "", file As String = ""
+        Dim frm As New frmDgn_TmpNew
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "txtNo"), Control).Text = "N" & k
+                           CType(Ctl(f, "txtName"), Control).Text = "新模板" & k
+                           Press(f, "cmdOk")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(rtId, rtName, file, CESEnum_fileFormat.Xlsx))
+        Assert.Equal("新模板" & k, rtName)
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim t As cTmp = r.GetOne(rtId)
+        Assert.Equal("N" & k, t.RtNo)
+        Assert.True(t.Prop.WebFillable)
+        Assert.Equal(SessionContext.User.Id, t.DesignAcl(0).DesignerId)
+        Assert.Contains(rtId, SessionContext.Esm.GetURecent(SessionContext.User.Id, Enum_URecType.Tmp))
+    End Sub
+
+    <Fact>
+    Public Sub TmpProp_SavesNameAndProperties()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp(True)
+        Dim name As String = t.RtName
+        Dim frm As New frmDgn_TmpProp
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "FilteredTextBox"), Control).Text = t.RtName & "x"
+                           Press(f, "PrimaryButton")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, t.RtId, name))
+        Assert.Equal(t.RtName & "x", name)
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim saved As cTmp = r.GetOne(t.RtId)
+        Assert.Equal(name, saved.RtName)
+        Assert.Equal(1, saved.Acl.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TmpSaveChoice_ReturnsSaveAndSheetProtection()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp()
+        Dim shXml As String = "<sheets><sheet name=""S1""/><sheet name=""S2""/></sheets>"
+        Dim saveLocal As Boolean, localFile As String = "", makeWeb As Boolean
+        Dim fmt As CESEnum_fileFormat = CESEnum_fileFormat.Xlsx, choice As CESEnum_SaveChoice
+        Dim frm As New SaveTemplateDialog
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "cboProtect"), ComboBox).SelectedIndex = CESEnum_ProtectType.eReadOnly
+                           Press(f, "cmdSave")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowMe(t.RtName, False, 12, shXml, saveLocal, localFile, makeWeb, fmt, choice))
+        Assert.Equal(CESEnum_SaveChoice.eChoiceSave, choice)
+        Dim sh As New cTmpSheets
+        sh.FromXml(shXml)
+        Assert.Equal(2, sh.Count)
+        Assert.True(sh.TrueForAll(Function(s) s.IfProtect))
+    End Sub
+
+    <Fact>
+    Public Sub SelectTmpToFill_ReturnsPickedTemplate()
+        TestSession.SignIn()
+        Dim a As cTmp = NewTmp(), b As cTmp = NewTmp()
+        Dim tmps As New TemplateList From {a, b}
+        Dim rtId As String = "", rtName As String = ""
+        Dim frm As New frmDgn_TmpSelect
+        WhenShown(frm, Sub(f)
+                           Dim g As DataGridView = CType(Ctl(f, "grd"), DataGridView)
+                           For Each row As DataGridViewRow In g.Rows
+                               If CStr(row.Cells(g.ColumnCount - 1).Value) = b.RtId Then g.CurrentCell = row.Cells(0)
+                           Next
+                           Press(f, "btnOK")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(tmps, a.RtId & "," & b.RtId, rtId, rtName, False))
+        Assert.Equal(b.RtId, rtId)
+        Assert.Equal(b.RtName, rtName)
+    End Sub
+
+    <Fact>
+    Public Sub OperationGroup_SavedFromForm()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp()
+        TestSession.Exec("insert into es_rule (RtId, RuleName, RuleType) values (?, ?, 1)", t.RtId, "R" & t.RtNo)
+        Dim frm As New frmDgn_OpGrp
+        WhenShown(frm, Sub(f)
+                           Press(f, "btnAdd")
+                           CType(Ctl(f, "txtName"), Control).Text = "G1"
+                           CallByName(Ctl(f, "grdRule"), "Checked", CallType.Let, 0, True)
+                           Press(f, "btnSave")
+                           f.Close()
+                       End Sub)
+        frm.ShowAndReturn(t.RtId, t.RtName)
+        Dim g As List(Of cTmpOpGroup) = TemplateService.GetTmpOpGroup(t.RtId)
+        Assert.Single(g)
+        Assert.Equal("G1", g(0).OpGroupName)
+        Assert.Single(g(0).Rules)
+    End Sub
+
+    <Fact>
+    Public Sub TmpActionAll_DeleteChangesCallersList()
+        TestSession.SignIn()
+        Dim acts As New List(Of TmpAction) From {
+            New TmpAction With {.ObjName = "A1", .ObjType = CESEnum_TmpActObjType.Field, .Type = CESEnum_TmpActType.Save},
+            New TmpAction With {.ObjName = "Shape 1", .ObjType = CESEnum_TmpActObjType.Shape, .Type = CESEnum_TmpActType.Print}}
+        Dim frm As New ExcelUI.frmDgn_TmpActionAll
+        WhenShown(frm, Sub(f)
+                           Dim g As DataGridView = CType(Ctl(f, "grd"), DataGridView)
+                           g.CurrentCell = g.Rows(0).Cells(0)
+                           Press(f, "cmdDel")
+                           Press(f, "cmdCancle")
+                       End Sub)
+        frm.ShowAndReturn("0", acts, New List(Of String) From {"Sheet1"})
+        Assert.Single(acts)
+        Assert.Equal("Shape 1", acts(0).ObjName)
+    End Sub
+
+    <Fact>
+    Public Sub Repo_NumberAndNameStayUnique()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp()
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim noFree, nameFree As Boolean
+        Assert.True(r.IsUnique(t.RtNo, "other" & t.RtName, noFree, nameFree))
+        Assert.False(noFree)
+        Assert.True(nameFree)
+        Dim msg As String = ""
+        Assert.True(r.IsUnique(t, t.RtName, t.RtNo, msg))
+        Assert.False(r.IsUnique(New cTmp, t.RtName, "x" & t.RtNo, msg))
+        Assert.Contains(t.RtName, msg)
+        Assert.False(r.Add(New cTmp With {.RtNo = "y" & t.RtNo, .RtName = t.RtName}))
+    End Sub
+
+    <Fact>
+    Public Sub Repo_CopyAuthCopiesRights()
+        TestSession.SignIn()
+        Dim src As cTmp = NewTmp(True), dst As cTmp = NewTmp(), dst2 As cTmp = NewTmp()
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.CopyAuth(src.RtName, dst))
+        Assert.True(r.CopyAuth(src, dst2.RtName))
+        For Each d As cTmp In {dst, dst2}
+            Dim got As cTmp = r.GetOne(d.RtId)
+            Assert.Single(got.Acl)
+            Assert.Equal(SessionContext.User.Id, got.Acl(0).UserId)
+            Assert.True(got.Acl(0).C)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Repo_OpGroupSaveUniqueDelete()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp()
+        Dim r As New cTmpOpGroupRepo
+        r.Connect(SessionContext.ConnState)
+        Dim g As New cTmpOpGroup With {.RtId = t.RtId, .OpGroupName = "G", .FormOp = "101000"}
+        g.Rules.Add(New cTmpOpGroupRule With {.RuleId = 7, .OrdNo = 2})
+        g.Rules.Add(New cTmpOpGroupRule With {.RuleId = 5, .OrdNo = 1})
+        Assert.True(r.Save(g), r.ErrDescription)
+        Assert.False(r.CheckUnique(New cTmpOpGroup With {.RtId = t.RtId, .OpGroupName = "G"}))
+        Dim got As cTmpOpGroup = r.GetAll(t.RtId)(0)
+        Assert.Equal({5, 7}, got.Rules.Select(Function(x) x.RuleId).ToArray())
+        Assert.Equal("101000", got.FormOp)
+        Assert.True(r.Delete(g.OpGroupId))
+        Assert.Empty(r.GetAll(t.RtId))
+    End Sub
+
+    <Fact>
+    Public Sub Repo_SheetProtectionKept()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp()
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.SaveFile(t.RtId, "", "<sheets><sheet name=""A"" protect=""1""/><sheet name=""B""/></sheets>", CESEnum_fileFormat.Xlsx))
+        Assert.True(r.GetSheets(t))
+        Assert.Equal({True, False}, t.Sheets.Select(Function(s) s.IfProtect).ToArray())
+        t.Sheets(0).IfProtect = False : t.Sheets(1).IfProtect = True
+        Assert.True(r.UpdateSheetsProtect(t))
+        Dim got As cTmp = r.GetOneByName(t.RtName)
+        Assert.Equal({"A", "B"}, got.Sheets.Select(Function(s) s.Name).ToArray())
+        Assert.Equal({False, True}, got.Sheets.Select(Function(s) s.IfProtect).ToArray())
+    End Sub
+End Class

@@ -1,0 +1,64 @@
+Imports CLDBCommon
+Imports ESCore3
+
+' Tests share SessionContext, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Shared test helper: signs a new user in on the test database (OBTATOR_DB, default obtator;
+''' load it with db/setup.sh) through the sign-in stand-in and fills SessionContext as
+''' CMControl.Connect does. The session is unlicensed, as every session here.
+''' </summary>
+Friend Module TestSession
+    ''' <summary>
+    ''' Inserts a department, a role and a user (login name unique, given name or "tester")
+    ''' with parameters, signs the user in and sets SessionContext. Returns the sign-in.
+    ''' </summary>
+    Friend Function SignIn(Optional ByVal userName As String = "tester", Optional ByVal admin As Boolean = True) As ESLogin
+        SessionContext.ConnState = Nothing
+        Dim login As String = "t" & Guid.NewGuid().ToString("N").Substring(0, 12)
+        Exec("insert into es_dept (DeptNo, DeptName) values (?, ?)", "D" & login, "Dept " & login)
+        Dim deptId As Long = Dba.LastInsertId
+        Exec("update es_dept set Path = ?, FullName = DeptName where DeptId = ?", "/" & deptId & "/", deptId)
+        Exec("insert into es_role (RoleName) values (?)", "Role " & login)
+        Dim roleId As Long = Dba.LastInsertId
+        Exec("insert into es_user (LoginName, UserName, DeptId, IsAdministrator, IsAuthAdmin) values (?, ?, ?, ?, ?)", login, userName, deptId, If(admin, 1, 0), If(admin, 1, 0))
+        Exec("insert into es_user_role (UserId, RoleId) values (?, ?)", Dba.LastInsertId, roleId)
+        Dim s As New ESLogin
+        If Not s.Login(login) Then Throw New InvalidOperationException(s.ErrDescription)
+        SessionContext.ConnState = s.ConnState
+        SessionContext.Esm = s.Esm
+        SessionContext.User = s.User
+        SessionContext.Home = s.Home
+        SessionContext.UserOption = s.UserOption
+        SessionContext.AclRule = s.AclRule
+        SessionContext.FeatureItem = "示例甲公司,示例乙公司,示例丙公司"
+        Return s
+    End Function
+
+    Private mDba As IDBAccessor
+
+    ''' <summary>One accessor to the test database (keeps LastInsertId of Exec).</summary>
+    Friend Function Dba() As IDBAccessor
+        If mDba Is Nothing Then mDba = DBHelper.CreateDba2Local(ESLogin.DefaultConnState().db)
+        Return mDba
+    End Function
+
+    ''' <summary>Runs SQL with positional ? parameters bound to vals in order.</summary>
+    Friend Function Exec(ByVal sql As String, ParamArray vals() As Object) As Integer
+        Return Dba.ExecNonQuery(sql, Params(vals))
+    End Function
+
+    ''' <summary>Reads rows with positional ? parameters bound to vals in order.</summary>
+    Friend Function Query(ByVal sql As String, ParamArray vals() As Object) As IESRecordset
+        Return Dba.ExecQuery(sql, Params(vals))
+    End Function
+
+    Private Function Params(ByVal vals() As Object) As cESParams
+        Dim ps As New cESParams
+        For i As Integer = 0 To vals.Length - 1
+            DBHelper.SetCol(ps, "p" & i, vals(i))
+        Next
+        Return ps
+    End Function
+End Module
