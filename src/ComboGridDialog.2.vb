@@ -12,7 +12,7 @@ Partial Class ComboGridDialog
         ' Types at ordinal 4 and above clear the grid and reset the current row before the picker
         ' opens, so the grid is already empty even if the picker is cancelled.
         If CInt(_stdType) >= 4 Then
-            ClearFieldRows()
+            ClearTemplateFields()
             _currentRow = -1
         End If
 
@@ -82,7 +82,7 @@ err_doing:
             Me.NoBindNoIdCheckBox.Enabled = _currentField.HasBindFld
 
             'refresh bind rg top label vis 
-            RefreshBindLabels()
+            UpdateBindChangeCheckBox()
             'refresh bindto grid 
             LoadBindings()
             Exit Sub
@@ -195,9 +195,9 @@ err_doing:
         '自动选中第一行
         If index > -1 Then
             DataGrid.SelectedRow(index)
-            ShowRowDetails(index)
+            LoadRowProperties(index)
         Else
-            ShowRowDetails(DataGrid.CurrentRowIndex)
+            LoadRowProperties(DataGrid.CurrentRowIndex)
         End If
 
 
@@ -294,7 +294,7 @@ err_doing:
             AutoIdGenRadioTwo.Visible = HasBindItself
             Me.AutoIdGenRadioZero.Enabled = Not HasBindItself
             Me.NoBindNoIdCheckBox.Enabled = HasBindItself
-            RefreshBindLabels()
+            UpdateBindChangeCheckBox()
             '未绑定不回写ID
             Me.NoBindNoIdCheckBox.Checked = curFldStd.NoBindNoId
             Me.NewIdBindChangeCheckBox.Checked = curFldStd.NewIdBindChg
@@ -372,7 +372,7 @@ err_doing:
             End If
 
 
-            ShowRowDetails(0)
+            LoadRowProperties(0)
         End If
 
 
@@ -482,7 +482,7 @@ err_doing:
                         '增量OCR 版本
                         '当只选择 0-固定段信息时候，绑定到发票明细表
 
-                        ThirdGrid.Rows.Add(.Content, VatInvoiceOCRHelper.VatDetialTrans(.Content), .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
+                        ThirdGrid.Rows.Add(.Content, ExcelAlgorithm.VatInvoiceOCRHelper.VatDetialTrans(.Content), .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
                         ' The last non-zero binding decides which detail table gets preselected.
                         If .BindRtfId <> 0 Then
                             intTablesOcr = .BindRtfId

@@ -108,7 +108,7 @@ Partial Friend Class ComboGridDialog
             .AddCol(DpiScaler.LocalizeText("R58814", "移动端"), 90)
 
             Dim cbDatas As ArrayList
-            cbDatas = GetStdDropDownData(CESEnum_StdType.IdCard)
+            cbDatas = GetFieldItems(CESEnum_StdType.IdCard)
 
             .SetDropDown(2, cbDatas)
 
@@ -127,7 +127,7 @@ Partial Friend Class ComboGridDialog
             Dim cbCellData As ArrayList
             cbCellData = New ArrayList()
             ' The options come from the combo box text as it is when this runs.
-            cbCellData = GetdgCellData(1, FirstComboBox.Text)
+            cbCellData = GetFieldItemsForTable(1, FirstComboBox.Text)
             .SetDropDown(3, cbCellData)
 
         End With
@@ -144,7 +144,7 @@ Partial Friend Class ComboGridDialog
 
             Dim cbCellDataI As ArrayList
             cbCellDataI = New ArrayList()
-            cbCellDataI = GetdgCellData(1, SecondComboBox.Text)
+            cbCellDataI = GetFieldItemsForTable(1, SecondComboBox.Text)
             .SetDropDown(3, cbCellDataI)
 
         End With
@@ -187,7 +187,7 @@ Partial Friend Class ComboGridDialog
         ' The rule's dependent grids are rebuilt only when column 7 of the edited row holds text,
         ' so a blank value leaves them as they are.
         If DataGrid.Text(DataGrid.CurrentRowIndex, 7) <> "" Then
-            RefreshPartKeyGrids()
+            LoadKeySetMapping(DataGrid.CurrentRowIndex)
         End If
     End Sub
 

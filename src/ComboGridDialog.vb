@@ -189,7 +189,7 @@ Partial Friend Class ComboGridDialog
         ' Any error below, including Err.Raise and Throw, jumps to SaveError, which reports it and
         ' resumes at SaveExit. The dialog then stays open and DialogResult is not set to OK.
         On Error GoTo SaveError
-        Call RefreshOpCond()
+        Call SaveRowProperties()
         ' With no standard chosen, Save does nothing and the dialog stays open.
         If _autoNumberCode = "" Then
         Else
@@ -211,7 +211,7 @@ Partial Friend Class ComboGridDialog
 
                     If _stdType = CESEnum_StdType.AutoId Then
                         ' Radio zero, one and two map to AutoIdGen 0, 1 and 2.
-                        .AutoIdGen = Switch(AutoIdGenRadioZero.Checked, 0, AutoIdGenRadioOne.Checked, 1, AutoIdGenRadioTwo.Checked, 2)
+                        .AutoIdGen = Interaction.Switch(AutoIdGenRadioZero.Checked, 0, AutoIdGenRadioOne.Checked, 1, AutoIdGenRadioTwo.Checked, 2)
                         .NoBindNoId = NoBindNoIdCheckBox.Checked
                         .NewIdBindChg = NewIdBindChangeCheckBox.Checked
                     End If
@@ -517,7 +517,7 @@ Partial Friend Class ComboGridDialog
                             Me.DataGrid.SelectedRow(rowIdx)
                             ' The failing row is selected and its style shown before raising, so
                             ' the user lands on the row to fix.
-                            SetStdStyle(rowIdx)
+                            LoadRowProperties(rowIdx)
                             ErrorControl.RaiseError(25217)
                         End If
 
@@ -526,7 +526,7 @@ Partial Friend Class ComboGridDialog
                     ' must also have merge fill set in column 22.
                     If Me.DataGrid.Text(rowIdx, 6) = 5 AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DataGrid.Text(rowIdx, 11)) AndAlso Not CBool(Me.DataGrid.Text(rowIdx, 22)) Then
                         Me.DataGrid.SelectedRow(rowIdx)
-                        SetStdStyle(rowIdx)
+                        LoadRowProperties(rowIdx)
 
                         ErrorControl.RaiseError(29478) '多选应该设置合并单元格填充
                     End If

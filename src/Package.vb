@@ -399,7 +399,7 @@ End Module
 Friend Module NameValidator
     Public Const SpecialCharacters As String = "%^&*()+\=-:'<>?;[]{}/.,"""
 
-    Public ReservedWords(25) As String
+    Public ReservedWords() As String = ValidFunc.g_arrPreservedWord
 
     '屏蔽任何一位数据中包含的标点符号，空格，控制字符
     Public Function StripSpecialChars(ByVal text As String, Optional ByVal specialChars As String = "") As String

@@ -1,3 +1,4 @@
+Namespace ObtaTor
 Partial Class PageSetupDialog
 	Inherits ObtaTor.BaseDialogForm
     Private WithEvents Grid As ControlLibrary.MyGrid
@@ -22,3 +23,4 @@ Partial Class PageSetupDialog
     Private WithEvents AdvancedTab As System.Windows.Forms.TabPage
     Private WithEvents SettingsTabs As System.Windows.Forms.TabControl
 End Class
+End Namespace

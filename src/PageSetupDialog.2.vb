@@ -3,6 +3,7 @@ Option Compare Text
 Imports System.Xml
 Imports ObtaTor.CMControl
 
+Namespace ObtaTor
 Partial Friend Class PageSetupDialog
     Inherits ObtaTor.BaseDialogForm
 
@@ -28,7 +29,7 @@ Partial Friend Class PageSetupDialog
                 Else
                     Grid.Text(index, 2) = Grid.Text(index, 4)
                 End If
-                Grid.Value(index, 3) = ImageList.Images("delete")
+                Grid.ImageValue(index, 3) = ImageList.Images("delete")
 
                 index += 1
             Next
@@ -545,3 +546,4 @@ SUB_ERR:
         Err.Raise(-2147212504 + i, , DpiScaler.LocalizeText(33033))
     End Function
 End Class
+End Namespace

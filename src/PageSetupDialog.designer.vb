@@ -1,5 +1,6 @@
 Option Compare Text
 
+Namespace ObtaTor
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class PageSetupDialog
 	Inherits ObtaTor.BaseDialogForm
@@ -119,3 +120,4 @@ Partial Friend Class PageSetupDialog
 	Private _cellFormatter As PrintExpressionForm = New PrintExpressionForm()
 	Private _printState As ColumnInfo = Nothing
 End Class
+End Namespace

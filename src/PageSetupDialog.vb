@@ -3,6 +3,7 @@ Option Compare Text
 Imports System.Xml
 Imports ObtaTor
 
+Namespace ObtaTor
 Partial Friend Class PageSetupDialog
     Inherits ObtaTor.BaseDialogForm
 
@@ -91,7 +92,7 @@ Partial Friend Class PageSetupDialog
         Me.PrintFieldsGroup.Enabled = Me.OverprintCheckBox.CheckState = CheckState.Checked
         Me.SettingsTabs.TabPages(4).Enabled = Me.OverprintCheckBox.CheckState = CheckState.Unchecked
     End Sub
-    Private Sub OnCancel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelDialogButton.Click
+    Private Sub OnCancel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
         '取消返回
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
         Me.Close()
@@ -113,9 +114,9 @@ Partial Friend Class PageSetupDialog
 
         ' PaperSizes is zero-based but Index is one-based. An Index of 0 fails here and goes to
         ' ErrorHandler. Alignment receives the paper height.
-        Me._printState.Alignment = PrinterForms.PaperSizes(Me._printState.Index - 1).Height
+        Me._printState.Alignment = PrinterForms.PaperSizes(Me._printState.Index - 1).HeightMm
 
-        Me._printState.Width = PrinterForms.PaperSizes(Me._printState.Index - 1).Width
+        Me._printState.Width = PrinterForms.PaperSizes(Me._printState.Index - 1).WidthMm
 
 
         Me.RefreshPreview()
@@ -125,7 +126,7 @@ ErrorHandler:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Resume ExitHandler
     End Sub
-    Private Sub SelectPrintFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectPrintFieldsButton.Click
+    Private Sub SelectPrintFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectRangeButton.Click
         Dim pvalue As String = Me._selectedPaperName
         Dim reVal As String = ""
         Dim prptTitle As String = DpiScaler.LocalizeText("R33086")
@@ -322,7 +323,7 @@ ErrorHandler:
 
 
         '页面打印方向
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintOrientation, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eOrientation, "", "", "")
         ' Only "2" means landscape. Missing or any other value means portrait.
         If res = "2" Then
             Me.LandscapeRadio.Checked = True
@@ -346,7 +347,7 @@ ErrorHandler:
 
         End If
 
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eUseSamePageHF, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eIgnoreColor, "", "", "")
         ' 0 is Unchecked, 1 Checked, 2 Indeterminate. A non-numeric value leaves the box
         ' unchanged.
         If IsNumeric(res) Then Me.IgnoreColorCheck.CheckState = CType(res, System.Windows.Forms.CheckState)
@@ -358,13 +359,13 @@ ErrorHandler:
         '页眉页脚
         Me.HeaderBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageHeader, "", "", "")
         Me.FooterBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageFooter, "", "", "")
-        Me.FooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eLoadDefPageHF, "", "", "0")
-        Me.ReportFooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eLoadModifyPageHF, "", "", "0")
+        Me.FooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFooterFixed, "", "", "0")
+        Me.ReportFooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eRptFooterFixed, "", "", "0")
 
         Me.LoadGridRows()
 
-        Me.WebHeaderTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eHeadRows, "", "", "")
-        Me.WebFooterTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eHidenCols, "", "", "")
+        Me.WebHeaderTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eWebPageHeader, "", "", "")
+        Me.WebFooterTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eWebPageFooter, "", "", "")
 
         Dim strOverPrint As String = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eOverprint, fids, disnms, "")
 
@@ -410,11 +411,11 @@ ErrorHandler:
                 Me.NotPrintFieldsTextBox.Text = disnms
             End If
         End If
-        Me.RefreshHeightCheckBox.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintAsPicture, "", "", "0")
+        Me.RefreshHeightCheckBox.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eRefreshHeight, "", "", "0")
         Dim i As Integer = 100
         ' A missing value defaults to 100, giving custom scale 100. A non-numeric stored value
         ' throws on the Integer conversion.
-        i = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePicScale, "", "", "100")
+        i = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eZoom, "", "", "100")
         ' A nonzero scale means custom scaling with both boxes at 1. Zero switches to the stored
         ' horizontal and vertical counts, where "False" means blank.
         If i <> 0 Then
@@ -424,11 +425,11 @@ ErrorHandler:
             Me.CustomValueBox.Text = i
         Else
             Me.DefaultTextRadio.Checked = True
-            Me.CustomMessageBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eScaleHor, "", "", "")
+            Me.CustomMessageBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
             If CustomMessageBox.Text = "False" Then
                 Me.CustomMessageBox.Text = ""
             End If
-            Me.CustomNumberBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eScaleVer, "", "", "")
+            Me.CustomNumberBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
             If CustomNumberBox.Text = "False" Then
                 Me.CustomNumberBox.Text = ""
             End If
@@ -440,17 +441,17 @@ ErrorHandler:
         Dim res As String
 
         '设置纸张类型
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintPaperType, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperNo, "", "", "")
         ' Only numeric values overwrite the paper state. Title is always replaced, even by an
         ' empty string.
         If IsNumeric(res) Then Me._printState.Index = CInt(res)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintPaperName, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperName, "", "", "")
         Me._printState.Title = res
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintPaperUnit, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperSizeUnit, "", "", "")
         If IsNumeric(res) Then Me._printState.DataType = CType(CShort(res), PrinterForms.MeasurementUnit)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintPaperWidth, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperWidth, "", "", "")
         If IsNumeric(res) Then Me._printState.Width = CInt(res)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePrintPaperHeight, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperHeight, "", "", "")
         If IsNumeric(res) Then Me._printState.Alignment = CInt(res)
 
         ' The chooser needs at least one loaded form, otherwise its PaperSizes lookup has nothing
@@ -495,3 +496,4 @@ ErrorHandler:
 
 #End Region
 End Class
+End Namespace

@@ -32,7 +32,7 @@ Class PreciseClock
             End If
         End If
 
-        If frequency = -1 Then
+        If counterFrequency = -1 Then
             Return System.Environment.TickCount * 10000
         End If
 

@@ -30,8 +30,10 @@ Friend Class PrintExpressionForm
 
         dr = ShowDialog()
 
-        Exp = mcsExp
-        expconverted = mcsExpConverted
+        If dr = DialogResult.OK Then
+            Exp = mcsExp
+            expconverted = mcsExpConverted
+        End If
 
         ShowExpressionDialog = dr
     End Function
@@ -195,8 +197,8 @@ ErrH:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
     Private Sub frmDgn_PrintExp_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' This runs for OK, Cancel and the close box alike, so Exp and expconverted are refreshed
-        ' on every path. Only the returned DialogResult tells them apart.
+        ' This runs for OK, Cancel and the close box alike; ShowExpressionDialog hands the result
+        ' back only on OK.
         mcsExp = Trim(TextExp.Text)
         mcsExpConverted = Text2Exp(mcsExp)
     End Sub
@@ -236,6 +238,7 @@ ErrH:
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOk.Click
         On Error GoTo ErrH
+        Me.DialogResult = DialogResult.OK
         Me.Close()
         Exit Sub
 ErrH:
@@ -255,7 +258,7 @@ ErrH:
 
         p2 = iGetFirstIndx("]")
 
-        If p1 > -1 And p2 > -1 And p2 > p1 Then
+        If p1 > 0 And p2 > 0 And p2 > p1 Then
             ' InStr positions are 1-based and SelectionStart is 0-based. The length covers both
             ' brackets.
             TextExp.SelectionStart = p1 - 1
@@ -281,7 +284,7 @@ ErrH:
             ' outside any token.
             p1 = InStrRev(sTxt, mcsBriI, iCur, CompareMethod.Text)
             p2 = InStrRev(sTxt, mcsBriVFld, iCur, CompareMethod.Text)
-            If (p1 > -1) And (p2 > -1) And (p1 < p2) And (p1 < iCur) And (p2 <= iCur) Then
+            If (p1 > 0) And (p2 > 0) And (p1 < p2) And (p1 < iCur) And (p2 <= iCur) Then
                 i = -1
             Else
                 i = p1
@@ -291,7 +294,7 @@ ErrH:
             ' token.
             p1 = InStr(iCur, sTxt, mcsBriVFld, CompareMethod.Text)
             p2 = InStr(iCur, sTxt, mcsBriI, CompareMethod.Text)
-            If (p1 > -1) And (p2 > -1) And (p1 > p2) And (p1 > iCur) And (p2 > iCur) Then
+            If (p1 > 0) And (p2 > 0) And (p1 > p2) And (p1 > iCur) And (p2 > iCur) Then
                 i = -1
             Else
                 i = p1

@@ -58,7 +58,7 @@ Public Class ControlLibraryTests
     Public Sub TreeAddsNodeUnderParentKey()
         Using t As New MyTree()
             t.AddNode("R1", "root")
-            t.AddNode("C1", "child", "R1", "", "", False, False, False, Color.Empty, -1)
+            t.AddNode("C1", "child", "R1", "", "", False, False, False, System.Drawing.Color.Empty, -1)
             t.AddNode("C0", "first", "R1", "", "", False, False, False, 0)
             Assert.Same(t.Nodes("R1"), t.GetNode("C1").Parent)
             Assert.Equal("first", t.GetNode("R1").Nodes(0).Text)

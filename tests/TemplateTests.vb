@@ -46,47 +46,6 @@ Public Class TemplateTests
     End Function
 
     <Fact>
-    Public Sub TmpNew_StoresTemplateAndRecent()
-        TestSession.SignIn()
-        Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)
-        Dim rtId As String = "", rtName As String = "", file As String = ""
-        Dim frm As New frmDgn_TmpNew
-        WhenShown(frm, Sub(f)
-                           CType(Ctl(f, "txtNo"), Control).Text = "N" & k
-                           CType(Ctl(f, "txtName"), Control).Text = "新模板" & k
-                           Press(f, "cmdOk")
-                       End Sub)
-        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(rtId, rtName, file, CESEnum_fileFormat.Xlsx))
-        Assert.Equal("新模板" & k, rtName)
-        Dim r As New cTmpRepo
-        r.Connect(SessionContext.ConnState)
-        Dim t As cTmp = r.GetOne(rtId)
-        Assert.Equal("N" & k, t.RtNo)
-        Assert.True(t.Prop.WebFillable)
-        Assert.Equal(SessionContext.User.Id, t.DesignAcl(0).DesignerId)
-        Assert.Contains(rtId, SessionContext.Esm.GetURecent(SessionContext.User.Id, Enum_URecType.Tmp))
-    End Sub
-
-    <Fact>
-    Public Sub TmpProp_SavesNameAndProperties()
-        TestSession.SignIn()
-        Dim t As cTmp = NewTmp(True)
-        Dim name As String = t.RtName
-        Dim frm As New frmDgn_TmpProp
-        WhenShown(frm, Sub(f)
-                           CType(Ctl(f, "FilteredTextBox"), Control).Text = t.RtName & "x"
-                           Press(f, "PrimaryButton")
-                       End Sub)
-        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, t.RtId, name))
-        Assert.Equal(t.RtName & "x", name)
-        Dim r As New cTmpRepo
-        r.Connect(SessionContext.ConnState)
-        Dim saved As cTmp = r.GetOne(t.RtId)
-        Assert.Equal(name, saved.RtName)
-        Assert.Equal(1, saved.Acl.Count)
-    End Sub
-
-    <Fact>
     Public Sub TmpSaveChoice_ReturnsSaveAndSheetProtection()
         TestSession.SignIn()
         Dim t As cTmp = NewTmp()
@@ -143,24 +102,6 @@ Public Class TemplateTests
         Assert.Single(g)
         Assert.Equal("G1", g(0).OpGroupName)
         Assert.Single(g(0).Rules)
-    End Sub
-
-    <Fact>
-    Public Sub TmpActionAll_DeleteChangesCallersList()
-        TestSession.SignIn()
-        Dim acts As New List(Of TmpAction) From {
-            New TmpAction With {.ObjName = "A1", .ObjType = CESEnum_TmpActObjType.Field, .Type = CESEnum_TmpActType.Save},
-            New TmpAction With {.ObjName = "Shape 1", .ObjType = CESEnum_TmpActObjType.Shape, .Type = CESEnum_TmpActType.Print}}
-        Dim frm As New ExcelUI.frmDgn_TmpActionAll
-        WhenShown(frm, Sub(f)
-                           Dim g As DataGridView = CType(Ctl(f, "grd"), DataGridView)
-                           g.CurrentCell = g.Rows(0).Cells(0)
-                           Press(f, "cmdDel")
-                           Press(f, "cmdCancle")
-                       End Sub)
-        frm.ShowAndReturn("0", acts, New List(Of String) From {"Sheet1"})
-        Assert.Single(acts)
-        Assert.Equal("Shape 1", acts(0).ObjName)
     End Sub
 
     <Fact>

@@ -37,6 +37,13 @@ Public Class WorkflowTests
         Next
     End Sub
 
+    ''' <summary>A toolbar button, then clicks at x1, y1 and (for a route) x2, y2.</summary>
+    Private Shared Sub Tool(ByVal designer As Form, ByVal button As String, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
+        Press(designer, button)
+        ClickAt(designer, x1, y1)
+        If x2 <> x1 Then ClickAt(designer, x2, y2)
+    End Sub
+
     ''' <summary>
     ''' Opens the designer of rtId and runs steps on it one by one; the dialogs they open are
     ''' confirmed with their own OK buttons (a task given to anyone), messages closed.
@@ -72,11 +79,11 @@ Public Class WorkflowTests
     Public Sub ShowWorkFlowDrawsSavesAndLoadsBackAWorkflow()
         TestSession.SignIn()
         Dim rtId As String = NewTemplate()
-        RunDesigner(rtId, Sub(f) Press(f, "btnTask") : ClickAt(f, 80, 80),
-                          Sub(f) Press(f, "btnTask") : ClickAt(f, 250, 80),
-                          Sub(f) Press(f, "btnEnd") : ClickAt(f, 420, 80),
-                          Sub(f) Press(f, "btnFlow") : ClickAt(f, 80, 72) : ClickAt(f, 250, 72),
-                          Sub(f) Press(f, "btnFlow") : ClickAt(f, 250, 72) : ClickAt(f, 420, 74),
+        RunDesigner(rtId, Sub(f) Tool(f, "btnTask", 80, 80, 80, 80),
+                          Sub(f) Tool(f, "btnTask", 250, 80, 250, 80),
+                          Sub(f) Tool(f, "btnEnd", 420, 80, 420, 80),
+                          Sub(f) Tool(f, "btnFlow", 80, 72, 250, 72),
+                          Sub(f) Tool(f, "btnFlow", 250, 72, 420, 74),
                           Sub(f) Press(f, "btnSave"),
                           Sub(f) Press(f, "btnClose"))
         Dim repo As New cWorkflowRepo

@@ -1,7 +1,6 @@
 Namespace CLDBCommon
     ''' <summary>Departments a role of a task is taken from; 1 is the departments listed with it.</summary>
     Public Enum CESEnum_wfDeptScope
-        wfDeptAll = 0
         wfDeptSpecified = 1
         wfDeptStarter = 7
     End Enum

@@ -1,8 +1,6 @@
 Namespace CLDBCommon
-    ''' <summary>Who a defined-actor or field scope names: the user by name, the starter, the sender.</summary>
+    ''' <summary>What the values of a field scope's field name: users by name.</summary>
     Public Enum CESEnum_wftActorType
         eName = 0
-        eStarter = 1
-        eSender = 2
     End Enum
 End Namespace

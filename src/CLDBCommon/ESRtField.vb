@@ -72,6 +72,9 @@ Namespace CLDBCommon
         Public FldStdList As New List(Of ESRtFldStd)
         Public FldIdBinds As New List(Of ESRtFldStd_BindTo)
         Public HasBindFld As Boolean
+        ''' <summary>The fill condition of the field's standards; a field-name standard keeps its "may be changed" flag in StdMia.</summary>
+        Public OpCondSpec As String = ""
+        Public StdMia As Boolean
         Public Is2dBarcode As Boolean
         Public IsSignature As Boolean
         Public IsOCR As Boolean

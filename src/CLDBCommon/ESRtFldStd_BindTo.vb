@@ -6,5 +6,7 @@ Namespace CLDBCommon
         Public Content As String = ""
         Public PartId As Integer
         Public OCRPartType As Integer
+        ''' <summary>The kind of auto-id part the field fills.</summary>
+        Public Type As CESEnum_IdPartType
     End Class
 End Namespace

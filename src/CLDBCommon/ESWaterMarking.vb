@@ -6,7 +6,8 @@ Namespace CLDBCommon
     Public Class ESWaterMarking
         Public WaterMarking As New WaterMarking
 
-        Public Function ToXml() As String
+        ''' <summary>The element as XML text; withImage False leaves the picture out.</summary>
+        Public Function ToXml(Optional ByVal withImage As Boolean = True) As String
             Dim d As New XmlDocument
             Dim el As XmlElement = d.CreateElement("WaterMarking")
             With WaterMarking
@@ -14,7 +15,7 @@ Namespace CLDBCommon
                 el.SetAttribute("fontSize", .FontSize) : el.SetAttribute("fontColor", .FontColor.ToArgb()) : el.SetAttribute("angle", .Angle)
                 el.SetAttribute("opacity", .Opacity) : el.SetAttribute("position", .Position) : el.SetAttribute("imageFormat", .ImageFormat)
                 el.SetAttribute("imgWidth", .ImgWidth) : el.SetAttribute("imgHeight", .ImgHeight)
-                If .Image IsNot Nothing Then
+                If withImage AndAlso .Image IsNot Nothing Then
                     Using ms As New IO.MemoryStream
                         .Image.Save(ms, Imaging.ImageFormat.Png)
                         el.SetAttribute("image", Convert.ToBase64String(ms.ToArray()))

@@ -14,12 +14,14 @@ Namespace CLDBCommon
         ''' form and senderId sends it on: every enabled user for no scopes, else the users of each
         ''' scope joined (or met, with LogicAnd); with ExceptCom the users in comUserIds, who did
         ''' the task already, are left out. fldValue stands for the value of a field scope's field.
+        ''' Defined actors: 0 the starter, 1 the sender, 2 both; relations 0 the actor, 1 the
+        ''' actor's department, 2 its heads, 3 the heads of the department above.
         ''' </summary>
         Public Function TestTaskUser(ByVal task As cWfTask, ByVal starterId As Integer, ByVal senderId As Integer, ByVal comUserIds As String, ByVal fldValue As String) As String
             Dim users As New List(Of Object())
-            Using rs As IESRecordset = mDba.ExecQuery("select u.UserId, u.LoginName, u.UserName, u.DeptId, u.IsDeptAdmin, d.DeptName, d.DeptNo, d.FullName from es_user u left join es_dept d on d.DeptId = u.DeptId where u.Disabled = 0 order by u.OrdNum, u.UserId", Nothing)
+            Using rs As IESRecordset = mDba.ExecQuery("select u.UserId, u.LoginName, u.UserName, u.DeptId, u.IsDeptAdmin, d.DeptName, d.DeptNo, d.FullName, d.SuperId from es_user u left join es_dept d on d.DeptId = u.DeptId where u.Disabled = 0 order by u.OrdNum, u.UserId", Nothing)
                 While Not rs.eof
-                    users.Add(New Object() {CInt(rs.fields(0)), CStr(rs.fields(1, "")), CStr(rs.fields(2, "")), CInt(rs.fields(3, 0)), CBool(rs.fields(4, False)), CStr(rs.fields(5, "")), CStr(rs.fields(6, "")), CStr(rs.fields(7, ""))})
+                    users.Add(New Object() {CInt(rs.fields(0)), CStr(rs.fields(1, "")), CStr(rs.fields(2, "")), CInt(rs.fields(3, 0)), CBool(rs.fields(4, False)), CStr(rs.fields(5, "")), CStr(rs.fields(6, "")), CStr(rs.fields(7, "")), CInt(rs.fields(8, 0))})
                     rs.MoveNext()
                 End While
             End Using
@@ -31,6 +33,7 @@ Namespace CLDBCommon
                 End While
             End Using
             Dim deptOf As Func(Of Integer, Integer) = Function(uid) users.Where(Function(u) CInt(u(0)) = uid).Select(Function(u) CInt(u(3))).FirstOrDefault()
+            Dim superOf As Func(Of Integer, Integer) = Function(uid) users.Where(Function(u) CInt(u(0)) = uid).Select(Function(u) CInt(u(8))).FirstOrDefault()
             Dim inList As Func(Of String, Object, Boolean) = Function(list, v) Split(list, ",").Any(Function(x) String.Equals(Trim(x), CStr(v), StringComparison.OrdinalIgnoreCase))
             Dim found As HashSet(Of Integer) = Nothing
             If task.Auth.AuthType <> CESEnum_wfAuthType.NoAuth Then
@@ -42,10 +45,10 @@ Namespace CLDBCommon
                                 (r.DeptScope <> CESEnum_wfDeptScope.wfDeptSpecified OrElse inList(r.DeptIds, u(3))) AndAlso
                                 (r.DeptScope <> CESEnum_wfDeptScope.wfDeptStarter OrElse CInt(u(3)) = deptOf(starterId))))
                         Case CESEnum_wfScopeType.DefinedActors
-                            Dim actor As Integer = If(sc.ActorType = CESEnum_wftActorType.eSender, senderId, starterId)
+                            Dim actors As Integer() = If(sc.ActorType = 0, {starterId}, If(sc.ActorType = 1, {senderId}, {starterId, senderId}))
                             Dim rel As String = If(sc.Relation = "", "0", sc.Relation)
-                            one = users.Where(Function(u) (inList(rel, 0) AndAlso CInt(u(0)) = actor) OrElse
-                                (inList(rel, 1) AndAlso CInt(u(3)) = deptOf(actor)) OrElse (inList(rel, 2) AndAlso CBool(u(4)) AndAlso CInt(u(3)) = deptOf(actor)))
+                            one = users.Where(Function(u) actors.Any(Function(a) (inList(rel, 0) AndAlso CInt(u(0)) = a) OrElse (inList(rel, 1) AndAlso CInt(u(3)) = deptOf(a)) OrElse
+                                (inList(rel, 2) AndAlso CBool(u(4)) AndAlso CInt(u(3)) = deptOf(a)) OrElse (inList(rel, 3) AndAlso CBool(u(4)) AndAlso CInt(u(3)) = superOf(a))))
                         Case CESEnum_wfScopeType.RtfMeans
                             Dim col As Integer = {0, 1, 2, 3, 5, 6, 7}(Math.Min(Math.Max(sc.RtfMeaning, 0), 6))
                             one = users.Where(Function(u) inList(fldValue, u(col)))

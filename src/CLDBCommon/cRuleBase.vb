@@ -4,6 +4,9 @@ Namespace CLDBCommon
     ''' its place in the run order and whether it runs as VBA or hides its text.
     ''' </summary>
     Public Class cRuleBase
+        ''' <summary>System variables a value can stand for (the number-format dialog offers them).</summary>
+        Public Const cst_SysVar_currentDate As String = "{当前日期}"
+        Public Const cst_SysVar_BeforeYestoday As String = "{前天}"
         Public Property RuleId As String = ""
         Public Property RuleName As String = ""
         Public Property RuleType As ClESRule.Enum_RuleType

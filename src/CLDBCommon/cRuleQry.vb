@@ -8,6 +8,9 @@ Namespace CLDBCommon
         Public Property JoinCond As String = ""
         Public Property Dts As String = ""
         Public Property FilterCond As String = ""
+        ''' <summary>The table the query fills in a document ("T" and the table id) and the manner it fills it.</summary>
+        Public Property DestTabLocalName As String = ""
+        Public Property FillManner As New cRuleFillManner
 
         ''' <summary>The stored definition; without one, a Rule element made of the query's parts.</summary>
         Public Overrides Property RuleSpec As String

@@ -245,7 +245,7 @@ Namespace ControlLibrary
         ''' <summary>按 Ctrl / Shift 多选行时同时勾选这些行</summary>
         Public Property CtrlShiftSelectMode As Boolean
         ''' <summary>允许 SetFilter 过滤</summary>
-        Public Property FilteringEnabled As Boolean = True
+        Public Property FilteringEnabled As Boolean
         ''' <summary>勾选一行时同时选中该行</summary>
         Public Property MultiSelectChecked As Boolean
         ''' <summary>图片列的默认图片</summary>
@@ -298,7 +298,7 @@ Namespace ControlLibrary
         End Sub
 
         ''' <summary>加一列；宽度 0（或不给）的列隐藏</summary>
-        Public Function AddCol(ByVal caption As String, Optional ByVal width As Integer = 0,
+        Public Sub AddCol(ByVal caption As String, Optional ByVal width As Integer = 0,
                                Optional ByVal editStyle As CESEnum_GridColEditStyle = CESEnum_GridColEditStyle.None,
                                Optional ByVal dataType As CESEnum_GridColDataType = CESEnum_GridColDataType.Text,
                                Optional ByVal alignment As DataGridViewContentAlignment = DataGridViewContentAlignment.MiddleLeft,
@@ -310,7 +310,7 @@ Namespace ControlLibrary
                                Optional ByVal name As String = "",
                                Optional ByVal imageLayout As DataGridViewImageCellLayout = DataGridViewImageCellLayout.Normal,
                                Optional ByVal allowInput As Boolean = False,
-                               Optional ByVal decimals As Integer = 0) As Integer
+                               Optional ByVal decimals As Integer = 0)
             Dim c As DataGridViewColumn
             Select Case editStyle
                 Case CESEnum_GridColEditStyle.CheckBox
@@ -348,11 +348,7 @@ Namespace ControlLibrary
             c.ReadOnly = (editStyle = CESEnum_GridColEditStyle.None)
             c.DefaultCellStyle.Alignment = alignment
             If wrap OrElse editStyle = CESEnum_GridColEditStyle.AutoHeight Then c.DefaultCellStyle.WrapMode = DataGridViewTriState.True
-            If editStyle = CESEnum_GridColEditStyle.PopupCalendar Then c.Tag = editStyle
-            If editStyle = CESEnum_GridColEditStyle.NumBox Then
-                c.Tag = editStyle
-                c.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-            End If
+            If decimals > 0 Then c.DefaultCellStyle.Format = "F" & decimals
             c.SortMode = If(TypeOf c Is DataGridViewTextBoxColumn AndAlso AutoSort, sortMode, DataGridViewColumnSortMode.NotSortable)
             If width <= 0 Then
                 c.Visible = False
@@ -361,8 +357,7 @@ Namespace ControlLibrary
             End If
             Columns.Add(c)
             c.Frozen = frozen
-            Return RealColumnIndex(c.Index)
-        End Function
+        End Sub
 
         ''' <summary>设列宽（AddCol 编号或列名）；0 隐藏该列</summary>
         Public Sub SetColumnWidth(ByVal col As Object, ByVal width As Integer)
@@ -374,6 +369,12 @@ Namespace ControlLibrary
                 c.Visible = True
                 c.Width = width
             End If
+        End Sub
+
+        ''' <summary>按列（AddCol 编号、列名或标题）排序</summary>
+        Public Overloads Sub Sort(ByVal col As Object, ByVal order As SortOrder)
+            Dim c As DataGridViewColumn = FindColumn(col)
+            If c IsNot Nothing Then Sort(c, If(order = SortOrder.Descending, System.ComponentModel.ListSortDirection.Descending, System.ComponentModel.ListSortDirection.Ascending))
         End Sub
 
         Private Function FindColumn(ByVal col As Object) As DataGridViewColumn

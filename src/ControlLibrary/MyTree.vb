@@ -13,8 +13,8 @@ Namespace ControlLibrary
         ''' <summary>只有叶结点能被选中和勾选</summary>
         Public Property LeafOnly As Boolean
         ''' <summary>可勾选多个结点；否则勾选一个时取消其他</summary>
-        Public Property MultiSelect As Boolean = True
-        ''' <summary>自绘结点（前景色按 AddNode 给的颜色）</summary>
+        Public Property MultiSelect As Boolean
+        ''' <summary>设计器属性：自绘结点（结点颜色已由 AddNode 设在结点上）</summary>
         Public Property NeedDrawNodeCustom As Boolean
 
         Public Sub New()

@@ -251,7 +251,7 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     Private Sub ResolveTableFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
-        Dim cboItmLst As ArrayList = Me.GetStdItems(CESEnum_StdType.Stdlist)
+        Dim cboItmLst As ArrayList = Me.GetFieldItems(CESEnum_StdType.Stdlist)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem, bkLstFldId As Integer
         Dim bkLstFld As String
@@ -277,19 +277,19 @@ Partial Friend Class ComboGridDialog
 
     Private Sub LoadSourceDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstComboBox.TextChanged
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetDropDownItems(0, FirstComboBox.Text)
+        cboItmLst = GetFieldItemsForTable(0, FirstComboBox.Text)
         SecondGrid.SetDropDown(3, cboItmLst)
     End Sub
 
     Private Sub LoadTargetDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondComboBox.TextChanged
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetDropDownItems(1, SecondComboBox.Text)
+        cboItmLst = GetFieldItemsForTable(1, SecondComboBox.Text)
         ThirdGrid.SetDropDown(3, cboItmLst)
     End Sub
 
     Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FourthButton.Click
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetDropDownItems(1, SecondComboBox.Text)
+        cboItmLst = GetFieldItemsForTable(1, SecondComboBox.Text)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem As Integer
         Dim bkLstFld As String
@@ -316,7 +316,7 @@ Partial Friend Class ComboGridDialog
 
     Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdButton.Click
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetDropDownItems(0, FirstComboBox.Text)
+        cboItmLst = GetFieldItemsForTable(0, FirstComboBox.Text)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem As Integer
         Dim bkLstFld As String

@@ -27,8 +27,6 @@ Partial Friend Class PageSetupDialog
         Exp = 1
     End Enum
 
-    Private _expressionContext As String
-
     Private Sub OnGridCellValidating(b As Object, c As DataGridViewCellValidatingEventArgs) Handles Grid.CellValidating
         Dim ReturnValue As Integer
         Dim cen As Integer
@@ -57,7 +55,6 @@ L0:
     End Sub
 
 
-    Private _waterMark As ESWaterMarking
     Private Sub OnEditWaterMarkClick(b As Object, c As EventArgs) Handles SelectButton.Click
         Dim eDgn As frmDgn_WaterMarkingSetting
         Dim a As New ESWaterMarking
@@ -75,7 +72,7 @@ L0:
     End Sub
 
 
-    Private Sub OnConfirmClick(b As Object, c As EventArgs) Handles ConfirmButton.Click
+    Private Sub OnConfirmClick(b As Object, c As EventArgs) Handles WatermarkButton.Click
 
         If (Not ValidateAndSave()) Then Exit Sub
 

@@ -22,6 +22,7 @@ Partial Friend Class PaperSelectForm
     ''' <param name="paperNo">当前纸张编号</param>
     Public Function ShowPaperDialog(ByRef txtPaperName As String, ByRef paperNo As Integer) As System.Windows.Forms.DialogResult
         _currentPaperName = txtPaperName
+        PrinterForms.LoadPaperInfo()
         Dim DiaRes As DialogResult
         DiaRes = Me.ShowDialog()
         ' On any other result both ByRef arguments keep the values they came in with.
@@ -115,8 +116,8 @@ L1:
             Grid.SetRow(i, _
                         paperName, _
                         PrinterForms.PaperNames(i), _
-                        (PrinterForms.PaperSizes(i).hjo / 100).ToString("######0.00"), _
-                        (PrinterForms.PaperSizes(i).hjp / 100).ToString("######0.00"))
+                        (PrinterForms.PaperSizes(i).WidthMm / 100).ToString("######0.00"), _
+                        (PrinterForms.PaperSizes(i).HeightMm / 100).ToString("######0.00"))
             i += 1
         Next
         Grid.AutoResizeColumns()

@@ -7,17 +7,17 @@ Public Class SettingXmlHelper
     ''' <summary>
     ''' Defaults to Settings.xml next to the executable; SetAppPath replaces the folder.
     ''' </summary>
-    Private Shared SettingPath As String = Application.StartupPath + "\Settings.xml"
+    Private Shared SettingPath As String = Path.Combine(Application.StartupPath, "Settings.xml")
 
     Public Shared Sub SetAppPath(ByVal path As String)
         ' path is a folder without a trailing backslash: "C:\App" gives "C:\App\Settings.xml".
-        SettingPath = path + "\Settings.xml"
+        SettingPath = IO.Path.Combine(path, "Settings.xml")
     End Sub
 
     Public Shared Function GetAppPath() As String
         ' Strips "\Settings.xml"; for example, "C:\App\Settings.xml" gives "C:\App".
         ' String.Replace matches case-sensitively regardless of Option Compare Text.
-        Return SettingPath.Replace("\Settings.xml", "")
+        Return SettingPath.Replace(Path.DirectorySeparatorChar & "Settings.xml", "")
     End Function
 
     ''' <summary>
@@ -26,7 +26,7 @@ Public Class SettingXmlHelper
     ''' </summary>
     Private Shared Function getNodeAttr(ByRef xmlElementNode As XmlElement, ByVal attrName As String, Optional ByVal default_value As String = "") As String
         If xmlElementNode Is Nothing Then
-            getNodeAttr = default_value
+            Return default_value
         End If
         If xmlElementNode.Attributes.GetNamedItem(attrName) Is Nothing Then
             getNodeAttr = default_value
@@ -1314,7 +1314,7 @@ Public Class SettingXmlHelper
         Dim xmlServerNode As XmlNode = GetServerAppUserElement(root, False)
         If xmlServerNode Is Nothing Then Return ""
 
-        Dim itemXmlNode As XmlElement = CType(xmlServerNode.SelectSingleNode(String.Format("./printer[@rtId={0}]", rtId)), XmlElement)
+        Dim itemXmlNode As XmlElement = CType(xmlServerNode.SelectSingleNode(String.Format("./printer[@rtId='{0}']", rtId)), XmlElement)
         If itemXmlNode Is Nothing Then Return ""
 
         Return itemXmlNode.GetAttribute("printerName")
@@ -1372,7 +1372,7 @@ Public Class SettingXmlHelper
         Dim root As XmlElement
 
         root = doc.DocumentElement
-        Dim filterNode As XmlNode = GetServerAppUserElement(root, True).SelectSingleNode(String.Format("./PageFilter[@id={0}]", id))
+        Dim filterNode As XmlNode = GetServerAppUserElement(root, True).SelectSingleNode(String.Format("./PageFilter[@id='{0}']", id))
         If filterNode IsNot Nothing Then
             ' isChecked is stored as "true" or "false", which CBool accepts. The fallback passed
             ' is CStr(False), which is "False".
@@ -1390,12 +1390,12 @@ Public Class SettingXmlHelper
         If settNode Is Nothing Then Exit Sub
 
         ' One PageFilter element per id; a new element gets both attributes before they are set.
-        If settNode.SelectSingleNode(String.Format("./PageFilter[@id={0}]", id)) Is Nothing Then
+        If settNode.SelectSingleNode(String.Format("./PageFilter[@id='{0}']", id)) Is Nothing Then
             settNode = settNode.AppendChild(doc.CreateElement("PageFilter"))
             settNode.Attributes.Append(doc.CreateAttribute("id"))
             settNode.Attributes.Append(doc.CreateAttribute("isChecked"))
         Else
-            settNode = settNode.SelectSingleNode(String.Format("./PageFilter[@id={0}]", id))
+            settNode = settNode.SelectSingleNode(String.Format("./PageFilter[@id='{0}']", id))
         End If
         settNode.Attributes("id").Value = id
         settNode.Attributes("isChecked").Value = IIf(isChecked, "true", "false")

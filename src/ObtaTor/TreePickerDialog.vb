@@ -771,9 +771,9 @@ ErrHandle:
         If ItemExists(compareVal, selStr, mTreeID.SplitChar) = True Then
             theNode.Checked = True
             If mSignalColType = 1 Then
-                Call AppItemToList(thisVal, mNewSelVal, ",", False)
+                Call AppItemToList(thisVal, mNewSelVal, mTreeID.SplitChar, False)
             End If
-            Call AppItemToList(theNode.Text, newVal, ",", False)
+            Call AppItemToList(theNode.Text, newVal, mTreeID.SplitChar, False)
         End If
 
         If theNode.Nodes.Count > 0 Then

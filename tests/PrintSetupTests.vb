@@ -1,0 +1,79 @@
+Imports System.Reflection
+
+''' <summary>
+''' The header/footer expression editor and the page setup through their entries (they call
+''' CMControl, so this file builds once CMControl is in), then the margin, paper and token rules.
+''' </summary>
+Public Class PrintSetupTests
+
+    Private Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
+        Return PrintTests.Ctl(o, name)
+    End Function
+
+    <Fact>
+    Public Sub PrintExp_TokensRoundTripAndCancelKeepsValues()
+        Dim exp As String = "第 [页码] 页 共 [总页数] 页 [打印时间]", conv As String = ""
+        Dim frm As New PrintExpressionForm
+        PrintTests.WhenShown(frm, Sub(f) CType(Ctl(f, "btnOk"), Button).PerformClick())
+        Assert.Equal(DialogResult.OK, frm.ShowExpressionDialog("", exp, conv))
+        Assert.Equal("第 [PageNumber] 页 共 [TotalPage] 页 [PrintTime]", conv)
+        Assert.Equal(exp, New PrintExpressionForm().ToDisplayExpression(conv))
+        frm = New PrintExpressionForm
+        PrintTests.WhenShown(frm, Sub(f)
+                                      CType(Ctl(f, "TextExp"), RichTextBox).Text = "x"
+                                      CType(Ctl(f, "btnCancel"), Button).PerformClick()
+                                  End Sub)
+        frm.ShowExpressionDialog("", exp, conv)
+        Assert.Equal("第 [PageNumber] 页 共 [TotalPage] 页 [PrintTime]", conv)
+    End Sub
+
+    ''' <summary>Opens the page setup on sheet 1 of a fresh propRoot, runs act, and returns the result.</summary>
+    Private Shared Function PropSetup(ByVal props As String, ByVal act As Action(Of Form), ByRef root As XmlElement, Optional ByRef changed As Boolean = False) As DialogResult
+        TestSession.SignIn()
+        Dim d As New XmlDocument
+        d.LoadXml("<Props><RT><Sheet sh=""1"" name=""S1"">" & props & "</Sheet></RT></Props>")
+        root = d.DocumentElement
+        Dim frm As New PageSetupDialog
+        PrintTests.WhenShown(frm, act)
+        Return frm.ShowModal("0", "S1", "1", 2, root, CType(root.SelectSingleNode("RT/Sheet"), XmlElement), changed)
+    End Function
+
+    Private Shared Function Prop(ByVal root As XmlElement, ByVal name As String) As String
+        Dim e As XmlElement = CType(root.SelectSingleNode("RT/Sheet[@sh='1']/Prop[@PropName='" & name & "']"), XmlElement)
+        Return If(e Is Nothing, Nothing, e.GetAttribute("PropValue1"))
+    End Function
+
+    <Fact>
+    Public Sub PropSetup_WritesSheetProps()
+        Dim root As XmlElement = Nothing, changed As Boolean = True
+        Dim r As DialogResult = PropSetup("<Prop PropType=""0"" PropName=""Orientation"" PropValue1=""1""/>", Sub(f)
+                                CType(Ctl(f, "LandscapeRadio"), RadioButton).Checked = True
+                                CType(Ctl(f, "MarginLeftBox"), TextBox).Text = "3.5"
+                                CType(Ctl(f, "HeaderBox"), TextBox).Text = "1:2"
+                                CType(Ctl(f, "RefreshHeightCheckBox"), CheckBox).Checked = True
+                                CType(Ctl(f, "TextWatermarkRadio"), RadioButton).Checked = True
+                                CType(Ctl(f, "OkButton"), Button).PerformClick()
+                            End Sub, root, changed)
+        Assert.Equal(DialogResult.OK, r)
+        Assert.False(changed)
+        Assert.Equal("2", Prop(root, "Orientation"))
+        Assert.Equal("100|0|0|0", Prop(root, "Margin"))
+        Assert.Equal("1:2", Prop(root, "PageHeader"))
+        Assert.Equal("1", Prop(root, "RefreshHeight"))
+        Assert.Equal("1", Prop(root, "watermarkingenabled"))
+    End Sub
+
+    <Fact>
+    Public Sub PropSetup_ShowsMarginsInCmAndPaperInMm()
+        Dim root As XmlElement = Nothing, shown As String = ""
+        PropSetup("<Prop PropName=""Margin"" PropValue1=""72|36|0|144""/><Prop PropName=""PaperName"" PropValue1=""A4""/>" &
+                  "<Prop PropName=""PaperWidth"" PropValue1=""21000""/><Prop PropName=""PaperHeight"" PropValue1=""29700""/>",
+                  Sub(f)
+                      For Each n As String In {"MarginLeftBox", "MarginTopBox", "MarginRightBox", "MarginBottomBox", "PaperSizeBox", "PaperWidthBox", "PaperHeightBox"}
+                          shown &= CType(Ctl(f, n), TextBox).Text & "|"
+                      Next
+                      CType(Ctl(f, "CancelButton"), Button).PerformClick()
+                  End Sub, root)
+        Assert.Equal("2.5|1.3|0|5|A4|210.00|297.00|", shown)
+    End Sub
+End Class
