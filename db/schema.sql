@@ -517,3 +517,17 @@ CREATE TABLE IF NOT EXISTS es_case_pic (
   thumb LONGBLOB NULL,
   pic LONGBLOB NULL
 );
+
+-- Filters: the saved data queries (data filters) of a user for a template, view or list
+CREATE TABLE IF NOT EXISTS es_datafilter (
+  DfId INT AUTO_INCREMENT PRIMARY KEY,
+  UserId INT NOT NULL DEFAULT 0,
+  RtId VARCHAR(50) NOT NULL DEFAULT '',
+  FilterType INT NOT NULL DEFAULT 0,
+  TId INT NOT NULL DEFAULT 0,
+  DataType INT NOT NULL DEFAULT 0,
+  FilterName VARCHAR(100) NOT NULL,
+  FilterDesc TEXT NULL,
+  DataFilter MEDIUMTEXT NULL,
+  KEY (UserId, RtId, FilterType)
+);

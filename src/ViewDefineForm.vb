@@ -612,7 +612,7 @@ L1:
             ' first.
             If users.Item(i).Id <> SessionContext.ConnState.loginInfo.userId Then
                 grdAcl.RowCount = grdAcl.RowCount + 1
-                grdAcl.SetRow(grdAcl.RowCount - 1, New Object() {users.Item(i).Name, users.Item(i).Id})
+                grdAcl.SetRow(grdAcl.RowCount - 1, New Object() {False, users.Item(i).Name, users.Item(i).Id})
                 ' Both sides are wrapped in commas so only whole ids match: "1,12" becomes
                 ' ",1,12," which contains ",12," but not ",2,".
                 If InStr("," & m_View.AuthDesigners & ",", "," & CStr(users.Item(i).Id) & ",") > 0 Then

@@ -27,13 +27,34 @@ Public Class PrintSetupTests
         Assert.Equal("第 [PageNumber] 页 共 [TotalPage] 页 [PrintTime]", conv)
     End Sub
 
+    <Fact>
+    Public Sub PrintExp_ClickSelectsTheTokenUnderTheCaret()
+        Dim sel As New List(Of String), exp As String = "", conv As String = ""
+        PrintTests.Popups = 0
+        Dim frm As New PrintExpressionForm
+        PrintTests.WhenShown(frm, Sub(f)
+                                      Dim t As RichTextBox = CType(Ctl(f, "TextExp"), RichTextBox)
+                                      Dim click As MethodInfo = GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                      For Each c In {Tuple.Create("ab [页码] cd", 5), Tuple.Create("ab 页码] cd", 2)}
+                                          t.Text = c.Item1
+                                          t.Select(c.Item2, 0)
+                                          click.Invoke(t, {EventArgs.Empty})
+                                          sel.Add(t.SelectedText)
+                                      Next
+                                      CType(Ctl(f, "btnCancel"), Button).PerformClick()
+                                  End Sub)
+        frm.ShowExpressionDialog("", exp, conv)
+        Assert.Equal({"[页码]", ""}, sel.ToArray())
+        Assert.Equal(0, PrintTests.Popups)
+    End Sub
+
     ''' <summary>Opens the page setup on sheet 1 of a fresh propRoot, runs act, and returns the result.</summary>
     Private Shared Function PropSetup(ByVal props As String, ByVal act As Action(Of Form), ByRef root As XmlElement, Optional ByRef changed As Boolean = False) As DialogResult
         TestSession.SignIn()
         Dim d As New XmlDocument
         d.LoadXml("<Props><RT><Sheet sh=""1"" name=""S1"">" & props & "</Sheet></RT></Props>")
         root = d.DocumentElement
-        Dim frm As New PageSetupDialog
+        Dim frm As New ObtaTor.PageSetupDialog
         PrintTests.WhenShown(frm, act)
         Return frm.ShowModal("0", "S1", "1", 2, root, CType(root.SelectSingleNode("RT/Sheet"), XmlElement), changed)
     End Function

@@ -7,15 +7,25 @@ Imports System.Reflection
 Public Class PrintTests
 
     Friend Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
-        Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o, Nothing)
+        Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).GetValue(o, Nothing)
     End Function
 
-    ''' <summary>Runs act once the dialog is up, then lets its entry return.</summary>
+    ''' <summary>Messages closed by WhenShown.</summary>
+    Friend Shared Popups As Integer
+
+    ''' <summary>Runs act once the dialog is up (messages it raises are closed), then lets its entry return.</summary>
     Friend Shared Sub WhenShown(ByVal frm As Form, ByVal act As Action(Of Form))
+        Dim done As Boolean
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               If Not frm.Visible Then Exit Sub
-                               t.Stop()
+                               If Not frm.Visible Then
+                                   If done Then t.Stop()
+                                   Exit Sub
+                               End If
+                               Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                               If top IsNot frm Then Popups += 1 : top.Close() : Exit Sub
+                               If done Then Exit Sub
+                               done = True
                                act(frm)
                            End Sub
         t.Start()

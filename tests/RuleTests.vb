@@ -52,16 +52,21 @@ Public Class RuleTests
     End Sub
 
     <Fact>
-    Public Sub QueryRuleRunsWithItsFilterAndInput()
-        Dim t As String = NewOrders()
-        Dim rule As New cRuleQry With {.Dts = t, .FilterCond = t & ".Cust = 'a' and " & t & ".Amount >= 输入.min[N]"}
+    Public Sub QueryRuleRunsWithItsJoinFilterAndInput()
+        Dim t As String = NewOrders(), u As String = NewOrders()
+        TestSession.Exec("update t_" & u & " set Cust = 'z' where Id = 3")
+        Dim rule As New cRuleQry With {.Dts = t & "," & u, .FilterCond = u & ".Cust = 'a' and " & t & ".Amount >= 输入.min[N]",
+            .JoinCond = "<joins><join left=""" & t & ".Id"" op=""="" right=""" & u & ".Id"" leftT=""0"" rightT=""0""/></joins>"}
         Dim agent As New cRuleAgent
         agent.Connect(SessionContext.ConnState, "", "")
         Assert.Equal("输入.min:2", agent.getInputVar(rule.RuleSpec, Nothing))
         agent.InputVar = "输入.min:10"
         Dim rs As IESRecordset = agent.ApplySimple(rule.RuleSpec, 0, 1, "", "", "", "", Nothing, True)
         Assert.True(rs IsNot Nothing, agent.ErrDescription)
+        Assert.Equal(0, rs.rowCount)
+        agent.InputVar = "输入.min:1"
+        rs = agent.ApplySimple(rule.RuleSpec, 0, 1, "", "", "", "", Nothing, True)
         Assert.Equal(1, rs.rowCount)
-        Assert.Equal(3, CInt(rs.fields("Id")))
+        Assert.Equal(5D, CDec(rs.fields("Amount")))
     End Sub
 End Class

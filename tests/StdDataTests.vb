@@ -23,19 +23,31 @@ Public Class StdDataTests
         o.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(o, New Object() {o, EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs act once the dialog is up (closing any message it shows first).</summary>
+    Private Shared mFailure As Exception
+
+    ''' <summary>Runs act once the dialog is up (closing any message it shows first); a failure closes the dialog and Check rethrows it.</summary>
     Private Shared Sub WhenShown(ByVal frm As Form, ByVal act As Action(Of Form))
         Dim done As Boolean
         Dim t As New Timer With {.Interval = 200}
+        mFailure = Nothing
         AddHandler t.Tick, Sub()
+                               Dim top As Form = If(Application.OpenForms.Count = 0, Nothing, Application.OpenForms(Application.OpenForms.Count - 1))
+                               If top IsNot Nothing AndAlso top IsNot frm Then top.Close() : Exit Sub
                                If Not frm.Visible Then Exit Sub
-                               Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                               If top IsNot frm Then top.Close() : Exit Sub
                                If done Then t.Stop() : Exit Sub
                                done = True
-                               act(frm)
+                               Try
+                                   act(frm)
+                               Catch ex As Exception
+                                   mFailure = ex : frm.Close()
+                               End Try
                            End Sub
+        AddHandler frm.FormClosed, Sub() t.Stop()
         t.Start()
+    End Sub
+
+    Private Shared Sub Check()
+        If mFailure IsNot Nothing Then Throw New Exception("in the dialog: " & mFailure.ToString)
     End Sub
 
     Private Shared Function Key() As String
@@ -82,7 +94,9 @@ Public Class StdDataTests
                            g.Checked(0) = True : g.Checked(2) = True
                            Invoke(f, "OkButton_Click")
                        End Sub)
-        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", fill, True, "", "", l, items))
+        Dim res As DialogResult = frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", fill, True, "", "", l, items)
+        Check()
+        Assert.Equal(DialogResult.OK, res)
         Assert.Equal({"Apple", "Plum"}, {items(0, 0), items(0, 1)})
         Assert.Equal({"01", "03"}, {items(1, 0), items(1, 1)})
     End Sub
@@ -160,11 +174,11 @@ Public Class StdDataTests
     <Fact>
     Public Sub PopOcr_FillsHeaderAndLineItems()
         TestSession.SignIn()
-        TestSession.Exec("update es_home set TencentCloudId = 'id', TencentCloudKey = 'key'")
+        TestSession.Exec("insert into es_home (HomeId, TencentCloudId, TencentCloudKey) values (1, 'id', 'key') on duplicate key update TencentCloudId = 'id', TencentCloudKey = 'key'")
         Dim name As String = "O" & Key()
         TestSession.Exec("insert into es_std (std_type, name, spec) values (?, ?, ?)", CInt(CESEnum_StdType.StdOcr), name,
             "<ESStdOCR><OCRType>T0</OCRType><ResultParts><ESOCRPart><PartId>1</PartId><PartName>InvoiceNo</PartName><PartType>0</PartType></ESOCRPart>" &
-            "<ESOCRPart><PartId>2</PartId><PartName>Name</PartName><PartType>1</PartType></ESOCRPart></ResultParts></ESStdOCR>")
+            String.Concat({"LineNo", "Name", "Spec", "Unit", "Quantity", "UnitPrice", "Amount", "TaxRate", "Tax"}.Select(Function(n) "<ESOCRPart><PartName>" & n & "</PartName><PartType>1</PartType></ESOCRPart>")) & "</ResultParts></ESStdOCR>")
         Dim img As String = IO.Path.GetTempFileName()
         IO.File.WriteAllLines(img & ".txt", {"InvoiceNo=A123", "|1|Pen|||2|3|6|13%|0.78"})
         Dim r As New ESStdOCRRepo
@@ -174,11 +188,12 @@ Public Class StdDataTests
         WhenShown(frm, Sub(f)
                            f.GetType().GetField("FilePath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, img)
                            CType(M(f, "RecognizeButtonView"), Button).PerformClick()
-                           no = CType(M(f, "MainResultGrid"), ControlLibrary.MyGrid).Text(0, 1)
+                           no = CStr(CType(M(f, "MainResultGrid"), ControlLibrary.MyGrid).Rows(0).Cells(1).Value)
                            line = CStr(CType(M(f, "DetailResultGrid"), ControlLibrary.MyGrid).Rows(0).Cells(1).Value)
                            f.Close()
                        End Sub)
         frm.ShowAndReturn(r.GetOne(name))
+        Check()
         Assert.Equal({"A123", "Pen"}, {no, line})
     End Sub
 

@@ -1,11 +1,12 @@
 Imports System.Reflection
 Imports CLDBCommon
+Imports W = DocumentFormat.OpenXml.Wordprocessing
 
 ''' <summary>
 ''' The template jobs through their forms' entries (create, properties, save choice, pick,
 ''' operation groups, actions), closed with their own buttons, then the repository rules.
 ''' </summary>
-Public Class TemplateTests
+Partial Public Class TemplateTests
 
     Private Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
         Dim p As PropertyInfo = o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
@@ -45,6 +46,26 @@ Public Class TemplateTests
         Return t
     End Function
 
+    ''' <summary>A Word template (stored through its repository) whose document is one paragraph and, when given, a one-cell table.</summary>
+    Private Shared Function NewWordTmp(ByVal text As String, Optional ByVal cell As String = "") As ESTmpWord
+        Dim src As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".docx")
+        Using d As DocumentFormat.OpenXml.Packaging.WordprocessingDocument = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Create(src, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
+            d.AddMainDocumentPart()
+            Dim body As New W.Body(New W.Paragraph(New W.Run(New W.Text(text))))
+            If cell <> "" Then body.Append(New W.Table(New W.TableRow(New W.TableCell(New W.Paragraph(New W.Run(New W.Text(cell)))))))
+            d.MainDocumentPart.Document = New W.Document(body)
+        End Using
+        Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)
+        Dim repo As New ESTmpWordRepo
+        repo.Connect(SessionContext.ConnState)
+        Dim doc As New XmlDocument
+        doc.LoadXml("<Tmp><TmpProp rtNo=""W" & k & """ rtName=""Word" & k & """/></Tmp>")
+        Dim rt As ESTmpWord = Nothing
+        Assert.True(repo.FromXml(doc.DocumentElement, rt, ""), repo.ErrDescription)
+        Assert.True(repo.SaveFile(rt.RtId, src, 0))
+        Return rt
+    End Function
+
     <Fact>
     Public Sub TmpSaveChoice_ReturnsSaveAndSheetProtection()
         TestSession.SignIn()
@@ -63,25 +84,6 @@ Public Class TemplateTests
         sh.FromXml(shXml)
         Assert.Equal(2, sh.Count)
         Assert.True(sh.TrueForAll(Function(s) s.IfProtect))
-    End Sub
-
-    <Fact>
-    Public Sub SelectTmpToFill_ReturnsPickedTemplate()
-        TestSession.SignIn()
-        Dim a As cTmp = NewTmp(), b As cTmp = NewTmp()
-        Dim tmps As New TemplateList From {a, b}
-        Dim rtId As String = "", rtName As String = ""
-        Dim frm As New frmDgn_TmpSelect
-        WhenShown(frm, Sub(f)
-                           Dim g As DataGridView = CType(Ctl(f, "grd"), DataGridView)
-                           For Each row As DataGridViewRow In g.Rows
-                               If CStr(row.Cells(g.ColumnCount - 1).Value) = b.RtId Then g.CurrentCell = row.Cells(0)
-                           Next
-                           Press(f, "btnOK")
-                       End Sub)
-        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(tmps, a.RtId & "," & b.RtId, rtId, rtName, False))
-        Assert.Equal(b.RtId, rtId)
-        Assert.Equal(b.RtName, rtName)
     End Sub
 
     <Fact>
@@ -170,4 +172,25 @@ Public Class TemplateTests
         Assert.Equal({"A", "B"}, got.Sheets.Select(Function(s) s.Name).ToArray())
         Assert.Equal({False, True}, got.Sheets.Select(Function(s) s.IfProtect).ToArray())
     End Sub
+
+    <Fact>
+    Public Sub Word_FillDataToWordFillsPlaceholders()
+        TestSession.SignIn()
+        Dim rt As ESTmpWord = NewWordTmp("Name: {f1}", "{f2}")
+        Dim repo As New ESTmpWordRepo
+        repo.Connect(SessionContext.ConnState)
+        Dim data As New Dictionary(Of String, Dictionary(Of String, Object)) From {
+            {"T1|1", New Dictionary(Of String, Object) From {{"f1", New ArrayList From {New WordData With {.Val = "abc"}}}}},
+            {"T2|2", New Dictionary(Of String, Object) From {{"f2", New ArrayList From {New WordData With {.Val = 1.5, .DataFormat = "0.00"}, New WordData With {.Val = "v2"}}}}}}
+        Dim outFile As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".docx")
+        Assert.Equal(0, XmlWord.FillDataToWord(repo.GetOne(rt.RtId), data, outFile, SessionContext.ConnState, True))
+        Using d As DocumentFormat.OpenXml.Packaging.WordprocessingDocument = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(outFile, False)
+            Dim body As W.Body = d.MainDocumentPart.Document.Body
+            Assert.Equal("Name: abc", body.Elements(Of W.Paragraph)().First().InnerText)
+            Assert.Equal({"1.50", "v2"}, body.Descendants(Of W.TableRow)().Select(Function(r) r.InnerText).ToArray())
+        End Using
+        rt.FileFormat = 1
+        Assert.Equal(-1, XmlWord.FillDataToWord(rt, data, outFile, SessionContext.ConnState, True))
+    End Sub
+
 End Class

@@ -52,27 +52,33 @@ Public Class WorkflowTests
         Dim frm As New WorkflowDesignerForm
         Dim todo As New Queue(Of Action(Of Form))(steps)
         Dim busy As Boolean
-        Dim t As New Timer With {.Interval = 150}
-        AddHandler t.Tick, Sub()
-                               Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                               Select Case top.GetType().Name
-                                   Case "WorkflowTaskDialog"
-                                       CallByName(Member(top, "TypeComboBox"), "ItemData", CallType.Let, 0)
-                                       Press(top, "ActionButton")
-                                   Case "TaskNameDialog", "WorkflowLinkDialog", "WfJointDialog"
-                                       Press(top, If(TypeOf top Is TaskNameDialog, "CmdOk", "cmdOk"))
-                                   Case "WorkflowDesignerForm"
-                                       If busy OrElse todo.Count = 0 Then Exit Sub
+        ' Mono does not fire a timer again while its Tick runs, so the steps, the dialogs they open
+        ' and the messages those show each have their own timer.
+        Dim timers As New List(Of Timer)
+        For Each kind As Integer In {0, 1, 2}
+            Dim k As Integer = kind
+            Dim t As New Timer With {.Interval = 150}
+            AddHandler t.Tick, Sub()
+                                   Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   Dim name As String = top.GetType().Name
+                                   If k = 0 AndAlso name = "WorkflowDesignerForm" AndAlso Not busy AndAlso todo.Count > 0 Then
                                        busy = True
                                        todo.Dequeue()(top)
                                        busy = False
-                                   Case Else
+                                   ElseIf k = 1 AndAlso name = "WorkflowTaskDialog" Then
+                                       CallByName(Member(top, "TypeComboBox"), "ItemData", CallType.Let, 0)
+                                       Press(top, "ActionButton")
+                                   ElseIf k = 1 AndAlso (name = "TaskNameDialog" OrElse name = "WorkflowLinkDialog" OrElse name = "WfJointDialog") Then
+                                       Press(top, If(name = "TaskNameDialog", "CmdOk", "cmdOk"))
+                                   ElseIf k = 2 AndAlso Not {"WorkflowDesignerForm", "WorkflowTaskDialog", "TaskNameDialog", "WorkflowLinkDialog", "WfJointDialog"}.Contains(name) Then
                                        top.Close()
-                               End Select
-                           End Sub
-        t.Start()
+                                   End If
+                               End Sub
+            timers.Add(t)
+            t.Start()
+        Next
         frm.ShowAndReturn(rtId, "wf")
-        t.Dispose()
+        timers.ForEach(Sub(x) x.Dispose())
     End Sub
 
     <Fact>

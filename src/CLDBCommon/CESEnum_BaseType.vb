@@ -38,9 +38,9 @@ Namespace CLDBCommon
         [Date] = 3
         Date_ = 3
         FillDate = 3
+        CS_DATETIME = 3
         esDatetime = 4
         DateTime = 4
-        CS_DATETIME = 4
         FillDateTime = 4
         esbtDateTime = 4
         Time = 4

@@ -48,6 +48,7 @@ Namespace CLDBCommon
         infoCollection = 9
         Instance = 10
         SignTure = 10
+        Signature = 10
         eSign = 10
         StdOcr = 11
         OCRSTD = 11

@@ -3,5 +3,7 @@ Namespace CLDBCommon
     Public Class CESType_FilterRule
         Public rtIds As String = ""
         Public SuperRuleType As Enum_SuperRuleType = Enum_SuperRuleType.SRT_undefined
+        ''' <summary>Disabled rules too (rules here have no disabled state, so every rule is listed either way).</summary>
+        Public ContainDisabled As Boolean
     End Class
 End Namespace

@@ -2,8 +2,8 @@ Imports System.Drawing.Drawing2D
 
 Namespace CLDBCommon
     ''' <summary>
-    ''' One watermark: text (Type 0) or picture (Type 1), drawn at an angle and opacity at one of
-    ''' a position (0 centre, 1-3 top, 4-6 bottom, 7 tiled) of a page of Width x Height.
+    ''' One watermark: text (Type 0) or picture (Type 1), drawn at an angle and opacity (alpha
+    ''' 1-255) at a position (0 centre, 1-3 top, 4-6 bottom, 7 tiled) of a page of Width x Height.
     ''' </summary>
     Public Class WaterMarking
         Public Type As Integer
@@ -27,7 +27,7 @@ Namespace CLDBCommon
             Using bmp As New Bitmap(Math.Max(Width, 1), Math.Max(Height, 1)), g As Graphics = Graphics.FromImage(bmp)
                 g.Clear(Color.Transparent)
                 g.SmoothingMode = SmoothingMode.AntiAlias
-                Dim alpha As Integer = If(Opacity <= 0, 255, CInt(Math.Min(100, Opacity) * 255 / 100))
+                Dim alpha As Integer = If(Opacity <= 0, 255, Math.Min(255, Opacity))
                 Dim sz As SizeF
                 Dim fnt As Font = Nothing
                 If Type = 0 Then

@@ -119,8 +119,9 @@ Namespace ControlLibrary
             ''' <summary>超链接</summary>
             EditStyle_HLk = 9
             ''' <summary>数字文本</summary>
-            NumBox = 10
             egcEditWithTextNumber = 10
+            ''' <summary>下拉，单元格的值为选项的 Item（显示其 Text）</summary>
+            NumBox = 11
         End Enum
 
         ''' <summary>列的数据类型；各处所用的名称都是字符型。</summary>
@@ -254,13 +255,23 @@ Namespace ControlLibrary
         Public Property ValueIsIcon As Boolean
 
         ''' <summary>当前单元格的值</summary>
-        Public Property Value As Object
+        Public Overloads Property Value As Object
             Get
                 If CurrentCell Is Nothing Then Return Nothing
                 Return CurrentCell.Value
             End Get
             Set(ByVal v As Object)
                 If CurrentCell IsNot Nothing Then CurrentCell.Value = v
+            End Set
+        End Property
+
+        ''' <summary>单元格的值（col 为 AddCol 编号）</summary>
+        Public Overloads Property Value(ByVal row As Integer, ByVal col As Integer) As Object
+            Get
+                Return CellAt(row, col).Value
+            End Get
+            Set(ByVal v As Object)
+                CellAt(row, col).Value = v
             End Set
         End Property
 #End Region
@@ -316,12 +327,12 @@ Namespace ControlLibrary
                 Case CESEnum_GridColEditStyle.CheckBox
                     c = New DataGridViewCheckBoxColumn()
                     If headerCheck Then _headerChecks(c) = False
-                Case CESEnum_GridColEditStyle.ComboBox, CESEnum_GridColEditStyle.CbEdit
+                Case CESEnum_GridColEditStyle.ComboBox, CESEnum_GridColEditStyle.CbEdit, CESEnum_GridColEditStyle.NumBox
                     Dim cb As New DataGridViewComboBoxColumn()
                     cb.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
                     cb.FlatStyle = FlatStyle.Flat
                     cb.DisplayMember = "Text"
-                    cb.ValueMember = "Text"
+                    cb.ValueMember = If(editStyle = CESEnum_GridColEditStyle.NumBox, "Item", "Text")
                     c = cb
                     If allowInput OrElse editStyle = CESEnum_GridColEditStyle.CbEdit Then _inputCols.Add(c)
                 Case CESEnum_GridColEditStyle.PopButton
@@ -370,6 +381,24 @@ Namespace ControlLibrary
                 c.Width = width
             End If
         End Sub
+
+        ''' <summary>Rows.Add(values) 先填值再加行（Mono 先加空行再填值，行事件会读到空行）</summary>
+        Protected Overrides Function CreateRowsInstance() As DataGridViewRowCollection
+            Return New FilledRows(Me)
+        End Function
+
+        Private Class FilledRows
+            Inherits DataGridViewRowCollection
+            Public Sub New(ByVal grid As DataGridView)
+                MyBase.New(grid)
+            End Sub
+            Public Overrides Function Add(ByVal ParamArray values() As Object) As Integer
+                If DataGridView.VirtualMode OrElse DataGridView.DataSource IsNot Nothing Then Return MyBase.Add(values)
+                Dim r As DataGridViewRow = CType(DataGridView.RowTemplate.Clone(), DataGridViewRow)
+                r.CreateCells(DataGridView, values)
+                Return Add(r)
+            End Function
+        End Class
 
         ''' <summary>按列（AddCol 编号、列名或标题）排序</summary>
         Public Overloads Sub Sort(ByVal col As Object, ByVal order As SortOrder)
@@ -474,6 +503,8 @@ Namespace ControlLibrary
                 Dim b As Boolean = False
                 If value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso CStr(value) <> "" Then b = CBool(value)
                 cell.Value = b
+            ElseIf TypeOf cell Is DataGridViewComboBoxCell AndAlso CType(cell.OwningColumn, DataGridViewComboBoxColumn).ValueMember = "Item" Then
+                cell.Value = value
             ElseIf TypeOf cell Is DataGridViewComboBoxCell Then
                 Dim s As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
                 Dim cc As DataGridViewComboBoxColumn = TryCast(cell.OwningColumn, DataGridViewComboBoxColumn)

@@ -287,7 +287,7 @@ Public Class frmDgn_TmpWordSaveAs
                         ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27218"), intRow, strTable_NewName) & strWrong, Me.Text, True, 0)
                         Exit Function
                     End If
-                    If DeptQuery.ContainsKey(strTable_NewName) Then
+                    If TemplateService.TableNameExists(strTable_NewName) Then
                         gridTab.SelectedRow(intRow - 1)
                         ErrorControl.EchoError(-1, ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27219"), intRow, strTable_NewName), Me.Text, True, 0)
                         Exit Function

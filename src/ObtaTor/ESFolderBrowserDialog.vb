@@ -7,7 +7,7 @@ Namespace ObtaTor
         Public Function ShowDialog(ByVal owner As IWin32Window) As DialogResult
             Using dlg As New FolderBrowserDialog With {.Description = Description, .SelectedPath = DirectoryPath, .ShowNewFolderButton = True}
                 Dim r As DialogResult = If(owner Is Nothing, dlg.ShowDialog(), dlg.ShowDialog(owner))
-                If r = DialogResult.OK Then DirectoryPath = dlg.SelectedPath
+                If r = DialogResult.OK AndAlso dlg.SelectedPath <> "" Then DirectoryPath = dlg.SelectedPath
                 Return r
             End Using
         End Function

@@ -1422,9 +1422,10 @@ Partial Public Class Uo_BaseGraphic
     ''' 清空
     ''' </summary>
     ''' <remarks></remarks>
-    Public Overrides Sub Refresh()
+    Public Shadows Sub Refresh()
         ' Clears every shape and line. mNodesNum and mLinesNum keep their values, so new auto keys
-        ' continue from the old numbers.
+        ' continue from the old numbers. Shadows, not Overrides: Mono's WinForms calls Control.Refresh
+        ' itself (when a modal dialog disables the form), which must only repaint.
         MyBase.Refresh()
         mCurrentLine = ""
         mCurrentShape = ""

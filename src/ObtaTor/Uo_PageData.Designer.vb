@@ -46,6 +46,8 @@ Partial Class Uo_PageData
         'PageIcons
         '
         Me.PageIcons.ImageStream = CType(resources.GetObject("imageList1.ImageStream"), System.Windows.Forms.ImageListStreamer)
+        ' The icon art is not to be had (its resource is a null placeholder): three blank icons stand in.
+        If Me.PageIcons.Images.Count = 0 Then Me.PageIcons.Images.AddRange({New Bitmap(16, 16), New Bitmap(16, 16), New Bitmap(16, 16)})
         Me.PageIcons.TransparentColor = System.Drawing.Color.Transparent
         Me.PageIcons.Images.SetKeyName(0, "redo")
         Me.PageIcons.Images.SetKeyName(1, "noRead")

@@ -363,7 +363,7 @@ Public Class Uo_PageData
         ' This adds a "__clientsysrowid__" column to the caller's own DataTable before binding it.
         ' Each row gets a new GUID. Link lookups key on that GUID rather than the row index, so
         ' linkValues still finds the right row after the grid reorders its rows.
-        If Not String.IsNullOrEmpty(linkCols) Then
+        If Not String.IsNullOrEmpty(linkCols) AndAlso v IsNot Nothing Then
             Dim dc As New DataColumn()
             dc.ColumnName = "__clientsysrowid__"
             dc.DataType = Type.GetType("System.String")
@@ -736,7 +736,7 @@ Public Class Uo_PageData
 
             bFound = True
 
-            Statistic = (bRet = bFound)
+            Statistic = bFound
         Catch objException As Exception
             MsgBox(objException.Message)
         End Try

@@ -671,9 +671,9 @@ L0:     ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
             UserDir.DirectoryPath = _SaveDirPath
         End If
         If UserDir.ShowDialog(Nothing) = DialogResult.OK Then
-            ' The trailing backslash lets saveFile append the file name directly. An empty path
+            ' The trailing separator lets saveFile append the file name directly. An empty path
             ' means the user cancelled, and callers test for that.
-            _SaveDirPath = UserDir.DirectoryPath & "\"
+            _SaveDirPath = UserDir.DirectoryPath & IO.Path.DirectorySeparatorChar
         Else
             _SaveDirPath = ""
         End If

@@ -222,7 +222,7 @@ CtlError:
                             Err.Raise(-2147194286, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27218"), iRow, strNewTableName) & strErrMsg)
                         End If
 
-                        If DeptQuery.TableNameExists(strNewTableName) = True Then
+                        If TemplateService.TableNameExists(strNewTableName) = True Then
                             gridTab.SelectedRow(iRow - 1)
                             Err.Raise(-2147194285, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27219"), iRow, strNewTableName))
                             Exit Function

@@ -2,13 +2,15 @@ Namespace ObtaTor
     ''' <summary>
     ''' The waiting box. CMControl shows it directly (ShowMessage, Show, Update, Hide); CesControl
     ''' runs it on its own thread (Init, SetMessage, Close), optionally after a delay and with the
-    ''' elapsed seconds. Close and SetMessage may be called from any thread.
+    ''' elapsed seconds. Close and SetMessage may be called from any thread. It has no child
+    ''' controls and keeps its owner to itself, so no window of another thread is touched.
     ''' </summary>
     Public Class frmPub_WaitingMessage
         Inherits BaseForm
-        Friend WithEvents MessageLabel As New Label With {.Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter, .AutoSize = False}
-        Friend WithEvents TimeLabel As New Label With {.Dock = DockStyle.Bottom, .Height = 20, .TextAlign = ContentAlignment.MiddleCenter, .Visible = False}
         Private WithEvents tmrWait As New Timer With {.Interval = 100}
+        Private _message As String = ""
+        Private _timeText As String = ""
+        Private _owner As Form
         Private _start As DateTime
         Private _delay As Integer
         Private _showTime As Boolean
@@ -21,26 +23,37 @@ Namespace ObtaTor
             Me.ShowInTaskbar = False
             Me.TopMost = True
             Me.ClientSize = New Size(320, 90)
-            Me.Controls.Add(MessageLabel)
-            Me.Controls.Add(TimeLabel)
+            Me.SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint, True)
         End Sub
+
+        ''' <summary>The window the box waits for (activated again by CesControl.EndWaiting).</summary>
+        Public Shadows ReadOnly Property Owner As Form
+            Get
+                Return If(_owner, MyBase.Owner)
+            End Get
+        End Property
 
         ''' <summary>Sets the message shown in the box.</summary>
         Public Sub ShowMessage(ByVal msg As String)
-            MessageLabel.Text = msg
+            _message = msg
+            Invalidate()
         End Sub
 
         ''' <summary>
-        ''' Prepares the box for CesControl: it appears after delay ms; with showTime the elapsed
-        ''' seconds are shown once delayShowTime ms have passed.
+        ''' Prepares the box for CesControl: it appears after delay ms, centred on owner; with
+        ''' showTime the elapsed seconds are shown once delayShowTime ms have passed.
         ''' </summary>
         Public Sub Init(ByVal msg As String, ByVal delay As Integer, ByVal showTime As Boolean, ByVal delayShowTime As Integer, ByVal owner As Form)
-            MessageLabel.Text = msg
+            _message = msg
             _delay = delay
             _showTime = showTime
             _delayShowTime = delayShowTime
-            Me.Owner = owner
-            If owner Is Nothing Then Me.StartPosition = FormStartPosition.CenterScreen Else Me.StartPosition = FormStartPosition.CenterParent
+            _owner = owner
+            If owner IsNot Nothing Then
+                Dim b As Rectangle = owner.Bounds
+                Me.StartPosition = FormStartPosition.Manual
+                Me.Location = New Point(b.Left + (b.Width - Me.Width) \ 2, b.Top + (b.Height - Me.Height) \ 2)
+            End If
             If delay > 0 Then Me.Opacity = 0
             _start = DateTime.Now
             tmrWait.Start()
@@ -51,7 +64,7 @@ Namespace ObtaTor
             If InvokeRequired Then
                 BeginInvoke(New Action(Of String)(AddressOf SetMessage), msg)
             Else
-                MessageLabel.Text = msg
+                ShowMessage(msg)
             End If
         End Sub
 
@@ -70,9 +83,16 @@ Namespace ObtaTor
             Dim ms As Double = (DateTime.Now - _start).TotalMilliseconds
             If Me.Opacity < 1 AndAlso ms >= _delay Then Me.Opacity = 1
             If _showTime AndAlso ms >= _delayShowTime Then
-                TimeLabel.Visible = True
-                TimeLabel.Text = CInt(ms / 1000) & " s"
+                _timeText = CInt(ms / 1000) & " s"
+                Invalidate()
             End If
+        End Sub
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            Dim r As Rectangle = ClientRectangle
+            TextRenderer.DrawText(e.Graphics, _message, Font, New Rectangle(r.X + 8, r.Y, r.Width - 16, r.Height - 20), ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.WordBreak)
+            If _timeText <> "" Then TextRenderer.DrawText(e.Graphics, _timeText, Font, New Rectangle(r.X, r.Bottom - 22, r.Width, 20), Color.Gray, TextFormatFlags.HorizontalCenter)
         End Sub
     End Class
 End Namespace

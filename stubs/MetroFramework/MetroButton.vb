@@ -22,7 +22,6 @@ Namespace MetroFramework.Controls
         End Property
         Public Property Highlight As Boolean
         Public Property UseCustomBackColor As Boolean
-        Public Property UseCustomForeColor As Boolean
         Public Property UseSelectable As Boolean = True
         Public Property Style As MetroColorStyle = MetroColorStyle.Blue
         Public Property Theme As MetroThemeStyle = MetroThemeStyle.Light

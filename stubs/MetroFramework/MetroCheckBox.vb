@@ -17,10 +17,6 @@ Namespace MetroFramework.Controls
                 Font = MetroFonts.SizeFont(value)
             End Set
         End Property
-        Public Property UseCustomBackColor As Boolean
-        Public Property UseCustomForeColor As Boolean
         Public Property UseSelectable As Boolean = True
-        Public Property Style As MetroColorStyle = MetroColorStyle.Blue
-        Public Property Theme As MetroThemeStyle = MetroThemeStyle.Light
     End Class
 End Namespace

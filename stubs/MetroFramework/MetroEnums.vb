@@ -30,12 +30,6 @@ Namespace MetroFramework
         Tall = 2
     End Enum
 
-    Public Enum MetroLabelWeight
-        Light = 0
-        Regular = 1
-        Bold = 2
-    End Enum
-
     Public Enum MetroTextBoxSize
         Small = 0
         Medium = 1

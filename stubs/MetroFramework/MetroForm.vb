@@ -1,9 +1,10 @@
 ' Stand-in for MetroFramework (third-party WinForms skin): MetroForm over a plain WinForms Form.
-' Resizable maps to the border style; the header/shadow settings are kept but draw nothing special.
+' Resizable maps to the border style.
 Namespace MetroFramework.Forms
     Public Class MetroForm
         Inherits Form
         Private _resizable As Boolean = True
+        Private _displayHeader As Boolean = True
 
         Public Sub New()
             BackColor = Color.White
@@ -20,11 +21,16 @@ Namespace MetroFramework.Forms
                 FormBorderStyle = If(value, FormBorderStyle.Sizable, FormBorderStyle.FixedSingle)
             End Set
         End Property
-        Public Property DisplayHeader As Boolean = True
-        Public Property Movable As Boolean = True
-        Public Property ShowTitle As Boolean = True
+        ''' <summary>False drops the caption (and with it the window frame, as MetroForm draws both itself).</summary>
+        Public Property DisplayHeader As Boolean
+            Get
+                Return _displayHeader
+            End Get
+            Set(value As Boolean)
+                _displayHeader = value
+                If Not value Then FormBorderStyle = FormBorderStyle.None
+            End Set
+        End Property
         Public Property UseCustomBackColor As Boolean
-        Public Property Style As MetroColorStyle = MetroColorStyle.Blue
-        Public Property Theme As MetroThemeStyle = MetroThemeStyle.Light
     End Class
 End Namespace

@@ -17,12 +17,8 @@ Namespace MetroFramework.Controls
                 Font = MetroFonts.SizeFont(value)
             End Set
         End Property
-        Public Property FontWeight As MetroLabelWeight = MetroLabelWeight.Light
         Public Property UseCustomForeColor As Boolean
-        Public Property UseCustomBackColor As Boolean
         Public Property UseSelectable As Boolean
         Public Property WrapToLine As Boolean
-        Public Property Style As MetroColorStyle = MetroColorStyle.Blue
-        Public Property Theme As MetroThemeStyle = MetroThemeStyle.Light
     End Class
 End Namespace

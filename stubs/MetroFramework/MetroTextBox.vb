@@ -21,13 +21,17 @@ Namespace MetroFramework.Controls
             End Set
         End Property
         Public ReadOnly Property CustomButton As New MetroTextButton()
-        Public Property ShowButton As Boolean
         Public Property ShowClearButton As Boolean
         Public Property UseCustomBackColor As Boolean
-        Public Property UseCustomForeColor As Boolean
         Public Property UseSelectable As Boolean = True
-        Public Property Style As MetroColorStyle = MetroColorStyle.Blue
-        Public Property Theme As MetroThemeStyle = MetroThemeStyle.Light
+        Private _lastText As String = ""
+
+        ''' <summary>Raised only when the text really changes (setting Lines or SelectedText to empty on an empty box does not).</summary>
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            If Text = _lastText Then Return
+            _lastText = Text
+            MyBase.OnTextChanged(e)
+        End Sub
         Public Property WaterMarkColor As Color = Color.FromArgb(109, 109, 109)
         Public Property WaterMarkFont As Font
         Public Property WaterMark As String

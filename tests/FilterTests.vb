@@ -1,0 +1,141 @@
+Imports System.Reflection
+Imports CLDBCommon
+
+''' <summary>
+''' The filter editor (uo_DataFilter) building its filter XML and reading it back, and the paged
+''' data grid (Uo_PageData) with its sum row; then the operator, bracket and paging rules.
+''' </summary>
+Public Class FilterTests
+
+    Private Const Tabs As String = "<tabs><tab id='5' name='T'><fld id='11' name='A' dataType='2'/><fld id='12' name='B' dataType='1'/>" &
+                                   "<fld id='13' name='C' dataType='1'/><fld id='14' name='D' dataType='1'/></tab></tabs>"
+
+    Friend Shared Function Ctl(ByVal o As Object, ByVal name As String) As Object
+        Return o.GetType().GetProperty(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(o, Nothing)
+    End Function
+
+    ''' <summary>A filter editor on a shown form, started with tabs and filter.</summary>
+    Private Shared Function NewFilter(ByVal filter As String) As ExcelUI.uo_DataFilter
+        Dim f As New Form, u As New ExcelUI.uo_DataFilter With {.Dock = DockStyle.Fill}
+        f.Controls.Add(u)
+        u.Init(Tabs, filter, CesEnum_FilterType.CesTmp, False)
+        f.Show()
+        Return u
+    End Function
+
+    ''' <summary>Sets operator, V1 and V2 of a row (grid columns 5, 6, 7).</summary>
+    Private Shared Sub SetCond(ByVal u As ExcelUI.uo_DataFilter, ByVal row As Integer, ByVal op As CESEnum_CompOp, ByVal v1 As String, Optional ByVal v2 As String = "")
+        Dim g As ControlLibrary.MyGrid = CType(Ctl(u, "grd"), ControlLibrary.MyGrid)
+        g.Value(row, 5) = CInt(op) : g.Text(row, 6) = v1 : g.Text(row, 7) = v2
+    End Sub
+
+    Private Shared Function Conds(ByVal xml As String) As Xml.XmlElement
+        Dim d As New Xml.XmlDocument
+        d.LoadXml(xml)
+        Return d.DocumentElement
+    End Function
+
+    <Fact>
+    Public Sub DataFilter_BuildsXmlFromConditionsAndLoadsItBack()
+        Dim u = NewFilter("")
+        Dim x As String = ""
+        SetCond(u, 0, CESEnum_CompOp.CS_Contain, "ab")
+        SetCond(u, 1, CESEnum_CompOp.CS_Greater_Eq, "3")
+        Assert.True(u.BuildFilterXml(x))
+        Dim root = Conds(x)
+        Assert.Equal("and", root.GetAttribute("op"))
+        Assert.Equal(2, root.ChildNodes.Count)
+        Dim c0 = CType(root.ChildNodes(0), Xml.XmlElement), c1 = CType(root.ChildNodes(1), Xml.XmlElement)
+        Assert.Equal({"T", "A", "5", "11", "8", "like", "ab"}, {"rtTName", "rtfName", "rttId", "rtfId", "op", "op1", "v1"}.Select(Function(a) c0.GetAttribute(a)).ToArray())
+        Assert.Equal({"B", "4", ">=", "3"}, {"rtfName", "op", "op1", "v1"}.Select(Function(a) c1.GetAttribute(a)).ToArray())
+        Dim y As String = ""
+        Assert.True(NewFilter(x).BuildFilterXml(y))
+        Assert.Equal(x, y)
+    End Sub
+
+    <Fact>
+    Public Sub DataFilter_KeepsValuelessOperatorsAndDropsIncompleteRows()
+        Dim u = NewFilter("")
+        Dim x As String = ""
+        SetCond(u, 0, CESEnum_CompOp.CS_not_null, "")
+        SetCond(u, 1, CESEnum_CompOp.CS_Equal, "")
+        SetCond(u, 2, CESEnum_CompOp.CS_Between_Equal, "1")
+        SetCond(u, 3, CESEnum_CompOp.CS_Between_Equal, "1", "5")
+        Assert.True(u.BuildFilterXml(x))
+        Dim root = Conds(x)
+        Assert.Equal({"A:is not null:", "D:between:5"}, root.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("rtfName") & ":" & c.GetAttribute("op1") & ":" & c.GetAttribute("v2")).ToArray())
+        Assert.Equal("and", root.GetAttribute("op"))
+        ' The count operator takes a sign and a whole number.
+        SetCond(u, 1, CESEnum_CompOp.CS_count, ">=2")
+        Assert.True(u.BuildFilterXml(x))
+        Assert.Equal("count", Conds(x).ChildNodes(1).Attributes("op1").Value)
+    End Sub
+
+    <Fact>
+    Public Sub DataFilter_AdvancedModeSavesBracketsAndLogicAndRefusesUnmatched()
+        Dim u = NewFilter("")
+        Dim g As ControlLibrary.MyGrid = CType(Ctl(u, "grd"), ControlLibrary.MyGrid)
+        SetCond(u, 0, CESEnum_CompOp.CS_Contain, "ab")
+        SetCond(u, 1, CESEnum_CompOp.CS_Equal, "3")
+        CType(Ctl(u, "ChkAdv"), CheckBox).Checked = True
+        Assert.Equal(2, g.RowCount)
+        g.Text(0, 1) = "(" : g.Value(0, 9) = "or" : g.Text(1, 8) = ")"
+        Dim x As String = ""
+        Assert.True(u.BuildFilterXml(x))
+        Dim root = Conds(x)
+        Assert.False(root.HasAttribute("op"))
+        Assert.Equal({"(||or", "|)|and"}, root.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("leftBracket") & "|" & c.GetAttribute("rightBracket") & "|" & c.GetAttribute("logic")).ToArray())
+        Dim back = NewFilter(x), y As String = ""
+        Assert.True(back.AdvChecked())
+        Assert.True(back.BuildFilterXml(y))
+        Assert.Equal(x, y)
+        ' An unmatched bracket is refused (its message box is closed here).
+        g.Text(1, 8) = ""
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If TypeOf f Is frmPub_EchoError Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Assert.False(u.BuildFilterXml(x))
+        t.Stop()
+    End Sub
+
+    Private Shared Function NewPageData() As Uo_PageData
+        Dim f As New Form With {.Width = 600, .Height = 400}, p As New Uo_PageData With {.Dock = DockStyle.Fill}
+        f.Controls.Add(p) : f.Show()
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub PageData_ShowsTableWithSumRow()
+        Dim p = NewPageData()
+        Dim dt As New DataTable
+        dt.Columns.Add("Name", GetType(String)) : dt.Columns.Add("Amt", GetType(Decimal))
+        dt.Rows.Add("a", 10.5D) : dt.Rows.Add("b", 20D) : dt.Rows.Add("c", 30D)
+        p.MultiChecked = True
+        p.ShowData(dt, tabName:="T", pageSize:=10, recordNum:=3)
+        Assert.Equal(3, p.dataGrid.RowCount)
+        For r As Integer = 0 To 2 : p.dataGrid.Checked(r) = True : Next
+        Dim s As String = ""
+        Assert.True(p.Statistic(0, s, True))
+        Dim sg As ControlLibrary.MyGrid = CType(Ctl(p, "StatisticGrid"), ControlLibrary.MyGrid)
+        Dim amt As Integer = p.dataGrid.Columns("Amt").Index
+        Assert.EndsWith("60.5", sg.Columns(amt).HeaderText)
+        Assert.Contains("60.5", s)
+    End Sub
+
+    <Fact>
+    Public Sub PageData_PagingFigures()
+        Dim p = NewPageData()
+        p.SetPageInfo(True, 10)
+        p.ShowPageInfo("T", 10, 25, 2)
+        Assert.Equal({3, 2, 10}, {p.PageCount, p.CurrentPageIndex, p.PageSize})
+        ' Header clicks sort in the grid only when all rows are on one page.
+        Assert.False(p.dataGrid.AutoSort)
+        p.ShowPageInfo("T", 10, 10, 1)
+        Assert.Equal(1, p.PageCount)
+        Assert.True(p.dataGrid.AutoSort)
+    End Sub
+End Class

@@ -1,0 +1,59 @@
+Imports CLDBCommon
+Imports ClESRule
+
+''' <summary>
+''' The rule jobs through CMControl (SelectRules, ShowForm_RuleInput). Out of the test build (Tests.vbproj)
+''' until RuleSelectForm, RuleInputForm and CMControl are in the library's build.
+''' </summary>
+Partial Public Class RuleFormTests
+    Private Shared Function NewRule(ByVal rtId As String, ByVal name As String, ByVal type As Enum_RuleType, ByVal op As String, ByVal order As Integer, Optional ByVal vba As Boolean = False) As cRuleBase
+        Dim r As cRuleBase = If(cRuleBase.IsQueryType(type), New cRuleQry With {.Dts = "x"}, New cRuleBase)
+        r.RtId = rtId : r.RuleName = name : r.RuleType = type : r.Op = op : r.AppOrder = order : r.AppVBA = vba
+        Dim repo As New cRuleQryRepo
+        repo.Connect(SessionContext.ConnState, "", "")
+        Assert.True(repo.Add(r), repo.ErrDescription)
+        Return r
+    End Function
+
+    <Fact>
+    Public Sub SelectRulesOffersQueryAndUpdateRulesInRunOrderWithoutVba()
+        TestSession.SignIn()
+        Dim rtId As String = CStr(New Random().Next(100000, 999999))
+        Dim late As cRuleBase = NewRule(rtId, "late", Enum_RuleType.RT_GetData, "0", 3)
+        NewRule(rtId, "vba", Enum_RuleType.RT_GetData, "0,4", 1, True)
+        Dim upd As cRuleBase = NewRule(rtId, "upd", Enum_RuleType.RT_ModiData, "4", 2)
+        NewRule(rtId, "other", Enum_RuleType.RT_ModiData, "1", 0)
+        Dim repo As New cRuleQryRepo
+        repo.Connect(SessionContext.ConnState, "", "")
+        Dim qrys As cRuleQrys = repo.GetAll(New CESType_FilterRule With {.rtIds = rtId, .SuperRuleType = Enum_SuperRuleType.SRT_Query})
+        Dim upds As cRules = CType(repo, cRuleBaseRepo).GetAll(New CESType_FilterRule With {.rtIds = rtId, .SuperRuleType = Enum_SuperRuleType.SRT_Update})
+        Dim ids As String = "", rows As Integer = -1
+        Dim res As Boolean = Drive(Function() ObtaTor.CMControl.SelectRules(qrys, rtId, ids, upds),
+                                        Sub(f)
+                                            Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                                            rows = g.RowCount
+                                            For i As Integer = 0 To g.RowCount - 1
+                                                g.Checked(i) = True
+                                            Next
+                                            Click(f, "OKButton")
+                                        End Sub)
+        Assert.True(res)
+        Assert.Equal(2, rows)
+        Assert.Equal(upd.RuleId & "," & late.RuleId, ids)
+    End Sub
+
+    <Fact>
+    Public Sub RuleInputFormGivesNameValueList()
+        TestSession.SignIn()
+        Dim vals As String = ""
+        Dim res As Boolean = Drive(Function() ObtaTor.CMControl.ShowForm_RuleInput("输入.n:2,输入.d:3,输入.s:1", vals),
+                                        Sub(f)
+                                            Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                                            g.Text(0, 2) = "12" : g.Text(1, 2) = "2024-01-02" : g.Text(2, 2) = "abc"
+                                            Click(f, "btnOk")
+                                        End Sub)
+        Assert.True(res)
+        Assert.Equal("输入.n:12,输入.d:2024-01-02,输入.s:abc", vals)
+    End Sub
+
+End Class

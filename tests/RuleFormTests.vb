@@ -1,0 +1,94 @@
+Imports CLDBCommon
+Imports ClESRule
+
+''' <summary>The dialogs of the rule, expression, join and view jobs, driven from a timer as a user would.</summary>
+Partial Public Class RuleFormTests
+    ''' <summary>
+    ''' Shows the dialog through show() while a timer hands the top open form to act until show
+    ''' returns; the ticks go on while a message box of the dialog is open.
+    ''' </summary>
+    Private Shared Function Drive(Of T)(ByVal show As Func(Of T), ByVal act As Action(Of Form)) As T
+        Using tm As New Timer With {.Interval = 300}
+            AddHandler tm.Tick, Sub()
+                                    Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible)
+                                    If f IsNot Nothing Then act(f)
+                                End Sub
+            tm.Start()
+            Return show()
+        End Using
+    End Function
+
+    ''' <summary>The control of the form by its name.</summary>
+    Private Shared Function C(Of T As Control)(ByVal f As Form, ByVal name As String) As T
+        Return CType(f.Controls.Find(name, True)(0), T)
+    End Function
+
+    ''' <summary>Clicks the button from the form's message loop, so the timer ticks on while the click waits.</summary>
+    Private Shared Sub Click(ByVal f As Form, ByVal name As String, Optional ByVal after As Action = Nothing)
+        Dim b As Button = C(Of Button)(f, name)
+        f.BeginInvoke(Sub()
+                          b.PerformClick()
+                          If after IsNot Nothing Then after()
+                      End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExpressionEditorRejectsBadAndReturnsGoodExpression()
+        Dim t As String = RuleTests.NewOrders()
+        Dim exp As String = "", isFld As Boolean, dataType As Enum_ExpDataType = Enum_ExpDataType.None
+        Dim n As Integer = 0, inBadOk As Boolean = False, boxes As Integer = 0, tableNode As Boolean = False
+        Dim ok As Boolean = Drive(Function() RuleFormulaHelper.ShowExpressionEditor(exp, isFld, dataType, Enum_esExpUseFor.DataFilter, Enum_ExpDataType.Bool, t, "", "", False, 0, "", ""),
+                                  Sub(f)
+                                      ' While OK on the bad expression waits in its message box, the box (the top form) is closed.
+                                      If inBadOk Then boxes += 1 : f.Close() : Exit Sub
+                                      n += 1
+                                      tableNode = C(Of ControlLibrary.MyTree)(f, "tvType").GetNode("dt." & t) IsNot Nothing
+                                      C(Of Control)(f, "txtExp").Text = If(n = 1, t & ".Nope > 1", t & ".Amount > 10")
+                                      inBadOk = (n = 1)
+                                      Click(f, "cmdOk", Sub() inBadOk = False)
+                                  End Sub)
+        Assert.True(ok)
+        Assert.True(tableNode)
+        Assert.Equal(2, n)
+        Assert.True(boxes > 0)
+        Assert.Equal(t & ".Amount > 10", exp)
+        Assert.Equal(Enum_ExpDataType.Bool, dataType)
+    End Sub
+
+    <Fact>
+    Public Sub ViewEditorSavesViewAndCreatesItInTheDatabase()
+        Dim t As String = RuleTests.NewOrders()
+        Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t, .Filter = t & ".Cust = 'a'", .Description = "d"}
+        v.Fields.Add(New ESDBField With {.Name = "Amt", .Expr = t & ".Amount", .BaseType = CESEnum_BaseType.Number})
+        Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
+        Dim id As Integer = v.Id, name As String = v.Name
+        Dim boxes As Integer = 0
+        Dim ok As Boolean = Drive(Function() New ViewDefineForm().ShowEditor(id, name) = DialogResult.OK,
+                                  Sub(f)
+                                      Dim ed As ViewDefineForm = TryCast(f, ViewDefineForm)
+                                      If ed Is Nothing Then boxes += 1 : f.Close() : Exit Sub
+                                      C(Of Control)(f, "txtName").Text = "W" & t
+                                      Click(f, "cmdOK")
+                                  End Sub)
+        Assert.True(ok)
+        Assert.Equal(0, boxes)
+        Assert.Equal(v.Id, id)
+        Assert.Equal("W" & t, name)
+        Using rs As IESRecordset = TestSession.Query("select Amt from `W" & t & "` order by Amt")
+            Assert.Equal(2, rs.rowCount)
+            Assert.Equal(5D, CDec(rs.fields("Amt")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub JoinDialogGivesTablesAndJoinXml()
+        Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
+        Dim tables As String = a & "," & b
+        Dim joins As String = "<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>"
+        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
+                                        Sub(f) Click(f, "cmdOk"))
+        Assert.Equal(DialogResult.OK, res)
+        Assert.Equal(a & "," & b, tables)
+        Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
+    End Sub
+End Class
