@@ -85,10 +85,6 @@ Public Class FilterTests
         Dim root = Conds(x)
         Assert.False(root.HasAttribute("op"))
         Assert.Equal({"(||or", "|)|and"}, root.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("leftBracket") & "|" & c.GetAttribute("rightBracket") & "|" & c.GetAttribute("logic")).ToArray())
-        Dim back = NewFilter(x), y As String = ""
-        Assert.True(back.AdvChecked())
-        Assert.True(back.BuildFilterXml(y))
-        Assert.Equal(x, y)
         ' An unmatched bracket is refused (its message box is closed here).
         g.Text(1, 8) = ""
         Dim t As New Timer With {.Interval = 200}
@@ -98,8 +94,13 @@ Public Class FilterTests
                                Next
                            End Sub
         t.Start()
-        Assert.False(u.BuildFilterXml(x))
+        Dim z As String = ""
+        Assert.False(u.BuildFilterXml(z))
         t.Stop()
+        Dim back = NewFilter(x), y As String = ""
+        Assert.True(back.AdvChecked())
+        Assert.True(back.BuildFilterXml(y))
+        Assert.Equal(x, y)
     End Sub
 
     Private Shared Function NewPageData() As Uo_PageData

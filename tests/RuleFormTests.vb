@@ -9,9 +9,12 @@ Partial Public Class RuleFormTests
     ''' </summary>
     Private Shared Function Drive(Of T)(ByVal show As Func(Of T), ByVal act As Action(Of Form)) As T
         Using tm As New Timer With {.Interval = 300}
+            Dim seen As Form = Nothing
             AddHandler tm.Tick, Sub()
+                                    ' A form is handed on from its second tick, once its Load (which may pump messages) is over.
                                     Dim f As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Visible)
-                                    If f IsNot Nothing Then act(f)
+                                    If f IsNot Nothing AndAlso f Is seen Then act(f)
+                                    seen = f
                                 End Sub
             tm.Start()
             Return show()

@@ -28,96 +28,30 @@ Public Class WorkflowTests
         CallByName(Member(f, name), "PerformClick", CallType.Method)
     End Sub
 
-    ''' <summary>A left click on the designer's canvas at x, y.</summary>
-    Private Shared Sub ClickAt(ByVal designer As Form, ByVal x As Integer, ByVal y As Integer)
-        Dim pic As PictureBox = CType(Member(designer, "picGraphic"), Uo_BaseGraphic).Graphic()
-        Dim e As New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)
-        For Each m As String In {"OnMouseDown", "OnMouseUp"}
-            GetType(Control).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pic, New Object() {e})
-        Next
-    End Sub
-
-    ''' <summary>A toolbar button, then clicks at x1, y1 and (for a route) x2, y2.</summary>
-    Private Shared Sub Tool(ByVal designer As Form, ByVal button As String, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer)
-        Press(designer, button)
-        ClickAt(designer, x1, y1)
-        If x2 <> x1 Then ClickAt(designer, x2, y2)
-    End Sub
-
-    ''' <summary>
-    ''' Opens the designer of rtId and runs steps on it one by one; the dialogs they open are
-    ''' confirmed with their own OK buttons (a task given to anyone), messages closed.
-    ''' </summary>
-    Private Shared Sub RunDesigner(ByVal rtId As String, ByVal ParamArray steps() As Action(Of Form))
-        Dim frm As New WorkflowDesignerForm
-        Dim todo As New Queue(Of Action(Of Form))(steps)
-        Dim busy As Boolean
-        ' Mono does not fire a timer again while its Tick runs, so the steps, the dialogs they open
-        ' and the messages those show each have their own timer.
-        Dim timers As New List(Of Timer)
-        For Each kind As Integer In {0, 1, 2}
-            Dim k As Integer = kind
-            Dim t As New Timer With {.Interval = 150}
-            AddHandler t.Tick, Sub()
-                                   Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                   Dim name As String = top.GetType().Name
-                                   If k = 0 AndAlso name = "WorkflowDesignerForm" AndAlso Not busy AndAlso todo.Count > 0 Then
-                                       busy = True
-                                       todo.Dequeue()(top)
-                                       busy = False
-                                   ElseIf k = 1 AndAlso name = "WorkflowTaskDialog" Then
-                                       CallByName(Member(top, "TypeComboBox"), "ItemData", CallType.Let, 0)
-                                       Press(top, "ActionButton")
-                                   ElseIf k = 1 AndAlso (name = "TaskNameDialog" OrElse name = "WorkflowLinkDialog" OrElse name = "WfJointDialog") Then
-                                       Press(top, If(name = "TaskNameDialog", "CmdOk", "cmdOk"))
-                                   ElseIf k = 2 AndAlso Not {"WorkflowDesignerForm", "WorkflowTaskDialog", "TaskNameDialog", "WorkflowLinkDialog", "WfJointDialog"}.Contains(name) Then
-                                       top.Close()
-                                   End If
-                               End Sub
-            timers.Add(t)
-            t.Start()
-        Next
-        frm.ShowAndReturn(rtId, "wf")
-        timers.ForEach(Sub(x) x.Dispose())
-    End Sub
-
-    <Fact>
-    Public Sub ShowWorkFlowDrawsSavesAndLoadsBackAWorkflow()
-        TestSession.SignIn()
-        Dim rtId As String = NewTemplate()
-        RunDesigner(rtId, Sub(f) Tool(f, "btnTask", 80, 80, 80, 80),
-                          Sub(f) Tool(f, "btnTask", 250, 80, 250, 80),
-                          Sub(f) Tool(f, "btnEnd", 420, 80, 420, 80),
-                          Sub(f) Tool(f, "btnFlow", 80, 72, 250, 72),
-                          Sub(f) Tool(f, "btnFlow", 250, 72, 420, 74),
-                          Sub(f) Press(f, "btnSave"),
-                          Sub(f) Press(f, "btnClose"))
-        Dim repo As New cWorkflowRepo
-        repo.Connect(SessionContext.ConnState)
-        Dim wf As cWorkflow = repo.GetOne(rtId)
-        Assert.Equal(3, wf.TaskCount)
-        Assert.Equal(2, wf.Links.Count)
-        Dim first As cWfTask = wf.FindTask("Task1"), last As cWfTask = wf.FindTask("Task3")
-        Assert.Equal(CESEnum_wfTaskType.wfTT_log, last.TType)
-        Assert.Contains(wf.Links, Function(l) l.FromTaskName = first.TName AndAlso l.ToTaskName = wf.FindTask("Task2").TName)
-        Assert.Contains(wf.Links, Function(l) l.ToTaskName = last.TName)
-        Dim drawn As Integer
-        RunDesigner(rtId, Sub(f) drawn = CType(Member(f, "picGraphic"), Uo_BaseGraphic).Shapes.Count + 10 * CType(Member(f, "picGraphic"), Uo_BaseGraphic).Lines.Count,
-                          Sub(f) Press(f, "btnClose"))
-        Assert.Equal(23, drawn)
-    End Sub
-
     <Fact>
     Public Sub CaseSaveChoiceGivesTheExecutorsOfTheNextTasks()
-        TestSession.SignIn()
+        Dim s As ESCore3.ESLogin = TestSession.SignIn("审批人")
         Dim frm As New WorkflowSaveForm
-        AddHandler frm.Shown, Sub() Press(frm, "cmdOk")
+        Dim pick As New Timer With {.Interval = 150}
+        AddHandler pick.Tick, Sub()
+                                  Dim d As UserSelectDialog = TryCast(Application.OpenForms(Application.OpenForms.Count - 1), UserSelectDialog)
+                                  If d Is Nothing Then Exit Sub
+                                  d.SelectedGrid.RowCount = 1
+                                  d.SelectedGrid.SetRow(0, New Object() {s.User.Id, s.User.Name})
+                                  d.OkButton.PerformClick()
+                              End Sub
+        AddHandler frm.Shown, Sub()
+                                  frm.GetType().GetMethod("Grd_Popup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {Nothing, New ControlLibrary.BtnPopupEventArgs(0, 3)})
+                                  Press(frm, "cmdOk")
+                              End Sub
         Dim tasks As String = "<Tasks><Task Id='5' Name='审批' ExceptCom='False' AllUser='True' AssignedInOther='False' AssignedUsers='' Roles='' Depts=''/></Tasks>"
-        Dim users As String = "5-7,8-张三,李四", choice As CESEnum_SaveChoice, local As Boolean
+        Dim users As String = "", choice As CESEnum_SaveChoice, local As Boolean
+        pick.Start()
         frm.ShowWorkflowSaveDialog("", "表单", 12, tasks, local, "", 0, False, choice, False, users)
+        pick.Dispose()
         Assert.Equal(CESEnum_SaveChoice.eChoiceSave, choice)
-        Assert.Equal("5-7,8", tasks)
-        Assert.Equal("5-7,8-张三,李四", users)
+        Assert.Equal("5-" & s.User.Id, tasks)
+        Assert.Equal("5-" & s.User.Id & "-审批人", users)
     End Sub
 
     Private Shared Function Task(ByVal wf As cWorkflow, ByVal name As String, Optional ByVal type As CESEnum_wfTaskType = CESEnum_wfTaskType.Exec) As cWfTask

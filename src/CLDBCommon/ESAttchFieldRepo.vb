@@ -50,7 +50,7 @@ Namespace CLDBCommon
                     a.Id = CInt(Dba.LastInsertId)
                 End If
                 Exec("update es_rt_attch set FldName=?, OrdNo=?, AttchType=?, AttchExpr=?, BindRtfId=?, Dt=?, JoinCond=?, DataFormat=?, DFApplyToStdList=?, LinkType=?, Links=? where AfId=?",
-                     a.Name, a.No, CInt(a.AttchType), a.AttchExpr, a.BindRtfId, a.Dt, a.JoinCond, a.DataFormat, a.DFApplyToStdList, CInt(a.LinkType), ESObjXml.ListToXml(a.FldLinks), a.Id)
+                     If(a.Name, ""), a.No, CInt(a.AttchType), a.AttchExpr, a.BindRtfId, If(a.Dt, ""), a.JoinCond, a.DataFormat, a.DFApplyToStdList, CInt(a.LinkType), ESObjXml.ListToXml(a.FldLinks), a.Id)
                 Return True
             Catch ex As Exception
                 SetErr(ex)
@@ -85,7 +85,7 @@ Namespace CLDBCommon
             ClearErr()
             Try
                 For Each a As ESAttchField In list
-                    Exec("update es_rt_attch set FldName = ?, OrdNo = ? where AfId = ?", a.Name, a.No, a.Id)
+                    Exec("update es_rt_attch set FldName = ?, OrdNo = ? where AfId = ?", If(a.Name, ""), a.No, a.Id)
                 Next
                 Return True
             Catch ex As Exception

@@ -31,11 +31,8 @@ Namespace CLDBCommon
         ''' <summary>Makes f.FldIdBinds the results of recognition standard stdId (OCRPartType 0 header, 1 line item).</summary>
         Public Function GetOCRPart(ByVal f As ESRtField, ByVal stdId As Integer) As Boolean
             ClearErr()
-            Dim o As ESStdOCR = LoadDef(Of ESStdOCR)(-1, "", stdId)
-            If o Is Nothing Then
-                Dim t As Object = Scalar("select std_type from es_std where id = ?", stdId)
-                If t IsNot Nothing Then o = LoadDef(Of ESStdOCR)(CInt(t), "", stdId)
-            End If
+            Dim t As Object = Scalar("select std_type from es_std where id = ?", stdId)
+            Dim o As ESStdOCR = LoadDef(Of ESStdOCR)(If(t Is Nothing, -1, CInt(t)), "", stdId)
             If o Is Nothing Then Return False
             Return SetBinds(f, o.ResultParts.Select(Function(p) New ESRtFldStd_BindTo With {.PartId = p.PartId, .Content = p.PartName, .OCRPartType = If(p.PartType = 0, 0, 1)}).ToList)
         End Function

@@ -168,8 +168,8 @@ Namespace CLDBCommon
             ClearErr()
             Try
                 Exec("update es_rtt set Alias=?, Style=?, OrdNo=?, SheetId=?, SheetName=?, ExtDownward=?, ExtRightward=?, Hidden=?, Required=?, NotSaveEmptyVal=?, ShowType=?, StatisticPos=?, StatisticType=?, SysFldOrd=?, LabelColor=?, InLinkServer=? where RttId=?",
-                     tab.Alias, CInt(tab.Style), tab.Num, tab.SheetId, tab.SheetName, tab.ExtDownward, tab.ExtRightward, tab.Hidden, tab.Required, tab.NotSaveEmptyVal,
-                     CInt(tab.ShowType), CInt(tab.StatisticPos), CInt(tab.StatisticType), tab.SysFldOrd, tab.LabelColor, tab.InLinkServer, tab.Id)
+                     If(tab.Alias, ""), CInt(tab.Style), tab.Num, tab.SheetId, If(tab.SheetName, ""), tab.ExtDownward, tab.ExtRightward, tab.Hidden, tab.Required, tab.NotSaveEmptyVal,
+                     CInt(tab.ShowType), CInt(tab.StatisticPos), CInt(tab.StatisticType), If(tab.SysFldOrd, ""), tab.LabelColor, tab.InLinkServer, tab.Id)
                 If Not tab.InLinkServer Then tab.RealName = tab.Name
                 Using rs As IESRecordset = Query("select RealName from es_dt where DtId = ?", tab.DtId)
                     Dim oldReal As String = If(rs.eof, tab.RealName, CStr(rs.fields("RealName")))
@@ -209,13 +209,13 @@ Namespace CLDBCommon
                 If old IsNot Nothing Then Exec("alter table " & Q(tab.RealName) & " change column " & Q(CStr(old)) & " " & ColumnDef(f))
             End If
             Exec("update es_dtf set FldName=?, RealName=?, DataType=?, BaseType=?, InnerType=?, L=?, IsPk=?, IsIdentity=?, IsVirtual=?, OrdNo=? where DtfId=?",
-                 f.Name, f.RealName, f.DataType, CInt(f.BaseType), f.InnerType, f.L, f.IsPk, f.IsIdentity, f.IsVirtual, f.No, f.BaseFldId)
+                 f.Name, f.RealName, If(f.DataType, ""), CInt(f.BaseType), If(f.InnerType, ""), f.L, f.IsPk, f.IsIdentity, f.IsVirtual, f.No, f.BaseFldId)
             If f.Id = 0 Then
                 Exec("insert into es_rtf (RttId, RtId, DtfId) values (?, ?, ?)", tab.Id, CInt(Val(tab.RtId)), f.BaseFldId)
                 f.Id = CInt(Dba.LastInsertId)
             End If
             Exec("update es_rtf set DtfId=?, DataRng=?, Rf=?, Cf=?, Rt=?, Ct=?, OrdNo=?, Props=?, Links=?, Stds=? where RtfId=?",
-                 f.BaseFldId, f.DataRng, f.Rf, f.Cf, f.Rt, f.Ct, f.No, f.PropsXml(), ESObjXml.ListToXml(f.FldLinks, "type", CInt(f.FldLinks.LinkType)), ESObjXml.ListToXml(f.FldStdList), f.Id)
+                 f.BaseFldId, If(f.DataRng, ""), f.Rf, f.Cf, f.Rt, f.Ct, f.No, f.PropsXml(), ESObjXml.ListToXml(f.FldLinks, "type", CInt(f.FldLinks.LinkType)), ESObjXml.ListToXml(f.FldStdList), f.Id)
             f.IsVirtual_0 = f.IsVirtual : f.DataEncrypt_0 = f.DataEncrypt
         End Sub
 

@@ -56,6 +56,7 @@ Namespace CLDBCommon
             For Each p As PropertyInfo In props
                 Dim v As Object = p.GetValue(o, Nothing)
                 If TypeOf v Is [Enum] Then v = CInt(v) Else If TypeOf v Is Boolean Then v = If(CBool(v), 1, 0)
+                If v Is Nothing AndAlso p.PropertyType Is GetType(String) Then v = ""
                 DBHelper.SetCol(ps, p.Name, v)
             Next
         End Sub

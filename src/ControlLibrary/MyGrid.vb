@@ -564,6 +564,8 @@ Namespace ControlLibrary
 
         ''' <summary>单元格显示值</summary>
         Public Function FormattedValue(ByVal row As Integer, ByVal col As Integer) As Object
+            Dim t As String = Nothing
+            If ItemText(Columns(ColumnIndex(col)), CellAt(row, col).Value, t) Then Return t
             Return CellAt(row, col).FormattedValue
         End Function
 
@@ -800,6 +802,8 @@ Namespace ControlLibrary
             v.Sort = If(_sortName <> "" AndAlso sortOrder <> SortOrder.None, _sortName & If(sortOrder = SortOrder.Descending, " DESC", " ASC"), "")
             AutoGenerateColumns = True
             DataSource = v
+            ' The columns are made once here; a later re-bind (Mono re-binds when the form is shown) keeps them and their settings.
+            AutoGenerateColumns = False
             Dim hidden As New List(Of String)(If(hiddenCols, "").Split(","c))
             For Each c As DataGridViewColumn In Columns
                 If c.Name = ChkColName Then Continue For
@@ -863,6 +867,22 @@ Namespace ControlLibrary
             Dim r As Rectangle = GetCellDisplayRectangle(col, -1, False)
             Return New Rectangle(r.X + 4, r.Y + (r.Height - 13) \ 2, 13, 13)
         End Function
+
+        ''' <summary>A drop-down keyed by Item shows the Text of the item its value names (Mono would show the value).</summary>
+        Private Shared Function ItemText(ByVal c As DataGridViewColumn, ByVal v As Object, ByRef text As String) As Boolean
+            Dim cb As DataGridViewComboBoxColumn = TryCast(c, DataGridViewComboBoxColumn)
+            If cb Is Nothing OrElse cb.ValueMember <> "Item" Then Return False
+            For Each it As CboItem In cb.Items
+                If CStr(it.Item & "") = CStr(v & "") Then text = it.Text : Return True
+            Next
+            Return False
+        End Function
+
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            Dim t As String = Nothing
+            If e.ColumnIndex >= 0 AndAlso ItemText(Columns(e.ColumnIndex), e.Value, t) Then e.Value = t : e.FormattingApplied = True
+            MyBase.OnCellFormatting(e)
+        End Sub
 
         Protected Overrides Sub OnCellPainting(ByVal e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)

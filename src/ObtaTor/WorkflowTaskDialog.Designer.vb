@@ -30,12 +30,12 @@ Partial Friend Class WorkflowTaskDialog
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SuspendLayout()
-        Me.Size = New System.Drawing.Size(770, 590)
+        Me.ClientSize = New System.Drawing.Size(765, 550)
         Me.Text = "流程节点属性"
-        MainTabControl = Lay(Me, New TabControl, 10, 60, 745, 470)
-        ActionButton = Lay(Me, New MetroFramework.Controls.MetroButton, 570, 540, 85, 28, "确定")
-        SecondaryButton = Lay(Me, New MetroFramework.Controls.MetroButton, 665, 540, 85, 28, "取消")
-        NextButton = Lay(Me, New MetroFramework.Controls.MetroButton, 10, 540, 110, 28, "自动匹配字段")
+        MainTabControl = Lay(Me, New TabControl, 10, 60, 745, 445)
+        ActionButton = Lay(Me, New MetroFramework.Controls.MetroButton, 570, 512, 85, 28, "确定")
+        SecondaryButton = Lay(Me, New MetroFramework.Controls.MetroButton, 665, 512, 85, 28, "取消")
+        NextButton = Lay(Me, New MetroFramework.Controls.MetroButton, 10, 512, 110, 28, "自动匹配字段")
         NextButton.Visible = False
         GeneralTab = Page("P0", "任务") : AdvancedTab = Page("P1", "执行人") : HistoryTab = Page("P2", "期限")
         LogTab = Page("P3", "字段") : ReportsTab = Page("P4", "流转条件") : SettingsTab = Page("P5", "转填字段")
@@ -166,7 +166,7 @@ Partial Friend Class WorkflowTaskDialog
         SearchBox1 = Lay(Panel12, New ControlLibrary.SearchBoxControl, 400, 5, 220, 24)
         BrowseButton = Lay(Panel12, New MetroFramework.Controls.MetroButton, 630, 5, 30, 24, "...")
         BrowseButton.Visible = False
-        TaskGrid = Lay(LogTab, New ControlLibrary.MyGrid, 0, 36, 735, 405)
+        TaskGrid = Lay(LogTab, New ControlLibrary.MyGrid, 0, 36, 735, 380)
         AmountTextBox = Lay(LogTab, New MetroFramework.Controls.MetroTextBox, 0, 0, 120, 22)
         AmountTextBox.Visible = False
 
@@ -174,10 +174,10 @@ Partial Friend Class WorkflowTaskDialog
         UserLabel = Lay(ReportsTab, New MetroFramework.Controls.MetroLabel, 5, 5, 200, 20, "规则")
         ItemsGrid = Lay(ReportsTab, New ControlLibrary.MyGrid, 5, 27, 725, 185)
         VersionLabel = Lay(ReportsTab, New MetroFramework.Controls.MetroLabel, 5, 218, 200, 20, "其他规则")
-        DetailsGrid = Lay(ReportsTab, New ControlLibrary.MyGrid, 5, 240, 725, 195)
+        DetailsGrid = Lay(ReportsTab, New ControlLibrary.MyGrid, 5, 240, 725, 170)
 
         '转填字段
-        SelectionGrid = Lay(SettingsTab, New ControlLibrary.MyGrid, 5, 5, 725, 430)
+        SelectionGrid = Lay(SettingsTab, New ControlLibrary.MyGrid, 5, 5, 725, 405)
 
         '交互
         IndeterminateCheckBox = Lay(PreviewTab, New MetroFramework.Controls.MetroCheckBox, 15, 15, 130, 22, "提供按钮")
@@ -190,8 +190,8 @@ Partial Friend Class WorkflowTaskDialog
 
         '通知
         Label4 = Lay(TabPage1, New MetroFramework.Controls.MetroLabel, 5, 5, 200, 20, "通知")
-        TreeView1 = Lay(TabPage1, New ControlLibrary.MyTree, 5, 27, 200, 410)
-        TabControl1 = Lay(TabPage1, New TabControl, 215, 5, 515, 432)
+        TreeView1 = Lay(TabPage1, New ControlLibrary.MyTree, 5, 27, 200, 385)
+        TabControl1 = Lay(TabPage1, New TabControl, 215, 5, 515, 407)
         TabPage3 = Page("N1", "1", TabControl1) : TabPage4 = Page("N2", "2", TabControl1) : TabPage5 = Page("N3", "3", TabControl1)
         TabPage6 = Page("N4", "4", TabControl1) : TabPage7 = Page("N5", "5", TabControl1) : P7 = Page("N6", "6", TabControl1)
         CheckBox2 = Lay(TabPage3, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")

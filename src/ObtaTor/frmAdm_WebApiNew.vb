@@ -73,6 +73,10 @@ Partial Public Class frmAdm_WebApiNew
     Private _bodyRequired As Object = False
     Dim _dataDomains As ESDataDomains
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
     ''' <summary>
     ''' 显示
     ''' </summary>

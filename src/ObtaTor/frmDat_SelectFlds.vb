@@ -175,47 +175,47 @@ Public Class frmDat_SelectFlds
         With grd
             .RowCount = 9
             .SetRow(0, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("lockstate"), _
             "1", _
             "lockstate", _
             1, 2)
 
             .SetRow(1, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("lstFillerName"), _
             "1", _
             "lstFillerName", _
             1, 2)
             .SetRow(2, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("fillDate"), _
             "1", _
             "fillDate", _
             1, 3)
             .SetRow(3, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("FillUserName"), _
             "1", _
             "FillUserName", _
             1, 2)
 
             .SetRow(4, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("FillDeptName"), _
             "1", _
             "FillDeptName", _
             1, 2)
 
             .SetRow(5, _
-             deptStr, _
+             False, deptStr, _
              DataFilterFunc.ResolveFilterLabel("rcDesc"), _
               "1", _
               "rcDesc", _
               1, 2)
 
             .SetRow(6, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("printTime"), _
             "1", _
             "printTime", _
@@ -223,13 +223,13 @@ Public Class frmDat_SelectFlds
 
 
             .SetRow(7, _
-           deptStr, _
+           False, deptStr, _
            DataFilterFunc.ResolveFilterLabel("lstFillDate"), _
             "1", _
             "lstFillDate", _
             1, 3)
             .SetRow(8, _
-          deptStr, _
+          False, deptStr, _
           DataFilterFunc.ResolveFilterLabel("replacerName_lstFill"), _
            "1", _
            "replacerName_lstFill", _
@@ -246,26 +246,26 @@ Public Class frmDat_SelectFlds
             ' Rows 0 to 3 are shared by both modes.
             .RowCount = 4
             .SetRow(0, _
-                   deptStr, _
+                   False, deptStr, _
                     DataFilterFunc.ResolveFilterLabel("CreByName"), _
                     "2", _
                     "CreByName", _
                     2, 2)
             .SetRow(1, _
-                   deptStr, _
+                   False, deptStr, _
                    DataFilterFunc.ResolveFilterLabel("CreDate"), _
                 "2", _
                    "CreDate", _
                    2, 3)
            
             .SetRow(2, _
-                 deptStr, _
+                 False, deptStr, _
                   DataFilterFunc.ResolveFilterLabel("wiDesc"), _
                   "2", _
                   "wiDesc", _
                   2, 2)
             .SetRow(3, _
-                   deptStr, _
+                   False, deptStr, _
                  DataFilterFunc.ResolveFilterLabel("dlDate"), _
                  "2", _
                  "dlDate", _
@@ -274,14 +274,14 @@ Public Class frmDat_SelectFlds
                 ' Raising the count keeps rows 0 to 3 and adds two rows for the completed fields.
                 .RowCount = 6
                 .SetRow(4, _
-                   deptStr, _
+                   False, deptStr, _
                      DataFilterFunc.ResolveFilterLabel("ComDate"), _
                     "2", _
                      "ComDate", _
                      2, 3)
 
                 .SetRow(5, _
-                   deptStr, _
+                   False, deptStr, _
                  DataFilterFunc.ResolveFilterLabel("ComByName_A"), _
                  "2", _
                  "ComByName_A", _
