@@ -802,8 +802,6 @@ Namespace ControlLibrary
             v.Sort = If(_sortName <> "" AndAlso sortOrder <> SortOrder.None, _sortName & If(sortOrder = SortOrder.Descending, " DESC", " ASC"), "")
             AutoGenerateColumns = True
             DataSource = v
-            ' The columns are made once here; a later re-bind (Mono re-binds when the form is shown) keeps them and their settings.
-            AutoGenerateColumns = False
             Dim hidden As New List(Of String)(If(hiddenCols, "").Split(","c))
             For Each c As DataGridViewColumn In Columns
                 If c.Name = ChkColName Then Continue For
