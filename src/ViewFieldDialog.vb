@@ -44,7 +44,7 @@ Friend Class ViewFieldDialog
     End Sub
     Private Sub cmdAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdAdd.Click
         Me.grd.RowCount = Me.grd.RowCount + 1
-        pReSetBtnEnable(Me.grd.RowCount)
+        pReSetBtnEnable(Me.grd.RowCount - 1)
     End Sub
     Private Sub cmdCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel

@@ -25,7 +25,10 @@ Public Class FilterDialogTests
                                                              CType(FilterTests.Ctl(f, "txtName"), TextBox).Text = name
                                                              CType(FilterTests.Ctl(f, "btnOk"), Button).PerformClick()
                                                          End Sub)
-        Return CMControl.ShowSaveFilterDialog(df)
+        Dim sw = Stopwatch.StartNew()
+        Dim r = CMControl.ShowSaveFilterDialog(df)
+        IO.File.AppendAllText("/tmp/flt-dbg.out", name & " r=" & r & " ms=" & sw.ElapsedMilliseconds & " id=" & df.DfId & " forms=" & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType().Name & ":" & x.Visible)) & vbLf)
+        Return r
     End Function
 
     <Fact>

@@ -6,6 +6,13 @@ Imports CLDBCommon
 ''' data grid (Uo_PageData) with its sum row; then the operator, bracket and paging rules.
 ''' </summary>
 Public Class FilterTests
+    Implements IDisposable
+
+    Private ReadOnly opened As New List(Of Form)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        opened.ForEach(Sub(f) f.Close())
+    End Sub
 
     Private Const Tabs As String = "<tabs><tab id='5' name='T'><fld id='11' name='A' dataType='2'/><fld id='12' name='B' dataType='1'/>" &
                                    "<fld id='13' name='C' dataType='1'/><fld id='14' name='D' dataType='1'/></tab></tabs>"
@@ -15,9 +22,9 @@ Public Class FilterTests
     End Function
 
     ''' <summary>A filter editor on a shown form, started with tabs and filter.</summary>
-    Private Shared Function NewFilter(ByVal filter As String) As ExcelUI.uo_DataFilter
+    Private Function NewFilter(ByVal filter As String) As ExcelUI.uo_DataFilter
         Dim f As New Form, u As New ExcelUI.uo_DataFilter With {.Dock = DockStyle.Fill}
-        f.Controls.Add(u)
+        f.Controls.Add(u) : opened.Add(f)
         u.Init(Tabs, filter, CesEnum_FilterType.CesTmp, False)
         f.Show()
         Return u
@@ -103,9 +110,9 @@ Public Class FilterTests
         Assert.Equal(x, y)
     End Sub
 
-    Private Shared Function NewPageData() As Uo_PageData
+    Private Function NewPageData() As Uo_PageData
         Dim f As New Form With {.Width = 600, .Height = 400}, p As New Uo_PageData With {.Dock = DockStyle.Fill}
-        f.Controls.Add(p) : f.Show()
+        f.Controls.Add(p) : f.Show() : opened.Add(f)
         Return p
     End Function
 

@@ -17,18 +17,18 @@ Partial Public Class TemplateTests
         CallByName(Ctl(f, name), "PerformClick", CallType.Method)
     End Sub
 
-    ''' <summary>Runs act on the dialog once it is up (messages it raises are closed), then lets entry return.</summary>
+    ''' <summary>Runs act on the dialog once it is up (other dialogs and messages it raises are closed), then lets entry return.</summary>
     Private Shared Sub WhenShown(ByVal frm As Form, ByVal act As Action(Of Form))
         Dim done As Boolean
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
+                               If frm.IsDisposed Then t.Dispose() : Exit Sub
                                If Not frm.Visible Then Exit Sub
                                Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                               If top IsNot frm AndAlso Not top.Modal Then Exit Sub
                                If top IsNot frm Then top.Close() : Exit Sub
-                               If done Then t.Stop() : Exit Sub
+                               If done Then Exit Sub
                                done = True
-                               act(frm)
+                               frm.BeginInvoke(act, frm)
                            End Sub
         t.Start()
     End Sub

@@ -5,7 +5,7 @@ Imports CLDBCommon
 ''' The workflow jobs (the designer drawing, saving and loading a workflow; the save choice of a
 ''' filled form), then the checks a workflow must pass and a task's rights and deadline kept.
 ''' </summary>
-Public Class WorkflowTests
+Partial Public Class WorkflowTests
     ''' <summary>A template with one table and one field, as the task dialog needs fields.</summary>
     Private Shared Function NewTemplate() As String
         Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)

@@ -65,6 +65,8 @@ Namespace ControlLibrary
             S_String = 1
             geCustom = 1
             EArrowEdit = 1
+            ''' <summary>文本列，行的勾选在勾选列（frmAdm_StdDropdown 的值列：SetRow(i, False, 值)、Text(i, 1)）</summary>
+            esgCheckBox = 1
             ''' <summary>勾选框</summary>
             CheckBox = 2
             esCheck = 2
@@ -76,7 +78,6 @@ Namespace ControlLibrary
             EditCheckbox = 2
             eGridEditCheckBox = 2
             ecCheck = 2
-            esgCheckBox = 2
             geCheckBox = 2
             lstCheck = 2
             DataGridViewCheckBoxColumn = 2
@@ -427,6 +428,7 @@ Namespace ControlLibrary
         Public Sub SetDropDown(ByVal col As Integer, Optional ByVal items As Object = Nothing)
             Dim c As DataGridViewComboBoxColumn = TryCast(Columns(ColumnIndex(col)), DataGridViewComboBoxColumn)
             If c Is Nothing Then Exit Sub
+            EndComboEdit()
             Dim lst As New List(Of CboItem)
             If items IsNot Nothing Then
                 If TypeOf items Is Array AndAlso CType(items, Array).Rank = 2 Then
@@ -456,6 +458,11 @@ Namespace ControlLibrary
                     ed.Items.Add(o)
                 Next
             End If
+        End Sub
+
+        ''' <summary>Mono 改下拉列的项时会同步正在编辑的下拉框，框中没有选中项时抛出 ArgumentNullException：先结束编辑</summary>
+        Private Sub EndComboEdit()
+            If TypeOf EditingControl Is ComboBox Then EndEdit()
         End Sub
 
         ''' <summary>下拉列中没有这个文字时加一项（单元格值须在列表中才能显示）</summary>
@@ -508,6 +515,7 @@ Namespace ControlLibrary
             ElseIf TypeOf cell Is DataGridViewComboBoxCell Then
                 Dim s As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
                 Dim cc As DataGridViewComboBoxColumn = TryCast(cell.OwningColumn, DataGridViewComboBoxColumn)
+                EndComboEdit()
                 If cc IsNot Nothing Then EnsureItem(cc, s)
                 cell.Value = s
             ElseIf TypeOf cell Is DataGridViewImageCell Then
@@ -876,6 +884,19 @@ Namespace ControlLibrary
             Return False
         End Function
 
+        ''' <summary>Mono makes the bound columns anew when the grid is shown; the settings made before carry over.</summary>
+        Protected Overrides Sub OnHandleCreated(ByVal e As EventArgs)
+            Dim kept As List(Of DataGridViewColumn) = Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.DataPropertyName <> "").ToList()
+            MyBase.OnHandleCreated(e)
+            For Each old As DataGridViewColumn In kept
+                Dim c As DataGridViewColumn = Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) x.DataPropertyName = old.DataPropertyName)
+                If c Is Nothing OrElse c Is old Then Continue For
+                If old.HeaderText <> "" Then c.HeaderText = old.HeaderText
+                c.Visible = old.Visible : c.Width = old.Width : c.SortMode = old.SortMode : c.ReadOnly = old.ReadOnly
+                c.DefaultCellStyle = old.DefaultCellStyle : c.HeaderCell.Style = old.HeaderCell.Style
+            Next
+        End Sub
+
         Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
             Dim t As String = Nothing
             If e.ColumnIndex >= 0 AndAlso ItemText(Columns(e.ColumnIndex), e.Value, t) Then e.Value = t : e.FormattingApplied = True
@@ -1006,8 +1027,16 @@ Namespace ControlLibrary
             RaiseEvent GridScroll(e)
         End Sub
 
+        ''' <summary>列宽可设为 0，0 隐藏该列，同 AddCol（Mono 的 Width 小于 MinimumWidth 时抛出，故把列宽下限放到 0）</summary>
+        Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
+            Dim f As Reflection.FieldInfo = GetType(DataGridViewColumn).GetField("minimumWidth", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            If f IsNot Nothing Then f.SetValue(e.Column, 0)
+            MyBase.OnColumnAdded(e)
+        End Sub
+
         Protected Overrides Sub OnColumnWidthChanged(ByVal e As DataGridViewColumnEventArgs)
             MyBase.OnColumnWidthChanged(e)
+            If e.Column.Width = 0 AndAlso e.Column.InheritedAutoSizeMode <> DataGridViewAutoSizeColumnMode.Fill Then e.Column.Visible = False
             RaiseEvent ColumnWidthChanged(e.Column.Index, e.Column.Name, e.Column.HeaderText, e.Column.Width)
         End Sub
 

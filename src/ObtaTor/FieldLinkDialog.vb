@@ -638,7 +638,7 @@ ErrH:
 #End Region
 
     Private Sub grdPara_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grdPara.CellValueChanged
-        If grdPara.CurrentRowIndex = grdPara.ColumnIndex(6) Or grdPara.CurrentRowIndex = grdPara.ColumnIndex(7) Then
+        If e.ColumnIndex = grdPara.ColumnIndex(6) Or e.ColumnIndex = grdPara.ColumnIndex(7) Then
             If TmplGrid.CurrentRow Is Nothing Then Exit Sub
             TmplGrid.Text(TmplGrid.CurrentRowIndex, 4) = GetOpCond(cboLinkType.ItemData)
         End If

@@ -131,7 +131,6 @@ Public Class frmDgn_AttchFldCompute
                 ' Numbers the new field after all existing fields. For example, 10 fields and 2
                 ' computed fields give 13.
                 mrtFld.No = mrtTable.Fields.Count + mrtTable.AttchFields.Count + 1
-                mrtTable.AttchFields.Add(mrtFld)
             End If
             If rboAttch.Checked Then
                 mrtFld.Name = Me.txtName.Text.Trim
@@ -164,6 +163,8 @@ Public Class frmDgn_AttchFldCompute
                 ErrorControl.EchoError(svr, 0)
                 Return
             End If
+            ' A new field joins the table only once it is valid and saved.
+            If Not mrtTable.AttchFields.Contains(mrtFld) Then mrtTable.AttchFields.Add(mrtFld)
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
