@@ -13,6 +13,8 @@ Module Program
         "ExcelUI.frmDgn_TmpActionAll", "ExcelUI.frmDgn_TmpWordSaveAs", "frmPub_DataGrid", "frmPub_InputMultiline",
         "Uo_PageData", "ExcelUI.uo_DataFilter"}
 
+    Private Session As CESTypeConnState
+
     <STAThread>
     Function Main(ByVal args As String()) As Integer
         Dim userName As String = If(Environment.GetEnvironmentVariable("OBTATOR_USER"), "admin")
@@ -36,6 +38,7 @@ Module Program
 
         Dim login As New ESLogin
         If Not login.Login(userName) Then Console.WriteLine("sign-in failed: " & login.ErrDescription) : Return 2
+        Session = login.ConnState
         CMControl.Connect(login.ConnState, New MireVikProp, login.Esm, login.User, login.Home, login.UserOption, login.AclRule, False, 1)
 
         Dim job As String = a(0)
@@ -101,8 +104,15 @@ Module Program
             Return doc.DocumentElement
         End If
         If t.IsPrimitive OrElse t Is GetType(Decimal) Then Return System.Convert.ChangeType(s, t, Globalization.CultureInfo.InvariantCulture)
+        If t Is GetType(Hashtable) Then Return New Hashtable
         If s = "" OrElse s = "-" Then Return Nothing
-        Return t.GetMethod("Load", BindingFlags.Public Or BindingFlags.Static)?.Invoke(Nothing, {s})
+        ' Objects the host would read from the database by name.
+        Select Case t.Name
+            Case "ESStdList" : Dim r As New CLDBCommon.ESStdListRepo : r.Connect(Session) : Return r.GetOne(s)
+            Case "ESStdTree" : Dim r As New CLDBCommon.ESStdTreeRepo : r.Connect(Session) : Return r.GetOne(s)
+            Case "TemplateList" : Return CLDBCommon.TemplateService.GetTemplates(Session.loginInfo.userId, False)
+        End Select
+        Return Activator.CreateInstance(t)
     End Function
 
     Private Function Show(ByVal v As Object) As String

@@ -1,5 +1,6 @@
 Imports ObtaTor
 
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class NotNullCondDialog
     Inherits BaseDialogForm
 

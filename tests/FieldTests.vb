@@ -2,18 +2,20 @@ Imports System.Reflection
 Imports CLDBCommon
 
 ''' <summary>
-''' The field jobs (defining fields from selected cells, the table designer, the field picker),
-''' then the rules they rest on: cell ranges, overlaps, names and the real data table.
+''' The rules the field jobs rest on: cell ranges, overlaps, names and the real data table (the
+''' jobs themselves are in FieldJobTests).
 ''' </summary>
 Public Class FieldTests
-    Private Shared Function NewTemplate() As String
+    Friend Shared Function NewTemplate() As String
         Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)
         TestSession.Exec("insert into es_tmp (RtNo, RtName) values (?, ?)", "F" & k, "FT" & k)
-        Return CStr(TestSession.Dba.LastInsertId)
+        Dim rtId As Long = TestSession.Dba.LastInsertId
+        TestSession.Exec("insert into es_tmp_sheet (RtId, OrdNo, SheetName) values (?, 0, 'Sheet1')", rtId)
+        Return CStr(rtId)
     End Function
 
     ''' <summary>A template with one table of two text fields on B2 and B3 (not yet created in the database).</summary>
-    Private Shared Function NewTable(ByVal rtId As String, ByVal name As String) As ESRtTable
+    Friend Shared Function NewTable(ByVal rtId As String, ByVal name As String) As ESRtTable
         Dim t As New ESRtTable With {.RtId = rtId, .Name = name}
         For Each f In {"B2", "B3"}
             t.Fields.Add(New ESRtField With {.Name = "f" & f, .DataRng = f, .DataType = "文本", .InnerType = "varchar(255)", .BaseType = CESEnum_BaseType.cplSTRING})
@@ -23,13 +25,18 @@ Public Class FieldTests
         Return t
     End Function
 
-    Private Shared Function Repo() As ESRtTableRepo
+    Friend Shared Function Repo() As ESRtTableRepo
         Dim r As New ESRtTableRepo
         r.Connect(SessionContext.ConnState)
         Return r
     End Function
 
-    Private Shared Function Member(ByVal o As Object, ByVal name As String) As Object
+    Friend Shared Function TableExists(ByVal name As String) As Boolean
+        Using rs As IESRecordset = TestSession.Query("select count(*) as n from information_schema.tables where table_schema = database() and table_name = ?", name)
+            Return CInt(rs.fields("n")) > 0
+        End Using
+    End Function
+    Friend Shared Function Member(ByVal o As Object, ByVal name As String) As Object
         Dim t As Type = o.GetType()
         Do While t IsNot Nothing
             Dim f As FieldInfo = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly)
@@ -41,47 +48,42 @@ Public Class FieldTests
         Return Nothing
     End Function
 
-    Private Shared Function TableExists(ByVal name As String) As Boolean
-        Using rs As IESRecordset = TestSession.Query("select count(*) as n from information_schema.tables where table_schema = database() and table_name = ?", name)
-            Return CInt(rs.fields("n")) > 0
-        End Using
-    End Function
-
     ''' <summary>
     ''' Runs the steps on the dialog of type formName, one a tick, on the dialog's own thread
     ''' (the jobs may open it on a thread of their own). Message boxes are answered Yes and
     ''' their texts kept in messages.
     ''' </summary>
-    Private Shared Function Drive(ByVal formName As String, ByVal messages As List(Of String), ByVal ParamArray steps() As Action(Of Form)) As IDisposable
+    Friend Shared Function Drive(ByVal formName As String, ByVal messages As List(Of String), ByVal ParamArray steps() As Action(Of Form)) As IDisposable
         Dim todo As New Queue(Of Action(Of Form))(steps)
-        Dim busy As Integer
+        Dim busy As Integer, idle As Integer
         Return New Threading.Timer(Sub(state)
                                        If Threading.Interlocked.Exchange(busy, 1) = 1 Then Exit Sub
                                        Try
                                            Dim forms As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
                                            If forms.Length = 0 Then Exit Sub
                                            Dim top As Form = forms(forms.Length - 1)
-                                           top.Invoke(Sub()
-                                                          If top.GetType().Name = formName Then
-                                                              If todo.Count > 0 Then todo.Dequeue()(top)
-                                                          ElseIf top.GetType().Name.Contains("MessageBox") Then
-                                                              messages.Add(top.Text & ": " & CStr(Member(top, "msgbox_text")))
-                                                              top.DialogResult = DialogResult.Yes
-                                                          End If
-                                                      End Sub)
+                                           top.BeginInvoke(New MethodInvoker(Sub()
+                                                                                 If top.GetType().Name = formName Then
+                                                                                     idle = If(todo.Count > 0, 0, idle + 1)
+                                                                                     If todo.Count > 0 Then todo.Dequeue()(top) Else If idle > 15 Then top.Close()
+                                                                                 ElseIf top.GetType().Name.Contains("MessageBox") Then
+                                                                                     messages.Add(top.Text & ": " & CStr(Member(top, "msgbox_text")))
+                                                                                     top.DialogResult = DialogResult.Yes
+                                                                                 Else
+                                                                                     messages.Add(top.Text & ": " & AllText(top))
+                                                                                     top.Close()
+                                                                                 End If
+                                                                             End Sub))
                                        Catch
                                        Finally
                                            busy = 0
                                        End Try
-                                   End Sub, Nothing, 700, 300)
+                                   End Sub, Nothing, 700, 400)
     End Function
 
-    Private Shared Sub Press(ByVal f As Object, ByVal name As String)
-        CallByName(Member(f, name), "PerformClick", CallType.Method)
-    End Sub
-
-
-
+    Private Shared Function AllText(ByVal c As Control) As String
+        Return String.Join(" ", c.Controls.Cast(Of Control)().Select(Function(x) x.Text & " " & AllText(x)))
+    End Function
 
     <Fact>
     Public Sub RangesAreParsedIntoRowsAndColumns()

@@ -7,7 +7,7 @@ Imports CLDBCommon
 ''' </summary>
 Public Class FilterDialogTests
 
-    ''' <summary>Runs act on the first shown form of type T (opened by the code under test).</summary>
+    ''' <summary>Runs act on the first shown form that matches (opened by the code under test).</summary>
     Private Shared Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -25,15 +25,13 @@ Public Class FilterDialogTests
                                                              CType(FilterTests.Ctl(f, "txtName"), TextBox).Text = name
                                                              CType(FilterTests.Ctl(f, "btnOk"), Button).PerformClick()
                                                          End Sub)
-        Dim sw = Stopwatch.StartNew()
-        Dim r = CMControl.ShowSaveFilterDialog(df)
-        IO.File.AppendAllText("/tmp/flt-dbg.out", name & " r=" & r & " ms=" & sw.ElapsedMilliseconds & " id=" & df.DfId & " forms=" & String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.GetType().Name & ":" & x.Visible)) & vbLf)
-        Return r
+        Return CMControl.ShowSaveFilterDialog(df)
     End Function
 
     <Fact>
     Public Sub ManageFilters_SavesListsRenamesAndDeletes()
         TestSession.SignIn()
+        Application.DoEvents()
         Dim df As New CESType_DataFilter With {.RtId = "7", .DataFilter = "<filter op=""and""/>"}
         Assert.True(Save(df, "Mine"))
         Dim id As Integer = df.DfId

@@ -2,7 +2,8 @@ Imports System.Reflection
 
 ''' <summary>
 ''' The header/footer expression editor and the page setup through their entries (they call
-''' CMControl, so this file builds once CMControl is in), then the margin, paper and token rules.
+''' CMControl, so this file builds once CMControl is in; their ImageLists need placeholder images
+''' to construct), then the margin, paper and token rules.
 ''' </summary>
 Public Class PrintSetupTests
 

@@ -16,19 +16,20 @@ Public Class PrintTests
     ''' <summary>Runs act once the dialog is up (messages it raises are closed), then lets its entry return.</summary>
     Friend Shared Sub WhenShown(ByVal frm As Form, ByVal act As Action(Of Form))
         Dim done As Boolean
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               If Not frm.Visible Then
-                                   If done Then t.Stop()
-                                   Exit Sub
-                               End If
-                               Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                               If top IsNot frm Then Popups += 1 : top.Close() : Exit Sub
-                               If done Then Exit Sub
-                               done = True
-                               act(frm)
-                           End Sub
-        t.Start()
+        Dim closer As New Timer With {.Interval = 200}, runner As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    If frm.IsDisposed OrElse (done AndAlso Not frm.Visible) Then closer.Stop() : Exit Sub
+                                    Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                    If top IsNot frm AndAlso frm.Visible Then Popups += 1 : top.Close()
+                                End Sub
+        AddHandler runner.Tick, Sub()
+                                    If Not frm.Visible OrElse Application.OpenForms(Application.OpenForms.Count - 1) IsNot frm Then Exit Sub
+                                    runner.Stop()
+                                    done = True
+                                    act(frm)
+                                End Sub
+        closer.Start()
+        runner.Start()
     End Sub
 
     <Fact>

@@ -2,8 +2,9 @@ Imports CLDBCommon
 Imports ClESRule
 
 ''' <summary>
-''' The rule jobs through CMControl (SelectRules, ShowForm_RuleInput). Out of the test build (Tests.vbproj)
-''' until RuleSelectForm, RuleInputForm and CMControl are in the library's build.
+''' The rule jobs through CMControl (SelectRules, ShowForm_RuleInput) and the join dialog. Out of the test
+''' build (Tests.vbproj) until RuleSelectForm, RuleInputForm and CMControl are in the library's build and
+''' JoinTableDialog.resx holds a real imlTreeIcons.ImageStream (its designer names two images).
 ''' </summary>
 Partial Public Class RuleFormTests
     Private Shared Function NewRule(ByVal rtId As String, ByVal name As String, ByVal type As Enum_RuleType, ByVal op As String, ByVal order As Integer, Optional ByVal vba As Boolean = False) As cRuleBase
@@ -56,4 +57,16 @@ Partial Public Class RuleFormTests
         Assert.Equal("输入.n:12,输入.d:2024-01-02,输入.s:abc", vals)
     End Sub
 
+
+    <Fact>
+    Public Sub JoinDialogGivesTablesAndJoinXml()
+        Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
+        Dim tables As String = a & "," & b
+        Dim joins As String = "<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>"
+        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
+                                        Sub(f) Click(f, "cmdOk"))
+        Assert.Equal(DialogResult.OK, res)
+        Assert.Equal(a & "," & b, tables)
+        Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
+    End Sub
 End Class

@@ -84,14 +84,28 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
-    Public Sub JoinDialogGivesTablesAndJoinXml()
-        Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
-        Dim tables As String = a & "," & b
-        Dim joins As String = "<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>"
-        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
-                                        Sub(f) Click(f, "cmdOk"))
-        Assert.Equal(DialogResult.OK, res)
-        Assert.Equal(a & "," & b, tables)
-        Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
+    Public Sub CopyRuleStoresTheRuleUnderTheNewName()
+        TestSession.SignIn()
+        Dim rtId As String = CStr(New Random().Next(100000, 999999))
+        Dim rule As New cRuleQry With {.RtId = rtId, .RuleName = "r1", .Op = "0", .Dts = "x", .FilterCond = "x.a = 1"}
+        Dim repo As New cRuleQryRepo
+        repo.Connect(SessionContext.ConnState, "", "")
+        Assert.True(repo.Add(rule))
+        Dim oldId As String = rule.RuleId
+        Using host As New Form
+            Drive(Function()
+                      RuleFormulaHelper.CopyRule(host, rule, "r1")
+                      Return True
+                  End Function,
+                  Sub(f)
+                      C(Of Control)(f, "txtContent").Text = "r2"
+                      Click(f, "cmdOk")
+                  End Sub)
+        End Using
+        Dim rules As cRuleQrys = repo.GetAll(New CESType_FilterRule With {.rtIds = rtId})
+        Assert.Equal("r1,r2", String.Join(",", rules.Select(Function(r) r.RuleName)))
+        Assert.Equal("x.a = 1", rules(1).FilterCond)
+        Assert.NotEqual(oldId, rule.RuleId)
     End Sub
+
 End Class

@@ -193,4 +193,27 @@ Partial Public Class TemplateTests
         Assert.Equal(-1, XmlWord.FillDataToWord(rt, data, outFile, SessionContext.ConnState, True))
     End Sub
 
+
+    <Fact>
+    Public Sub Repo_WorkflowCopiedThroughXml()
+        TestSession.SignIn()
+        Dim a As cTmp = NewTmp(), b As cTmp = NewTmp()
+        Dim wr As New cWorkflowRepo
+        wr.Connect(SessionContext.ConnState)
+        Dim wf As New cWorkflow With {.RtId = a.RtId, .PName = "P1"}
+        wf.AddTask(New cWfTask With {.TName = "T1", .ShapeName = "s1", .TType = 1})
+        wf.AddTask(New cWfTask With {.TName = "T2", .ShapeName = "s2", .TType = 6})
+        wf.AddRoute(New cWfLink With {.ShapeName = "l1", .FromTaskName = "T1", .ToTaskName = "T2", .HasExp = True, .ExpDesc = "x"})
+        Assert.True(wr.Save(wf), wr.ErrDescription)
+        Dim xml As String = ""
+        Assert.True(wr.GetOne(a.RtId).ToXml(xml))
+        Dim d As New XmlDocument
+        d.LoadXml(xml)
+        Assert.Equal("True", CType(d.SelectSingleNode("workFlow/Links/Link"), XmlElement).GetAttribute("hasExp"))
+        Assert.True(wr.FromSXml(xml, b.RtId, True), wr.ErrDescription)
+        Dim c As cWorkflow = wr.GetOne(b.RtId)
+        Assert.Equal({"T1", "T2"}, c.Tasks.Select(Function(t) t.TName).ToArray())
+        Assert.Equal("x", c.Links(0).ExpDesc)
+        Assert.Equal(2, wr.GetOne(a.RtId).Tasks.Count)
+    End Sub
 End Class

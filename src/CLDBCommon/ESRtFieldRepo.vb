@@ -21,7 +21,7 @@ Namespace CLDBCommon
             End Try
         End Function
 
-        ''' <summary>False (with the message) when another field of the table has this name or alias.</summary>
+        ''' <summary>False when another field of the table has this name or alias (ErrNumber stays 0), or on an error.</summary>
         Public Function CheckUnique(ByVal fld As ESRtField, ByVal name As String) As Boolean
             ClearErr()
             Try
@@ -29,8 +29,7 @@ Namespace CLDBCommon
                     Do While Not rs.eof
                         Dim o As ESRtField = ESRtTableRepo.ReadField(rs, Nothing)
                         If String.Equals(o.Name, name, StringComparison.OrdinalIgnoreCase) OrElse String.Equals(o.Alias, name, StringComparison.OrdinalIgnoreCase) Then
-                            ErrNumber = 25673
-                            ErrDescription = "字段名 " & name & " 在数据表 " & CStr(rs.fields("DtName")) & " 上已定义成其他字段或者别名"
+                            ' A duplicate leaves ErrNumber at 0; only a failed lookup sets it.
                             Return False
                         End If
                         rs.MoveNext()

@@ -189,5 +189,11 @@ Namespace CLDBCommon
             ErrNumber = num : ErrDescription = desc
             Return False
         End Function
+
+        ''' <summary>The workflow as XML (see WfXml), for copying it to another template.</summary>
+        Public Function ToXml(ByRef xml As String) As Boolean
+            xml = WfXml.ToXml(Me)
+            Return True
+        End Function
     End Class
 End Namespace

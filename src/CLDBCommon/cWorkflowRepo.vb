@@ -346,5 +346,20 @@ Namespace CLDBCommon
                 Return ""
             End Try
         End Function
+
+        ''' <summary>Saves the workflow XML of cWorkflow.ToXml as a new workflow of template rtId (the flag of the host's call is not used).</summary>
+        Public Function FromSXml(ByVal xml As String, ByVal rtId As String, Optional ByVal asNew As Boolean = True) As Boolean
+            Dim wf As New cWorkflow
+            Try
+                WfXml.FromXml(wf, xml)
+            Catch ex As Exception
+                Return Fail(ex)
+            End Try
+            wf.PId = 0 : wf.RtId = rtId
+            For Each t As cWfTask In wf.Tasks
+                t.TId = 0 : t.PId = 0 : t.RtId = rtId
+            Next
+            Return Save(wf)
+        End Function
     End Class
 End Namespace

@@ -14,7 +14,8 @@ Namespace ControlLibrary
         ''' <summary>加一项；noRepeat 时已有同一数据的项不再加</summary>
         Public Sub AddItem(ByVal data As Object, ByVal text As String, Optional ByVal noRepeat As Boolean = False)
             If noRepeat AndAlso IndexOfData(data) >= 0 Then Exit Sub
-            Items.Add(New CboItem(text, data))
+            ' Callers that give only the text pass it first with an empty second argument; it then shows as is.
+            Items.Add(New CboItem(If(String.IsNullOrEmpty(text), CStr(data), text), data))
         End Sub
 
         ''' <summary>从二维数组加项：(0, i) 为数据，(1, i) 为文字</summary>

@@ -530,6 +530,8 @@ Namespace ControlLibrary
             Do While RowCount <= row
                 Rows.Add()
             Loop
+            ' A cell left in edit mode (EditOnEnter) would make Mono resync its drop-down on a null value.
+            If IsCurrentCellInEditMode Then CancelEdit()
             For i As Integer = 0 To Math.Min(values.Length, Columns.Count) - 1
                 SetCell(Rows(row).Cells(i), values(i))
             Next

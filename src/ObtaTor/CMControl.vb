@@ -675,8 +675,8 @@ Public Class CMControl
     End Function
 
     ''' <summary>
-    ''' Returns the number of fields defined when the dialog ends with OK, and 0 in every other
-    ''' case.
+    ''' Returns the id of the table the cells were defined into (new, added to or mapped) when the
+    ''' dialog ends with OK, and 0 in every other case.
     ''' </summary>
     Public Shared Function DefineFlds(ByVal rtId As String, ByVal rtName As String, ByVal cells As String, ByVal simple As Boolean) As Integer
 

@@ -680,7 +680,7 @@ ErrH:
                 If grdPara.ColumnCount = 0 Then Exit Sub
                 hideCol = New DataGridViewCheckBoxColumn
                 hideCol.HeaderText = .Columns(6).HeaderText
-                hideCol.Width = 0
+                hideCol.Visible = False
                 .Columns.RemoveAt(grdPara.ColumnIndex(7))
                 .Columns.RemoveAt(grdPara.ColumnIndex(6))
                 .AddCol(DpiScaler.LocalizeText("R25665", "匹配"), 0, , , DataGridViewContentAlignment.MiddleCenter)

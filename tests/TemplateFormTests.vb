@@ -1,9 +1,9 @@
 Imports CLDBCommon
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 
-' The jobs whose forms call CMControl (the template picker also needs its image lists in the
-' resources, the Word save-as ClESRule.CESExpresstion): rename this file to
-' TemplateFormTests.vb once those forms are in the build.
+' The jobs whose forms call CMControl (directly or through ReportDialogHelpers and the class
+' picker; the template picker also needs its image lists in the resources): out of the test build
+' (Tests.vbproj) until those forms are in.
 Partial Public Class TemplateTests
 
     ''' <summary>Answers the dialogs the job opens by itself: the folder chooser with OK, the question after it with No.</summary>
@@ -152,5 +152,32 @@ Partial Public Class TemplateTests
         Dim f2 As String = ""
         Assert.True(repo.GetTmpFile(copy.RtId, f2, "docx", 0))
         Assert.True(IO.File.Exists(f2))
+    End Sub
+
+    <Fact>
+    Public Sub TmpSaveAs_CopiesTemplate()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp(True)
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim xls As String = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(xls, "book")
+        Assert.True(r.SaveFile(t.RtId, xls, "<sheets><sheet name=""S1""/></sheets>", CESEnum_fileFormat.Xlsx))
+        Dim frm As New frmDgn_TmpSaveAs
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "txtRepNo"), Control).Text = "C" & t.RtNo
+                           CType(Ctl(f, "txtRepName"), Control).Text = "C" & t.RtName
+                           CType(Ctl(f, "chkTable"), CheckBox).CheckState = CheckState.Unchecked
+                           Press(f, "cmdOK")
+                       End Sub)
+        Dim id As String = t.RtId, newId As String = ""
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(id, newId))
+        Dim c As cTmp = r.GetOne(newId)
+        Assert.Equal("C" & t.RtName, c.RtName)
+        Assert.Single(c.Acl)
+        Assert.Equal({"S1"}, c.Sheets.Select(Function(s) s.Name).ToArray())
+        Dim file As String = "", rid As String = ""
+        Assert.True(r.GetTmpFile(newId, file, rid))
+        Assert.Equal("book", IO.File.ReadAllText(file))
     End Sub
 End Class

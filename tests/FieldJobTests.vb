@@ -1,0 +1,76 @@
+Imports System.Reflection
+Imports CLDBCommon
+
+''' <summary>
+''' The field jobs through CMControl: defining fields from selected cells, the table designer, the
+''' field picker. The dialogs are driven by their own buttons; message boxes are answered Yes.
+''' </summary>
+Public Class FieldJobTests
+    ''' <summary>A click on a toolbar button as the toolbar reports it (Mono's PerformClick raises only the item's Click).</summary>
+    Private Shared Sub Tool(ByVal f As Object, ByVal name As String)
+        Dim strip As ToolStrip = CType(FieldTests.Member(f, "MainToolStrip"), ToolStrip)
+        GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(strip, New Object() {New ToolStripItemClickedEventArgs(strip.Items(name))})
+    End Sub
+
+    Private Shared Sub Press(ByVal f As Object, ByVal name As String)
+        CallByName(FieldTests.Member(f, name), "PerformClick", CallType.Method)
+    End Sub
+
+    <Fact>
+    Public Sub DefineFldsMakesANewTableFromTheSelectedCells()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim cells As String = "<root sheetId=""0"" cells=""C2:C3""><simple><c address=""C2"" left=""客户""/><c address=""C3"" left=""金额""/></simple></root>"
+        Dim msgs As New List(Of String), id As Integer
+        Dim nxt As Action(Of Form) = Sub(f) Press(f, "NextButton")
+        Using FieldTests.Drive("FieldDefinitionDialog", msgs, nxt, nxt, nxt, nxt, nxt, nxt)
+            id = CMControl.DefineFlds(rtId, "订单" & rtId, cells, True)
+        End Using
+        Assert.True(id > 0, String.Join(" | ", msgs))
+        Dim t As ESRtTable = FieldTests.Repo().GetAll(rtId).ItemById(id)
+        Assert.Equal({"客户|C2|2|3", "金额|C3|3|3"}, t.Fields.Select(Function(f) f.Name & "|" & f.DataRng & "|" & f.Rf & "|" & f.Cf).ToArray())
+        Using rs As IESRecordset = TestSession.Query("select Ver from es_tmp where RtId = ?", CInt(rtId))
+            Assert.Equal(1, CInt(rs.fields("Ver")))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ShowTablesCreatesRenamesAndDeletesATable()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "T" & rtId)
+        Dim renamed As String = "R" & rtId, created As Boolean, deleteIds As String = "", changed As Boolean
+        Dim msgs As New List(Of String)
+        Dim tableNode As Action(Of Form) = Sub(f) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree).SelectedNode = CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree).GetNode("N1_" & t.Id)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    tableNode,
+                    Sub(f) CType(FieldTests.Member(f, "TableNameTextBox"), Control).Text = renamed,
+                    Sub(f) Tool(f, "save"),
+                    Sub(f) Tool(f, "create"),
+                    Sub(f) created = FieldTests.TableExists(renamed),
+                    Sub(f) Tool(f, "delete"),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.True(created, String.Join(" | ", msgs))
+        Assert.Empty(msgs.Where(Function(m) m.Contains("错误")))
+        Assert.Equal(CStr(t.Id), deleteIds)
+        Assert.False(FieldTests.TableExists(renamed))
+        Assert.Equal(0, FieldTests.Repo().GetAll(rtId).Count)
+    End Sub
+
+    <Fact>
+    Public Sub ShowSelFldsGivesBackTheIdsAndNamesOfTheTickedFields()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "S" & rtId)
+        Dim ids As String = CStr(t.Fields(0).Id), names As String = "", msgs As New List(Of String)
+        Using FieldTests.Drive("HelperFormEighteen", msgs,
+                    Sub(f) CType(FieldTests.Member(f, "FieldTree"), ControlLibrary.MyNewTree).GetNode(CStr(t.Fields(1).Id)).Checked = True,
+                    Sub(f) Press(f, "OkButton"))
+            Assert.True(CMControl.ShowSelFlds(rtId, "字段", ids, names, False, True))
+        End Using
+        Assert.Equal(t.Fields(0).Id & "," & t.Fields(1).Id, ids)
+        Assert.Equal("fB2,fB3", names)
+    End Sub
+End Class
