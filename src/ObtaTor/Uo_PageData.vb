@@ -407,17 +407,19 @@ Public Class Uo_PageData
             ' Charset 134 is GB2312, so the Chinese text renders in this font.
             Me.DetailGrid.Font = New Font("Microsoft YaHei", 12, FontStyle.Regular, GraphicsUnit.Pixel, 134)
 
-            Me.StatisticGrid.ClearCols()
+            Me.StatisticGrid.ClearCols() : Me.StatisticGrid.Columns.Clear()
             ' The statistic grid is rebuilt column for column so that its indexes match
             ' DetailGrid's. A checkbox column becomes a plain column of the same width. Headers
-            ' are cleared because they are used to display the totals.
+            ' are cleared because they are used to display the totals. ClearCols keeps a multi-select
+            ' check column, so the grid is emptied for the plain copy of DetailGrid's; each copy gets
+            ' a header cell of its own (Mono's Clone shares it with the detail column).
             For Each col As DataGridViewColumn In Me.DetailGrid.Columns
                 Dim statisticCol As DataGridViewColumn
                 If TypeOf col Is DataGridViewCheckBoxColumn Then
                     statisticCol = New DataGridViewColumn
                     statisticCol.Width = col.Width
                 Else
-                    statisticCol = col.Clone
+                    statisticCol = col.Clone : statisticCol.HeaderCell = New DataGridViewColumnHeaderCell
                 End If
                 statisticCol.SortMode = DataGridViewColumnSortMode.NotSortable
                 statisticCol.Resizable = DataGridViewTriState.False
