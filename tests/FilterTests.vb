@@ -130,7 +130,10 @@ Public Class FilterTests
         Assert.True(p.Statistic(0, s, True))
         Dim sg As ControlLibrary.MyGrid = CType(Ctl(p, "StatisticGrid"), ControlLibrary.MyGrid)
         Dim amt As Integer = p.dataGrid.Columns("Amt").Index
+        Assert.Equal(p.dataGrid.ColumnCount, sg.ColumnCount)
         Assert.EndsWith("60.5", sg.Columns(amt).HeaderText)
+        Assert.Equal("", sg.Columns(amt - 1).HeaderText)
+        Assert.Equal("Amt", p.dataGrid.Columns(amt).HeaderText)
         Assert.Contains("60.5", s)
     End Sub
 

@@ -460,9 +460,9 @@ Namespace ControlLibrary
             End If
         End Sub
 
-        ''' <summary>Mono 改下拉列的项时会同步正在编辑的下拉框，框中没有选中项时抛出 ArgumentNullException：先结束编辑</summary>
+        ''' <summary>Mono 改下拉列的项时会同步正在编辑的下拉框，框中没有选中项时抛出 ArgumentNullException：先结束编辑（选中项已由 ComboEditorChanged 写入单元格）</summary>
         Private Sub EndComboEdit()
-            If TypeOf EditingControl Is ComboBox Then EndEdit()
+            If TypeOf EditingControl Is ComboBox Then CancelEdit() : EndEdit()
         End Sub
 
         ''' <summary>下拉列中没有这个文字时加一项（单元格值须在列表中才能显示）</summary>
