@@ -20,7 +20,7 @@ Module Program
         Dim userName As String = If(Environment.GetEnvironmentVariable("OBTATOR_USER"), "admin")
         Dim a As New List(Of String)(args)
         If a.Count >= 2 AndAlso a(0) = "--user" Then userName = a(1) : a.RemoveRange(0, 2)
-        Dim jobs = GetType(CMControl).GetMethods(BindingFlags.Public Or BindingFlags.Static).Where(Function(m) m.DeclaringType Is GetType(CMControl)).OrderBy(Function(m) m.Name).ToList()
+        Dim jobs = GetType(CMControl).GetMethods(BindingFlags.Public Or BindingFlags.Static).Where(Function(m) m.DeclaringType Is GetType(CMControl) AndAlso m.Name <> "Connect").OrderBy(Function(m) m.Name).ToList()
         If a.Count = 0 OrElse (Not jobs.Any(Function(m) m.Name = a(0)) AndAlso Not PublicForms.Contains(a(0))) Then
             Console.WriteLine("Usage: Example [--user NAME] JOB [ARGS...]. Jobs:")
             For Each m In jobs
@@ -74,14 +74,14 @@ Module Program
             Dim init = t.GetMethods().FirstOrDefault(Function(m) m.Name = "Init" AndAlso m.GetParameters().Length = a.Count)
             If init IsNot Nothing Then init.Invoke(obj, a.Select(Function(s) CObj(s)).ToArray())
         Else
-            Dim show = t.GetMethods().FirstOrDefault(Function(m) m.Name = "ShowAndReturn" AndAlso m.DeclaringType Is t AndAlso m.GetParameters().Count(Function(p) Not p.IsOptional) <= a.Count)
-            If show IsNot Nothing Then
-                Dim ps = show.GetParameters()
+            Dim entry = t.GetMethods().FirstOrDefault(Function(m) m.Name = "ShowAndReturn" AndAlso m.DeclaringType Is t AndAlso m.GetParameters().Count(Function(p) Not p.IsOptional) <= a.Count)
+            If entry IsNot Nothing Then
+                Dim ps = entry.GetParameters()
                 Dim values(ps.Length - 1) As Object
                 For i As Integer = 0 To ps.Length - 1
                     values(i) = If(i < a.Count, Convert(a(i), ps(i).ParameterType), If(ps(i).IsOptional, ps(i).DefaultValue, Nothing))
                 Next
-                Console.WriteLine("return: " & Show(show.Invoke(obj, values)))
+                Console.WriteLine("return: " & Show(entry.Invoke(obj, values)))
                 For i As Integer = 0 To ps.Length - 1
                     If ps(i).ParameterType.IsByRef Then Console.WriteLine(ps(i).Name & ": " & Show(values(i)))
                 Next
