@@ -90,10 +90,11 @@ Friend Module SelectionDialogs
         Return False
     End Function
     Public Function SelectDataFilter(ByVal pTarget As String, ByRef pResHash As String, ByVal pType As CESEnum_DataTvType, ByVal pAllInfo As Object) As Boolean
-        Dim f As New frmDat_DataFilter
-        ' The form takes the result hash last, after the type and info arguments, unlike this
-        ' wrapper's order.
-        Dim b As Boolean = f.ShowAndReturn(pTarget, pType, pAllInfo, pResHash) = System.Windows.Forms.DialogResult.OK
+        Dim f As New frmDat_ManageFilters, df As CESType_DataFilter = Nothing
+        ' The saved data queries of the target's tree kind; pAllInfo is the host id, pResHash gets the filter XML.
+        Dim tp As CesEnum_FilterType = If(pType <= CESEnum_DataTvType.Todo OrElse pType = CESEnum_DataTvType.TodoReadOnly, CesEnum_FilterType.CesTodo, If(pType <= CESEnum_DataTvType.Done, CesEnum_FilterType.CesDone, If(pType = CESEnum_DataTvType.View, CesEnum_FilterType.CesView, CesEnum_FilterType.CesTmp)))
+        Dim b As Boolean = f.ShowAndReturn(pTarget, tp, CInt(Val(pAllInfo)), df) = System.Windows.Forms.DialogResult.OK
+        If b Then pResHash = df.DataFilter
         f = Nothing
         Return b
     End Function
