@@ -56,7 +56,9 @@ Partial Public Class WorkflowTests
             t.Start()
         Next
         frm.ShowAndReturn(rtId, "wf")
-        timers.ForEach(Sub(x) x.Dispose())
+        For Each x As Timer In timers
+            x.Stop() : x.Dispose()
+        Next
     End Sub
 
     <Fact>

@@ -48,7 +48,7 @@ Partial Public Class WorkflowTests
         Dim users As String = "", choice As CESEnum_SaveChoice, local As Boolean
         pick.Start()
         frm.ShowWorkflowSaveDialog("", "表单", 12, tasks, local, "", 0, False, choice, False, users)
-        pick.Dispose()
+        pick.Stop() : pick.Dispose()
         Assert.Equal(CESEnum_SaveChoice.eChoiceSave, choice)
         Assert.Equal("5-" & s.User.Id, tasks)
         Assert.Equal("5-" & s.User.Id & "-审批人", users)
