@@ -38,7 +38,7 @@ Namespace ControlLibrary
             esNone = 0
             eGridEditNone = 0
             [STATIC] = 0
-            Lable = 0
+            Lable = 1
             AutoHeight = 0
             ESC_Normal = 0
             OcxText = 0
