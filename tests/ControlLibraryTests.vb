@@ -83,4 +83,47 @@ Public Class ControlLibraryTests
             Assert.Equal(-1, c.SelectedIndex)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub GridSetRowOnDropDownWhileADropDownIsBeingEdited()
+        Using f As New Form(), g As New MyGrid()
+            f.Controls.Add(g)
+            g.EditMode = DataGridViewEditMode.EditOnEnter
+            g.AddCol("type", 80, MyGrid.CESEnum_GridColEditStyle.ComboBox)
+            g.SetDropDown(1, New ArrayList From {New CboItem("", 0), New CboItem("text", 1)})
+            g.RowCount = 1
+            f.Show()
+            Application.DoEvents()
+            g.CurrentCell = g.Rows(0).Cells(0)
+            g.BeginEdit(True)
+            Application.DoEvents()
+            g.RowCount = 2
+            g.SetRow(1, 0)
+            g.SetDropDown(1, "a,b")
+            Assert.Equal("0", g.Text(1, 1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GridColumnTakesWidthZeroAndHides()
+        Using g As MyGrid = NewGrid(False)
+            g.Columns(0).Width = 0
+            Assert.False(g.Columns(0).Visible)
+            g.Columns(0).Visible = True
+            g.Columns(0).Width = 60
+            Assert.Equal(60, g.Columns(0).Width)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GridCheckBoxStyleColumnHoldsTextBesideTheRowCheck()
+        Using g As New MyGrid()
+            g.ChkMultiSelect = True
+            g.AddCol("value", 300, MyGrid.CESEnum_GridColEditStyle.esgCheckBox)
+            g.RowCount = 1
+            g.SetRow(0, True, "red")
+            Assert.Equal("red", g.Text(0, 1))
+            Assert.True(g.Checked(0))
+        End Using
+    End Sub
 End Class
