@@ -15,7 +15,7 @@ Namespace CLDBCommon
 
         Protected Sub ClearErr()
             ErrNumber = 0 : ErrDescription = ""
-            If Dba Is Nothing Then Connect(SessionContext.ConnState)
+            If Dba Is Nothing AndAlso SessionContext.ConnState IsNot Nothing Then Connect(SessionContext.ConnState)
         End Sub
 
         Protected Sub SetErr(ByVal ex As Exception)
@@ -35,7 +35,7 @@ Namespace CLDBCommon
             Return Dba.ExecQuery(sql, Params(vals))
         End Function
 
-        Protected Shared Function Params(ByVal vals() As Object) As cESParams
+        Protected Shared Overloads Function Params(ByVal vals() As Object) As cESParams
             Dim ps As New cESParams
             For i As Integer = 0 To vals.Length - 1
                 DBHelper.SetCol(ps, "p" & i, vals(i))

@@ -4,22 +4,7 @@ Namespace CLDBCommon
     ''' the last error. Every public call clears the error first and sets it on failure.
     ''' </summary>
     Public MustInherit Class ESStdRepoBase
-        Public ErrNumber As Integer
-        Public ErrDescription As String = ""
-        Protected Dba As IDBAccessor
-
-        Public Sub Connect(ByVal conn As ESCore3.CESTypeConnState, Optional ByVal svc As String = "", Optional ByVal token As String = "")
-            Dba = DBHelper.CreateDba2Local(conn.db, conn.server)
-        End Sub
-
-        Protected Sub ClearErr()
-            ErrNumber = 0 : ErrDescription = ""
-            If Dba Is Nothing AndAlso SessionContext.ConnState IsNot Nothing Then Connect(SessionContext.ConnState)
-        End Sub
-
-        Protected Sub SetErr(ByVal ex As Exception)
-            ErrNumber = -1 : ErrDescription = ex.Message
-        End Sub
+        Inherits ESRepoBase
 
         ''' <summary>A parameter list of name/value pairs.</summary>
         Protected Shared Function P(ParamArray nv() As Object) As cESParams
@@ -30,29 +15,10 @@ Namespace CLDBCommon
             Return ps
         End Function
 
-        Protected Function Scalar(ByVal sql As String, ParamArray vals() As Object) As Object
-            Return Dba.ExecScalar(sql, Vals2(vals))
+        Protected Shared Overloads Function Params(ByVal vals As IList(Of Object)) As cESParams
+            Return Params(vals.ToArray)
         End Function
 
-        Protected Function Query(ByVal sql As String, ParamArray vals() As Object) As IESRecordset
-            Return Dba.ExecQuery(sql, Vals2(vals))
-        End Function
-
-        Protected Function Exec(ByVal sql As String, ParamArray vals() As Object) As Integer
-            Return Dba.ExecNonQuery(sql, Vals2(vals))
-        End Function
-
-        Protected Shared Function Params(ByVal vals As IList(Of Object)) As cESParams
-            Return Vals2(vals.ToArray)
-        End Function
-
-        Private Shared Function Vals2(ByVal vals() As Object) As cESParams
-            Dim ps As New cESParams
-            For i As Integer = 0 To vals.Length - 1
-                DBHelper.SetCol(ps, "p" & i, vals(i))
-            Next
-            Return ps
-        End Function
         ''' <summary>Reads the definition of type stdType by name (or by id when id is above 0); Nothing and the error set when there is none.</summary>
         Protected Function LoadDef(Of T As {ESStdDef, New})(ByVal stdType As Integer, ByVal name As String, Optional ByVal id As Integer = 0) As T
             ClearErr()
