@@ -92,6 +92,7 @@ Public Class ControlLibraryTests
             g.AddCol("type", 80, MyGrid.CESEnum_GridColEditStyle.ComboBox)
             g.SetDropDown(1, New ArrayList From {New CboItem("", 0), New CboItem("text", 1)})
             g.RowCount = 1
+            g.Rows(0).Cells(0).Value = "5"
             f.Show()
             Application.DoEvents()
             g.CurrentCell = g.Rows(0).Cells(0)

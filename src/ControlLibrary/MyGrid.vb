@@ -356,7 +356,7 @@ Namespace ControlLibrary
                     c = t
             End Select
             c.HeaderText = caption
-            If name <> "" Then c.Name = name
+            c.Name = If(name <> "", name, caption)
             c.ReadOnly = (editStyle = CESEnum_GridColEditStyle.None)
             c.DefaultCellStyle.Alignment = alignment
             If wrap OrElse editStyle = CESEnum_GridColEditStyle.AutoHeight Then c.DefaultCellStyle.WrapMode = DataGridViewTriState.True
@@ -460,9 +460,9 @@ Namespace ControlLibrary
             End If
         End Sub
 
-        ''' <summary>Mono 改下拉列的项时会同步正在编辑的下拉框，框中没有选中项时抛出 ArgumentNullException：先结束编辑（选中项已由 ComboEditorChanged 写入单元格）</summary>
+        ''' <summary>Mono 改下拉列的项时会同步正在编辑的下拉框，框中没有选中项时抛出 ArgumentNullException：先取消编辑（选中项已由 ComboEditorChanged 写入单元格）</summary>
         Private Sub EndComboEdit()
-            If TypeOf EditingControl Is ComboBox Then CancelEdit() : EndEdit()
+            If TypeOf EditingControl Is ComboBox Then CancelEdit()
         End Sub
 
         ''' <summary>下拉列中没有这个文字时加一项（单元格值须在列表中才能显示）</summary>
@@ -530,8 +530,6 @@ Namespace ControlLibrary
             Do While RowCount <= row
                 Rows.Add()
             Loop
-            ' A cell left in edit mode (EditOnEnter) would make Mono resync its drop-down on a null value.
-            If IsCurrentCellInEditMode Then CancelEdit()
             For i As Integer = 0 To Math.Min(values.Length, Columns.Count) - 1
                 SetCell(Rows(row).Cells(i), values(i))
             Next
