@@ -41,6 +41,10 @@ Module Program
         Session = login.ConnState
         CMControl.Connect(login.ConnState, New MireVikProp, login.Esm, login.User, login.Home, login.UserOption, login.AclRule, False, 1)
 
+NextJob: ' jobs joined by "+" run one after another in the same session, as a host calls them
+        Dim plus As Integer = a.IndexOf("+")
+        Dim rest As List(Of String) = If(plus < 0, Nothing, a.GetRange(plus + 1, a.Count - plus - 1))
+        If plus >= 0 Then a.RemoveRange(plus, a.Count - plus)
         Dim job As String = a(0)
         a.RemoveAt(0)
         If PublicForms.Contains(job) Then Return OpenForm(job, a)
@@ -56,6 +60,7 @@ Module Program
             For i As Integer = 0 To ps.Length - 1
                 If ps(i).ParameterType.IsByRef Then Console.WriteLine(ps(i).Name & ": " & Show(values(i)))
             Next
+            If rest IsNot Nothing Then a = rest : GoTo NextJob
             Return 0
         Next
         Console.WriteLine(job & ": wrong number of arguments")
@@ -98,7 +103,7 @@ Module Program
         If t.IsByRef Then t = t.GetElementType()
         If t Is GetType(String) OrElse t Is GetType(Object) Then Return s
         If t.IsEnum Then Return [Enum].Parse(t, s, True)
-        If t Is GetType(Xml.XmlElement) Then
+        If t Is GetType(Xml.XmlElement) AndAlso s <> "-" Then
             Dim doc As New Xml.XmlDocument
             If IO.File.Exists(s) Then doc.Load(s) Else doc.LoadXml(s)
             Return doc.DocumentElement

@@ -106,6 +106,25 @@ Public Class ControlLibraryTests
     End Sub
 
     <Fact>
+    Public Sub GridDropDownHoldsTheItemAndShowsItsText()
+        Using f As New Form(), g As New MyGrid()
+            f.Controls.Add(g)
+            g.AddCol("field", 80, MyGrid.CESEnum_GridColEditStyle.ComboBox)
+            g.SetDropDown(1, New ArrayList From {New CboItem("", 0), New CboItem("name", 7)})
+            g.RowCount = 1
+            g.EditMode = DataGridViewEditMode.EditOnEnter
+            f.Show()
+            Application.DoEvents()
+            g.CurrentCell = g.Rows(0).Cells(0)
+            g.BeginEdit(True)
+            CType(g.EditingControl, ComboBox).SelectedIndex = 1
+            g.EndEdit()
+            Assert.Equal("7", g.Text(0, 1))
+            Assert.Equal("name", g.FormattedValue(0, 1))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub GridColumnTakesWidthZeroAndHides()
         Using g As MyGrid = NewGrid(False)
             g.Columns(0).Width = 0

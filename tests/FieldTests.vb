@@ -55,14 +55,15 @@ Public Class FieldTests
     ''' </summary>
     Friend Shared Function Drive(ByVal formName As String, ByVal messages As List(Of String), ByVal ParamArray steps() As Action(Of Form)) As IDisposable
         Dim todo As New Queue(Of Action(Of Form))(steps)
-        Dim busy As Integer, idle As Integer
-        Return New Threading.Timer(Sub(state)
-                                       If Threading.Interlocked.Exchange(busy, 1) = 1 Then Exit Sub
+        Dim busy As Integer, idle As Integer, d As New Driver
+        d.Tick = New Threading.Timer(Sub(state)
+                                       If Not d.Live OrElse Threading.Interlocked.Exchange(busy, 1) = 1 Then Exit Sub
                                        Try
                                            Dim forms As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
                                            If forms.Length = 0 Then Exit Sub
                                            Dim top As Form = forms(forms.Length - 1)
                                            top.BeginInvoke(New MethodInvoker(Sub()
+                                                                                 If Not d.Live Then Exit Sub
                                                                                  If top.GetType().Name = formName Then
                                                                                      idle = If(todo.Count > 0, 0, idle + 1)
                                                                                      If todo.Count > 0 Then todo.Dequeue()(top) Else If idle > 15 Then top.Close()
@@ -79,7 +80,17 @@ Public Class FieldTests
                                            busy = 0
                                        End Try
                                    End Sub, Nothing, 700, 400)
+        Return d
     End Function
+
+    ''' <summary>Ends a Drive: a step already posted to the dialog's thread no longer runs (it would act on the next test's dialog).</summary>
+    Private Class Driver
+        Implements IDisposable
+        Friend Live As Boolean = True, Tick As Threading.Timer
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Live = False : Tick.Dispose()
+        End Sub
+    End Class
 
     Private Shared Function AllText(ByVal c As Control) As String
         Return String.Join(" ", c.Controls.Cast(Of Control)().Select(Function(x) x.Text & " " & AllText(x)))

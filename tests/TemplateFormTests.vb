@@ -1,9 +1,7 @@
 Imports CLDBCommon
 Imports W = DocumentFormat.OpenXml.Wordprocessing
 
-' The jobs whose forms call CMControl (directly or through ReportDialogHelpers and the class
-' picker; the template picker also needs its image lists in the resources): out of the test build
-' (Tests.vbproj) until those forms are in.
+' The jobs whose forms call CMControl (directly or through ReportDialogHelpers and the class picker).
 Partial Public Class TemplateTests
 
     ''' <summary>Answers the dialogs the job opens by itself: the folder chooser with OK, the question after it with No.</summary>

@@ -22,7 +22,7 @@ Partial Public Class TemplateTests
         Dim done As Boolean
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
-                               If frm.IsDisposed Then t.Dispose() : Exit Sub
+                               If frm.IsDisposed OrElse (done AndAlso Not frm.Visible) Then t.Dispose() : Exit Sub
                                If Not frm.Visible Then Exit Sub
                                Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
                                If top IsNot frm Then top.Close() : Exit Sub

@@ -3,6 +3,7 @@ Imports ESCore3
 
 ' Tests share SessionContext, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+<Assembly: LeftoverCleanup>
 
 ''' <summary>
 ''' Shared test helper: signs a new user in on the test database (OBTATOR_DB, default obtator;
@@ -62,3 +63,44 @@ Friend Module TestSession
         Return ps
     End Function
 End Module
+
+''' <summary>
+''' Around every test: a dialog still open after 15 s is closed (the test then fails instead of
+''' hanging); after the test, WinForms timers it left running are stopped and forms it left open
+''' closed, so nothing of one test clicks or closes the dialogs of the next.
+''' </summary>
+<AttributeUsage(AttributeTargets.Assembly Or AttributeTargets.Class Or AttributeTargets.Method)>
+Friend Class LeftoverCleanup
+    Inherits Xunit.Sdk.BeforeAfterTestAttribute
+
+    Private mWatch As Threading.Timer
+    Private mLeft As String
+
+    Public Overrides Sub Before(ByVal m As Reflection.MethodInfo)
+        mLeft = Nothing
+        mWatch = New Threading.Timer(Sub()
+                                         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+                                             mLeft &= "[" & f.Text & "]"
+                                             Try : f.BeginInvoke(New MethodInvoker(AddressOf f.Close)) : Catch : End Try
+                                         Next
+                                     End Sub, Nothing, 15000, 2000)
+    End Sub
+
+    Public Overrides Sub After(ByVal m As Reflection.MethodInfo)
+        mWatch.Dispose()
+        ' Mono keeps each thread's running WinForms timers in XplatUIX11.MessageQueues(thread).timer_list.
+        Dim x11 As Type = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim queues As Collections.Hashtable = TryCast(x11?.GetField("MessageQueues", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)?.GetValue(Nothing), Collections.Hashtable)
+        If queues IsNot Nothing Then
+            For Each q As Object In queues.Values.Cast(Of Object)().ToArray()
+                For Each t As Timer In CType(q.GetType().GetField("timer_list", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(q), Collections.ArrayList).OfType(Of Timer)().ToArray()
+                    t.Stop()
+                Next
+            Next
+        End If
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            Try : f.Close() : f.Dispose() : Catch : End Try
+        Next
+        If mLeft IsNot Nothing Then Throw New TimeoutException("Dialog not closed by the test within 15 s: " & mLeft)
+    End Sub
+End Class

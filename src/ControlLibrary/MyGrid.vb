@@ -333,7 +333,7 @@ Namespace ControlLibrary
                     cb.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
                     cb.FlatStyle = FlatStyle.Flat
                     cb.DisplayMember = "Text"
-                    cb.ValueMember = If(editStyle = CESEnum_GridColEditStyle.NumBox, "Item", "Text")
+                    cb.ValueMember = "Item"
                     c = cb
                     If allowInput OrElse editStyle = CESEnum_GridColEditStyle.CbEdit Then _inputCols.Add(c)
                 Case CESEnum_GridColEditStyle.PopButton
@@ -449,7 +449,8 @@ Namespace ControlLibrary
             c.Items.Clear()
             c.Items.AddRange(lst.ToArray())
             For Each r As DataGridViewRow In Rows
-                EnsureItem(c, CStr(r.Cells(c.Index).Value & ""))
+                Dim v As Object = r.Cells(c.Index).Value
+                If v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso Not Object.Equals(v, ItemValue(c, v)) Then r.Cells(c.Index).Value = ItemValue(c, v)
             Next
             Dim ed As ComboBox = TryCast(EditingControl, ComboBox)
             If ed IsNot Nothing AndAlso CurrentCell.OwningColumn Is c Then
@@ -465,14 +466,18 @@ Namespace ControlLibrary
             If TypeOf EditingControl Is ComboBox Then CancelEdit()
         End Sub
 
-        ''' <summary>下拉列中没有这个文字时加一项（单元格值须在列表中才能显示）</summary>
-        Private Shared Sub EnsureItem(ByVal c As DataGridViewComboBoxColumn, ByVal text As String)
-            If text = "" Then Exit Sub
+        ''' <summary>单元格存选项的 Item：给的是某项的 Item 或 Text 时取该项的 Item，都不是时加一项（单元格值须在列表中才能显示）</summary>
+        Private Shared Function ItemValue(ByVal c As DataGridViewComboBoxColumn, ByVal value As Object) As Object
+            Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
             For Each it As CboItem In c.Items
-                If it.Text = text Then Exit Sub
+                If CStr(it.Item & "") = text Then Return it.Item
             Next
-            c.Items.Add(New CboItem(text, text))
-        End Sub
+            For Each it As CboItem In c.Items
+                If it.Text = text Then Return it.Item
+            Next
+            If text <> "" Then c.Items.Add(New CboItem(text, text))
+            Return text
+        End Function
 #End Region
 
 #Region "单元格"
@@ -510,14 +515,9 @@ Namespace ControlLibrary
                 Dim b As Boolean = False
                 If value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso CStr(value) <> "" Then b = CBool(value)
                 cell.Value = b
-            ElseIf TypeOf cell Is DataGridViewComboBoxCell AndAlso CType(cell.OwningColumn, DataGridViewComboBoxColumn).ValueMember = "Item" Then
-                cell.Value = value
             ElseIf TypeOf cell Is DataGridViewComboBoxCell Then
-                Dim s As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
-                Dim cc As DataGridViewComboBoxColumn = TryCast(cell.OwningColumn, DataGridViewComboBoxColumn)
                 EndComboEdit()
-                If cc IsNot Nothing Then EnsureItem(cc, s)
-                cell.Value = s
+                cell.Value = ItemValue(cell.OwningColumn, value)
             ElseIf TypeOf cell Is DataGridViewImageCell Then
                 cell.Value = value
             Else
@@ -903,6 +903,14 @@ Namespace ControlLibrary
             MyBase.OnCellFormatting(e)
         End Sub
 
+        ''' <summary>Mono keeps the picked or typed text as a drop-down's value: store the item it names.</summary>
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            Dim c As DataGridViewComboBoxColumn = If(e.RowIndex < 0, Nothing, TryCast(Columns(e.ColumnIndex), DataGridViewComboBoxColumn))
+            Dim v As Object = If(c Is Nothing, Nothing, Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
+            If v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso Not Object.Equals(v, ItemValue(c, v)) Then Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ItemValue(c, v) : Exit Sub
+            MyBase.OnCellValueChanged(e)
+        End Sub
+
         Protected Overrides Sub OnCellPainting(ByVal e As DataGridViewCellPaintingEventArgs)
             MyBase.OnCellPainting(e)
             If e.RowIndex = -1 AndAlso e.ColumnIndex >= 0 AndAlso _headerChecks.ContainsKey(Columns(e.ColumnIndex)) Then
@@ -1002,7 +1010,7 @@ Namespace ControlLibrary
         Private Sub ComboEditorChanged(ByVal sender As Object, ByVal e As EventArgs)
             If CurrentCell Is Nothing OrElse _comboEditor Is Nothing Then Exit Sub
             Dim it As CboItem = CboItem.FromObject(_comboEditor.SelectedItem)
-            CurrentCell.Value = it.Text
+            CurrentCell.Value = it.Item
             RaiseEvent SelectedIndexChanged(CurrentCell.RowIndex, RealColumnIndex(CurrentCell.ColumnIndex), it.Item, it.Text)
         End Sub
 
@@ -1010,7 +1018,7 @@ Namespace ControlLibrary
             Dim c As DataGridViewComboBoxColumn = TryCast(Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
             If c IsNot Nothing AndAlso _inputCols.Contains(c) Then
                 Dim s As String = CStr(e.FormattedValue & "")
-                EnsureItem(c, s)
+                ItemValue(c, s)
                 Dim ed As ComboBox = TryCast(EditingControl, ComboBox)
                 If ed IsNot Nothing AndAlso ed.FindStringExact(s) < 0 AndAlso s <> "" Then ed.Items.Add(New CboItem(s, s))
             End If

@@ -826,7 +826,7 @@ Public Class frmAdm_WebApi
             For Each oFld As ESWebApiFld In oTab.Flds
                 ' A blank DataType is shown as the default combo entry, so mapping back afterwards
                 ' stores a type for every field.
-                grdRequestFld.SetRow(i, oFld.ApiFId, oFld.FldName, oFld.FldPath,
+                grdRequestFld.SetRow(i, False, oFld.ApiFId, oFld.FldName, oFld.FldPath,
                                     IIf(Trim(oFld.DataType) = "", CType(m_DropDwCboDataTypeLst(m_DropDwCboDateTypeIdx), CboItem).Item, Trim(oFld.DataType)), oFld.DefaultVal)
                 i += 1
             Next
@@ -889,7 +889,7 @@ Public Class frmAdm_WebApi
             Dim i As Integer
 
             For Each oFld As ESWebApiFld In oTab.Flds
-                grdResponseFld.SetRow(i, oFld.ApiFId, oFld.FldName, oFld.FldPath,
+                grdResponseFld.SetRow(i, False, oFld.ApiFId, oFld.FldName, oFld.FldPath,
                                       IIf(Trim(oFld.DataType) = "", CType(m_DropDwCboDataTypeLst(m_DropDwCboDateTypeIdx), CboItem).Item, Trim(oFld.DataType)), oFld.SuccCode, oFld.IsShow)
                 i += 1
             Next
