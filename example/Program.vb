@@ -14,6 +14,7 @@ Module Program
         "Uo_PageData", "ExcelUI.uo_DataFilter"}
 
     Private Session As CESTypeConnState
+    Private LastXml As Xml.XmlDocument
 
     <STAThread>
     Function Main(ByVal args As String()) As Integer
@@ -104,8 +105,11 @@ NextJob: ' jobs joined by "+" run one after another in the same session, as a ho
         If t Is GetType(String) OrElse t Is GetType(Object) Then Return s
         If t.IsEnum Then Return [Enum].Parse(t, s, True)
         If t Is GetType(Xml.XmlElement) AndAlso s <> "-" Then
+            ' An XPath (starting with "/") picks a node of the previous XML argument, e.g. the sheet node of propRoot.
+            If s.StartsWith("/") AndAlso LastXml IsNot Nothing Then Return LastXml.SelectSingleNode(s)
             Dim doc As New Xml.XmlDocument
             If IO.File.Exists(s) Then doc.Load(s) Else doc.LoadXml(s)
+            LastXml = doc
             Return doc.DocumentElement
         End If
         If t.IsPrimitive OrElse t Is GetType(Decimal) Then Return System.Convert.ChangeType(s, t, Globalization.CultureInfo.InvariantCulture)

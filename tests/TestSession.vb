@@ -66,8 +66,8 @@ End Module
 
 ''' <summary>
 ''' Around every test: a dialog still open after 15 s is closed (the test then fails instead of
-''' hanging); after the test, WinForms timers it left running are stopped and forms it left open
-''' closed, so nothing of one test clicks or closes the dialogs of the next.
+''' hanging); after the test, WinForms timers it left running are stopped, forms it left open
+''' closed and queued messages handled, so nothing of one test clicks or closes the dialogs of the next.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly Or AttributeTargets.Class Or AttributeTargets.Method)>
 Friend Class LeftoverCleanup
@@ -101,6 +101,9 @@ Friend Class LeftoverCleanup
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
             Try : f.Close() : f.Dispose() : Catch : End Try
         Next
+        ' Mono may leave a quit message queued after forms of the test are closed; left there it
+        ' would end the next test's first modal dialog at once.
+        Application.DoEvents()
         If mLeft IsNot Nothing Then Throw New TimeoutException("Dialog not closed by the test within 15 s: " & mLeft)
     End Sub
 End Class

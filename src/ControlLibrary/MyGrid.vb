@@ -52,7 +52,7 @@ Namespace ControlLibrary
             esgcText = 1
             EditText = 1
             esTextBox = 1
-            esEdit = 1
+            esEdit = 3
             ceeAllowNull = 1
             editable = 1
             ecEditable = 1

@@ -617,7 +617,7 @@ L1:
         If m_isMergeFill Then ReDim m_selectedItems(cols.Count - 1, 0) Else ReDim m_selectedItems(cols.Count - 1, rows.Count - 1)
         For i As Integer = 0 To cols.Count - 1
             For r As Integer = 0 To rows.Count - 1
-                Dim v As String = IIf(m_data.Table.Columns.Contains(cols(i)), GetColName(rows(r)(cols(i))), "")
+                Dim v As String = If(m_data.Table.Columns.Contains(cols(i)), GetColName(rows(r)(cols(i))), "")
                 If m_isMergeFill Then
                     m_selectedItems(i, 0) = IIf(r = 0, v, m_selectedItems(i, 0) & sep & v)
                 Else
