@@ -132,7 +132,7 @@ Public Class FieldTests
 
     <Fact>
     Public Sub ReservedNamesAreRefused()
-        For Each n In {"select", "ORDER", "es_tmp", "ExcelServerRCID"}
+        For Each n In {"select", "ORDER", "es_tmp", GetExcelServerFieldName(CESEnum_SysFld.SysRcId)}
             Assert.True(TemplateService.IsReservedWord(n), n)
         Next
         Assert.False(TemplateService.IsReservedWord("订单明细"))
@@ -146,13 +146,13 @@ Public Class FieldTests
         Dim r As ESRtTableRepo = Repo()
         Assert.True(r.CreateTable(t), r.ErrDescription)
         Using rs As IESRecordset = TestSession.Query("select group_concat(column_name order by ordinal_position) as c from information_schema.columns where table_schema = database() and table_name = ?", t.Name)
-            Assert.EndsWith("ExcelServerChanged,fB2,fB3", CStr(rs.fields("c")))
+            Assert.EndsWith(GetExcelServerFieldName(CESEnum_SysFld.SysChanged) & ",fB2,fB3", CStr(rs.fields("c")))
         End Using
         t.Fields.Add(New ESRtField With {.Name = "n", .DataRng = "B4", .InnerType = "decimal(18,4)"})
         t.Name = "D" & rtId
         Assert.True(r.ValidFldsRng(t) AndAlso r.SaveTable(t) AndAlso r.UpdateFlds(t), r.ErrDescription)
         Assert.True(TableExists(t.Name))
-        TestSession.Exec("insert into `" & t.Name & "` (ExcelServerRCID, n) values ('x', 1.5)")
+        TestSession.Exec("insert into `" & t.Name & "` (" & GetExcelServerFieldName(CESEnum_SysFld.SysRcId) & ", n) values ('x', 1.5)")
         Assert.True(r.DeleteFlds(t, t.Fields(0).Id) AndAlso r.Delete(t), r.ErrDescription)
         Assert.False(TableExists(t.Name))
     End Sub

@@ -9,7 +9,9 @@ Namespace CLDBCommon
         Private Const TableSql As String = "select t.RttId,t.RtId,t.DtId,d.DtName,d.RealName,d.Created,t.Alias,t.Style,t.OrdNo,t.SheetId,t.SheetName,t.ExtDownward,t.ExtRightward,t.Hidden,t.Required,t.NotSaveEmptyVal,t.ShowType,t.StatisticPos,t.StatisticType,t.SysFldOrd,t.LabelColor,t.InLinkServer from es_rtt t join es_dt d on d.DtId = t.DtId"
         Private Const FieldSql As String = "select f.RtfId,f.RttId,f.RtId,f.DtfId,f.DataRng,f.Rf,f.Cf,f.Rt,f.Ct,f.OrdNo,f.Props,f.Links,f.Stds,c.FldName,c.RealName,c.DataType,c.BaseType,c.InnerType,c.L,c.IsPk,c.IsIdentity,c.IsVirtual from es_rtf f join es_dtf c on c.DtfId = f.DtfId"
         ''' <summary>The system columns every data table has, before the template's fields.</summary>
-        Friend Const SysColumns As String = "`ExcelServerRCID` VARCHAR(50) NOT NULL, `ExcelServerRN` INT NOT NULL DEFAULT 0, `ExcelServerCN` INT NOT NULL DEFAULT 0, `ExcelServerRC1` VARCHAR(50) NULL, `ExcelServerWIID` VARCHAR(50) NULL, `ExcelServerChanged` TINYINT NULL DEFAULT 0"
+        Friend Shared ReadOnly SysColumns As String = String.Format("`{0}` VARCHAR(50) NOT NULL, `{1}` INT NOT NULL DEFAULT 0, `{2}` INT NOT NULL DEFAULT 0, `{3}` VARCHAR(50) NULL, `{4}` VARCHAR(50) NULL, `{5}` TINYINT NULL DEFAULT 0",
+            GetExcelServerFieldName(CESEnum_SysFld.SysRcId), GetExcelServerFieldName(CESEnum_SysFld.SysRn), GetExcelServerFieldName(CESEnum_SysFld.SysCn),
+            GetExcelServerFieldName(CESEnum_SysFld.SysRc1), GetExcelServerFieldName(CESEnum_SysFld.SysWiId), GetExcelServerFieldName(CESEnum_SysFld.SysChanged))
 
         ''' <summary>
         ''' The tables of a template: key is its id (or name) or a CESType_FilterRtTable. The first
@@ -267,7 +269,7 @@ Namespace CLDBCommon
                 For Each f As ESRtField In tab.Fields
                     If Not f.IsVirtual Then cols.Add(ColumnDef(f))
                 Next
-                Exec("create table if not exists " & Q(tab.RealName) & " (" & String.Join(", ", cols) & ", KEY (`ExcelServerRCID`))")
+                Exec("create table if not exists " & Q(tab.RealName) & " (" & String.Join(", ", cols) & ", KEY (`" & GetExcelServerFieldName(CESEnum_SysFld.SysRcId) & "`))")
                 Exec("update es_dt set Created = 1 where DtId = ?", tab.DtId)
                 tab.Created = True
                 Return True

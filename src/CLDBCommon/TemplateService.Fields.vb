@@ -16,7 +16,7 @@ Namespace CLDBCommon
         ''' <summary>Whether the name is an SQL word, or starts as the system's own tables and columns do.</summary>
         Public Shared Function IsReservedWord(ByVal name As String) As Boolean
             Dim n As String = If(name, "").Trim().ToLowerInvariant()
-            Return ReservedWords.Contains(n) OrElse n.StartsWith("es_") OrElse n.StartsWith("excelserver")
+            Return ReservedWords.Contains(n) OrElse n.StartsWith("es_") OrElse [Enum].GetValues(GetType(CESEnum_SysFld)).Cast(Of CESEnum_SysFld)().Any(Function(f) GetExcelServerFieldName(f).ToLowerInvariant() = n)
         End Function
 
         ''' <summary>Whether a data table of this name exists.</summary>
