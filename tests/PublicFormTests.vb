@@ -1,0 +1,35 @@
+''' <summary>
+''' The public forms the host creates itself: frmPub_InputMultiline and frmPub_DataGrid.
+''' </summary>
+Public Class PublicFormTests
+
+    <Fact>
+    Public Sub InputMultilineGivesBackTheTextOnOkOnly()
+        Dim content As String = "before"
+        Dim frm As New frmPub_InputMultiline
+        AddHandler frm.Shown, Sub()
+                                  frm.Controls.Find("txtContent", True)(0).Text = "line1" & vbCrLf & "line2"
+                                  frm.cmdOk.PerformClick()
+                              End Sub
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn("Note", content))
+        Assert.Equal("line1" & vbCrLf & "line2", content)
+        Assert.Equal("Note", frm.Text)
+    End Sub
+
+    <Fact>
+    Public Sub DataGridKeepsItsColumnNamesAndCountWhenShown()
+        Dim dt As New DataTable
+        dt.Columns.Add("a") : dt.Columns.Add("b")
+        dt.Rows.Add("1", "2") : dt.Rows.Add("3", "4")
+        Using frm As New frmPub_DataGrid
+            frm.SetDataSource(dt)
+            frm.SetColNames("Name")
+            frm.Show()
+            Application.DoEvents()
+            Assert.Equal("Name", frm.Grid.Columns(0).HeaderText)
+            Assert.False(frm.Grid.Columns(1).Visible)
+            Assert.Contains("2", frm.CountLabel.Text)
+            frm.Close()
+        End Using
+    End Sub
+End Class
