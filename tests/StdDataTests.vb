@@ -258,7 +258,7 @@ Public Class StdDataTests
     Public Sub WebApi_JsonTraverseMakesTablesOfObjectsAndArrays()
         Dim api As New ESWebApi
         Assert.True(api.JsonValueTraverse("{""code"":0,""data"":{""total"":2,""items"":[{""id"":1,""name"":""x""},{""id"":2,""tag"":""y""}]}}", False))
-        Assert.Equal({"", "data", "data.items"}, api.ResponseTabs.Select(Function(t) t.TabPath).ToArray)
+        Assert.Equal({"$", "data", "data.items"}, api.ResponseTabs.Select(Function(t) t.TabPath).ToArray)
         Dim items As ESWebApiTab = api.ResponseTabs.GetTabByPath("data.items")
         Assert.Equal(CESEnum_WebApiTabType.List, items.TabType)
         Assert.Equal({"data.items.id", "data.items.name", "data.items.tag"}, items.Flds.Select(Function(f) f.FldPath).ToArray)

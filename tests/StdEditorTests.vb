@@ -176,4 +176,26 @@ Public Class StdEditorTests
         Dim b As ESStd2dBarCode = r.GetOne(res)
         Assert.Equal({name, "Serial"}, {b.Name, b.Parts(0).PartName})
     End Sub
+    <Fact>
+    Public Sub WebApiEditor_SavesTheSuccessCodeOfAFlatResponse()
+        TestSession.SignIn()
+        Dim name As String = "W" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim frm As New ExcelUI.frmAdm_WebApi
+        Dim res As String = ""
+        Edit(frm, "btnOK", Sub()
+                               CType(F(frm, "txtName"), Control).Text = name
+                               CType(F(frm, "txtApiUrl"), Control).Text = "http://localhost/api"
+                               frm.RequestRichBox.Text = "{""q"":1}"
+                               CType(F(frm, "btnRequestNext"), IButtonControl).PerformClick()
+                               CType(F(frm, "SSTab1"), TabControl).SelectedIndex = 1
+                               frm.ResponseRichBox.Text = "{""code"":0,""msg"":""ok""}"
+                               CType(F(frm, "btnResponseNext"), IButtonControl).PerformClick()
+                               CType(F(frm, "grdResponseTab"), ControlLibrary.MyGrid).Text(0, 2) = "resp"
+                               CType(F(frm, "grdResponseFld"), ControlLibrary.MyGrid).Text(0, 5) = "0"
+                           End Sub, Function() frm.ShowAndReturn(res, 0) = DialogResult.OK)
+        Dim r As New ESWebApiRepo
+        r.Connect(SessionContext.ConnState)
+        Dim code As ESWebApiFld = r.GetOne(res).ResponseTabs.GetTabByFldPath("code").Flds.GetFldByPath("code")
+        Assert.Equal("0", code.SuccCode)
+    End Sub
 End Class

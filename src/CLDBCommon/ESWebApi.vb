@@ -28,15 +28,16 @@ Namespace CLDBCommon
         ''' <summary>
         ''' Parses json (the request body when isRequest, else the response) into its tables: every
         ''' JSON object or array of objects becomes a table at its path, every plain value a value
-        ''' of that table ("data.items.name"). Settings of values that stay are kept. False with
-        ''' ErrDescription when the text is no JSON.
+        ''' of that table ("data.items.name"); the top table is "$", its values keep their names
+        ''' ("code"). Settings of values that stay are kept. False with ErrDescription when the text
+        ''' is no JSON.
         ''' </summary>
         Public Function JsonValueTraverse(ByVal json As String, ByVal isRequest As Boolean) As Boolean
             ErrNumber = 0 : ErrDescription = ""
             Dim tabs As ESWebApiTabs = If(isRequest, RequestTabs, ResponseTabs)
             Dim newTabs As New ESWebApiTabs
             Try
-                If Not String.IsNullOrWhiteSpace(json) Then Walk(JToken.Parse(json), "", CESEnum_WebApiTabType.Simple, tabs, newTabs, isRequest)
+                If Not String.IsNullOrWhiteSpace(json) Then Walk(JToken.Parse(json), "$", CESEnum_WebApiTabType.Simple, tabs, newTabs, isRequest)
             Catch ex As Exception
                 ErrNumber = -1 : ErrDescription = ex.Message
                 Return False
@@ -58,11 +59,12 @@ Namespace CLDBCommon
             If tab Is Nothing Then
                 Dim was As ESWebApiTab = old.GetTabByPath(path)
                 tab = New ESWebApiTab(path, tabType) With {.IsRequest = isRequest}
+                If path = "$" Then tab.TabName = If(isRequest, "request", "response")
                 If was IsNot Nothing Then tab.ApiTId = was.ApiTId : tab.DtId = was.DtId : tab.TabName = was.TabName
                 tabs.Add(tab)
             End If
             For Each p As JProperty In CType(tok, JObject).Properties
-                Dim fp As String = If(path = "", p.Name, path & "." & p.Name)
+                Dim fp As String = If(path = "$", p.Name, path & "." & p.Name)
                 If p.Value.Type = JTokenType.Object OrElse p.Value.Type = JTokenType.Array Then
                     Walk(p.Value, fp, CESEnum_WebApiTabType.Simple, old, tabs, isRequest)
                 ElseIf tab.Flds.GetFldByPath(fp) Is Nothing Then

@@ -114,7 +114,7 @@ Namespace CLDBCommon
         ''' <summary>The JSONPath of a value: inside a table of records every record is looked at ("data.items[*].name").</summary>
         Private Shared Function JsonPath(ByVal fldPath As String, ByVal tab As ESWebApiTab) As String
             If tab.TabType = CESEnum_WebApiTabType.List Then
-                Return "$" & If(tab.TabPath = "", "[*]", "." & tab.TabPath & "[*]") & "." & fldPath.Substring(If(tab.TabPath = "", 0, tab.TabPath.Length + 1))
+                Return "$" & If(tab.TabPath = "$", "[*]", "." & tab.TabPath & "[*]") & "." & fldPath.Substring(If(tab.TabPath = "$", 0, tab.TabPath.Length + 1))
             End If
             Return "$." & fldPath
         End Function

@@ -1,5 +1,5 @@
 Namespace CLDBCommon
-    ''' <summary>A table of a web API: a JSON object or array of records at TabPath ("" is the top), or a parameter list.</summary>
+    ''' <summary>A table of a web API: a JSON object or array of records at TabPath ("$" is the top), or a parameter list.</summary>
     Public Class ESWebApiTab
         Public ApiTId As Integer
         Public DtId As Integer
@@ -14,7 +14,7 @@ Namespace CLDBCommon
 
         Public Sub New(ByVal path As String, ByVal tabType As CESEnum_WebApiTabType)
             TabPath = path : Me.TabType = tabType
-            TabName = If(path = "", "root", path.Substring(path.LastIndexOf("."c) + 1))
+            TabName = If(path = "$", "root", path.Substring(path.LastIndexOf("."c) + 1))
         End Sub
 
         Public ReadOnly Property TabTypeName As String
