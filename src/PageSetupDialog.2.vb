@@ -340,9 +340,10 @@ SUB_ERR:
         str1 = IIf(IgnoreColorCheck.Checked, "1", "0")
         SetPropElement(node, i1, PrinterForms.PropertyNames(7), str1)
 
-        If _isChanged Then
-            SaveSettings(node)
-        End If
+        SaveSettings(node)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(CustomTextRadio.Checked, CustomValueBox.Text, "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(27), CustomMessageBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(28), CustomNumberBox.Text)
 
         SetPropElement(node, i1, PrinterForms.PropertyNames(0), HeaderBox.Text)
         SetPropElement(node, i1, PrinterForms.PropertyNames(1), FooterBox.Text)

@@ -80,10 +80,8 @@ Friend Class PrintExpressionForm
                                     ' Takes the text between the first "(" and the last character,
                                     ' so the token must end with ")".
                                     tmp = Mid(sc1_Txt, idx + 1, Len(sc1_Txt) - idx - 1)
-                                    ' The field map is loaded only while it is still empty.
-                                    If mcsDic_Dpl2Id.Count = 0 Then
-                                        lcFillFldIdRelation()
-                                    End If
+                                    ' Loads the template's fields once, also when picked fields are mapped already.
+                                    lcFillFldIdRelation()
                                     If mcsDic_Dpl2Id.ContainsKey(tmp) Then
                                         sc1_Exp += "(" & mcsDic_Dpl2Id(tmp) & ")"
                                         ' An unknown field emits nothing, which leaves an empty []

@@ -8,7 +8,7 @@ Imports CLDBCommon
 Public Class FilterDialogTests
 
     ''' <summary>Runs act on the first shown form that matches (opened by the code under test).</summary>
-    Private Shared Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
+    Friend Shared Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal act As Action(Of Form))
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
                                Dim f As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Visible AndAlso match(x))
@@ -58,6 +58,23 @@ Public Class FilterDialogTests
         Assert.Equal(DialogResult.OK, frm.ShowAndReturn("7", CesEnum_FilterType.CesTmp, 0, got))
         Assert.Equal({"Copy,Renamed", "Renamed"}, names.ToArray())
         Assert.Equal({id.ToString(), "Renamed", "<filter op=""and""/>"}, {got.DfId.ToString(), got.FilterName, got.DataFilter})
+    End Sub
+
+    <Fact>
+    Public Sub ManageFilters_EditAfterACancelledSaveAsReturnsTheFilter()
+        TestSession.SignIn()
+        Application.DoEvents()
+        Dim df As New CESType_DataFilter With {.RtId = "8", .DataFilter = "<filter op=""or""/>"}
+        Assert.True(Save(df, "Kept"))
+        Dim frm As New frmDat_ManageFilters, got As CESType_DataFilter = Nothing
+        OnForm(Function(f) f Is frm, Sub(f)
+                                         CType(FilterTests.Ctl(f, "grd"), ControlLibrary.MyGrid).CurrentCell = CType(FilterTests.Ctl(f, "grd"), ControlLibrary.MyGrid).Rows(0).Cells(1)
+                                         OnForm(Function(x) TypeOf x Is frmDat_SaveFilter, Sub(x) CType(FilterTests.Ctl(x, "btnCancel"), Button).PerformClick())
+                                         CType(FilterTests.Ctl(f, "btnSaveAs"), Button).PerformClick()
+                                         CType(FilterTests.Ctl(f, "btnEdit"), Button).PerformClick()
+                                     End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn("8", CesEnum_FilterType.CesTmp, 0, got))
+        Assert.Equal({df.DfId.ToString(), "Kept"}, {got?.DfId.ToString(), got?.FilterName})
     End Sub
 
     <Fact>

@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports CLDBCommon
 
 ''' <summary>
 ''' The header/footer expression editor and the page setup through their entries (they call
@@ -49,6 +50,32 @@ Public Class PrintSetupTests
         Assert.Equal(0, PrintTests.Popups)
     End Sub
 
+    <Fact>
+    Public Sub PrintExp_PickingAPageSumKeepsTheFieldOfTheTokenBefore()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As New ESRtTable With {.RtId = rtId, .Name = "L" & rtId, .Style = CESEnum_TabStyle.List}
+        For Each f In {"Qty|B5", "Price|C5"}
+            t.Fields.Add(New ESRtField With {.Name = f.Split("|"c)(0), .DataRng = f.Split("|"c)(1), .DataType = "数值", .InnerType = "decimal(18,2)", .BaseType = CESEnum_BaseType.cplNUMBER})
+        Next
+        Assert.True(FieldTests.Repo().Add(t))
+        Dim exp As String = "Total: [本页合计(L" & rtId & ".Qty)]", conv As String = ""
+        Dim frm As New PrintExpressionForm
+        FilterDialogTests.OnForm(Function(f) f Is frm, Sub(f)
+                                                          FilterDialogTests.OnForm(Function(x) TypeOf x Is ObtaTor.HelperFormEighteen, Sub(x)
+                                                                                                                                 Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(x, "FieldTree"), ControlLibrary.MyNewTree)
+                                                                                                                                 tree.CurrentNode = tree.GetNode(CStr(t.Fields(1).Id))
+                                                                                                                                 CType(FieldTests.Member(x, "OkButton"), Button).PerformClick()
+                                                                                                                             End Sub)
+                                                          Dim box As RichTextBox = CType(Ctl(f, "TextExp"), RichTextBox), bar As ToolStrip = CType(Ctl(f, "Toolbar1"), ToolStrip)
+                                                          box.Select(box.TextLength, 0)
+                                                          GetType(ToolStrip).GetMethod("OnItemClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New ToolStripItemClickedEventArgs(bar.Items("SumInPage"))})
+                                                          CType(Ctl(f, "btnOk"), Button).PerformClick()
+                                                      End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowExpressionDialog(rtId, exp, conv))
+        Assert.Equal("Total: [SumInPage(" & t.Fields(0).Id & ")] [SumInPage(" & t.Fields(1).Id & ")]", conv)
+    End Sub
+
     ''' <summary>Opens the page setup on sheet 1 of a fresh propRoot, runs act, and returns the result.</summary>
     Private Shared Function PropSetup(ByVal props As String, ByVal act As Action(Of Form), ByRef root As XmlElement, Optional ByRef changed As Boolean = False) As DialogResult
         TestSession.SignIn()
@@ -97,5 +124,14 @@ Public Class PrintSetupTests
                       CType(Ctl(f, "CancelButton"), Button).PerformClick()
                   End Sub, root)
         Assert.Equal("2.5|1.3|0|5|A4|210.00|297.00|", shown)
+    End Sub
+
+    <Fact>
+    Public Sub PropSetup_OkKeepsTheStoredPaperAndZoom()
+        Dim root As XmlElement = Nothing
+        PropSetup("<Prop PropName=""PaperSize"" PropValue1=""9""/><Prop PropName=""PaperName"" PropValue1=""A4""/><Prop PropName=""PaperWidth"" PropValue1=""21000""/>" &
+                  "<Prop PropName=""PaperHeight"" PropValue1=""29700""/><Prop PropName=""Zoom"" PropValue1=""80""/>",
+                  Sub(f) CType(Ctl(f, "OkButton"), Button).PerformClick(), root)
+        Assert.Equal({"9", "A4", "21000", "29700", "80"}, {"PaperSize", "PaperName", "PaperWidth", "PaperHeight", "Zoom"}.Select(Function(n) Prop(root, n)).ToArray())
     End Sub
 End Class
