@@ -129,15 +129,18 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
-    Public Sub WordSaveAs_CopiesTemplateAndFile()
+    Public Sub WordSaveAs_CopiesTemplateFileAndRules()
         TestSession.SignIn()
         Dim rt As ESTmpWord = NewWordTmp("Hello")
         Dim k As String = rt.RtName.Substring(4)
+        Dim rules As New cRuleQryRepo
+        rules.Connect(SessionContext.ConnState, "", "")
+        Assert.True(rules.Add(New cRuleQry With {.RtId = rt.RtId, .RuleName = "WordQuery", .Op = "0", .Dts = "x", .FilterCond = "x.a = 1"}), rules.ErrDescription)
         Dim frm As New ExcelUI.frmDgn_TmpWordSaveAs
         WhenShown(frm, Sub(f)
                            CType(Ctl(f, "txtRepNo"), Control).Text = "X" & k
                            CType(Ctl(f, "txtRepName"), Control).Text = "Copy" & k
-                           CType(Ctl(f, "chkRule"), CheckBox).Checked = False
+                           Press(f, "cmdNext")
                            Press(f, "cmdNext")
                            Press(f, "cmdOK")
                        End Sub)
@@ -150,6 +153,7 @@ Partial Public Class TemplateTests
         Dim f2 As String = ""
         Assert.True(repo.GetTmpFile(copy.RtId, f2, "docx", 0))
         Assert.True(IO.File.Exists(f2))
+        Assert.Equal({"WordQuery"}, rules.GetAll(New CESType_FilterRule With {.rtIds = copy.RtId}).Select(Function(r) r.RuleName).ToArray())
     End Sub
 
     <Fact>
