@@ -13,5 +13,10 @@ Namespace CLDBCommon
         Public RtId As String = ""
         Public FilterType As Integer
         Public TId As Integer
+
+        ''' <summary>A shallow copy (all members are values or strings).</summary>
+        Public Function Clone() As CESType_DataFilter
+            Return CType(MemberwiseClone(), CESType_DataFilter)
+        End Function
     End Class
 End Namespace

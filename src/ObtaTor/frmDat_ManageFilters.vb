@@ -54,11 +54,11 @@ Public Class frmDat_ManageFilters : Inherits BaseDialogForm
         If grd.RowCount = 0 OrElse grd.CurrentRow Is Nothing Then
             Exit Sub
         End If
-        mDf = mDfs(grd.Text(1))
+        mDf = mDfs(grd.Text(1)).Clone()
 
         With mDf
-            ' The id and name are cleared before the save dialog so the copy does not keep the
-            ' source filter's identity.
+            ' The id and name are cleared on a copy before the save dialog, so the copy does not
+            ' keep the source filter's identity and the listed filter keeps its own.
             .DfId = 0
             .FilterName = ""
         End With
