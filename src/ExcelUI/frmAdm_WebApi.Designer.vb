@@ -420,8 +420,8 @@ Partial Class frmAdm_WebApi
         '
         Me.ResponseTabPage.Controls.Add(Me.btnResponseNext)
         Me.ResponseTabPage.Controls.Add(Me.btnResponsePrev)
-        Me.ResponseTabPage.Controls.Add(Me.pnlResponseTab)
         Me.ResponseTabPage.Controls.Add(Me.pnlResponseData)
+        Me.ResponseTabPage.Controls.Add(Me.pnlResponseTab)
         Me.ResponseTabPage.Location = New System.Drawing.Point(4, 22)
         Me.ResponseTabPage.Name = "TabPage2"
         Me.ResponseTabPage.Padding = New System.Windows.Forms.Padding(3)
