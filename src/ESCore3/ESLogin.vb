@@ -57,7 +57,7 @@ Namespace ESCore3
                     .feature = Licence.LicenceServer.RequestFeature(ConnState.server, ConnState.db, User.LoginName, .featureName)
                     .sesId = Guid.NewGuid().ToString("N")
                     .workDir = IO.Path.Combine(IO.Path.GetTempPath(), "ObtaTor", "Temp")
-                    IO.Directory.CreateDirectory(.workDir)
+                    IO.Directory.CreateDirectory(IO.Path.Combine(.workDir, .sesId))
                     ConnState.clientInfo.ip = Net.Dns.GetHostName()
                     ps = New cESParams
                     DBHelper.SetCol(ps, "SesId", .sesId) : DBHelper.SetCol(ps, "UserId", .userId)

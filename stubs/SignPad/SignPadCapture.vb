@@ -3,11 +3,13 @@
 Namespace ESSignPad
     Friend Class SignPadCapture
         Friend Shared Function Capture(ByVal path As String, ByVal who As String) As Boolean
-            Using bmp As New Bitmap(240, 90), g As Graphics = Graphics.FromImage(bmp)
+            ' Written through a FileStream, which maps the host's \ paths as all other file access
+            ' does under Mono (MONO_IOMAP); GDI+ would take the whole path as one file name.
+            Using bmp As New Bitmap(240, 90), g As Graphics = Graphics.FromImage(bmp), fs As New IO.FileStream(path, IO.FileMode.Create)
                 g.Clear(Color.White)
                 g.DrawBezier(Pens.Black, 20, 60, 70, 10, 120, 80, 220, 30)
                 g.DrawString(who, SystemFonts.DefaultFont, Brushes.Black, 10, 70)
-                bmp.Save(path, Imaging.ImageFormat.Bmp)
+                bmp.Save(fs, Imaging.ImageFormat.Bmp)
             End Using
             Return True
         End Function
