@@ -59,6 +59,34 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
+    Public Sub ExpressionEditorInsertsFieldAndDateFormatOnDoubleClick()
+        Dim t As String = RuleTests.NewOrders()
+        Dim exp As String = "", isFld As Boolean, dataType As Enum_ExpDataType = Enum_ExpDataType.None
+        Dim texts As New List(Of String), formats As Integer = 0, started As Boolean = False
+        Dim dbl As Reflection.MethodInfo = GetType(TreeView).GetMethod("OnNodeMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Drive(Function() RuleFormulaHelper.ShowExpressionEditor(exp, isFld, dataType, Enum_esExpUseFor.DataFilter, Enum_ExpDataType.Bool, t, "", "", False, 0, "", ""),
+              Sub(f)
+                  ' The date-format dialog: OK with its default format.
+                  If TypeOf f Is frmDgn_Exp_DateStyle Then formats += 1 : Click(f, "cmdOk") : Exit Sub
+                  If texts.Count = 2 Then Click(f, "cmdCancel")
+                  If started Then Exit Sub
+                  started = True
+                  Dim types As ControlLibrary.MyTree = C(Of ControlLibrary.MyTree)(f, "tvType"), opts As ControlLibrary.MyNewTree = C(Of ControlLibrary.MyNewTree)(f, "tvOption")
+                  ' Double-clicks a field, then the to-text function, from the form's message loop.
+                  f.BeginInvoke(Sub()
+                                    For Each pick As String() In {New String() {"dt." & t, t & ".Amount"}, New String() {"esFuncD", "ToChar(<日期或数值>,<格式>)"}}
+                                        types.SelectedNode = types.GetNode(pick(0))
+                                        opts.SelectedNode = opts.GetNode(pick(1))
+                                        dbl.Invoke(opts.MyTree1, {New TreeNodeMouseClickEventArgs(opts.SelectedNode, MouseButtons.Left, 2, 0, 0)})
+                                        texts.Add(C(Of Control)(f, "txtExp").Text)
+                                    Next
+                                End Sub)
+              End Sub)
+        Assert.Equal({t & ".Amount", t & ".Amount ToChar(<日期或数值>,'YYYYMMDD')"}, texts)
+        Assert.Equal(1, formats)
+    End Sub
+
+    <Fact>
     Public Sub ViewEditorSavesViewAndCreatesItInTheDatabase()
         Dim t As String = RuleTests.NewOrders()
         Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t, .Filter = t & ".Cust = 'a'", .Description = "d"}
