@@ -211,11 +211,11 @@ Partial Friend Class AttchFieldDialog
         FieldGrid.Text(row, 30) = ParseNumeralClass(If(FieldGrid.Text(row, 31) <> "0", _currentTable.AttchFields.Find(Function(x) x.Id = id).DataFormat, _currentTable.Fields.ItemById(id).DataFormat))
     End Sub
 
-    ''' <summary>Edits the not-null condition of the current row's field (column 7).</summary>
+    ''' <summary>Edits the not-null condition of the current row's field (column 7); the dialog hands the expression editor the field's template.</summary>
     Private Sub EditNotNullCondition()
         Dim f As ESRtField = CurrentRowField()
         If f Is Nothing Then Exit Sub
-        If New NotNullCondDialog().ShowForField(f, _currentTable.Name & "." & f.Name) = DialogResult.OK Then
+        If New NotNullCondDialog().ShowForField(f, f.RtId) = DialogResult.OK Then
             FieldGrid.Text(FieldGrid.CurrentRowIndex, 7) = f.NotNullCond.Cond
         End If
     End Sub
