@@ -427,6 +427,7 @@ CREATE TABLE IF NOT EXISTS es_rule (
   RuleSpec MEDIUMTEXT NULL,
   UNIQUE KEY (RtId, RuleName)
 );
+-- View and view-field ids start high so they never meet data-table, column or attached-field ids: views are listed beside the tables by id.
 CREATE TABLE IF NOT EXISTS es_view (
   ViewId INT AUTO_INCREMENT PRIMARY KEY,
   ViewName VARCHAR(64) NOT NULL UNIQUE,
@@ -444,7 +445,7 @@ CREATE TABLE IF NOT EXISTS es_view (
   NotAddRcIdRel TINYINT NOT NULL DEFAULT 0,
   UnionDefine MEDIUMTEXT NULL,
   CreUid INT NOT NULL DEFAULT 0
-);
+) AUTO_INCREMENT = 2000000;
 CREATE TABLE IF NOT EXISTS es_viewf (
   ViewfId INT AUTO_INCREMENT PRIMARY KEY,
   ViewId INT NOT NULL,
@@ -453,7 +454,7 @@ CREATE TABLE IF NOT EXISTS es_viewf (
   BaseType INT NOT NULL DEFAULT 1,
   OrdNo INT NOT NULL DEFAULT 0,
   KEY (ViewId)
-);
+) AUTO_INCREMENT = 2000000;
 CREATE TABLE IF NOT EXISTS es_view_class (
   ClassId INT AUTO_INCREMENT PRIMARY KEY,
   ClassName VARCHAR(100) NOT NULL,

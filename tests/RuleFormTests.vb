@@ -84,6 +84,26 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
+    Public Sub TablePickerListsAndHandsBackAViewAsItself()
+        Dim t As String = RuleTests.NewOrders()
+        Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t}
+        v.Fields.Add(New ESDBField With {.Name = "Amt", .Expr = t & ".Amount", .BaseType = CESEnum_BaseType.Number})
+        Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
+        Dim tId As String = "", tName As String = ""
+        Dim ok As Boolean = Drive(Function() New ExcelUI.frmAdm_StdDropDown_SelTable().ShowAndReturn(tId, False, False, False, False, "", False, tName) = DialogResult.OK,
+                                  Sub(f)
+                                      Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grdSelTable")
+                                      g.SelectedRow(g.FindRow(1, v.Name))
+                                      Click(f, "cmdOk")
+                                  End Sub)
+        Assert.True(ok)
+        Assert.Equal(v.Name, tName)
+        ' The list editor finds the picked id among its tables and reads that table's fields.
+        Assert.Equal(v.Name, TemplateService.GetTable(0).FindId(CInt(tId)).Name)
+        Assert.Equal("Amt", TemplateService.GetFlds(CInt(tId))(0).Name)
+    End Sub
+
+    <Fact>
     Public Sub CopyRuleStoresTheRuleUnderTheNewName()
         TestSession.SignIn()
         Dim rtId As String = CStr(New Random().Next(100000, 999999))

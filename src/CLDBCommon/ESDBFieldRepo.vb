@@ -1,5 +1,5 @@
 Namespace CLDBCommon
-    ''' <summary>Reads the columns of a data table (es_dtf).</summary>
+    ''' <summary>Reads the columns of a data table (es_dtf) or the fields of a view (es_viewf).</summary>
     Public Class ESDBFieldRepo
         Inherits ESStdRepoBase
 
@@ -25,6 +25,16 @@ Namespace CLDBCommon
                     rs.MoveNext()
                 Loop
             End Using
+            ' A view (listed beside the tables under its own id) has its fields in es_viewf.
+            If l.Count = 0 Then
+                Using rs As IESRecordset = Query("select ViewfId, FldName, BaseType, OrdNo from es_viewf where ViewId = ? order by OrdNo", dtId)
+                    Do While Not rs.eof
+                        l.Add(New ESDBField With {.Id = CInt(rs.fields(0)), .DtId = dtId, .Name = CStr(rs.fields(1)), .RealName = CStr(rs.fields(1)),
+                            .BaseType = CType(CInt(rs.fields(2)), CESEnum_BaseType), .No = CInt(rs.fields(3))})
+                        rs.MoveNext()
+                    Loop
+                End Using
+            End If
             Return l
         End Function
     End Class

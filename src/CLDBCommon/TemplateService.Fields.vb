@@ -27,20 +27,23 @@ Namespace CLDBCommon
             Return CInt(dba.ExecScalar("select count(*) from es_dt where DtName = ?", ps)) > 0
         End Function
 
-        ''' <summary>The data tables the user may use, with their columns when the first flag is set.</summary>
+        ''' <summary>
+        ''' The data tables the user may use, with their columns when the first flag is set, and
+        ''' after them the views (IsView): the table picker lists and hands back either by id.
+        ''' </summary>
         Public Shared Function GetTable(ByVal userId As Integer, Optional ByVal withFlds As Boolean = True, Optional ByVal b As Boolean = False, Optional ByVal c As Boolean = False) As ESDBTables
             Dim r As New ESDBTableRepo
             r.Connect(SessionContext.ConnState)
             GetTable = r.GetAll(Nothing, withFlds)
             If GetTable Is Nothing Then Err.Raise(r.ErrNumber, , r.ErrDescription)
+            Dim views As New ESDBViewRepo
+            views.Connect(SessionContext.ConnState)
+            views.AppendTo(GetTable)
         End Function
 
         ''' <summary>The data tables and, after them, the views (IsView).</summary>
         Public Shared Function AllDataTables(ByVal userId As Integer, Optional ByVal withFlds As Boolean = True, Optional ByVal b As Boolean = False, Optional ByVal c As Boolean = False) As ESDBTables
             AllDataTables = GetTable(userId, withFlds, b, c)
-            Dim views As New ESDBViewRepo
-            views.Connect(SessionContext.ConnState)
-            views.AppendTo(AllDataTables)
         End Function
 
         ''' <summary>The data tables the filter names.</summary>
