@@ -54,9 +54,7 @@ Public Class CMControl
     Public Shared Function ShowOperationGroup(ByVal rtId As String, ByVal rtName As String) As Boolean
 
         Dim frm As New frmDgn_OpGrp
-        ' The dialog saves each group at once and has no OK button: closing it ends the job.
         frm.ShowAndReturn(rtId, rtName)
-        ShowOperationGroup = True
         frm = Nothing
 
     End Function
@@ -734,9 +732,7 @@ Public Class CMControl
 
 
         Dim frm As New RuleInputForm()
-        ' A three-part name "template.table.field" is looked up in the tables of its template.
-        Dim rtOfFields As String = (From it In Split(input, ",") Let p = Split(Split(it, ":")(0), ".") Where p.Length = 3 Select p(0)).FirstOrDefault()
-        Dim rtn As DialogResult = frm.Prompt(input, inputVals, If(rtOfFields, ""))
+        Dim rtn As DialogResult = frm.Prompt(input, inputVals, "")
 
         If rtn = Windows.Forms.DialogResult.OK Then
             ShowForm_RuleInput = True
