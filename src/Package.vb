@@ -179,7 +179,7 @@ Friend Module RuleFormulaHelper
             Arow = Split(selectedTasks, ",")
             For i = 0 To UBound(Arow)
                 Dim w As CLDBCommon.cWfTask
-                w = tasks.Find(Function(t) CStr(t.TId) = Arow(i))
+                w = tasks.Item(Arow(i))
                 If Not w Is Nothing Then
                     With w
                         grid.SetRow(i, .TName, .TId)
@@ -201,7 +201,7 @@ Friend Module RuleFormulaHelper
             Dim w As CLDBCommon.cWfTask
             w = tasks.Item(i)
             If Len(selectedTasks) > 0 Then
-                blbo = Not ObtaTor.PubFunc.ItemExists(CStr(w.TId), selectedTasks, ",")
+                blbo = Not ObtaTor.PubFunc.ItemExists(w.TName, selectedTasks, ",")
             End If
             If blbo = True Then
                 indx = indx + 1
