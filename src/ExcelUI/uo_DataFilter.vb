@@ -1002,16 +1002,15 @@ exithere:
 
 
 		' Widths are switched as well as visibility. Advanced mode shows the full name, brackets
-		' and logic; normal mode shows table and field names. Hidden ones keep the least width a column
-		' may have (5), as 0 is refused.
-		grd.Columns(grd.ColumnIndex(2)).Width = IIf(visible, 5, 100)    '表名
-		grd.Columns(grd.ColumnIndex(3)).Width = IIf(visible, 5, 100)
-		grd.Columns(grd.ColumnIndex(4)).Width = IIf(visible, 100, 5)
+		' and logic; normal mode shows table and field names.
+		grd.Columns(grd.ColumnIndex(2)).Width = IIf(visible, 0, 100)    '表名
+		grd.Columns(grd.ColumnIndex(3)).Width = IIf(visible, 0, 100)
+		grd.Columns(grd.ColumnIndex(4)).Width = IIf(visible, 100, 0)
 
 
-		grd.Columns(grd.ColumnIndex(1)).Width = IIf(visible, 40, 5)   '左括号
-		grd.Columns(grd.ColumnIndex(8)).Width = IIf(visible, 40, 5)   '右括号
-		grd.Columns(grd.ColumnIndex(9)).Width = IIf(visible, 100, 5) '逻辑
+		grd.Columns(grd.ColumnIndex(1)).Width = IIf(visible, 40, 0)   '左括号
+		grd.Columns(grd.ColumnIndex(8)).Width = IIf(visible, 40, 0)   '右括号
+		grd.Columns(grd.ColumnIndex(9)).Width = IIf(visible, 100, 0) '逻辑
 		If visible Then grd.AutoResizeColumn(FilterColumn.FullName)
 	End Sub
 
