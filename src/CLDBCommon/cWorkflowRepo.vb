@@ -188,11 +188,12 @@ Namespace CLDBCommon
                         SaveList(l.Item1, "TId", t.TId, l.Item3(t), l.Item2)
                     Next
                 Next
-                Dim gone As String = "select TId from es_wft where PId = ?" & If(kept.Count > 0, " and TId not in (" & String.Join(",", kept) & ")", "")
+                Dim gone As String = "select TId from es_wft where PId = ?" & If(kept.Count > 0, " and TId not in (" & String.Join(",", kept.Select(Function(k) "?")) & ")", "")
+                Dim goneVals As Object() = New Object() {wf.PId}.Concat(kept.Cast(Of Object)()).ToArray()
                 For Each l In TaskLists
-                    d.ExecNonQuery("delete from " & l.Item1 & " where TId in (" & gone & ")", Vals(wf.PId))
+                    d.ExecNonQuery("delete from " & l.Item1 & " where TId in (" & gone & ")", Vals(goneVals))
                 Next
-                d.ExecNonQuery("delete from es_wft where TId in (select TId from (" & gone & ") x)", Vals(wf.PId))
+                d.ExecNonQuery("delete from es_wft where TId in (select TId from (" & gone & ") x)", Vals(goneVals))
                 SaveList("es_wf_link", "PId", wf.PId, wf.Links, GetType(cWfLink))
                 SaveList("es_wf_acl", "PId", wf.PId, wf.SelfAcl, GetType(CESType_WFSelfAci))
                 d.CommitTrans()
