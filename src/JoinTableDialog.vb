@@ -158,7 +158,7 @@ Partial Friend Class JoinTableDialog
   Private newFilter As String
 
   Private allDataTables As ESDBTables
-  Private outDataTables As New ESDBTables
+  Private outDataTables As ESDBTables
   Private tmpMenuIds As String
 
   '菜单按系统分级
@@ -322,9 +322,9 @@ Partial Friend Class JoinTableDialog
         Next
       End If
 
-      ' Only the first join row is checked. No rows or an empty T1 there means no joins were defined, and the
+      ' Only the first join row is checked. An empty T1 there means no joins were defined, and the
       ' result XML is the empty string.
-      If grd.RowCount = 0 OrElse grd.Text(0, JoinColumn.GrdColT1) = "" Then
+      If grd.Text(0, JoinColumn.GrdColT1) = "" Then
         newFilter = ""
         DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

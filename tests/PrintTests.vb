@@ -41,7 +41,7 @@ Public Class PrintTests
                            CType(Ctl(f, "OptionRange_Page"), RadioButton).Checked = True
                            CType(Ctl(f, "TextRangeStart"), NumericUpDown).Value = 5
                            CType(Ctl(f, "TextRangeEnd"), NumericUpDown).Value = 3
-                           CType(Ctl(f, "cmdPreview"), Button).PerformClick()
+                           CType(Ctl(f, "cmdPrint"), Button).PerformClick()
                            stayed = f.Visible
                            CType(Ctl(f, "TextRangeStart"), NumericUpDown).Value = 3
                            CType(Ctl(f, "TextRangeEnd"), NumericUpDown).Value = 5

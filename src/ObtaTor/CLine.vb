@@ -1142,7 +1142,7 @@ ErrorHandler:
                                  CStr(CSng(mMoveTracker(2).X * zoomFactor).ToString(FormatProvider)) & "," & CStr(CSng(mMoveTracker(2).Y * zoomFactor).ToString(FormatProvider))
 
             Dim xmlSelect As String
-            xmlSelect = "<line key='" & System.Security.SecurityElement.Escape(mKey) & "'"
+            xmlSelect = "<line key='" & mKey & "'"
             xmlSelect = xmlSelect + " selected='" & CStr(False) & "'"
             xmlSelect = xmlSelect + " startKey='" & mStart1 & "'"
             xmlSelect = xmlSelect + " endKey='" & mEnd1 & "'"

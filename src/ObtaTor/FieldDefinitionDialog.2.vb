@@ -111,7 +111,6 @@ Partial Friend Class FieldDefinitionDialog
 		End If
 
 		' Returning here leaves SaveMap at 0, so nothing is mapped and the version is not raised.
-		If Not _rtTables.Contains(oCurRtTab) Then _rtTables.Add(oCurRtTab)
 		If Not FieldOverlapValidator.ValidateFieldOverlaps(_rtTables) Then Exit Function
 		Dim iDBTabId As Integer
 		iDBTabId = _dbTable.Id

@@ -122,7 +122,7 @@ Public Class WorkflowDesignerForm
             Err.Raise(_oWFLRepo.ErrNumber, , _oWFLRepo.ErrDescription)
         End If
         ' PId 0 means no workflow is stored yet. In that case the names are filled in and the
-        ' counters, selection and canvas start empty.
+        ' counters and selection start empty.
         If _oWFL.PId = 0 Then
             _oWFL.PName = _rtName
             _oWFL.PDesc = _rtDesc
@@ -132,7 +132,6 @@ Public Class WorkflowDesignerForm
             _iNodeNo = 0
             _sShapeKey = ""
             _sLineKey = ""
-            picGraphic.Shapes.Clear() : picGraphic.Lines.Clear()
         Else
             ' The stored graphic restores the shapes, lines, both key counters and the selection.
             ' LoadXml throws if Graphic is not well-formed XML.

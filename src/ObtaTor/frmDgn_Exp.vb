@@ -702,11 +702,12 @@ NextLoop:
         Dim strJOldJoinCond As String = ""
         strOld = Me.mSourceTables
         strJOldJoinCond = mJoinCond
-        ' The wrapper takes the new tables and the options are rebuilt only when the join dialog returns OK.
-        If frm.ShowJoinDialog(mSourceTables, mJoinCond, Me.mHostRtId, "", True, 0) = Windows.Forms.DialogResult.OK Then mExpWrapper.setDts(mSourceTables) : DoReadOption()
+        ' Options are rebuilt only when the join dialog returns OK.
+        If frm.ShowJoinDialog(mSourceTables, mJoinCond, Me.mHostRtId, "", True, 0) = Windows.Forms.DialogResult.OK Then DoReadOption()
 
         ' When tables were already set and the list changed, references to the tables that were
-        ' dropped are removed from the expression, by a separate wrapper bound to the host form.
+        ' dropped are removed from the expression. A separate wrapper bound to the host form does
+        ' this, so mExpWrapper is not reconfigured here.
         If strOld <> "" And strOld <> mSourceTables Then
             strLeftRm = PubFunc.SetMinus(strOld, mSourceTables, ",")
             If Me.txtExp.Text <> "" Then

@@ -145,8 +145,6 @@ Public Class frmDgn_WaterMarkingSetting
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Call RefreshData()
-        ' An image watermark without an image stays open (RefreshData has asked for one).
-        If Not TextTypeRadio.Checked AndAlso PreviewPictureBox.Image Is Nothing Then Return
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub

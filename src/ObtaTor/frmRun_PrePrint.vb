@@ -31,7 +31,6 @@ Partial Public Class frmRun_PrePrint
     End Sub
 
     Private Sub cmdPreview_Click(sender As Object, e As EventArgs) Handles cmdPreview.Click
-        If CheckInput() Then Return
         MakeResult(False)
     End Sub
 
