@@ -58,8 +58,9 @@ NextJob: ' jobs joined by "+" run one after another in the same session, as a ho
             Next
             Dim result As Object = m.Invoke(Nothing, values)
             If m.ReturnType IsNot GetType(Void) Then Console.WriteLine("return: " & Show(result))
+            ' ByRef results, and the XML arguments the job writes into (e.g. the sheet node of ShowPropSetup).
             For i As Integer = 0 To ps.Length - 1
-                If ps(i).ParameterType.IsByRef Then Console.WriteLine(ps(i).Name & ": " & Show(values(i)))
+                If ps(i).ParameterType.IsByRef OrElse TypeOf values(i) Is Xml.XmlElement Then Console.WriteLine(ps(i).Name & ": " & Show(values(i)))
             Next
             ' The update rules the user chose (ruleQryIds holds the ids of all rules checked), which the host then runs.
             If job = "SelectRules" AndAlso result Then Console.WriteLine("chosen update rules: " & Show(CType(values(3), CLDBCommon.cRules).Where(Function(r) Split(values(2), ",").Contains(r.RuleId)).ToList()))
@@ -199,7 +200,9 @@ NextJob: ' jobs joined by "+" run one after another in the same session, as a ho
             Return String.Join("; ", Enumerable.Range(0, arr.GetLength(1)).Select(Function(r) String.Join(",", Enumerable.Range(0, arr.GetLength(0)).Select(Function(c) arr(c, r)))))
         End If
         If TypeOf v Is IEnumerable(Of CLDBCommon.cRuleBase) Then Return String.Join(", ", CType(v, IEnumerable(Of CLDBCommon.cRuleBase)).Select(Function(r) r.RuleId & " " & r.RuleName))
-        If TypeOf v Is IList Then
+        If TypeOf v Is Xml.XmlNode Then Return CType(v, Xml.XmlNode).OuterXml
+        ' Lists and objects without a text of their own (e.g. a chosen filter) show their public members.
+        If TypeOf v Is IList OrElse v.ToString() = v.GetType().FullName Then
             Dim sb As New Text.StringBuilder, ns As New Xml.Serialization.XmlSerializerNamespaces
             ns.Add("", "")
             Using w = Xml.XmlWriter.Create(sb, New Xml.XmlWriterSettings With {.OmitXmlDeclaration = True, .Indent = True})
