@@ -28,7 +28,7 @@ Public Class FieldJobTests
         End Using
         Assert.True(id > 0, String.Join(" | ", msgs))
         Dim t As ESRtTable = FieldTests.Repo().GetAll(rtId).ItemById(id)
-        Assert.Equal({"客户|C2|2|3", "金额|C3|3|3"}, t.Fields.Select(Function(f) f.Name & "|" & f.DataRng & "|" & f.Rf & "|" & f.Cf).ToArray())
+        Assert.Equal({"客户|C2|2|3|文本", "金额|C3|3|3|数值"}, t.Fields.Select(Function(f) f.Name & "|" & f.DataRng & "|" & f.Rf & "|" & f.Cf & "|" & f.DataType).ToArray())
         Using rs As IESRecordset = TestSession.Query("select Ver from es_tmp where RtId = ?", CInt(rtId))
             Assert.Equal(1, CInt(rs.fields("Ver")))
         End Using

@@ -19,8 +19,8 @@ Namespace CLDBCommon
         End Function
 
         ''' <summary>
-        ''' The types every system has. The number patterns let a field's type be guessed from
-        ''' the text of its cell (FieldDefinitionDialog).
+        ''' The types every system has. MatchPattern holds comma-separated keywords: a field
+        ''' whose name holds one gets the type (FieldDefinitionDialog, first type that matches).
         ''' </summary>
         Friend Shared Function BuiltIn() As ESDataDomains
             Dim l As New ESDataDomains
@@ -28,10 +28,10 @@ Namespace CLDBCommon
                           l.Add(New ESDataDomain With {.Id = id, .Name = n, .BaseType = b, .InnerType = it, .DataLen = len, .MatchPattern = pat, .IsIdentity = (it = "int auto_increment")})
                       End Sub
             add(1, "文本", CESEnum_BaseType.cplSTRING, "varchar(255)", 255, "")
-            add(2, "数值", CESEnum_BaseType.cplNUMBER, "decimal(18,4)", 18, "^-?[0-9]+\.[0-9]+$")
-            add(3, "整数", CESEnum_BaseType.Int32, "int", 10, "^-?[0-9]+$")
-            add(4, "日期", CESEnum_BaseType.cplDATE, "date", 10, "^[0-9]{4}[-/][0-9]{1,2}[-/][0-9]{1,2}$")
-            add(5, "日期时间", CESEnum_BaseType.DateTime, "datetime", 19, "^[0-9]{4}[-/][0-9]{1,2}[-/][0-9]{1,2} [0-9]{1,2}:[0-9]{2}(:[0-9]{2})?$")
+            add(2, "数值", CESEnum_BaseType.cplNUMBER, "decimal(18,4)", 18, "金额,单价,价格,数量,合计,amount,price,qty")
+            add(3, "整数", CESEnum_BaseType.Int32, "int", 10, "序号,次数,年龄")
+            add(4, "日期", CESEnum_BaseType.cplDATE, "date", 10, "日期,date")
+            add(5, "日期时间", CESEnum_BaseType.DateTime, "datetime", 19, "时间,time")
             add(6, "长文本", CESEnum_BaseType.cplStringBlock, "text", 0, "")
             add(7, "图片", CESEnum_BaseType.cplIMG, "longblob", 0, "")
             add(8, "文件", CESEnum_BaseType.cplFILE, "longblob", 0, "")
