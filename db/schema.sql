@@ -195,6 +195,7 @@ CREATE TABLE IF NOT EXISTS es_rtf (
   RttId INT NOT NULL,
   RtId INT NOT NULL,
   DtfId INT NOT NULL,
+  FldName VARCHAR(64) NOT NULL DEFAULT '',
   DataRng VARCHAR(100) NOT NULL DEFAULT '',
   Rf INT NOT NULL DEFAULT 0,
   Cf INT NOT NULL DEFAULT 0,
@@ -225,8 +226,10 @@ CREATE TABLE IF NOT EXISTS es_rt_attch (
   Links TEXT NULL,
   KEY (RttId)
 ) AUTO_INCREMENT = 1000000;
+-- The designer saves rf/rt/cf/ct, DataRng and FldName through this view keyed by RtId and RtfId,
+-- so all of them come from es_rtf (its FldName is the field's name, kept with es_dtf's).
 CREATE OR REPLACE VIEW es_v_rtfs AS
-  SELECT f.RtfId, f.RttId, f.RtId, t.SheetId, d.DtName, c.FldName, f.DataRng, f.Rf, f.Cf, f.Rt, f.Ct
+  SELECT f.RtfId, f.RttId, f.RtId, t.SheetId, d.DtName, f.FldName, f.DataRng, f.Rf, f.Cf, f.Rt, f.Ct
   FROM es_rtf f JOIN es_rtt t ON t.RttId = f.RttId JOIN es_dt d ON d.DtId = t.DtId JOIN es_dtf c ON c.DtfId = f.DtfId;
 
 -- Workflow: a template's workflow (es_wf), its tasks with their lists, routes, own access list

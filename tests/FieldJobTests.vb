@@ -60,6 +60,24 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesSavesTheFieldsPage()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "P" & rtId)
+        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid).Text(1, 3) = "B5",
+                    Sub(f) Tool(f, "save"),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Equal("B5|5", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields.Select(Function(x) x.DataRng & "|" & x.Rf).Last())
+        Assert.Empty(msgs.Where(Function(m) m.Contains("错误")))
+    End Sub
+
+    <Fact>
     Public Sub ShowSelFldsGivesBackTheIdsAndNamesOfTheTickedFields()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

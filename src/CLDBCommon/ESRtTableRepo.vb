@@ -216,8 +216,8 @@ Namespace CLDBCommon
                 Exec("insert into es_rtf (RttId, RtId, DtfId) values (?, ?, ?)", tab.Id, CInt(Val(tab.RtId)), f.BaseFldId)
                 f.Id = CInt(Dba.LastInsertId)
             End If
-            Exec("update es_rtf set DtfId=?, DataRng=?, Rf=?, Cf=?, Rt=?, Ct=?, OrdNo=?, Props=?, Links=?, Stds=? where RtfId=?",
-                 f.BaseFldId, If(f.DataRng, ""), f.Rf, f.Cf, f.Rt, f.Ct, f.No, f.PropsXml(), ESObjXml.ListToXml(f.FldLinks, "type", CInt(f.FldLinks.LinkType)), ESObjXml.ListToXml(f.FldStdList), f.Id)
+            Exec("update es_rtf set DtfId=?, FldName=?, DataRng=?, Rf=?, Cf=?, Rt=?, Ct=?, OrdNo=?, Props=?, Links=?, Stds=? where RtfId=?",
+                 f.BaseFldId, f.Name, If(f.DataRng, ""), f.Rf, f.Cf, f.Rt, f.Ct, f.No, f.PropsXml(), ESObjXml.ListToXml(f.FldLinks, "type", CInt(f.FldLinks.LinkType)), ESObjXml.ListToXml(f.FldStdList), f.Id)
             f.IsVirtual_0 = f.IsVirtual : f.DataEncrypt_0 = f.DataEncrypt
         End Sub
 
