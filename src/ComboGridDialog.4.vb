@@ -167,7 +167,7 @@ Partial Friend Class ComboGridDialog
             End If
 
             '单元格属性
-            Select Case Me.GetTreeStyle(CInt(Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, 5)))
+            Select Case Me.GetTreeStyle(CInt(Me.DataGrid.Text(rowIndex, 5)))
                 Case CESEnum_TreeStyle.StdTreeName
                     Me.SixthGroupBox.Visible = False
                 Case CESEnum_TreeStyle.StdCodeDivide

@@ -610,6 +610,8 @@ Partial Friend Class ComboGridDialog
             With _currentField
                 ' The whole list is replaced, so entries not built above are dropped.
                 .FldStdList = opFldStds
+                ' The field shows its standard (data spec column) by the chosen type, first id and names.
+                .StdType = _stdType : .StdId = Val(_autoNumberCode) : .StdName = _stdName
                 If reSaveOpCond Then
                     ' OpCondSpec is cleared whenever reSaveOpCond was set; only the fill-condition
                     ' path can leave it as is.

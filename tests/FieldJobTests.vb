@@ -78,6 +78,26 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub AFieldBoundToATreeOpensItsDataSpecAndSaves()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "B" & rtId)
+        Dim tree As New ESStdTree With {.Name = "T" & rtId}
+        tree.ValSet.Add("North", "N", "")
+        Dim r As New ESStdTreeRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Add(tree), r.ErrDescription)
+        Dim f As ESRtField = t.Fields(0), msgs As New List(Of String), ok As Boolean
+        f.StdType = CESEnum_StdType.StdTree : f.StdId = tree.Id : f.StdName = tree.Name
+        f.FldStdList.Add(New ESRtFldStd With {.StdType = CESEnum_StdType.StdTree, .StdId = tree.Id, .StdName = tree.Name})
+        Using FieldTests.Drive("ComboGridDialog", msgs, Sub(x) Press(x, "OkButton"))
+            ok = ReportDialogHelpers.ShowFieldOverlapDialog(t, FieldTests.Repo().GetAll(rtId), f)
+        End Using
+        Assert.True(ok, String.Join(" | ", msgs))
+        Assert.Equal(tree.Name, FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(0).StdName)
+    End Sub
+
+    <Fact>
     Public Sub ShowSelFldsGivesBackTheIdsAndNamesOfTheTickedFields()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

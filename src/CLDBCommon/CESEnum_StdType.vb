@@ -1,9 +1,9 @@
 Namespace CLDBCommon
     ''' <summary>
     ''' Kinds of standard data and of field fills. 0-12 are the category keys "k0".."k12" of the
-    ''' standard picker (the class editor calls 2-5, 8 and 12 by its own names); the kinds a field
-    ''' fill saves apart in ComboGridDialog are those from PaperArea on. Names written differently
-    ''' by the callers share one value.
+    ''' standard picker (the class editor calls 2-5, 8 and 12 by its own names). ComboGridDialog
+    ''' takes a tree row as SrtpTableCell (the tree's value) and saves row settings from it on.
+    ''' Names written differently by the callers share one value.
     ''' </summary>
     Public Enum CESEnum_StdType
         FunBtn = -1
@@ -71,7 +71,7 @@ Namespace CLDBCommon
         ListRec_Parallel = 28
         LineGrp = 29
         ective_fldstd_select = 30
-        SrtpTableCell = 40
+        SrtpTableCell = 4
         SrtpElseFld = 41
         SrtpDot = 42
         SrtpFldCheckBox = 43
