@@ -28,7 +28,7 @@ Public Class FieldJobTests
         End Using
         Assert.True(id > 0, String.Join(" | ", msgs))
         Dim t As ESRtTable = FieldTests.Repo().GetAll(rtId).ItemById(id)
-        Assert.Equal({"客户|C2|2|3", "金额|C3|3|3"}, t.Fields.Select(Function(f) f.Name & "|" & f.DataRng & "|" & f.Rf & "|" & f.Cf).ToArray())
+        Assert.Equal({"客户|C2|2|3|文本", "金额|C3|3|3|数值"}, t.Fields.Select(Function(f) f.Name & "|" & f.DataRng & "|" & f.Rf & "|" & f.Cf & "|" & f.DataType).ToArray())
         Using rs As IESRecordset = TestSession.Query("select Ver from es_tmp where RtId = ?", CInt(rtId))
             Assert.Equal(1, CInt(rs.fields("Ver")))
         End Using
@@ -57,6 +57,44 @@ Public Class FieldJobTests
         Assert.Equal(CStr(t.Id), deleteIds)
         Assert.False(FieldTests.TableExists(renamed))
         Assert.Equal(0, FieldTests.Repo().GetAll(rtId).Count)
+    End Sub
+
+    <Fact>
+    Public Sub ShowTablesSavesTheFieldsPage()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "P" & rtId)
+        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid).Text(1, 3) = "B5",
+                    Sub(f) Tool(f, "save"),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Equal("B5|5", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields.Select(Function(x) x.DataRng & "|" & x.Rf).Last())
+        Assert.Empty(msgs.Where(Function(m) m.Contains("错误")))
+    End Sub
+
+    <Fact>
+    Public Sub AFieldBoundToATreeOpensItsDataSpecAndSaves()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "B" & rtId)
+        Dim tree As New ESStdTree With {.Name = "T" & rtId}
+        tree.ValSet.Add("North", "N", "")
+        Dim r As New ESStdTreeRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Add(tree), r.ErrDescription)
+        Dim f As ESRtField = t.Fields(0), msgs As New List(Of String), ok As Boolean
+        f.StdType = CESEnum_StdType.StdTree : f.StdId = tree.Id : f.StdName = tree.Name
+        f.FldStdList.Add(New ESRtFldStd With {.StdType = CESEnum_StdType.StdTree, .StdId = tree.Id, .StdName = tree.Name})
+        Using FieldTests.Drive("ComboGridDialog", msgs, Sub(x) Press(x, "OkButton"))
+            ok = ReportDialogHelpers.ShowFieldOverlapDialog(t, FieldTests.Repo().GetAll(rtId), f)
+        End Using
+        Assert.True(ok, String.Join(" | ", msgs))
+        Assert.Equal(tree.Name, FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(0).StdName)
     End Sub
 
     <Fact>
