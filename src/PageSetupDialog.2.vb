@@ -135,8 +135,6 @@ SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
     Private Sub OnEditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles Grid.EditingControlShowing
-        ' Mono's grid hosts the editing control itself, with no panel for the picker or the type list.
-        If Not TypeOf e.Control.Parent Is Windows.Forms.Panel Then Exit Sub
         If Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(2) Then
             _activeTextBox = TryCast(e.Control, Windows.Forms.TextBox)
             Dim pnl As Windows.Forms.Panel = TryCast(_activeTextBox.Parent, Windows.Forms.Panel)
@@ -188,7 +186,6 @@ SUB_ERR:
         Return -1
     End Function
     Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEndEdit
-        If _activeTextBox Is Nothing Then Exit Sub
         If e.ColumnIndex = Grid.ColumnIndex(1) Then
             Dim pnl As Windows.Forms.Panel = ConfirmButton.Parent
             ConfirmButton.Visible = False

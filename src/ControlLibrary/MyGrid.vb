@@ -65,6 +65,8 @@ Namespace ControlLibrary
             S_String = 1
             geCustom = 1
             EArrowEdit = 1
+            ''' <summary>文本；窗体在编辑面板里自加选取按钮（PageSetupDialog）</summary>
+            geFile = 1
             ''' <summary>文本列，行的勾选在勾选列（frmAdm_StdDropdown 的值列：SetRow(i, False, 值)、Text(i, 1)）</summary>
             esgCheckBox = 1
             ''' <summary>勾选框</summary>
@@ -106,7 +108,6 @@ Namespace ControlLibrary
             OcxBtnPopup = 4
             ESC_PopButton = 4
             Btn = 4
-            geFile = 4
             geButton = 4
             ''' <summary>可输入的下拉</summary>
             CbEdit = 5
@@ -195,6 +196,9 @@ Namespace ControlLibrary
         Private _autoSort As Boolean = True
         Private _comboEditor As ComboBox
         Private _popEditors As New List(Of DataGridViewPopButtonEditingControl)
+        Private _userKeys As Integer
+        Private _noEdit As Boolean
+        Private _fillingEditor As Boolean
 
         Public Sub New()
             MyBase.New()
@@ -481,16 +485,16 @@ Namespace ControlLibrary
 #End Region
 
 #Region "单元格"
-        ''' <summary>单元格文字（AddCol 编号；0 为勾选列）；没有的行读作 ""，写入不做</summary>
+        ''' <summary>单元格文字（AddCol 编号；0 为勾选列）；没有的行或列读作 ""，写入不做</summary>
         Public Overloads Property Text(ByVal row As Integer, ByVal col As Integer) As String
             Get
-                If row < 0 OrElse row >= RowCount Then Return ""
+                If row < 0 OrElse row >= RowCount OrElse ColumnIndex(col) < 0 OrElse ColumnIndex(col) >= Columns.Count Then Return ""
                 Dim v As Object = CellAt(row, col).Value
                 If v Is Nothing OrElse IsDBNull(v) Then Return ""
                 Return CStr(v)
             End Get
             Set(ByVal value As String)
-                If row < 0 OrElse row >= RowCount Then Exit Property
+                If row < 0 OrElse row >= RowCount OrElse ColumnIndex(col) < 0 OrElse ColumnIndex(col) >= Columns.Count Then Exit Property
                 SetCell(CellAt(row, col), value)
             End Set
         End Property
@@ -565,6 +569,8 @@ Namespace ControlLibrary
                     Dim ic As New DataGridViewImageCell()
                     ic.ImageLayout = DataGridViewImageCellLayout.Zoom
                     Rows(row).Cells(i) = ic
+                    ' Mono 的 Cells(i) = 新单元格 是插入：去掉被挤到右边的原单元格
+                    If Rows(row).Cells.Count > Columns.Count Then Rows(row).Cells.RemoveAt(i + 1)
                 End If
                 Rows(row).Cells(i).Value = value
             End Set
@@ -895,6 +901,8 @@ Namespace ControlLibrary
                 c.Visible = old.Visible : c.Width = old.Width : c.SortMode = old.SortMode : c.ReadOnly = old.ReadOnly
                 c.DefaultCellStyle = old.DefaultCellStyle : c.HeaderCell.Style = old.HeaderCell.Style
             Next
+            ' 未绑定的网格此时取 BindingContext：窗体第一次给出它时网格 ReBind（结束编辑、当前单元格回到首格），不可留到用户编辑中（下拉单元格取 Items 时）
+            Dim bc As BindingContext = If(DataSource Is Nothing, BindingContext, Nothing)
         End Sub
 
         Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
@@ -908,6 +916,7 @@ Namespace ControlLibrary
             Dim c As DataGridViewComboBoxColumn = If(e.RowIndex < 0, Nothing, TryCast(Columns(e.ColumnIndex), DataGridViewComboBoxColumn))
             Dim v As Object = If(c Is Nothing, Nothing, Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
             If v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso Not Object.Equals(v, ItemValue(c, v)) Then Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ItemValue(c, v) : Exit Sub
+            If e.RowIndex >= 0 Then ShowInEditor(e)
             MyBase.OnCellValueChanged(e)
         End Sub
 
@@ -982,10 +991,122 @@ Namespace ControlLibrary
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
 
-        Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
-            MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+        ''' <summary>编辑只由用户（点击或按键）开始：Mono 的 EditOnEnter 网格在程序加行、移动当前单元格时也开始编辑</summary>
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean,
+                                                               ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            Dim keep As Boolean = _noEdit
+            _noEdit = Not throughMouseClick AndAlso _userKeys = 0
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                _noEdit = keep
+            End Try
+        End Function
+
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            _userKeys += 1
+            Try
+                Return MyBase.ProcessDataGridViewKey(e)
+            Finally
+                _userKeys -= 1
+                ShowEditPanel()
+            End Try
+        End Function
+
+        Public Overrides Function BeginEdit(ByVal selectAll As Boolean) As Boolean
+            If _noEdit Then Return False
+            _fillingEditor = True
+            Try
+                BeginEdit = MyBase.BeginEdit(selectAll)
+            Finally
+                _fillingEditor = False
+            End Try
+            ShowEditPanel()
+        End Function
+
+        ''' <summary>程序写入正在编辑的单元格时，值也写进打开的编辑控件（Mono 的编辑控件留着旧文字，结束编辑时又写回单元格）</summary>
+        Private Sub ShowInEditor(ByVal e As DataGridViewCellEventArgs)
+            If Not IsCurrentCellInEditMode OrElse CurrentCell.RowIndex <> e.RowIndex OrElse CurrentCell.ColumnIndex <> e.ColumnIndex Then Exit Sub
+            Dim f As Object = CurrentCell.FormattedValue
+            Dim ec As IDataGridViewEditingControl = TryCast(EditingControl, IDataGridViewEditingControl)
+            _fillingEditor = True
+            Try
+                If ec IsNot Nothing Then
+                    If Not String.Equals(CStr(ec.EditingControlFormattedValue & ""), CStr(f & "")) Then ec.EditingControlFormattedValue = f
+                ElseIf TypeOf CurrentCell Is IDataGridViewEditingCell Then
+                    CType(CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = f
+                End If
+            Finally
+                _fillingEditor = False
+            End Try
         End Sub
+
+        ''' <summary>勾选框单元格：勾选即提交（Mono 的勾选只留在编辑值里，也不发出 CurrentCellDirtyStateChanged）</summary>
+        Private Class TickCell
+            Inherits DataGridViewCheckBoxCell
+
+            Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+                MyBase.OnContentClick(e)
+                Commit()
+            End Sub
+
+            Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs, ByVal rowIndex As Integer)
+                MyBase.OnKeyUp(e, rowIndex)
+                Commit()
+            End Sub
+
+            Private Sub Commit()
+                If DataGridView IsNot Nothing AndAlso IsInEditMode Then DataGridView.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            End Sub
+        End Class
+
+        ''' <summary>编辑控件放在面板里，面板盖在单元格上（同 .NET 的编辑面板；窗体把编辑控件的 Parent 当作 Panel）</summary>
+        Protected Overrides Function CreateControlsInstance() As Control.ControlCollection
+            Return New EditorHost(Me)
+        End Function
+
+        Private ReadOnly Property EditPanel As Panel
+            Get
+                Return CType(Controls, EditorHost).Panel
+            End Get
+        End Property
+
+        ''' <summary>面板只在单元格编辑中、编辑控件在面板里时显示，位置为当前单元格（窗体设的 Dock 不用）</summary>
+        Private Sub ShowEditPanel()
+            Dim p As Panel = EditPanel
+            If p Is Nothing Then Exit Sub
+            Dim show As Boolean = IsCurrentCellInEditMode AndAlso EditingControl IsNot Nothing AndAlso EditingControl.Parent Is p
+            If show Then
+                p.Dock = DockStyle.None
+                p.BackColor = CurrentCell.InheritedStyle.BackColor
+                p.Bounds = GetCellDisplayRectangle(CurrentCell.ColumnIndex, CurrentCell.RowIndex, True)
+                p.BringToFront()
+            End If
+            p.Visible = show
+        End Sub
+
+        Private Class EditorHost
+            Inherits DataGridView.DataGridViewControlCollection
+            Private ReadOnly _grid As MyGrid
+            Friend Panel As Panel
+
+            Public Sub New(ByVal grid As MyGrid)
+                MyBase.New(grid)
+                _grid = grid
+            End Sub
+
+            Public Overrides Sub Add(ByVal value As Control)
+                If Not TypeOf value Is IDataGridViewEditingControl Then MyBase.Add(value) : Exit Sub
+                If Panel Is Nothing Then
+                    Panel = New Panel() With {.Visible = False}
+                    AddHandler Panel.ControlRemoved, Sub() _grid.ShowEditPanel()
+                    MyBase.Add(Panel)
+                End If
+                Panel.Controls.Clear()
+                value.Dock = DockStyle.Fill
+                Panel.Controls.Add(value)
+            End Sub
+        End Class
 
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
             If _comboEditor IsNot Nothing Then
@@ -1025,6 +1146,11 @@ Namespace ControlLibrary
             MyBase.OnCellValidating(e)
         End Sub
 
+        Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellEndEdit(e)
+            ShowEditPanel()
+        End Sub
+
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
             MyBase.OnDataError(False, e)
@@ -1039,6 +1165,8 @@ Namespace ControlLibrary
         Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
             Dim f As Reflection.FieldInfo = GetType(DataGridViewColumn).GetField("minimumWidth", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If f IsNot Nothing Then f.SetValue(e.Column, 0)
+            Dim ck As DataGridViewCheckBoxCell = TryCast(e.Column.CellTemplate, DataGridViewCheckBoxCell)
+            If ck IsNot Nothing AndAlso ck.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New TickCell() With {.ThreeState = ck.ThreeState}
             MyBase.OnColumnAdded(e)
         End Sub
 
