@@ -86,6 +86,16 @@ Public Class PrintSetupTests
     End Sub
 
     <Fact>
+    Public Sub PropSetup_KeepsStoredExpressionRowOnOk()
+        Dim root As XmlElement = Nothing
+        Dim r As DialogResult = PropSetup("<Prop PropType=""1"" PropName=""0"" PropValue1=""1"" PropValue2=""Title"" DisplayValue=""A1""/>",
+                                          Sub(f) CType(Ctl(f, "OkButton"), Button).PerformClick(), root)
+        Assert.Equal(DialogResult.OK, r)
+        Dim e As XmlElement = CType(root.SelectSingleNode("RT/Sheet[@sh='1']/Prop[@PropType='1']"), XmlElement)
+        Assert.Equal("Title|A1", e?.GetAttribute("PropValue2") & "|" & e?.GetAttribute("DisplayValue"))
+    End Sub
+
+    <Fact>
     Public Sub PropSetup_ShowsMarginsInCmAndPaperInMm()
         Dim root As XmlElement = Nothing, shown As String = ""
         PropSetup("<Prop PropName=""Margin"" PropValue1=""72|36|0|144""/><Prop PropName=""PaperName"" PropValue1=""A4""/>" &

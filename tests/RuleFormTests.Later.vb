@@ -57,6 +57,25 @@ Partial Public Class RuleFormTests
         Assert.Equal("输入.n:12,输入.d:2024-01-02,输入.s:abc", vals)
     End Sub
 
+    <Fact>
+    Public Sub RuleInputFormTakesTypedValues()
+        TestSession.SignIn()
+        Dim vals As String = "", n As Integer = 0
+        Assert.True(Drive(Function() ObtaTor.CMControl.ShowForm_RuleInput("qty:2,day:4", vals),
+                          Sub(f)
+                              n += 1
+                              If n > 1 Then Exit Sub
+                              Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                              TestSession.ClickCell(g, 0, g.ColumnIndex(2))
+                              TestSession.Type(f, "12")
+                              TestSession.ClickCell(g, 1, g.ColumnIndex(2))
+                              TestSession.Type(f, "2024-05-06")
+                              C(Of Button)(f, "btnOk").Focus()
+                              Click(f, "btnOk")
+                          End Sub))
+        Assert.Equal("qty:12,day:2024-05-06", vals)
+    End Sub
+
 
     <Fact>
     Public Sub JoinDialogGivesTablesAndJoinXml()

@@ -102,6 +102,37 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub ListDropdown_ReturnsTheRowTickedByClick()
+        TestSession.SignIn()
+        Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}})
+        Dim items As String(,) = Nothing
+        Dim frm As New frmRun_ListDropdown
+        WhenShown(frm, Sub(f)
+                           TestSession.ClickCell(M(f, "grd"), 1, 0)
+                           Invoke(f, "OkButton_Click")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", l.ListFld(1).FldId & "->11", True, "", "", l, items))
+        Check()
+        Assert.Equal("Pear", items(0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub ListDropdown_FilterThenClickReturnsTheRow()
+        TestSession.SignIn()
+        Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}})
+        Dim items As String(,) = Nothing
+        Dim frm As New frmRun_ListDropdown
+        WhenShown(frm, Sub(f)
+                           CType(M(f, "txtFilter"), Control).Focus()
+                           TestSession.Type(f, "Pe")
+                           TestSession.ClickCell(M(f, "grd"), 0, 1)
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", l.ListFld(1).FldId & "->11", False, "", "", l, items))
+        Check()
+        Assert.Equal("Pear", items(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub TreePicker_PreselectsAndJoinsBySplitChar()
         TestSession.SignIn()
         Dim t As New ESStdTree With {.Name = "T" & Key(), .SplitChar = ";"}

@@ -88,6 +88,24 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
+    Public Sub SelectTmpToFill_MultiSelectReturnsPreselectedAndTicked()
+        TestSession.SignIn()
+        Dim a As cTmp = NewTmp(), b As cTmp = NewTmp()
+        Dim rtId As String = a.RtId, rtName As String = "", ticked As Boolean
+        Dim frm As New frmDgn_TmpSelect
+        WhenShown(frm, Sub(f)
+                           Dim g As ControlLibrary.MyGrid = CType(Ctl(f, "grd"), ControlLibrary.MyGrid)
+                           ticked = g.Checked(g.FindRow(g.ColumnCount - 1, a.RtId))
+                           TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, b.RtId), 0)
+                           Press(f, "btnOK")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(New TemplateList From {a, b}, "", rtId, rtName, True))
+        Assert.True(ticked)
+        Assert.Equal(a.RtId & "," & b.RtId, rtId)
+        Assert.Equal(a.RtName & "," & b.RtName, rtName)
+    End Sub
+
+    <Fact>
     Public Sub TmpActionAll_DeleteChangesCallersList()
         TestSession.SignIn()
         Dim acts As New List(Of TmpAction) From {

@@ -55,6 +55,22 @@ Friend Module TestSession
         Return Dba.ExecQuery(sql, Params(vals))
     End Function
 
+    ''' <summary>Clicks a grid cell (raw column) as the mouse does: Mono's grid takes the press, the release and the click.</summary>
+    Friend Sub ClickCell(ByVal g As DataGridView, ByVal row As Integer, ByVal col As Integer)
+        Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(col, row, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        For Each m As String In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, New Object() {e})
+        Next
+    End Sub
+
+    ''' <summary>Types text key by key into the text box that has the form's focus at each key.</summary>
+    Friend Sub Type(ByVal f As Form, ByVal text As String)
+        For Each ch As Char In text
+            CType(f.ActiveControl, TextBoxBase).SelectedText = ch
+        Next
+    End Sub
+
     Private Function Params(ByVal vals() As Object) As cESParams
         Dim ps As New cESParams
         For i As Integer = 0 To vals.Length - 1

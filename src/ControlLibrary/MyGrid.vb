@@ -1126,6 +1126,7 @@ Namespace ControlLibrary
                 AddHandler cb.SelectionChangeCommitted, AddressOf ComboEditorChanged
             End If
             MyBase.OnEditingControlShowing(e)
+            ShowEditPanel()
         End Sub
 
         Private Sub ComboEditorChanged(ByVal sender As Object, ByVal e As EventArgs)
