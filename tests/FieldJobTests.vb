@@ -60,6 +60,27 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "T" & rtId)
+        Dim msgs As New List(Of String), name As String = "", deleteIds As String = "", changed As Boolean
+        ' A click on a tree node: the tree takes the focus, then the node is selected.
+        Dim node As Func(Of String, Action(Of Form)) = Function(key) Sub(f)
+                                                                    Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+                                                                    tree.Focus()
+                                                                    tree.SelectedNode = tree.GetNode(key)
+                                                                End Sub
+        Using FieldTests.Drive("AttchFieldDialog", msgs, node("N2_" & t.Id), node("N0_0"),
+                    Sub(f) name = CType(FieldTests.Member(f, "TableGrid"), ControlLibrary.MyGrid).Text(0, 1),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Empty(msgs)
+        Assert.Equal(t.Name, name)
+    End Sub
+
+    <Fact>
     Public Sub ShowSelFldsGivesBackTheIdsAndNamesOfTheTickedFields()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

@@ -110,6 +110,28 @@ Public Class FilterTests
         Assert.Equal(x, y)
     End Sub
 
+    <Fact>
+    Public Sub DataFilter_AddedFieldsTakeClickedAndTypedValues()
+        Dim u = NewFilter("")
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.OfType(Of frmDat_SelectFlds)().FirstOrDefault()
+                               If d Is Nothing OrElse Not d.Visible Then Exit Sub
+                               t.Stop()
+                               TestSession.ClickCell(Ctl(d, "grd"), 0, 0) : TestSession.ClickCell(Ctl(d, "grd"), 1, 0)
+                               CType(Ctl(d, "btnOk"), Button).PerformClick()
+                           End Sub
+        t.Start()
+        CType(Ctl(u, "btnAdd"), Button).PerformClick()
+        Dim g As ControlLibrary.MyGrid = CType(Ctl(u, "grd"), ControlLibrary.MyGrid)
+        TestSession.ClickCell(g, 0, g.ColumnIndex(6))
+        TestSession.Type(u.FindForm(), "ab")
+        TestSession.ClickCell(g, 1, g.ColumnIndex(6))
+        Dim x As String = ""
+        Assert.True(u.BuildFilterXml(x))
+        Assert.Equal("A:like:ab", Conds(x).ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("rtfName") & ":" & c.GetAttribute("op1") & ":" & c.GetAttribute("v1")).Single())
+    End Sub
+
     Private Function NewPageData() As Uo_PageData
         Dim f As New Form With {.Width = 600, .Height = 400}, p As New Uo_PageData With {.Dock = DockStyle.Fill}
         f.Controls.Add(p) : f.Show() : opened.Add(f)
@@ -135,6 +157,28 @@ Public Class FilterTests
         Assert.Equal("", sg.Columns(amt - 1).HeaderText)
         Assert.Equal("Amt", p.dataGrid.Columns(amt).HeaderText)
         Assert.Contains("60.5", s)
+    End Sub
+
+    <Fact>
+    Public Sub PageData_PictureCellOpensItsPopButtonOnClick()
+        Dim p = NewPageData()
+        Dim boxes As Integer = 0
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.OfType(Of frmPub_EchoError)().ToArray()
+                                   boxes += 1 : f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim dt As New DataTable
+        dt.Columns.Add("Name") : dt.Columns.Add("Doc")
+        dt.Rows.Add("a", "x.txt")
+        p.ShowData(dt, picCols:="2")
+        TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
+        t.Stop()
+        Assert.Equal(0, boxes)
+        Assert.Equal(1, p.dataGrid.RowCount)
+        Assert.True(p.dataGrid.Controls.OfType(Of Panel)().Any(Function(x) x.Visible AndAlso TypeOf x.Controls(0) Is ControlLibrary.DataGridViewPopButtonEditingControl))
     End Sub
 
     <Fact>

@@ -67,7 +67,11 @@ Friend Module TestSession
     ''' <summary>Types text key by key into the text box that has the form's focus at each key.</summary>
     Friend Sub Type(ByVal f As Form, ByVal text As String)
         For Each ch As Char In text
-            CType(f.ActiveControl, TextBoxBase).SelectedText = ch
+            Dim c As Control = f.ActiveControl
+            Do While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing
+                c = CType(c, ContainerControl).ActiveControl
+            Loop
+            CType(c, TextBoxBase).SelectedText = ch
         Next
     End Sub
 

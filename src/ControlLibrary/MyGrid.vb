@@ -1071,11 +1071,11 @@ Namespace ControlLibrary
             End Get
         End Property
 
-        ''' <summary>面板只在单元格编辑中、编辑控件在面板里时显示，位置为当前单元格（窗体设的 Dock 不用）</summary>
+        ''' <summary>面板只在单元格编辑中、面板里有控件（编辑控件或窗体换上的控件）时显示，位置为当前单元格（窗体设的 Dock 不用）</summary>
         Private Sub ShowEditPanel()
             Dim p As Panel = EditPanel
             If p Is Nothing Then Exit Sub
-            Dim show As Boolean = IsCurrentCellInEditMode AndAlso EditingControl IsNot Nothing AndAlso EditingControl.Parent Is p
+            Dim show As Boolean = IsCurrentCellInEditMode AndAlso EditingControl IsNot Nothing AndAlso p.Controls.Count > 0
             If show Then
                 p.Dock = DockStyle.None
                 p.BackColor = CurrentCell.InheritedStyle.BackColor
