@@ -88,4 +88,29 @@ Partial Public Class RuleFormTests
         Assert.Equal(a & "," & b, tables)
         Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
     End Sub
+
+    <Fact>
+    Public Sub JoinDialogSavesAJoinMadeByClickKeysAndTab()
+        Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
+        Dim tables As String = a & "," & b, joins As String = "", n As Integer = 0
+        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
+                                        Sub(f)
+                                            n += 1
+                                            If n > 1 Then Exit Sub
+                                            Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                                            ' A key as Mono delivers it: the grid gets Tab through ProcessDialogKey, the drop-down its arrows through KeyDown.
+                                            Dim key = Sub(c As Control, k As Keys) c.GetType().GetMethod(If(TypeOf c Is DataGridView, "ProcessDialogKey", "OnKeyDown"), Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, New Object() {If(TypeOf c Is DataGridView, CObj(k), New KeyEventArgs(k))})
+                                            C(Of Button)(f, "cmdAddJoin").PerformClick()
+                                            TestSession.ClickCell(g, 0, 0)
+                                            key(g.EditingControl, Keys.Down)
+                                            key(g, Keys.Tab) : TestSession.Type(f, "Id")
+                                            key(g, Keys.Tab) : key(g, Keys.Tab)
+                                            key(g.EditingControl, Keys.Down) : key(g.EditingControl, Keys.Down)
+                                            key(g, Keys.Tab) : TestSession.Type(f, "Id")
+                                            key(g, Keys.Tab)
+                                            Click(f, "cmdOk")
+                                        End Sub)
+        Assert.Equal(DialogResult.OK, res)
+        Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
+    End Sub
 End Class

@@ -1110,7 +1110,7 @@ Namespace ControlLibrary
 
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
             If _comboEditor IsNot Nothing Then
-                RemoveHandler _comboEditor.SelectionChangeCommitted, AddressOf ComboEditorChanged
+                RemoveHandler _comboEditor.SelectedIndexChanged, AddressOf ComboEditorChanged
                 _comboEditor = Nothing
             End If
             Dim pe As DataGridViewPopButtonEditingControl = TryCast(e.Control, DataGridViewPopButtonEditingControl)
@@ -1123,14 +1123,19 @@ Namespace ControlLibrary
             If cb IsNot Nothing Then
                 _comboEditor = cb
                 cb.DropDownStyle = If(_inputCols.Contains(CurrentCell.OwningColumn), ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
-                AddHandler cb.SelectionChangeCommitted, AddressOf ComboEditorChanged
+                ' Mono 只按格式化文字在框中找选项（找不到 CboItem），单元格的项由这里选中，否则框为空，结束编辑时单元格被清空
+                For i As Integer = 0 To cb.Items.Count - 1
+                    If TypeOf cb.Items(i) Is CboItem AndAlso CStr(CType(cb.Items(i), CboItem).Item & "") = CStr(CurrentCell.Value & "") Then cb.SelectedIndex = i : Exit For
+                Next
+                AddHandler cb.SelectedIndexChanged, AddressOf ComboEditorChanged
             End If
             MyBase.OnEditingControlShowing(e)
             ShowEditPanel()
         End Sub
 
+        ''' <summary>用户在框中选了一项（鼠标或键盘；Mono 的键盘选择不发出 SelectionChangeCommitted）：写入单元格并发出 SelectedIndexChanged</summary>
         Private Sub ComboEditorChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If CurrentCell Is Nothing OrElse _comboEditor Is Nothing Then Exit Sub
+            If _fillingEditor OrElse CurrentCell Is Nothing OrElse _comboEditor Is Nothing OrElse EditingControl IsNot _comboEditor OrElse _comboEditor.SelectedIndex < 0 Then Exit Sub
             Dim it As CboItem = CboItem.FromObject(_comboEditor.SelectedItem)
             CurrentCell.Value = it.Item
             RaiseEvent SelectedIndexChanged(CurrentCell.RowIndex, RealColumnIndex(CurrentCell.ColumnIndex), it.Item, it.Text)
