@@ -81,6 +81,37 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub AttchFldJoinSavesAJoinedFieldOfTheChosenTable()
+        Dim src As String = RuleTests.NewOrders()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "J" & rtId)
+        Dim dtId As Integer
+        Using rs As IESRecordset = TestSession.Query("select DtId from es_dt where DtName = ?", src)
+            dtId = CInt(rs.fields("DtId"))
+        End Using
+        Dim msgs As New List(Of String), tabCell As String = "", flds As Integer
+        Using FieldTests.Drive("frmDgn_AttchFldJoin", msgs,
+                    Sub(f)
+                        Dim join As ControlLibrary.MyGrid = CType(FieldTests.Member(f, "grdJoin"), ControlLibrary.MyGrid)
+                        Dim fld As ControlLibrary.MyGrid = CType(FieldTests.Member(f, "grdFld"), ControlLibrary.MyGrid)
+                        CType(FieldTests.Member(f, "cboDatatables"), ControlLibrary.MyNoEditCbo).ItemData = dtId
+                        tabCell = join.Text(0, 3) : flds = fld.RowCount
+                        join.Text(0, 1) = "Cust" : join.Text(0, 4) = t.Fields(0).Name
+                        fld.Checked(fld.FindRow(1, "Amount")) = True
+                        Press(f, "cmdOk")
+                    End Sub)
+            Assert.Equal(DialogResult.OK, New frmDgn_AttchFldJoin().ShowAndReturn(t))
+        End Using
+        Assert.Empty(msgs)
+        Assert.Equal(t.Name, tabCell)
+        Assert.Equal(3, flds)
+        Using rs As IESRecordset = TestSession.Query("select AttchExpr, JoinCond from es_rt_attch where RttId = ?", t.Id)
+            Assert.Equal(src & ".Amount", CStr(rs.fields("AttchExpr")))
+            Assert.Equal("<joins><join left=""" & src & ".Cust"" op=""="" right=""" & t.Name & ".fB2"" /></joins>", CStr(rs.fields("JoinCond")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ShowSelFldsGivesBackTheIdsAndNamesOfTheTickedFields()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

@@ -189,6 +189,7 @@ Namespace ControlLibrary
         Private _chkMulti As Boolean
         Private _headerChecks As New Dictionary(Of DataGridViewColumn, Boolean)
         Private _inputCols As New List(Of DataGridViewColumn)
+        Private _listCols As New List(Of DataGridViewColumn)
         Private _formats As Dictionary(Of String, String)
         Private _sortName As String = ""
         Private _sortMode As SortOrder = SortOrder.None
@@ -310,6 +311,7 @@ Namespace ControlLibrary
             Columns.Clear()
             _headerChecks.Clear()
             _inputCols.Clear()
+            _listCols.Clear()
             If _chkMulti Then ChkMultiSelect = True
         End Sub
 
@@ -432,6 +434,7 @@ Namespace ControlLibrary
         Public Sub SetDropDown(ByVal col As Integer, Optional ByVal items As Object = Nothing)
             Dim c As DataGridViewComboBoxColumn = TryCast(Columns(ColumnIndex(col)), DataGridViewComboBoxColumn)
             If c Is Nothing Then Exit Sub
+            If Not _listCols.Contains(c) Then _listCols.Add(c)
             EndComboEdit()
             Dim lst As New List(Of CboItem)
             If items IsNot Nothing Then
@@ -470,8 +473,16 @@ Namespace ControlLibrary
             If TypeOf EditingControl Is ComboBox Then CancelEdit()
         End Sub
 
-        ''' <summary>单元格存选项的 Item：给的是某项的 Item 或 Text 时取该项的 Item，都不是时加一项（单元格值须在列表中才能显示）</summary>
-        Private Shared Function ItemValue(ByVal c As DataGridViewComboBoxColumn, ByVal value As Object) As Object
+        ''' <summary>
+        ''' 单元格存选项的 Item：给的是某项的 Item 或 Text 时取该项的 Item，都不是时加一项（单元格值须在列表中才能显示）。
+        ''' 没有是/否项的列收到 True/False 时加上 True、False 两项，作为该列的选项（表设计器的“必填”等列）。
+        ''' </summary>
+        Private Function ItemValue(ByVal c As DataGridViewComboBoxColumn, ByVal value As Object) As Object
+            If TypeOf value Is Boolean AndAlso Not c.Items.Cast(Of CboItem).Any(Function(it) TypeOf it.Item Is Boolean) Then
+                c.Items.Add(New CboItem(CStr(True), True))
+                c.Items.Add(New CboItem(CStr(False), False))
+                If Not _listCols.Contains(c) Then _listCols.Add(c)
+            End If
             Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
             For Each it As CboItem In c.Items
                 If CStr(it.Item & "") = text Then Return it.Item
@@ -529,13 +540,31 @@ Namespace ControlLibrary
             End If
         End Sub
 
-        ''' <summary>写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选）；行不够时添行</summary>
-        Public Sub SetRow(ByVal row As Integer, ByVal ParamArray values() As Object)
+        ''' <summary>
+        ''' 写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选）；行不够时添行。
+        ''' SetRow(行, 勾选, New Object() {值...})：勾选给行的勾选列，数组的值同 SetRow(行, 数组)。
+        ''' （行号为 Long，使只给一个数组的调用落在 SetRow(Integer, Object())）
+        ''' </summary>
+        Public Sub SetRow(ByVal row As Long, ByVal ParamArray values() As Object)
+            If values.Length = 2 AndAlso TypeOf values(0) Is Boolean AndAlso TypeOf values(1) Is Object() Then
+                SetRow(CInt(row), CType(values(1), Object()))
+                Checked(CInt(row)) = CBool(values(0))
+                Exit Sub
+            End If
+            SetRowFrom(CInt(row), 0, values)
+        End Sub
+
+        ''' <summary>写一行（值的数组）：值从 AddCol 第 1 列起（不落在勾选列）；有勾选列时开头的 True/False 是行的勾选</summary>
+        Public Sub SetRow(ByVal row As Integer, ByVal values() As Object)
+            SetRowFrom(row, If(values.Length > 0 AndAlso TypeOf values(0) Is Boolean, 0, ColumnIndex(1)), values)
+        End Sub
+
+        Private Sub SetRowFrom(ByVal row As Integer, ByVal start As Integer, ByVal values() As Object)
             Do While RowCount <= row
                 Rows.Add()
             Loop
-            For i As Integer = 0 To Math.Min(values.Length, Columns.Count) - 1
-                SetCell(Rows(row).Cells(i), values(i))
+            For i As Integer = 0 To Math.Min(values.Length, Columns.Count - start) - 1
+                SetCell(Rows(row).Cells(start + i), values(i))
             Next
         End Sub
 
@@ -1111,6 +1140,7 @@ Namespace ControlLibrary
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
             If _comboEditor IsNot Nothing Then
                 RemoveHandler _comboEditor.SelectedIndexChanged, AddressOf ComboEditorChanged
+                RemoveHandler _comboEditor.DropDown, AddressOf ComboEditorPopup
                 _comboEditor = Nothing
             End If
             Dim pe As DataGridViewPopButtonEditingControl = TryCast(e.Control, DataGridViewPopButtonEditingControl)
@@ -1128,9 +1158,20 @@ Namespace ControlLibrary
                     If TypeOf cb.Items(i) Is CboItem AndAlso CStr(CType(cb.Items(i), CboItem).Item & "") = CStr(CurrentCell.Value & "") Then cb.SelectedIndex = i : Exit For
                 Next
                 AddHandler cb.SelectedIndexChanged, AddressOf ComboEditorChanged
+                If Not _listCols.Contains(CurrentCell.OwningColumn) Then AddHandler cb.DropDown, AddressOf ComboEditorPopup
             End If
             MyBase.OnEditingControlShowing(e)
             ShowEditPanel()
+        End Sub
+
+        ''' <summary>没有用 SetDropDown 给出选项的下拉列：打开下拉即发出 popup，由窗体弹出选择（frmDgn_AttchFldJoin 的字段列）</summary>
+        Private Sub ComboEditorPopup(ByVal sender As Object, ByVal e As EventArgs)
+            If CurrentCell Is Nothing OrElse EditingControl IsNot sender Then Exit Sub
+            Dim row As Integer = CurrentCell.RowIndex, col As Integer = CurrentCell.ColumnIndex
+            BeginInvoke(New MethodInvoker(Sub()
+                                              CType(sender, ComboBox).DroppedDown = False
+                                              RaisePopup(row, col)
+                                          End Sub))
         End Sub
 
         ''' <summary>用户在框中选了一项（鼠标或键盘；Mono 的键盘选择不发出 SelectionChangeCommitted）：写入单元格并发出 SelectedIndexChanged</summary>
