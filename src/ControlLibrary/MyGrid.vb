@@ -65,6 +65,8 @@ Namespace ControlLibrary
             S_String = 1
             geCustom = 1
             EArrowEdit = 1
+            ''' <summary>文本；窗体在编辑面板里自加选取按钮（PageSetupDialog）</summary>
+            geFile = 1
             ''' <summary>文本列，行的勾选在勾选列（frmAdm_StdDropdown 的值列：SetRow(i, False, 值)、Text(i, 1)）</summary>
             esgCheckBox = 1
             ''' <summary>勾选框</summary>
@@ -106,7 +108,6 @@ Namespace ControlLibrary
             OcxBtnPopup = 4
             ESC_PopButton = 4
             Btn = 4
-            geFile = 4
             geButton = 4
             ''' <summary>可输入的下拉</summary>
             CbEdit = 5
@@ -188,6 +189,7 @@ Namespace ControlLibrary
         Private _chkMulti As Boolean
         Private _headerChecks As New Dictionary(Of DataGridViewColumn, Boolean)
         Private _inputCols As New List(Of DataGridViewColumn)
+        Private _listCols As New List(Of DataGridViewColumn)
         Private _formats As Dictionary(Of String, String)
         Private _sortName As String = ""
         Private _sortMode As SortOrder = SortOrder.None
@@ -195,6 +197,9 @@ Namespace ControlLibrary
         Private _autoSort As Boolean = True
         Private _comboEditor As ComboBox
         Private _popEditors As New List(Of DataGridViewPopButtonEditingControl)
+        Private _userKeys As Integer
+        Private _noEdit As Boolean
+        Private _fillingEditor As Boolean
 
         Public Sub New()
             MyBase.New()
@@ -306,6 +311,7 @@ Namespace ControlLibrary
             Columns.Clear()
             _headerChecks.Clear()
             _inputCols.Clear()
+            _listCols.Clear()
             If _chkMulti Then ChkMultiSelect = True
         End Sub
 
@@ -428,6 +434,7 @@ Namespace ControlLibrary
         Public Sub SetDropDown(ByVal col As Integer, Optional ByVal items As Object = Nothing)
             Dim c As DataGridViewComboBoxColumn = TryCast(Columns(ColumnIndex(col)), DataGridViewComboBoxColumn)
             If c Is Nothing Then Exit Sub
+            If Not _listCols.Contains(c) Then _listCols.Add(c)
             EndComboEdit()
             Dim lst As New List(Of CboItem)
             If items IsNot Nothing Then
@@ -466,8 +473,16 @@ Namespace ControlLibrary
             If TypeOf EditingControl Is ComboBox Then CancelEdit()
         End Sub
 
-        ''' <summary>单元格存选项的 Item：给的是某项的 Item 或 Text 时取该项的 Item，都不是时加一项（单元格值须在列表中才能显示）</summary>
-        Private Shared Function ItemValue(ByVal c As DataGridViewComboBoxColumn, ByVal value As Object) As Object
+        ''' <summary>
+        ''' 单元格存选项的 Item：给的是某项的 Item 或 Text 时取该项的 Item，都不是时加一项（单元格值须在列表中才能显示）。
+        ''' 没有是/否项的列收到 True/False 时加上 True、False 两项，作为该列的选项（表设计器的“必填”等列）。
+        ''' </summary>
+        Private Function ItemValue(ByVal c As DataGridViewComboBoxColumn, ByVal value As Object) As Object
+            If TypeOf value Is Boolean AndAlso Not c.Items.Cast(Of CboItem).Any(Function(it) TypeOf it.Item Is Boolean) Then
+                c.Items.Add(New CboItem(CStr(True), True))
+                c.Items.Add(New CboItem(CStr(False), False))
+                If Not _listCols.Contains(c) Then _listCols.Add(c)
+            End If
             Dim text As String = If(value Is Nothing OrElse IsDBNull(value), "", CStr(value))
             For Each it As CboItem In c.Items
                 If CStr(it.Item & "") = text Then Return it.Item
@@ -481,16 +496,16 @@ Namespace ControlLibrary
 #End Region
 
 #Region "单元格"
-        ''' <summary>单元格文字（AddCol 编号；0 为勾选列）；没有的行读作 ""，写入不做</summary>
+        ''' <summary>单元格文字（AddCol 编号；0 为勾选列）；没有的行或列读作 ""，写入不做</summary>
         Public Overloads Property Text(ByVal row As Integer, ByVal col As Integer) As String
             Get
-                If row < 0 OrElse row >= RowCount Then Return ""
+                If row < 0 OrElse row >= RowCount OrElse ColumnIndex(col) < 0 OrElse ColumnIndex(col) >= Columns.Count Then Return ""
                 Dim v As Object = CellAt(row, col).Value
                 If v Is Nothing OrElse IsDBNull(v) Then Return ""
                 Return CStr(v)
             End Get
             Set(ByVal value As String)
-                If row < 0 OrElse row >= RowCount Then Exit Property
+                If row < 0 OrElse row >= RowCount OrElse ColumnIndex(col) < 0 OrElse ColumnIndex(col) >= Columns.Count Then Exit Property
                 SetCell(CellAt(row, col), value)
             End Set
         End Property
@@ -525,13 +540,31 @@ Namespace ControlLibrary
             End If
         End Sub
 
-        ''' <summary>写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选）；行不够时添行</summary>
-        Public Sub SetRow(ByVal row As Integer, ByVal ParamArray values() As Object)
+        ''' <summary>
+        ''' 写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选）；行不够时添行。
+        ''' SetRow(行, 勾选, New Object() {值...})：勾选给行的勾选列，数组的值同 SetRow(行, 数组)。
+        ''' （行号为 Long，使只给一个数组的调用落在 SetRow(Integer, Object())）
+        ''' </summary>
+        Public Sub SetRow(ByVal row As Long, ByVal ParamArray values() As Object)
+            If values.Length = 2 AndAlso TypeOf values(0) Is Boolean AndAlso TypeOf values(1) Is Object() Then
+                SetRow(CInt(row), CType(values(1), Object()))
+                Checked(CInt(row)) = CBool(values(0))
+                Exit Sub
+            End If
+            SetRowFrom(CInt(row), 0, values)
+        End Sub
+
+        ''' <summary>写一行（值的数组）：值从 AddCol 第 1 列起（不落在勾选列）；有勾选列时开头的 True/False 是行的勾选</summary>
+        Public Sub SetRow(ByVal row As Integer, ByVal values() As Object)
+            SetRowFrom(row, If(values.Length > 0 AndAlso TypeOf values(0) Is Boolean, 0, ColumnIndex(1)), values)
+        End Sub
+
+        Private Sub SetRowFrom(ByVal row As Integer, ByVal start As Integer, ByVal values() As Object)
             Do While RowCount <= row
                 Rows.Add()
             Loop
-            For i As Integer = 0 To Math.Min(values.Length, Columns.Count) - 1
-                SetCell(Rows(row).Cells(i), values(i))
+            For i As Integer = 0 To Math.Min(values.Length, Columns.Count - start) - 1
+                SetCell(Rows(row).Cells(start + i), values(i))
             Next
         End Sub
 
@@ -565,6 +598,8 @@ Namespace ControlLibrary
                     Dim ic As New DataGridViewImageCell()
                     ic.ImageLayout = DataGridViewImageCellLayout.Zoom
                     Rows(row).Cells(i) = ic
+                    ' Mono 的 Cells(i) = 新单元格 是插入：去掉被挤到右边的原单元格
+                    If Rows(row).Cells.Count > Columns.Count Then Rows(row).Cells.RemoveAt(i + 1)
                 End If
                 Rows(row).Cells(i).Value = value
             End Set
@@ -895,6 +930,8 @@ Namespace ControlLibrary
                 c.Visible = old.Visible : c.Width = old.Width : c.SortMode = old.SortMode : c.ReadOnly = old.ReadOnly
                 c.DefaultCellStyle = old.DefaultCellStyle : c.HeaderCell.Style = old.HeaderCell.Style
             Next
+            ' 未绑定的网格此时取 BindingContext：窗体第一次给出它时网格 ReBind（结束编辑、当前单元格回到首格），不可留到用户编辑中（下拉单元格取 Items 时）
+            Dim bc As BindingContext = If(DataSource Is Nothing, BindingContext, Nothing)
         End Sub
 
         Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
@@ -908,6 +945,7 @@ Namespace ControlLibrary
             Dim c As DataGridViewComboBoxColumn = If(e.RowIndex < 0, Nothing, TryCast(Columns(e.ColumnIndex), DataGridViewComboBoxColumn))
             Dim v As Object = If(c Is Nothing, Nothing, Rows(e.RowIndex).Cells(e.ColumnIndex).Value)
             If v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso Not Object.Equals(v, ItemValue(c, v)) Then Rows(e.RowIndex).Cells(e.ColumnIndex).Value = ItemValue(c, v) : Exit Sub
+            If e.RowIndex >= 0 Then ShowInEditor(e)
             MyBase.OnCellValueChanged(e)
         End Sub
 
@@ -982,14 +1020,127 @@ Namespace ControlLibrary
             If Not e.Handled Then MyBase.OnKeyDown(e)
         End Sub
 
-        Protected Overrides Sub OnCurrentCellDirtyStateChanged(ByVal e As EventArgs)
-            MyBase.OnCurrentCellDirtyStateChanged(e)
-            If IsCurrentCellDirty AndAlso TypeOf CurrentCell Is DataGridViewCheckBoxCell Then CommitEdit(DataGridViewDataErrorContexts.Commit)
+        ''' <summary>编辑只由用户（点击或按键）开始：Mono 的 EditOnEnter 网格在程序加行、移动当前单元格时也开始编辑</summary>
+        Protected Overrides Function SetCurrentCellAddressCore(ByVal columnIndex As Integer, ByVal rowIndex As Integer, ByVal setAnchorCellAddress As Boolean,
+                                                               ByVal validateCurrentCell As Boolean, ByVal throughMouseClick As Boolean) As Boolean
+            Dim keep As Boolean = _noEdit
+            _noEdit = Not throughMouseClick AndAlso _userKeys = 0
+            Try
+                Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                _noEdit = keep
+            End Try
+        End Function
+
+        Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            _userKeys += 1
+            Try
+                Return MyBase.ProcessDataGridViewKey(e)
+            Finally
+                _userKeys -= 1
+                ShowEditPanel()
+            End Try
+        End Function
+
+        Public Overrides Function BeginEdit(ByVal selectAll As Boolean) As Boolean
+            If _noEdit Then Return False
+            _fillingEditor = True
+            Try
+                BeginEdit = MyBase.BeginEdit(selectAll)
+            Finally
+                _fillingEditor = False
+            End Try
+            ShowEditPanel()
+        End Function
+
+        ''' <summary>程序写入正在编辑的单元格时，值也写进打开的编辑控件（Mono 的编辑控件留着旧文字，结束编辑时又写回单元格）</summary>
+        Private Sub ShowInEditor(ByVal e As DataGridViewCellEventArgs)
+            If Not IsCurrentCellInEditMode OrElse CurrentCell.RowIndex <> e.RowIndex OrElse CurrentCell.ColumnIndex <> e.ColumnIndex Then Exit Sub
+            Dim f As Object = CurrentCell.FormattedValue
+            Dim ec As IDataGridViewEditingControl = TryCast(EditingControl, IDataGridViewEditingControl)
+            _fillingEditor = True
+            Try
+                If ec IsNot Nothing Then
+                    If Not String.Equals(CStr(ec.EditingControlFormattedValue & ""), CStr(f & "")) Then ec.EditingControlFormattedValue = f
+                ElseIf TypeOf CurrentCell Is IDataGridViewEditingCell Then
+                    CType(CurrentCell, IDataGridViewEditingCell).EditingCellFormattedValue = f
+                End If
+            Finally
+                _fillingEditor = False
+            End Try
         End Sub
+
+        ''' <summary>勾选框单元格：勾选即提交（Mono 的勾选只留在编辑值里，也不发出 CurrentCellDirtyStateChanged）</summary>
+        Private Class TickCell
+            Inherits DataGridViewCheckBoxCell
+
+            Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+                MyBase.OnContentClick(e)
+                Commit()
+            End Sub
+
+            Protected Overrides Sub OnKeyUp(ByVal e As KeyEventArgs, ByVal rowIndex As Integer)
+                MyBase.OnKeyUp(e, rowIndex)
+                Commit()
+            End Sub
+
+            Private Sub Commit()
+                If DataGridView IsNot Nothing AndAlso IsInEditMode Then DataGridView.CommitEdit(DataGridViewDataErrorContexts.Commit)
+            End Sub
+        End Class
+
+        ''' <summary>编辑控件放在面板里，面板盖在单元格上（同 .NET 的编辑面板；窗体把编辑控件的 Parent 当作 Panel）</summary>
+        Protected Overrides Function CreateControlsInstance() As Control.ControlCollection
+            Return New EditorHost(Me)
+        End Function
+
+        Private ReadOnly Property EditPanel As Panel
+            Get
+                Return CType(Controls, EditorHost).Panel
+            End Get
+        End Property
+
+        ''' <summary>面板只在单元格编辑中、面板里有控件（编辑控件或窗体换上的控件）时显示，位置为当前单元格（窗体设的 Dock 不用）</summary>
+        Private Sub ShowEditPanel()
+            Dim p As Panel = EditPanel
+            If p Is Nothing Then Exit Sub
+            Dim show As Boolean = IsCurrentCellInEditMode AndAlso EditingControl IsNot Nothing AndAlso p.Controls.Count > 0
+            If show Then
+                p.Dock = DockStyle.None
+                p.BackColor = CurrentCell.InheritedStyle.BackColor
+                p.Bounds = GetCellDisplayRectangle(CurrentCell.ColumnIndex, CurrentCell.RowIndex, True)
+                p.BringToFront()
+            End If
+            p.Visible = show
+        End Sub
+
+        Private Class EditorHost
+            Inherits DataGridView.DataGridViewControlCollection
+            Private ReadOnly _grid As MyGrid
+            Friend Panel As Panel
+
+            Public Sub New(ByVal grid As MyGrid)
+                MyBase.New(grid)
+                _grid = grid
+            End Sub
+
+            Public Overrides Sub Add(ByVal value As Control)
+                If Not TypeOf value Is IDataGridViewEditingControl Then MyBase.Add(value) : Exit Sub
+                If Panel Is Nothing Then
+                    Panel = New Panel() With {.Visible = False}
+                    AddHandler Panel.ControlRemoved, Sub() _grid.ShowEditPanel()
+                    MyBase.Add(Panel)
+                End If
+                Panel.Controls.Clear()
+                value.Dock = DockStyle.Fill
+                Panel.Controls.Add(value)
+            End Sub
+        End Class
 
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
             If _comboEditor IsNot Nothing Then
-                RemoveHandler _comboEditor.SelectionChangeCommitted, AddressOf ComboEditorChanged
+                RemoveHandler _comboEditor.SelectedIndexChanged, AddressOf ComboEditorChanged
+                RemoveHandler _comboEditor.DropDown, AddressOf ComboEditorPopup
                 _comboEditor = Nothing
             End If
             Dim pe As DataGridViewPopButtonEditingControl = TryCast(e.Control, DataGridViewPopButtonEditingControl)
@@ -1002,13 +1153,30 @@ Namespace ControlLibrary
             If cb IsNot Nothing Then
                 _comboEditor = cb
                 cb.DropDownStyle = If(_inputCols.Contains(CurrentCell.OwningColumn), ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
-                AddHandler cb.SelectionChangeCommitted, AddressOf ComboEditorChanged
+                ' Mono 只按格式化文字在框中找选项（找不到 CboItem），单元格的项由这里选中，否则框为空，结束编辑时单元格被清空
+                For i As Integer = 0 To cb.Items.Count - 1
+                    If TypeOf cb.Items(i) Is CboItem AndAlso CStr(CType(cb.Items(i), CboItem).Item & "") = CStr(CurrentCell.Value & "") Then cb.SelectedIndex = i : Exit For
+                Next
+                AddHandler cb.SelectedIndexChanged, AddressOf ComboEditorChanged
+                If Not _listCols.Contains(CurrentCell.OwningColumn) Then AddHandler cb.DropDown, AddressOf ComboEditorPopup
             End If
             MyBase.OnEditingControlShowing(e)
+            ShowEditPanel()
         End Sub
 
+        ''' <summary>没有用 SetDropDown 给出选项的下拉列：打开下拉即发出 popup，由窗体弹出选择（frmDgn_AttchFldJoin 的字段列）</summary>
+        Private Sub ComboEditorPopup(ByVal sender As Object, ByVal e As EventArgs)
+            If CurrentCell Is Nothing OrElse EditingControl IsNot sender Then Exit Sub
+            Dim row As Integer = CurrentCell.RowIndex, col As Integer = CurrentCell.ColumnIndex
+            BeginInvoke(New MethodInvoker(Sub()
+                                              CType(sender, ComboBox).DroppedDown = False
+                                              RaisePopup(row, col)
+                                          End Sub))
+        End Sub
+
+        ''' <summary>用户在框中选了一项（鼠标或键盘；Mono 的键盘选择不发出 SelectionChangeCommitted）：写入单元格并发出 SelectedIndexChanged</summary>
         Private Sub ComboEditorChanged(ByVal sender As Object, ByVal e As EventArgs)
-            If CurrentCell Is Nothing OrElse _comboEditor Is Nothing Then Exit Sub
+            If _fillingEditor OrElse CurrentCell Is Nothing OrElse _comboEditor Is Nothing OrElse EditingControl IsNot _comboEditor OrElse _comboEditor.SelectedIndex < 0 Then Exit Sub
             Dim it As CboItem = CboItem.FromObject(_comboEditor.SelectedItem)
             CurrentCell.Value = it.Item
             RaiseEvent SelectedIndexChanged(CurrentCell.RowIndex, RealColumnIndex(CurrentCell.ColumnIndex), it.Item, it.Text)
@@ -1025,6 +1193,11 @@ Namespace ControlLibrary
             MyBase.OnCellValidating(e)
         End Sub
 
+        Protected Overrides Sub OnCellEndEdit(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellEndEdit(e)
+            ShowEditPanel()
+        End Sub
+
         Protected Overrides Sub OnDataError(ByVal displayErrorDialogIfNoHandler As Boolean, ByVal e As DataGridViewDataErrorEventArgs)
             e.ThrowException = False
             MyBase.OnDataError(False, e)
@@ -1039,6 +1212,8 @@ Namespace ControlLibrary
         Protected Overrides Sub OnColumnAdded(ByVal e As DataGridViewColumnEventArgs)
             Dim f As Reflection.FieldInfo = GetType(DataGridViewColumn).GetField("minimumWidth", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             If f IsNot Nothing Then f.SetValue(e.Column, 0)
+            Dim ck As DataGridViewCheckBoxCell = TryCast(e.Column.CellTemplate, DataGridViewCheckBoxCell)
+            If ck IsNot Nothing AndAlso ck.GetType() Is GetType(DataGridViewCheckBoxCell) Then e.Column.CellTemplate = New TickCell() With {.ThreeState = ck.ThreeState}
             MyBase.OnColumnAdded(e)
         End Sub
 
