@@ -41,32 +41,6 @@ Partial Public Class WorkflowTests
                                   d.OkButton.PerformClick()
                               End Sub
         AddHandler frm.Shown, Sub()
-                                  frm.GetType().GetMethod("Grd_Popup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {Nothing, New ControlLibrary.BtnPopupEventArgs(0, 3)})
-                                  Press(frm, "cmdOk")
-                              End Sub
-        Dim tasks As String = "<Tasks><Task Id='5' Name='审批' ExceptCom='False' AllUser='True' AssignedInOther='False' AssignedUsers='' Roles='' Depts=''/></Tasks>"
-        Dim users As String = "", choice As CESEnum_SaveChoice, local As Boolean
-        pick.Start()
-        frm.ShowWorkflowSaveDialog("", "表单", 12, tasks, local, "", 0, False, choice, False, users)
-        pick.Stop() : pick.Dispose()
-        Assert.Equal(CESEnum_SaveChoice.eChoiceSave, choice)
-        Assert.Equal("5-" & s.User.Id, tasks)
-        Assert.Equal("5-" & s.User.Id & "-审批人", users)
-    End Sub
-
-    <Fact>
-    Public Sub CaseSaveChoiceKeepsTheExecutorPickedIntoTheEditedCell()
-        Dim s As ESCore3.ESLogin = TestSession.SignIn("审批人")
-        Dim frm As New WorkflowSaveForm
-        Dim pick As New Timer With {.Interval = 150}
-        AddHandler pick.Tick, Sub()
-                                  Dim d As UserSelectDialog = TryCast(Application.OpenForms(Application.OpenForms.Count - 1), UserSelectDialog)
-                                  If d Is Nothing Then Exit Sub
-                                  d.SelectedGrid.RowCount = 1
-                                  d.SelectedGrid.SetRow(0, New Object() {s.User.Id, s.User.Name})
-                                  d.OkButton.PerformClick()
-                              End Sub
-        AddHandler frm.Shown, Sub()
                                   Dim g As ControlLibrary.MyGrid = CType(Member(frm, "grd"), ControlLibrary.MyGrid)
                                   For r As Integer = 0 To 1
                                       TestSession.ClickCell(g, r, g.ColumnIndex(3))
@@ -80,6 +54,8 @@ Partial Public Class WorkflowTests
         pick.Start()
         frm.ShowWorkflowSaveDialog("", "表单", 12, tasks, local, "", 0, False, choice, False, users)
         pick.Stop() : pick.Dispose()
+        Assert.Equal(CESEnum_SaveChoice.eChoiceSave, choice)
+        Assert.Equal("5-" & s.User.Id & "|6-" & s.User.Id, tasks)
         Assert.Equal("5-" & s.User.Id & "-审批人|6-" & s.User.Id & "-审批人", users)
     End Sub
 
