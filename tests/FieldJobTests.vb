@@ -119,6 +119,23 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesOpensATableRenamedInTheListFromItsNode()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "T" & rtId)
+        Dim msgs As New List(Of String), shown As String = "", deleteIds As String = "", changed As Boolean
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) CType(FieldTests.Member(f, "TableGrid"), ControlLibrary.MyGrid).Text(0, 1) = "N" & rtId,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N1_" & t.Id),
+                    Sub(f) shown = CType(FieldTests.Member(f, "TableNameTextBox"), Control).Text,
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.True("N" & rtId = shown, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub AttchFldJoinSavesAJoinedFieldOfTheChosenTable()
         Dim src As String = RuleTests.NewOrders()
         Dim rtId As String = FieldTests.NewTemplate()

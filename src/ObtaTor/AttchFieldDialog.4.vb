@@ -305,6 +305,9 @@ Partial Friend Class AttchFieldDialog
     End Sub
 
     Private Sub ShowTab(ByVal inIdx As Integer, ByVal inbln As Boolean, ByVal instr As String)
+        ' The table is found before pending edits are saved: saving a rename from the table list
+        ' renames it, and instr is the node text from before the save.
+        Dim tbl As ESRtTable = Me._rtTables.Item(instr)
 
         ' Pending edits are settled and the dirty flag is cleared before the tab or table changes.
         ConfirmSaveChanges(inbln, True)
@@ -322,7 +325,7 @@ Partial Friend Class AttchFieldDialog
         ' Reloads only when asked to and when a table name is known. The Tables node passes an
         ' empty name.
         If inbln And instr <> "" Then
-            Me._currentTable = Me._rtTables.Item(instr)
+            Me._currentTable = tbl
 
             LoadTable(Me._currentTable, True)
         End If
