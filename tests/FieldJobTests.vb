@@ -78,6 +78,30 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesOpensTheRequiredConditionOfAFieldMadeRequiredInTheGrid()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "Q" & rtId)
+        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String), locked As Boolean = True
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f)
+                        ' 必填 (column 6) set to True through its drop-down, as the user picks it
+                        grid(f).CurrentCell = grid(f).Rows(1).Cells(grid(f).ColumnIndex(6))
+                        grid(f).BeginEdit(True)
+                        Dim cb As ComboBox = CType(grid(f).EditingControl, ComboBox)
+                        cb.SelectedIndex = cb.FindStringExact("True")
+                        locked = grid(f).CellReadonly(1, 7)
+                    End Sub,
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.False(locked, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub AFieldBoundToATreeOpensItsDataSpecAndSaves()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

@@ -1174,12 +1174,16 @@ Namespace ControlLibrary
                                           End Sub))
         End Sub
 
-        ''' <summary>用户在框中选了一项（鼠标或键盘；Mono 的键盘选择不发出 SelectionChangeCommitted）：写入单元格并发出 SelectedIndexChanged</summary>
+        ''' <summary>
+        ''' 用户在框中选了一项（鼠标或键盘；Mono 的键盘选择不发出 SelectionChangeCommitted）：写入单元格并发出 SelectedIndexChanged；
+        ''' 是/否列选了 True 或 False 同勾选框的点击，也发出 CellContentClick（表设计器“必填”改后即可设“必填条件”）
+        ''' </summary>
         Private Sub ComboEditorChanged(ByVal sender As Object, ByVal e As EventArgs)
             If _fillingEditor OrElse CurrentCell Is Nothing OrElse _comboEditor Is Nothing OrElse EditingControl IsNot _comboEditor OrElse _comboEditor.SelectedIndex < 0 Then Exit Sub
             Dim it As CboItem = CboItem.FromObject(_comboEditor.SelectedItem)
             CurrentCell.Value = it.Item
             RaiseEvent SelectedIndexChanged(CurrentCell.RowIndex, RealColumnIndex(CurrentCell.ColumnIndex), it.Item, it.Text)
+            If TypeOf it.Item Is Boolean AndAlso CurrentCell IsNot Nothing Then OnCellContentClick(New DataGridViewCellEventArgs(CurrentCell.ColumnIndex, CurrentCell.RowIndex))
         End Sub
 
         Protected Overrides Sub OnCellValidating(ByVal e As DataGridViewCellValidatingEventArgs)
