@@ -160,6 +160,18 @@ Public Class FilterTests
     End Sub
 
     <Fact>
+    Public Sub PageData_ClickOnABoxOrACellTicksTheRowOnce()
+        Dim p = NewPageData()
+        Dim dt As New DataTable
+        dt.Columns.Add("Name") : dt.Rows.Add("a") : dt.Rows.Add("b")
+        p.ShowData(dt)
+        p.MultiChecked = True
+        TestSession.ClickCell(p.dataGrid, 0, 0)
+        TestSession.ClickCell(p.dataGrid, 1, 1)
+        Assert.Equal({True, True}, {p.dataGrid.Checked(0), p.dataGrid.Checked(1)})
+    End Sub
+
+    <Fact>
     Public Sub PageData_PictureCellOpensItsPopButtonOnClick()
         Dim p = NewPageData()
         Dim boxes As Integer = 0

@@ -217,7 +217,7 @@ Namespace ControlLibrary
             Set(ByVal value As Boolean)
                 _chkMulti = value
                 If value AndAlso Not HasCheckCol() Then
-                    Dim c As New DataGridViewCheckBoxColumn()
+                    Dim c As New DataGridViewCheckBoxColumn() With {.CellTemplate = New TickCell()}
                     c.Name = ChkColName
                     c.HeaderText = ""
                     c.Width = 30
@@ -225,6 +225,7 @@ Namespace ControlLibrary
                     c.Resizable = DataGridViewTriState.False
                     Columns.Insert(0, c)
                     _headerChecks(c) = False
+                    Invalidate()
                 ElseIf Not value AndAlso HasCheckCol() Then
                     _headerChecks.Remove(Columns(0))
                     Columns.RemoveAt(0)
@@ -1073,8 +1074,16 @@ Namespace ControlLibrary
         ''' <summary>勾选框单元格：勾选即提交（Mono 的勾选只留在编辑值里，也不发出 CurrentCellDirtyStateChanged）</summary>
         Private Class TickCell
             Inherits DataGridViewCheckBoxCell
+            Private _down As Object
 
+            Protected Overrides Sub OnMouseDown(ByVal e As DataGridViewCellMouseEventArgs)
+                _down = Value
+                MyBase.OnMouseDown(e)
+            End Sub
+
+            ''' <summary>Mono 在按下时即发出 CellClick（.NET 在勾选框自己切换之后）：窗体的 CellClick 已切换的勾选（Uo_PageData 点击单元格即勾选）不再切换回去</summary>
             Protected Overrides Sub OnContentClick(ByVal e As DataGridViewCellEventArgs)
+                If Not Object.Equals(Value, _down) Then Exit Sub
                 MyBase.OnContentClick(e)
                 Commit()
             End Sub
