@@ -111,7 +111,7 @@ Public Class FilterTests
     End Sub
 
     <Fact>
-    Public Sub DataFilter_AddedFieldsTakeClickedAndTypedValues()
+    Public Sub DataFilter_AddedFieldsTakeClickedPickedAndTypedValues()
         Dim u = NewFilter("")
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
@@ -126,10 +126,14 @@ Public Class FilterTests
         Dim g As ControlLibrary.MyGrid = CType(Ctl(u, "grd"), ControlLibrary.MyGrid)
         TestSession.ClickCell(g, 0, g.ColumnIndex(6))
         TestSession.Type(u.FindForm(), "ab")
+        TestSession.ClickCell(g, 1, g.ColumnIndex(5))
+        CType(g.EditingControl, ComboBox).SelectedIndex = 2
         TestSession.ClickCell(g, 1, g.ColumnIndex(6))
+        TestSession.Type(u.FindForm(), "3")
+        TestSession.ClickCell(g, 0, g.ColumnIndex(6))
         Dim x As String = ""
         Assert.True(u.BuildFilterXml(x))
-        Assert.Equal("A:like:ab", Conds(x).ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("rtfName") & ":" & c.GetAttribute("op1") & ":" & c.GetAttribute("v1")).Single())
+        Assert.Equal({"A:like:ab", "B:>:3"}, Conds(x).ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("rtfName") & ":" & c.GetAttribute("op1") & ":" & c.GetAttribute("v1")).ToArray())
     End Sub
 
     Private Function NewPageData() As Uo_PageData

@@ -336,7 +336,7 @@ Namespace ControlLibrary
                     c = New DataGridViewCheckBoxColumn()
                     If headerCheck Then _headerChecks(c) = False
                 Case CESEnum_GridColEditStyle.ComboBox, CESEnum_GridColEditStyle.CbEdit, CESEnum_GridColEditStyle.NumBox
-                    Dim cb As New DataGridViewComboBoxColumn()
+                    Dim cb As New DataGridViewComboBoxColumn() With {.CellTemplate = New ListCell()}
                     cb.DisplayStyle = DataGridViewComboBoxDisplayStyle.Nothing
                     cb.FlatStyle = FlatStyle.Flat
                     cb.DisplayMember = "Text"
@@ -1098,6 +1098,15 @@ Namespace ControlLibrary
             End Sub
         End Class
 
+        ''' <summary>下拉单元格：选中的文字解析为它的项（同 .NET；Mono 按现值的类型解析，数值项的文字解析失败，编辑结束不了）</summary>
+        Private Class ListCell
+            Inherits DataGridViewComboBoxCell
+
+            Public Overrides Function ParseFormattedValue(ByVal formattedValue As Object, ByVal cellStyle As DataGridViewCellStyle, ByVal formattedValueTypeConverter As System.ComponentModel.TypeConverter, ByVal valueTypeConverter As System.ComponentModel.TypeConverter) As Object
+                Return CType(DataGridView, MyGrid).ItemValue(CType(OwningColumn, DataGridViewComboBoxColumn), formattedValue)
+            End Function
+        End Class
+
         ''' <summary>编辑控件放在面板里，面板盖在单元格上（同 .NET 的编辑面板；窗体把编辑控件的 Parent 当作 Panel）</summary>
         Protected Overrides Function CreateControlsInstance() As Control.ControlCollection
             Return New EditorHost(Me)
@@ -1161,6 +1170,8 @@ Namespace ControlLibrary
             Dim cb As ComboBox = TryCast(e.Control, ComboBox)
             If cb IsNot Nothing Then
                 _comboEditor = cb
+                ' 下拉框带着项的显示/值成员（Mono 的 Items 列不给）：窗体换上自己的 DataSource 后即可设 SelectedValue（uo_DataFilter 的比较符列）
+                cb.DisplayMember = "Text" : cb.ValueMember = "Item"
                 cb.DropDownStyle = If(_inputCols.Contains(CurrentCell.OwningColumn), ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
                 ' Mono 只按格式化文字在框中找选项（找不到 CboItem），单元格的项由这里选中，否则框为空，结束编辑时单元格被清空
                 For i As Integer = 0 To cb.Items.Count - 1
