@@ -123,12 +123,9 @@ Partial Public Class TemplateTests
         Assert.Equal("Shape 1", acts(0).ObjName)
     End Sub
 
-    <Fact>
-    Public Sub CreateWord_WritesDocumentAndLogs()
-        TestSession.SignIn()
-        Dim rt As ESTmpWord = NewWordTmp("Hello")
-        Dim k As String = rt.RtName.Substring(4)
-        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "cw" & k)
+    ''' <summary>Runs frmDgn_CreateWord on rt into a folder of its own (the dialogs answered); gives the documents written.</summary>
+    Private Shared Function CreateWord(ByVal rt As ESTmpWord) As String()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "cw" & rt.RtName)
         IO.Directory.CreateDirectory(dir)
         IO.File.WriteAllText(IO.Path.Combine(dir, "Settings.xml"), "<Settings/>")
         SettingXmlHelper.SetAppPath(dir)
@@ -139,21 +136,48 @@ Partial Public Class TemplateTests
         Finally
             answer.Dispose()
         End Try
-        Dim made As String() = IO.Directory.GetFiles(dir, "Word" & k & "_*.docx")
-        Assert.Single(made)
+        Return IO.Directory.GetFiles(dir, rt.RtName & "_*.docx")
+    End Function
+
+    ''' <summary>A query rule of rt that fills field fB2 of table from the same field (the rule XML of the template save-as wizards).</summary>
+    Private Shared Function AddFillRule(ByVal rt As ESTmpWord, ByVal table As String) As cRuleQryRepo
+        Dim rules As New cRuleQryRepo
+        rules.Connect(SessionContext.ConnState, "", "")
+        Assert.True(rules.Add(New cRuleQry With {.RtId = rt.RtId, .RuleName = "WordQuery", .Op = "0", .Dts = table, .FilterCond = table & ".fB2 <> 'x'",
+            .RuleSpec = "<Rule><Manners DtNameDest=""" & table & """><Manner FldName=""fB2"" expr=""" & table & ".fB2""/></Manners></Rule>"}), rules.ErrDescription)
+        Return rules
+    End Function
+
+    <Fact>
+    Public Sub CreateWord_WritesDocumentAndLogs()
+        TestSession.SignIn()
+        Dim rt As ESTmpWord = NewWordTmp("Hello")
+        Assert.Single(CreateWord(rt))
         Using rs As IESRecordset = TestSession.Query("select count(*) as n from es_log where RtId = ?", rt.RtId)
             Assert.Equal(2L, CLng(rs.fields("n")))
         End Using
     End Sub
 
     <Fact>
-    Public Sub WordSaveAs_CopiesTemplateFileAndRules()
+    Public Sub CreateWord_RepeatsTheListRowForEachRecordOfItsRule()
+        TestSession.SignIn()
+        Dim rt As ESTmpWord = NewWordTmp("List", "{fB2}")
+        Dim t As ESRtTable = FieldTests.NewTable(rt.RtId, "L" & rt.RtName)
+        TestSession.Exec("update es_rtt set Style = ? where RttId = ?", CInt(CESEnum_TabStyle.byRow), t.Id)
+        Assert.True(FieldTests.Repo().CreateTable(t))
+        TestSession.Exec("insert into `" & t.Name & "` (ExcelServerRCID, fB2) values ('r', 'a'), ('r', 'b')")
+        AddFillRule(rt, t.Name)
+        Using d As DocumentFormat.OpenXml.Packaging.WordprocessingDocument = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(CreateWord(rt).Single(), False)
+            Assert.Equal({"a", "b"}, d.MainDocumentPart.Document.Body.Descendants(Of W.TableRow)().Select(Function(r) r.InnerText).ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WordSaveAs_CopiesTemplateFileAndRulesWithTheirTablesRenamed()
         TestSession.SignIn()
         Dim rt As ESTmpWord = NewWordTmp("Hello")
         Dim k As String = rt.RtName.Substring(4)
-        Dim rules As New cRuleQryRepo
-        rules.Connect(SessionContext.ConnState, "", "")
-        Assert.True(rules.Add(New cRuleQry With {.RtId = rt.RtId, .RuleName = "WordQuery", .Op = "0", .Dts = "x", .FilterCond = "x.a = 1"}), rules.ErrDescription)
+        Dim rules As cRuleQryRepo = AddFillRule(rt, FieldTests.NewTable(rt.RtId, "S" & k).Name)
         Dim frm As New ExcelUI.frmDgn_TmpWordSaveAs
         WhenShown(frm, Sub(f)
                            CType(Ctl(f, "txtRepNo"), Control).Text = "X" & k
@@ -171,7 +195,10 @@ Partial Public Class TemplateTests
         Dim f2 As String = ""
         Assert.True(repo.GetTmpFile(copy.RtId, f2, "docx", 0))
         Assert.True(IO.File.Exists(f2))
-        Assert.Equal({"WordQuery"}, rules.GetAll(New CESType_FilterRule With {.rtIds = copy.RtId}).Select(Function(r) r.RuleName).ToArray())
+        Dim n As String = "Copy" & k & "_1"
+        Dim got As cRuleQry = rules.GetAll(New CESType_FilterRule With {.rtIds = copy.RtId}).Single()
+        Assert.Equal({"WordQuery", n, n & ".fB2 <> 'x'", "T" & FieldTests.Repo().GetAll(copy.RtId).Single().Id}, {got.RuleName, got.Dts, got.FilterCond, got.DestTabLocalName})
+        Assert.Contains("<Manners DtNameDest=""" & n & """><Manner FldName=""fB2"" expr=""" & n & ".fB2"" /></Manners>", got.RuleSpec)
     End Sub
 
     <Fact>

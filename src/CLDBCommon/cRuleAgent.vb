@@ -44,7 +44,7 @@ Namespace CLDBCommon
             Dim r As String = ""
             Try
                 Dim e As Xml.XmlElement = Spec(ruleSpec)
-                Dim m As Text.RegularExpressions.MatchCollection = Text.RegularExpressions.Regex.Matches(e.GetAttribute("FilterCond") & " " & e.GetAttribute("Fields"), "输入\.[^\s\(\),\+\-\*/=<>&\[]+(\[[SND]\])?")
+                Dim m As Text.RegularExpressions.MatchCollection = Text.RegularExpressions.Regex.Matches(e.GetAttribute("FilterCond") & " " & String.Join(" ", e.SelectNodes("Manners/*").Cast(Of Xml.XmlElement)().Select(Function(x) x.GetAttribute("expr"))), "输入\.[^\s\(\),\+\-\*/=<>&\[]+(\[[SND]\])?")
                 For Each x As Text.RegularExpressions.Match In m
                     Dim name As String = x.Value.Split("["c)(0)
                     Dim t As String = If(x.Groups(1).Value = "[N]", "2", If(x.Groups(1).Value = "[D]", "3", "1"))
@@ -57,8 +57,10 @@ Namespace CLDBCommon
         End Function
 
         ''' <summary>
-        ''' Runs the query rule: its fields (all when none are named) from its tables, joined as its
-        ''' join XML says, where its condition holds, with the values of InputVar. Nothing on error.
+        ''' Runs the query rule: its fields (the expr of each Manners child, named F and the id of the
+        ''' field FldName of its table DtNameDest in the form rtId; all when none) from its tables (DTs),
+        ''' joined as its join XML says, where its condition holds, with the values of InputVar.
+        ''' Nothing on error.
         ''' </summary>
         Public Function ApplySimple(ByVal ruleSpec As String, ByVal a As Integer, ByVal b As Integer, ByVal c As String, ByVal d As String, ByVal rtId As String,
                                     ByVal f As String, ByVal g As Object, ByVal h As Boolean) As IESRecordset
@@ -67,7 +69,7 @@ Namespace CLDBCommon
                 Dim e As Xml.XmlElement = Spec(ruleSpec)
                 Dim w As New ClESRule.cExpressionWrapper
                 w.Conn(SessionContext.ConnState)
-                w.setDts(e.GetAttribute("Dts"))
+                w.setDts(e.GetAttribute("DTs"))
                 Dim inputs As New Dictionary(Of String, String)
                 For Each it As String In Split(InputVar, InputVarSpiltChar1)
                     Dim k As Integer = it.IndexOf(InputVarSpiltChar2)
@@ -75,11 +77,19 @@ Namespace CLDBCommon
                 Next
                 Dim ps As New cESParams
                 Dim flds As New List(Of String)
-                For Each fe As String In Split(e.GetAttribute("Fields"), ",")
-                    If Trim(fe) <> "" Then flds.Add(Checked(w, fe, 0, ps, inputs) & " as `" & fe.Trim().Replace("`", "") & "`")
+                Dim ids As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+                Using rs As IESRecordset = Query("select FldName, RtfId from es_v_rtfs where RtId = ? and DtName = ?", CInt(Val(rtId)), If(e.SelectSingleNode("Manners/@DtNameDest")?.Value, ""))
+                    Do While Not rs.eof
+                        ids(CStr(rs.fields(0))) = "F" & CStr(rs.fields(1))
+                        rs.MoveNext()
+                    Loop
+                End Using
+                For Each fe As Xml.XmlElement In e.SelectNodes("Manners/*")
+                    Dim n As String = fe.GetAttribute("FldName")
+                    flds.Add(Checked(w, fe.GetAttribute("expr"), 0, ps, inputs) & " as `" & If(ids.ContainsKey(n), ids(n), n).Replace("`", "") & "`")
                 Next
                 Dim tabs As New List(Of String)
-                For Each t As String In Split(e.GetAttribute("Dts"), ",")
+                For Each t As String In Split(e.GetAttribute("DTs"), ",")
                     tabs.Add("`" & w.RealName(Trim(t)) & "` as `" & Trim(t) & "`")
                 Next
                 Dim where As New List(Of String)

@@ -6,7 +6,7 @@ Namespace CLDBCommon
     ''' </summary>
     Public Class cRuleBaseRepo
         Inherits ESStdRepoBase
-        Private Shared ReadOnly Cols As String() = {"RuleName", "RuleType", "Op", "AppOrder", "AppVBA", "AppHide", "Dts", "JoinCond", "FilterCond"}
+        Private Shared ReadOnly Cols As String() = {"RuleName", "RuleType", "Op", "AppOrder", "AppVBA", "AppHide", "DTs", "JoinCond", "FilterCond"}
 
         ''' <summary>The rules the filter asks for, in run order (AppOrder); Nothing on error.</summary>
         Public Function GetAll(ByVal filter As CESType_FilterRule) As cRules
@@ -59,8 +59,27 @@ Namespace CLDBCommon
                     rs.MoveNext()
                 Loop
             End Using
+            For Each q As cRuleQry In list.OfType(Of cRuleQry)()
+                SetDest(q)
+            Next
             Return list
         End Function
+
+        ''' <summary>
+        ''' The template table the query fills (DtNameDest of its Manners; GetSqlData keeps it on the
+        ''' rule): DestTabLocalName is "T" and its id, FillManner.DestTabStyle its style.
+        ''' </summary>
+        Private Sub SetDest(ByVal q As cRuleQry)
+            Dim doc As New Xml.XmlDocument
+            doc.LoadXml(q.RuleSpec)
+            Dim e As Xml.XmlElement = doc.DocumentElement
+            If q.RuleType <> ClESRule.Enum_RuleType.RT_GetSqlData Then e = CType(e.SelectSingleNode("Manners"), Xml.XmlElement)
+            Using rs As IESRecordset = Query("select t.RttId, t.Style from es_rtt t join es_dt d on d.DtId = t.DtId where t.RtId = ? and d.DtName = ?", CInt(Val(q.RtId)), e.GetAttribute("DtNameDest"))
+                If rs.eof Then Return
+                q.DestTabLocalName = "T" & CStr(rs.fields("RttId"))
+                q.FillManner.DestTabStyle = CType(CInt(rs.fields("Style")), CESEnum_TabStyle)
+            End Using
+        End Sub
 
         ''' <summary>Stores rule as a new rule of its form and gives it its new RuleId.</summary>
         Protected Function Insert(ByVal rule As cRuleBase) As Boolean
@@ -98,7 +117,7 @@ Namespace CLDBCommon
                     End If
                     Dim q As cRuleQry = TryCast(r, cRuleQry)
                     Dim vals As Object() = {r.RuleName, CInt(r.RuleType), r.Op, r.AppOrder, If(r.AppVBA, 1, 0), If(r.AppHide, 1, 0),
-                                            If(q Is Nothing, e.GetAttribute("Dts"), q.Dts), If(q Is Nothing, e.GetAttribute("JoinCond"), q.JoinCond), If(q Is Nothing, e.GetAttribute("FilterCond"), q.FilterCond)}
+                                            If(q Is Nothing, e.GetAttribute("DTs"), q.Dts), If(q Is Nothing, e.GetAttribute("JoinCond"), q.JoinCond), If(q Is Nothing, e.GetAttribute("FilterCond"), q.FilterCond)}
                     For i As Integer = 0 To Cols.Length - 1
                         e.SetAttribute(Cols(i), CStr(vals(i)))
                     Next
@@ -120,7 +139,7 @@ Namespace CLDBCommon
                 If replace Then Dba.DeleteTable("es_rule", P("RtId", rtId))
                 For Each e As Xml.XmlElement In root.SelectNodes("Rule")
                     Dim t As Integer = CInt(Val(e.GetAttribute("RuleType")))
-                    Dim r As cRuleBase = If(cRuleBase.IsQueryType(t), New cRuleQry With {.Dts = e.GetAttribute("Dts"), .JoinCond = e.GetAttribute("JoinCond"), .FilterCond = e.GetAttribute("FilterCond")}, New cRuleBase)
+                    Dim r As cRuleBase = If(cRuleBase.IsQueryType(t), New cRuleQry With {.Dts = e.GetAttribute("DTs"), .JoinCond = e.GetAttribute("JoinCond"), .FilterCond = e.GetAttribute("FilterCond")}, New cRuleBase)
                     r.RtId = rtId
                     r.RuleName = e.GetAttribute("RuleName")
                     r.RuleType = t

@@ -12,16 +12,21 @@ Namespace CLDBCommon
         Public Property DestTabLocalName As String = ""
         Public Property FillManner As New cRuleFillManner
 
-        ''' <summary>The stored definition; without one, a Rule element made of the query's parts.</summary>
+        ''' <summary>
+        ''' The stored definition (or a new Rule element) with the query's RuleType, tables (DTs), join
+        ''' and condition, and its Manners element: DtNameDest, the table it fills, and one child a
+        ''' field (FldName, filled with its expr), as the template save-as wizards read them.
+        ''' </summary>
         Public Overrides Property RuleSpec As String
             Get
-                If MyBase.RuleSpec <> "" Then Return MyBase.RuleSpec
                 Dim doc As New Xml.XmlDocument
-                Dim e As Xml.XmlElement = doc.CreateElement("Rule")
+                doc.LoadXml(If(MyBase.RuleSpec <> "", MyBase.RuleSpec, "<Rule/>"))
+                Dim e As Xml.XmlElement = doc.DocumentElement
                 e.SetAttribute("RuleType", CStr(CInt(RuleType)))
-                e.SetAttribute("Dts", Dts)
+                e.SetAttribute("DTs", Dts)
                 e.SetAttribute("JoinCond", JoinCond)
                 e.SetAttribute("FilterCond", FilterCond)
+                If e.SelectSingleNode("Manners") Is Nothing Then e.AppendChild(doc.CreateElement("Manners"))
                 Return e.OuterXml
             End Get
             Set(ByVal value As String)
