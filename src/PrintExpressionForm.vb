@@ -361,9 +361,8 @@ ErrH:
             sFldName = ""
             If ObtaTor.CMControl.ShowSelFlds(mcsRtId, "", sFldId, sFldName, True, False) Then
                 aV = aV & "(" & sFldName & ")"
-                ' Registered with no table name, so this display name is the bare field name, not
-                ' table.field. If the selection is cancelled, the plain token is inserted without
-                ' parentheses.
+                ' Registered with no table name, as the picker names the field table.field. If the
+                ' selection is cancelled, the plain token is inserted without parentheses.
                 lcFillFldIdRelation("", sFldName, sFldId)
             End If
         End If

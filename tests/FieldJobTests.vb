@@ -202,6 +202,6 @@ Public Class FieldJobTests
             Assert.True(CMControl.ShowSelFlds(rtId, "字段", ids, names, False, True))
         End Using
         Assert.Equal(t.Fields(0).Id & "," & t.Fields(1).Id, ids)
-        Assert.Equal("fB2,fB3", names)
+        Assert.Equal(t.Name & ".fB2," & t.Name & ".fB3", names)
     End Sub
 End Class

@@ -50,21 +50,13 @@ Public Class PrintSetupTests
         Assert.Equal(0, PrintTests.Popups)
     End Sub
 
-    <Fact>
-    Public Sub PrintExp_PickingAPageSumKeepsTheFieldOfTheTokenBefore()
-        TestSession.SignIn()
-        Dim rtId As String = FieldTests.NewTemplate()
-        Dim t As New ESRtTable With {.RtId = rtId, .Name = "L" & rtId, .Style = CESEnum_TabStyle.List}
-        For Each f In {"Qty|B5", "Price|C5"}
-            t.Fields.Add(New ESRtField With {.Name = f.Split("|"c)(0), .DataRng = f.Split("|"c)(1), .DataType = "数值", .InnerType = "decimal(18,2)", .BaseType = CESEnum_BaseType.cplNUMBER})
-        Next
-        Assert.True(FieldTests.Repo().Add(t))
-        Dim exp As String = "Total: [本页合计(L" & rtId & ".Qty)]", conv As String = ""
-        Dim frm As New PrintExpressionForm
+    ''' <summary>Opens the expression editor on exp, adds 本页合计 of the field picked at the end, presses OK and returns the stored form.</summary>
+    Private Shared Function AddPageSum(ByVal rtId As String, ByRef exp As String, ByVal fldId As Integer) As String
+        Dim conv As String = "", frm As New PrintExpressionForm
         FilterDialogTests.OnForm(Function(f) f Is frm, Sub(f)
                                                           FilterDialogTests.OnForm(Function(x) TypeOf x Is ObtaTor.HelperFormEighteen, Sub(x)
                                                                                                                                  Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(x, "FieldTree"), ControlLibrary.MyNewTree)
-                                                                                                                                 tree.CurrentNode = tree.GetNode(CStr(t.Fields(1).Id))
+                                                                                                                                 tree.CurrentNode = tree.GetNode(CStr(fldId))
                                                                                                                                  CType(FieldTests.Member(x, "OkButton"), Button).PerformClick()
                                                                                                                              End Sub)
                                                           Dim box As RichTextBox = CType(Ctl(f, "TextExp"), RichTextBox), bar As ToolStrip = CType(Ctl(f, "Toolbar1"), ToolStrip)
@@ -73,7 +65,22 @@ Public Class PrintSetupTests
                                                           CType(Ctl(f, "btnOk"), Button).PerformClick()
                                                       End Sub)
         Assert.Equal(DialogResult.OK, frm.ShowExpressionDialog(rtId, exp, conv))
-        Assert.Equal("Total: [SumInPage(" & t.Fields(0).Id & ")] [SumInPage(" & t.Fields(1).Id & ")]", conv)
+        Return conv
+    End Function
+
+    <Fact>
+    Public Sub PrintExp_APickedPageSumKeepsItsFieldWhenOpenedAgain()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As New ESRtTable With {.RtId = rtId, .Name = "L" & rtId, .Style = CESEnum_TabStyle.List}
+        For Each f In {"Qty|B5", "Price|C5"}
+            t.Fields.Add(New ESRtField With {.Name = f.Split("|"c)(0), .DataRng = f.Split("|"c)(1), .DataType = "数值", .InnerType = "decimal(18,2)", .BaseType = CESEnum_BaseType.cplNUMBER})
+        Next
+        Assert.True(FieldTests.Repo().Add(t))
+        Dim exp As String = "Total:"
+        AddPageSum(rtId, exp, t.Fields(0).Id)
+        ' Opened again with the text it gave back, another field picked beside it.
+        Assert.Equal("Total: [SumInPage(" & t.Fields(0).Id & ")] [SumInPage(" & t.Fields(1).Id & ")]", AddPageSum(rtId, exp, t.Fields(1).Id))
     End Sub
 
     ''' <summary>Opens the page setup on sheet 1 of a fresh propRoot, runs act, and returns the result.</summary>

@@ -2,8 +2,9 @@ Option Compare Text
 Namespace ObtaTor
 ''' <summary>
 ''' Picks fields of a template (CMControl.ShowSelFlds): a field tree as in frmDgn_SelectFields,
-''' ticked for several fields or one current node for one. The ids and the names go back as comma
-''' lists; DetailNumOnly keeps the numeric fields of the tables that are not simple.
+''' ticked for several fields or one current node for one. The ids and the names (table.field, as
+''' the tree shows them and the callers show and read them) go back as comma lists; DetailNumOnly
+''' keeps the numeric fields of the tables that are not simple.
 ''' </summary>
 Friend Class HelperFormEighteen
     Inherits BaseDialogForm
@@ -45,7 +46,6 @@ Friend Class HelperFormEighteen
             For Each f As ESRtField In t.Fields
                 If f.IsVirtual OrElse (detailNumOnly AndAlso f.BaseType <> CESEnum_BaseType.cplNUMBER) Then Continue For
                 FieldTree.AddNode(CStr(f.Id), t.Name & "." & f.Name, "", "", "", False, False, PubFunc.ItemExists(CStr(f.Id), fldIds, ","), -1)
-                FieldTree.GetNode(CStr(f.Id)).Tag = f.Name
             Next
         Next
         If caption <> "" Then Text = caption
@@ -62,7 +62,7 @@ Friend Class HelperFormEighteen
         For Each n As TreeNode In FieldTree.Nodes
             If If(_multi, n.Checked, n Is FieldTree.CurrentNode) Then
                 PubFunc.AppItemToList(n.Name, _fldIds, ",", False)
-                PubFunc.AppItemToList(CStr(n.Tag), _fldNames, ",", False)
+                PubFunc.AppItemToList(n.Text, _fldNames, ",", False)
             End If
         Next
         DialogResult = DialogResult.OK
