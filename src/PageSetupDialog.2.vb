@@ -337,7 +337,11 @@ SUB_ERR:
         str1 = IIf(IgnoreColorCheck.Checked, "1", "0")
         SetPropElement(node, i1, PrinterForms.PropertyNames(7), str1)
 
-        SaveSettings(node)
+        ' The paper is written where the sheet has one or the user chose one: a sheet without
+        ' paper gets no PaperSize 0 and no 0 x 0 size.
+        If _isChanged OrElse _printState.Index <> 0 OrElse _printState.Title <> "" Then
+            SaveSettings(node)
+        End If
         SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(CustomTextRadio.Checked, CustomValueBox.Text, "0"))
         SetPropElement(node, i1, PrinterForms.PropertyNames(27), CustomMessageBox.Text)
         SetPropElement(node, i1, PrinterForms.PropertyNames(28), CustomNumberBox.Text)

@@ -144,11 +144,13 @@ Public Class PrintSetupTests
     End Sub
 
     <Fact>
-    Public Sub PropSetup_OkKeepsTheStoredPaperAndZoom()
+    Public Sub PropSetup_OkKeepsTheStoredPaperAndFitToPages()
         Dim root As XmlElement = Nothing
         PropSetup("<Prop PropName=""PaperSize"" PropValue1=""9""/><Prop PropName=""PaperName"" PropValue1=""A4""/><Prop PropName=""PaperWidth"" PropValue1=""21000""/>" &
-                  "<Prop PropName=""PaperHeight"" PropValue1=""29700""/><Prop PropName=""Zoom"" PropValue1=""80""/>",
+                  "<Prop PropName=""PaperHeight"" PropValue1=""29700""/><Prop PropName=""Zoom"" PropValue1=""0""/>" &
+                  "<Prop PropName=""FitToPagesWide"" PropValue1=""1""/><Prop PropName=""FitToPagesTall"" PropValue1=""2""/>",
                   Sub(f) CType(Ctl(f, "OkButton"), Button).PerformClick(), root)
-        Assert.Equal({"9", "A4", "21000", "29700", "80"}, {"PaperSize", "PaperName", "PaperWidth", "PaperHeight", "Zoom"}.Select(Function(n) Prop(root, n)).ToArray())
+        Dim names As String() = {"PaperSize", "PaperName", "PaperWidth", "PaperHeight", "Zoom", "FitToPagesWide", "FitToPagesTall"}
+        Assert.Equal({"9", "A4", "21000", "29700", "0", "1", "2"}, names.Select(Function(n) Prop(root, n)).ToArray())
     End Sub
 End Class
