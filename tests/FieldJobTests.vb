@@ -102,7 +102,7 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
-    Public Sub AFieldBoundToATreeOpensItsDataSpecAndSaves()
+    Public Sub AFieldBoundToATreeShowsItsDataSpecAgain()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "B" & rtId)
@@ -111,11 +111,19 @@ Public Class FieldJobTests
         Dim r As New ESStdTreeRepo
         r.Connect(SessionContext.ConnState)
         Assert.True(r.Add(tree), r.ErrDescription)
-        Dim f As ESRtField = t.Fields(0), msgs As New List(Of String), ok As Boolean
-        f.StdType = CESEnum_StdType.StdTree : f.StdId = tree.Id : f.StdName = tree.Name
-        f.FldStdList.Add(New ESRtFldStd With {.StdType = CESEnum_StdType.StdTree, .StdId = tree.Id, .StdName = tree.Name})
-        Using FieldTests.Drive("ComboGridDialog", msgs, Sub(x) Press(x, "OkButton"))
-            ok = ReportDialogHelpers.ShowFieldOverlapDialog(t, FieldTests.Repo().GetAll(rtId), f)
+        Dim msgs As New List(Of String), ok As Boolean
+        ' The tree is picked as the user picks it: 选择, 树形选择, the tree, 确定; then OK.
+        Using FieldTests.Drive("ComboGridDialog|StdSelectDialog", msgs,
+                    Sub(x) Press(x, "SelectStdButton"),
+                    Sub(x)
+                        Dim tv As ControlLibrary.MyTree = CType(FieldTests.Member(x, "tv"), ControlLibrary.MyTree)
+                        Dim grd As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
+                        tv.SelectedNode = tv.GetNode("k" & CInt(CESEnum_StdType.StdTree))
+                        grd.SelectedRow(grd.FindRow(1, tree.Name))
+                        Press(x, "cmdOk")
+                    End Sub,
+                    Sub(x) Press(x, "OkButton"))
+            ok = ReportDialogHelpers.ShowFieldOverlapDialog(t, FieldTests.Repo().GetAll(rtId), t.Fields(0))
         End Using
         Assert.True(ok, String.Join(" | ", msgs))
         Assert.Equal(tree.Name, FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(0).StdName)

@@ -49,9 +49,9 @@ Public Class FieldTests
     End Function
 
     ''' <summary>
-    ''' Runs the steps on the dialog of type formName, one a tick, on the dialog's own thread
-    ''' (the jobs may open it on a thread of their own). Message boxes are answered Yes and
-    ''' their texts kept in messages.
+    ''' Runs the steps on the dialog of type formName (or of the types it lists, "A|B"), one a
+    ''' tick, on the dialog's own thread (the jobs may open it on a thread of their own). Message
+    ''' boxes are answered Yes and their texts kept in messages.
     ''' </summary>
     Friend Shared Function Drive(ByVal formName As String, ByVal messages As List(Of String), ByVal ParamArray steps() As Action(Of Form)) As IDisposable
         Dim todo As New Queue(Of Action(Of Form))(steps)
@@ -64,7 +64,10 @@ Public Class FieldTests
                                            Dim top As Form = forms(forms.Length - 1)
                                            top.BeginInvoke(New MethodInvoker(Sub()
                                                                                  If Not d.Live Then Exit Sub
-                                                                                 If top.GetType().Name = formName Then
+                                                                                 ' The top form now: a step may have opened another since the tick.
+                                                                                 top = Application.OpenForms.Cast(Of Form)().LastOrDefault()
+                                                                                 If top Is Nothing Then Exit Sub
+                                                                                 If formName.Split("|"c).Contains(top.GetType().Name) Then
                                                                                      idle = If(todo.Count > 0, 0, idle + 1)
                                                                                      If todo.Count > 0 Then todo.Dequeue()(top) Else If idle > 15 Then top.Close()
                                                                                  ElseIf top.GetType().Name.Contains("MessageBox") Then
