@@ -57,8 +57,8 @@ Public Class frmDat_ManageFilters : Inherits BaseDialogForm
         mDf = mDfs(grd.Text(1)).Clone()
 
         With mDf
-            ' The id and name are cleared on a copy before the save dialog, so the copy does not
-            ' keep the source filter's identity and the listed filter keeps its own.
+            ' The id and name are cleared before the save dialog so the copy does not keep the
+            ' source filter's identity.
             .DfId = 0
             .FilterName = ""
         End With
