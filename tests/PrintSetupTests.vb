@@ -50,21 +50,13 @@ Public Class PrintSetupTests
         Assert.Equal(0, PrintTests.Popups)
     End Sub
 
-    <Fact>
-    Public Sub PrintExp_PickingAPageSumKeepsTheFieldOfTheTokenBefore()
-        TestSession.SignIn()
-        Dim rtId As String = FieldTests.NewTemplate()
-        Dim t As New ESRtTable With {.RtId = rtId, .Name = "L" & rtId, .Style = CESEnum_TabStyle.List}
-        For Each f In {"Qty|B5", "Price|C5"}
-            t.Fields.Add(New ESRtField With {.Name = f.Split("|"c)(0), .DataRng = f.Split("|"c)(1), .DataType = "数值", .InnerType = "decimal(18,2)", .BaseType = CESEnum_BaseType.cplNUMBER})
-        Next
-        Assert.True(FieldTests.Repo().Add(t))
-        Dim exp As String = "Total: [本页合计(L" & rtId & ".Qty)]", conv As String = ""
-        Dim frm As New PrintExpressionForm
+    ''' <summary>Opens the expression editor on exp, adds 本页合计 of the field picked at the end, presses OK and returns the stored form.</summary>
+    Private Shared Function AddPageSum(ByVal rtId As String, ByRef exp As String, ByVal fldId As Integer) As String
+        Dim conv As String = "", frm As New PrintExpressionForm
         FilterDialogTests.OnForm(Function(f) f Is frm, Sub(f)
                                                           FilterDialogTests.OnForm(Function(x) TypeOf x Is ObtaTor.HelperFormEighteen, Sub(x)
                                                                                                                                  Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(x, "FieldTree"), ControlLibrary.MyNewTree)
-                                                                                                                                 tree.CurrentNode = tree.GetNode(CStr(t.Fields(1).Id))
+                                                                                                                                 tree.CurrentNode = tree.GetNode(CStr(fldId))
                                                                                                                                  CType(FieldTests.Member(x, "OkButton"), Button).PerformClick()
                                                                                                                              End Sub)
                                                           Dim box As RichTextBox = CType(Ctl(f, "TextExp"), RichTextBox), bar As ToolStrip = CType(Ctl(f, "Toolbar1"), ToolStrip)
@@ -73,7 +65,22 @@ Public Class PrintSetupTests
                                                           CType(Ctl(f, "btnOk"), Button).PerformClick()
                                                       End Sub)
         Assert.Equal(DialogResult.OK, frm.ShowExpressionDialog(rtId, exp, conv))
-        Assert.Equal("Total: [SumInPage(" & t.Fields(0).Id & ")] [SumInPage(" & t.Fields(1).Id & ")]", conv)
+        Return conv
+    End Function
+
+    <Fact>
+    Public Sub PrintExp_APickedPageSumKeepsItsFieldWhenOpenedAgain()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As New ESRtTable With {.RtId = rtId, .Name = "L" & rtId, .Style = CESEnum_TabStyle.List}
+        For Each f In {"Qty|B5", "Price|C5"}
+            t.Fields.Add(New ESRtField With {.Name = f.Split("|"c)(0), .DataRng = f.Split("|"c)(1), .DataType = "数值", .InnerType = "decimal(18,2)", .BaseType = CESEnum_BaseType.cplNUMBER})
+        Next
+        Assert.True(FieldTests.Repo().Add(t))
+        Dim exp As String = "Total:"
+        AddPageSum(rtId, exp, t.Fields(0).Id)
+        ' Opened again with the text it gave back, another field picked beside it.
+        Assert.Equal("Total: [SumInPage(" & t.Fields(0).Id & ")] [SumInPage(" & t.Fields(1).Id & ")]", AddPageSum(rtId, exp, t.Fields(1).Id))
     End Sub
 
     ''' <summary>Opens the page setup on sheet 1 of a fresh propRoot, runs act, and returns the result.</summary>
@@ -137,11 +144,13 @@ Public Class PrintSetupTests
     End Sub
 
     <Fact>
-    Public Sub PropSetup_OkKeepsTheStoredPaperAndZoom()
+    Public Sub PropSetup_OkKeepsTheStoredPaperAndFitToPages()
         Dim root As XmlElement = Nothing
         PropSetup("<Prop PropName=""PaperSize"" PropValue1=""9""/><Prop PropName=""PaperName"" PropValue1=""A4""/><Prop PropName=""PaperWidth"" PropValue1=""21000""/>" &
-                  "<Prop PropName=""PaperHeight"" PropValue1=""29700""/><Prop PropName=""Zoom"" PropValue1=""80""/>",
+                  "<Prop PropName=""PaperHeight"" PropValue1=""29700""/><Prop PropName=""Zoom"" PropValue1=""0""/>" &
+                  "<Prop PropName=""FitToPagesWide"" PropValue1=""1""/><Prop PropName=""FitToPagesTall"" PropValue1=""2""/>",
                   Sub(f) CType(Ctl(f, "OkButton"), Button).PerformClick(), root)
-        Assert.Equal({"9", "A4", "21000", "29700", "80"}, {"PaperSize", "PaperName", "PaperWidth", "PaperHeight", "Zoom"}.Select(Function(n) Prop(root, n)).ToArray())
+        Dim names As String() = {"PaperSize", "PaperName", "PaperWidth", "PaperHeight", "Zoom", "FitToPagesWide", "FitToPagesTall"}
+        Assert.Equal({"9", "A4", "21000", "29700", "0", "1", "2"}, names.Select(Function(n) Prop(root, n)).ToArray())
     End Sub
 End Class
