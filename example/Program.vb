@@ -201,6 +201,7 @@ NextJob: ' jobs joined by "+" run one after another in the same session, as a ho
         End If
         If TypeOf v Is IEnumerable(Of CLDBCommon.cRuleBase) Then Return String.Join(", ", CType(v, IEnumerable(Of CLDBCommon.cRuleBase)).Select(Function(r) r.RuleId & " " & r.RuleName))
         If TypeOf v Is Xml.XmlNode Then Return CType(v, Xml.XmlNode).OuterXml
+        If TypeOf v Is IDictionary Then Return String.Join(", ", CType(v, IDictionary).Keys.Cast(Of Object).Select(Function(k) k & "=" & CType(v, IDictionary)(k)))
         ' Lists and objects without a text of their own (e.g. a chosen filter) show their public members.
         If TypeOf v Is IList OrElse v.ToString() = v.GetType().FullName Then
             Dim sb As New Text.StringBuilder, ns As New Xml.Serialization.XmlSerializerNamespaces
@@ -210,7 +211,6 @@ NextJob: ' jobs joined by "+" run one after another in the same session, as a ho
             End Using
             Return sb.ToString()
         End If
-        If TypeOf v Is IDictionary Then Return String.Join(", ", CType(v, IDictionary).Keys.Cast(Of Object).Select(Function(k) k & "=" & CType(v, IDictionary)(k)))
         Return v.ToString()
     End Function
 End Module
