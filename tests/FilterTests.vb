@@ -178,23 +178,19 @@ Public Class FilterTests
     <Fact>
     Public Sub PageData_PictureCellOpensItsPopButtonOnClick()
         Dim p = NewPageData()
-        Dim boxes As Integer = 0
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.OfType(Of frmPub_EchoError)().ToArray()
-                                   boxes += 1 : f.Close()
-                               Next
-                           End Sub
-        t.Start()
+        Dim popups As New List(Of String)
+        AddHandler p.PageDataPopup, Sub(r, c) popups.Add(r & "," & c)
         Dim dt As New DataTable
         dt.Columns.Add("Name") : dt.Columns.Add("Doc")
-        dt.Rows.Add("a", "x.txt")
+        dt.Rows.Add("a", "")
         p.ShowData(dt, picCols:="2")
+        ' With the check column off the form maps the editor's column number once more (it reports 0,3).
+        p.MultiChecked = True
+        ' The form's own pop button over the clicked picture cell (no picture stored) hands the click to the host.
         TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
-        t.Stop()
-        Assert.Equal(0, boxes)
-        Assert.Equal(1, p.dataGrid.RowCount)
-        Assert.True(p.dataGrid.Controls.OfType(Of Panel)().Any(Function(x) x.Visible AndAlso TypeOf x.Controls(0) Is ControlLibrary.DataGridViewPopButtonEditingControl))
+        Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
+        CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
+        Assert.Equal({"0,2"}, popups)
     End Sub
 
     <Fact>

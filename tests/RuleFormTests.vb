@@ -112,23 +112,40 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
-    Public Sub TablePickerListsAndHandsBackAViewAsItself()
+    Public Sub ListEditorTakesAViewFromTheTablePickerWithItsFields()
         Dim t As String = RuleTests.NewOrders()
         Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t}
         v.Fields.Add(New ESDBField With {.Name = "Amt", .Expr = t & ".Amount", .BaseType = CESEnum_BaseType.Number})
         Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
-        Dim tId As String = "", tName As String = ""
-        Dim ok As Boolean = Drive(Function() New ExcelUI.frmAdm_StdDropDown_SelTable().ShowAndReturn(tId, False, False, False, False, "", False, tName) = DialogResult.OK,
+        Dim res As String = "", stage As Integer = 0, boxes As Integer = 0
+        ' The list editor's 选择 opens the table picker; the view picked there gives the editor its fields.
+        Dim ok As Boolean = Drive(Function() New frmAdm_StdList().ShowAndReturn(res, 0) = DialogResult.OK,
                                   Sub(f)
-                                      Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grdSelTable")
-                                      g.SelectedRow(g.FindRow(1, v.Name))
-                                      Click(f, "cmdOk")
+                                      If TypeOf f Is ExcelUI.frmAdm_StdDropDown_SelTable AndAlso stage = 1 Then
+                                          Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grdSelTable")
+                                          g.SelectedRow(g.FindRow(1, v.Name))
+                                          stage = 2 : Click(f, "cmdOk")
+                                      ElseIf TypeOf f Is frmAdm_StdList AndAlso stage = 0 Then
+                                          stage = 1 : Click(f, "cmdSelect")
+                                      ElseIf TypeOf f Is frmAdm_StdList AndAlso stage = 2 Then
+                                          stage = 3
+                                          C(Of Control)(f, "txtName").Text = "L" & t
+                                          C(Of Button)(f, "cmdAdd").PerformClick()
+                                          Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                                          Dim amt = CType(g.Columns(g.ColumnIndex(2)), DataGridViewComboBoxColumn).Items.Cast(Of ControlLibrary.CboItem)().Single(Function(x) x.Text = "Amt")
+                                          g.Text(0, 2) = CStr(amt.Item) : g.Text(0, 6) = "Amt"
+                                          Click(f, "btnOK")
+                                      ElseIf Not TypeOf f Is frmAdm_StdList AndAlso Not TypeOf f Is ExcelUI.frmAdm_StdDropDown_SelTable Then
+                                          boxes += 1 : f.Close()
+                                      End If
                                   End Sub)
         Assert.True(ok)
-        Assert.Equal(v.Name, tName)
-        ' The list editor finds the picked id among its tables and reads that table's fields.
-        Assert.Equal(v.Name, TemplateService.GetTable(0).FindId(CInt(tId)).Name)
-        Assert.Equal("Amt", TemplateService.GetFlds(CInt(tId))(0).Name)
+        Assert.Equal(0, boxes)
+        Dim r As New ESStdListRepo
+        r.Connect(SessionContext.ConnState)
+        Dim l As ESStdList = r.GetOne(res)
+        Assert.Equal({v.Name, "Amt"}, {l.Ds.DtName, l.ListFld(0).DispName})
+        Assert.Equal(v.Id, l.Ds.DtId)
     End Sub
 
     <Fact>
