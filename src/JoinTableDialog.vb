@@ -765,10 +765,10 @@ EH:
       cmdDelJoin.Enabled = False
     End If
 
-    If grd.RealColumnIndex(e.ColumnIndex) = JoinColumn.GrdColT1 Or e.ColumnIndex = JoinColumn.GrdColT2 Then
+    If grd.RealColumnIndex(e.ColumnIndex) = JoinColumn.GrdColT1 Or grd.RealColumnIndex(e.ColumnIndex) = JoinColumn.GrdColT2 Then
       ' Remembers the table name before the drop-down changes it, so grd_SelectedIndexChanged can
       ' tell whether the table really changed.
-      variableName = grd.Text(e.RowIndex, e.ColumnIndex)
+      variableName = grd.Text(e.RowIndex, grd.RealColumnIndex(e.ColumnIndex))
     End If
   End Sub
 

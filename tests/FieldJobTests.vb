@@ -191,6 +191,24 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub AttchFldJoinListsTheFieldsOfAPickedView()
+        Dim v As ESDBView = RuleTests.NewView(RuleTests.NewOrders())
+        Dim t As ESRtTable = FieldTests.NewTable(FieldTests.NewTemplate(), "J" & v.Id)
+        Dim msgs As New List(Of String), names As New List(Of String)
+        Using FieldTests.Drive("frmDgn_AttchFldJoin", msgs,
+                    Sub(f)
+                        Dim fld As ControlLibrary.MyGrid = CType(FieldTests.Member(f, "grdFld"), ControlLibrary.MyGrid)
+                        CType(FieldTests.Member(f, "cboDatatables"), ControlLibrary.MyNoEditCbo).ItemData = v.Id
+                        names.AddRange(Enumerable.Range(0, fld.RowCount).Select(Function(i) fld.Text(i, 1)))
+                        Press(f, "cmdCancel")
+                    End Sub)
+            Assert.Equal(DialogResult.Cancel, New frmDgn_AttchFldJoin().ShowAndReturn(t))
+        End Using
+        Assert.Empty(msgs)
+        Assert.Equal({"Amt", "Who"}, names)
+    End Sub
+
+    <Fact>
     Public Sub ShowSelFldsGivesBackTheIdsAndNamesOfTheTickedFields()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

@@ -90,6 +90,33 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
+    Public Sub JoinDialogKeepsTheFieldsOfATablePickedAgain()
+        Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
+        Dim tables As String = a & "," & b, n As Integer = 0
+        Dim joins As String = "<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>"
+        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
+                                        Sub(f)
+                                            n += 1
+                                            If n > 1 Then Exit Sub
+                                            Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                                            ' The 左表 and 右表 cells: a click starts the drop-down, whose open list takes a click on the same table (Mono reports that pick again).
+                                            For Each col As Integer In {0, 3}
+                                                TestSession.ClickCell(g, 0, col)
+                                                Dim cb As ComboBox = CType(g.EditingControl, ComboBox)
+                                                cb.DroppedDown = True
+                                                Dim lb As Control = CType(GetType(ComboBox).GetField("listbox_ctrl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(cb), Control)
+                                                Dim e As New MouseEventArgs(MouseButtons.Left, 1, 5, cb.FindStringExact(If(col = 0, a, b)) * cb.ItemHeight + 3, 0)
+                                                For Each m As String In {"OnMouseDown", "OnMouseUp"}
+                                                    lb.GetType().GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(MouseEventArgs)}, Nothing).Invoke(lb, New Object() {e})
+                                                Next
+                                            Next
+                                            Click(f, "cmdOk")
+                                        End Sub)
+        Assert.Equal(DialogResult.OK, res)
+        Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
+    End Sub
+
+    <Fact>
     Public Sub JoinDialogSavesAJoinMadeByClickKeysAndTab()
         Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
         Dim tables As String = a & "," & b, joins As String = "", n As Integer = 0

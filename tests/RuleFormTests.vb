@@ -112,6 +112,24 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
+    Public Sub ViewWithDateAndTextFunctionsSavesAndSelectsTheirValues()
+        Dim t As String = RuleTests.NewOrders()
+        TestSession.Exec("alter table t_" & t & " add OrdDate date")
+        TestSession.Exec("update t_" & t & " set OrdDate = '2026-03-05'")
+        TestSession.Exec("insert into es_dtf (DtId, FldName, RealName, BaseType, OrdNo) select DtId, 'OrdDate', 'OrdDate', 3, 3 from es_dt where DtName = ?", t)
+        Dim v As New ESDBView With {.Name = "F" & t, .BaseTables = t, .Filter = t & ".Id = 1"}
+        For Each f As String() In {New String() {"N", "Now()"}, New String() {"D", "ToChar(" & t & ".OrdDate,'YYYY-MM-DD')"}, New String() {"A", "DateAdd('d', 1, " & t & ".OrdDate)"},
+                                   New String() {"M", "DateDiff('m', " & t & ".OrdDate, ToDate('05/06/2026','DD/MM/YYYY'))"},
+                                   New String() {"T", "ToChar(ToDate('2026-03-05 14:07:09','YYYY-MM-DD HH:MM:SS'),'HH:MM:SS:MMM')"}}
+            v.Fields.Add(New ESDBField With {.Name = f(0), .Expr = f(1)})
+        Next
+        Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
+        Using rs As IESRecordset = TestSession.Query("select timestampdiff(minute, N, now()) as N, D, A, M, T from `F" & t & "`")
+            Assert.Equal({"0", "2026-03-05", "2026-03-06", "3", "14:07:09:000"}, {CStr(rs.fields("N")), CStr(rs.fields("D")), CDate(rs.fields("A")).ToString("yyyy-MM-dd"), CStr(rs.fields("M")), CStr(rs.fields("T"))})
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub TablePickerListsAndHandsBackAViewAsItself()
         Dim t As String = RuleTests.NewOrders()
         Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t}

@@ -22,6 +22,15 @@ Public Class RuleTests
         Return n
     End Function
 
+    ''' <summary>A view "V&lt;t&gt;" of the table t (NewOrders): Amount as Amt, Cust as Who; saved as the view editor saves it.</summary>
+    Friend Shared Function NewView(ByVal t As String) As ESDBView
+        Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t}
+        v.Fields.Add(New ESDBField With {.Name = "Amt", .Expr = t & ".Amount", .BaseType = CESEnum_BaseType.Number})
+        v.Fields.Add(New ESDBField With {.Name = "Who", .Expr = t & ".Cust", .BaseType = CESEnum_BaseType.Text})
+        Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
+        Return v
+    End Function
+
     Private Shared Function Wrapper(ByVal dts As String) As cExpressionWrapper
         Dim w As New cExpressionWrapper
         w.Conn(SessionContext.ConnState)

@@ -102,6 +102,29 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub ListDropdown_ShowsAndReturnsTheRowsOfAListOnAView()
+        Dim v As ESDBView = RuleTests.NewView(RuleTests.NewOrders())
+        Dim l As New ESStdList With {.Name = "L" & Key()}
+        l.Ds.DtId = v.Id : l.Ds.DtName = v.Name
+        l.AddListFld(New CESType_ListFld With {.FldId = TemplateService.GetFlds(v.Id)(1).Id, .FldName = "Who", .DispName = "Who", .OrdType = CESEnum_OrdType.Asc, .IsReturnText = True})
+        Dim r As New ESStdListRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Add(l), r.ErrDescription)
+        l = r.GetOne(l.Name)
+        Dim items As String(,) = Nothing, rows As Integer
+        Dim frm As New frmRun_ListDropdown
+        WhenShown(frm, Sub(f)
+                           Dim g As ControlLibrary.MyGrid = M(f, "grd")
+                           rows = g.RowCount : g.Checked(2) = True
+                           Invoke(f, "OkButton_Click")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", l.ListFld(0).FldId & "->11", True, "", "", l, items))
+        Check()
+        Assert.Equal(3, rows)
+        Assert.Equal("b", items(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub ListDropdown_ReturnsTheRowTickedByClick()
         TestSession.SignIn()
         Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}})

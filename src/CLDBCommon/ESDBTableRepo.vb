@@ -33,7 +33,7 @@ Namespace CLDBCommon
             End Try
         End Function
 
-        ''' <summary>One table by id (or name).</summary>
+        ''' <summary>One table by id (or name), or a view by its id.</summary>
         Public Function GetOne(ByVal key As Object, Optional ByVal withFlds As Boolean = True, Optional ByVal b As Boolean = False, Optional ByVal c As Boolean = False) As ESDBTable
             ClearErr()
             Try
@@ -41,6 +41,12 @@ Namespace CLDBCommon
                 Using rs As IESRecordset = If(IsNumeric(key), Query(TableSql & " where d.DtId = ?", CInt(key)), Query(TableSql & " where d.DtName = ?", CStr(key)))
                     If Not rs.eof Then t = ReadTable(rs)
                 End Using
+                ' A view (listed beside the tables under its own id) as a table; its fields come from es_viewf.
+                If t Is Nothing AndAlso IsNumeric(key) Then
+                    Using rs As IESRecordset = Query("select ViewName from es_view where ViewId = ?", CInt(key))
+                        If Not rs.eof Then t = New ESDBTable With {.Id = CInt(key), .Name = CStr(rs.fields(0)), .RealName = CStr(rs.fields(0)), .Created = True, .IsView = True}
+                    End Using
+                End If
                 If t IsNot Nothing AndAlso withFlds Then GetFlds_(t)
                 Return t
             Catch ex As Exception

@@ -544,7 +544,8 @@ Namespace ClESRule
         Friend Function ToSql(ByVal exp As String, ByVal ps As cESParams, Optional ByVal inputs As Dictionary(Of String, String) = Nothing) As String
             Dim fnMap As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
                 {"Mid", "SUBSTRING"}, {"Len", "CHAR_LENGTH"}, {"Int", "FLOOR"}, {"Today", "CURDATE"}, {"Now", "NOW"},
-                {"IIf", "IF"}, {"IsNull", "IFNULL"}, {"ToNumber", "0+"}, {"ToChar", "CONCAT"}}
+                {"IIf", "IF"}, {"IsNull", "IFNULL"}, {"ToNumber", "0+"}, {"ToChar", "CONCAT"}, {"ToChar2", "LEFT(DATE_FORMAT"},
+                {"ToDate", "DATE"}, {"ToDate2", "STR_TO_DATE"}, {"DateAdd", "TIMESTAMPADD"}, {"DateDiff", "TIMESTAMPDIFF"}}
             Dim sb As New StringBuilder
             Dim toks As List(Of Tok) = Tokenize(exp)
             For k As Integer = 0 To toks.Count - 2
@@ -553,19 +554,30 @@ Namespace ClESRule
                 Select Case t.Kind
                     Case "s"c
                         Dim v As String = s.Substring(1, s.Length - 2).Replace(s(0) & s(0), s(0))
+                        Dim arg As Integer, fn As String = CallOf(toks, k, arg), tail As String = ""
+                        If arg = 0 AndAlso (fn = "DateAdd" OrElse fn = "DateDiff") Then
+                            s = SqlDateUnit(v)
+                            Exit Select
+                        ElseIf arg = 1 AndAlso (fn = "ToChar" OrElse fn = "ToDate") Then
+                            ' Each letter of a format stands for one character of the text: LEFT cuts %f's microseconds to MMM.
+                            If fn = "ToChar" Then tail = ")," & v.Length
+                            v = SqlDateFormat(v)
+                        End If
                         If ps Is Nothing Then
                             s = "'" & v.Replace("\", "\\").Replace("'", "''") & "'"
                         Else
                             DBHelper.SetCol(ps, "p" & ps.Count, v)
                             s = "?"
                         End If
+                        s &= tail
                     Case "o"c
                         If s = "!=" Then s = "<>"
                         If s = "&" Then Throw New ExpError(-2147190007, "查询中请用 ToChar 或 + 连接字符。")
                     Case "i"c
                         Dim dot As Integer = s.IndexOf("."c)
                         If toks(k + 1).Text = "(" Then
-                            If fnMap.ContainsKey(s) Then s = fnMap(s)
+                            Dim n As Integer = ArgCount(toks, k + 1)
+                            If fnMap.ContainsKey(s & n) Then s = fnMap(s & n) Else If fnMap.ContainsKey(s) Then s = fnMap(s)
                         ElseIf ps Is Nothing AndAlso dot > 0 AndAlso (s.Substring(0, dot) = SysVarPrefix OrElse s.Substring(0, dot) = InputVarPrefix) Then
                             Throw New ExpError(-2147190008, "视图中不能使用变量 " & s & "。")
                         ElseIf dot > 0 AndAlso s.Substring(0, dot) = SysVarPrefix Then
@@ -582,9 +594,66 @@ Namespace ClESRule
                             s = "`" & tb & "`.`" & If(mRealNames.ContainsKey(tb & "." & fl), mRealNames(tb & "." & fl), fl) & "`"
                         End If
                 End Select
-                sb.Append(s).Append(" "c)
+                sb.Append(s).Append(If(t.Kind = "i"c AndAlso toks(k + 1).Text = "(", "", " "))
             Next
             Return sb.ToString().Trim()
+        End Function
+
+        ''' <summary>The function whose argument token k is ("" outside a call), and in arg the argument's number from 0.</summary>
+        Private Shared Function CallOf(ByVal toks As List(Of Tok), ByVal k As Integer, ByRef arg As Integer) As String
+            Dim depth As Integer = 0
+            arg = 0
+            For j As Integer = k - 1 To 0 Step -1
+                If toks(j).Kind <> "o"c Then Continue For
+                If toks(j).Text = ")" Then depth += 1
+                If toks(j).Text = "," AndAlso depth = 0 Then arg += 1
+                If toks(j).Text = "(" Then
+                    If depth = 0 Then Return If(j > 0 AndAlso toks(j - 1).Kind = "i"c, toks(j - 1).Text, "")
+                    depth -= 1
+                End If
+            Next
+            Return ""
+        End Function
+
+        ''' <summary>The number of arguments of the call whose "(" is token open.</summary>
+        Private Shared Function ArgCount(ByVal toks As List(Of Tok), ByVal open As Integer) As Integer
+            Dim depth As Integer = 0, n As Integer = If(toks(open + 1).Text = ")", 0, 1)
+            For j As Integer = open + 1 To toks.Count - 1
+                If toks(j).Kind <> "o"c Then Continue For
+                If toks(j).Text = "(" Then depth += 1
+                If toks(j).Text = "," AndAlso depth = 0 Then n += 1
+                If toks(j).Text = ")" Then
+                    If depth = 0 Then Exit For
+                    depth -= 1
+                End If
+            Next
+            Return n
+        End Function
+
+        ''' <summary>
+        ''' The MariaDB unit of a DateAdd/DateDiff unit: its English name (year ... second) or a short
+        ''' form (yyyy/yy, q/qq, m/mm, ww/wk, d/dd, h/hh, n/mi, s/ss).
+        ''' </summary>
+        Private Shared Function SqlDateUnit(ByVal unit As String) As String
+            For Each g As String In {"year,yyyy,yy", "quarter,q,qq", "month,m,mm", "week,ww,wk", "day,d,dd", "hour,h,hh", "minute,n,mi", "second,s,ss"}
+                If Array.IndexOf(g.Split(","c), unit.Trim().ToLowerInvariant()) >= 0 Then Return g.Split(","c)(0).ToUpperInvariant()
+            Next
+            Throw New ExpError(-2147190009, "日期单位 " & unit & " 不能识别。")
+        End Function
+
+        ''' <summary>
+        ''' A format of the date-format dialog (YYYY, YY, MM, DD, HH, SS; MM after HH the minutes, MMM
+        ''' the milliseconds) in MariaDB's DATE_FORMAT / STR_TO_DATE notation.
+        ''' </summary>
+        Private Shared Function SqlDateFormat(ByVal fmt As String) As String
+            Dim codes As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase) From {
+                {"YYYY", "%Y"}, {"YY", "%y"}, {"MMM", "%f"}, {"MM", "%m"}, {"DD", "%d"}, {"HH", "%H"}, {"SS", "%s"}}
+            Dim afterHour As Boolean = False
+            Return RegularExpressions.Regex.Replace(fmt.Replace("%", "%%"), "YYYY|YY|MMM|MM|DD|HH|SS",
+                Function(m As RegularExpressions.Match) As String
+                    afterHour = afterHour OrElse m.Value = "HH"
+                    Return If(afterHour AndAlso m.Value = "MM", "%i", codes(m.Value))
+                End Function, RegularExpressions.RegexOptions.IgnoreCase)
         End Function
 
         ''' <summary>The real name of a table set by setDts or setRt.</summary>
