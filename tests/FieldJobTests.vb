@@ -35,6 +35,29 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub DefineFldsNamesACellWithoutLabel()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim cells As String = "<root sheetId=""0"" cells=""C2,G2""><simple><c address=""C2"" left=""客户""/><c address=""G2""/></simple></root>"
+        Dim msgs As New List(Of String), id As Integer
+        Dim nxt As Action(Of Form) = Sub(f) Press(f, "NextButton")
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "Grid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("FieldDefinitionDialog", msgs, nxt, nxt,
+                    Sub(f)
+                        ' G2's type picked, its name typed into its name cell, then a click on another cell
+                        TestSession.ClickCell(grid(f), 1, grid(f).ColumnIndex(4))
+                        CType(grid(f).EditingControl, ComboBox).SelectedIndex = 0
+                        TestSession.ClickCell(grid(f), 1, grid(f).ColumnIndex(2))
+                        CType(grid(f).EditingControl, ComboBox).Text = "备注"
+                        TestSession.ClickCell(grid(f), 0, grid(f).ColumnIndex(1))
+                    End Sub, nxt, nxt, nxt, nxt)
+            id = CMControl.DefineFlds(rtId, "单" & rtId, cells, True)
+        End Using
+        Assert.True(id > 0, String.Join(" | ", msgs))
+        Assert.Equal({"客户|C2", "备注|G2"}, FieldTests.Repo().GetAll(rtId).ItemById(id).Fields.Select(Function(f) f.Name & "|" & f.DataRng).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesCreatesRenamesAndDeletesATable()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()
@@ -102,6 +125,30 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesChangesAFieldTypeFromItsTypeCell()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "Y" & rtId)
+        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f)
+                        ' the type cell (column 4) opened and 整数 picked from its list
+                        TestSession.ClickCell(grid(f), 1, grid(f).ColumnIndex(4))
+                        Dim cb As ComboBox = CType(grid(f).EditingControl, ComboBox)
+                        cb.SelectedIndex = cb.FindStringExact("整数")
+                    End Sub,
+                    Sub(f) Tool(f, "save"),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Equal("整数", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(1).DataType)
+        Assert.Empty(msgs)
+    End Sub
+
+    <Fact>
     Public Sub AFieldBoundToATreeOpensItsDataSpecAndSaves()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()
@@ -157,6 +204,24 @@ Public Class FieldJobTests
             CMControl.ShowTables(rtId, deleteIds, changed)
         End Using
         Assert.True("N" & rtId = shown, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
+    Public Sub ShowTablesSavesATableRenamedInTheList()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "T" & rtId)
+        ' a second table, stored with order 0 as the first: the save renumbers it and rebuilds the tree
+        FieldTests.NewTable(rtId, "U" & rtId)
+        Dim msgs As New List(Of String), deleteIds As String = "", changed As Boolean
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) CType(FieldTests.Member(f, "TableGrid"), ControlLibrary.MyGrid).Text(0, 1) = "N" & rtId,
+                    Sub(f) Tool(f, "save"),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Empty(msgs)
+        Assert.Equal("N" & rtId, FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Name)
     End Sub
 
     <Fact>

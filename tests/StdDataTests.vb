@@ -133,6 +133,29 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub ListDropdown_DownAndEnterPickTheRowWithoutEditingIt()
+        TestSession.SignIn()
+        Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}, {"03", "Plum"}})
+        Dim items As String(,) = Nothing, editing As Boolean = True
+        Dim frm As New frmRun_ListDropdown
+        ' Keys as the keyboard gives them to the grid: KeyDown, and for Enter the KeyPress after it.
+        Dim key = Sub(g As Control, k As Keys)
+                      GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, New Object() {New KeyEventArgs(k)})
+                      If k = Keys.Enter Then GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, New Object() {New KeyPressEventArgs(ChrW(13))})
+                  End Sub
+        WhenShown(frm, Sub(f)
+                           Dim g As ControlLibrary.MyGrid = M(f, "grd")
+                           key(g, Keys.Down)
+                           editing = g.IsCurrentCellInEditMode
+                           key(g, Keys.Enter)
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", l.ListFld(1).FldId & "->11", False, "", "", l, items))
+        Check()
+        Assert.False(editing)
+        Assert.Equal("Pear", items(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub TreePicker_PreselectsAndJoinsBySplitChar()
         TestSession.SignIn()
         Dim t As New ESStdTree With {.Name = "T" & Key(), .SplitChar = ";"}

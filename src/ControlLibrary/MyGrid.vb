@@ -97,8 +97,9 @@ Namespace ControlLibrary
             CESEnum_GridEditStyle_combo = 3
             cplDropDown = 3
             egsDropDownListList = 3
-            egcSelectFromDropDown = 3
             egcSelectFromDropDownClickDown = 3
+            ''' <summary>下拉列表，选项由 SetDropDown 给出（AttchFieldDialog 字段页的数据类型）</summary>
+            ceeButtonOnly = 3
             ''' <summary>文本加弹出按钮（popup / popClear）</summary>
             PopButton = 4
             Popup = 4
@@ -112,10 +113,10 @@ Namespace ControlLibrary
             ''' <summary>可输入的下拉</summary>
             CbEdit = 5
             EditDropDown = 5
+            ''' <summary>可输入的下拉（FieldDefinitionDialog 的字段名：没有选项，输入名称）</summary>
+            egcSelectFromDropDown = 5
             ''' <summary>日期</summary>
             PopupCalendar = 6
-            ''' <summary>按钮</summary>
-            ceeButtonOnly = 7
             ''' <summary>图片按钮</summary>
             geButtonImg = 8
             ''' <summary>超链接</summary>
@@ -345,10 +346,6 @@ Namespace ControlLibrary
                     If allowInput OrElse editStyle = CESEnum_GridColEditStyle.CbEdit Then _inputCols.Add(c)
                 Case CESEnum_GridColEditStyle.PopButton
                     c = New DataGridViewPopButtonColumn()
-                Case CESEnum_GridColEditStyle.ceeButtonOnly
-                    Dim b As New DataGridViewButtonColumn()
-                    b.Text = "..."
-                    c = b
                 Case CESEnum_GridColEditStyle.geButtonImg
                     Dim im As New DataGridViewImageColumn()
                     im.ImageLayout = imageLayout
@@ -491,7 +488,15 @@ Namespace ControlLibrary
             For Each it As CboItem In c.Items
                 If it.Text = text Then Return it.Item
             Next
-            If text <> "" Then c.Items.Add(New CboItem(text, text))
+            If text = "" Then Return text
+            ' Mono 往列加项时同步正在编辑的下拉框，框中没有选中项时抛出 ArgumentNullException：框中输入的文字先成为框的选中项
+            Dim added As New CboItem(text, text), ed As ComboBox = TryCast(EditingControl, ComboBox)
+            If ed IsNot Nothing AndAlso CurrentCell.OwningColumn Is c AndAlso ed.SelectedIndex < 0 AndAlso ed.Text = text Then
+                _fillingEditor = True
+                ed.SelectedIndex = ed.Items.Add(added)
+                _fillingEditor = False
+            End If
+            c.Items.Add(added)
             Return text
         End Function
 #End Region
@@ -542,7 +547,7 @@ Namespace ControlLibrary
         End Sub
 
         ''' <summary>
-        ''' 写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选）；行不够时添行。
+        ''' 写一行：值依次落在原始列 0, 1, ...（有勾选列时第一个值是勾选；值的个数同 AddCol 的列数时从第 1 列起）；行不够时添行。
         ''' SetRow(行, 勾选, New Object() {值...})：勾选给行的勾选列，数组的值同 SetRow(行, 数组)。
         ''' （行号为 Long，使只给一个数组的调用落在 SetRow(Integer, Object())）
         ''' </summary>
@@ -552,7 +557,7 @@ Namespace ControlLibrary
                 Checked(CInt(row)) = CBool(values(0))
                 Exit Sub
             End If
-            SetRowFrom(CInt(row), 0, values)
+            SetRowFrom(CInt(row), If(HasCheckCol() AndAlso values.Length = Columns.Count - 1, 1, 0), values)
         End Sub
 
         ''' <summary>写一行（值的数组）：值从 AddCol 第 1 列起（不落在勾选列）；有勾选列时开头的 True/False 是行的勾选</summary>
@@ -829,7 +834,7 @@ Namespace ControlLibrary
 
         ''' <summary>
         ''' 绑定数据：hiddenCols 为逗号分隔的列号（数据第一列为 1），formats 为列名到格式串的对照；
-        ''' dv 返回所绑定的视图（网格行号即视图行号）。
+        ''' dv 返回所绑定的视图（网格行号即视图行号）。绑定的数据列只读（勾选列仍可勾选）。
         ''' </summary>
         Public Sub SetDataSource(ByVal data As Object, ByVal hiddenCols As String, ByVal sortName As String, ByVal sortOrder As SortOrder,
                                  ByVal formats As Dictionary(Of String, String), ByVal canSort As Boolean, Optional ByRef dv As DataView = Nothing)
@@ -849,6 +854,7 @@ Namespace ControlLibrary
             Dim hidden As New List(Of String)(If(hiddenCols, "").Split(","c))
             For Each c As DataGridViewColumn In Columns
                 If c.Name = ChkColName Then Continue For
+                c.ReadOnly = True
                 c.SortMode = If(canSort, DataGridViewColumnSortMode.Programmatic, DataGridViewColumnSortMode.NotSortable)
                 If hidden.Contains(CStr(RealColumnIndex(c.Index))) Then c.Visible = False
                 Dim f As String = Nothing
@@ -962,13 +968,6 @@ Namespace ControlLibrary
             End If
         End Sub
 
-        Protected Overrides Sub OnCellContentClick(ByVal e As DataGridViewCellEventArgs)
-            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso TypeOf Columns(e.ColumnIndex) Is DataGridViewButtonColumn Then
-                RaiseEvent popup(Me, New BtnPopupEventArgs(e.RowIndex, RealColumnIndex(e.ColumnIndex)))
-            End If
-            MyBase.OnCellContentClick(e)
-        End Sub
-
         Protected Overrides Sub OnCellClick(ByVal e As DataGridViewCellEventArgs)
             If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 Then
                 Dim pc As DataGridViewPopButtonCell = TryCast(Rows(e.RowIndex).Cells(e.ColumnIndex), DataGridViewPopButtonCell)
@@ -1033,7 +1032,9 @@ Namespace ControlLibrary
             End Try
         End Function
 
+        ''' <summary>Enter 在不能编辑的单元格上不移到下一行，留给窗体的 KeyPress（frmRun_ListDropdown 回车即选当前行）</summary>
         Protected Overrides Function ProcessDataGridViewKey(ByVal e As KeyEventArgs) As Boolean
+            If e.KeyCode = Keys.Enter AndAlso Not IsCurrentCellInEditMode AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.ReadOnly Then Return False
             _userKeys += 1
             Try
                 Return MyBase.ProcessDataGridViewKey(e)

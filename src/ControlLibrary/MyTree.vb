@@ -67,8 +67,9 @@ Namespace ControlLibrary
             If n IsNot Nothing Then n.Remove()
         End Sub
 
-        ''' <summary>清除全部结点</summary>
+        ''' <summary>清除全部结点；先取消选中（Mono 清除时会把选中移到旧结点上并发出 AfterSelect）</summary>
         Public Sub Clear()
+            SelectedNode = Nothing
             Nodes.Clear()
         End Sub
 

@@ -343,7 +343,7 @@ Public Class frmDgn_TmpWordSaveAs
                     ' Rule type captions are resources offset from 36315, e.g. RuleType 2 reads
                     ' "R36317". The rule id goes into the zero-width column 4, which SaveRule uses
                     ' to drop unchecked rows.
-                    .SetRow(intRow, True, clsSelectRules(intRow).RuleName, _
+                    .SetRow(intRow, clsSelectRules(intRow).RuleName, _
                             DpiScaler.LocalizeText("R" & CStr(36315 + (clsSelectRules(intRow).RuleType))), _
                             ReportDialogHelpers.ConvertCodesToNames(clsSelectRules(intRow).Op), clsSelectRules(intRow).RuleId)
                     .Checked(intRow) = True
