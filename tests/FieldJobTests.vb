@@ -89,14 +89,22 @@ Public Class FieldJobTests
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "P" & rtId)
         Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
         Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
         Using FieldTests.Drive("AttchFieldDialog", msgs,
                     Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
-                    Sub(f) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid).Text(1, 3) = "B5",
+                    Sub(f) grid(f).Text(1, 3) = "B5",
+                    Sub(f)
+                        ' the type cell (column 4) opened and 整数 picked from its list
+                        TestSession.ClickCell(grid(f), 1, grid(f).ColumnIndex(4))
+                        Dim cb As ComboBox = CType(grid(f).EditingControl, ComboBox)
+                        cb.SelectedIndex = cb.FindStringExact("整数")
+                    End Sub,
                     Sub(f) Tool(f, "save"),
                     Sub(f) f.Close())
             CMControl.ShowTables(rtId, deleteIds, changed)
         End Using
-        Assert.Equal("B5|5", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields.Select(Function(x) x.DataRng & "|" & x.Rf).Last())
+        Dim fld As ESRtField = FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(1)
+        Assert.Equal("B5|5|整数", fld.DataRng & "|" & fld.Rf & "|" & fld.DataType)
         Assert.Empty(msgs.Where(Function(m) m.Contains("错误")))
     End Sub
 
@@ -122,30 +130,6 @@ Public Class FieldJobTests
             CMControl.ShowTables(rtId, deleteIds, changed)
         End Using
         Assert.False(locked, String.Join(" | ", msgs))
-    End Sub
-
-    <Fact>
-    Public Sub ShowTablesChangesAFieldTypeFromItsTypeCell()
-        TestSession.SignIn()
-        Dim rtId As String = FieldTests.NewTemplate()
-        Dim t As ESRtTable = FieldTests.NewTable(rtId, "Y" & rtId)
-        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
-        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
-        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
-        Using FieldTests.Drive("AttchFieldDialog", msgs,
-                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
-                    Sub(f)
-                        ' the type cell (column 4) opened and 整数 picked from its list
-                        TestSession.ClickCell(grid(f), 1, grid(f).ColumnIndex(4))
-                        Dim cb As ComboBox = CType(grid(f).EditingControl, ComboBox)
-                        cb.SelectedIndex = cb.FindStringExact("整数")
-                    End Sub,
-                    Sub(f) Tool(f, "save"),
-                    Sub(f) f.Close())
-            CMControl.ShowTables(rtId, deleteIds, changed)
-        End Using
-        Assert.Equal("整数", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(1).DataType)
-        Assert.Empty(msgs)
     End Sub
 
     <Fact>
