@@ -132,9 +132,7 @@ Partial Public Class RuleFormTests
     <Fact>
     Public Sub ListEditorTakesAViewFromTheTablePickerWithItsFields()
         Dim t As String = RuleTests.NewOrders()
-        Dim v As New ESDBView With {.Name = "V" & t, .BaseTables = t}
-        v.Fields.Add(New ESDBField With {.Name = "Amt", .Expr = t & ".Amount", .BaseType = CESEnum_BaseType.Number})
-        Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
+        Dim v As ESDBView = RuleTests.NewView(t)
         Dim res As String = "", stage As Integer = 0, boxes As Integer = 0
         ' The list editor's 选择 opens the table picker; the view picked there gives the editor its fields.
         Dim ok As Boolean = Drive(Function() New frmAdm_StdList().ShowAndReturn(res, 0) = DialogResult.OK,

@@ -76,6 +76,11 @@ Public Class StdDataTests
         l.Ds.DtId = NewTable(pageRows, codeFld, nameFld)
         l.AddListFld(New CESType_ListFld With {.FldId = codeFld, .FldName = "code", .DispName = "Code", .OrdType = CESEnum_OrdType.Asc})
         l.AddListFld(New CESType_ListFld With {.FldId = nameFld, .FldName = "name", .DispName = "Name", .IsReturnText = True})
+        Return Saved(l)
+    End Function
+
+    ''' <summary>Stores the list and reads it back as the editors and the drop-down read it.</summary>
+    Private Shared Function Saved(ByVal l As ESStdList) As ESStdList
         Dim r As New ESStdListRepo
         r.Connect(SessionContext.ConnState)
         Assert.True(r.Add(l), r.ErrDescription)
@@ -107,10 +112,7 @@ Public Class StdDataTests
         Dim l As New ESStdList With {.Name = "L" & Key()}
         l.Ds.DtId = v.Id : l.Ds.DtName = v.Name
         l.AddListFld(New CESType_ListFld With {.FldId = TemplateService.GetFlds(v.Id)(1).Id, .FldName = "Who", .DispName = "Who", .OrdType = CESEnum_OrdType.Asc, .IsReturnText = True})
-        Dim r As New ESStdListRepo
-        r.Connect(SessionContext.ConnState)
-        Assert.True(r.Add(l), r.ErrDescription)
-        l = r.GetOne(l.Name)
+        l = Saved(l)
         Dim items As String(,) = Nothing, rows As Integer
         Dim frm As New frmRun_ListDropdown
         WhenShown(frm, Sub(f)
