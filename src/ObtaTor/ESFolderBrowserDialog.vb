@@ -1,5 +1,5 @@
 Namespace ObtaTor
-    ''' <summary>Lets the user choose a folder; DirectoryPath is where it starts and what was chosen.</summary>
+    ''' <summary>Lets the user choose a folder; DirectoryPath is where it starts and what was chosen (OK only when one was).</summary>
     Public Class ESFolderBrowserDialog
         Public Description As String = ""
         Public DirectoryPath As String = ""
@@ -7,7 +7,9 @@ Namespace ObtaTor
         Public Function ShowDialog(ByVal owner As IWin32Window) As DialogResult
             Using dlg As New FolderBrowserDialog With {.Description = Description, .SelectedPath = DirectoryPath, .ShowNewFolderButton = True}
                 Dim r As DialogResult = If(owner Is Nothing, dlg.ShowDialog(), dlg.ShowDialog(owner))
-                If r = DialogResult.OK AndAlso dlg.SelectedPath <> "" Then DirectoryPath = dlg.SelectedPath
+                ' OK with no folder chosen (Mono's dialog allows it) is a cancel.
+                If r = DialogResult.OK AndAlso dlg.SelectedPath = "" Then Return DialogResult.Cancel
+                If r = DialogResult.OK Then DirectoryPath = dlg.SelectedPath
                 Return r
             End Using
         End Function
