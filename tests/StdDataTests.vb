@@ -142,6 +142,23 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub ListDropdown_ClickOnARowsTextTicksAndUnticksIt()
+        TestSession.SignIn()
+        Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}})
+        Dim ticks As New List(Of Boolean)
+        Dim frm As New frmRun_ListDropdown
+        WhenShown(frm, Sub(f)
+                           Dim g As ControlLibrary.MyGrid = M(f, "grd")
+                           TestSession.ClickCell(g, 1, 1) : ticks.Add(g.Checked(1))
+                           TestSession.ClickCell(g, 1, 1) : ticks.Add(g.Checked(1))
+                           f.Close()
+                       End Sub)
+        frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", l.ListFld(1).FldId & "->11", True, "", "", l, Nothing)
+        Check()
+        Assert.Equal({True, False}, ticks)
+    End Sub
+
+    <Fact>
     Public Sub ListDropdown_FilterThenClickReturnsTheRow()
         TestSession.SignIn()
         Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}})

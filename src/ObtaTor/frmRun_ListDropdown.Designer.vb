@@ -102,7 +102,7 @@ Partial Class frmRun_ListDropdown
         Me.grd.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.grd.CanPaste2Popup = False
         Me.grd.ChkMultiSelect = True
-        Me.grd.ClickCellToChecked = True
+        Me.grd.ClickCellToChecked = False
         Me.grd.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
