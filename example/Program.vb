@@ -64,6 +64,13 @@ NextJob: ' jobs joined by "+" run one after another in the same session, as a ho
             Next
             ' The update rules the user chose (ruleQryIds holds the ids of all rules checked), which the host then runs.
             If job = "SelectRules" AndAlso result Then Console.WriteLine("chosen update rules: " & Show(CType(values(3), CLDBCommon.cRules).Where(Function(r) Split(values(2), ",").Contains(r.RuleId)).ToList()))
+            ' A new template: the host stores its workbook's sheets (sheetNames, a comma list) with it.
+            If job = "TmpNew" AndAlso values(1) <> "" Then
+                Dim r As New CLDBCommon.cTmpRepo, sh As New CLDBCommon.cTmpSheets
+                r.Connect(Session)
+                sh.AddRange(Split(values(0), ",").Select(Function(n) New CLDBCommon.cTmpSheet With {.Name = n}))
+                If Not r.SaveFile(values(1), values(3), sh.ToXml(), r.GetOne(values(1)).FileFormat) Then Console.WriteLine("sheets not stored: " & r.ErrDescription)
+            End If
             If rest IsNot Nothing Then a = rest : GoTo NextJob
             Return 0
         Next
