@@ -177,7 +177,7 @@ Public Class StdEditorTests
         Assert.Equal({name, "Serial"}, {b.Name, b.Parts(0).PartName})
     End Sub
     <Fact>
-    Public Sub WebApiEditor_SavesTheSuccessCodeOfAFlatResponse()
+    Public Sub WebApiEditor_TopTableTakesAndSavesTheSuccessCode()
         TestSession.SignIn()
         Dim name As String = "W" & Guid.NewGuid().ToString("N").Substring(0, 6)
         Dim frm As New ExcelUI.frmAdm_WebApi
@@ -188,10 +188,14 @@ Public Class StdEditorTests
                                frm.RequestRichBox.Text = "{""q"":1}"
                                CType(F(frm, "btnRequestNext"), IButtonControl).PerformClick()
                                CType(F(frm, "SSTab1"), TabControl).SelectedIndex = 1
-                               frm.ResponseRichBox.Text = "{""code"":0,""msg"":""ok""}"
+                               frm.ResponseRichBox.Text = "{""code"":0,""data"":[{""id"":1}]}"
                                CType(F(frm, "btnResponseNext"), IButtonControl).PerformClick()
-                               CType(F(frm, "grdResponseTab"), ControlLibrary.MyGrid).Text(0, 2) = "resp"
-                               CType(F(frm, "grdResponseFld"), ControlLibrary.MyGrid).Text(0, 5) = "0"
+                               Dim tabs As ControlLibrary.MyGrid = F(frm, "grdResponseTab"), flds As ControlLibrary.MyGrid = F(frm, "grdResponseFld")
+                               TestSession.ClickCell(tabs, 1, tabs.ColumnIndex(2))
+                               TestSession.ClickCell(tabs, 0, tabs.ColumnIndex(2))
+                               TestSession.ClickCell(flds, 0, flds.ColumnIndex(5))
+                               TestSession.Type(frm, "0")
+                               CType(F(frm, "btnOK"), Control).Focus()
                            End Sub, Function() frm.ShowAndReturn(res, 0) = DialogResult.OK)
         Dim r As New ESWebApiRepo
         r.Connect(SessionContext.ConnState)
