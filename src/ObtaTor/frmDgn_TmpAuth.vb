@@ -159,7 +159,7 @@ Public Class frmDgn_TmpAuth
             .SelectedItem = .Items(0)
         End With
         With cboEdit
-            .Items.Add(DpiScaler.LocalizeText("25826"))
+            .Items.Add(DpiScaler.LocalizeText("25824"))
             .Items.Add(DpiScaler.LocalizeText("25825"))
             .SelectedItem = .Items(0)
         End With
