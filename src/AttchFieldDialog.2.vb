@@ -229,7 +229,10 @@ L1:
 
             i += 1
 
-            Me.FieldGrid.Rows.Insert(i, New Object() {False, e.Name})
+            Me.FieldGrid.Rows.Insert(i, 1)
+            Me.FieldGrid.Text(i, 2) = e.Name
+            Me.FieldGrid.Text(i, 21) = GetLinkText(e.LinkType, e.FldLinks)
+            Me.FieldGrid.Text(i, 30) = ParseNumeralClass(e.DataFormat)
             Me.FieldGrid.Text(i, 22) = e.Id
             Me.FieldGrid.Text(i, 24) = e.Name
             Me.FieldGrid.Text(i, 31) = e.AttchType

@@ -161,6 +161,30 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesShowsTheNameOfAComputedFieldAddedWithRowsTicked()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "C" & rtId)
+        Dim msgs As New List(Of String), name As String = "", deleteIds As String = "", changed As Boolean
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("AttchFieldDialog|frmDgn_AttchFldCompute", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f) CType(FieldTests.Member(f, "ShowHiddenCheck"), CheckBox).Checked = True,
+                    Sub(f) CType(FieldTests.Member(f, "ExportMenuItem"), ToolStripMenuItem).PerformClick(),
+                    Sub(f)
+                        CType(FieldTests.Member(f, "txtName"), Control).Text = "合计"
+                        CType(FieldTests.Member(f, "txtExpr"), Control).Text = "1+1"
+                        Press(f, "cmdOk")
+                    End Sub,
+                    Sub(f) name = grid(f).Text(2, 2),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.True("合计" = name, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()
