@@ -131,6 +131,7 @@ Partial Friend Class AttchFieldDialog
         Next
 
         dba2.CommitTrans()
+        Return True
 
     End Function
 
@@ -533,7 +534,7 @@ Partial Friend Class AttchFieldDialog
                 ElseIf e.ColumnIndex = 6 Then
                     If e.CheckState = False Then
                         If (String.IsNullOrEmpty(FieldGrid.Text(tmp, FieldColumn.NotNullCond)) = False) Then
-                            fldname = FieldGrid.Text(tmp, FieldColumn.FldName)
+                            fldname = FieldGrid.Text(tmp, FieldColumn.OldName)
                             fld = _currentTable.Fields.Item(fldname)
                             ' The stored condition is removed from the database before the cell is
                             ' cleared. A failure raises and leaves this row's cell unchanged.
