@@ -73,14 +73,13 @@ Partial Friend Class AttchFieldDialog
         ' set before ShowAndReturn.
         _currentName = rtName
         _currentIndex = index
-        MyBase.ShowAndReturn()
+        Dim result As System.Windows.Forms.DialogResult = MyBase.ShowAndReturn()
         ' These are read only after ShowAndReturn returns, so they hold the state the dialog was
         ' left in.
         changed = _isDirty
         aliasText = _currentAlias
-        ' A DialogResult is an enum, so Nothing returns DialogResult.None every time; callers must
-        ' read the outcome from changed and aliasText, not from this value.
-        Return Nothing
+        ' The base dialog's result is passed back, so callers can tell confirm from cancel.
+        Return result
     End Function
 
     Private Sub LoadTables()
