@@ -199,8 +199,8 @@ Friend Class CellAddressHelper
             cAddress2 = Mid(tAddress, i + 1)
         End If
         '单元格地址转化为Integer类型,注意通过Address获取那个值是小于另个值的,介于的排序法
-        If Not TryParseCell(cAddress1, hang1, lie1, pErrMsg) Then Return True
-        If Not TryParseCell(cAddress2, hang2, lie2, pErrMsg) Then Return True
+        If Not TryParseCell(cAddress1, hang1, lie1, pErrMsg) Then Return False
+        If Not TryParseCell(cAddress2, hang2, lie2, pErrMsg) Then Return False
         '-----------------
         If hang1 > hang2 Then
             i = hang1 : hang1 = hang2 : hang2 = i
@@ -218,8 +218,8 @@ Friend Class CellAddressHelper
             cAddress1 = Mid(tAddress, 1, i - 1)
             cAddress2 = Mid(tAddress, i + 1)
         End If
-        If Not TryParseCell(cAddress1, hang3, lie3, pErrMsg) Then Return True
-        If Not TryParseCell(cAddress2, hang4, lie4, pErrMsg) Then Return True
+        If Not TryParseCell(cAddress1, hang3, lie3, pErrMsg) Then Return False
+        If Not TryParseCell(cAddress2, hang4, lie4, pErrMsg) Then Return False
         If hang3 > hang4 Then
             i = hang3 : hang3 = hang4 : hang4 = i
         End If
