@@ -204,7 +204,7 @@ Module CellFormats
         End If
         ' The custom format uses the current culture's group and decimal symbols, so the
         ' separators shown follow the user's settings.
-        rtStr = CDbl(rtStr).ToString(sformat)
+        rtStr = Double.Parse(rtStr, System.Globalization.CultureInfo.InvariantCulture).ToString(sformat)
         Select Case ft
             Case NumberFormat.Format1
                 rtStr = "-" & rtStr

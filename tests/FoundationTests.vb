@@ -53,6 +53,17 @@ Public Class FoundationTests
     End Sub
 
     <Fact>
+    Public Sub CellFormatNumberSampleKeepsItsDecimalsInACommaDecimalCulture()
+        Dim saved = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal("-1.234,12", CellFormats.FormatNumber(CellFormats.NumberFormat.Format1, True, 2, Drawing.Color.Empty))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SettingsXmlKeepsPrinterFilterAndFormLayoutPerUser()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "obtator" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
