@@ -102,7 +102,7 @@ Partial Friend Class ComboGridDialog
             .ClearCols()
 
             .AddCol(DpiScaler.LocalizeText("R29449", "身份证信息"), 180)
-            .AddCol(DpiScaler.LocalizeText("R29443", "填充至"), 280, MyGrid.CESEnum_GridColEditStyle.EditDropDown)
+            .AddCol(DpiScaler.LocalizeText("R58817", "填充至"), 280, MyGrid.CESEnum_GridColEditStyle.EditDropDown)
             .AddCol("partId", 0)
             .AddCol("rtfId", 0)
             .AddCol(DpiScaler.LocalizeText("R58814", "移动端"), 90)
