@@ -26,6 +26,7 @@ Partial Friend Class ComboGridDialog
         ' Clear also removes the text box, so it is added back after the pop button, which
         ' BringToFront keeps on top.
         whdt.Controls.Clear()
+        Me.ReleasePopButtonEditingControl()
         whdt.Dock = DockStyle.Fill
         Me._popButtonEditingControl = New ControlLibrary.DataGridViewPopButtonEditingControl
         Me._popButtonEditingControl.EditingControlFormattedValue = tbc.Text
@@ -50,8 +51,17 @@ Partial Friend Class ComboGridDialog
             Dim pan As Panel = CType(Me._popButtonEditingControl.Parent, Panel)
             pan.Controls.Remove(Me._popButtonEditingControl)
             Me._comboEditingControl = Nothing
+            Me.ReleasePopButtonEditingControl()
         End If
 
+    End Sub
+
+    Private Sub ReleasePopButtonEditingControl()
+        If Me._popButtonEditingControl Is Nothing Then Exit Sub
+        RemoveHandler Me._popButtonEditingControl.Popup, AddressOf Me.DataGrid_Popup
+        RemoveHandler Me._popButtonEditingControl.popClear, AddressOf Me.DataGrid_PopClear
+        Me._popButtonEditingControl.Dispose()
+        Me._popButtonEditingControl = Nothing
     End Sub
 
     ''' <summary>
@@ -307,11 +317,17 @@ Partial Friend Class ComboGridDialog
                 If Me._currentTable.Fields.Item(i).BaseType <> CESEnum_BaseType.SbtBool AndAlso sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1)).BaseType = CESEnum_BaseType.SbtBool Then
                     '停泊字段是普通的数据类型，而该字典的字段为BOOL
                     ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.ErrMsg(25690, New Object() {Me.KeyedPopupGrid.Text(i, 4)}), Me.Text)
+                    If Len(sFmla) > 0 Then
+                        sFmla = sFmla & ","
+                    End If
                     sFmla = sFmla & "0->" & Me.KeyedPopupGrid.Text(i, 5)
                 Else
                     If Me._currentTable.Fields.Item(i).BaseType = CESEnum_BaseType.SbtNumber AndAlso sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1)).BaseType <> CESEnum_BaseType.SbtNumber Then
                         Dim sTmp As String = DpiScaler.LocalizeText(CStr(29456), "@ 只能与数据类型为数字的字段绑定")
                         ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.GetErrMsg(sTmp, New Object() {Me._currentTable.Fields.Item(i).Name}), Me.Text)
+                        If Len(sFmla) > 0 Then
+                            sFmla = sFmla & ","
+                        End If
                         sFmla = sFmla & "0->" & Me.KeyedPopupGrid.Text(i, 5)
                     Else
                         If Len(sFmla) > 0 Then
