@@ -34,6 +34,7 @@ Partial Friend Class ComboGridDialog
         ' Heights scale with DpiScale: at 2 the form is 1502 tall with tabs and 340 without.
         Me.Height = IIf(showTabs, 751, 170) * DpiScaler.DpiScale
         If showTabs Then
+            SecondCheckBox.Visible = False
             If bType = CESEnum_StdType.AutoId Then
                 BasicTabPage.Text = GetStdTypeName(bType)
                 ' Each branch clears the tabs first so only the page for the current type is
