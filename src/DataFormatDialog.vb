@@ -419,7 +419,7 @@ label_Error:
     Private Sub BuildCondition(ByVal nodeBase As XmlElement)
         Dim nodeCond As XmlElement = nodeBase.OwnerDocument.CreateElement("cond")
 
-        For row = 0 To grd.RowCount
+        For row = 0 To grd.RowCount - 1
             ' Rows with no operator chosen, such as the blank starting row, are not saved.
             If String.IsNullOrEmpty(grd.GetText(row, 1)) Then Continue For
 
