@@ -288,15 +288,18 @@ Friend Class DpiScaler
         ' With no values the array is empty, UBound is -1, and the loop is skipped.
         If IsArray(values) Then
             Dim upper = UBound(values)
+            Dim start As Integer = 1
             For index As Integer = 0 To upper
-                ' The search restarts at the first character, so an "@" inside an already inserted
-                ' value is taken as the next placeholder.
-                Dim pos = InStr(1, result, "@")
+                ' The search continues after the last inserted value, so an "@" inside a value is
+                ' left as it is.
+                Dim pos = InStr(start, result, "@")
                 If pos <= 0 Then
                     Exit For
                 End If
 
-                result = Mid(result, 1, pos - 1) & "[" & values(index) & "]" & Mid(result, pos + 1)
+                Dim inserted As String = "[" & values(index) & "]"
+                result = Mid(result, 1, pos - 1) & inserted & Mid(result, pos + 1)
+                start = pos + Len(inserted)
             Next
         End If
         Return result

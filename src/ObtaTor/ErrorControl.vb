@@ -137,12 +137,13 @@ Public Class ErrorControl
         Dim errStr As String = errMsg
         If IsArray(params) Then
             For i = 0 To UBound(params)
-                ' Each param replaces the first remaining "@" in brackets. "Field @ in @" with
-                ' ("A","B") gives "Field [A] in [B]". Extra params are dropped, and an unmatched
-                ' "@" stays.
-                si = InStr(1, errStr, "@", CompareMethod.Text)
+                ' Each param replaces the next "@" after the last inserted value, in brackets.
+                ' "Field @ in @" with ("A","B") gives "Field [A] in [B]". Extra params are
+                ' dropped, and an unmatched "@" stays.
+                si = InStr(si + 1, errStr, "@", CompareMethod.Text)
                 If si <= 0 Then Exit For
                 errStr = Mid(errStr, 1, si - 1) & "[" & params(i) & "]" & Mid(errStr, si + 1)
+                si = si + Len("[" & params(i) & "]") - 1
             Next
         End If
         GetErrMsg = errStr
@@ -152,11 +153,12 @@ Public Class ErrorControl
         Dim errStr As String = errMsg
         If IsArray(params) Then
             For i = 0 To UBound(params)
-                si = InStr(1, errStr, "@", CompareMethod.Text)
+                si = InStr(si + 1, errStr, "@", CompareMethod.Text)
                 If si <= 0 Then Exit For
                 ' Same substitution as GetErrMsg but without brackets, so "@ rows" with (3) gives
                 ' "3 rows".
                 errStr = Mid(errStr, 1, si - 1) & params(i) & Mid(errStr, si + 1)
+                si = si + Len("" & params(i)) - 1
             Next
         End If
         GetErrMsg1 = errStr
@@ -170,9 +172,10 @@ Public Class ErrorControl
         Dim errStr As String = DpiScaler.LocalizeText(errNumber)
         If IsArray(params) Then
             For i = 0 To UBound(params)
-                si = InStr(1, errStr, "@", CompareMethod.Text)
+                si = InStr(si + 1, errStr, "@", CompareMethod.Text)
                 If si <= 0 Then Exit For
                 errStr = Mid(errStr, 1, si - 1) & "[" & params(i) & "]" & Mid(errStr, si + 1)
+                si = si + Len("[" & params(i) & "]") - 1
             Next
         End If
         ' The number is offset by -2147221504, which EchoError strips again before checking for
@@ -195,9 +198,10 @@ Public Class ErrorControl
                 If bSysErr Then
                     errStr = errStr & IIf(i = 0, "", ",") & params(i)
                 Else
-                    si = InStr(1, errStr, "@", CompareMethod.Text)
+                    si = InStr(si + 1, errStr, "@", CompareMethod.Text)
                     If si > 0 Then
                         errStr = Mid(errStr, 1, si - 1) & "[" & params(i) & "]" & Mid(errStr, si + 1)
+                        si = si + Len("[" & params(i) & "]") - 1
                     Else
                         Exit For
                     End If
