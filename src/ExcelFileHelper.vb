@@ -11,7 +11,7 @@ Friend Module ExcelFileHelper
     ' 
     ' 调用Win API 打开文件、文件夹等
     ' 
-    Private Declare Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteA" _
+    Private Declare Unicode Function ShellExecute Lib "shell32.dll" Alias "ShellExecuteW" _
     (ByVal p0 As IntPtr,
     ByVal p1 As String, ByVal p2 As String,
     ByVal p3 As String,
@@ -275,7 +275,7 @@ Friend Module ExcelFileHelper
 
             lpParameters = "SHELL32 OpenAs_RunDLL " & sUri
             ' With no associated program, the shell's Open With dialog is shown instead.
-            r_long = ShellExecute(0, "open", "rundll32.exe", lpParameters, 0, SW_SHOWDEFAULT)
+            r_long = ShellExecute(0, "open", "rundll32.exe", lpParameters, vbNullString, SW_SHOWDEFAULT)
             If r_long > 32 Then Return True
         End If
 
