@@ -202,4 +202,31 @@ Public Class StdEditorTests
         Dim code As ESWebApiFld = r.GetOne(res).ResponseTabs.GetTabByFldPath("code").Flds.GetFldByPath("code")
         Assert.Equal("0", code.SuccCode)
     End Sub
+    <Fact>
+    Public Sub WebApiEditor_SavesARequestEditMadeAfterAResponseTableWasPicked()
+        TestSession.SignIn()
+        Dim api As New ESWebApi With {.Name = "W" & Guid.NewGuid().ToString("N").Substring(0, 6), .ApiUrl = "http://localhost/api"}
+        Assert.True(api.JsonValueTraverse("{""q"":""""}", True))
+        Assert.True(api.JsonValueTraverse("{""code"":0,""data"":[{""id"":1}]}", False))
+        api.ResponseTabs.GetTabByPath("$").Flds.GetFldByPath("code").SuccCode = "0"
+        Dim r As New ESWebApiRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Add(api), r.ErrDescription)
+        Dim frm As New ExcelUI.frmAdm_WebApi
+        Dim name As String = api.Name
+        ' The request's fields are edited after a look at the response's second table.
+        Edit(frm, "btnOK", Sub()
+                               Dim pages As TabControl = F(frm, "SSTab1")
+                               CType(F(frm, "btnRequestNext"), IButtonControl).PerformClick()
+                               pages.SelectedIndex = 1
+                               CType(F(frm, "btnResponseNext"), IButtonControl).PerformClick()
+                               Dim tabs As ControlLibrary.MyGrid = F(frm, "grdResponseTab"), flds As ControlLibrary.MyGrid = F(frm, "grdRequestFld")
+                               TestSession.ClickCell(tabs, 1, tabs.ColumnIndex(2))
+                               pages.SelectedIndex = 0
+                               TestSession.ClickCell(flds, 0, flds.ColumnIndex(5))
+                               TestSession.Type(frm, "7")
+                               CType(F(frm, "btnOK"), Control).Focus()
+                           End Sub, Function() frm.ShowAndReturn(name, 0) = DialogResult.OK)
+        Assert.Equal("7", r.GetOne(name).RequestTabs.GetTabByFldPath("q").Flds.GetFldByPath("q").DefaultVal)
+    End Sub
 End Class

@@ -248,7 +248,7 @@ Public Class frmAdm_WebApi
 
                     ' Once this is set to a non-zero index, later Text domains leave it unchanged.
                     If oDt.BaseType = CESEnum_BaseType.Text AndAlso m_DropDwCboDateTypeIdx = 0 Then
-                        m_DropDwCboDateTypeIdx = i
+                        m_DropDwCboDateTypeIdx = m_DropDwCboDataTypeLst.Count - 1
                     End If
                 End If
             End If
@@ -411,6 +411,11 @@ Public Class frmAdm_WebApi
             ' Edits in the visible field grid exist only in the grid until they are mapped. This
             ' writes them into m_OneRecord so that ValidateInput and the save see them. It passes
             ' True while the request page is selected.
+            If SelectedResRequest() Then
+                If grdRequestTab.RowCount > 0 Then m_CurApiPath = grdRequestTab.Text(grdRequestTab.CurrentRowIndex, Col_TabPath)
+            ElseIf grdResponseTab.RowCount > 0 Then
+                m_CurApiPath = grdResponseTab.Text(grdResponseTab.CurrentRowIndex, Col_TabPath)
+            End If
             GridMapData(CBool(SelectedResRequest()))
 
             If Not ValidateInput() Then Return
