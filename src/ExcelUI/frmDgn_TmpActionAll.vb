@@ -157,11 +157,12 @@ Public Class frmDgn_TmpActionAll
         Try
             Dim act = GetSelectedAction()
 
-            Dim f As New frmDgn_TmpAction
-            ' Only the view is refreshed after OK. The tree is rebuilt only on delete.
-            If f.ShowAndReturn(rtId, act, sheets) = DialogResult.OK Then
-                FilterToDetail()
-            End If
+            Using f As New frmDgn_TmpAction
+                ' Only the view is refreshed after OK. The tree is rebuilt only on delete.
+                If f.ShowAndReturn(rtId, act, sheets) = DialogResult.OK Then
+                    FilterToDetail()
+                End If
+            End Using
         Catch ex As Exception
             ErrorControl.EchoError(ex, -1, "", 0)
         End Try
