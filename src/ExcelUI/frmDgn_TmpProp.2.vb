@@ -604,9 +604,10 @@ Partial Public Class frmDgn_TmpProp
         If String.IsNullOrEmpty(lepFilePath) Then
             Exit Sub
         End If
-        ' This is thrown before the Try, so it leaves the handler.
+        ' This is checked before the Try, so it leaves the handler.
         If PubFunc.IsForbiddonUploadFile(lepFilePath) Then
-            Throw New Exception("forbidden file")
+            ErrorControl.EchoMsg("forbidden file")
+            Exit Sub
         End If
 
         Try
