@@ -326,7 +326,13 @@ err_Renamed:
     Dim m_StdListHash As New Dictionary(Of String, ESStdList)
 
     Private Sub btnMatch_Click(sender As System.Object, e As System.EventArgs) Handles MatchButton.Click
-        Dim stdLst As ESStdList = GetListStdItm()
+        Dim stdLst As ESStdList
+        Try
+            stdLst = GetListStdItm()
+        Catch ex As Exception
+            Call ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
+            Return
+        End Try
         For i As Integer = 0 To Me.grdList.Rows.Count - 1
             If Me.grdList.Text(i, GridColumn.eColListFld) = "" _
                 OrElse Me.grdList.Text(i, GridColumn.eColListFld) = "0" Then
