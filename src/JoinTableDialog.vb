@@ -375,9 +375,10 @@ EH:
     With grd
       For iRowIndex = 0 To .RowCount - 1
 
-        ' Every join row needs both fields, an operator and a right-hand table. Err.Raise jumps to
+        ' Every join row needs both tables, both fields and an operator. Err.Raise jumps to
         ' EH, which shows the message and leaves CheckFrom False.
-        If .Text(iRowIndex, JoinColumn.GrdColF1) = "" _
+        If .Text(iRowIndex, JoinColumn.GrdColT1) = "" _
+                  Or .Text(iRowIndex, JoinColumn.GrdColF1) = "" _
                   Or .Text(iRowIndex, JoinColumn.GrdColOP) = "" _
                   Or .Text(iRowIndex, JoinColumn.GrdColT2) = "" _
                   Or .Text(iRowIndex, JoinColumn.GrdColF2) = "" Then

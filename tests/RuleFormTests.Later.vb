@@ -140,4 +140,23 @@ Partial Public Class RuleFormTests
         Assert.Equal(DialogResult.OK, res)
         Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & b & ".Id"" leftT=""0"" rightT=""0"" /></joins>", joins)
     End Sub
+
+    <Fact>
+    Public Sub JoinDialogRefusesAJoinWithoutItsLeftTable()
+        Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
+        Dim tables As String = a & "," & b, joins As String = "", n As Integer = 0, boxes As Integer = 0
+        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
+                                        Sub(f)
+                                            If Not TypeOf f Is JoinTableDialog Then boxes += 1 : f.Close() : Exit Sub
+                                            n += 1
+                                            If n > 1 Then Click(f, "cmdCancel") : Exit Sub
+                                            ' A join with its fields, operator and right table, but no left table.
+                                            Dim g As ControlLibrary.MyGrid = C(Of ControlLibrary.MyGrid)(f, "grd")
+                                            C(Of Button)(f, "cmdAddJoin").PerformClick()
+                                            g.Text(0, 2) = "Id" : g.Text(0, 4) = b : g.Text(0, 5) = "Id"
+                                            Click(f, "cmdOk")
+                                        End Sub)
+        Assert.Equal(DialogResult.Cancel, res)
+        Assert.Equal(1, boxes)
+    End Sub
 End Class
