@@ -109,6 +109,28 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesAsksToSaveAnEditMadeAfterClearingAnEmptyFormatCell()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "E" & rtId)
+        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f)
+                        ' Delete on the empty 数据格式 cell (column 30) clears it
+                        grid(f).CurrentCell = grid(f).Rows(1).Cells(grid(f).ColumnIndex(30))
+                        GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid(f), New Object() {New KeyEventArgs(Keys.Delete)})
+                    End Sub,
+                    Sub(f) grid(f).Text(1, 3) = "B5",
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Equal("B5", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(1).DataRng)
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesOpensTheRequiredConditionOfAFieldMadeRequiredInTheGrid()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

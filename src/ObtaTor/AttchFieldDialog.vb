@@ -156,7 +156,9 @@ Partial Friend Class AttchFieldDialog
                     s = FieldGrid.Text(e.RowIndex, 24)
                     fld = _currentTable.Fields.Item(s)
                     If Not _fieldRepo.RemoveNotNullCond(fld) Then
-                        Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
+                        EchoError(_fieldRepo.ErrNumber, _fieldRepo.ErrDescription, "grdFld Click", True, 0)
+                        FieldGrid.CancelEdit()
+                        Exit Sub
                     End If
                 End If
                 FieldGrid.Text(e.RowIndex, 7) = ""
@@ -324,16 +326,16 @@ Eh:
             ' Column 25 is emptied along with column 11, even when the field has no standard to
             ' remove.
             FieldGrid.Text(row, 25) = ""
-            If r.StdType = CESEnum_StdType.esNoStd Then Exit Sub
+            If r.StdType = CESEnum_StdType.esNoStd Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveStds(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
         ElseIf col = 21 Then
-            If r.LinkType = Enum_LinkType.esNoLink Then Exit Sub
+            If r.LinkType = Enum_LinkType.esNoLink Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveLink(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
         ElseIf col = 30 Then
-            If r.DataFormat = "" Then Exit Sub
+            If r.DataFormat = "" Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveDataFormat(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
         ElseIf col = 7 Then
-            If r.NotNullCond.Cond = "" Then Exit Sub
+            If r.NotNullCond.Cond = "" Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveNotNullCond(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
         ElseIf col = 15 Then
             ' For column 15, tracking is switched on before column 14 is emptied, so that change
@@ -420,7 +422,8 @@ Eh:
                             Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).IsSignature AndAlso _
                             Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).IsOCR) OrElse _
                             CDbl(FieldGrid.Text(e.RowIndex, 23)) = CESEnum_BaseType.esBaseTypeLink OrElse _
-                            _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).LocType <> CESEnum_LocType.esLoc_Master Then
+                            Not (_dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)) Is Nothing OrElse _
+                                 _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).LocType = CESEnum_LocType.esLoc_Master) Then
                             EchoMsg(DpiScaler.LocalizeText("R21308", "此数据项不允许设置数据规范。"))
                             Exit Sub
                         End If
