@@ -54,7 +54,7 @@ Public Class CMControl
     Public Shared Function ShowOperationGroup(ByVal rtId As String, ByVal rtName As String) As Boolean
 
         Dim frm As New frmDgn_OpGrp
-        frm.ShowAndReturn(rtId, rtName)
+        ShowOperationGroup = (frm.ShowAndReturn(rtId, rtName) = DialogResult.OK)
         frm = Nothing
 
     End Function
