@@ -54,10 +54,16 @@ ErrExit:
         If Style0 = 0 Then
             ' The frame covers X1-3 to X1+2 because DrawRectangle paints width plus one pixel. The
             ' 4x4 fill below sits just inside it.
-            g.DrawRectangle(New Pen(Color.Black), X1 - 3, Y1 - 3, 5, 5)
-            g.FillRectangle(New SolidBrush(FillColor1), X1 - 2, Y1 - 2, 4, 4)
+            Dim borderPen As New Pen(BorderColor1)
+            Dim fillBrush As New SolidBrush(FillColor1)
+            g.DrawRectangle(borderPen, X1 - 3, Y1 - 3, 5, 5)
+            g.FillRectangle(fillBrush, X1 - 2, Y1 - 2, 4, 4)
+            borderPen.Dispose()
+            fillBrush.Dispose()
         Else
-            g.FillRectangle(New SolidBrush(Color.Black), X1 - 5, Y1 - 5, 5, 5)
+            Dim markerBrush As New SolidBrush(Color.Black)
+            g.FillRectangle(markerBrush, X1 - 2.5F, Y1 - 2.5F, 5, 5)
+            markerBrush.Dispose()
         End If
 LoopExit:
         Exit Sub
