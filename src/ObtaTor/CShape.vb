@@ -80,6 +80,7 @@ Public Class CShape
             pn = New Pen(Color.Black, 1)  '绘制矩形
             pn.DashStyle = Drawing2D.DashStyle.Dot
             grs.DrawRectangle(pn, dx - dw / 2, dy - dh / 2, dw, dh)
+            pn.Dispose()
             grs.Dispose()
             pb.Cursor = Cursors.Cross
             Exit Sub
@@ -135,6 +136,7 @@ Public Class CShape
         If Not blnChecked Then enMoveDir = CESEnum_MoveDir.Stoped
 
 ExitL:
+        If grs IsNot Nothing Then grs.Dispose()
         Exit Sub
 ErrL:
         intErrNumber = Err.Number : strErrDescription = Err.Description
@@ -300,17 +302,16 @@ ErrL:
                 ' The ellipse box includes the text size; the square (style 2) uses the drawn size
                 ' alone.
                 rea = New Rectangle(optCenter.X - sngWidth / 2 - sngFWidth / 2, optCenter.Y - sngHeight / 2 - sngFHeight / 2, sngWidth + sngFWidth, sngHeight + sngFHeight)
-                g.DrawEllipse(pn, rea)  '绘制椭圆的内外框
-                ' The fill is painted after the outline and covers the inner half of the 2 px
-                ' stroke.
+                ' The fill is painted before the outline so the whole 2 px stroke shows.
                 g.FillEllipse(Brushes.White, rea)
+                g.DrawEllipse(pn, rea)  '绘制椭圆的内外框
                 g.DrawString(strText, ft, Brushes.Blue, New Rectangle(optCenter.X - sngFWidth / 2, optCenter.Y - sngFHeight / 2, sngFWidth, sngFHeight))
 
             ElseIf intStyle = 2 Then  '正方形
                 ft = New Font("宋体", 10)
                 rea = New Rectangle(optCenter.X - sngWidth / 2, optCenter.Y - sngHeight / 2, sngWidth, sngHeight)
-                g.DrawRectangle(pn, rea) '绘制正方形
                 g.FillRectangle(Brushes.White, rea)
+                g.DrawRectangle(pn, rea) '绘制正方形
                 g.DrawString(strText, ft, Brushes.Blue, New Rectangle(optCenter.X - sngFWidth / 2, optCenter.Y - sngFHeight / 2, sngFWidth, sngFHeight))
 
             ElseIf intStyle = 5 Then  '是三角形
@@ -322,16 +323,16 @@ ErrL:
                 opts(2).X = CInt(lops(3).X) : opts(2).Y = CInt(lops(3).Y)
                 opts(3).X = opts(1).X : opts(3).Y = CInt(lops(4).Y)
                 opts(4).X = opts(0).X : opts(4).Y = opts(3).Y
-                g.DrawPolygon(pn, opts)
                 g.FillPolygon(Brushes.White, opts)
+                g.DrawPolygon(pn, opts)
                 g.DrawString(strText, ft, Brushes.Blue, New Rectangle(optCenter.X - sngFWidth / 2, optCenter.Y - sngFHeight / 2, sngFWidth, sngFHeight))
 
             ElseIf intStyle = 3 Then   '不规则形体
                 ' Styles 3 and 6 draw fixed radii (10, and 7 inside) whatever the stored size.
                 ib = 10  '画外圈
                 rea = New Rectangle(optCenter.X - ib, optCenter.Y - ib, 2 * ib, 2 * ib)
-                g.DrawEllipse(pn, rea)
                 g.FillEllipse(Brushes.White, rea)
+                g.DrawEllipse(pn, rea)
 
             ElseIf intStyle = 6 Then 'Shape为椭圆形时
                 ft = New Font("宋体", 10)
@@ -339,10 +340,10 @@ ErrL:
                 ib1 = 10 : ib2 = 7
                 rea1 = New Rectangle(optCenter.X - ib1, optCenter.Y - ib1, 2 * ib1, 2 * ib1)
                 rea2 = New Rectangle(optCenter.X - ib2, optCenter.Y - ib2, 2 * ib2, 2 * ib2)
-                g.DrawEllipse(pn, rea1) '画外圈
                 g.FillEllipse(Brushes.White, rea1)
-                g.DrawEllipse(pn, rea2) '画内圈
+                g.DrawEllipse(pn, rea1) '画外圈
                 g.FillEllipse(Brushes.White, rea2)
+                g.DrawEllipse(pn, rea2) '画内圈
                 g.DrawString(strText, ft, Brushes.Blue, New Rectangle(optCenter.X - sngFWidth / 2, optCenter.Y - sngFHeight / 2, sngFWidth, sngFHeight))
 
             ElseIf intStyle = 4 Then  '是直角三角形
@@ -350,8 +351,8 @@ ErrL:
                 optLine(0).X = CInt(lops(0).X) : optLine(0).Y = CInt(lops(0).Y)
                 optLine(1).X = CInt(lops(2).X - sngWidth / 2) : optLine(1).Y = CInt(lops(2).Y)
                 optLine(2).X = CInt(lops(5).X) : optLine(2).Y = CInt(lops(5).Y)
-                g.DrawPolygon(pn, optLine)
                 g.FillPolygon(Brushes.White, optLine)
+                g.DrawPolygon(pn, optLine)
                 g.DrawString(strText, ft, Brushes.Blue, New Rectangle(optCenter.X - sngFWidth / 2, optCenter.Y - sngFHeight / 2, sngFWidth, sngFHeight))
             End If
 #End Region
@@ -427,6 +428,9 @@ ErrL:
             End If
         Catch ex As Exception
             Call ErrorControl.EchoError(ex, -1, "", 0)
+        Finally
+            If pn IsNot Nothing Then pn.Dispose()
+            If ft IsNot Nothing Then ft.Dispose()
         End Try
     End Sub
 #Region "设置图片绘制在绘画区域"
@@ -458,6 +462,7 @@ ErrL:
             ctnStyle = New Font("宋体", 10)
             cbrFont = Brushes.Blue
             cbrBack = Nothing
+            strCurStyle = strNodeStyle
             Exit Sub
         End If
 
@@ -470,9 +475,11 @@ ErrL:
         ' it and draws nothing more. strCurStyle is set only at the end, so the parse is retried
         ' on each Draw.
         Dim fontValue As Integer = fontNode.GetAttribute("font")  '字体
-        ' 1 and unknown values leave the current font style as it is. Other values replace the
+        ' Unknown values leave the current font style as it is. Other values replace the
         ' style rather than adding to it.
         Select Case fontValue
+            Case 1
+                ctnStyle = New Font(ctnStyle, FontStyle.Regular)
             Case 2
                 ctnStyle = New Font(ctnStyle, FontStyle.Italic)
             Case 3
@@ -481,9 +488,9 @@ ErrL:
                 ctnStyle = New Font(ctnStyle, FontStyle.Bold Or FontStyle.Italic)
         End Select
         Dim colorValue As Integer = fontNode.GetAttribute("color") '颜色
-        ' Color.FromArgb takes packed ARGB. A value whose top byte is 0, such as 0, gives a fully
-        ' transparent colour.
-        cbrFont = New SolidBrush(Color.FromArgb(colorValue))
+        ' 0 is the default colour and gives blue. Otherwise Color.FromArgb takes packed ARGB, and a
+        ' value whose top byte is 0 gives a fully transparent colour.
+        cbrFont = If(colorValue = 0, Brushes.Blue, New SolidBrush(Color.FromArgb(colorValue)))
 
         '设置背景
         Dim fillNode As Xml.XmlElement = doc.SelectSingleNode("root/fill")
@@ -706,6 +713,7 @@ ErrL:
         ' Text wraps at twice the drawn width; 1 px is added to each dimension, e.g. a measured
         ' 37.456 becomes 38.46.
         sz = g.MeasureString(strText, ctnStyle, 2 * sngWidth)
+        ctnStyle.Dispose()
         sngFWidth = Math.Round(sz.Width, 2) + 1
         sngFHeight = Math.Round(sz.Height, 2) + 1
         UpdatePoint()
