@@ -27,7 +27,7 @@ Public Class CesClipBoard
     Private Shared Sub GetText()
         Dim iData As IDataObject = System.Windows.Forms.Clipboard.GetDataObject()
 
-        If iData.GetDataPresent(DataFormats.Text) Then
+        If iData IsNot Nothing AndAlso iData.GetDataPresent(DataFormats.Text) Then
             TextOfClipboard = iData.GetData(DataFormats.Text).ToString
         End If
     End Sub
