@@ -571,7 +571,7 @@ Partial Friend Class ComboGridDialog
                     If _fieldLookup(tabfldid).EndsWith("." & objDic(strfld(itran)).Split(".")(1)) Then
                         FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 5) = tabfldid
 
-                        FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 4) = _fieldLookup(tabfldid).Split(".")(1)
+                        FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 4) = _fieldLookup(tabfldid).Substring(_fieldLookup(tabfldid).IndexOf("."c) + 1)
                         Exit For
                     End If
                 Next

@@ -21,7 +21,7 @@ Partial Class ComboGridDialog
             End If
             ' The lookup value must contain a ".", and only the text after the first dot is shown.
             ' For example, "A.B" puts "B" in the name cell and the key in the next column.
-            FilterPopupGrid.Text(e.RowIndex, e.ColumnIndex) = _fieldLookup(selectedKey).Split(".")(1)
+            FilterPopupGrid.Text(e.RowIndex, e.ColumnIndex) = _fieldLookup(selectedKey).Substring(_fieldLookup(selectedKey).IndexOf("."c) + 1)
             FilterPopupGrid.Text(e.RowIndex, e.ColumnIndex + 1) = selectedKey
         End If
     End Sub
