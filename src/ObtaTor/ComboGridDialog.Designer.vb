@@ -1618,7 +1618,7 @@ Partial Class ComboGridDialog
         Me.ThirdGrid.RowTemplate.Height = 23
         Me.ThirdGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.ThirdGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ThirdGrid.Size = New System.Drawing.Size(684, 627)
+        Me.ThirdGrid.Size = New System.Drawing.Size(684, 442)
         Me.ThirdGrid.TabIndex = 0
         Me.ThirdGrid.Value = Nothing
         Me.ThirdGrid.ValueIsIcon = False
