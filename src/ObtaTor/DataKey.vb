@@ -131,7 +131,7 @@ Public Class DataKey
 				iPt = InStr(vAddVal, ":")
 				idPath = Mid(vAddVal, 1, iPt - 1)
 				
-				fldValues = fldValues & IIf(fldValues = "", "", ":") & idPath
+				fldValues = idPath & IIf(fldValues = "", "", ":") & fldValues
 				 
 			Next 
 			
