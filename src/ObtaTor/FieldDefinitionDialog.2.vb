@@ -293,8 +293,8 @@ local_err:
 
 		Grid.Rows.RemoveAt(iCurRow)
 
-		' The selection moves to the row above only when the removed row was below index 1.
-		If iCurRow > 1 Then
+		' The selection moves to the row above only when the removed row was not the first one.
+		If iCurRow > 0 Then
 			Grid.SelectedRow(iCurRow - 1)
             DeleteButton.Enabled = IsEmptyRow(iCurRow - 1)
         End If
