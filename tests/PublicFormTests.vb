@@ -1,5 +1,6 @@
 ''' <summary>
-''' The public forms the host creates itself: frmPub_InputMultiline and frmPub_DataGrid.
+''' The public forms the host creates itself: frmPub_InputMultiline, frmPub_DataGrid and the role
+''' and user pickers.
 ''' </summary>
 Public Class PublicFormTests
 
@@ -31,5 +32,19 @@ Public Class PublicFormTests
             Assert.Contains("2", frm.CountLabel.Text)
             frm.Close()
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub SelectUserPicksAUserWithTheDefaultRoleArgument()
+        Dim s As ESCore3.ESLogin = TestSession.SignIn()
+        Dim ids As String = "", users As ESCore3.UserSimples = Nothing
+        Dim frm As New FrmPub_SelectUser
+        AddHandler frm.Shown, Sub()
+                                  Dim g As ControlLibrary.MyGrid = CType(frm.Controls.Find("grdUser", True)(0), ControlLibrary.MyGrid)
+                                  TestSession.ClickCell(g, g.FindRow(4, CStr(s.User.Id), 0), g.ColumnIndex(1))
+                                  CType(frm.Controls.Find("btnOk", True)(0), Button).PerformClick()
+                              End Sub
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(ids, users, CStr(s.User.DeptId), multiSelect:=False))
+        Assert.Equal(CStr(s.User.Id), ids)
     End Sub
 End Class

@@ -240,8 +240,8 @@ Public Class FrmPub_SelectUser
             Next
             objUser = New ESUserRepo
             objUser.Connect(SessionContext.ConnState, "", "")
-            ' sameRoleUid must be numeric text, since CInt of the default empty string throws.
-            rs = objUser.GetUserLists(CInt(mSameRoleUId), mRootDeptId, mExceptUsers, False, False)
+            ' sameRoleUid must be numeric text; the default empty string is passed as 0.
+            rs = objUser.GetUserLists(If(mSameRoleUId = "", 0, CInt(mSameRoleUId)), mRootDeptId, mExceptUsers, False, False)
             If rs Is Nothing Then
                 ' Raising here jumps to the Catch, so the grid and search box stay unset.
                 Call Err.Raise(objUser.ErrNumber, , objUser.ErrDescription)
