@@ -96,6 +96,22 @@ Public Class FoundationTests
     End Sub
 
     <Fact>
+    Public Sub CompressImageUnderTheLimitWritesTheTarget()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "obtator" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Try
+            Dim src As String = IO.Path.Combine(dir, "a.png"), dst As String = IO.Path.Combine(dir, "b.png")
+            Using bmp As New Drawing.Bitmap(4, 4)
+                bmp.Save(src, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Assert.True(PubFunc.CompressImage(src, dst, "1M"))
+            Assert.Equal(IO.File.ReadAllBytes(src), IO.File.ReadAllBytes(dst))
+        Finally
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TextsComeFromTheStringTableOrFallBackToTheDefault()
         Assert.Equal("zh-CN", DpiScaler.LocalizeText("1000"))
         Assert.Equal("默认", DpiScaler.LocalizeText("R999999", "默认"))

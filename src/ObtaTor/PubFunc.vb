@@ -27,14 +27,18 @@ Public Class PubFunc
 	Public Shared Function CompressImage(ByVal sourcePath As String, ByVal targetPath As String, ByVal fileSizeLimit As String, Optional ByVal dftWidth As Integer = 1080) As Boolean
 		Dim limitFileSize As Double = GetLimitFileSize(fileSizeLimit)
 		If limitFileSize = 0 Then
-			targetPath = sourcePath
+			If String.Compare(Path.GetFullPath(sourcePath), Path.GetFullPath(targetPath), True) <> 0 Then
+				File.Copy(sourcePath, targetPath, True)
+			End If
 			Return True
 		End If
 		Dim sourceStream As New FileStream(sourcePath, FileMode.Open, FileAccess.Read)
 		Dim fileSize As Long = sourceStream.Length
 		If fileSize < limitFileSize Then
 			sourceStream.Close()
-			targetPath = sourcePath
+			If String.Compare(Path.GetFullPath(sourcePath), Path.GetFullPath(targetPath), True) <> 0 Then
+				File.Copy(sourcePath, targetPath, True)
+			End If
 			Return True
 		End If
 		sourceStream.Dispose()
@@ -81,6 +85,7 @@ Public Class PubFunc
 			imgSrc.Dispose()
 			imageScaled = New MemoryStream
 			msTarget.WriteTo(imageScaled)
+			imageScaled.Position = 0
 			' The quality pass starts from the last JPEG at dftWidth, not the original.
 			' Image.FromStream needs its stream open for the life of the image, which is why
 			' imageScaled is disposed only after imgSrc.
@@ -185,7 +190,7 @@ Public Class PubFunc
 		End If
 		' Also blocks extensions that begin with a listed name, such as "php5" or "aspx2".
 		Dim strPattern As String = "^(asp|aspx|ashx|asmx|cs|vb|vbs|js|jsp|php|htm|html|css|pl|py|shtml|sh|cgi)"
-		Dim mtch As Match = Regex.Match(fileExt, strPattern)
+		Dim mtch As Match = Regex.Match(fileExt, strPattern, RegexOptions.IgnoreCase)
 		If (mtch.Success) Then
 			Return True
 		Else
@@ -210,11 +215,16 @@ Public Class PubFunc
 		p.StartInfo.RedirectStandardOutput = True
 		p.StartInfo.RedirectStandardError = True
 		p.StartInfo.CreateNoWindow = True
+		p.EnableRaisingEvents = True
+		AddHandler p.Exited, Sub(sender As Object, e As EventArgs) DirectCast(sender, Process).Dispose()
 		p.Start()
+		p.BeginOutputReadLine()
+		p.BeginErrorReadLine()
 
 		p.StandardInput.WriteLine(command)
 		' Returns without waiting for the command to finish.
 		p.StandardInput.WriteLine("exit")
+		p.StandardInput.Close()
 	End Sub
 
 	Public Shared Sub RunCommandAdm(ByVal command As String)
@@ -316,7 +326,7 @@ L0:
 			If (resStr = splitChar) Then
 				itemList = ""
 			Else
-				itemList = resStr.Substring(1, resStr.Length - 2)
+				itemList = resStr.Substring(splitChar.Length, resStr.Length - 2 * splitChar.Length)
 			End If
 		End If
 		Return itemList
@@ -380,7 +390,7 @@ L0:
 		If fileExt = "" Then
 			Return False
 		End If
-		Return cstImageFileTypeExts.Contains(fileExt.ToLower())
+		Return ItemExists("." & fileExt.ToLower(), cstImageFileTypeExts, "|")
 	End Function
 
 	Public Shared Function GetFileName(ByVal filePath As String) As String
@@ -429,7 +439,7 @@ L0:
 				If fname.Length >= targetPath.Length Then
 					If (fname.ToLower().Substring(0, targetPath.Length) = targetPath) Then
 						If (fname.ToLower() = targetPath) Then
-							version = 0
+							version = Math.Max(version, 0)
 						Else
 							verstr = fname.ToLower().Substring(targetPath.Length + 1)
 							If IsNumeric(verstr) Then
