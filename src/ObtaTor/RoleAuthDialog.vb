@@ -192,6 +192,7 @@ Friend Class RoleAuthDialog
         If intCon > 0 Then
             For i = 0 To intCon - 1
                 boRole = Me.m_AllRole.Item(i)
+                strMain = ""
                 ' The display name is looked up by role id among all roles.
                 For j = 0 To Me.m_AllAccessRole.Count - 1
                     If Me.m_AllAccessRole.Item(j).Id = boRole.RoleId Then
