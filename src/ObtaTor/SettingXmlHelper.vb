@@ -396,6 +396,7 @@ Public Class SettingXmlHelper
             excelNode.SetAttribute("UsePowerQry", IIf(v, "1", "0"))
 
             doc.Save(SettingPath)
+            res = True
         Catch ex As Exception
         End Try
 
@@ -589,7 +590,7 @@ Public Class SettingXmlHelper
                         End If
 
                         If xmlAppUserNode.ChildNodes.Count = 0 Then
-                            root.RemoveChild(xmlAppUserNode)
+                            xmlAppUserNode.ParentNode.RemoveChild(xmlAppUserNode)
                         End If
                     End If
                 Case "View"
@@ -612,7 +613,7 @@ Public Class SettingXmlHelper
                         End If
 
                         If xmlAppUserNode.ChildNodes.Count = 0 Then
-                            root.RemoveChild(xmlAppUserNode)
+                            xmlAppUserNode.ParentNode.RemoveChild(xmlAppUserNode)
                         End If
                     End If
             End Select
@@ -1613,9 +1614,9 @@ Public Class SettingXmlHelper
 
     '在加载配置文件时捕获所有到的错误，包含文件IO异常，编码出错等文件无法打开的异常。
     Private Shared Sub LoadDoc(doc As XmlDocument, ByRef fPath As String)
-        ' Never throws to the caller. fPath is ByRef and callers pass the shared SettingPath, so
-        ' when the .xml fails to load and the .dat name is tried, SettingPath itself points at the
-        ' .dat file for the rest of the session. All later loads and saves then use that file.
+        ' Never throws to the caller. fPath is ByRef and callers pass the shared SettingPath; when
+        ' the .xml fails to load, the .dat name is tried through a local copy, so SettingPath
+        ' keeps pointing at the .xml file.
         Try
             ' With no resolver, Load does not fetch any external DTD or entity that the file
             ' refers to.
@@ -1627,16 +1628,16 @@ Public Class SettingXmlHelper
             '如果存在，则尝试加载另一存在的文件。如不成功就当没有文件关联就是，并保存当前的Doc.
 
             Try
+                Dim savePath As String = fPath
                 ' The .dat fallback is only tried when an .xml file exists but cannot be loaded. A
                 ' missing file goes straight to creating a new one.
                 If File.Exists(fPath) AndAlso fPath.EndsWith(".xml") Then
-                    ' Because fPath and SettingPath are the same variable here, the File.Exists
-                    ' below checks the .dat file. For example, C:\App\Settings.xml becomes
-                    ' C:\App\Settings.dat.
-                    fPath = Path.GetDirectoryName(fPath) & "\" & Path.GetFileNameWithoutExtension(fPath) & ".dat"
-                    If File.Exists(SettingPath) Then
+                    ' The File.Exists below checks the .dat file. For example,
+                    ' C:\App\Settings.xml becomes C:\App\Settings.dat.
+                    savePath = Path.GetDirectoryName(fPath) & "\" & Path.GetFileNameWithoutExtension(fPath) & ".dat"
+                    If File.Exists(savePath) Then
                         Try
-                            doc.Load(fPath)
+                            doc.Load(savePath)
                             Return
                         Catch ex1 As Exception
 
@@ -1645,10 +1646,10 @@ Public Class SettingXmlHelper
                 End If
 
                 ' Reached when the file is missing, or when neither file loads. An empty Settings
-                ' root is written to fPath, which is the .dat path in the second case; the
+                ' root is written to savePath, which is the .dat path in the second case; the
                 ' unreadable .xml is left as it is. Failures here are swallowed.
                 doc.AppendChild(doc.CreateElement("Settings"))
-                doc.Save(fPath)
+                doc.Save(savePath)
             Catch ex2 As Exception
             End Try
         End Try
