@@ -636,8 +636,8 @@ hErr:
 
                         stdobj.Name = name
                         If repo.CheckUnique(stdobj, sinfo) = False Then
-                            If stdobj.ErrNumber <> 0 Then
-                                Throw New Exception(stdobj.ErrDescription)
+                            If repo.ErrNumber <> 0 Then
+                                Throw New Exception(repo.ErrDescription)
                             Else
                                 Throw New Exception(sinfo)
                             End If
@@ -720,8 +720,8 @@ hErr:
 
                         stdobj.Name = name
                         If repo.CheckUnique(stdobj, sinfo) = False Then
-                            If stdobj.ErrNumber <> 0 Then
-                                Throw New Exception(stdobj.ErrDescription)
+                            If repo.ErrNumber <> 0 Then
+                                Throw New Exception(repo.ErrDescription)
                             Else
                                 Throw New Exception(sinfo)
                             End If
