@@ -286,6 +286,11 @@ ErrHandle:  '错误处理程序
         Dim paramsByFK As New CLDBCommon.cESParams
 
         Call DBHelper.SetCol(paramsByFK, "fk", nodeKey, CLDBCommon.ESDataTypes.ES_STRING, False, Nothing, False, -1)
+        If Not mItemRS Is Nothing Then
+            Using mItemRS
+            End Using
+            mItemRS = Nothing
+        End If
         mItemRS = mDatabase.SelectTable("Tree_" & mTreeID.Id, "k,v,fk,flag", paramsByFK, Nothing, Nothing, Nothing, Nothing)
         If mItemRS.eof Then Exit Sub
 
@@ -624,6 +629,11 @@ ErrHandle:
             Dim sqlStr As String
             sqlStr = "select k,fk from Tree_" & mTreeID.Id & " where v like ? order by fk"
 
+            If Not mCurResultRS Is Nothing Then
+                Using mCurResultRS
+                End Using
+                mCurResultRS = Nothing
+            End If
             mCurResultRS = mDatabase.ExecQuery(sqlStr, params, Nothing)
             ' mBookmark is indexed (column, row). RowColumn follows the k,fk order of the select.
             mBookmark = mCurResultRS.GetRows(0, 0, False)
@@ -695,8 +705,10 @@ ErrHandle:
         Dim logRs As CLDBCommon.IESRecordset
         Dim sFNodeK As String
         logRs = mDatabase.SelectTable("Tree_" & mTreeID.Id, "fk", paramsByFK, Nothing, Nothing, Nothing, Nothing)
-        sFNodeK = "N" & logRs.fields("fk")
-        If TreeView.GetNode(sFNodeK) Is Nothing Then Call SameLevelNodes(logRs.fields("fk"))
+        Using logRs
+            sFNodeK = "N" & logRs.fields("fk")
+            If TreeView.GetNode(sFNodeK) Is Nothing Then Call SameLevelNodes(logRs.fields("fk"))
+        End Using
         TreeView_AfterExpand(TreeView, New System.Windows.Forms.TreeViewEventArgs(TreeView.GetNode(sFNodeK)))
     End Sub
 
