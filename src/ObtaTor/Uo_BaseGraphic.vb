@@ -868,6 +868,8 @@ Partial Public Class Uo_BaseGraphic
             t.NodeStyle = nodeStyle
 
             t.Add(x, y, Me, g, 64, 64)
+            g.Dispose()
+            f.Dispose()
 
 
             If sKey <> "" Then
@@ -915,7 +917,9 @@ Partial Public Class Uo_BaseGraphic
             ' The shape keeps its own Key and mNodesNum is not advanced. A duplicate key throws in
             ' mShapes.Add and "" is returned. The size passed here is 100x50, against 64x64 in the
             ' other overload.
-            t.Add(x, y, Me, picGraphic.CreateGraphics, 100, 50)
+            Using sg As Graphics = picGraphic.CreateGraphics
+                t.Add(x, y, Me, sg, 100, 50)
+            End Using
 
             mShapes.Add(t, t.Key)
 
@@ -952,6 +956,7 @@ Partial Public Class Uo_BaseGraphic
             cs.ImgPath = imgPath
             ' Size is recomputed from the new text and image before UpdateLineByKey runs.
             cs.SetFWidthHeight(g)
+            g.Dispose()
             cs.TextAlign = textAlign
             cs.NodeStyle = nodeStyle
             cs.UpdateLineByKey(True)
@@ -1135,6 +1140,8 @@ Partial Public Class Uo_BaseGraphic
             ' below and never reset, so auto keys keep counting past earlier diagrams.
             mShapes.Clear()
             mLines.Clear()
+            mCurrentShape = ""
+            mCurrentLine = ""
 
             xmlDoc.LoadXml(sXml)
             xGvElmnt = xmlDoc.DocumentElement
@@ -1178,7 +1185,9 @@ Partial Public Class Uo_BaseGraphic
                             .AddLine(xCSbmnt.GetAttribute("lines"))
                             .Text = xCSbmnt.GetAttribute("text")
                             ' Math.Abs turns negative saved positions or sizes positive.
-                            .Add(Math.Abs(x), Math.Abs(y), Me, picGraphic.CreateGraphics, Math.Abs(minWidth), Math.Abs(minHeight))
+                            Using sg As Graphics = picGraphic.CreateGraphics
+                                .Add(Math.Abs(x), Math.Abs(y), Me, sg, Math.Abs(minWidth), Math.Abs(minHeight))
+                            End Using
                             .Key = xCSbmnt.GetAttribute("key")
                             ' A missing style loads as 7 and a missing selected as False. selected
                             ' converts from True/False or from a number.
@@ -1742,6 +1751,7 @@ Partial Public Class Uo_BaseGraphic
     ''' <remarks></remarks>
     Public Sub SetBG(c As Integer)
         picGraphic.BackgroundImage = Nothing
+        mBGImgPath = Nothing
         ' c is an ARGB value. The background image is dropped so the colour shows.
         picGraphic.BackColor = System.Drawing.Color.FromArgb(c)
     End Sub
@@ -1772,8 +1782,11 @@ Partial Public Class Uo_BaseGraphic
                 mBGLayout = imgLayout
                 icoPictureBGSIZEZoomFill()
             Else
+                mBGLayout = imgLayout
+                Dim oldImg As Image = mBGImage
                 mBGImage = Image.FromFile(newImgPath)
                 picGraphic.BackgroundImage = mBGImage
+                If oldImg IsNot Nothing Then oldImg.Dispose()
                 ' The layout value is cast straight to ImageLayout, so members of
                 ' CESEnum_BGImgLayout other than ZoomFill must share ImageLayout's numbering.
                 picGraphic.BackgroundImageLayout = imgLayout
@@ -1846,7 +1859,7 @@ Partial Public Class Uo_BaseGraphic
                 g.DrawImage(bmp1, toRect, fromRect, GraphicsUnit.Pixel)
             End Using
             bmp1.Dispose()
-            Return Image.FromHbitmap(bmp2.GetHbitmap())
+            Return bmp2
         Catch ex As Exception
         Finally
             If Not fsImg Is Nothing Then
@@ -1864,6 +1877,7 @@ Partial Public Class Uo_BaseGraphic
     ''' <remarks></remarks>
     Public Sub ClearBGImg()
         picGraphic.BackgroundImage = Nothing
+        mBGImgPath = Nothing
         picGraphic.Refresh()
     End Sub
 

@@ -341,9 +341,13 @@ ERR_PROC:
             oS = New CShape
             ' Styles 1, 2 and 5 get the 50 x 31 box. Every other style gets the 20 x 20 box.
             If _task_style = 1 Or _task_style = 2 Or _task_style = 5 Then
-                oS.Add(iX, iY, picGraphic, New PictureBox().CreateGraphics, N_WIDTH, N_HEIGHT)
+                Using sg As Graphics = New PictureBox().CreateGraphics
+                    oS.Add(iX, iY, picGraphic, sg, N_WIDTH, N_HEIGHT)
+                End Using
             Else
-                oS.Add(iX, iY, picGraphic, New PictureBox().CreateGraphics, N_INWIDTH, N_JOINHEIGHT)
+                Using sg As Graphics = New PictureBox().CreateGraphics
+                    oS.Add(iX, iY, picGraphic, sg, N_INWIDTH, N_JOINHEIGHT)
+                End Using
             End If
             oS.Selected = True
             oS.Key = "Task" & _iLineNo
@@ -984,9 +988,13 @@ ERR_PROC:
         If oSrcShape.Style = 1 OrElse oSrcShape.Style = 2 OrElse oSrcShape.Style = 5 Then
             ' Styles 1, 2 and 5 take half the source shape's Width and Height as the new size.
             ' Other styles take the 20 x 20 box.
-            oNewShape.Add(oSrcShape.X + 50, oSrcShape.Y + 50, picGraphic, New PictureBox().CreateGraphics, oSrcShape.Width / 2, oSrcShape.Height / 2)
+            Using sg As Graphics = New PictureBox().CreateGraphics
+                oNewShape.Add(oSrcShape.X + 50, oSrcShape.Y + 50, picGraphic, sg, oSrcShape.Width / 2, oSrcShape.Height / 2)
+            End Using
         Else
-            oNewShape.Add(oSrcShape.X + 50, oSrcShape.Y + 50, picGraphic, New PictureBox().CreateGraphics, N_INWIDTH, N_JOINHEIGHT)
+            Using sg As Graphics = New PictureBox().CreateGraphics
+                oNewShape.Add(oSrcShape.X + 50, oSrcShape.Y + 50, picGraphic, sg, N_INWIDTH, N_JOINHEIGHT)
+            End Using
         End If
         _iLineNo = _iLineNo + 1
         oNewShape.Key = "Task" & _iLineNo
