@@ -86,4 +86,36 @@ Partial Public Class WorkflowTests
                           Sub(f) Press(f, "btnClose"))
         Assert.Equal(23, drawn)
     End Sub
+
+    <Fact>
+    Public Sub JointEditorCancelledAfterARefusedOkKeepsTheTask()
+        TestSession.SignIn()
+        Dim rtId As String = NewTemplate()
+        Dim repo As New cWorkflowRepo
+        repo.Connect(SessionContext.ConnState)
+        Dim fld As CESType_wftDataTran = repo.GetDtFlds(rtId)(0)
+        Dim t As New cWfTask With {.RtId = rtId, .TName = "J", .TType = CESEnum_wfTaskType.eJoint, .IfJointData = True}
+        t.JointConds.Add(New CESType_wftJointCond With {.RtfId = fld.RtfIdTo, .RtfName = fld.RtfNameTo, .DtName = fld.DtName})
+        ' The joint is renamed and its only condition unticked; OK is refused (its message closed), then Cancel.
+        Dim done As Boolean = False
+        Dim boxes As New Timer With {.Interval = 150}, steps As New Timer With {.Interval = 150}
+        AddHandler boxes.Tick, Sub()
+                                   Dim top As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                   If Not TypeOf top Is WfJointDialog Then top.Close()
+                               End Sub
+        AddHandler steps.Tick, Sub()
+                                   Dim d As WfJointDialog = TryCast(Application.OpenForms(Application.OpenForms.Count - 1), WfJointDialog)
+                                   If d Is Nothing OrElse done Then Exit Sub
+                                   done = True
+                                   CType(Member(d, "txtTaskName"), Control).Text = "K"
+                                   CType(Member(d, "grd"), ControlLibrary.MyGrid).Checked(0) = False
+                                   Press(d, "cmdOk")
+                                   Press(d, "cmdCancel")
+                               End Sub
+        boxes.Start() : steps.Start()
+        Assert.False(ReportDialogHelpers.ShowTaskDialog(t, False, "", True))
+        boxes.Dispose() : steps.Dispose()
+        Assert.Equal("J", t.TName)
+        Assert.Single(t.JointConds)
+    End Sub
 End Class

@@ -39,6 +39,19 @@ Friend Class WfJointDialog
             txtTaskName.Focus()
             Exit Sub
         End If
+        If ifShowCond Then
+            If CBool(cboCond.ItemData) Then
+                Dim nChecked As Integer = 0
+                For j = 0 To (grd.RowCount - 1)
+                    If grd.Checked(j) Then nChecked = nChecked + 1
+                Next j
+                If nChecked <= 0 Then
+                    ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34812"), True, DpiScaler.LocalizeText("R14"))
+                    grd.Focus()
+                    Exit Sub
+                End If
+            End If
+        End If
         jet.TName = PubFunc.ClearSpecChar(txtTaskName.Text)
 
         jet.RtId = rtId
