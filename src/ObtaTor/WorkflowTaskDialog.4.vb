@@ -512,7 +512,7 @@ Partial Friend Class WorkflowTaskDialog
 	End Sub
 
 	Private Sub UpdateEnabledDependency(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EnabledCheckBox.EnabledChanged
-		If Not EnabledCheckBox.Enabled Then
+		If Not EnabledCheckBox.Enabled OrElse Not EnabledCheckBox.Checked OrElse ModeComboBox.ItemData = 1 Then
 			AdvancedCheckBox.Enabled = False
 			AdvancedCheckBox.Checked = False
 		Else
