@@ -791,7 +791,8 @@ Public Class frmAdm_Std2dBarcode
         filepath = ModFolder.SelectFileDlg(exts, filepath)
         If String.IsNullOrEmpty(filepath) Then Exit Sub
         If PubFunc.IsForbiddonUploadFile(filepath) Then
-            Throw New Exception("forbidden file")
+            ErrorControl.EchoMsg("forbidden file")
+            Exit Sub
         End If
         Try
 
@@ -816,10 +817,11 @@ Public Class frmAdm_Std2dBarcode
     Private Sub btnInsertSymbol_Click(sender As Object, e As EventArgs) Handles btnInsertSymbol.Click
 
         Dim result As String = ""
-        Dim frm As New frmPub_SelSymbol
-        If frm.ShowAndReturn(result) <> Windows.Forms.DialogResult.OK Then
-            Exit Sub
-        End If
+        Using frm As New frmPub_SelSymbol
+            If frm.ShowAndReturn(result) <> Windows.Forms.DialogResult.OK Then
+                Exit Sub
+            End If
+        End Using
         ' The box holds the MakeSplitCharsDesc form. Braces mark an inserted symbol, and
         ' makeContent and DeCodeImg pass the text through MakeSplitCharsSpec before use.
         txtSplitChars.Text = txtSplitChars.Text() & "{" & result & "}"
@@ -832,19 +834,21 @@ Public Class frmAdm_Std2dBarcode
 
     Private Sub btnSelFont_Click(sender As Object, e As EventArgs) Handles BtnSelFont.Click
         Dim familyName As String
-        Dim SysFonts = New System.Drawing.Text.InstalledFontCollection()
         '查找字体
         Dim dic As New Dictionary(Of String, String)
         Dim oneFamily As System.Drawing.FontFamily
-        For Each oneFamily In SysFonts.Families
-            dic.Add(oneFamily.Name, oneFamily.Name)
-        Next
+        Using SysFonts As New System.Drawing.Text.InstalledFontCollection()
+            For Each oneFamily In SysFonts.Families
+                dic.Add(oneFamily.Name, oneFamily.Name)
+            Next
+        End Using
         familyName = ""
-        Dim frm As New frmPub_ComboToGrid
+        Using frm As New frmPub_ComboToGrid
 
-        If frm.ShowAndReturn(DpiScaler.LocalizeText(62809, "选择字体"), DpiScaler.LocalizeText(62810, "字体名称"), dic, familyName) = Windows.Forms.DialogResult.OK Then
-            TxtFontName.Text = familyName
-        End If
+            If frm.ShowAndReturn(DpiScaler.LocalizeText(62809, "选择字体"), DpiScaler.LocalizeText(62810, "字体名称"), dic, familyName) = Windows.Forms.DialogResult.OK Then
+                TxtFontName.Text = familyName
+            End If
+        End Using
     End Sub
 End Class
 End Namespace
