@@ -31,6 +31,8 @@ Public Class frmAdm_StdAutoId
 
     Private m_objCbo As System.Windows.Forms.DataGridViewComboBoxEditingControl
 
+    Private m_segmentErr As Boolean = False
+
 #Region "窗体适应分辨率"
     Dim m_Height As Integer  '窗体的原本的高度
     Dim m_Multiple As Integer = 1  '窗体的翻倍数
@@ -632,6 +634,7 @@ L0:
         Dim objPartId As CESType_IdPart
         Dim intVal As Integer
 
+        Me.m_segmentErr = False
         Me.m_objStdIdEdt.Name = PubFunc.ClearSpecChar(Me.NameTextBox.Text)
 
         Dim num As Integer = Me.PartsGrid.RowCount - 1
@@ -680,8 +683,10 @@ L0:
 
 L0:
         Exit Sub
-' Any error ends the rebuild without a message. Parts added before the error stay in the list.
+' Any error ends the rebuild with a message. Parts added before the error stay in the list.
 L1:
+        Me.m_segmentErr = True
+        ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Resume L0
     End Sub
 
@@ -795,6 +800,7 @@ L1:
 
         ' The combo is kept in m_objCbo so ApplyCboValue can read its text when the edit ends and
         ' then remove it.
+        If Not m_objCbo Is Nothing Then m_objCbo.Dispose()
         m_objCbo = New System.Windows.Forms.DataGridViewComboBoxEditingControl
         pnlCbo.Controls.Add(m_objCbo)
         With m_objCbo
@@ -846,6 +852,8 @@ L1:
 
             '删除此控件
             CType(Me.m_objCbo.Parent, Panel).Controls.Remove(Me.m_objCbo)
+            Me.m_objCbo.Dispose()
+            Me.m_objCbo = Nothing
         End If
 
     End Sub
@@ -963,6 +971,7 @@ L1:
 
         '添加编号字符串:节点
         Me.SaveSegment()
+        If Me.m_segmentErr Then Exit Sub
 
         ' CheckValid runs on the parts just rebuilt from the grid.
         If Not Me.m_objStdIdEdt.CheckValid() Then
