@@ -103,6 +103,28 @@ Public Class StdEditorTests
     End Sub
 
     <Fact>
+    Public Sub TreeEditor_OffersATablesUsableFieldsForItsGrades()
+        TestSession.SignIn()
+        Dim tb As String = "tree_t" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        TestSession.Exec("insert into es_dt (DtName, RealName, Created) values (?, ?, 1)", tb, tb)
+        Dim dtId As Integer = CInt(TestSession.Dba.LastInsertId)
+        ' A picture field, which no tree level can take, before a text field.
+        TestSession.Exec("insert into es_dtf (DtId, FldName, RealName, BaseType, OrdNo) values (?, 'photo', 'photo', 5, 1), (?, 'code', 'code', 1, 2)", dtId, dtId)
+        Dim msgs As New List(Of String), offered As String = Nothing, res As String = ""
+        Using FieldTests.Drive("frmAdm_StdTree", msgs,
+                    Sub(f) CType(FieldTests.Member(f, "optDs1"), RadioButton).Checked = True,
+                    Sub(f) CType(FieldTests.Member(f, "cboDatatables"), ControlLibrary.MyCbo).ItemData = dtId,
+                    Sub(f)
+                        Dim grd As ControlLibrary.MyGrid = FieldTests.Member(f, "grd")
+                        offered = String.Join(",", CType(grd.Columns(grd.ColumnIndex(1)), DataGridViewComboBoxColumn).Items.Cast(Of ControlLibrary.CboItem).Select(Function(i) i.Text))
+                        f.Close()
+                    End Sub)
+            Call New frmAdm_StdTree().ShowAndReturn(res, 0)
+        End Using
+        Assert.True("code" = offered, offered & " | " & String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub AutoIdEditor_SavesItsPartsAndReadsThemBack()
         TestSession.SignIn()
         Dim name As String = "A" & Guid.NewGuid().ToString("N").Substring(0, 6)

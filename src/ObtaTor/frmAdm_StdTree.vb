@@ -173,7 +173,7 @@ HasErr:
             If cboType.SelectedIndex = CESEnum_TreeStyle.esGrade Then
                 ' Empty trailing rows are dropped from the grid itself, not just skipped, so the
                 ' saved grade list has no blank tail.
-                Do While grd.RowCount > 0 And grd.Text(grd.RowCount - 1, 1) = ""
+                Do While grd.RowCount > 0 AndAlso grd.Text(grd.RowCount - 1, 1) = ""
                     grd.RowCount = grd.RowCount - 1
                 Loop
 
@@ -241,7 +241,7 @@ HasErr:
     Private Sub cboDatatables_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboDatatables.SelectedIndexChanged
         On Error GoTo HasErr
 
-        Dim i As Integer, sT As CESEnum_BaseType
+        Dim i As Integer, sT As CESEnum_BaseType, nV As Integer = 0
 
         txtFilter.Text = ""
         cboCodeFld.Clear()
@@ -256,6 +256,8 @@ HasErr:
         Dim nF As Integer = fDbFields.Count
         If nF = 0 Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText("R1122"))
+            Me.STab.Enabled = False
+            Me.btnOK.Enabled = False
             Exit Sub
         End If
         Dim v(1, nF - 1) As String
@@ -268,8 +270,9 @@ HasErr:
 
                 Dim nId As Integer = fDbFields.Item(i).Id
                 Dim sNm As String = fDbFields.Item(i).Name
-                v(0, i) = nId
-                v(1, i) = sNm
+                v(0, nV) = nId
+                v(1, nV) = sNm
+                nV += 1
                 cboCodeFld.AddItem(nId, sNm, True)
                 cboDispFld1.AddItem(nId, sNm, True)
                 cboKeyFld.AddItem(nId, sNm, True)
@@ -290,6 +293,7 @@ HasErr:
 
         ' The grid's field column gets id/name pairs, so btnOK reads the field id from Text and
         ' its name from FormattedValue.
+        ReDim Preserve v(1, nV - 1)
         grd.SetDropDown(1, v)
 
         cboCodeFld.SelectedIndex = 0
@@ -308,7 +312,9 @@ HasErr:
 Done:
         Exit Sub
 HasErr:
-        ' Any failure while loading fields is swallowed and leaves the lists as far as they got.
+        ' Any failure while loading fields is reported and OK is disabled until another table loads.
+        ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
+        Me.btnOK.Enabled = False
         Resume Done
     End Sub
 
