@@ -158,7 +158,7 @@ Partial Public Class frmAdm_WebApiNew
                     ' _cboItemIndex is only set while it is still 0. If no string domain sets it,
                     ' it stays 0, and blank types fall back to the first dropdown item.
                     If dom.BaseType = CESEnum_BaseType.ntString AndAlso _cboItemIndex = 0 Then
-                        _cboItemIndex = i
+                        _cboItemIndex = _cboItems.Count - 1
                     End If
                 End If
             End If
@@ -239,7 +239,10 @@ Partial Public Class frmAdm_WebApiNew
     Private Sub FillResponseGrid()
         Me.ResponseGrid.RowCount = 0
         ' With no response tables the grid stays empty and _isLoading is not touched.
-        If _currentApi.ResponseTabs.Count = 0 Then Exit Sub
+        If _currentApi.ResponseTabs.Count = 0 Then
+            LoadSuccessCodeItems()
+            Exit Sub
+        End If
 
         _isLoading = True
 
