@@ -66,7 +66,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'txtName
         '
-        Me.txtName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.txtName.CustomButton.Image = Nothing
         Me.txtName.CustomButton.Location = New System.Drawing.Point(443, 1)
@@ -96,6 +96,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'lblName
         '
+        Me.lblName.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.lblName.AutoSize = True
         Me.lblName.BackColor = System.Drawing.Color.Transparent
         Me.lblName.Cursor = System.Windows.Forms.Cursors.Default
@@ -155,7 +156,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'btnExpr
         '
-        Me.btnExpr.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnExpr.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.btnExpr.BackColor = System.Drawing.SystemColors.Control
         Me.btnExpr.Cursor = System.Windows.Forms.Cursors.Default
         Me.btnExpr.ForeColor = System.Drawing.SystemColors.ControlText
@@ -169,7 +170,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'cboFlds
         '
-        Me.cboFlds.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.cboFlds.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.cboFlds.DisplayMember = "text"
         Me.cboFlds.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -184,6 +185,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'rboAttch
         '
+        Me.rboAttch.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.rboAttch.AutoSize = True
         Me.rboAttch.Checked = True
         Me.rboAttch.Location = New System.Drawing.Point(22, 271)
@@ -197,6 +199,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'rboAttchBind
         '
+        Me.rboAttchBind.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.rboAttchBind.AutoSize = True
         Me.rboAttchBind.Location = New System.Drawing.Point(229, 271)
         Me.rboAttchBind.Name = "rboAttchBind"
@@ -208,6 +211,7 @@ Partial Class frmDgn_AttchFldCompute
         '
         'lblFldName
         '
+        Me.lblFldName.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.lblFldName.AutoSize = True
         Me.lblFldName.BackColor = System.Drawing.Color.Transparent
         Me.lblFldName.Cursor = System.Windows.Forms.Cursors.Default
