@@ -294,6 +294,24 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub AttchFldJoinTakesATemplateFieldPickedBeforeTheTable()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "K" & rtId)
+        Dim msgs As New List(Of String), picked As String = ""
+        Dim join = Function(f As Form) CType(FieldTests.Member(f, "grdJoin"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("frmDgn_AttchFldJoin|frmPub_SearchGrid", msgs,
+                    Sub(f) f.GetType().GetMethod("grdFld_popup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Nothing, New ControlLibrary.BtnPopupEventArgs(0, 4)}),
+                    Sub(x) Press(x, "OkButton"),
+                    Sub(f) picked = join(f).Text(0, 4),
+                    Sub(f) Press(f, "cmdCancel"))
+            Call New frmDgn_AttchFldJoin().ShowAndReturn(t)
+        End Using
+        Assert.Empty(msgs)
+        Assert.Equal(t.Fields(0).Name, picked)
+    End Sub
+
+    <Fact>
     Public Sub AttchFldJoinListsTheFieldsOfAPickedView()
         Dim v As ESDBView = RuleTests.NewView(RuleTests.NewOrders())
         Dim t As ESRtTable = FieldTests.NewTable(FieldTests.NewTemplate(), "J" & v.Id)

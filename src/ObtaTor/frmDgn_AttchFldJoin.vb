@@ -291,7 +291,7 @@ Public Partial Class frmDgn_AttchFldJoin
                     ' An unbound name must not match a template field, an alias, or a kept
                     ' attached field. Replaced fields are excluded, so reusing their names is
                     ' allowed.
-                    If rtTable.Fields.FindByNameOrAlias(f.Name) Is Nothing = False OrElse nams.Contains(f.Name) Then
+                    If rtTable.Fields.FindByNameOrAlias(f.Name) Is Nothing = False OrElse nams.Exists(Function(n) StrComp(n, f.Name, CompareMethod.Text) = 0) Then
                         Call ErrorControl.EchoMsg(DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R25673", "字段名 @ 在数据表 @ 上已定义成其他字段或者别名，请重新输入名称。"), f.Name, rtTable.Name))
                         Exit Sub
                     End If
@@ -575,6 +575,8 @@ Public Partial Class frmDgn_AttchFldJoin
 
     Private Sub ReFillJoin()
         Dim bExistsConflict As Boolean = False
+        ' Without a selected source table there is no group to match yet.
+        If rtCdDb Is Nothing Then Exit Sub
 
         Dim joinDoci As Xml.XmlDocument = New Xml.XmlDocument
         Dim joini As Xml.XmlElement = joinDoci.CreateElement("joins")
