@@ -26,8 +26,10 @@ Public Class frmDgn_Debug
           Handles Me.FormClosing
         ' Cancelling keeps the form and its handle alive, so later posted messages still have a
         ' target.
-        e.Cancel = True
-        Me.Visible = False
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Me.Visible = False
+        End If
     End Sub
 
     Private Sub MessageList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MessageList.SelectedIndexChanged
