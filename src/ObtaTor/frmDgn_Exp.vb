@@ -703,11 +703,14 @@ NextLoop:
         strOld = Me.mSourceTables
         strJOldJoinCond = mJoinCond
         ' Options are rebuilt only when the join dialog returns OK.
-        If frm.ShowJoinDialog(mSourceTables, mJoinCond, Me.mHostRtId, "", True, 0) = Windows.Forms.DialogResult.OK Then DoReadOption()
+        If frm.ShowJoinDialog(mSourceTables, mJoinCond, Me.mHostRtId, "", True, 0) = Windows.Forms.DialogResult.OK Then
+            mExpWrapper.setDts(mSourceTables)
+            DoReadOption()
+        End If
 
         ' When tables were already set and the list changed, references to the tables that were
         ' dropped are removed from the expression. A separate wrapper bound to the host form does
-        ' this, so mExpWrapper is not reconfigured here.
+        ' this.
         If strOld <> "" And strOld <> mSourceTables Then
             strLeftRm = PubFunc.SetMinus(strOld, mSourceTables, ",")
             If Me.txtExp.Text <> "" Then
