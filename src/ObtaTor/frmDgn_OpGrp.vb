@@ -140,6 +140,10 @@ Public Class frmDgn_OpGrp
             Next
         End If
 
+        Do While grdRule.RowCount > i
+            grdRule.Rows.RemoveAt(grdRule.RowCount - 1)
+        Loop
+
         CheckrPropertyFromStr(opGrp.FormOp)
     End Sub
     Private Sub CheckrPropertyFromStr(input As String)
