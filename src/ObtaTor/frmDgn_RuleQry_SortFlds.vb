@@ -183,7 +183,7 @@ Public Class frmDgn_RuleQry_SortFlds
     End Sub
 
     Private Sub grd_popClear(ByVal row As Integer, ByVal col As Integer) Handles grd.popClear
-        grd.Text(grd.CurrentRowIndex, 0) = ""
+        grd.Text(grd.CurrentRowIndex, 2) = ""
     End Sub
 
     Private Sub grd_popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles grd.popup
