@@ -60,7 +60,9 @@ Public Class frmDgn_SelectFields
         ' Entries are used directly as node keys, so they must be RtfIds, e.g. "12,15".
         Dim arr() As String = Split(_selectedFlds, ",")
         For i As Integer = 0 To UBound(arr)
-            FieldTree.Nodes(arr(i)).Checked = True
+            If FieldTree.Nodes(arr(i)) IsNot Nothing Then
+                FieldTree.Nodes(arr(i)).Checked = True
+            End If
         Next
     End Sub
 
