@@ -20,6 +20,7 @@ Public Class frmDgn_SelectViewClass
         ) As Boolean
 
         _ClassId = classId
+        _ClassName = className
         _Namespace = hidClass
         Me.AddButton.Visible = newAllowed
 
