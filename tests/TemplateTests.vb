@@ -216,4 +216,18 @@ Partial Public Class TemplateTests
         Assert.Equal("x", c.Links(0).ExpDesc)
         Assert.Equal(2, wr.GetOne(a.RtId).Tasks.Count)
     End Sub
+
+    <Fact>
+    Public Sub TmpAuth_DeletingTheLastRowLeavesAnEmptyList()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp(True)
+        Dim tmpAcl As New AclList
+        Dim frm As New frmDgn_TmpAuth
+        WhenShown(frm, Sub(f)
+                           Press(f, "btnDelRole")
+                           Press(f, "btnOk")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(t.RtId, t.RtName, t.Acl, False, tmpAcl))
+        Assert.Empty(tmpAcl)
+    End Sub
 End Class

@@ -634,9 +634,15 @@ Public Class frmDgn_TmpAuth
             Dim aci As AclEntry = GetAuth(i)
             Me.Acl.Add(aci)
         Next
-        ' SetAcl writes tmpF. Its Acl is the list rebuilt above only when InitFrm took Me.Acl from
-        ' tmpF.Acl.
+        ' SetAcl writes tmpF, so the rebuilt list is copied into tmpF.Acl when the caller passed
+        ' its own list.
         If Me.Save Then
+            If Me.Acl IsNot tmpF.Acl Then
+                tmpF.Acl.Clear()
+                For Each tAci As AclEntry In Me.Acl
+                    tmpF.Acl.Add(tAci)
+                Next
+            End If
             If (Not daoTmp.SetAcl(tmpF)) Then
                 ' The raise happens before DialogResult is set to OK.
                 Err.Raise(daoTmp.ErrNumber, , daoTmp.ErrDescription)
@@ -1129,7 +1135,9 @@ Public Class frmDgn_TmpAuth
     ''' needs a numeric AuthType cell.
     ''' </summary>
     Private Sub grdAuth_CurrentCellChanged(sender As Object, e As EventArgs) Handles grdAuth.CurrentCellChanged
-        ClearGrid(CInt(grdAuth.Text(grdAuth.CurrentRowIndex, AuthColumn.AuthType)))
+        If IsNumeric(grdAuth.Text(grdAuth.CurrentRowIndex, AuthColumn.AuthType)) Then
+            ClearGrid(CInt(grdAuth.Text(grdAuth.CurrentRowIndex, AuthColumn.AuthType)))
+        End If
     End Sub
 
     ''' <summary>
