@@ -172,10 +172,10 @@ Public Class frmAdm_WebApiClass
     ''' <returns>处理后的字符串</returns>
     ''' <remarks></remarks>
     Private Function TrimAll(ByVal srcStr As String) As String
-        TrimAll = Trim(srcStr)
-        TrimAll = Replace(TrimAll, vbLf, "")
+        TrimAll = Replace(srcStr, vbLf, "")
         TrimAll = Replace(TrimAll, Chr(13), "")
         TrimAll = Replace(TrimAll, vbCrLf, "")
+        TrimAll = Trim(TrimAll)
     End Function
 
     ''' <summary>

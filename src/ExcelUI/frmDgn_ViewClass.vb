@@ -175,10 +175,10 @@ Public Class frmDgn_ViewClass
     End Function
 
     Private Function TrimName(ByVal value As String) As String
-        value = Trim(value)
         value = Replace(value, vbLf, "")
         value = Replace(value, vbCr, "")
         value = Replace(value, vbCrLf, "")
+        value = Trim(value)
 
         TrimName = value
     End Function

@@ -182,10 +182,10 @@ Public Class frmAdm_StdClass
     End Function
 
     Private Function DoCheck(ByVal txt As String) As String
-        txt = Trim(txt)
         txt = Replace(txt, vbLf, "")      'vbLF = Chr(10) Line break for Mac
         txt = Replace(txt, vbCr, "")      'vbCR = Chr(13) Line break windows and Mac
         txt = Replace(txt, vbCrLf, "")    'vbcrlf = Carriage Return and Line Feed for printing on windows
+        txt = Trim(txt)
         DoCheck = txt
     End Function
 

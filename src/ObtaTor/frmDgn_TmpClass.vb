@@ -156,6 +156,7 @@ Partial Public Class frmDgn_TmpClass
             lastNameInput = txtSortName.Text.Trim
         Catch ex As Exception
             MsgBox(ex.Message)
+            Me.DialogResult = Windows.Forms.DialogResult.Abort
         Finally
             itemEntity = Nothing
         End Try
@@ -179,12 +180,11 @@ Partial Public Class frmDgn_TmpClass
         Return returnVal
     End Function
     Private Function replaceNewLine(ByVal txt As String) As String
-        ' Trim runs before line breaks are removed, so "abc " & vbCrLf becomes "abc " with the
-        ' space kept.
-        txt = Trim(txt)
+        ' Trim runs after line breaks are removed, so "abc " & vbCrLf becomes "abc".
         txt = Replace(txt, vbLf, "")
         txt = Replace(txt, vbCr, "")
         txt = Replace(txt, vbCrLf, "")
+        txt = Trim(txt)
 
         Return txt
     End Function
