@@ -203,7 +203,7 @@ Public Class frmDgn_TmpDesigner
         Dim u As ESUser
         For i = 0 To aclList.Count - 1
             ts = aclList(i)
-            grd.SetRow(i, ts.DesignerName, IIf(Not ts.Dgn, False, True), IIf(Not ts.Qry, False, True), IIf(Not ts.Rewrite, False, True), IIf(Not ts.Map, False, True), ts.DesignerId)
+            grd.SetRow(i, ts.DesignerName, CBool(ts.Dgn), CBool(ts.Qry), CBool(ts.Rewrite), CBool(ts.Map), ts.DesignerId)
             ' Users are looked up by name here. Designers not found among the directory users stay
             ' listed but cannot be edited.
             u = users(ts.DesignerName)
