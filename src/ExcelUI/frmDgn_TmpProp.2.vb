@@ -301,14 +301,14 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
     Private Sub OnNameKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles SecondaryFilteredTextBox.KeyPress
-        ' At 49 characters after trimming, every key except Backspace is dropped.
-        If Trim(SecondaryFilteredTextBox.Text).Length >= 49 And e.KeyChar <> ControlChars.Back Then
+        ' At 50 characters after trimming, every key except Backspace is dropped.
+        If Trim(SecondaryFilteredTextBox.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub OnDescKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles FilteredTextBox.KeyPress
-        If Trim(FilteredTextBox.Text).Length >= 49 And e.KeyChar <> ControlChars.Back Then
+        If Trim(FilteredTextBox.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub

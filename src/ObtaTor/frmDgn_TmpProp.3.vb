@@ -510,11 +510,11 @@ Partial Public Class frmDgn_TmpProp
             MainTabControl.SelectedTab = MainTabControl.TabPages(0)
             Return blnRt
         End If
-        ' At most 49 characters pass this check.
-        If SecondaryFilteredTextBox.Text.Length > 49 Then
+        ' At most 50 characters pass this check.
+        If SecondaryFilteredTextBox.Text.Length > 50 Then
             ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R56030", "模板编号的长度不应大于 @ 个字符。"), 50))
             Return blnRt
-        ElseIf FilteredTextBox.Text.Length > 49 Then
+        ElseIf FilteredTextBox.Text.Length > 50 Then
             ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R56030", "模板名称的长度不应大于 @ 个字符。"), 50))
             Return blnRt
         End If
