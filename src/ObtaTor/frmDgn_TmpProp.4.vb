@@ -265,8 +265,8 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
     ''' <summary>
-    ''' pIdx must be the index of the row this call adds. FillAclRows keeps that true by emptying
-    ''' the grid and adding entries in list order from 0. IIf evaluates every argument, so both the
+    ''' pIdx is replaced by the index that Rows.Add returns, so the cell changes below reach the
+    ''' row this call adds. IIf evaluates every argument, so both the
     ''' role and the user properties are read for each entry whatever AuthBy is.
     ''' </summary>
     Private Sub AddAclRow(pIdx As Integer, pvarItm As AclEntry)
@@ -276,7 +276,7 @@ Partial Public Class frmDgn_TmpProp
                 ' Column 5 is derived: it is checked when any of C, U or D is set, e.g. C=False,
                 ' U=True, D=False gives True. Column 28 takes RoleId when AuthBy is 0 and UserId
                 ' otherwise, and column 33 keeps AuthBy itself.
-                .Rows.Add(IIf(pvarItm.AuthBy = 0, Me._currentName, Me._currentPath),
+                pIdx = .Rows.Add(IIf(pvarItm.AuthBy = 0, Me._currentName, Me._currentPath),
                           IIf(pvarItm.AuthBy = 0,
                           pvarItm.RoleName,
                           pvarItm.UserName),
