@@ -107,6 +107,27 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
+    Public Sub TmpProtect_SortedListSavesEachSheetsOwnFlag()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp()
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.SaveFile(t.RtId, IO.Path.GetTempFileName(), "<sheets><sheet name=""B""/><sheet name=""A""/></sheets>", CESEnum_fileFormat.Xlsx))
+        Dim prt As CESEnum_ProtectType
+        Dim frm As New frmDgn_TmpProtect
+        WhenShown(frm, Sub(f)
+                           Dim g As DataGridView = CType(Ctl(f, "grdProtect"), DataGridView)
+                           ' The header click sorts the list by name: A, B.
+                           TestSession.ClickCell(g, -1, 0)
+                           g.Rows(0).Cells(1).Value = True
+                           Press(f, "btnOK")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(t.RtId, prt))
+        Assert.True(r.GetSheets(t))
+        Assert.Equal({"A"}, t.Sheets.Where(Function(s) s.IfProtect).Select(Function(s) s.Name).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Repo_NumberAndNameStayUnique()
         TestSession.SignIn()
         Dim t As cTmp = NewTmp()

@@ -78,7 +78,7 @@ Public Class frmDgn_TmpProtect
 
         '模板有几个sheet表，就有几行
         For l_Iter = 0 To m_Tmp.Sheets.Count - 1
-            grdProtect.Rows.Add(m_Tmp.Sheets.Item(l_Iter).Name, m_Tmp.Sheets.Item(l_Iter).IfProtect)
+            grdProtect.Rows(grdProtect.Rows.Add(m_Tmp.Sheets.Item(l_Iter).Name, m_Tmp.Sheets.Item(l_Iter).IfProtect)).Tag = l_Iter
         Next
 
     End Sub
@@ -102,9 +102,9 @@ Public Class frmDgn_TmpProtect
         For l_Iter = 0 To grdProtect.RowCount - 1
             ' An unticked or empty cell counts as 0, so the sum is the number of ticked sheets.
             l_IfProtect = IIf(grdProtect.Rows(l_Iter).Cells(1).Value, 1, 0)
-            ' Grid row i is written back to sheet i, so rows must stay in the same order they were
-            ' added in LoadData.
-            m_Tmp.Sheets.Item(l_Iter).IfProtect = l_IfProtect
+            ' Each grid row is written back to the sheet whose index was stored in its Tag in
+            ' LoadData, so the grid may be sorted.
+            m_Tmp.Sheets.Item(CInt(grdProtect.Rows(l_Iter).Tag)).IfProtect = l_IfProtect
             l_ProtectCount += l_IfProtect
         Next
 
