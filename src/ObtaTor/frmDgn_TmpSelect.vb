@@ -405,7 +405,7 @@ Public Class frmDgn_TmpSelect
     '-----------
     '已选择列表点击删除
     Private Sub SelectGrid_CellClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SelectGrid.CellClick
-        If e.ColumnIndex <> 0 Then Exit Sub
+        If e.ColumnIndex <> 0 Or e.RowIndex < 0 Then Exit Sub
         Dim index As Integer
         Dim id As String = SelectGrid.Text(e.RowIndex, GridColumnKey.TmpId)
         ' 3 is the Id column of grd in multi-select mode. The row is only unchecked if it is in
