@@ -82,7 +82,9 @@ Public Class frmDgn_WaterMarkingSetting
         OpF.Filter = "(*.jpg,*.jpeg,*.gif,*.bmp,*.png)|*.jpg;*.jpeg;*.gif;*.bmp;*.png"
         If OpF.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Image.FromFile keeps the file open for as long as the image lives.
+            Dim oldImage As System.Drawing.Image = PreviewPictureBox.Image
             PreviewPictureBox.Image = System.Drawing.Image.FromFile(OpF.FileName)
+            If oldImage IsNot Nothing AndAlso oldImage IsNot WaterMarkTmp.WaterMarking.Image Then oldImage.Dispose()
             ' Only .png is kept as ".png". Every other extension, gif and bmp included, is
             ' recorded as ".jpg".
             If System.IO.Path.GetExtension(OpF.FileName).ToLower = ".png" Then
@@ -145,6 +147,7 @@ Public Class frmDgn_WaterMarkingSetting
 
     Private Sub btnOk_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         Call RefreshData()
+        If ImageTypeRadio.Checked AndAlso PreviewPictureBox.Image Is Nothing Then Return
         Me.Close()
         Me.DialogResult = Windows.Forms.DialogResult.OK
     End Sub
@@ -224,6 +227,7 @@ Public Class frmDgn_WaterMarkingSetting
             objRTs = rting.GetAll(strRtName)
             If objRTs Is Nothing Then
                 EchoError(rting.ErrNumber, rting.ErrDescription)
+                objRTs = New ESRtTables
                 Return
             End If
         End If
