@@ -92,6 +92,7 @@ Public Class frmDgn_selectTmpClass
         '日常用表
         Dim aESTmpClasss As New ESTmpClasss
         Dim bECEnable As Boolean
+        Me.btnAdd.Visible = Me.isAddNew
         Try
 
             aESTmpClasss = DeptQuery.GetESTmpClasss()
