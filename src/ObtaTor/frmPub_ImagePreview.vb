@@ -53,8 +53,14 @@ Public Class frmPub_ImagePreview
         If IO.File.Exists(path) AndAlso FileIsImage(path) Then
             ' FileShare.Delete lets other processes delete the file while it is open.
             Dim myf As New IO.FileStream(path, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Delete)
-            pic = Image.FromStream(myf)
-            myf.Close()
+            Dim mem As New IO.MemoryStream()
+            Try
+                myf.CopyTo(mem)
+            Finally
+                myf.Close()
+            End Try
+            mem.Position = 0
+            pic = Image.FromStream(mem)
         End If
         MainPicture.Image = pic
     End Sub
@@ -98,7 +104,7 @@ Public Class frmPub_ImagePreview
                 If extend = "" Then
                     fName2 = fname & "_1"
                 Else
-                    fName2 = fname.Replace(extend, "") & "_1" & extend
+                    fName2 = fname.Substring(0, fname.Length - extend.Length) & "_1" & extend
                 End If
 
                 FileCopy(fname, fName2)
@@ -121,7 +127,9 @@ Public Class frmPub_ImagePreview
             Dim fstream As Image
             Try
                 If (Not (Me.MainPicture.Image Is Nothing)) Then
-                    Me.MainPicture.Image.Dispose()
+                    If Not picBuffer.ContainsValue(TryCast(Me.MainPicture.Image, Bitmap)) Then
+                        Me.MainPicture.Image.Dispose()
+                    End If
                     Me.MainPicture.Image = Nothing
                 End If
                 ' The bytes are read into memory first, so the file is not held open by the image.
