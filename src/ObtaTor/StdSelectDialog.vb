@@ -265,6 +265,7 @@ hErr:
     End Sub
 
     Private Sub grd_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         On Error GoTo hErr
         SelectRows()
         Exit Sub

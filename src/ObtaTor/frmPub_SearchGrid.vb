@@ -114,6 +114,9 @@ Public Class frmPub_SearchGrid
         If MultiSelect Then
             Exit Sub
         End If
+        If e.RowIndex < 0 Then
+            Exit Sub
+        End If
         cmdOk_Click(OkButton, New System.EventArgs)
     End Sub
     
