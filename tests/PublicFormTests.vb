@@ -47,4 +47,25 @@ Public Class PublicFormTests
         Assert.Equal(DialogResult.OK, frm.ShowAndReturn(ids, users, CStr(s.User.DeptId), multiSelect:=False))
         Assert.Equal(CStr(s.User.Id), ids)
     End Sub
+
+    <Fact>
+    Public Sub SelectRoleReturnsEveryRowMovedRight()
+        TestSession.SignIn()
+        Dim k As String = Guid.NewGuid().ToString("N").Substring(0, 8)
+        TestSession.Exec("insert into es_role (RoleName) values (?), (?)", "A" & k, "B" & k)
+        Dim a As Long = TestSession.Dba.LastInsertId, b As Long = a + 1
+        Dim ids As String = "", roles As ESCore3.UserSimples = Nothing
+        Dim frm As New frmPub_SelectRole
+        AddHandler frm.Shown, Sub()
+                                  Dim g As ControlLibrary.MyGrid = CType(frm.Controls.Find("grdLeft", True)(0), ControlLibrary.MyGrid)
+                                  Dim ra As Integer = g.FindRow(1, "A" & k, 0), rb As Integer = g.FindRow(1, "B" & k, 0)
+                                  g.CurrentCell = g.Rows(rb).Cells(0)
+                                  g.Rows(ra).Selected = True
+                                  CType(frm.Controls.Find("btnAddOne", True)(0), Button).PerformClick()
+                                  CType(frm.Controls.Find("btnOk", True)(0), Button).PerformClick()
+                              End Sub
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(ids, roles))
+        Assert.Equal(a & "," & b, ids)
+        Assert.Equal(2, roles.Count)
+    End Sub
 End Class

@@ -202,16 +202,18 @@ Public Class frmPub_SelectRole
 
             ' Column 1 holds the name, 2 the id and 3 the path, in the order AddCol sets them in
             ' Load.
-            Call PubFunc.AppItemToList(grdLeft.Text(grdLeft.CurrentRow.Index, 2), hasSelRoleIdList, ",", False)
+            For Each selRow As DataGridViewRow In grdLeft.SelectedRows
+                Call PubFunc.AppItemToList(grdLeft.Text(selRow.Index, 2), hasSelRoleIdList, ",", False)
 
-            ' A non-numeric id throws here and is reported by the handler below.
-            Dim nRoleID As Integer = CInt(grdLeft.Text(grdLeft.CurrentRow.Index, 2))
-            Dim strRoleName As String = grdLeft.Text(grdLeft.CurrentRow.Index, 1)
+                ' A non-numeric id throws here and is reported by the handler below.
+                Dim nRoleID As Integer = CInt(grdLeft.Text(selRow.Index, 2))
+                Dim strRoleName As String = grdLeft.Text(selRow.Index, 1)
 
-            ' This check keeps a role from being added twice.
-            If Not hasSelRole.ContainsKey(nRoleID) Then
-                hasSelRole.Add(nRoleID, New UserSimple(nRoleID, strRoleName), 0)
-            End If
+                ' This check keeps a role from being added twice.
+                If Not hasSelRole.ContainsKey(nRoleID) Then
+                    hasSelRole.Add(nRoleID, New UserSimple(nRoleID, strRoleName), 0)
+                End If
+            Next
 
             Call MoveGridRow(grdLeft, grdRight)
         Catch ex As Exception
@@ -227,24 +229,27 @@ Public Class frmPub_SelectRole
             If grdRight.RowCount = 0 Then
                 Exit Sub
             End If
-            Call PubFunc.RemoveItemFromList(grdRight.Text(grdRight.CurrentRowIndex, 2), hasSelRoleIdList, ",") '移出已选择角色
-            Dim nRoleID As Integer = CInt(grdRight.Text(grdRight.CurrentRowIndex, 2))
-            Dim strRoleName As String = grdRight.Text(grdRight.CurrentRowIndex, 1)
-            If hasSelRole.ContainsKey(nRoleID) Then
-                hasSelRole.Remove(nRoleID)
-            End If
+            For Each selRow As DataGridViewRow In grdRight.SelectedRows
+                Call PubFunc.RemoveItemFromList(grdRight.Text(selRow.Index, 2), hasSelRoleIdList, ",") '移出已选择角色
+                Dim nRoleID As Integer = CInt(grdRight.Text(selRow.Index, 2))
+                Dim strRoleName As String = grdRight.Text(selRow.Index, 1)
+                If hasSelRole.ContainsKey(nRoleID) Then
+                    hasSelRole.Remove(nRoleID)
+                End If
+            Next
 
             If RoleTree.Visible = True Then
                 ' The left list shows only roles under the selected tree node. So a role outside
                 ' that node is dropped from grdRight rather than moved left. Its id has already
                 ' left hasSelRoleIdList, so LoadRoleList shows it again when its node is selected.
-                If Not IsInList(RoleTree.CurrentNode.Name, grdRight.Text(grdRight.CurrentRowIndex, 3), ".") Then
-                    If (RoleTree.CurrentNode.Name <> "0") Then
-                        grdRight.Rows.Remove(grdRight.CurrentRow)
-                        Exit Sub
-                    End If
+                For Each selRow As DataGridViewRow In grdRight.SelectedRows
+                    If Not IsInList(RoleTree.CurrentNode.Name, grdRight.Text(selRow.Index, 3), ".") Then
+                        If (RoleTree.CurrentNode.Name <> "0") Then
+                            grdRight.Rows.Remove(selRow)
+                        End If
 
-                End If
+                    End If
+                Next
 
             End If
             Call MoveGridRow(grdRight, grdLeft)
@@ -360,7 +365,14 @@ Public Class frmPub_SelectRole
             For i As Integer = 0 To count - 1
                 Dim item As ESRole = allRole.Item(i)
                 If Not (IsInList(item.Id, Me.cantSelRoleIdList, ",")) Then
-                    AddIntoRoleGrid(item, Me.grdLeft)
+                    If IsInList(item.Id, Me.hasSelRoleIdList, ",") Then
+                        AddIntoRoleGrid(item, Me.grdRight)
+                        If Not hasSelRole.ContainsKey(CInt(item.Id)) Then
+                            hasSelRole.Add(CInt(item.Id), New UserSimple(CInt(item.Id), item.Name), 0)
+                        End If
+                    Else
+                        AddIntoRoleGrid(item, Me.grdLeft)
+                    End If
                 End If
             Next
             Me.SearchBox.HideResult()
