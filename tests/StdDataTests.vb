@@ -268,6 +268,16 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub PopDate_KeepsAPureTimeGiven()
+        TestSession.SignIn()
+        Dim v As String = "9:30:15"
+        Dim frm As New frmRun_Date
+        WhenShown(frm, Sub(f) CType(M(f, "cmdOk"), Button).PerformClick())
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, v, CESEnum_TimeFmt.PureTime))
+        Assert.Equal("1899-12-30 9:30:15", v)
+    End Sub
+
+    <Fact>
     Public Sub PopOcr_FillsHeaderAndLineItems()
         TestSession.SignIn()
         TestSession.Exec("insert into es_home (HomeId, TencentCloudId, TencentCloudKey) values (1, 'id', 'key') on duplicate key update TencentCloudId = 'id', TencentCloudKey = 'key'")

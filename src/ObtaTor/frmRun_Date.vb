@@ -61,7 +61,7 @@ Public Class frmRun_Date
             Else
                 Me.dtPDate.Value = DateSerial(Year(CDate(Me.sDateTime)), Month(CDate(Me.sDateTime)), DateAndTime.Day(CDate(Me.sDateTime)))
             End If
-            Me.dtPTime.Value = CDate(Me.sDateTime)
+            Me.dtPTime.Value = Date.Today.Add(CDate(Me.sDateTime).TimeOfDay)
             '处理有时分秒，但因没填写这一项，而自动取零点的值-_-
             If Me.dtPTime.Value.Hour = 0 AndAlso Me.dtPTime.Value.Minute = 0 AndAlso Me.dtPTime.Value.Second = 0 Then
                 Me.dtPTime.Value = Now
@@ -201,14 +201,16 @@ Public Class frmRun_Date
             End If
 
             '画成黄色背景，便于观察
-            Dim gFrm As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(Me.Handle)
-            Dim oColor As System.Drawing.Color = System.Drawing.Color.LemonChiffon
-            Dim bs As New System.Drawing.SolidBrush(oColor)
-            gFrm.FillRectangle(bs, New Rectangle( _
+            Using gFrm As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(Me.Handle)
+                Dim oColor As System.Drawing.Color = System.Drawing.Color.LemonChiffon
+                Using bs As New System.Drawing.SolidBrush(oColor)
+                    gFrm.FillRectangle(bs, New Rectangle( _
                             3 _
                             , Me.Image1.Height + 3 _
                             , Me.Width - 6 _
                             , Me.Height - 3 - 20))
+                End Using
+            End Using
         Catch ex As Exception
             ErrorControl.EchoError(ex, -1, Text, 0)
         End Try
