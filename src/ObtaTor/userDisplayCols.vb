@@ -60,7 +60,7 @@ Public Class userDisplayCols
 
             Case "CREDATE" : fldNo = 5405
 
-            Case "WIDESC" : fldNo = 5427
+            Case "WIDESC" : fldNo = 5406
 
             Case "DLDATE" : fldNo = 5407
 
