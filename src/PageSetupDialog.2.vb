@@ -99,12 +99,14 @@ SUB_EXIT:
         Exit Sub
 SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
+        Me.Show()
+        Activate()
     End Sub
 
     Private Sub HandleDeleteRowClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         Dim colIndex As Integer
         colIndex = Grid.RealColumnIndex(e.ColumnIndex)
-        If colIndex = 3 Then
+        If colIndex = 3 AndAlso e.RowIndex >= 0 Then
             Grid.Rows.RemoveAt(e.RowIndex)
             ' Deleting a row can remove the only blank row, so one is added back.
             If Not HasEmptyRow() Then
@@ -385,8 +387,9 @@ SUB_ERR:
 
         If TextWatermarkRadio.Checked AndAlso Not _waterMark Is Nothing Then
             Dim xmlDoc = node.OwnerDocument
-            xmlDoc.LoadXml(_waterMark.ToXml(False))
-            node.AppendChild(xmlDoc.DocumentElement)
+            Dim wmDoc As New XmlDocument
+            wmDoc.LoadXml(_waterMark.ToXml(False))
+            node.AppendChild(xmlDoc.ImportNode(wmDoc.DocumentElement, True))
         Else
             Dim xn = node.SelectSingleNode("WaterMarking")
             If Not xn Is Nothing Then
@@ -472,7 +475,7 @@ SUB_ERR:
         ' The dialog is hidden while the cell selector runs; ApplyCellSelectorResult shows it
         ' again.
         Me.Hide()
-        Dim v As String = ""
+        Dim v As String = address
         ObtaTor.ObtaTorEvent.RaiseEventOpenCellSelector(v)
         ApplyCellSelectorResult(v)
     End Sub

@@ -130,6 +130,16 @@ Public Class PrintSetupTests
     End Sub
 
     <Fact>
+    Public Sub PropSetup_TextWatermarkKeepsTheHostsDocument()
+        Dim root As XmlElement = Nothing
+        Dim r As DialogResult = PropSetup("<Prop PropName=""watermarkingenabled"" PropValue1=""1""/><WaterMarking word=""W""/>",
+                                          Sub(f) CType(Ctl(f, "OkButton"), Button).PerformClick(), root)
+        Assert.Equal(DialogResult.OK, r)
+        Assert.Same(root, root.OwnerDocument.DocumentElement)
+        Assert.Equal("W", CType(root.SelectSingleNode("RT/Sheet[@sh='1']/WaterMarking"), XmlElement)?.GetAttribute("word"))
+    End Sub
+
+    <Fact>
     Public Sub PropSetup_ShowsMarginsInCmAndPaperInMm()
         Dim root As XmlElement = Nothing, shown As String = ""
         PropSetup("<Prop PropName=""Margin"" PropValue1=""72|36|0|144""/><Prop PropName=""PaperName"" PropValue1=""A4""/>" &
