@@ -33,7 +33,7 @@ Class PreciseClock
         End If
 
         If counterFrequency = -1 Then
-            Return System.Environment.TickCount * 10000
+            Return CLng(System.Environment.TickCount) * 10000
         End If
 
         Dim tick As Long = 0
