@@ -86,10 +86,9 @@ Module PrinterForms
     Public Structure FormInfo
         Public Flags As Integer
         ''' <summary>
-        ''' Holds the address of the form's name string, which is read back through ReadAnsiString
-        ''' after converting it to IntPtr.
+        ''' Holds the address of the form's name string, which is read back through ReadAnsiString.
         ''' </summary>
-        Public Name As Long
+        Public Name As IntPtr
         Public Size As FormSize
         Public ImageableArea As FormRect
     End Structure
@@ -97,7 +96,7 @@ Module PrinterForms
     <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Auto)> _
     Public Structure FormInfoBuffer
         Public Flags As Integer
-        Public NameChars() As Char
+        Public NameChars As IntPtr
         Public Size As FormSize
         Public ImageableArea As FormRect
     End Structure
@@ -179,14 +178,15 @@ Module PrinterForms
         Dim i As Integer, nRet As Integer
         Dim pform As New FormInfo
         ' These are reset before the printer check, so with no valid printer FormCount is 0 and
-        ' PrinterName is empty. PaperNames and PaperSizes keep whatever an earlier call left in
-        ' them.
+        ' PrinterName is empty. PaperNames and PaperSizes are emptied in that case too.
         FormCount = 0    'Initialize the media count.
         PrinterName = ""
         Dim poPrinters As New System.Drawing.Printing.PrinterSettings
 
         ' If there is no printer available, quit
         If Not poPrinters.IsValid Then
+            PaperNames.Clear()
+            PaperSizes = New PaperDimensions(-1) {}
             Exit Sub
         Else
             ' Initialize the global variable with the current
@@ -215,7 +215,7 @@ Module PrinterForms
             ReDim pfString(pcNeeded)
 
             'Allocate enough room for all pcNeeded bytes.
-            ReDim paperinfo(CInt(pcNeeded / Len(pform)))
+            ReDim paperinfo(CInt(pcNeeded / Marshal.SizeOf(pform)))
 
             'Note: Temporary array for mapping to paperinfo works fine.
             nRet = EnumForms(hPrinter, 1, pfString(0), pcNeeded, pcNeeded, FormCount)
@@ -236,7 +236,7 @@ Module PrinterForms
                     '  Set this form name to the returned structure
                     '  name unless it already exists there.
                     sFormName = ReadAnsiString(CType(.Name, IntPtr))
-                    If PaperNames.Contains(sFormName) Then
+                    If PaperNameExists(sFormName) Then
                         'The form name is already in the collection,
                         '  so append the index number, which should
                         '  be unique to the form name.
@@ -258,6 +258,7 @@ Module PrinterForms
         End If
         Exit Sub
 errHandler:
+        If hPrinter <> IntPtr.Zero Then ClosePrinter(hPrinter)
         MsgBox("Error in getting paper info on this computer: " & vbNewLine & Err.Description, MsgBoxStyle.Critical, "")
 
     End Sub
@@ -285,6 +286,13 @@ errHandler:
 
     End Function
 
+    Private Function PaperNameExists(ByVal sName As String) As Boolean
+        For Each oValue As Object In PaperNames.Values
+            If CStr(oValue) = sName Then Return True
+        Next
+        Return False
+    End Function
+
 
     Public Function CreatePaperForm(ByVal sFormName As String, ByVal nWidth As Integer, ByVal nlength As Integer) As Boolean
         'Purpose: Add a form to a printer.
@@ -297,14 +305,12 @@ errHandler:
             pSize.Width = nWidth * 100
             pSize.Height = nlength * 100
 
-            TryAddForm(hPrinter, pSize, sFormName)
+            CreatePaperForm = TryAddForm(hPrinter, pSize, sFormName)
 
             'Close this printer's handle.
             ClosePrinter(hPrinter)
         End If
-        ' Returns True whenever it is reached, whatever TryAddForm returned; failures show up only
-        ' as its messages.
-        CreatePaperForm = True
+        ' Returns what TryAddForm returned, or False when the printer could not be opened.
         Exit Function
 
     End Function
@@ -315,7 +321,7 @@ errHandler:
         Dim nRet As Integer
         Dim tForm As FormInfoBuffer
         tForm.Flags = 0
-        tForm.NameChars = CType(lcFormName, Char())
+        tForm.NameChars = Marshal.StringToHGlobalAnsi(lcFormName)
         'fix the form size
         tForm.Size.Width = pSize.Width
         tForm.Size.Height = pSize.Height
@@ -326,9 +332,9 @@ errHandler:
         tForm.ImageableArea.Right = tForm.Size.Width
         tForm.ImageableArea.Bottom = tForm.Size.Height
 
-        ReDim abData(Len(tForm))
+        ReDim abData(Marshal.SizeOf(tForm))
 
-        MoveMemory(abData(0), tForm, Len(tForm))
+        MoveMemory(abData(0), tForm, Marshal.SizeOf(tForm))
 
         nRet = AddForm(lhprinter, 1, abData(0))
 
@@ -357,6 +363,7 @@ errHandler:
         Else
             TryAddForm = True
         End If
+        Marshal.FreeHGlobal(tForm.NameChars)
     End Function
 
 
