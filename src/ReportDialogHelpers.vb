@@ -20,7 +20,7 @@ Module ReportDialogHelpers
             rtnCode = 1
             Err.Raise(-2147184797, , DpiScaler.LocalizeText(36707))
         End If
-        If Len(vTmpNameID) > 49 Then
+        If Len(vTmpNameID) > 50 Then
             rtnCode = 1
             Err.Raise(-2147184792, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50))
         End If
@@ -28,7 +28,7 @@ Module ReportDialogHelpers
             rtnCode = 2
             Err.Raise(-2147184796, , DpiScaler.LocalizeText(36708))
         End If
-        If Len(newTmpName) > 49 Then
+        If Len(newTmpName) > 50 Then
             rtnCode = 2
             Err.Raise(-2147184791, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符"), 50))
         End If

@@ -186,7 +186,7 @@ Partial Class frmDgn_TmpSaveAs
         Me.txtRepName.CustomButton.Visible = False
         Me.txtRepName.Lines = New String(-1) {}
         Me.txtRepName.Location = New System.Drawing.Point(136, 79)
-        Me.txtRepName.MaxLength = 49
+        Me.txtRepName.MaxLength = 50
         Me.txtRepName.Name = "txtRepName"
         Me.txtRepName.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.txtRepName.ScrollBars = System.Windows.Forms.ScrollBars.None
@@ -217,7 +217,7 @@ Partial Class frmDgn_TmpSaveAs
         Me.txtRepNo.CustomButton.Visible = False
         Me.txtRepNo.Lines = New String(-1) {}
         Me.txtRepNo.Location = New System.Drawing.Point(136, 48)
-        Me.txtRepNo.MaxLength = 49
+        Me.txtRepNo.MaxLength = 50
         Me.txtRepNo.Name = "txtRepNo"
         Me.txtRepNo.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
         Me.txtRepNo.ScrollBars = System.Windows.Forms.ScrollBars.None

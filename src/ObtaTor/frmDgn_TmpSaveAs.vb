@@ -601,11 +601,11 @@ ctlError:
         strRtName = Trim(txtRepName.Text)
 
         If strRtNo = "" Then Err.Raise(-2147184797, , DpiScaler.LocalizeText("36707"))
-        ' Both limits match the MaxLength of 49 set on the two text boxes.
-        If Len(strRtNo) > 49 Then Err.Raise(-2147184792, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50))
+        ' Both limits match the MaxLength of 50 set on the two text boxes.
+        If Len(strRtNo) > 50 Then Err.Raise(-2147184792, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36712", "模板编号长度不能大于 @ 个字符"), 50))
 
         If strRtName = "" Then Err.Raise(-2147184796, , DpiScaler.LocalizeText(36708))
-        If Len(strRtName) > 49 Then Err.Raise(-2147184791, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符"), 50))
+        If Len(strRtName) > 50 Then Err.Raise(-2147184791, , ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R36713", "模板名称长度不能大于 @ 个字符"), 50))
 
         strUniqueMsg = ""
         If mcTmpRepo.IsUnique(mcTmpNew, Trim(txtRepName.Text), Trim(txtRepNo.Text), strUniqueMsg) = False Then Err.Raise(-2147184795, , strUniqueMsg)
