@@ -152,8 +152,13 @@ Friend Class TraceLogger
     End Sub
 
     Public Shared Sub StartLogFile(ByVal strFile As String, Optional ByVal isAppend As Boolean = False)
+        If Not traceListener Is Nothing Then
+            System.Diagnostics.Trace.Listeners.Remove(traceListener)
+        End If
+        CloseLogFile()
+
         LogPath = strFile
-        logWriter = New System.IO.StreamWriter(strFile, Not isAppend)
+        logWriter = New System.IO.StreamWriter(strFile, isAppend)
 
         traceListener = New System.Diagnostics.TextWriterTraceListener(logWriter)
         System.Diagnostics.Trace.Listeners.Add(traceListener)
