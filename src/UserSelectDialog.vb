@@ -125,6 +125,8 @@ Partial Class UserSelectDialog
 			Select Case TypeCombo.SelectedIndex
 				Case 0 '部门
 					DeptCombo.Enabled = False
+					' Department mode starts from an empty user set on every switch.
+					mDeptUserElement = xmlDoc.CreateElement("Users")
 					LoadDeptTree()
 				Case Else '角色
 					DeptCombo.Enabled = True   '可选
@@ -244,9 +246,9 @@ LabOut:
 		
 		'返回Id串
 		If SelectedGrid.RowCount = 0 Then
-			' mstrUserDrId is not touched here, so the returned value is "" then "|" then whatever
-			' it held before.
+			' Both parts are emptied here, so the returned value is "" then "|" then "".
 			mstrUsers = ""
+			mstrUserDrId = ""
 			Me.DialogResult = System.Windows.Forms.DialogResult.OK
 			Me.Close()
 			Exit Sub
@@ -290,16 +292,16 @@ LabOut:
 		'已存在的用户
 		existingUsers = ""
 		For r = 0 To Me.SelectedGrid.RowCount - 1
-            existingUsers = IIf(existingUsers = "", SelectedGrid.Text(r, 2), existingUsers & "," & SelectedGrid.Text(r, 2))
+            existingUsers = IIf(existingUsers = "", SelectedGrid.Text(r, 1), existingUsers & "," & SelectedGrid.Text(r, 1))
         Next
 		
 		With SelectedGrid
 			Dim rr As Short
 			For rr = 0 To Me.CandidateGrid.SelectedRows.Count - 1
-                ' A candidate is skipped when its name (column 3) is already in the chosen name
-                ' column (column 2). The commas on both sides stop "Li" from matching "Li Ming".
+                ' A candidate is skipped when its id (column 1) is already in the chosen id
+                ' column (column 1). The commas on both sides stop "5" from matching "15".
                 ' Option Compare Text makes InStr ignore case.
-                If InStr("," & existingUsers & ",", "," & CandidateGrid.Text(CandidateGrid.SelectedRows.Item(rr).Index, 3) & ",") = 0 Then
+                If InStr("," & existingUsers & ",", "," & CandidateGrid.Text(CandidateGrid.SelectedRows.Item(rr).Index, 1) & ",") = 0 Then
 					.RowCount = .RowCount + 1
 					' Chosen rows keep only id and name, taken from candidate columns 1 and 3.
 					.SetRow((.RowCount - 1), New Object() {CandidateGrid.Text(CandidateGrid.SelectedRows.Item(rr).Index, 1), CandidateGrid.Text(CandidateGrid.SelectedRows.Item(rr).Index, 3)})
@@ -744,7 +746,7 @@ LabOut:
                         ' lowers only A to Z, so the word is lowered the same way. "li wang" keeps
                         ' names containing "li" or "wang"; empty words from repeated spaces are
                         ' skipped.
-                        PubFunc.AppItemToList("contains(translate(@Name,'ABCDEFGHIJKLMNOPQRSTUVWXYZ','abcdefghijklmnopqrstuvwxyz')," & XPathLiteral(arrFlts(j).ToLower()) & ")", sel, " or ", False)
+                        PubFunc.AppItemToList("contains(translate(@Name,'ABCDEFGHIJKLMNOPQRSTUVWXYZ','abcdefghijklmnopqrstuvwxyz')," & XPathLiteral(LowerAsciiOnly(arrFlts(j))) & ")", sel, " or ", False)
                     End If
                 Next j
             End If
@@ -787,6 +789,16 @@ LabOut:
         ' Both quote kinds present: split at each apostrophe and join with concat, e.g. a'b"c
         ' becomes concat('a',"'",'b"c').
         Return "concat('" & Replace(value, "'", "',""'"",'") & "')"
+    End Function
+
+    ''只将A到Z转为小写，与translate一致
+    Private Function LowerAsciiOnly(ByVal value As String) As String
+        Dim chars() As Char = value.ToCharArray()
+        Dim k As Integer
+        For k = 0 To chars.Length - 1
+            If AscW(chars(k)) >= 65 AndAlso AscW(chars(k)) <= 90 Then chars(k) = ChrW(AscW(chars(k)) + 32)
+        Next
+        Return New String(chars)
     End Function
 	
 End Class

@@ -59,6 +59,28 @@ Partial Public Class WorkflowTests
         Assert.Equal("5-" & s.User.Id & "-审批人|6-" & s.User.Id & "-审批人", users)
     End Sub
 
+    <Fact>
+    Public Sub ExecutorPickerTakesTwoUsersOfOneName()
+        Dim s As ESCore3.ESLogin = TestSession.SignIn("同名")
+        TestSession.Exec("insert into es_user (LoginName, UserName, DeptId) values (?, '同名', ?)", "t" & Guid.NewGuid().ToString("N").Substring(0, 12), s.User.DeptId)
+        Dim other As Long = TestSession.Dba.LastInsertId
+        Dim picked As String = ""
+        Dim d As New UserSelectDialog
+        AddHandler d.Shown, Sub()
+                                Dim n As TreeNode = d.UserTree.GetNode("D" & s.User.DeptId)
+                                n.Checked = True
+                                GetType(TreeView).GetMethod("OnAfterCheck", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.UserTree, {New TreeViewEventArgs(n, TreeViewAction.ByMouse)})
+                                For r As Integer = 0 To 1
+                                    d.CandidateGrid.CurrentCell = d.CandidateGrid.Rows(r).Cells(2)
+                                    d.SelectButton.PerformClick()
+                                Next
+                                d.OkButton.PerformClick()
+                            End Sub
+        Assert.Equal(DialogResult.OK, d.ShowSelector(picked))
+        Assert.Equal({CStr(s.User.Id), CStr(other)}, picked.Split("|"c)(0).Split(","c).OrderBy(Function(x) CInt(x)))
+        Assert.EndsWith("|同名,同名", picked)
+    End Sub
+
     Private Shared Function Task(ByVal wf As cWorkflow, ByVal name As String, Optional ByVal type As CESEnum_wfTaskType = CESEnum_wfTaskType.Exec) As cWfTask
         Dim t As New cWfTask With {.TName = name, .ShapeName = "Task" & (wf.Tasks.Count + 1), .TType = type}
         wf.AddTask(t)
