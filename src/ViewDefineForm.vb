@@ -441,7 +441,7 @@ L1:
             m_FilterDesc = m_View.Filter
             wrapper = Nothing
         End If
-        If m_FieldsDesc <> "" Then
+        If m_View.Fields.Count > 0 Then
             Dim names(upper) As String
             names = Split(tableNames, ",")
             upper = CShort(names.Length - 1)
@@ -718,6 +718,8 @@ L1:
             ' the edited view's id.
             With m_View
                 .DefineType = CType(cboDirectSql.SelectedIndex, CESEnum_ViewDefineType)
+                .Remark = RemarkBox.Text
+                .ClassId = m_ClassId
                 If .DefineType = CESEnum_ViewDefineType.Simple Then
                     .Description = txtDesc.Text
                     .SelectStmt = ""

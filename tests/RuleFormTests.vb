@@ -112,6 +112,28 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
+    Public Sub ViewEditorSaveAsStoresTheCopyWithTheEditedRemark()
+        Dim t As String = RuleTests.NewOrders()
+        Dim v As New ESDBView With {.Name = "S" & t, .BaseTables = t, .Remark = "old"}
+        v.Fields.Add(New ESDBField With {.Name = "Amt", .Expr = t & ".Amount", .BaseType = CESEnum_BaseType.Number})
+        Assert.True(SessionContext.Esm.SaveView(v), SessionContext.Esm.ErrDescription)
+        Dim id As Integer = v.Id, name As String = v.Name, asked As Boolean = False
+        Drive(Function() New ViewDefineForm().ShowEditor(id, name),
+              Sub(f)
+                  ' The copy's name is asked for; the offered S<t>_1 is taken.
+                  If TypeOf f Is ObtaTor.FrmPubInput Then Click(f, "cmdOk") : Exit Sub
+                  If asked Then Exit Sub
+                  asked = True
+                  C(Of Control)(f, "txtRemark").Text = "new"
+                  Click(f, "cmdSaveAs")
+              End Sub)
+        Using rs As IESRecordset = TestSession.Query("select Remark from es_view where ViewName = ?", "S" & t & "_1")
+            Assert.Equal(1, rs.rowCount)
+            Assert.Equal("new", CStr(rs.fields("Remark")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ViewWithDateAndTextFunctionsSavesAndSelectsTheirValues()
         Dim t As String = RuleTests.NewOrders()
         TestSession.Exec("alter table t_" & t & " add OrdDate date")
