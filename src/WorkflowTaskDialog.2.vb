@@ -162,9 +162,9 @@ Partial Friend Class WorkflowTaskDialog
                         Return False
                     End If
                     ' CInt rounds after IsNumeric accepts the text, so "0.5" becomes 0 and hits
-                    ' the <= 0 message, and "1.5" becomes 2. Text beyond the Integer range makes
-                    ' CInt throw instead of showing a message.
-                    If CInt(PubFunc.ClearSpecChar(Me.TextBox2.Text)) <= 0 Then
+                    ' the <= 0 message, and "1.5" becomes 2. Text beyond the Integer range gets
+                    ' the same message.
+                    If Math.Abs(CDbl(PubFunc.ClearSpecChar(Me.TextBox2.Text))) > Integer.MaxValue OrElse CInt(PubFunc.ClearSpecChar(Me.TextBox2.Text)) <= 0 Then
                         ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34987"), True, DpiScaler.LocalizeText("R14"))
                         Me.MainTabControl.SelectedTab = Me.HistoryTab        '改变Tab焦点
                         Me.TextBox2.Focus()
@@ -203,7 +203,7 @@ Partial Friend Class WorkflowTaskDialog
                         Me.TextBox1.Focus()
                         Return False
                     End If
-                    If CInt(PubFunc.ClearSpecChar(Me.TextBox1.Text)) <= 0 Then
+                    If Math.Abs(CDbl(PubFunc.ClearSpecChar(Me.TextBox1.Text))) > Integer.MaxValue OrElse CInt(PubFunc.ClearSpecChar(Me.TextBox1.Text)) <= 0 Then
                         ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34987"), True, DpiScaler.LocalizeText("R14"))
                         Me.MainTabControl.SelectedTab = Me.HistoryTab        '改变Tab焦点
                         Me.TextBox1.Focus()
@@ -249,7 +249,7 @@ Partial Friend Class WorkflowTaskDialog
                     Me.PathTextBox.Focus()
                     Return False
                 End If
-                If CInt(PubFunc.ClearSpecChar(Me.PathTextBox.Text)) <= 0 Then
+                If Math.Abs(CDbl(PubFunc.ClearSpecChar(Me.PathTextBox.Text))) > Integer.MaxValue OrElse CInt(PubFunc.ClearSpecChar(Me.PathTextBox.Text)) <= 0 Then
                     ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34987"), True, DpiScaler.LocalizeText("R14"))
                     Me.MainTabControl.SelectedTab = Me.HistoryTab        '改变Tab焦点
                     Me.PathTextBox.Focus()
@@ -258,7 +258,7 @@ Partial Friend Class WorkflowTaskDialog
                 If IsNothing(Me.SourceComboBox.ItemData) Or Me.SourceComboBox.ItemData < 0 Then
                     ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34989"), True, DpiScaler.LocalizeText("R14"))
                     Me.MainTabControl.SelectedTab = Me.HistoryTab        '改变Tab焦点
-                    Me.ViewComboBox.Focus()
+                    Me.SourceComboBox.Focus()
                     Return False
                 End If
                 ' The second timeout value is checked only when PrimaryRadioButton is selected.
@@ -275,7 +275,7 @@ Partial Friend Class WorkflowTaskDialog
                         Me.SearchTextBox.Focus()
                         Return False
                     End If
-                    If CInt(PubFunc.ClearSpecChar(Me.SearchTextBox.Text)) <= 0 Then
+                    If Math.Abs(CDbl(PubFunc.ClearSpecChar(Me.SearchTextBox.Text))) > Integer.MaxValue OrElse CInt(PubFunc.ClearSpecChar(Me.SearchTextBox.Text)) <= 0 Then
                         ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34987"), True, DpiScaler.LocalizeText("R14"))
                         Me.MainTabControl.SelectedTab = Me.HistoryTab        '改变Tab焦点
                         Me.SearchTextBox.Focus()
@@ -456,10 +456,10 @@ Partial Friend Class WorkflowTaskDialog
 
         For i = 0 To Me._currentTask.DataTrans.Count - 1
             lji = Me._currentTask.DataTrans(i)
-            ' Rows are matched on column 5 against the target field id. A target with no row ends
-            ' the whole fill, so later transfer entries are not shown.
+            ' Rows are matched on column 5 against the target field id. A target with no row is
+            ' skipped, and later transfer entries are still shown.
             j = Me.SelectionGrid.FindRow(5, lji.RtfIdTo, 0)
-            If j < 0 Then Exit Sub
+            If j < 0 Then Continue For
             Me.SelectionGrid.Text(j, 1) = lji.DtNameFrom & "." & lji.RtfNameFrom
             '出现多条相同的记录，FROM表字段和TO表字段相同，导致之前转填字段设置丢失，现在不管是有没有设置都增加一列将其ID
             Me.SelectionGrid.Text(j, 7) = lji.RtfIdFrom

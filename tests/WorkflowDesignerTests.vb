@@ -118,4 +118,32 @@ Partial Public Class WorkflowTests
         Assert.Equal("J", t.TName)
         Assert.Single(t.JointConds)
     End Sub
+
+    <Fact>
+    Public Sub TaskDialogShowsTheTransfersAfterOneWhoseFieldIsGone()
+        TestSession.SignIn()
+        Dim repo As New cWorkflowRepo
+        repo.Connect(SessionContext.ConnState)
+        Dim other As New cWorkflow With {.RtId = NewTemplate(), .PName = "wf2"}
+        Dim b1 As cWfTask = Task(other, "B1")
+        Assert.True(repo.Save(other), repo.ErrDescription)
+        Dim fld As CESType_wftDataTran = repo.GetDtFlds(other.RtId)(0)
+        ' A task starting B1 of the other workflow; its first transfer names a field no longer there.
+        Dim t As New cWfTask With {.RtId = NewTemplate(), .TName = "S", .TType = CESEnum_wfTaskType.Start, .PIdNew = other.PId, .TIdNew = b1.TId}
+        t.DataTrans.Add(New CESType_wftDataTran With {.RtfIdTo = -1, .DtNameFrom = "gone", .RtfNameFrom = "x"})
+        t.DataTrans.Add(New CESType_wftDataTran With {.RtfIdTo = fld.RtfIdTo, .DtNameFrom = "d", .RtfNameFrom = "f"})
+        Dim shown As String = Nothing
+        Dim tm As New Timer With {.Interval = 150}
+        AddHandler tm.Tick, Sub()
+                                Dim d As Form = Application.OpenForms(Application.OpenForms.Count - 1)
+                                If d.GetType().Name <> "WorkflowTaskDialog" Then d.Close() : Exit Sub
+                                If shown IsNot Nothing Then Exit Sub
+                                shown = CType(Member(d, "SelectionGrid"), ControlLibrary.MyGrid).Text(0, 1)
+                                d.Close()
+                            End Sub
+        tm.Start()
+        ReportDialogHelpers.ShowTaskDialog(t, False, "", False)
+        tm.Dispose()
+        Assert.Equal("d.f", shown)
+    End Sub
 End Class
