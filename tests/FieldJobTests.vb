@@ -109,6 +109,28 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesAsksToSaveAnEditMadeAfterClearingAnEmptyFormatCell()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "E" & rtId)
+        Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("AttchFieldDialog", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f)
+                        ' Delete on the empty 数据格式 cell (column 30) clears it
+                        grid(f).CurrentCell = grid(f).Rows(1).Cells(grid(f).ColumnIndex(30))
+                        GetType(DataGridView).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid(f), New Object() {New KeyEventArgs(Keys.Delete)})
+                    End Sub,
+                    Sub(f) grid(f).Text(1, 3) = "B5",
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Equal("B5", FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(1).DataRng)
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesOpensTheRequiredConditionOfAFieldMadeRequiredInTheGrid()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()
@@ -158,6 +180,30 @@ Public Class FieldJobTests
         End Using
         Assert.True(ok, String.Join(" | ", msgs))
         Assert.Equal(tree.Name, FieldTests.Repo().GetAll(rtId).ItemById(t.Id).Fields(0).StdName)
+    End Sub
+
+    <Fact>
+    Public Sub ShowTablesShowsTheNameOfAComputedFieldAddedWithRowsTicked()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "C" & rtId)
+        Dim msgs As New List(Of String), name As String = "", deleteIds As String = "", changed As Boolean
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("AttchFieldDialog|frmDgn_AttchFldCompute", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    Sub(f) CType(FieldTests.Member(f, "ShowHiddenCheck"), CheckBox).Checked = True,
+                    Sub(f) CType(FieldTests.Member(f, "ExportMenuItem"), ToolStripMenuItem).PerformClick(),
+                    Sub(f)
+                        CType(FieldTests.Member(f, "txtName"), Control).Text = "合计"
+                        CType(FieldTests.Member(f, "txtExpr"), Control).Text = "1+1"
+                        Press(f, "cmdOk")
+                    End Sub,
+                    Sub(f) name = grid(f).Text(2, 2),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.True("合计" = name, String.Join(" | ", msgs))
     End Sub
 
     <Fact>
@@ -245,6 +291,24 @@ Public Class FieldJobTests
             Assert.Equal(src & ".Amount", CStr(rs.fields("AttchExpr")))
             Assert.Equal("<joins><join left=""" & src & ".Cust"" op=""="" right=""" & t.Name & ".fB2"" /></joins>", CStr(rs.fields("JoinCond")))
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub AttchFldJoinTakesATemplateFieldPickedBeforeTheTable()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "K" & rtId)
+        Dim msgs As New List(Of String), picked As String = ""
+        Dim join = Function(f As Form) CType(FieldTests.Member(f, "grdJoin"), ControlLibrary.MyGrid)
+        Using FieldTests.Drive("frmDgn_AttchFldJoin|frmPub_SearchGrid", msgs,
+                    Sub(f) f.GetType().GetMethod("grdFld_popup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, New Object() {Nothing, New ControlLibrary.BtnPopupEventArgs(0, 4)}),
+                    Sub(x) Press(x, "OkButton"),
+                    Sub(f) picked = join(f).Text(0, 4),
+                    Sub(f) Press(f, "cmdCancel"))
+            Call New frmDgn_AttchFldJoin().ShowAndReturn(t)
+        End Using
+        Assert.Empty(msgs)
+        Assert.Equal(t.Fields(0).Name, picked)
     End Sub
 
     <Fact>

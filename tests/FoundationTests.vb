@@ -53,6 +53,17 @@ Public Class FoundationTests
     End Sub
 
     <Fact>
+    Public Sub CellFormatNumberSampleKeepsItsDecimalsInACommaDecimalCulture()
+        Dim saved = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            Assert.Equal("-1.234,12", CellFormats.FormatNumber(CellFormats.NumberFormat.Format1, True, 2, Drawing.Color.Empty))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = saved
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub SettingsXmlKeepsPrinterFilterAndFormLayoutPerUser()
         Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "obtator" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
@@ -80,6 +91,22 @@ Public Class FoundationTests
         Finally
             SessionContext.ConnState = savedConn
             ObtaTor.SettingXmlHelper.SetAppPath(Windows.Forms.Application.StartupPath)
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CompressImageUnderTheLimitWritesTheTarget()
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "obtator" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Try
+            Dim src As String = IO.Path.Combine(dir, "a.png"), dst As String = IO.Path.Combine(dir, "b.png")
+            Using bmp As New Drawing.Bitmap(4, 4)
+                bmp.Save(src, Drawing.Imaging.ImageFormat.Png)
+            End Using
+            Assert.True(PubFunc.CompressImage(src, dst, "1M"))
+            Assert.Equal(IO.File.ReadAllBytes(src), IO.File.ReadAllBytes(dst))
+        Finally
             IO.Directory.Delete(dir, True)
         End Try
     End Sub

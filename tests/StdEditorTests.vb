@@ -103,6 +103,28 @@ Public Class StdEditorTests
     End Sub
 
     <Fact>
+    Public Sub TreeEditor_OffersATablesUsableFieldsForItsGrades()
+        TestSession.SignIn()
+        Dim tb As String = "tree_t" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        TestSession.Exec("insert into es_dt (DtName, RealName, Created) values (?, ?, 1)", tb, tb)
+        Dim dtId As Integer = CInt(TestSession.Dba.LastInsertId)
+        ' A picture field, which no tree level can take, before a text field.
+        TestSession.Exec("insert into es_dtf (DtId, FldName, RealName, BaseType, OrdNo) values (?, 'photo', 'photo', 5, 1), (?, 'code', 'code', 1, 2)", dtId, dtId)
+        Dim msgs As New List(Of String), offered As String = Nothing, res As String = ""
+        Using FieldTests.Drive("frmAdm_StdTree", msgs,
+                    Sub(f) CType(FieldTests.Member(f, "optDs1"), RadioButton).Checked = True,
+                    Sub(f) CType(FieldTests.Member(f, "cboDatatables"), ControlLibrary.MyCbo).ItemData = dtId,
+                    Sub(f)
+                        Dim grd As ControlLibrary.MyGrid = FieldTests.Member(f, "grd")
+                        offered = String.Join(",", CType(grd.Columns(grd.ColumnIndex(1)), DataGridViewComboBoxColumn).Items.Cast(Of ControlLibrary.CboItem).Select(Function(i) i.Text))
+                        f.Close()
+                    End Sub)
+            Call New frmAdm_StdTree().ShowAndReturn(res, 0)
+        End Using
+        Assert.True("code" = offered, offered & " | " & String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub AutoIdEditor_SavesItsPartsAndReadsThemBack()
         TestSession.SignIn()
         Dim name As String = "A" & Guid.NewGuid().ToString("N").Substring(0, 6)
@@ -201,5 +223,32 @@ Public Class StdEditorTests
         r.Connect(SessionContext.ConnState)
         Dim code As ESWebApiFld = r.GetOne(res).ResponseTabs.GetTabByFldPath("code").Flds.GetFldByPath("code")
         Assert.Equal("0", code.SuccCode)
+    End Sub
+    <Fact>
+    Public Sub WebApiEditor_SavesARequestEditMadeAfterAResponseTableWasPicked()
+        TestSession.SignIn()
+        Dim api As New ESWebApi With {.Name = "W" & Guid.NewGuid().ToString("N").Substring(0, 6), .ApiUrl = "http://localhost/api"}
+        Assert.True(api.JsonValueTraverse("{""q"":""""}", True))
+        Assert.True(api.JsonValueTraverse("{""code"":0,""data"":[{""id"":1}]}", False))
+        api.ResponseTabs.GetTabByPath("$").Flds.GetFldByPath("code").SuccCode = "0"
+        Dim r As New ESWebApiRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Add(api), r.ErrDescription)
+        Dim frm As New ExcelUI.frmAdm_WebApi
+        Dim name As String = api.Name
+        ' The request's fields are edited after a look at the response's second table.
+        Edit(frm, "btnOK", Sub()
+                               Dim pages As TabControl = F(frm, "SSTab1")
+                               CType(F(frm, "btnRequestNext"), IButtonControl).PerformClick()
+                               pages.SelectedIndex = 1
+                               CType(F(frm, "btnResponseNext"), IButtonControl).PerformClick()
+                               Dim tabs As ControlLibrary.MyGrid = F(frm, "grdResponseTab"), flds As ControlLibrary.MyGrid = F(frm, "grdRequestFld")
+                               TestSession.ClickCell(tabs, 1, tabs.ColumnIndex(2))
+                               pages.SelectedIndex = 0
+                               TestSession.ClickCell(flds, 0, flds.ColumnIndex(5))
+                               TestSession.Type(frm, "7")
+                               CType(F(frm, "btnOK"), Control).Focus()
+                           End Sub, Function() frm.ShowAndReturn(name, 0) = DialogResult.OK)
+        Assert.Equal("7", r.GetOne(name).RequestTabs.GetTabByFldPath("q").Flds.GetFldByPath("q").DefaultVal)
     End Sub
 End Class

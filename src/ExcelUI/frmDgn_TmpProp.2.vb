@@ -301,14 +301,14 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
     Private Sub OnNameKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles SecondaryFilteredTextBox.KeyPress
-        ' At 49 characters after trimming, every key except Backspace is dropped.
-        If Trim(SecondaryFilteredTextBox.Text).Length >= 49 And e.KeyChar <> ControlChars.Back Then
+        ' At 50 characters after trimming, every key except Backspace is dropped.
+        If Trim(SecondaryFilteredTextBox.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
 
     Private Sub OnDescKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles FilteredTextBox.KeyPress
-        If Trim(FilteredTextBox.Text).Length >= 49 And e.KeyChar <> ControlChars.Back Then
+        If Trim(FilteredTextBox.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
@@ -604,9 +604,10 @@ Partial Public Class frmDgn_TmpProp
         If String.IsNullOrEmpty(lepFilePath) Then
             Exit Sub
         End If
-        ' This is thrown before the Try, so it leaves the handler.
+        ' This is checked before the Try, so it leaves the handler.
         If PubFunc.IsForbiddonUploadFile(lepFilePath) Then
-            Throw New Exception("forbidden file")
+            ErrorControl.EchoMsg("forbidden file")
+            Exit Sub
         End If
 
         Try

@@ -265,6 +265,7 @@ hErr:
     End Sub
 
     Private Sub grd_CellDoubleClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         On Error GoTo hErr
         SelectRows()
         Exit Sub
@@ -636,8 +637,8 @@ hErr:
 
                         stdobj.Name = name
                         If repo.CheckUnique(stdobj, sinfo) = False Then
-                            If stdobj.ErrNumber <> 0 Then
-                                Throw New Exception(stdobj.ErrDescription)
+                            If repo.ErrNumber <> 0 Then
+                                Throw New Exception(repo.ErrDescription)
                             Else
                                 Throw New Exception(sinfo)
                             End If
@@ -720,8 +721,8 @@ hErr:
 
                         stdobj.Name = name
                         If repo.CheckUnique(stdobj, sinfo) = False Then
-                            If stdobj.ErrNumber <> 0 Then
-                                Throw New Exception(stdobj.ErrDescription)
+                            If repo.ErrNumber <> 0 Then
+                                Throw New Exception(repo.ErrDescription)
                             Else
                                 Throw New Exception(sinfo)
                             End If
