@@ -104,8 +104,8 @@ err_doing:
             ' Otherwise the ids picked earlier in this session are kept.
             If _currentField.StdType = CESEnum_StdType.SignTure Then
                 _bindRtfIds = _currentField.FldStdList.Item(0).FldSign.BindRtfIds
-                ThirdCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
-                FourthCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
+                SignPadCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
+                HwCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
             End If
             LoadTreeNodes(_bindRtfIds)
             Exit Sub
@@ -139,22 +139,22 @@ err_doing:
         ApplyColumnWidths()
 
         '判断并移除grid中多余的行，jijC前未重新排序
-        For jijC = (DataGrid.RowCount - 1) To 0 Step -1
+        For jijC = (DynamicGrid.RowCount - 1) To 0 Step -1
             ' Ids are wrapped in commas on both sides so only whole ids match: with ids "3,12", a
             ' row holding 1 searches ",1," in ",3,12," and is removed, where a bare "1" would have
             ' matched inside "12". The loop runs backwards so RemoveAt does not shift rows it has
             ' yet to visit.
-            If InStr(1, "," & _autoNumberCode & ",", "," & DataGrid.Text(jijC, 5) & ",", CompareMethod.Text) <= 0 Then
-                DataGrid.Rows.RemoveAt(jijC)
+            If InStr(1, "," & _autoNumberCode & ",", "," & DynamicGrid.Text(jijC, 5) & ",", CompareMethod.Text) <= 0 Then
+                DynamicGrid.Rows.RemoveAt(jijC)
             End If
         Next
         '遍历并添加到 grid中，jijC
         For jijC = 0 To FCount
-            FCCount = DataGrid.FindRow(5, arrFldsId(jijC), 0) '用 ID遍历
+            FCCount = DynamicGrid.FindRow(5, arrFldsId(jijC), 0) '用 ID遍历
             '如果不存在，则添加新行
             If FCCount = -1 Then
-                DataGrid.RowCount = DataGrid.RowCount + 1
-                FCCount = DataGrid.RowCount - 1
+                DynamicGrid.RowCount = DynamicGrid.RowCount + 1
+                FCCount = DynamicGrid.RowCount - 1
 
                 Dim dt_name As String
                 ' An empty _dtNameList is never indexed, because it splits into a single element
@@ -194,10 +194,10 @@ err_doing:
 
         '自动选中第一行
         If index > -1 Then
-            DataGrid.SelectedRow(index)
+            DynamicGrid.SelectedRow(index)
             LoadRowProperties(index)
         Else
-            LoadRowProperties(DataGrid.CurrentRowIndex)
+            LoadRowProperties(DynamicGrid.CurrentRowIndex)
         End If
 
 
@@ -243,8 +243,8 @@ err_doing:
         ListSetting(1, 1) = DpiScaler.LocalizeText("R60085", "否")
         ListSetting(0, 2) = 1
         ListSetting(1, 2) = DpiScaler.LocalizeText("R60032", "是")
-        NoEditComboBox.AddRange(ListSetting)
-        SecondNoEditComboBox.AddRange(ListSetting)
+        ListAutoPopupComboBox.AddRange(ListSetting)
+        TreeAutoPopupComboBox.AddRange(ListSetting)
 
 
         Call UpdateStdPanels(_stdType)
@@ -266,8 +266,8 @@ err_doing:
         End If
 
         If _stdType = CESEnum_StdType.NameOfAFile Then
-            SecondCheckBox.Visible = True
-            SecondCheckBox.Checked = _currentField.StdMia
+            DropDownMiaCheckBox.Visible = True
+            DropDownMiaCheckBox.Checked = _currentField.StdMia
             Exit Sub
         End If
 
@@ -307,15 +307,15 @@ err_doing:
                 ' IIf picks which radio button to check. The single G1 H8W18 mode maps to the
                 ' first button, every other mode to the second.
                 IIf(_currentField.FldStdList.Item(0).UseTypeOf2dBarcode = CesEnum_UseTypeOf2dBarcode.Single_G1_H8W18,
-                    FirstRadioButton, SecondRadioButton).Checked = True
-                FirstCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeMia
-                FifthCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeContainFldName '20221229
+                    UseTypeOneRadio, UseTypeTwoRadio).Checked = True
+                InputStrCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeMia
+                ContainFldNameCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeContainFldName '20221229
 
                 LoadBarcodeBindings()
             Else
-                FifteenthCheckBox.Checked = (_currentField.FldStdList.Item(0).LinkType = CesEnum_2dBarcodeLinkType.SubTabbleIdNo)
+                OuterLinkCheckBox.Checked = (_currentField.FldStdList.Item(0).LinkType = CesEnum_2dBarcodeLinkType.SubTabbleIdNo)
                 _currentTemplateId = _currentField.FldStdList.Item(0).LinkRtId
-                FirstTextBox.Text = _currentField.FldStdList.Item(0).LinkRtName
+                LinkTmpTextBox.Text = _currentField.FldStdList.Item(0).LinkRtName
                 LoadBindingRows()
             End If
         ElseIf _stdType = CESEnum_StdType.infoCollection Then
@@ -323,8 +323,8 @@ err_doing:
         ElseIf _stdType = CESEnum_StdType.SignTure Then
             If _currentField.StdType = CESEnum_StdType.SignTure Then
                 _bindRtfIds = _currentField.FldStdList.Item(0).FldSign.BindRtfIds
-                ThirdCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
-                FourthCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
+                SignPadCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
+                HwCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
             End If
             LoadTreeNodes(_bindRtfIds)
         ElseIf _stdType = CESEnum_StdType.OCRSTD Then
@@ -332,7 +332,7 @@ err_doing:
         Else
             ApplyColumnWidths()
             ' Rows are created up front because AddFieldRow writes to a fixed index.
-            DataGrid.RowCount = _currentField.FldStdList.Count
+            DynamicGrid.RowCount = _currentField.FldStdList.Count
 
 
             ' The first standard with an empty OpCond is held back and appended as the last row,
@@ -359,7 +359,7 @@ err_doing:
 
             If noCondIdx > 0 Then
                 With _currentField.FldStdList.Item(noCondIdx - 1)
-                    Call AddFieldRow(DataGrid.RowCount - 1, .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
+                    Call AddFieldRow(DynamicGrid.RowCount - 1, .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
                     .ListGrpSpec, .OpCond, .TreeSeparateFill, .MultiSel, .ListFill, .OpCond, .FilterNoMatch, .TreeRtnType,
                     .DistinctFromSelf, .CheckDescendant, .StdMia, .AutoPopup, .LimitExpand, .MergeFill, .SeparatorChar, .SortByNode,
                    .DropdownMode, .FillDirect)
@@ -367,7 +367,7 @@ err_doing:
                 End With
             End If
 
-            If DataGrid.RowCount = 0 Then
+            If DynamicGrid.RowCount = 0 Then
                 Exit Sub
             End If
 
@@ -384,13 +384,13 @@ err_doing:
         If _stdType = CESEnum_StdType.ListRec_Parallel Then
             ' The parallel list shows the order column and splits the width 190 + 186 that the
             ' description column otherwise takes alone (370).
-            DataGrid.Columns(DataGrid.ColumnIndex(3)).Width = 190
-            DataGrid.Columns(DataGrid.ColumnIndex(4)).Visible = True
-            DataGrid.Columns(DataGrid.ColumnIndex(4)).Width = 186
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(3)).Width = 190
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(4)).Visible = True
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(4)).Width = 186
 
         Else
-            DataGrid.Columns(DataGrid.ColumnIndex(3)).Width = 370
-            DataGrid.Columns(DataGrid.ColumnIndex(4)).Visible = False
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(3)).Width = 370
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(4)).Visible = False
 
         End If
     End Sub
@@ -417,13 +417,13 @@ err_doing:
     Private Sub LoadBarcodeBindings()
         Dim jijC As Integer
 
-        PopupGrid.RowCount = 0
+        BarcodeBindGrid.RowCount = 0
 
-        PopupGrid.RowCount = _currentField.FldIdBinds.Count
+        BarcodeBindGrid.RowCount = _currentField.FldIdBinds.Count
 
         For jijC = 0 To _currentField.FldIdBinds.Count - 1
             With _currentField.FldIdBinds.Item(jijC)
-                PopupGrid.SetRow(jijC, .Content, .BindRtfName, .PartId, .BindRtfId)
+                BarcodeBindGrid.SetRow(jijC, .Content, .BindRtfName, .PartId, .BindRtfId)
 
             End With
         Next
@@ -432,9 +432,9 @@ err_doing:
 
     Private Sub LoadIdParts()
 
-        SelectionGrid.RowCount = 0
+        InfoCollectionGrid.RowCount = 0
 
-        SelectionGrid.RowCount = _currentField.FldIdBinds.Count
+        InfoCollectionGrid.RowCount = _currentField.FldIdBinds.Count
 
         Dim jijC As Integer
         Dim OCRPartType As String = ""
@@ -450,7 +450,7 @@ err_doing:
                     OCRPartType = "" '不支持
                 End If
 
-                SelectionGrid.SetRow(jijC, .Content, .BindRtfId, .PartId, .BindRtfId, OCRPartType)
+                InfoCollectionGrid.SetRow(jijC, .Content, .BindRtfId, .PartId, .BindRtfId, OCRPartType)
             End With
         Next
 
@@ -464,8 +464,8 @@ err_doing:
         Dim intTablesOcr As Integer = 0
         stdocrm.Connect(SessionContext.ConnState, "", "")
         stdocr = stdocrm.GetOne(Me._stdName)
-        SecondGrid.RowCount = 0
-        ThirdGrid.RowCount = 0
+        OcrMainGrid.RowCount = 0
+        OcrDetailGrid.RowCount = 0
 
         '固定段信息处理
         For jijC = 0 To _currentField.FldIdBinds.Count - 1
@@ -475,14 +475,14 @@ err_doing:
                 If .OCRPartType = 0 Then
                     ' The fixed section (type 0) is always listed. Other OCR parts are shown only
                     ' for the incremental library.
-                    SecondGrid.Rows.Add(.Content, .Content, .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
+                    OcrMainGrid.Rows.Add(.Content, .Content, .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
 
                 Else
                     If _hasOtherTables Then
                         '增量OCR 版本
                         '当只选择 0-固定段信息时候，绑定到发票明细表
 
-                        ThirdGrid.Rows.Add(.Content, ExcelAlgorithm.VatInvoiceOCRHelper.VatDetialTrans(.Content), .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
+                        OcrDetailGrid.Rows.Add(.Content, ExcelAlgorithm.VatInvoiceOCRHelper.VatDetialTrans(.Content), .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
                         ' The last non-zero binding decides which detail table gets preselected.
                         If .BindRtfId <> 0 Then
                             intTablesOcr = .BindRtfId
@@ -499,7 +499,7 @@ err_doing:
             ' supplies the combo text.
             If OCRTable.Style <> CESEnum_TabStyle.OneColumn Then
                 If OCRTable.Fields.ContainsId(intTablesOcr) Then
-                    SecondComboBox.Text = OCRTable.Name
+                    OcrDetailComboBox.Text = OCRTable.Name
                     Exit Sub
                 End If
             End If
@@ -518,7 +518,7 @@ err_doing:
 
 
         For Each t In _tables
-            CheckTree.AddNode("T" & t.Id, t.Name, "", "", "", False, False, False, c, -1)
+            SignTree.AddNode("T" & t.Id, t.Name, "", "", "", False, False, False, c, -1)
             Dim F As ESRtField
             For Each F In t.Fields
                 ' Unknown and non-text fields cannot be covered by a signature and are left out of
@@ -528,13 +528,13 @@ err_doing:
                 End If
                 If bindRtfIds <> "" Then
                     If InStr(cc, "||" & t.Id.ToString & "." & F.Id.ToString & "||", CompareMethod.Text) >= 1 Then
-                        CheckTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, True, c, -1)
+                        SignTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, True, c, -1)
                     Else
-                        CheckTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
+                        SignTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
                     End If
 
                 Else
-                    CheckTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
+                    SignTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
 
                 End If
 
@@ -558,12 +558,12 @@ err_doing:
         ' An empty separator defaults to a comma.
         If String.IsNullOrEmpty(SeparatorChar) Then SeparatorChar = ","
 
-        DataGrid.SetRow(index, StdName, GetStdTypeName(StdType), StdFilter, OpCond, StdId, CInt(StdType), dt_name, StdFilterSpec, ListGrpSpec, TreeSeparateFill, MultiSel, ListFill, OpCond, "",
+        DynamicGrid.SetRow(index, StdName, GetStdTypeName(StdType), StdFilter, OpCond, StdId, CInt(StdType), dt_name, StdFilterSpec, ListGrpSpec, TreeSeparateFill, MultiSel, ListFill, OpCond, "",
                    IIf(FilterNoMatch <> 0, 1, 0), TreeRtnType, DistinctFromSelf, CheckDescendant, StdMia, AutoPopup, LimitExpand, MergeFill, SeparatorChar, SortByNode, DropdownMode, FillDirect)
 
         ' With no data table name there is nothing to filter on, so the filter cell is locked.
         If dt_name = "" Then
-            DataGrid.Rows(index).Cells(2).ReadOnly = True
+            DynamicGrid.Rows(index).Cells(2).ReadOnly = True
         End If
     End Sub
 

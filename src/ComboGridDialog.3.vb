@@ -11,7 +11,7 @@ Partial Friend Class ComboGridDialog
         'refresh rtlist
         Dim nC As Integer
         Dim I As Integer
-        With KeyedPopupGrid
+        With ListGrid
             .ClearCols()
             ' Columns of width 0 are hidden and only carry Ids and settings for each row.
             .AddCol("listFillId", 0)
@@ -33,7 +33,7 @@ Partial Friend Class ComboGridDialog
 
         End With
 
-        With DataGrid
+        With DynamicGrid
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R25686", "规范名称"), 100)
             .AddCol(DpiScaler.LocalizeText("R25687", "类别"), 80)
@@ -79,7 +79,7 @@ Partial Friend Class ComboGridDialog
 
         End With
 
-        With PopupGrid
+        With BarcodeBindGrid
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R29442", "二维码内容"), 200)
             .AddCol(DpiScaler.LocalizeText("R29443", "绑定字段"), 230, MyGrid.CESEnum_GridColEditStyle.EditPopBrowse)
@@ -88,7 +88,7 @@ Partial Friend Class ComboGridDialog
 
         End With
 
-        With FilterPopupGrid
+        With ScanFillGrid
 
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R58825", "本模板数据项"), 200)
@@ -98,7 +98,7 @@ Partial Friend Class ComboGridDialog
             .AddCol("toId", 0)
         End With
 
-        With SelectionGrid
+        With InfoCollectionGrid
             .ClearCols()
 
             .AddCol(DpiScaler.LocalizeText("R29449", "身份证信息"), 180)
@@ -114,7 +114,7 @@ Partial Friend Class ComboGridDialog
 
         End With
 
-        With SecondGrid
+        With OcrMainGrid
 
             .ClearCols()
             .AddCol("OCRPartName", 0)
@@ -127,12 +127,12 @@ Partial Friend Class ComboGridDialog
             Dim cbCellData As ArrayList
             cbCellData = New ArrayList()
             ' The options come from the combo box text as it is when this runs.
-            cbCellData = GetFieldItemsForTable(1, FirstComboBox.Text)
+            cbCellData = GetFieldItemsForTable(1, OcrMainComboBox.Text)
             .SetDropDown(3, cbCellData)
 
         End With
 
-        With ThirdGrid
+        With OcrDetailGrid
 
             .ClearCols()
             .AddCol("OCRPartName", 0)
@@ -144,7 +144,7 @@ Partial Friend Class ComboGridDialog
 
             Dim cbCellDataI As ArrayList
             cbCellDataI = New ArrayList()
-            cbCellDataI = GetFieldItemsForTable(1, SecondComboBox.Text)
+            cbCellDataI = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
             .SetDropDown(3, cbCellDataI)
 
         End With
@@ -183,11 +183,11 @@ Partial Friend Class ComboGridDialog
 
     End Function
 
-    Private Sub OnCellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGrid.CellEndEdit
+    Private Sub OnCellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DynamicGrid.CellEndEdit
         ' The rule's dependent grids are rebuilt only when column 7 of the edited row holds text,
         ' so a blank value leaves them as they are.
-        If DataGrid.Text(DataGrid.CurrentRowIndex, 7) <> "" Then
-            LoadKeySetMapping(DataGrid.CurrentRowIndex)
+        If DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 7) <> "" Then
+            LoadKeySetMapping(DynamicGrid.CurrentRowIndex)
         End If
     End Sub
 

@@ -11,7 +11,7 @@ Partial Friend Class ComboGridDialog
     ''' <summary>
     ''' 新创建一个控件，显示出来。
     ''' </summary>
-    Private Sub DataGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DataGrid.EditingControlShowing
+    Private Sub DataGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DynamicGrid.EditingControlShowing
         Me.ShowPopButtonEditingControl(sender, e)
     End Sub
 
@@ -20,7 +20,7 @@ Partial Friend Class ComboGridDialog
     ''' TextBox inside a Panel, or the casts throw. Read-only cells keep the plain editor.
     ''' </summary>
     Private Sub ShowPopButtonEditingControl(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
-        If Me.DataGrid.CurrentCell.ReadOnly Then Exit Sub
+        If Me.DynamicGrid.CurrentCell.ReadOnly Then Exit Sub
         Dim tbc As TextBox = CType(e.Control, TextBox)
         Dim whdt As Panel = CType(tbc.Parent, Panel)
         ' Clear also removes the text box, so it is added back after the pop button, which
@@ -46,8 +46,8 @@ Partial Friend Class ComboGridDialog
     Private Sub CommitPopButtonValue()
         If Not Me._popButtonEditingControl Is Nothing Then
             Dim i As Integer
-            i = Me.DataGrid.RealColumnIndex(Me.DataGrid.CurrentCell.ColumnIndex)
-            Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, i) = Me._popButtonEditingControl.EditingControlFormattedValue
+            i = Me.DynamicGrid.RealColumnIndex(Me.DynamicGrid.CurrentCell.ColumnIndex)
+            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, i) = Me._popButtonEditingControl.EditingControlFormattedValue
             Dim pan As Panel = CType(Me._popButtonEditingControl.Parent, Panel)
             pan.Controls.Remove(Me._popButtonEditingControl)
             Me._comboEditingControl = Nothing
@@ -68,14 +68,14 @@ Partial Friend Class ComboGridDialog
     ''' Columns 8 and 9 depend on the column 3 condition, and column 13 on the column 4 condition,
     ''' so they are emptied along with it.
     ''' </summary>
-    Private Sub DataGrid_PopClear(ByVal rowIndex As Integer, ByVal columnIndex As Integer) Handles DataGrid.popClear
-        Me.DataGrid.Text(rowIndex, Me.DataGrid.RealColumnIndex(columnIndex)) = ""
-        If Me.DataGrid.RealColumnIndex(columnIndex) = 3 Then
-            Me.DataGrid.Text(rowIndex, 8) = ""
-            Me.DataGrid.Text(rowIndex, 9) = ""
+    Private Sub DataGrid_PopClear(ByVal rowIndex As Integer, ByVal columnIndex As Integer) Handles DynamicGrid.popClear
+        Me.DynamicGrid.Text(rowIndex, Me.DynamicGrid.RealColumnIndex(columnIndex)) = ""
+        If Me.DynamicGrid.RealColumnIndex(columnIndex) = 3 Then
+            Me.DynamicGrid.Text(rowIndex, 8) = ""
+            Me.DynamicGrid.Text(rowIndex, 9) = ""
             Me.ResetConditionCheckBoxes()
-        ElseIf Me.DataGrid.RealColumnIndex(columnIndex) = 4 Then
-            Me.DataGrid.Text(rowIndex, 13) = ""
+        ElseIf Me.DynamicGrid.RealColumnIndex(columnIndex) = 4 Then
+            Me.DynamicGrid.Text(rowIndex, 13) = ""
         End If
     End Sub
 
@@ -83,61 +83,61 @@ Partial Friend Class ComboGridDialog
 #End Region
 
 
-    Private Sub DataGrid_Popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles DataGrid.popup
+    Private Sub DataGrid_Popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles DynamicGrid.popup
         Dim rtfid As String = ""
         Dim sCptFmla As String
         Dim tmpFmla As String
         Dim cptDesc As String = ""
 
-        sCptFmla = Me.DataGrid.Text(e.RowIndex, Me.DataGrid.RealColumnIndex(e.ColumnIndex))
+        sCptFmla = Me.DynamicGrid.Text(e.RowIndex, Me.DynamicGrid.RealColumnIndex(e.ColumnIndex))
         ' The value before editing is kept so that the grid and its dependent columns change only
         ' when the editor actually changed the formula.
         tmpFmla = sCptFmla
-        If Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
+        If Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
             cptDesc = DpiScaler.LocalizeText("R25649")
             ' Only the column 3 condition passes the row's column 7 value; column 4 is edited with
             ' an empty one.
-            rtfid = Me.DataGrid.Text(e.RowIndex, 7)
-        ElseIf Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
+            rtfid = Me.DynamicGrid.Text(e.RowIndex, 7)
+        ElseIf Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
             cptDesc = DpiScaler.LocalizeText("R25688", "应用条件")
         End If
 
         RuleFormulaHelper.ShowExpressionEditor(sCptFmla, False, Enum_ExpDataType.BOOL_EXPR, Enum_esExpUseFor.ForCRtFldCondition, Enum_ExpDataType.BOOL_EXPR, rtfid, Me._currentTable.RtId, cptDesc, False, 0, "", "")
 
         If tmpFmla <> sCptFmla Then
-            Me.DataGrid.Text(e.RowIndex, Me.DataGrid.RealColumnIndex(e.ColumnIndex)) = sCptFmla
-            If Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
-                Me.DataGrid.Text(e.RowIndex, 8) = ""
-                Me.DataGrid.Text(e.RowIndex, 9) = ""
+            Me.DynamicGrid.Text(e.RowIndex, Me.DynamicGrid.RealColumnIndex(e.ColumnIndex)) = sCptFmla
+            If Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
+                Me.DynamicGrid.Text(e.RowIndex, 8) = ""
+                Me.DynamicGrid.Text(e.RowIndex, 9) = ""
                 ' An empty condition unchecks and disables the dependent checkbox in whichever
                 ' group is visible. A non-empty one only re-enables it.
                 If sCptFmla = "" Then
-                    If Me.FourthGroupBox.Visible = True Then
-                        Me.ThirteenthCheckBox.Checked = False
-                        Me.ThirteenthCheckBox.Enabled = False
+                    If Me.TreeGroupBox.Visible = True Then
+                        Me.NoMatchTreeCheckBox.Checked = False
+                        Me.NoMatchTreeCheckBox.Enabled = False
                     End If
-                    If Me.ThirdGroupBox.Visible = True Then
-                        Me.SeventhCheckBox.Checked = False
-                        Me.SeventhCheckBox.Enabled = False
+                    If Me.ListGroupBox.Visible = True Then
+                        Me.NoMatchListCheckBox.Checked = False
+                        Me.NoMatchListCheckBox.Enabled = False
                     End If
                 Else
-                    If Me.FourthGroupBox.Visible = True Then
-                        Me.ThirteenthCheckBox.Enabled = True
+                    If Me.TreeGroupBox.Visible = True Then
+                        Me.NoMatchTreeCheckBox.Enabled = True
                     End If
-                    If Me.ThirdGroupBox.Visible = True Then
-                        Me.SeventhCheckBox.Enabled = True
+                    If Me.ListGroupBox.Visible = True Then
+                        Me.NoMatchListCheckBox.Enabled = True
                     End If
                 End If
-            ElseIf Me.DataGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
-                Me.DataGrid.Text(e.RowIndex, 13) = ""
+            ElseIf Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
+                Me.DynamicGrid.Text(e.RowIndex, 13) = ""
             End If
         End If
 
     End Sub
 
 
-    Private Sub DataGrid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DataGrid.CellMouseClick
-        Me.LoadRowProperties(Me.DataGrid.CurrentRowIndex)
+    Private Sub DataGrid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DynamicGrid.CellMouseClick
+        Me.LoadRowProperties(Me.DynamicGrid.CurrentRowIndex)
     End Sub
 
     Private Sub LoadRowProperties(ByVal rowIndex As Integer)
@@ -148,91 +148,91 @@ Partial Friend Class ComboGridDialog
         Me.SaveRowProperties()
         Dim fType As CESEnum_StdType
         ' Column 6 holds the numeric field type; a non-numeric value makes CInt throw.
-        fType = CInt(Me.DataGrid.Text(rowIndex, 6))
+        fType = CInt(Me.DynamicGrid.Text(rowIndex, 6))
         Me.UpdateRadioPanels(fType)
         If fType = CESEnum_StdType.SrtpTableCell Then
 
             '修改字段，主要重新设置一下各种属性
             If Me._currentTable.Style = CESEnum_TabStyle.SrtsMaster Then
-                Me.ThirdRadioButton.Checked = True
+                Me.TreeFillOneRadio.Checked = True
             Else
-                If Me.DataGrid.Text(rowIndex, 10) Then
-                    Me.FourthRadioButton.Checked = True
+                If Me.DynamicGrid.Text(rowIndex, 10) Then
+                    Me.TreeFillTwoRadio.Checked = True
                 Else
-                    Me.ThirdRadioButton.Checked = True
+                    Me.TreeFillOneRadio.Checked = True
                 End If
                 '单元格的属性
 
-                If Me.DataGrid.Text(rowIndex, 15) = "1" Then
-                    Me.ThirteenthCheckBox.Checked = True
-                    Me.ThirteenthCheckBox.Enabled = True
+                If Me.DynamicGrid.Text(rowIndex, 15) = "1" Then
+                    Me.NoMatchTreeCheckBox.Checked = True
+                    Me.NoMatchTreeCheckBox.Enabled = True
                 Else
-                    Me.ThirteenthCheckBox.Checked = False
-                    If Me.DataGrid.Text(rowIndex, 3) = "" Then
-                        Me.ThirteenthCheckBox.Enabled = False
+                    Me.NoMatchTreeCheckBox.Checked = False
+                    If Me.DynamicGrid.Text(rowIndex, 3) = "" Then
+                        Me.NoMatchTreeCheckBox.Enabled = False
                     Else
-                        Me.ThirteenthCheckBox.Enabled = True
+                        Me.NoMatchTreeCheckBox.Enabled = True
                     End If
                 End If
             End If
 
             '单元格属性
-            Select Case Me.GetTreeStyle(CInt(Me.DataGrid.Text(rowIndex, 5)))
+            Select Case Me.GetTreeStyle(CInt(Me.DynamicGrid.Text(rowIndex, 5)))
                 Case CESEnum_TreeStyle.StdTreeName
-                    Me.SixthGroupBox.Visible = False
+                    Me.ReturnGroupBox.Visible = False
                 Case CESEnum_TreeStyle.StdCodeDivide
-                    Me.SixthGroupBox.Visible = True
-                    Me.FifthRadioButton.Text = DpiScaler.LocalizeText("54363", "编码字段:")
-                    Me.FifthRadioButton.Checked = (Me.DataGrid.Text(rowIndex, 16) = "1")
-                    Me.SixthRadioButton.Checked = Not (Me.DataGrid.Text(rowIndex, 16) = "1")
+                    Me.ReturnGroupBox.Visible = True
+                    Me.RadioKey.Text = DpiScaler.LocalizeText("54363", "编码字段:")
+                    Me.RadioKey.Checked = (Me.DynamicGrid.Text(rowIndex, 16) = "1")
+                    Me.RadioText.Checked = Not (Me.DynamicGrid.Text(rowIndex, 16) = "1")
                 Case CESEnum_TreeStyle.StdListFldValue
-                    Me.SixthGroupBox.Visible = True
-                    Me.FifthRadioButton.Text = DpiScaler.LocalizeText("R54362", "关键字段:")
-                    Me.FifthRadioButton.Checked = (Me.DataGrid.Text(rowIndex, 16) = "1")
-                    Me.SixthRadioButton.Checked = Not (Me.DataGrid.Text(rowIndex, 16) = "1")
+                    Me.ReturnGroupBox.Visible = True
+                    Me.RadioKey.Text = DpiScaler.LocalizeText("R54362", "关键字段:")
+                    Me.RadioKey.Checked = (Me.DynamicGrid.Text(rowIndex, 16) = "1")
+                    Me.RadioText.Checked = Not (Me.DynamicGrid.Text(rowIndex, 16) = "1")
             End Select
 
-            Me.TwelfthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 11))
+            Me.TreeMultiSelCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 11))
 
-            Me.TenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 19))
-            Me.SecondNoEditComboBox.ItemData = Me.DataGrid.Text(rowIndex, 20)
+            Me.TreeMiaCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 19))
+            Me.TreeAutoPopupComboBox.ItemData = Me.DynamicGrid.Text(rowIndex, 20)
             '设置补下限和自动补0
-            If Me.TwelfthCheckBox.Checked Then
-                Me.EleventhCheckBox.Enabled = True
+            If Me.TreeMultiSelCheckBox.Checked Then
+                Me.CheckDescendantCheckBox.Enabled = True
                 ' Any column 18 value other than "0" counts as checked.
-                Me.EleventhCheckBox.Checked = Not (Me.DataGrid.Text(rowIndex, 18) = "0")
-                Me.SeventeenthCheckBox.Enabled = True
-                Me.SeventeenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 24))
+                Me.CheckDescendantCheckBox.Checked = Not (Me.DynamicGrid.Text(rowIndex, 18) = "0")
+                Me.SortByNodeCheckBox.Enabled = True
+                Me.SortByNodeCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 24))
             Else
-                Me.EleventhCheckBox.Checked = False
-                Me.EleventhCheckBox.Enabled = False
-                Me.SeventeenthCheckBox.Checked = False
-                Me.SeventeenthCheckBox.Enabled = False
+                Me.CheckDescendantCheckBox.Checked = False
+                Me.CheckDescendantCheckBox.Enabled = False
+                Me.SortByNodeCheckBox.Checked = False
+                Me.SortByNodeCheckBox.Enabled = False
             End If
         Else
             '单元格的属性
-            If Me.DataGrid.Text(rowIndex, 15) = "1" Then
-                Me.SeventhCheckBox.Checked = True
-                Me.SeventhCheckBox.Enabled = True
+            If Me.DynamicGrid.Text(rowIndex, 15) = "1" Then
+                Me.NoMatchListCheckBox.Checked = True
+                Me.NoMatchListCheckBox.Enabled = True
             Else
-                Me.SeventhCheckBox.Checked = False
-                If Me.DataGrid.Text(rowIndex, 3) = "" Then
-                    Me.SeventhCheckBox.Enabled = False
+                Me.NoMatchListCheckBox.Checked = False
+                If Me.DynamicGrid.Text(rowIndex, 3) = "" Then
+                    Me.NoMatchListCheckBox.Enabled = False
                 Else
-                    Me.SeventhCheckBox.Enabled = True
+                    Me.NoMatchListCheckBox.Enabled = True
                 End If
             End If
-            Me.NinthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 11))
+            Me.ListMultiCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 11))
             ' Columns 17 and 26 are read as numbers, with nonzero meaning checked. An empty value
             ' makes CDbl throw.
-            Me.SixthCheckBox.Checked = Not (CDbl(Me.DataGrid.Text(rowIndex, 17)) = 0)
-            Me.EighthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 19))
-            Me.NoEditComboBox.ItemData = Me.DataGrid.Text(rowIndex, 20)
-            Me.FourteenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 21))
-            Me.SixteenthCheckBox.Checked = CBool(Me.DataGrid.Text(rowIndex, 22))
-            Me.SecondTextBox.Text = Me.DataGrid.Text(rowIndex, 23)
-            Me.ListDropdownCheck.Checked = CBool(Me.DataGrid.Text(rowIndex, 25))
-            Me.FillDirectRightCheck.Checked = Not (CDbl(Me.DataGrid.Text(rowIndex, 26)) = 0)
+            Me.DistinctFromSelfCheckBox.Checked = Not (CDbl(Me.DynamicGrid.Text(rowIndex, 17)) = 0)
+            Me.ListMiaCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 19))
+            Me.ListAutoPopupComboBox.ItemData = Me.DynamicGrid.Text(rowIndex, 20)
+            Me.LimitExpandCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 21))
+            Me.MergeFillCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 22))
+            Me.SeparatorTextBox.Text = Me.DynamicGrid.Text(rowIndex, 23)
+            Me.ListDropdownCheck.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 25))
+            Me.FillDirectRightCheck.Checked = Not (CDbl(Me.DynamicGrid.Text(rowIndex, 26)) = 0)
             Me.LoadKeySetMapping(rowIndex)
         End If
         Me._currentRow = rowIndex
@@ -260,33 +260,33 @@ Partial Friend Class ComboGridDialog
                 Exit Sub
             End If
             If Me._currentRow < 0 Then Exit Sub
-            Dim fType As CESEnum_StdType = CInt(Me.DataGrid.Text(Me._currentRow, 6))
+            Dim fType As CESEnum_StdType = CInt(Me.DynamicGrid.Text(Me._currentRow, 6))
             If fType = CESEnum_StdType.SrtpTableCell Then
                 Dim fldForList As Integer = 0
-                If Me.FourthRadioButton.Checked Then fldForList = 1
-                ' Column 10 holds 1 when FourthRadioButton is selected and 0 otherwise.
+                If Me.TreeFillTwoRadio.Checked Then fldForList = 1
+                ' Column 10 holds 1 when TreeFillTwoRadio is selected and 0 otherwise.
                 ' LoadRowProperties reads it back as a Boolean.
-                Me.DataGrid.Text(Me._currentRow, 10) = fldForList
+                Me.DynamicGrid.Text(Me._currentRow, 10) = fldForList
                 '更新单元格的属性
-                Me.ThirteenthCheckBox.Checked = IIf(Me.DataGrid.Text(Me._currentRow, 15) = "1", True, False)
-                Me.DataGrid.Text(Me._currentRow, 11) = Me.TwelfthCheckBox.Checked
-                Me.DataGrid.Text(Me._currentRow, 19) = Me.TenthCheckBox.Checked
-                Me.DataGrid.Text(Me._currentRow, 20) = Me.SecondNoEditComboBox.ItemData
-                Me.DataGrid.Text(Me._currentRow, 24) = Me.SeventeenthCheckBox.Checked
+                Me.NoMatchTreeCheckBox.Checked = IIf(Me.DynamicGrid.Text(Me._currentRow, 15) = "1", True, False)
+                Me.DynamicGrid.Text(Me._currentRow, 11) = Me.TreeMultiSelCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, 19) = Me.TreeMiaCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, 20) = Me.TreeAutoPopupComboBox.ItemData
+                Me.DynamicGrid.Text(Me._currentRow, 24) = Me.SortByNodeCheckBox.Checked
             Else
-                Me.DataGrid.Text(Me._currentRow, 11) = Me.NinthCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, 11) = Me.ListMultiCheckBox.Checked
                 '条件
                 Dim conTag As String = Me.BuildKeySetFormula()
-                Me.DataGrid.Text(Me._currentRow, 12) = conTag
-                Me.DataGrid.Text(Me._currentRow, 19) = Me.EighthCheckBox.Checked
-                Me.SeventhCheckBox.Checked = IIf(Me.DataGrid.Text(Me._currentRow, 15) = "1", True, False)
-                Me.DataGrid.Text(Me._currentRow, 20) = Me.NoEditComboBox.ItemData
-                Me.DataGrid.Text(Me._currentRow, 21) = Me.FourteenthCheckBox.Checked
-                Me.DataGrid.Text(Me._currentRow, 22) = Me.SixteenthCheckBox.Checked
-                Me.DataGrid.Text(Me._currentRow, 23) = Me.SecondTextBox.Text
-                Me.DataGrid.Text(Me._currentRow, 25) = Me.ListDropdownCheck.Checked
+                Me.DynamicGrid.Text(Me._currentRow, 12) = conTag
+                Me.DynamicGrid.Text(Me._currentRow, 19) = Me.ListMiaCheckBox.Checked
+                Me.NoMatchListCheckBox.Checked = IIf(Me.DynamicGrid.Text(Me._currentRow, 15) = "1", True, False)
+                Me.DynamicGrid.Text(Me._currentRow, 20) = Me.ListAutoPopupComboBox.ItemData
+                Me.DynamicGrid.Text(Me._currentRow, 21) = Me.LimitExpandCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, 22) = Me.MergeFillCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, 23) = Me.SeparatorTextBox.Text
+                Me.DynamicGrid.Text(Me._currentRow, 25) = Me.ListDropdownCheck.Checked
                 ' Stored as 1 or 0 and read back by comparing the number with 0.
-                Me.DataGrid.Text(Me._currentRow, 26) = IIf(Me.FillDirectRightCheck.Checked, 1, 0)
+                Me.DynamicGrid.Text(Me._currentRow, 26) = IIf(Me.FillDirectRightCheck.Checked, 1, 0)
             End If
         End If
     End Sub
@@ -303,44 +303,44 @@ Partial Friend Class ComboGridDialog
         Dim i As Integer
         Dim rowCount As Integer
         Dim sFmla As String = ""
-        rowCount = Me.KeyedPopupGrid.RowCount
+        rowCount = Me.ListGrid.RowCount
         If rowCount = 0 Then
             Return result
         End If
-        Dim sdl As ESStdList = Me.GetStdList(CInt(Me.DataGrid.Text(Me._currentRow, 5)))
+        Dim sdl As ESStdList = Me.GetStdList(CInt(Me.DynamicGrid.Text(Me._currentRow, 5)))
 
         For i = 0 To rowCount - 1
             ' Rows whose list field is "0", empty, or no longer in the dictionary add nothing.
-            If Not Me.KeyedPopupGrid.Text(i, 1) = "0" AndAlso Not Me.KeyedPopupGrid.Text(i, 1) = "" AndAlso Not IsNothing(sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1))) Then
+            If Not Me.ListGrid.Text(i, 1) = "0" AndAlso Not Me.ListGrid.Text(i, 1) = "" AndAlso Not IsNothing(sdl.ListFld(Me.ListGrid.Text(i, 1))) Then
                 ' Grid row i is checked against field i of the current table, so the grid rows
                 ' must stay in the same order as _currentTable.Fields.
-                If Me._currentTable.Fields.Item(i).BaseType <> CESEnum_BaseType.SbtBool AndAlso sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1)).BaseType = CESEnum_BaseType.SbtBool Then
+                If Me._currentTable.Fields.Item(i).BaseType <> CESEnum_BaseType.SbtBool AndAlso sdl.ListFld(Me.ListGrid.Text(i, 1)).BaseType = CESEnum_BaseType.SbtBool Then
                     '停泊字段是普通的数据类型，而该字典的字段为BOOL
-                    ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.ErrMsg(25690, New Object() {Me.KeyedPopupGrid.Text(i, 4)}), Me.Text)
+                    ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.ErrMsg(25690, New Object() {Me.ListGrid.Text(i, 4)}), Me.Text)
                     If Len(sFmla) > 0 Then
                         sFmla = sFmla & ","
                     End If
-                    sFmla = sFmla & "0->" & Me.KeyedPopupGrid.Text(i, 5)
+                    sFmla = sFmla & "0->" & Me.ListGrid.Text(i, 5)
                 Else
-                    If Me._currentTable.Fields.Item(i).BaseType = CESEnum_BaseType.SbtNumber AndAlso sdl.ListFld(Me.KeyedPopupGrid.Text(i, 1)).BaseType <> CESEnum_BaseType.SbtNumber Then
+                    If Me._currentTable.Fields.Item(i).BaseType = CESEnum_BaseType.SbtNumber AndAlso sdl.ListFld(Me.ListGrid.Text(i, 1)).BaseType <> CESEnum_BaseType.SbtNumber Then
                         Dim sTmp As String = DpiScaler.LocalizeText(CStr(29456), "@ 只能与数据类型为数字的字段绑定")
                         ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.GetErrMsg(sTmp, New Object() {Me._currentTable.Fields.Item(i).Name}), Me.Text)
                         If Len(sFmla) > 0 Then
                             sFmla = sFmla & ","
                         End If
-                        sFmla = sFmla & "0->" & Me.KeyedPopupGrid.Text(i, 5)
+                        sFmla = sFmla & "0->" & Me.ListGrid.Text(i, 5)
                     Else
                         If Len(sFmla) > 0 Then
                             sFmla = sFmla & ","
                         End If
-                        sFmla = sFmla & Me.KeyedPopupGrid.Text(i, 1)
+                        sFmla = sFmla & Me.ListGrid.Text(i, 1)
                         ' The ":1" flag is written only for rows other than the current field.
-                        ' That field's column 6 is set from EighthCheckBox when the mapping is
+                        ' That field's column 6 is set from ListMiaCheckBox when the mapping is
                         ' loaded.
-                        If Not CDbl(Me.KeyedPopupGrid.Text(i, 5)) = Me._currentField.Id AndAlso CBool(Me.KeyedPopupGrid.Text(i, 6)) Then
+                        If Not CDbl(Me.ListGrid.Text(i, 5)) = Me._currentField.Id AndAlso CBool(Me.ListGrid.Text(i, 6)) Then
                             sFmla = sFmla & ":1"
                         End If
-                        sFmla = sFmla & "->" & Me.KeyedPopupGrid.Text(i, 5)
+                        sFmla = sFmla & "->" & Me.ListGrid.Text(i, 5)
                     End If
                 End If
 
@@ -352,7 +352,7 @@ Partial Friend Class ComboGridDialog
 
 
     ''' <summary>
-    ''' Reads the column 12 mapping back into KeyedPopupGrid and rebuilds column 14 from the
+    ''' Reads the column 12 mapping back into ListGrid and rebuilds column 14 from the
     ''' dictionary's return-text field.
     ''' </summary>
     Private Sub LoadKeySetMapping(ByVal rowIndex As Integer)
@@ -364,10 +364,10 @@ Partial Friend Class ComboGridDialog
         Dim crIdx As Integer
         Dim colsCnt As Integer
         '修改字典串
-        Dim vsd As ESStdList = Me.GetStdList(CInt(Me.DataGrid.Text(rowIndex, 5)))
+        Dim vsd As ESStdList = Me.GetStdList(CInt(Me.DynamicGrid.Text(rowIndex, 5)))
         colsCnt = vsd.CountListFld
         Dim tmpSet As String
-        Dim sRetFormat As String = Me.DataGrid.Text(rowIndex, 12)
+        Dim sRetFormat As String = Me.DynamicGrid.Text(rowIndex, 12)
         tmpSet = ""
 
         Dim strCols As String = "0:"
@@ -385,7 +385,7 @@ Partial Friend Class ComboGridDialog
             listFld = Nothing
         Next
 
-        Me.DataGrid.Text(rowIndex, 14) = tmpSet    '表中的语法作为副表的父关联
+        Me.DynamicGrid.Text(rowIndex, 14) = tmpSet    '表中的语法作为副表的父关联
 
         '获取同步列
         dctFld = New Dictionary(Of String, String)
@@ -400,49 +400,49 @@ Partial Friend Class ComboGridDialog
         End If
 
         '对停泊设置属性(字典串的值)
-        For i = 0 To Me.KeyedPopupGrid.RowCount - 1
+        For i = 0 To Me.ListGrid.RowCount - 1
             '重置字典串的填充
-            Me.KeyedPopupGrid.Text(i, 6) = False
-            Me.KeyedPopupGrid.Value(i, 1) = 0
-            Me.KeyedPopupGrid.Value(i, 2) = ""
-            If Not CDbl(Me.KeyedPopupGrid.Text(i, 5)) = Me._currentField.Id Then
-                Me.KeyedPopupGrid.Text(i, 6) = False
+            Me.ListGrid.Text(i, 6) = False
+            Me.ListGrid.Value(i, 1) = 0
+            Me.ListGrid.Value(i, 2) = ""
+            If Not CDbl(Me.ListGrid.Text(i, 5)) = Me._currentField.Id Then
+                Me.ListGrid.Text(i, 6) = False
             Else
-                Me.KeyedPopupGrid.Text(i, 6) = Not Me.EighthCheckBox.Checked
-                Me.KeyedPopupGrid.CellReadonly(i, 6) = True
+                Me.ListGrid.Text(i, 6) = Not Me.ListMiaCheckBox.Checked
+                Me.ListGrid.CellReadonly(i, 6) = True
             End If
         Next
 
         ' With no stored mapping, only the current field's row is filled, using the return-text
         ' field.
         If Len(sRetFormat) = 0 Then
-            For i = 0 To Me.KeyedPopupGrid.RowCount - 1
-                If CDbl(Me.KeyedPopupGrid.Text(i, 5)) = Me._currentField.Id Then
+            For i = 0 To Me.ListGrid.RowCount - 1
+                If CDbl(Me.ListGrid.Text(i, 5)) = Me._currentField.Id Then
                     '最后一定填充
-                    Me.KeyedPopupGrid.Value(i, 1) = CLng(iFld)
-                    Me.KeyedPopupGrid.Value(i, 2) = retFld
+                    Me.ListGrid.Value(i, 1) = CLng(iFld)
+                    Me.ListGrid.Value(i, 2) = retFld
                     Exit Sub
                 End If
             Next
         Else
             crIdx = 0
-            For i = 0 To Me.KeyedPopupGrid.RowCount - 1
+            For i = 0 To Me.ListGrid.RowCount - 1
                 ' Dictionary lookup is ordinal and ignores Option Compare Text, so column 5 must
                 ' hold the id exactly as it was written into the formula.
-                If dctFld.ContainsKey(Me.KeyedPopupGrid.Text(i, 5)) Then
-                    cellFlds = Split(dctFld.Item(Me.KeyedPopupGrid.Text(i, 5)), ":")
+                If dctFld.ContainsKey(Me.ListGrid.Text(i, 5)) Then
+                    cellFlds = Split(dctFld.Item(Me.ListGrid.Text(i, 5)), ":")
                     '由于可能列被合并掉，所以要增加检查
                     If Not IsNothing(vsd.ListFld(cellFlds(0))) Then
-                        Me.KeyedPopupGrid.Value(i, 1) = CLng(cellFlds(0))
-                        Me.KeyedPopupGrid.Value(i, 2) = vsd.ListFld(cellFlds(0)).DispName
+                        Me.ListGrid.Value(i, 1) = CLng(cellFlds(0))
+                        Me.ListGrid.Value(i, 2) = vsd.ListFld(cellFlds(0)).DispName
                         '设置停泊分栏的值
-                        If CDbl(Me.KeyedPopupGrid.Text(i, 5)) <> Me._currentField.Id Then
+                        If CDbl(Me.ListGrid.Text(i, 5)) <> Me._currentField.Id Then
                             ' A ":1" suffix sets column 6: "listFieldId:1" gives True, and a bare
                             ' id gives False.
                             If UBound(cellFlds) = 1 Then
-                                Me.KeyedPopupGrid.Text(i, 6) = CDbl(cellFlds(1)) = 1
+                                Me.ListGrid.Text(i, 6) = CDbl(cellFlds(1)) = 1
                             Else
-                                Me.KeyedPopupGrid.Text(i, 6) = False
+                                Me.ListGrid.Text(i, 6) = False
                             End If
                         End If
                     End If
@@ -455,7 +455,7 @@ Partial Friend Class ComboGridDialog
             Next
         End If
 
-        Me.KeyedPopupGrid.AutoResizeColumns()
+        Me.ListGrid.AutoResizeColumns()
 
     End Sub
 
@@ -631,17 +631,17 @@ Partial Friend Class ComboGridDialog
     ''' re-enabled.
     ''' </summary>
     Private Sub ResetConditionCheckBoxes()
-        If Me.FourthGroupBox.Visible Then
-            Me.ThirteenthCheckBox.Checked = False
-            Me.ThirteenthCheckBox.Enabled = False
+        If Me.TreeGroupBox.Visible Then
+            Me.NoMatchTreeCheckBox.Checked = False
+            Me.NoMatchTreeCheckBox.Enabled = False
         Else
-            Me.ThirteenthCheckBox.Enabled = True
+            Me.NoMatchTreeCheckBox.Enabled = True
         End If
-        If Me.ThirdGroupBox.Visible Then
-            Me.SeventhCheckBox.Checked = False
-            Me.SeventhCheckBox.Enabled = False
+        If Me.ListGroupBox.Visible Then
+            Me.NoMatchListCheckBox.Checked = False
+            Me.NoMatchListCheckBox.Enabled = False
         Else
-            Me.SeventhCheckBox.Enabled = True
+            Me.NoMatchListCheckBox.Enabled = True
         End If
     End Sub
 
@@ -649,12 +649,12 @@ Partial Friend Class ComboGridDialog
     ''' Stores 1 or 0 in column 15, the value LoadRowProperties and SaveRowProperties test against
     ''' "1".
     ''' </summary>
-    Private Sub SeventhCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeventhCheckBox.CheckedChanged
-        If DataGrid.CurrentRow Is Nothing Then Exit Sub
-        If Me.SeventhCheckBox.Checked Then
-            Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, 15) = 1
+    Private Sub SeventhCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoMatchListCheckBox.CheckedChanged
+        If DynamicGrid.CurrentRow Is Nothing Then Exit Sub
+        If Me.NoMatchListCheckBox.Checked Then
+            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, 15) = 1
         Else
-            Me.DataGrid.Text(Me.DataGrid.CurrentRowIndex, 15) = 0
+            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, 15) = 0
         End If
     End Sub
 End Class

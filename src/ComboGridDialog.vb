@@ -34,7 +34,7 @@ Partial Friend Class ComboGridDialog
         ' Heights scale with DpiScale: at 2 the form is 1502 tall with tabs and 340 without.
         Me.Height = IIf(showTabs, 751, 170) * DpiScaler.DpiScale
         If showTabs Then
-            SecondCheckBox.Visible = False
+            DropDownMiaCheckBox.Visible = False
             If bType = CESEnum_StdType.AutoId Then
                 BasicTabPage.Text = GetStdTypeName(bType)
                 ' Each branch clears the tabs first so only the page for the current type is
@@ -56,99 +56,99 @@ Partial Friend Class ComboGridDialog
                 _isBuiltInBarcode = opBarcode.BuiltIn AndAlso opBarcode.BuiltInId = 20
 
                 If Not _isBuiltInBarcode Then
-                    SecondTabPage.Text = DpiScaler.LocalizeText("R29435", "二维码配置")
+                    BarcodeTabPage.Text = DpiScaler.LocalizeText("R29435", "二维码配置")
                     MainTabControl.TabPages.Clear()
-                    MainTabControl.TabPages.Add(SecondTabPage)
+                    MainTabControl.TabPages.Add(BarcodeTabPage)
                 Else
-                    NinthTabPage.Text = DpiScaler.LocalizeText("R58828", "二维码填报属性")
+                    ScanFillTabPage.Text = DpiScaler.LocalizeText("R58828", "二维码填报属性")
                     MainTabControl.TabPages.Clear()
-                    MainTabControl.TabPages.Add(NinthTabPage)
+                    MainTabControl.TabPages.Add(ScanFillTabPage)
                 End If
             ElseIf bType = CESEnum_StdType.IDReader Then
-                FourthTabPage.Text = DpiScaler.LocalizeText("R29447", "身份证读卡器配置")
+                PageInfoCollection.Text = DpiScaler.LocalizeText("R29447", "身份证读卡器配置")
                 MainTabControl.TabPages.Clear()
-                MainTabControl.TabPages.Add(FourthTabPage)
+                MainTabControl.TabPages.Add(PageInfoCollection)
 
             ElseIf bType = CESEnum_StdType.eSign Then
                 If SessionContext.ConnState.loginInfo.feature < 5 Then
                     Exit Sub
                 End If
-                FifthTabPage.Text = DpiScaler.LocalizeText("R58808", "电子签章配置")
+                PageSignature.Text = DpiScaler.LocalizeText("R58808", "电子签章配置")
                 MainTabControl.TabPages.Clear()
-                MainTabControl.TabPages.Add(FifthTabPage)
+                MainTabControl.TabPages.Add(PageSignature)
 
             ElseIf bType = CESEnum_StdType.RecognizeText Then
                 If SessionContext.ConnState.loginInfo.feature < 7 Then
                     Exit Sub
                 End If
-                SixthTabPage.Text = DpiScaler.LocalizeText("R58812", "文字识别")
+                PageOcr.Text = DpiScaler.LocalizeText("R58812", "文字识别")
                 ' The current table is fixed as the first choice and cannot be changed.
                 If _currentTable.Style = CESEnum_TabStyle.Normal Then
-                    EighthLabel.Enabled = False
-                    FirstComboBox.Enabled = False
-                    FirstComboBox.Text = _currentTable.Name
+                    OcrMainLabel.Enabled = False
+                    OcrMainComboBox.Enabled = False
+                    OcrMainComboBox.Text = _currentTable.Name
                     Dim normalTables As New ArrayList
                     Dim alAds As New ArrayList
                     alAds.Add(_currentTable.Name)
                     For Each tmpTable In _tables
                         ' normalTables collects the tables whose style is not Normal. They fill
-                        ' SecondComboBox, and EighthTabPage is removed when there are none.
+                        ' OcrDetailComboBox, and OcrDetailTabPage is removed when there are none.
                         If Not tmpTable.Style = CESEnum_TabStyle.Normal Then
                             _hasOtherTables = True
                             normalTables.Add(tmpTable.Name)
                         End If
                     Next
-                    FirstComboBox.DataSource = alAds
-                    SecondComboBox.DataSource = normalTables
+                    OcrMainComboBox.DataSource = alAds
+                    OcrDetailComboBox.DataSource = normalTables
                     If Not _hasOtherTables Then
-                        MainTabControl2.TabPages.Remove(EighthTabPage)
+                        OcrTabControl.TabPages.Remove(OcrDetailTabPage)
                     End If
                 Else
-                    EighthLabel.Enabled = False
-                    FirstComboBox.Enabled = False
-                    FirstComboBox.Text = _currentTable.Name
-                    MainTabControl2.TabPages.Remove(EighthTabPage)
+                    OcrMainLabel.Enabled = False
+                    OcrMainComboBox.Enabled = False
+                    OcrMainComboBox.Text = _currentTable.Name
+                    OcrTabControl.TabPages.Remove(OcrDetailTabPage)
                 End If
 
 
                 MainTabControl.TabPages.Clear()
-                MainTabControl.TabPages.Add(SixthTabPage)
+                MainTabControl.TabPages.Add(PageOcr)
 
             Else
-                FirstTabPage.Text = GetStdTypeName(bType)
+                FieldTabPage.Text = GetStdTypeName(bType)
                 MainTabControl.TabPages.Clear()
-                MainTabControl.TabPages.Add(FirstTabPage)
+                MainTabControl.TabPages.Add(FieldTabPage)
             End If
         Else
-            ' SecondCheckBox is shown only for FunBtn and only on the short form; its value is
+            ' DropDownMiaCheckBox is shown only for FunBtn and only on the short form; its value is
             ' saved as StdMia.
-            SecondCheckBox.Visible = (bType = CESEnum_StdType.FunBtn)
+            DropDownMiaCheckBox.Visible = (bType = CESEnum_StdType.FunBtn)
         End If
 
     End Sub
 
     Private Sub UpdateRadioPanels(ByVal bType As CESEnum_StdType)
-        FourthGroupBox.Visible = (bType = CESEnum_StdType.PaperArea)
-        ThirdGroupBox.Visible = (bType = CESEnum_StdType.FillPanel)
+        TreeGroupBox.Visible = (bType = CESEnum_StdType.PaperArea)
+        ListGroupBox.Visible = (bType = CESEnum_StdType.FillPanel)
 
     End Sub
 
     Private Sub RefreshTableControls()
         ' Both are disabled on every call, whatever the table style.
-        ThirdRadioButton.Enabled = False
-        FourthRadioButton.Enabled = False
+        TreeFillOneRadio.Enabled = False
+        TreeFillTwoRadio.Enabled = False
 
         If _currentTable.Style = CESEnum_TabStyle.Normal Then
-            SeventhCheckBox.Visible = False
-            ThirteenthCheckBox.Visible = False
+            NoMatchListCheckBox.Visible = False
+            NoMatchTreeCheckBox.Visible = False
             SetPanelVisible(False)
-            FourteenthCheckBox.Visible = False
+            LimitExpandCheckBox.Visible = False
         Else
-            NinthCheckBox.Enabled = True
-            SeventhCheckBox.Visible = True
-            ThirteenthCheckBox.Visible = True
+            ListMultiCheckBox.Enabled = True
+            NoMatchListCheckBox.Visible = True
+            NoMatchTreeCheckBox.Visible = True
             SetPanelVisible(True)
-            FourteenthCheckBox.Visible = True
+            LimitExpandCheckBox.Visible = True
         End If
 
         ' Shown only on a PanelMain table for a field whose HeadMark is 0.
@@ -218,7 +218,7 @@ Partial Friend Class ComboGridDialog
                     End If
 
                     If _stdType = CESEnum_StdType.FunBtn Then
-                        .StdMia = SecondCheckBox.Checked
+                        .StdMia = DropDownMiaCheckBox.Checked
                     End If
 
                 End With
@@ -246,9 +246,9 @@ Partial Friend Class ComboGridDialog
                 '需要保存二维码填充属性的情况
                 reSaveOpCond = True
 
-                ' This is the same test that chose NinthTabPage. The built-in barcode with
+                ' This is the same test that chose ScanFillTabPage. The built-in barcode with
                 ' BuiltInId 20 saves a fill template with new binds; other barcodes save binds
-                ' from PopupGrid.
+                ' from BarcodeBindGrid.
                 If _isBuiltInBarcode Then
 
                     If String.IsNullOrEmpty(_currentTemplateId) Then
@@ -264,17 +264,17 @@ Partial Friend Class ComboGridDialog
                         .StdName = _stdName
                         .StdType = _stdType
                         .UseTypeOf2dBarcode = CesEnum_UseTypeOf2dBarcode.Fill
-                        .LinkType = IIf(FifteenthCheckBox.Checked, CesEnum_2dBarcodeLinkType.MustChoose, CesEnum_2dBarcodeLinkType.Advance)
+                        .LinkType = IIf(OuterLinkCheckBox.Checked, CesEnum_2dBarcodeLinkType.MustChoose, CesEnum_2dBarcodeLinkType.Advance)
                         .StdValRefresh = Me.RefreshCheckBox.Checked  '按选中的记录动态填充
 
                         .LinkRtId = _currentTemplateId
-                        .LinkRtName = FirstTextBox.Text
+                        .LinkRtName = LinkTmpTextBox.Text
 
                     End With
                     opFldStds.Add(opStd1)
 
                     ' At least one bind row is required.
-                    If Me.FilterPopupGrid.RowCount = 0 Then
+                    If Me.ScanFillGrid.RowCount = 0 Then
                         ErrorControl.RaiseError(58823, DpiScaler.LocalizeText("R58823", "请添加绑定字段"))
                     End If
 
@@ -282,27 +282,27 @@ Partial Friend Class ComboGridDialog
                     ' matches part of a longer id. After ids 7 and 17 the string is
                     ' "REPEATTEST,7,17," and ",7," matches only the first.
                     Dim sRepeatTest As String = "REPEATTEST,"
-                    For rowIdx = 0 To Me.FilterPopupGrid.RowCount - 1
+                    For rowIdx = 0 To Me.ScanFillGrid.RowCount - 1
                         ' Unlike the other paths, these binds are new objects rather than the
                         ' field's stored ones.
                         opFldIdBind = New ESRtFldStd_BindTo
-                        If String.IsNullOrEmpty(Me.FilterPopupGrid.Text(rowIdx, 4)) Then
+                        If String.IsNullOrEmpty(Me.ScanFillGrid.Text(rowIdx, 4)) Then
                             ErrorControl.RaiseError(58824, DpiScaler.LocalizeText("R58824", "请选择目的模板数据项"))
                         End If
                         ' vbTextCompare makes the duplicate test ignore case.
-                        If InStr(sRepeatTest, "," & Me.FilterPopupGrid.Text(rowIdx, 4) & ",", vbTextCompare) > 0 Then
+                        If InStr(sRepeatTest, "," & Me.ScanFillGrid.Text(rowIdx, 4) & ",", vbTextCompare) > 0 Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
                         ' Only rows with column 5 filled are recorded. Rows with it empty are
                         ' checked against earlier ids but not against each other.
-                        If Not String.IsNullOrEmpty(Me.FilterPopupGrid.Text(rowIdx, 5)) Then
-                            sRepeatTest &= Me.FilterPopupGrid.Text(rowIdx, 4) & ","
+                        If Not String.IsNullOrEmpty(Me.ScanFillGrid.Text(rowIdx, 5)) Then
+                            sRepeatTest &= Me.ScanFillGrid.Text(rowIdx, 4) & ","
                         End If
                         With opFldIdBind
-                            .BindRtfId = Me.FilterPopupGrid.Text(rowIdx, 2)
-                            .BindRtfName = Me.FilterPopupGrid.Text(rowIdx, 1)
-                            .PartId = PubFunc.Str2Int(Me.FilterPopupGrid.Text(rowIdx, 5))
-                            .Content = Me.FilterPopupGrid.Text(rowIdx, 4)
+                            .BindRtfId = Me.ScanFillGrid.Text(rowIdx, 2)
+                            .BindRtfName = Me.ScanFillGrid.Text(rowIdx, 1)
+                            .PartId = PubFunc.Str2Int(Me.ScanFillGrid.Text(rowIdx, 5))
+                            .Content = Me.ScanFillGrid.Text(rowIdx, 4)
                         End With
                         opStd1.BindList.Add(opFldIdBind)
                     Next
@@ -315,34 +315,34 @@ Partial Friend Class ComboGridDialog
                         .StdId = CInt(_autoNumberCode)
                         .StdName = _stdName
                         .StdType = _stdType
-                        .UseTypeOf2dBarcode = IIf(FirstRadioButton.Checked, CesEnum_UseTypeOf2dBarcode.Fill, CesEnum_UseTypeOf2dBarcode.SaveImage)
+                        .UseTypeOf2dBarcode = IIf(UseTypeOneRadio.Checked, CesEnum_UseTypeOf2dBarcode.Fill, CesEnum_UseTypeOf2dBarcode.SaveImage)
                         .StdValRefresh = Me.RefreshCheckBox.Checked  '按选中的记录动态填充
 
-                        .BarcodeMia = IIf(FirstCheckBox.Checked, True, False)
-                        .BarcodeContainFldName = Me.FifthCheckBox.Checked
+                        .BarcodeMia = IIf(InputStrCheckBox.Checked, True, False)
+                        .BarcodeContainFldName = Me.ContainFldNameCheckBox.Checked
 
                     End With
                     opFldStds.Add(opStd1)
 
                     Dim sRepeatTest As String = "REPEATTEST,"
                     Dim useReportExt As Boolean = False
-                    For rowIdx = 0 To Me.PopupGrid.RowCount - 1
+                    For rowIdx = 0 To Me.BarcodeBindGrid.RowCount - 1
                         opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
-                        If InStr(sRepeatTest, "," & Me.PopupGrid.Text(rowIdx, 2) & ",", vbTextCompare) > 0 Then
+                        If InStr(sRepeatTest, "," & Me.BarcodeBindGrid.Text(rowIdx, 2) & ",", vbTextCompare) > 0 Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
                         ' Rows bound to 0 are not recorded, so several unbound rows do not clash.
-                        If (Me.PopupGrid.Text(rowIdx, 4) <> 0) Then
-                            sRepeatTest &= Me.PopupGrid.Text(rowIdx, 2) & ","
+                        If (Me.BarcodeBindGrid.Text(rowIdx, 4) <> 0) Then
+                            sRepeatTest &= Me.BarcodeBindGrid.Text(rowIdx, 2) & ","
                         End If
 
-                        If Me.PopupGrid.Text(rowIdx, 4) <> 0 Then
+                        If Me.BarcodeBindGrid.Text(rowIdx, 4) <> 0 Then
                             useReportExt = True
                         End If
 
                         With opFldIdBind
-                            .BindRtfId = Me.PopupGrid.Text(rowIdx, 4)
-                            .BindRtfName = Me.PopupGrid.Text(rowIdx, 2)
+                            .BindRtfId = Me.BarcodeBindGrid.Text(rowIdx, 4)
+                            .BindRtfName = Me.BarcodeBindGrid.Text(rowIdx, 2)
                         End With
                         opStd1.BindList.Add(opFldIdBind)
                     Next
@@ -368,18 +368,18 @@ Partial Friend Class ComboGridDialog
 
                 Dim sRepeatTest As String = ""
                 Dim useReportExt As Boolean = False
-                For rowIdx = 0 To Me.SelectionGrid.RowCount - 1
+                For rowIdx = 0 To Me.InfoCollectionGrid.RowCount - 1
                     opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
-                    If PubFunc.ItemExists(Me.SelectionGrid.Text(rowIdx, 2), sRepeatTest, ",") Then
+                    If PubFunc.ItemExists(Me.InfoCollectionGrid.Text(rowIdx, 2), sRepeatTest, ",") Then
                         ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                     End If
                     ' "0" means unbound and is not recorded, so several unbound rows do not count
                     ' as duplicates.
-                    If (Me.SelectionGrid.Text(rowIdx, 2) <> "0") Then
-                        PubFunc.AppItemToList(Me.SelectionGrid.Text(rowIdx, 2), sRepeatTest, ",", True)
+                    If (Me.InfoCollectionGrid.Text(rowIdx, 2) <> "0") Then
+                        PubFunc.AppItemToList(Me.InfoCollectionGrid.Text(rowIdx, 2), sRepeatTest, ",", True)
                     End If
 
-                    If Me.SelectionGrid.Text(rowIdx, 4) <> 0 Then
+                    If Me.InfoCollectionGrid.Text(rowIdx, 4) <> 0 Then
                         useReportExt = True
                     End If
 
@@ -387,14 +387,14 @@ Partial Friend Class ComboGridDialog
                     ' 0.
                     If rowIdx = 10 Then
                         '照片
-                        If Me.SelectionGrid.Text(rowIdx, 4) <> 0 And GetFieldBaseType(Me.SelectionGrid.Text(rowIdx, 4)) <> CESEnum_BaseType.Image Then
+                        If Me.InfoCollectionGrid.Text(rowIdx, 4) <> 0 And GetFieldBaseType(Me.InfoCollectionGrid.Text(rowIdx, 4)) <> CESEnum_BaseType.Image Then
                             ErrorControl.RaiseError(29448, DpiScaler.LocalizeText("R29448", "照片只能与数据类型为图片的字段绑定"))
                         End If
                     End If
 
                     With opFldIdBind
-                        .BindRtfId = Me.SelectionGrid.Text(rowIdx, 4)
-                        .BindRtfName = Me.SelectionGrid.Text(rowIdx, 2)
+                        .BindRtfId = Me.InfoCollectionGrid.Text(rowIdx, 4)
+                        .BindRtfName = Me.InfoCollectionGrid.Text(rowIdx, 2)
                     End With
 
                     opStd1.BindList.Add(opFldIdBind)
@@ -413,13 +413,13 @@ Partial Friend Class ComboGridDialog
                 End With
 
                 Dim signKeys As New ArrayList
-                For Each node As TreeNode In Me.CheckTree.Nodes
+                For Each node As TreeNode In Me.SignTree.Nodes
                     For Each node1 As TreeNode In node.Nodes
                         If node1.Checked Then
                             ' Builds "table.field" from the node keys with leading T and F
                             ' stripped, so parent "T12" with checked child "F3" gives "12.3". Only
                             ' second-level nodes are read.
-                            signKeys.Add(CheckTree.GetKeyByNode(node).TrimStart("T"c) & "." & CheckTree.GetKeyByNode(node1).TrimStart("F"c))
+                            signKeys.Add(SignTree.GetKeyByNode(node).TrimStart("T"c) & "." & SignTree.GetKeyByNode(node1).TrimStart("F"c))
                         End If
                     Next
                 Next
@@ -435,8 +435,8 @@ Partial Friend Class ComboGridDialog
                 Next
                 opStd1.FldSign.BindRtfIds = _bindRtfIds
 
-                opStd1.FldSign.UseSignPad = ThirdCheckBox.Checked
-                opStd1.FldSign.UseHW = FourthCheckBox.Checked
+                opStd1.FldSign.UseSignPad = SignPadCheckBox.Checked
+                opStd1.FldSign.UseHW = HwCheckBox.Checked
                 opFldStds.Add(opStd1)
             ElseIf _stdType = CESEnum_StdType.RecognizeText Then
                 reSaveOpCond = True
@@ -451,26 +451,26 @@ Partial Friend Class ComboGridDialog
 
                 Dim sRepeatTest As String = ""
                 Dim useReportExt As Boolean = False
-                For rowIdx = 0 To Me.SecondGrid.RowCount - 1
+                For rowIdx = 0 To Me.OcrMainGrid.RowCount - 1
                     opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
-                    ' Rows marked as image parts are skipped here and handled by the ThirdGrid
+                    ' Rows marked as image parts are skipped here and handled by the OcrDetailGrid
                     ' loop; text parts are saved with OCRPartType 0.
                     If opFldIdBind.OCRPartType <> 1 Then
                         '不是图片内容框
-                        If PubFunc.ItemExists(Me.SecondGrid.Text(rowIdx, 3), sRepeatTest, ",") Then
+                        If PubFunc.ItemExists(Me.OcrMainGrid.Text(rowIdx, 3), sRepeatTest, ",") Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
-                        If (Me.SecondGrid.Text(rowIdx, 3) <> "0") Then
-                            PubFunc.AppItemToList(Me.SecondGrid.Text(rowIdx, 3), sRepeatTest, ",", True)
+                        If (Me.OcrMainGrid.Text(rowIdx, 3) <> "0") Then
+                            PubFunc.AppItemToList(Me.OcrMainGrid.Text(rowIdx, 3), sRepeatTest, ",", True)
                         End If
 
-                        If Me.SecondGrid.Text(rowIdx, 6) <> 0 Then
+                        If Me.OcrMainGrid.Text(rowIdx, 6) <> 0 Then
                             useReportExt = True
                         End If
 
                         With opFldIdBind
-                            .BindRtfId = Me.SecondGrid.Text(rowIdx, 6)
-                            .BindRtfName = Me.SecondGrid.Text(rowIdx, 3)
+                            .BindRtfId = Me.OcrMainGrid.Text(rowIdx, 6)
+                            .BindRtfName = Me.OcrMainGrid.Text(rowIdx, 3)
                             .OCRPartType = 0
                         End With
 
@@ -479,27 +479,27 @@ Partial Friend Class ComboGridDialog
 
                 Next
                 Dim tmpRowCount As Integer = opStd1.BindList.Count
-                For rowIdx = 0 To Me.ThirdGrid.RowCount - 1
+                For rowIdx = 0 To Me.OcrDetailGrid.RowCount - 1
                     ''先取原先的字段，加上已存在的字段的数量之后，就是身份证字段了
                     opFldIdBind = _currentField.FldIdBinds.Item(rowIdx + tmpRowCount)
-                    ' sRepeatTest carries over from the SecondGrid loop, so a field bound by a
+                    ' sRepeatTest carries over from the OcrMainGrid loop, so a field bound by a
                     ' text part cannot also be bound by an image part.
                     If opFldIdBind.OCRPartType <> 0 Then
                         '不是文字内容框
-                        If PubFunc.ItemExists(Me.ThirdGrid.Text(rowIdx, 3), sRepeatTest, ",") Then
+                        If PubFunc.ItemExists(Me.OcrDetailGrid.Text(rowIdx, 3), sRepeatTest, ",") Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
-                        If (Me.ThirdGrid.Text(rowIdx, 3) <> "0") Then
-                            PubFunc.AppItemToList(Me.ThirdGrid.Text(rowIdx, 3), sRepeatTest, ",", True)
+                        If (Me.OcrDetailGrid.Text(rowIdx, 3) <> "0") Then
+                            PubFunc.AppItemToList(Me.OcrDetailGrid.Text(rowIdx, 3), sRepeatTest, ",", True)
                         End If
 
-                        If Me.ThirdGrid.Text(rowIdx, 6) <> 0 Then
+                        If Me.OcrDetailGrid.Text(rowIdx, 6) <> 0 Then
                             useReportExt = True
                         End If
 
                         With opFldIdBind
-                            .BindRtfId = Me.ThirdGrid.Text(rowIdx, 6)
-                            .BindRtfName = Me.ThirdGrid.Text(rowIdx, 3)
+                            .BindRtfId = Me.OcrDetailGrid.Text(rowIdx, 6)
+                            .BindRtfName = Me.OcrDetailGrid.Text(rowIdx, 3)
                             .OCRPartType = 1
                         End With
                         opStd1.BindList.Add(opFldIdBind)
@@ -511,11 +511,11 @@ Partial Friend Class ComboGridDialog
                 End If
 
             Else
-                For rowIdx = 0 To Me.DataGrid.RowCount - 1
+                For rowIdx = 0 To Me.DynamicGrid.RowCount - 1
 
-                    If Me.DataGrid.Text(rowIdx, 6) = 5 Then
-                        If String.IsNullOrEmpty(Me.DataGrid.Text(rowIdx, 12)) Then
-                            Me.DataGrid.SelectedRow(rowIdx)
+                    If Me.DynamicGrid.Text(rowIdx, 6) = 5 Then
+                        If String.IsNullOrEmpty(Me.DynamicGrid.Text(rowIdx, 12)) Then
+                            Me.DynamicGrid.SelectedRow(rowIdx)
                             ' The failing row is selected and its style shown before raising, so
                             ' the user lands on the row to fix.
                             LoadRowProperties(rowIdx)
@@ -525,8 +525,8 @@ Partial Friend Class ComboGridDialog
                     End If
                     ' On a Normal-style table, a row with 5 in column 6 that allows multi-select
                     ' must also have merge fill set in column 22.
-                    If Me.DataGrid.Text(rowIdx, 6) = 5 AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DataGrid.Text(rowIdx, 11)) AndAlso Not CBool(Me.DataGrid.Text(rowIdx, 22)) Then
-                        Me.DataGrid.SelectedRow(rowIdx)
+                    If Me.DynamicGrid.Text(rowIdx, 6) = 5 AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DynamicGrid.Text(rowIdx, 11)) AndAlso Not CBool(Me.DynamicGrid.Text(rowIdx, 22)) Then
+                        Me.DynamicGrid.SelectedRow(rowIdx)
                         LoadRowProperties(rowIdx)
 
                         ErrorControl.RaiseError(29478) '多选应该设置合并单元格填充
@@ -536,35 +536,35 @@ Partial Friend Class ComboGridDialog
 
                     opStd = New ESRtFldStd
                     With opStd
-                        .StdId = CInt(Me.DataGrid.Text(rowIdx, 5))
-                        .StdName = Me.DataGrid.Text(rowIdx, 1)
-                        .StdType = CInt(Me.DataGrid.Text(rowIdx, 6))
-                        .StdFilter = Me.DataGrid.Text(rowIdx, 3)
-                        .StdFilterSpec = Me.DataGrid.Text(rowIdx, 8)
-                        .ListGrpSpec = Me.DataGrid.Text(rowIdx, 9)
-                        .DtName = Me.DataGrid.Text(rowIdx, 7)
-                        .TreeSeparateFill = CBool(Me.DataGrid.Text(rowIdx, 10))
-                        .MultiSel = Me.DataGrid.Text(rowIdx, 11)
-                        .ListFill = Me.DataGrid.Text(rowIdx, 12)
-                        .FilterNoMatch = IIf(Me.DataGrid.Text(rowIdx, 15) = "1", True, False)
-                        .TreeRtnType = IIf(Me.DataGrid.Text(rowIdx, 16) = "1", 1, 0)
-                        .DistinctFromSelf = IIf(Me.DataGrid.Text(rowIdx, 17) = "1", 1, 0)
-                        .CheckDescendant = IIf(Me.DataGrid.Text(rowIdx, 18) = "0", 0, 1)
-                        .StdMia = Me.DataGrid.Text(rowIdx, 19)
-                        .AutoPopup = Me.DataGrid.Text(rowIdx, 20)
-                        .LimitExpand = Me.DataGrid.Text(rowIdx, 21)
-                        .MergeFill = Me.DataGrid.Text(rowIdx, 22)
-                        .SeparatorChar = Me.DataGrid.Text(rowIdx, 23)
-                        .SortByNode = Me.DataGrid.Text(rowIdx, 24)
-                        .DropdownMode = Me.DataGrid.Text(rowIdx, 25)
-                        .FillDirect = Me.DataGrid.Text(rowIdx, 26)
+                        .StdId = CInt(Me.DynamicGrid.Text(rowIdx, 5))
+                        .StdName = Me.DynamicGrid.Text(rowIdx, 1)
+                        .StdType = CInt(Me.DynamicGrid.Text(rowIdx, 6))
+                        .StdFilter = Me.DynamicGrid.Text(rowIdx, 3)
+                        .StdFilterSpec = Me.DynamicGrid.Text(rowIdx, 8)
+                        .ListGrpSpec = Me.DynamicGrid.Text(rowIdx, 9)
+                        .DtName = Me.DynamicGrid.Text(rowIdx, 7)
+                        .TreeSeparateFill = CBool(Me.DynamicGrid.Text(rowIdx, 10))
+                        .MultiSel = Me.DynamicGrid.Text(rowIdx, 11)
+                        .ListFill = Me.DynamicGrid.Text(rowIdx, 12)
+                        .FilterNoMatch = IIf(Me.DynamicGrid.Text(rowIdx, 15) = "1", True, False)
+                        .TreeRtnType = IIf(Me.DynamicGrid.Text(rowIdx, 16) = "1", 1, 0)
+                        .DistinctFromSelf = IIf(Me.DynamicGrid.Text(rowIdx, 17) = "1", 1, 0)
+                        .CheckDescendant = IIf(Me.DynamicGrid.Text(rowIdx, 18) = "0", 0, 1)
+                        .StdMia = Me.DynamicGrid.Text(rowIdx, 19)
+                        .AutoPopup = Me.DynamicGrid.Text(rowIdx, 20)
+                        .LimitExpand = Me.DynamicGrid.Text(rowIdx, 21)
+                        .MergeFill = Me.DynamicGrid.Text(rowIdx, 22)
+                        .SeparatorChar = Me.DynamicGrid.Text(rowIdx, 23)
+                        .SortByNode = Me.DynamicGrid.Text(rowIdx, 24)
+                        .DropdownMode = Me.DynamicGrid.Text(rowIdx, 25)
+                        .FillDirect = Me.DynamicGrid.Text(rowIdx, 26)
 
                         If _stdType = CESEnum_StdType.FldFill Then
-                            .OpCond = Me.DataGrid.Text(rowIdx, 4)
+                            .OpCond = Me.DynamicGrid.Text(rowIdx, 4)
                             If .OpCond = "" Then
                                 ' A lone row without a condition shows a message and leaves
                                 ' without saving, and the dialog stays open.
-                                If Me.DataGrid.RowCount = 1 Then
+                                If Me.DynamicGrid.RowCount = 1 Then
                                     ErrorControl.EchoMsg(DpiScaler.LocalizeText(CStr(29444), "请设置应用条件"))
                                     Exit Sub
                                 Else
@@ -575,7 +575,7 @@ Partial Friend Class ComboGridDialog
                                         ''不允许同时存在两个条件值都为空的情况
                                         ErrorControl.RaiseError(25685)
                                     End If
-                                    .No = Me.DataGrid.RowCount
+                                    .No = Me.DynamicGrid.RowCount
 
                                 End If
                             Else
@@ -585,7 +585,7 @@ Partial Friend Class ComboGridDialog
                                 ' gets 0, row 2 gets 1, and row 1 gets 3 and is saved after row 2.
                                 .No = rowIdx - emptyFillOpCondRowCount
                                 ' An empty column 13 also forces OpCondSpec to be cleared.
-                                If (Me.DataGrid.Text(rowIdx, 13) = "") Then
+                                If (Me.DynamicGrid.Text(rowIdx, 13) = "") Then
                                     reSaveOpCond = True
                                 End If
                             End If

@@ -11,35 +11,35 @@ Partial Friend Class ComboGridDialog
 #End Region
 
 #Region "--自动编号配置（添加行）"
-    Private Sub OnFlagBoxChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirteenthCheckBox.CheckedChanged
-        If DataGrid.CurrentRow Is Nothing Then Return
-        If ThirteenthCheckBox.Checked Then
+    Private Sub OnFlagBoxChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoMatchTreeCheckBox.CheckedChanged
+        If DynamicGrid.CurrentRow Is Nothing Then Return
+        If NoMatchTreeCheckBox.Checked Then
             ' Column 15 holds the flag as 1 or 0. The guard skips the write when no row is
             ' current.
-            DataGrid.[Text](DataGrid.CurrentRowIndex, 15) = 1
+            DynamicGrid.[Text](DynamicGrid.CurrentRowIndex, 15) = 1
         Else
-            DataGrid.[Text](DataGrid.CurrentRowIndex, 15) = 0
+            DynamicGrid.[Text](DynamicGrid.CurrentRowIndex, 15) = 0
         End If
 
     End Sub
 
-    Private Sub OnRadioChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SixthRadioButton.CheckedChanged
+    Private Sub OnRadioChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioText.CheckedChanged
         ' The value is inverted: checked stores "0" and unchecked stores "1".
-        DataGrid.Text(DataGrid.CurrentRowIndex, 16) = CStr(IIf(SixthRadioButton.Checked, 0, 1))
+        DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 16) = CStr(IIf(RadioText.Checked, 0, 1))
     End Sub
     ''' <summary>
     ''' 清空设置
     ''' </summary>
-    Private Sub ResetRowValues(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles PopupGrid.popClear
-        PopupGrid.Text(rowIndex, colIndex) = ""
+    Private Sub ResetRowValues(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles BarcodeBindGrid.popClear
+        BarcodeBindGrid.Text(rowIndex, colIndex) = ""
         ' Clearing any column also resets the id in column 4 to 0.
-        PopupGrid.Text(rowIndex, 4) = 0
+        BarcodeBindGrid.Text(rowIndex, 4) = 0
     End Sub
 
     ''' <summary>
     ''' 字段选择
     ''' </summary>
-    Private Sub OnFieldPickerPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles PopupGrid.popup
+    Private Sub OnFieldPickerPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles BarcodeBindGrid.popup
         Dim flds As List(Of ESRtFields)
         Dim selectFldForm As frmDgn_SelectFields2
         Dim stid As String = ""
@@ -92,63 +92,63 @@ Partial Friend Class ComboGridDialog
         ' 4, so "Name|12" writes "Name" and 12.
         If stid = "" Then Return
         ' The current cell's display index is passed through RealColumnIndex before the write.
-        Dim tmpColindex2 As Integer = PopupGrid.RealColumnIndex(PopupGrid.CurrentCell.ColumnIndex)
-        PopupGrid.Text(PopupGrid.CurrentRowIndex, tmpColindex2) = stid.Split("|")(0)
-        PopupGrid.Text(PopupGrid.CurrentRowIndex, 4) = stid.Split("|")(1)
+        Dim tmpColindex2 As Integer = BarcodeBindGrid.RealColumnIndex(BarcodeBindGrid.CurrentCell.ColumnIndex)
+        BarcodeBindGrid.Text(BarcodeBindGrid.CurrentRowIndex, tmpColindex2) = stid.Split("|")(0)
+        BarcodeBindGrid.Text(BarcodeBindGrid.CurrentRowIndex, 4) = stid.Split("|")(1)
     End Sub
 
-    Private Sub OnCellValueSet(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles SelectionGrid.SelectedIndexChanged
+    Private Sub OnCellValueSet(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles InfoCollectionGrid.SelectedIndexChanged
         ' Only the column 2 drop-down is handled, and its selected value is copied into column 4.
         If colIndex <> 2 Then Return
-        SelectionGrid.Text(SelectionGrid.CurrentRowIndex, 4) = vl
+        InfoCollectionGrid.Text(InfoCollectionGrid.CurrentRowIndex, 4) = vl
     End Sub
 
-    Private Sub UpdateBindingControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TwelfthCheckBox.CheckedChanged
+    Private Sub UpdateBindingControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeMultiSelCheckBox.CheckedChanged
         ' The two radio buttons are offered only for non-list tables and only while the box is
         ' checked.
-        If Not (_currentTable.Style = CESEnum_TabStyle.List) And TwelfthCheckBox.Checked Then
-            ThirdRadioButton.Enabled = True
-            FourthRadioButton.Enabled = True
+        If Not (_currentTable.Style = CESEnum_TabStyle.List) And TreeMultiSelCheckBox.Checked Then
+            TreeFillOneRadio.Enabled = True
+            TreeFillTwoRadio.Enabled = True
         Else
-            ThirdRadioButton.Enabled = False
-            FourthRadioButton.Enabled = False
+            TreeFillOneRadio.Enabled = False
+            TreeFillTwoRadio.Enabled = False
         End If
 
-        If TwelfthCheckBox.Checked Then
-            EleventhCheckBox.Enabled = True
+        If TreeMultiSelCheckBox.Checked Then
+            CheckDescendantCheckBox.Enabled = True
             ' Any column 18 value other than "0" counts as checked. Column 24 is converted to
             ' Boolean implicitly.
-            EleventhCheckBox.Checked = DataGrid.Text(DataGrid.CurrentRowIndex, 18) <> "0"
-            SeventeenthCheckBox.Enabled = True
-            SeventeenthCheckBox.Checked = DataGrid.Text(DataGrid.CurrentRowIndex, 24)
+            CheckDescendantCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) <> "0"
+            SortByNodeCheckBox.Enabled = True
+            SortByNodeCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 24)
         Else
             ' Checked is cleared before Enabled is turned off. Setting it to False raises
             ' OnCheckBox18Changed, which writes "0" into column 18.
-            EleventhCheckBox.Checked = False
-            EleventhCheckBox.Enabled = False
-            SeventeenthCheckBox.Checked = False
-            SeventeenthCheckBox.Enabled = False
+            CheckDescendantCheckBox.Checked = False
+            CheckDescendantCheckBox.Enabled = False
+            SortByNodeCheckBox.Checked = False
+            SortByNodeCheckBox.Enabled = False
         End If
 
     End Sub
 
-    Private Sub OnSourceModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstRadioButton.CheckedChanged, SecondRadioButton.CheckedChanged
+    Private Sub OnSourceModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UseTypeOneRadio.CheckedChanged, UseTypeTwoRadio.CheckedChanged
         ' Both radio buttons share this handler. RefreshCheckBox is usable only in the first mode.
         ' Each mode clears and disables the check box that belongs to the other mode.
-        RefreshCheckBox.Enabled = FirstRadioButton.Checked
-        If SecondRadioButton.Checked Then
+        RefreshCheckBox.Enabled = UseTypeOneRadio.Checked
+        If UseTypeTwoRadio.Checked Then
             RefreshCheckBox.Checked = False
-            FirstCheckBox.Enabled = True
-            FifthCheckBox.Enabled = False
-            FifthCheckBox.Checked = False
+            InputStrCheckBox.Enabled = True
+            ContainFldNameCheckBox.Enabled = False
+            ContainFldNameCheckBox.Checked = False
         Else
-            FirstCheckBox.Enabled = False
-            FirstCheckBox.Checked = False
-            FifthCheckBox.Enabled = True
+            InputStrCheckBox.Enabled = False
+            InputStrCheckBox.Checked = False
+            ContainFldNameCheckBox.Enabled = True
         End If
     End Sub
     ''' <summary>全库自动编号配置</summary>
-    Private Sub OnGenerateAutoNumber(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstButton.Click
+    Private Sub OnGenerateAutoNumber(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InitAutoIdButton.Click
         Try
             ' Throwing here sends the localized message through the same Catch as other errors, so
             ' the auto-number dialog opens only when CheckBeenUsed reports false.
@@ -167,30 +167,30 @@ Partial Friend Class ComboGridDialog
     End Function
 
     Private Sub SetPanelVisible(ByVal visible As Boolean)
-        SixthCheckBox.Visible = visible
+        DistinctFromSelfCheckBox.Visible = visible
     End Sub
 
     Private Sub SetPanelEnabled(ByVal enabled As Boolean)
-        SixthCheckBox.Enabled = enabled
+        DistinctFromSelfCheckBox.Enabled = enabled
     End Sub
-    Private Sub OnPanelCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SixthCheckBox.CheckedChanged
+    Private Sub OnPanelCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DistinctFromSelfCheckBox.CheckedChanged
 
         Dim rowIndex As Integer
-        rowIndex = DataGrid.CurrentRowIndex
+        rowIndex = DynamicGrid.CurrentRowIndex
         ' Column 17 stores the check state as "1" or "0".
-        DataGrid.[Text](rowIndex, 17) = CType(IIf(SixthCheckBox.Checked, "1", "0"), String)
+        DynamicGrid.[Text](rowIndex, 17) = CType(IIf(DistinctFromSelfCheckBox.Checked, "1", "0"), String)
 
     End Sub
-    Private Sub OnCheckBox18Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EleventhCheckBox.CheckedChanged
+    Private Sub OnCheckBox18Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDescendantCheckBox.CheckedChanged
 
-        If EleventhCheckBox.Checked Then
-            DataGrid.Text(DataGrid.CurrentRowIndex, 18) = "1"
+        If CheckDescendantCheckBox.Checked Then
+            DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) = "1"
         Else
-            DataGrid.Text(DataGrid.CurrentRowIndex, 18) = "0"
+            DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) = "0"
         End If
 
     End Sub
-    Private Sub PropagateNodeCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles CheckTree.AfterCheck
+    Private Sub PropagateNodeCheck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles SignTree.AfterCheck
         If e.Node.Nodes.Count > 0 Then
             Dim NewTreeNode As TreeNode
             If e.Node.Checked = True Then
@@ -208,41 +208,41 @@ Partial Friend Class ComboGridDialog
             End If
         End If
     End Sub
-    Private Sub ApplyRowFlag(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EighthCheckBox.CheckedChanged
+    Private Sub ApplyRowFlag(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListMiaCheckBox.CheckedChanged
         Dim myRow As Integer
-        For myRow = 0 To KeyedPopupGrid.RowCount - 1
+        For myRow = 0 To ListGrid.RowCount - 1
             ' Rows are matched on the field id in column 5. Column 6 stores the opposite of the
             ' check box.
-            If KeyedPopupGrid.Text(myRow, 5) = _currentField.Id Then
-                KeyedPopupGrid.Text(myRow, 6) = Not EighthCheckBox.Checked
+            If ListGrid.Text(myRow, 5) = _currentField.Id Then
+                ListGrid.Text(myRow, 6) = Not ListMiaCheckBox.Checked
             End If
         Next
     End Sub
 
-    Private Sub OnUseCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdCheckBox.CheckedChanged
-        If ThirdCheckBox.Checked Then
-            FourthCheckBox.Enabled = True
+    Private Sub OnUseCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SignPadCheckBox.CheckedChanged
+        If SignPadCheckBox.Checked Then
+            HwCheckBox.Enabled = True
         Else
-            FourthCheckBox.Enabled = False
-            ' Unchecking also clears FourthCheckBox, so a disabled box is never left checked.
-            FourthCheckBox.Checked = False
+            HwCheckBox.Enabled = False
+            ' Unchecking also clears HwCheckBox, so a disabled box is never left checked.
+            HwCheckBox.Checked = False
         End If
     End Sub
 
     ''' <summary>设置填充值</summary>
-    Private Sub ResolveFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FifthButton.Click
-        Dim lst As ESStdList = Me.GetStdList(DataGrid.Text(DataGrid.CurrentRowIndex, 5))
+    Private Sub ResolveFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchButton.Click
+        Dim lst As ESStdList = Me.GetStdList(DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 5))
         Dim myRow, iRow As Integer
 
-        For myRow = 0 To KeyedPopupGrid.Rows.Count - 1
+        For myRow = 0 To ListGrid.Rows.Count - 1
             ' Only rows with an empty or "0" id in column 1 are filled. They are matched by the
             ' display name in column 4, and the first match wins.
-            If KeyedPopupGrid.Text(myRow, 1) = "" OrElse KeyedPopupGrid.Text(myRow, 1) = "0" Then
+            If ListGrid.Text(myRow, 1) = "" OrElse ListGrid.Text(myRow, 1) = "0" Then
 
                 For iRow = 0 To lst.CountListFld - 1
-                    If lst.ListFld(iRow).DispName = KeyedPopupGrid.Text(myRow, 4) Then
-                        KeyedPopupGrid.Text(myRow, 1) = lst.ListFld(iRow).FldId
-                        KeyedPopupGrid.Text(myRow, 2) = lst.ListFld(iRow).DispName
+                    If lst.ListFld(iRow).DispName = ListGrid.Text(myRow, 4) Then
+                        ListGrid.Text(myRow, 1) = lst.ListFld(iRow).FldId
+                        ListGrid.Text(myRow, 2) = lst.ListFld(iRow).DispName
                         Exit For
                     End If
                 Next
@@ -250,60 +250,60 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub ResolveTableFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
+    Private Sub ResolveTableFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchBarcodeButton.Click
         Dim cboItmLst As ArrayList = Me.GetFieldItems(CESEnum_StdType.Stdlist)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem, bkLstFldId As Integer
         Dim bkLstFld As String
         Dim cboItmCur As ControlLibrary.CboItem
 
-        For i = 0 To PopupGrid.Rows.Count - 1
+        For i = 0 To BarcodeBindGrid.Rows.Count - 1
             ' Only rows with an empty column 2 are filled.
-            If PopupGrid.Text(i, 2) <> "" Then Continue For
+            If BarcodeBindGrid.Text(i, 2) <> "" Then Continue For
             For iItem = 0 To cboItmLst.Count - 1
                 cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
                 If cboItmCur.Text = "" Then Continue For
                 ' Items are compared on the segment after the first "." ("T.Name.X" gives "Name").
                 bkLstFld = cboItmCur.Text.Split(".")(1)
                 bkLstFldId = CType(cboItmCur.Item, Integer)
-                If bkLstFld = PopupGrid.Text(i, 1) Then
-                    PopupGrid.Text(i, 2) = bkLstFld
-                    PopupGrid.Text(i, 4) = bkLstFldId
+                If bkLstFld = BarcodeBindGrid.Text(i, 1) Then
+                    BarcodeBindGrid.Text(i, 2) = bkLstFld
+                    BarcodeBindGrid.Text(i, 4) = bkLstFldId
                     Exit For
                 End If
             Next
         Next
     End Sub
 
-    Private Sub LoadSourceDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FirstComboBox.TextChanged
+    Private Sub LoadSourceDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrMainComboBox.TextChanged
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetFieldItemsForTable(0, FirstComboBox.Text)
-        SecondGrid.SetDropDown(3, cboItmLst)
+        cboItmLst = GetFieldItemsForTable(0, OcrMainComboBox.Text)
+        OcrMainGrid.SetDropDown(3, cboItmLst)
     End Sub
 
-    Private Sub LoadTargetDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondComboBox.TextChanged
+    Private Sub LoadTargetDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrDetailComboBox.TextChanged
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetFieldItemsForTable(1, SecondComboBox.Text)
-        ThirdGrid.SetDropDown(3, cboItmLst)
+        cboItmLst = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
+        OcrDetailGrid.SetDropDown(3, cboItmLst)
     End Sub
 
-    Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FourthButton.Click
+    Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrDetailButton.Click
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetFieldItemsForTable(1, SecondComboBox.Text)
+        cboItmLst = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem As Integer
         Dim bkLstFld As String
         Dim cboItmCur As ControlLibrary.CboItem
-        For i = 0 To ThirdGrid.Rows.Count - 1
+        For i = 0 To OcrDetailGrid.Rows.Count - 1
             ' Only rows whose column 3 is still "0" are filled. The Delete handlers reset that
             ' column to "0", so cleared rows become fillable again.
-            If ThirdGrid.Text(i, 3) <> "0" Then Continue For
+            If OcrDetailGrid.Text(i, 3) <> "0" Then Continue For
             For iItem = 0 To cboItmLst.Count - 1
                 cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
                 If cboItmCur.Text = "" Then Continue For
                 bkLstFld = cboItmCur.Text.Split(".")(1)
-                If bkLstFld = ThirdGrid.Text(i, 2) Then
-                    With ThirdGrid
+                If bkLstFld = OcrDetailGrid.Text(i, 2) Then
+                    With OcrDetailGrid
                         ' The item value goes into column 3 and also into column 6, the same
                         ' pairing that OnTargetCellEdited keeps.
                         .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
@@ -314,23 +314,23 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdButton.Click
+    Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrMainButton.Click
         Dim cboItmLst As New ArrayList
-        cboItmLst = GetFieldItemsForTable(0, FirstComboBox.Text)
+        cboItmLst = GetFieldItemsForTable(0, OcrMainComboBox.Text)
         If cboItmLst.Count = 0 Then Return
         Dim i, iItem As Integer
         Dim bkLstFld As String
         Dim cboItmCur As ControlLibrary.CboItem
-        For i = 0 To SecondGrid.Rows.Count - 1
-            If SecondGrid.Text(i, 3) <> "0" Then Continue For
+        For i = 0 To OcrMainGrid.Rows.Count - 1
+            If OcrMainGrid.Text(i, 3) <> "0" Then Continue For
             For iItem = 0 To cboItmLst.Count - 1
                 cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
                 If cboItmCur.Text = "" Then Continue For
                 bkLstFld = cboItmCur.Text.Split(".")(1)
                 ' Full-width parentheses are stripped from the source name before comparing, so
                 ' "（Name）" matches "T.Name".
-                If bkLstFld = SecondGrid.Text(i, 1).Replace("（", "").Replace("）", "") Then
-                    With SecondGrid
+                If bkLstFld = OcrMainGrid.Text(i, 1).Replace("（", "").Replace("）", "") Then
+                    With OcrMainGrid
                         .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
                     End With
                     Exit For
@@ -339,78 +339,78 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub OnSourceCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles SecondGrid.SelectedIndexChanged
+    Private Sub OnSourceCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrMainGrid.SelectedIndexChanged
         If colIndex = 3 Then
             ' Column 6 mirrors the value chosen in column 3.
-            SecondGrid.Text(SecondGrid.CurrentRowIndex, 6) = vl
+            OcrMainGrid.Text(OcrMainGrid.CurrentRowIndex, 6) = vl
         End If
     End Sub
 
-    Private Sub OnTargetCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles ThirdGrid.SelectedIndexChanged
+    Private Sub OnTargetCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrDetailGrid.SelectedIndexChanged
         If colIndex = 3 Then
-            ThirdGrid.Text(ThirdGrid.CurrentRowIndex, 6) = vl
+            OcrDetailGrid.Text(OcrDetailGrid.CurrentRowIndex, 6) = vl
         End If
     End Sub
 
-    Private Sub OnRefGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles KeyedPopupGrid.KeyDown
+    Private Sub OnRefGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListGrid.KeyDown
         ' 46 is Keys.Delete. The key clears the link columns of each selected row but keeps the
         ' rows.
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(KeyedPopupGrid.SelectedRows.Count - 1, Integer)
-                KeyedPopupGrid.Text(CType(KeyedPopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 1) = ""
-                KeyedPopupGrid.Text(CType(KeyedPopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
+            For iRow = 0 To CType(ListGrid.SelectedRows.Count - 1, Integer)
+                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 1) = ""
+                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
             Next
 
         End If
     End Sub
 
-    Private Sub OnTableGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PopupGrid.KeyDown
+    Private Sub OnTableGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BarcodeBindGrid.KeyDown
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(PopupGrid.SelectedRows.Count - 1, Integer)
-                PopupGrid.Text(CType(PopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
-                PopupGrid.Text(CType(PopupGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 4) = 0
+            For iRow = 0 To CType(BarcodeBindGrid.SelectedRows.Count - 1, Integer)
+                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
+                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 4) = 0
             Next
 
         End If
     End Sub
 
-    Private Sub OnSourceGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SecondGrid.KeyDown
+    Private Sub OnSourceGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrMainGrid.KeyDown
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(SecondGrid.SelectedRows.Count - 1, Integer)
+            For iRow = 0 To CType(OcrMainGrid.SelectedRows.Count - 1, Integer)
                 ' A cleared row gets "0" in columns 3 and 6, the marker FillSourceRows treats as
                 ' unset.
-                SecondGrid.Text(CType(SecondGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
-                SecondGrid.Text(CType(SecondGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
+                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
+                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
             Next
 
         End If
     End Sub
 
-    Private Sub OnTargetGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ThirdGrid.KeyDown
+    Private Sub OnTargetGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrDetailGrid.KeyDown
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(ThirdGrid.SelectedRows.Count - 1, Integer)
-                ThirdGrid.Text(CType(ThirdGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
-                ThirdGrid.Text(CType(ThirdGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
+            For iRow = 0 To CType(OcrDetailGrid.SelectedRows.Count - 1, Integer)
+                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
+                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
             Next
 
         End If
     End Sub
 
-    Private Sub OnRowCleared(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles KeyedPopupGrid.popClear
+    Private Sub OnRowCleared(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles ListGrid.popClear
         If colIndex <> 2 Then Return
-        KeyedPopupGrid.Text(rowIndex, 1) = ""
-        KeyedPopupGrid.Text(rowIndex, 2) = ""
+        ListGrid.Text(rowIndex, 1) = ""
+        ListGrid.Text(rowIndex, 2) = ""
     End Sub
 
-    Private Sub OnFieldSearchPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles KeyedPopupGrid.popup
+    Private Sub OnFieldSearchPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles ListGrid.popup
         ' state outlives this method through the OkHandler subscription, which copies the chosen
         ' row back when the search form confirms.
         Dim state As New FieldSearchState
@@ -420,7 +420,7 @@ Partial Friend Class ComboGridDialog
         tabs.Columns.Add(DpiScaler.LocalizeText("R29460", "填充字段"))
         Dim selectStdFrm As ObtaTor.frmPub_SearchGrid
         ' The list is taken from column 5 of row _currentRow, not from the grid's current row.
-        Dim tab As ESStdList = GetStdList(DataGrid.Text(_currentRow, 5))
+        Dim tab As ESStdList = GetStdList(DynamicGrid.Text(_currentRow, 5))
         state.LookupMap = New Dictionary(Of String, String)
         For i As Integer = 0 To tab.CountListFld - 1
             Dim listFld As CESType_ListFld
@@ -438,17 +438,17 @@ Partial Friend Class ComboGridDialog
 
     Private Sub LoadBindingRows()
         ' RowCount is reset to 0 first, so rows from a previous field are dropped before resizing.
-        FilterPopupGrid.RowCount = 0
-        FilterPopupGrid.RowCount = _currentField.FldIdBinds.Count
+        ScanFillGrid.RowCount = 0
+        ScanFillGrid.RowCount = _currentField.FldIdBinds.Count
         For i As Integer = 0 To _currentField.FldIdBinds.Count - 1
             With _currentField.FldIdBinds.Item(i)
                 ' Columns are filled as bound name, bound id, arrow, content and part id.
-                FilterPopupGrid.SetRow(i, .BindRtfName, .BindRtfId, "-->", .Content, .PartId)
+                ScanFillGrid.SetRow(i, .BindRtfName, .BindRtfId, "-->", .Content, .PartId)
             End With
         Next
     End Sub
 
-    Private Sub OnLoadTemplate(ByVal b As Object, ByVal e As System.EventArgs) Handles EighthButton.Click
+    Private Sub OnLoadTemplate(ByVal b As Object, ByVal e As System.EventArgs) Handles LinkTmpButton.Click
 
         Try
             Dim isAuto As Boolean
@@ -469,7 +469,7 @@ Partial Friend Class ComboGridDialog
             If _currentTemplateId <> eppTId Then ClearTemplateFields()
 
             _currentTemplateId = eppTId '' 保存当前操作的模板ID
-            FirstTextBox.Text = eppName
+            LinkTmpTextBox.Text = eppName
             ' The choice is saved so the next GetURecent call returns it as the preselected
             ' template.
             SessionContext.Esm.SaveURecent(SessionContext.ConnState.loginInfo.userId, Enum_URecType.Tmpls_UrlId, eppTId, 10)
@@ -490,16 +490,16 @@ Partial Friend Class ComboGridDialog
     Private Sub ClearTemplateFields()
         Dim i As Integer
 
-        For i = 0 To FilterPopupGrid.Rows.Count - 1
-            FilterPopupGrid.Text(i, 5) = ""
-            FilterPopupGrid.Text(i, 4) = ""
+        For i = 0 To ScanFillGrid.Rows.Count - 1
+            ScanFillGrid.Text(i, 5) = ""
+            ScanFillGrid.Text(i, 4) = ""
         Next
     End Sub
 
     ''' <summary>
     ''' 批量添加
     ''' </summary>
-    Private Sub OnBatchAddClicked(ByVal sender As Object, ByVal e As EventArgs) Handles SeventhButton.Click
+    Private Sub OnBatchAddClicked(ByVal sender As Object, ByVal e As EventArgs) Handles AddButton.Click
         Dim objDic As New Dictionary(Of String, String)
         Dim intNum As Integer = 0
         Dim frmCombox2Grid As frmPub_ComboToGrid
@@ -550,10 +550,10 @@ Partial Friend Class ComboGridDialog
             '遍历添加表格数据
             For itran As Integer = 0 To strfld.Length - 1
                 Dim ishave As Boolean = False
-                For ivar As Integer = 0 To FilterPopupGrid.Rows.Count - 1
+                For ivar As Integer = 0 To ScanFillGrid.Rows.Count - 1
                     ' An id already present in column 2 is skipped, so repeated batch adds do not
                     ' create duplicate rows.
-                    If strfld(itran) = FilterPopupGrid.GetText(ivar, 2) Then '有相同的则跳出循环
+                    If strfld(itran) = ScanFillGrid.GetText(ivar, 2) Then '有相同的则跳出循环
                         ishave = True
                         Exit For
                     End If
@@ -561,17 +561,17 @@ Partial Friend Class ComboGridDialog
 
 
                 If ishave = True Then Continue For
-                FilterPopupGrid.Rows.Add()
+                ScanFillGrid.Rows.Add()
                 ' The row's name is the part of FullName after the first ".".
-                FilterPopupGrid.SetRow(FilterPopupGrid.RowCount - 1, objDic(strfld(itran)).Split(".")(1), strfld(itran), "-->", "", "")
+                ScanFillGrid.SetRow(ScanFillGrid.RowCount - 1, objDic(strfld(itran)).Split(".")(1), strfld(itran), "-->", "", "")
                 tabFldName = ""
                 For Each tabfldid As String In _fieldLookup.Keys
                     ' Template fields are matched on the field-name suffix, so "Order.Qty" matches
                     ' "Lines.Qty". The first key in enumeration order wins.
                     If _fieldLookup(tabfldid).EndsWith("." & objDic(strfld(itran)).Split(".")(1)) Then
-                        FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 5) = tabfldid
+                        ScanFillGrid.Text(ScanFillGrid.RowCount - 1, 5) = tabfldid
 
-                        FilterPopupGrid.Text(FilterPopupGrid.RowCount - 1, 4) = _fieldLookup(tabfldid).Substring(_fieldLookup(tabfldid).IndexOf("."c) + 1)
+                        ScanFillGrid.Text(ScanFillGrid.RowCount - 1, 4) = _fieldLookup(tabfldid).Substring(_fieldLookup(tabfldid).IndexOf("."c) + 1)
                         Exit For
                     End If
                 Next
@@ -582,10 +582,10 @@ Partial Friend Class ComboGridDialog
     ''' <summary>
     ''' 删除行
     ''' </summary>
-    Private Sub OnRemoveRowClicked(ByVal sender As Object, ByVal e As EventArgs) Handles SixthButton.Click
+    Private Sub OnRemoveRowClicked(ByVal sender As Object, ByVal e As EventArgs) Handles DeleteButton.Click
         ' Removal needs a current row. Without one the click does nothing.
-        If FilterPopupGrid.CurrentRow Is Nothing Then Exit Sub
-        FilterPopupGrid.Rows.Remove(FilterPopupGrid.CurrentRow)
+        If ScanFillGrid.CurrentRow Is Nothing Then Exit Sub
+        ScanFillGrid.Rows.Remove(ScanFillGrid.CurrentRow)
     End Sub
 
     Private Sub LoadFieldLookup(ByVal templateId As String)

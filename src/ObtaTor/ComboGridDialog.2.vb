@@ -4,7 +4,7 @@ Namespace ObtaTor
 Partial Class ComboGridDialog
     Inherits ObtaTor.BaseDialogForm
 
-    Private Sub OnPopupButtonClick(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles FilterPopupGrid.popup
+    Private Sub OnPopupButtonClick(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles ScanFillGrid.popup
         Dim dialog As New frmPub_ComboToGrid
         Dim initialText As String = ""
         Dim initialValue = ""
@@ -21,36 +21,36 @@ Partial Class ComboGridDialog
             End If
             ' The lookup value must contain a ".", and only the text after the first dot is shown.
             ' For example, "A.B" puts "B" in the name cell and the key in the next column.
-            FilterPopupGrid.Text(e.RowIndex, e.ColumnIndex) = _fieldLookup(selectedKey).Substring(_fieldLookup(selectedKey).IndexOf("."c) + 1)
-            FilterPopupGrid.Text(e.RowIndex, e.ColumnIndex + 1) = selectedKey
+            ScanFillGrid.Text(e.RowIndex, e.ColumnIndex) = _fieldLookup(selectedKey).Substring(_fieldLookup(selectedKey).IndexOf("."c) + 1)
+            ScanFillGrid.Text(e.RowIndex, e.ColumnIndex + 1) = selectedKey
         End If
     End Sub
 
     ''' <summary>
     ''' Clears the same name and key pair that the popup fills.
     ''' </summary>
-    Private Sub ClearCellPair(rowindex As Integer, colindex As Integer) Handles FilterPopupGrid.popClear
-        FilterPopupGrid.Text(rowindex, colindex) = ""
-        FilterPopupGrid.Text(rowindex, colindex + 1) = ""
+    Private Sub ClearCellPair(rowindex As Integer, colindex As Integer) Handles ScanFillGrid.popClear
+        ScanFillGrid.Text(rowindex, colindex) = ""
+        ScanFillGrid.Text(rowindex, colindex + 1) = ""
     End Sub
 
-    Private Sub OnBaseCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NinthCheckBox.CheckedChanged
-        SixteenthCheckBox.Enabled = NinthCheckBox.Checked
+    Private Sub OnBaseCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListMultiCheckBox.CheckedChanged
+        MergeFillCheckBox.Enabled = ListMultiCheckBox.Checked
         ' Unchecking the base box also unchecks the secondary box, which runs its handler. Both
         ' boxes then end unchecked.
-        If SixteenthCheckBox.Enabled = False Then
-            SixteenthCheckBox.Checked = False
+        If MergeFillCheckBox.Enabled = False Then
+            MergeFillCheckBox.Checked = False
             FillDirectRightCheck.Checked = False
         End If
-        FillDirectRightCheck.Enabled = NinthCheckBox.Checked AndAlso Not SixteenthCheckBox.Checked
+        FillDirectRightCheck.Enabled = ListMultiCheckBox.Checked AndAlso Not MergeFillCheckBox.Checked
 
     End Sub
-    Private Sub OnSecondaryCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SixteenthCheckBox.CheckedChanged
-        SecondTextBox.Enabled = SixteenthCheckBox.Checked
-        If SixteenthCheckBox.Checked Then
+    Private Sub OnSecondaryCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MergeFillCheckBox.CheckedChanged
+        SeparatorTextBox.Enabled = MergeFillCheckBox.Checked
+        If MergeFillCheckBox.Checked Then
             FillDirectRightCheck.Checked = False
         End If
-        FillDirectRightCheck.Enabled = NinthCheckBox.Checked AndAlso Not SixteenthCheckBox.Checked
+        FillDirectRightCheck.Enabled = ListMultiCheckBox.Checked AndAlso Not MergeFillCheckBox.Checked
     End Sub
 
     Private Enum ListColumn As Integer

@@ -48,7 +48,7 @@ Partial Class ComboGridDialog
         Dim DataGridViewCellStyle117 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Me.CancelButton = New MetroFramework.Controls.MetroButton()
         Me.OkButton = New MetroFramework.Controls.MetroButton()
-        Me.SecondCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.DropDownMiaCheckBox = New MetroFramework.Controls.MetroCheckBox()
         Me.RefreshCheckBox = New MetroFramework.Controls.MetroCheckBox()
         Me.MainTabControl = New System.Windows.Forms.TabControl()
         Me.BasicTabPage = New System.Windows.Forms.TabPage()
@@ -62,88 +62,88 @@ Partial Class ComboGridDialog
         Me.NewIdBindChangeCheckBox = New MetroFramework.Controls.MetroCheckBox()
         Me.AutoIdFieldGroupBox = New ControlLibrary.MyGroupBox(Me._components)
         Me.AutoIdGrid = New ControlLibrary.MyGrid()
-        Me.FirstTabPage = New System.Windows.Forms.TabPage()
-        Me.ContentPanel = New System.Windows.Forms.Panel()
-        Me.MainSplitContainer = New System.Windows.Forms.SplitContainer()
-        Me.DataGrid = New ControlLibrary.MyGrid()
-        Me.ThirdGroupBox = New ControlLibrary.MyGroupBox(Me._components)
+        Me.FieldTabPage = New System.Windows.Forms.TabPage()
+        Me.DynamicPanel = New System.Windows.Forms.Panel()
+        Me.DynamicSplitContainer = New System.Windows.Forms.SplitContainer()
+        Me.DynamicGrid = New ControlLibrary.MyGrid()
+        Me.ListGroupBox = New ControlLibrary.MyGroupBox(Me._components)
         Me.FillDirectRightCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.SecondTextBox = New MetroFramework.Controls.MetroTextBox()
+        Me.SeparatorTextBox = New MetroFramework.Controls.MetroTextBox()
         Me.ListDropdownCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.FourteenthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SixthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SeventhCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.NoEditComboBox = New ControlLibrary.MyNoEditCbo()
-        Me.FourteenthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.TenthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FifthButton = New MetroFramework.Controls.MetroButton()
-        Me.EighthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SixteenthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.NinthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.KeyedPopupGrid = New ControlLibrary.MyGrid()
-        Me.FourthGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SeventeenthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SecondNoEditComboBox = New ControlLibrary.MyNoEditCbo()
-        Me.EleventhLabel = New MetroFramework.Controls.MetroLabel()
-        Me.TenthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.EleventhCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.TwelfthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FifthGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.ThirdRadioButton = New MetroFramework.Controls.MetroRadioButton()
-        Me.FourthRadioButton = New MetroFramework.Controls.MetroRadioButton()
-        Me.SixthGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.FifthRadioButton = New MetroFramework.Controls.MetroRadioButton()
-        Me.SixthRadioButton = New MetroFramework.Controls.MetroRadioButton()
-        Me.ThirteenthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SecondTabPage = New System.Windows.Forms.TabPage()
-        Me.FirstGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SecondButton = New MetroFramework.Controls.MetroButton()
-        Me.PopupGrid = New ControlLibrary.MyGrid()
-        Me.SecondGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.FifthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FirstCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FirstLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SecondLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FirstRadioButton = New MetroFramework.Controls.MetroRadioButton()
-        Me.SecondRadioButton = New MetroFramework.Controls.MetroRadioButton()
+        Me.LimitExpandCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.DistinctFromSelfCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.NoMatchListCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.ListAutoPopupComboBox = New ControlLibrary.MyNoEditCbo()
+        Me.MetroLabel6 = New MetroFramework.Controls.MetroLabel()
+        Me.MetroLabel1 = New MetroFramework.Controls.MetroLabel()
+        Me.MatchButton = New MetroFramework.Controls.MetroButton()
+        Me.ListMiaCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.MergeFillCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.ListMultiCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.ListGrid = New ControlLibrary.MyGrid()
+        Me.TreeGroupBox = New ControlLibrary.MyGroupBox(Me._components)
+        Me.SortByNodeCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.TreeAutoPopupComboBox = New ControlLibrary.MyNoEditCbo()
+        Me.MetroLabel3 = New MetroFramework.Controls.MetroLabel()
+        Me.TreeMiaCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.CheckDescendantCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.TreeMultiSelCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.GroupBox2 = New ControlLibrary.MyGroupBox(Me._components)
+        Me.TreeFillOneRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.TreeFillTwoRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.ReturnGroupBox = New ControlLibrary.MyGroupBox(Me._components)
+        Me.RadioKey = New MetroFramework.Controls.MetroRadioButton()
+        Me.RadioText = New MetroFramework.Controls.MetroRadioButton()
+        Me.NoMatchTreeCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.BarcodeTabPage = New System.Windows.Forms.TabPage()
+        Me.BarcodeGroupBox = New ControlLibrary.MyGroupBox(Me._components)
+        Me.MatchBarcodeButton = New MetroFramework.Controls.MetroButton()
+        Me.BarcodeBindGrid = New ControlLibrary.MyGrid()
+        Me.UseTypeGroupBox = New ControlLibrary.MyGroupBox(Me._components)
+        Me.ContainFldNameCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.InputStrCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.Label4 = New MetroFramework.Controls.MetroLabel()
+        Me.Label3 = New MetroFramework.Controls.MetroLabel()
+        Me.UseTypeOneRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.UseTypeTwoRadio = New MetroFramework.Controls.MetroRadioButton()
         Me.ThirdTabPage = New System.Windows.Forms.TabPage()
-        Me.ThirdLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FirstButton = New MetroFramework.Controls.MetroButton()
-        Me.FourthTabPage = New System.Windows.Forms.TabPage()
-        Me.FifthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SelectionGrid = New ControlLibrary.MyGrid()
-        Me.FifthTabPage = New System.Windows.Forms.TabPage()
-        Me.FourthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ThirdCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FourthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.CheckTree = New ControlLibrary.MyTree()
-        Me.SixthTabPage = New System.Windows.Forms.TabPage()
-        Me.MainTabControl2 = New System.Windows.Forms.TabControl()
-        Me.SeventhTabPage = New System.Windows.Forms.TabPage()
-        Me.ThirdButton = New MetroFramework.Controls.MetroButton()
-        Me.FirstComboBox = New MetroFramework.Controls.MetroComboBox()
-        Me.EighthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SecondGrid = New ControlLibrary.MyGrid()
-        Me.EighthTabPage = New System.Windows.Forms.TabPage()
-        Me.FourthButton = New MetroFramework.Controls.MetroButton()
-        Me.SecondComboBox = New MetroFramework.Controls.MetroComboBox()
-        Me.NinthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.ThirdGrid = New ControlLibrary.MyGrid()
-        Me.NinthTabPage = New System.Windows.Forms.TabPage()
-        Me.SixthButton = New MetroFramework.Controls.MetroButton()
-        Me.SeventhButton = New MetroFramework.Controls.MetroButton()
-        Me.EighthButton = New MetroFramework.Controls.MetroButton()
-        Me.TwelfthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FifteenthCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FirstTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.ThirteenthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FilterPopupGrid = New ControlLibrary.MyGrid()
+        Me.Label5 = New MetroFramework.Controls.MetroLabel()
+        Me.InitAutoIdButton = New MetroFramework.Controls.MetroButton()
+        Me.PageInfoCollection = New System.Windows.Forms.TabPage()
+        Me.Label7 = New MetroFramework.Controls.MetroLabel()
+        Me.InfoCollectionGrid = New ControlLibrary.MyGrid()
+        Me.PageSignature = New System.Windows.Forms.TabPage()
+        Me.HwCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.SignPadCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.Label6 = New MetroFramework.Controls.MetroLabel()
+        Me.SignTree = New ControlLibrary.MyTree()
+        Me.PageOcr = New System.Windows.Forms.TabPage()
+        Me.OcrTabControl = New System.Windows.Forms.TabControl()
+        Me.OcrMainTabPage = New System.Windows.Forms.TabPage()
+        Me.MatchOcrMainButton = New MetroFramework.Controls.MetroButton()
+        Me.OcrMainComboBox = New MetroFramework.Controls.MetroComboBox()
+        Me.OcrMainLabel = New MetroFramework.Controls.MetroLabel()
+        Me.OcrMainGrid = New ControlLibrary.MyGrid()
+        Me.OcrDetailTabPage = New System.Windows.Forms.TabPage()
+        Me.MatchOcrDetailButton = New MetroFramework.Controls.MetroButton()
+        Me.OcrDetailComboBox = New MetroFramework.Controls.MetroComboBox()
+        Me.MetroLabel2 = New MetroFramework.Controls.MetroLabel()
+        Me.OcrDetailGrid = New ControlLibrary.MyGrid()
+        Me.ScanFillTabPage = New System.Windows.Forms.TabPage()
+        Me.DeleteButton = New MetroFramework.Controls.MetroButton()
+        Me.AddButton = New MetroFramework.Controls.MetroButton()
+        Me.LinkTmpButton = New MetroFramework.Controls.MetroButton()
+        Me.MetroLabel5 = New MetroFramework.Controls.MetroLabel()
+        Me.OuterLinkCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.LinkTmpTextBox = New MetroFramework.Controls.MetroTextBox()
+        Me.MetroLabel4 = New MetroFramework.Controls.MetroLabel()
+        Me.ScanFillGrid = New ControlLibrary.MyGrid()
         Me.SelectStdButton = New MetroFramework.Controls.MetroButton()
         Me.ClearStdButton = New MetroFramework.Controls.MetroButton()
         Me.StdNameTextBox = New MetroFramework.Controls.MetroTextBox()
         Me.FieldTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.SixthLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SeventhLabel = New MetroFramework.Controls.MetroLabel()
+        Me.Label1 = New MetroFramework.Controls.MetroLabel()
+        Me.Label2 = New MetroFramework.Controls.MetroLabel()
         Me.MainTabControl.SuspendLayout()
         Me.BasicTabPage.SuspendLayout()
         Me.AutoIdPanel.SuspendLayout()
@@ -151,34 +151,34 @@ Partial Class ComboGridDialog
         Me.AutoIdGenPanel.SuspendLayout()
         Me.AutoIdFieldGroupBox.SuspendLayout()
         CType(Me.AutoIdGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.FirstTabPage.SuspendLayout()
-        Me.ContentPanel.SuspendLayout()
-        CType(Me.MainSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.MainSplitContainer.Panel1.SuspendLayout()
-        Me.MainSplitContainer.Panel2.SuspendLayout()
-        Me.MainSplitContainer.SuspendLayout()
-        CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ThirdGroupBox.SuspendLayout()
-        CType(Me.KeyedPopupGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.FourthGroupBox.SuspendLayout()
-        Me.FifthGroupBox.SuspendLayout()
-        Me.SixthGroupBox.SuspendLayout()
-        Me.SecondTabPage.SuspendLayout()
-        Me.FirstGroupBox.SuspendLayout()
-        CType(Me.PopupGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.SecondGroupBox.SuspendLayout()
+        Me.FieldTabPage.SuspendLayout()
+        Me.DynamicPanel.SuspendLayout()
+        CType(Me.DynamicSplitContainer, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.DynamicSplitContainer.Panel1.SuspendLayout()
+        Me.DynamicSplitContainer.Panel2.SuspendLayout()
+        Me.DynamicSplitContainer.SuspendLayout()
+        CType(Me.DynamicGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ListGroupBox.SuspendLayout()
+        CType(Me.ListGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TreeGroupBox.SuspendLayout()
+        Me.GroupBox2.SuspendLayout()
+        Me.ReturnGroupBox.SuspendLayout()
+        Me.BarcodeTabPage.SuspendLayout()
+        Me.BarcodeGroupBox.SuspendLayout()
+        CType(Me.BarcodeBindGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.UseTypeGroupBox.SuspendLayout()
         Me.ThirdTabPage.SuspendLayout()
-        Me.FourthTabPage.SuspendLayout()
-        CType(Me.SelectionGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.FifthTabPage.SuspendLayout()
-        Me.SixthTabPage.SuspendLayout()
-        Me.MainTabControl2.SuspendLayout()
-        Me.SeventhTabPage.SuspendLayout()
-        CType(Me.SecondGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.EighthTabPage.SuspendLayout()
-        CType(Me.ThirdGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.NinthTabPage.SuspendLayout()
-        CType(Me.FilterPopupGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PageInfoCollection.SuspendLayout()
+        CType(Me.InfoCollectionGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PageSignature.SuspendLayout()
+        Me.PageOcr.SuspendLayout()
+        Me.OcrTabControl.SuspendLayout()
+        Me.OcrMainTabPage.SuspendLayout()
+        CType(Me.OcrMainGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OcrDetailTabPage.SuspendLayout()
+        CType(Me.OcrDetailGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ScanFillTabPage.SuspendLayout()
+        CType(Me.ScanFillGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'CancelButton
@@ -210,19 +210,19 @@ Partial Class ComboGridDialog
         Me.OkButton.Text = "确定"
         Me.OkButton.UseSelectable = True
         '
-        'SecondCheckBox
+        'DropDownMiaCheckBox
         '
-        Me.SecondCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.SecondCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SecondCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.SecondCheckBox.Location = New System.Drawing.Point(103, 103)
-        Me.SecondCheckBox.Name = "chkDropDownMia"
-        Me.SecondCheckBox.Size = New System.Drawing.Size(289, 21)
-        Me.SecondCheckBox.TabIndex = 28
-        Me.SecondCheckBox.Tag = "R36132"
-        Me.SecondCheckBox.Text = "填报时允许手工输入 36132"
-        Me.SecondCheckBox.UseSelectable = True
-        Me.SecondCheckBox.Visible = False
+        Me.DropDownMiaCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me.DropDownMiaCheckBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.DropDownMiaCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.DropDownMiaCheckBox.Location = New System.Drawing.Point(103, 103)
+        Me.DropDownMiaCheckBox.Name = "chkDropDownMia"
+        Me.DropDownMiaCheckBox.Size = New System.Drawing.Size(289, 21)
+        Me.DropDownMiaCheckBox.TabIndex = 28
+        Me.DropDownMiaCheckBox.Tag = "R36132"
+        Me.DropDownMiaCheckBox.Text = "填报时允许手工输入 36132"
+        Me.DropDownMiaCheckBox.UseSelectable = True
+        Me.DropDownMiaCheckBox.Visible = False
         '
         'RefreshCheckBox
         '
@@ -243,13 +243,13 @@ Partial Class ComboGridDialog
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.MainTabControl.Controls.Add(Me.BasicTabPage)
-        Me.MainTabControl.Controls.Add(Me.FirstTabPage)
-        Me.MainTabControl.Controls.Add(Me.SecondTabPage)
+        Me.MainTabControl.Controls.Add(Me.FieldTabPage)
+        Me.MainTabControl.Controls.Add(Me.BarcodeTabPage)
         Me.MainTabControl.Controls.Add(Me.ThirdTabPage)
-        Me.MainTabControl.Controls.Add(Me.FourthTabPage)
-        Me.MainTabControl.Controls.Add(Me.FifthTabPage)
-        Me.MainTabControl.Controls.Add(Me.SixthTabPage)
-        Me.MainTabControl.Controls.Add(Me.NinthTabPage)
+        Me.MainTabControl.Controls.Add(Me.PageInfoCollection)
+        Me.MainTabControl.Controls.Add(Me.PageSignature)
+        Me.MainTabControl.Controls.Add(Me.PageOcr)
+        Me.MainTabControl.Controls.Add(Me.ScanFillTabPage)
         Me.MainTabControl.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me.MainTabControl.ItemSize = New System.Drawing.Size(42, 18)
         Me.MainTabControl.Location = New System.Drawing.Point(9, 128)
@@ -465,76 +465,76 @@ Partial Class ComboGridDialog
         Me.AutoIdGrid.Value = Nothing
         Me.AutoIdGrid.ValueIsIcon = False
         '
-        'FirstTabPage
+        'FieldTabPage
         '
-        Me.FirstTabPage.Controls.Add(Me.ContentPanel)
-        Me.FirstTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.FirstTabPage.Name = "P1"
-        Me.FirstTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.FirstTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.FirstTabPage.TabIndex = 1
-        Me.FirstTabPage.Text = "树形规范"
+        Me.FieldTabPage.Controls.Add(Me.DynamicPanel)
+        Me.FieldTabPage.Location = New System.Drawing.Point(4, 22)
+        Me.FieldTabPage.Name = "P1"
+        Me.FieldTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me.FieldTabPage.Size = New System.Drawing.Size(718, 541)
+        Me.FieldTabPage.TabIndex = 1
+        Me.FieldTabPage.Text = "树形规范"
         '
-        'ContentPanel
+        'DynamicPanel
         '
-        Me.ContentPanel.BackColor = System.Drawing.SystemColors.Window
-        Me.ContentPanel.Controls.Add(Me.MainSplitContainer)
-        Me.ContentPanel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ContentPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ContentPanel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ContentPanel.Location = New System.Drawing.Point(3, 3)
-        Me.ContentPanel.Name = "picDynamic"
-        Me.ContentPanel.Size = New System.Drawing.Size(712, 535)
-        Me.ContentPanel.TabIndex = 17
-        Me.ContentPanel.TabStop = True
+        Me.DynamicPanel.BackColor = System.Drawing.SystemColors.Window
+        Me.DynamicPanel.Controls.Add(Me.DynamicSplitContainer)
+        Me.DynamicPanel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.DynamicPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DynamicPanel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.DynamicPanel.Location = New System.Drawing.Point(3, 3)
+        Me.DynamicPanel.Name = "picDynamic"
+        Me.DynamicPanel.Size = New System.Drawing.Size(712, 535)
+        Me.DynamicPanel.TabIndex = 17
+        Me.DynamicPanel.TabStop = True
         '
-        'MainSplitContainer
+        'DynamicSplitContainer
         '
-        Me.MainSplitContainer.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.DynamicSplitContainer.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.MainSplitContainer.Location = New System.Drawing.Point(6, 6)
-        Me.MainSplitContainer.Name = "SplitContainer1"
-        Me.MainSplitContainer.Orientation = System.Windows.Forms.Orientation.Horizontal
+        Me.DynamicSplitContainer.Location = New System.Drawing.Point(6, 6)
+        Me.DynamicSplitContainer.Name = "SplitContainer1"
+        Me.DynamicSplitContainer.Orientation = System.Windows.Forms.Orientation.Horizontal
         '
-        'MainSplitContainer.Panel1
+        'DynamicSplitContainer.Panel1
         '
-        Me.MainSplitContainer.Panel1.Controls.Add(Me.DataGrid)
+        Me.DynamicSplitContainer.Panel1.Controls.Add(Me.DynamicGrid)
         '
-        'MainSplitContainer.Panel2
+        'DynamicSplitContainer.Panel2
         '
-        Me.MainSplitContainer.Panel2.Controls.Add(Me.ThirdGroupBox)
-        Me.MainSplitContainer.Panel2.Controls.Add(Me.FourthGroupBox)
-        Me.MainSplitContainer.Size = New System.Drawing.Size(699, 526)
-        Me.MainSplitContainer.SplitterDistance = 167
-        Me.MainSplitContainer.TabIndex = 29
+        Me.DynamicSplitContainer.Panel2.Controls.Add(Me.ListGroupBox)
+        Me.DynamicSplitContainer.Panel2.Controls.Add(Me.TreeGroupBox)
+        Me.DynamicSplitContainer.Size = New System.Drawing.Size(699, 526)
+        Me.DynamicSplitContainer.SplitterDistance = 167
+        Me.DynamicSplitContainer.TabIndex = 29
         '
-        'DataGrid
+        'DynamicGrid
         '
-        Me.DataGrid.AllowUserToAddRows = False
-        Me.DataGrid.AllowUserToDeleteRows = False
+        Me.DynamicGrid.AllowUserToAddRows = False
+        Me.DynamicGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle87.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.DataGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle87
-        Me.DataGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.DynamicGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle87
+        Me.DynamicGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGrid.AutoSort = True
-        Me.DataGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.DataGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.DataGrid.CanPaste2Popup = False
-        Me.DataGrid.ChkMultiSelect = False
-        Me.DataGrid.ClickCellToChecked = True
-        Me.DataGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.DynamicGrid.AutoSort = True
+        Me.DynamicGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.DynamicGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.DynamicGrid.CanPaste2Popup = False
+        Me.DynamicGrid.ChkMultiSelect = False
+        Me.DynamicGrid.ClickCellToChecked = True
+        Me.DynamicGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle88.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle88.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle88.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle88.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle88.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle88.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.DataGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle88
-        Me.DataGrid.ColumnHeadersHeight = 30
-        Me.DataGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.DataGrid.CtrlShiftSelectMode = False
+        Me.DynamicGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle88
+        Me.DynamicGrid.ColumnHeadersHeight = 30
+        Me.DynamicGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.DynamicGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle89.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle89.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle89.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -542,57 +542,57 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle89.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle89.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle89.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGrid.DefaultCellStyle = DataGridViewCellStyle89
-        Me.DataGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.DataGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.DataGrid.ImageValue = Nothing
-        Me.DataGrid.Location = New System.Drawing.Point(3, 3)
-        Me.DataGrid.MultiSelectChecked = False
-        Me.DataGrid.Name = "grdDynamic"
+        Me.DynamicGrid.DefaultCellStyle = DataGridViewCellStyle89
+        Me.DynamicGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.DynamicGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.DynamicGrid.ImageValue = Nothing
+        Me.DynamicGrid.Location = New System.Drawing.Point(3, 3)
+        Me.DynamicGrid.MultiSelectChecked = False
+        Me.DynamicGrid.Name = "grdDynamic"
         DataGridViewCellStyle13.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle13.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle13.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle13.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle13.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.DataGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle13
-        Me.DataGrid.RowHeadersWidth = 30
+        Me.DynamicGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle13
+        Me.DynamicGrid.RowHeadersWidth = 30
         DataGridViewCellStyle90.BackColor = System.Drawing.SystemColors.Window
-        Me.DataGrid.RowsDefaultCellStyle = DataGridViewCellStyle90
-        Me.DataGrid.RowTemplate.Height = 23
-        Me.DataGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGrid.Size = New System.Drawing.Size(693, 161)
-        Me.DataGrid.TabIndex = 23
-        Me.DataGrid.Value = Nothing
-        Me.DataGrid.ValueIsIcon = False
+        Me.DynamicGrid.RowsDefaultCellStyle = DataGridViewCellStyle90
+        Me.DynamicGrid.RowTemplate.Height = 23
+        Me.DynamicGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.DynamicGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DynamicGrid.Size = New System.Drawing.Size(693, 161)
+        Me.DynamicGrid.TabIndex = 23
+        Me.DynamicGrid.Value = Nothing
+        Me.DynamicGrid.ValueIsIcon = False
         '
-        'ThirdGroupBox
+        'ListGroupBox
         '
-        Me.ThirdGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.ThirdGroupBox.Controls.Add(Me.FillDirectRightCheck)
-        Me.ThirdGroupBox.Controls.Add(Me.SecondTextBox)
-        Me.ThirdGroupBox.Controls.Add(Me.ListDropdownCheck)
-        Me.ThirdGroupBox.Controls.Add(Me.FourteenthCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.SixthCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.SeventhCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.NoEditComboBox)
-        Me.ThirdGroupBox.Controls.Add(Me.FourteenthLabel)
-        Me.ThirdGroupBox.Controls.Add(Me.TenthLabel)
-        Me.ThirdGroupBox.Controls.Add(Me.FifthButton)
-        Me.ThirdGroupBox.Controls.Add(Me.EighthCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.SixteenthCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.NinthCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.KeyedPopupGrid)
-        Me.ThirdGroupBox.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ThirdGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.ThirdGroupBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ThirdGroupBox.Location = New System.Drawing.Point(0, 0)
-        Me.ThirdGroupBox.Name = "frmList"
-        Me.ThirdGroupBox.Size = New System.Drawing.Size(699, 355)
-        Me.ThirdGroupBox.TabIndex = 18
-        Me.ThirdGroupBox.TabStop = False
-        Me.ThirdGroupBox.Tag = "25626"
-        Me.ThirdGroupBox.Text = "填充方式----列表 25626"
+        Me.ListGroupBox.BackColor = System.Drawing.Color.Transparent
+        Me.ListGroupBox.Controls.Add(Me.FillDirectRightCheck)
+        Me.ListGroupBox.Controls.Add(Me.SeparatorTextBox)
+        Me.ListGroupBox.Controls.Add(Me.ListDropdownCheck)
+        Me.ListGroupBox.Controls.Add(Me.LimitExpandCheckBox)
+        Me.ListGroupBox.Controls.Add(Me.DistinctFromSelfCheckBox)
+        Me.ListGroupBox.Controls.Add(Me.NoMatchListCheckBox)
+        Me.ListGroupBox.Controls.Add(Me.ListAutoPopupComboBox)
+        Me.ListGroupBox.Controls.Add(Me.MetroLabel6)
+        Me.ListGroupBox.Controls.Add(Me.MetroLabel1)
+        Me.ListGroupBox.Controls.Add(Me.MatchButton)
+        Me.ListGroupBox.Controls.Add(Me.ListMiaCheckBox)
+        Me.ListGroupBox.Controls.Add(Me.MergeFillCheckBox)
+        Me.ListGroupBox.Controls.Add(Me.ListMultiCheckBox)
+        Me.ListGroupBox.Controls.Add(Me.ListGrid)
+        Me.ListGroupBox.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ListGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.ListGroupBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ListGroupBox.Location = New System.Drawing.Point(0, 0)
+        Me.ListGroupBox.Name = "frmList"
+        Me.ListGroupBox.Size = New System.Drawing.Size(699, 355)
+        Me.ListGroupBox.TabIndex = 18
+        Me.ListGroupBox.TabStop = False
+        Me.ListGroupBox.Tag = "25626"
+        Me.ListGroupBox.Text = "填充方式----列表 25626"
         '
         'FillDirectRightCheck
         '
@@ -608,39 +608,39 @@ Partial Class ComboGridDialog
         Me.FillDirectRightCheck.Text = "向右填充"
         Me.FillDirectRightCheck.UseSelectable = True
         '
-        'SecondTextBox
+        'SeparatorTextBox
         '
-        Me.SecondTextBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.SeparatorTextBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         '
         '
         '
-        Me.SecondTextBox.CustomButton.Image = Nothing
-        Me.SecondTextBox.CustomButton.Location = New System.Drawing.Point(29, 1)
-        Me.SecondTextBox.CustomButton.Name = ""
-        Me.SecondTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.SecondTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.SecondTextBox.CustomButton.TabIndex = 1
-        Me.SecondTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.SecondTextBox.CustomButton.UseSelectable = True
-        Me.SecondTextBox.CustomButton.Visible = False
-        Me.SecondTextBox.Enabled = False
-        Me.SecondTextBox.Lines = New String() {","}
-        Me.SecondTextBox.Location = New System.Drawing.Point(612, 110)
-        Me.SecondTextBox.MaxLength = 50
-        Me.SecondTextBox.Name = "txtSeparator"
-        Me.SecondTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.SecondTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.SecondTextBox.SelectedText = ""
-        Me.SecondTextBox.SelectionLength = 0
-        Me.SecondTextBox.SelectionStart = 0
-        Me.SecondTextBox.ShortcutsEnabled = True
-        Me.SecondTextBox.Size = New System.Drawing.Size(53, 25)
-        Me.SecondTextBox.TabIndex = 44
-        Me.SecondTextBox.Text = ","
-        Me.SecondTextBox.UseSelectable = True
-        Me.SecondTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.SecondTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.SecondTextBox.WordWrap = True
+        Me.SeparatorTextBox.CustomButton.Image = Nothing
+        Me.SeparatorTextBox.CustomButton.Location = New System.Drawing.Point(29, 1)
+        Me.SeparatorTextBox.CustomButton.Name = ""
+        Me.SeparatorTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.SeparatorTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.SeparatorTextBox.CustomButton.TabIndex = 1
+        Me.SeparatorTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.SeparatorTextBox.CustomButton.UseSelectable = True
+        Me.SeparatorTextBox.CustomButton.Visible = False
+        Me.SeparatorTextBox.Enabled = False
+        Me.SeparatorTextBox.Lines = New String() {","}
+        Me.SeparatorTextBox.Location = New System.Drawing.Point(612, 110)
+        Me.SeparatorTextBox.MaxLength = 50
+        Me.SeparatorTextBox.Name = "txtSeparator"
+        Me.SeparatorTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.SeparatorTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.SeparatorTextBox.SelectedText = ""
+        Me.SeparatorTextBox.SelectionLength = 0
+        Me.SeparatorTextBox.SelectionStart = 0
+        Me.SeparatorTextBox.ShortcutsEnabled = True
+        Me.SeparatorTextBox.Size = New System.Drawing.Size(53, 25)
+        Me.SeparatorTextBox.TabIndex = 44
+        Me.SeparatorTextBox.Text = ","
+        Me.SeparatorTextBox.UseSelectable = True
+        Me.SeparatorTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.SeparatorTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.SeparatorTextBox.WordWrap = True
         '
         'ListDropdownCheck
         '
@@ -653,161 +653,161 @@ Partial Class ComboGridDialog
         Me.ListDropdownCheck.Text = "填报时显示为下拉 36160"
         Me.ListDropdownCheck.UseSelectable = True
         '
-        'FourteenthCheckBox
+        'LimitExpandCheckBox
         '
-        Me.FourteenthCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FourteenthCheckBox.Location = New System.Drawing.Point(501, 251)
-        Me.FourteenthCheckBox.Name = "chkLimitExpand"
-        Me.FourteenthCheckBox.Size = New System.Drawing.Size(196, 37)
-        Me.FourteenthCheckBox.TabIndex = 23
-        Me.FourteenthCheckBox.Tag = "29472"
-        Me.FourteenthCheckBox.Text = "选择条数不能超出明细表范围"
-        Me.FourteenthCheckBox.UseSelectable = True
+        Me.LimitExpandCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LimitExpandCheckBox.Location = New System.Drawing.Point(501, 251)
+        Me.LimitExpandCheckBox.Name = "chkLimitExpand"
+        Me.LimitExpandCheckBox.Size = New System.Drawing.Size(196, 37)
+        Me.LimitExpandCheckBox.TabIndex = 23
+        Me.LimitExpandCheckBox.Tag = "29472"
+        Me.LimitExpandCheckBox.Text = "选择条数不能超出明细表范围"
+        Me.LimitExpandCheckBox.UseSelectable = True
         '
-        'SixthCheckBox
+        'DistinctFromSelfCheckBox
         '
-        Me.SixthCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SixthCheckBox.Location = New System.Drawing.Point(501, 208)
-        Me.SixthCheckBox.Name = "chkDistinctFromSelf"
-        Me.SixthCheckBox.Size = New System.Drawing.Size(196, 37)
-        Me.SixthCheckBox.TabIndex = 22
-        Me.SixthCheckBox.Tag = "39992"
-        Me.SixthCheckBox.Text = "本报表明细表提数时过滤重复项39992"
-        Me.SixthCheckBox.UseSelectable = True
+        Me.DistinctFromSelfCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DistinctFromSelfCheckBox.Location = New System.Drawing.Point(501, 208)
+        Me.DistinctFromSelfCheckBox.Name = "chkDistinctFromSelf"
+        Me.DistinctFromSelfCheckBox.Size = New System.Drawing.Size(196, 37)
+        Me.DistinctFromSelfCheckBox.TabIndex = 22
+        Me.DistinctFromSelfCheckBox.Tag = "39992"
+        Me.DistinctFromSelfCheckBox.Text = "本报表明细表提数时过滤重复项39992"
+        Me.DistinctFromSelfCheckBox.UseSelectable = True
         '
-        'SeventhCheckBox
+        'NoMatchListCheckBox
         '
-        Me.SeventhCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SeventhCheckBox.Location = New System.Drawing.Point(501, 165)
-        Me.SeventhCheckBox.Name = "chkNoMatchList"
-        Me.SeventhCheckBox.Size = New System.Drawing.Size(196, 37)
-        Me.SeventhCheckBox.TabIndex = 21
-        Me.SeventhCheckBox.Tag = "R25691"
-        Me.SeventhCheckBox.Text = "动态筛选条件不做同行匹配R25691"
-        Me.SeventhCheckBox.UseSelectable = True
+        Me.NoMatchListCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.NoMatchListCheckBox.Location = New System.Drawing.Point(501, 165)
+        Me.NoMatchListCheckBox.Name = "chkNoMatchList"
+        Me.NoMatchListCheckBox.Size = New System.Drawing.Size(196, 37)
+        Me.NoMatchListCheckBox.TabIndex = 21
+        Me.NoMatchListCheckBox.Tag = "R25691"
+        Me.NoMatchListCheckBox.Text = "动态筛选条件不做同行匹配R25691"
+        Me.NoMatchListCheckBox.UseSelectable = True
         '
-        'NoEditComboBox
+        'ListAutoPopupComboBox
         '
-        Me.NoEditComboBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.NoEditComboBox.DisplayMember = "text"
-        Me.NoEditComboBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.NoEditComboBox.FontSize = MetroFramework.MetroComboBoxSize.Small
-        Me.NoEditComboBox.ItemData = Nothing
-        Me.NoEditComboBox.ItemHeight = 19
-        Me.NoEditComboBox.Location = New System.Drawing.Point(593, 292)
-        Me.NoEditComboBox.Name = "cboAutoPopup_List"
-        Me.NoEditComboBox.Size = New System.Drawing.Size(72, 25)
-        Me.NoEditComboBox.TabIndex = 43
-        Me.NoEditComboBox.UseSelectable = True
-        Me.NoEditComboBox.ValueMember = "item"
+        Me.ListAutoPopupComboBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ListAutoPopupComboBox.DisplayMember = "text"
+        Me.ListAutoPopupComboBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.ListAutoPopupComboBox.FontSize = MetroFramework.MetroComboBoxSize.Small
+        Me.ListAutoPopupComboBox.ItemData = Nothing
+        Me.ListAutoPopupComboBox.ItemHeight = 19
+        Me.ListAutoPopupComboBox.Location = New System.Drawing.Point(593, 292)
+        Me.ListAutoPopupComboBox.Name = "cboAutoPopup_List"
+        Me.ListAutoPopupComboBox.Size = New System.Drawing.Size(72, 25)
+        Me.ListAutoPopupComboBox.TabIndex = 43
+        Me.ListAutoPopupComboBox.UseSelectable = True
+        Me.ListAutoPopupComboBox.ValueMember = "item"
         '
-        'FourteenthLabel
+        'MetroLabel6
         '
-        Me.FourteenthLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FourteenthLabel.BackColor = System.Drawing.Color.Transparent
-        Me.FourteenthLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.FourteenthLabel.Location = New System.Drawing.Point(545, 114)
-        Me.FourteenthLabel.Name = "MetroLabel6"
-        Me.FourteenthLabel.Size = New System.Drawing.Size(56, 17)
-        Me.FourteenthLabel.TabIndex = 26
-        Me.FourteenthLabel.Tag = "29477"
-        Me.FourteenthLabel.Text = "分隔符："
-        Me.FourteenthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.MetroLabel6.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MetroLabel6.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel6.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel6.Location = New System.Drawing.Point(545, 114)
+        Me.MetroLabel6.Name = "MetroLabel6"
+        Me.MetroLabel6.Size = New System.Drawing.Size(56, 17)
+        Me.MetroLabel6.TabIndex = 26
+        Me.MetroLabel6.Tag = "29477"
+        Me.MetroLabel6.Text = "分隔符："
+        Me.MetroLabel6.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'TenthLabel
+        'MetroLabel1
         '
-        Me.TenthLabel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.TenthLabel.AutoSize = True
-        Me.TenthLabel.BackColor = System.Drawing.Color.Transparent
-        Me.TenthLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.TenthLabel.Location = New System.Drawing.Point(501, 295)
-        Me.TenthLabel.Name = "MetroLabel1"
-        Me.TenthLabel.Size = New System.Drawing.Size(68, 17)
-        Me.TenthLabel.TabIndex = 26
-        Me.TenthLabel.Tag = "58819"
-        Me.TenthLabel.Text = "自动弹出："
-        Me.TenthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.MetroLabel1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MetroLabel1.AutoSize = True
+        Me.MetroLabel1.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel1.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel1.Location = New System.Drawing.Point(501, 295)
+        Me.MetroLabel1.Name = "MetroLabel1"
+        Me.MetroLabel1.Size = New System.Drawing.Size(68, 17)
+        Me.MetroLabel1.TabIndex = 26
+        Me.MetroLabel1.Tag = "58819"
+        Me.MetroLabel1.Text = "自动弹出："
+        Me.MetroLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'FifthButton
+        'MatchButton
         '
-        Me.FifthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FifthButton.Location = New System.Drawing.Point(501, 323)
-        Me.FifthButton.Name = "btnMatch"
-        Me.FifthButton.Size = New System.Drawing.Size(107, 23)
-        Me.FifthButton.TabIndex = 24
-        Me.FifthButton.Tag = "R36156"
-        Me.FifthButton.Text = "快速匹配"
-        Me.FifthButton.UseSelectable = True
+        Me.MatchButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MatchButton.Location = New System.Drawing.Point(501, 323)
+        Me.MatchButton.Name = "btnMatch"
+        Me.MatchButton.Size = New System.Drawing.Size(107, 23)
+        Me.MatchButton.TabIndex = 24
+        Me.MatchButton.Tag = "R36156"
+        Me.MatchButton.Text = "快速匹配"
+        Me.MatchButton.UseSelectable = True
         '
-        'EighthCheckBox
+        'ListMiaCheckBox
         '
-        Me.EighthCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.EighthCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.EighthCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.EighthCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.EighthCheckBox.Location = New System.Drawing.Point(501, 24)
-        Me.EighthCheckBox.Name = "chkListMia"
-        Me.EighthCheckBox.Size = New System.Drawing.Size(196, 17)
-        Me.EighthCheckBox.TabIndex = 23
-        Me.EighthCheckBox.Tag = "R36132"
-        Me.EighthCheckBox.Text = "填报时允许手工输入 36132"
-        Me.EighthCheckBox.UseSelectable = True
+        Me.ListMiaCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ListMiaCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me.ListMiaCheckBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ListMiaCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ListMiaCheckBox.Location = New System.Drawing.Point(501, 24)
+        Me.ListMiaCheckBox.Name = "chkListMia"
+        Me.ListMiaCheckBox.Size = New System.Drawing.Size(196, 17)
+        Me.ListMiaCheckBox.TabIndex = 23
+        Me.ListMiaCheckBox.Tag = "R36132"
+        Me.ListMiaCheckBox.Text = "填报时允许手工输入 36132"
+        Me.ListMiaCheckBox.UseSelectable = True
         '
-        'SixteenthCheckBox
+        'MergeFillCheckBox
         '
-        Me.SixteenthCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SixteenthCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.SixteenthCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SixteenthCheckBox.Enabled = False
-        Me.SixteenthCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.SixteenthCheckBox.Location = New System.Drawing.Point(522, 90)
-        Me.SixteenthCheckBox.Name = "chkMergeFill"
-        Me.SixteenthCheckBox.Size = New System.Drawing.Size(175, 17)
-        Me.SixteenthCheckBox.TabIndex = 19
-        Me.SixteenthCheckBox.Tag = "29476"
-        Me.SixteenthCheckBox.Text = "合并内容返回值到一行"
-        Me.SixteenthCheckBox.UseSelectable = True
+        Me.MergeFillCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MergeFillCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me.MergeFillCheckBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MergeFillCheckBox.Enabled = False
+        Me.MergeFillCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MergeFillCheckBox.Location = New System.Drawing.Point(522, 90)
+        Me.MergeFillCheckBox.Name = "chkMergeFill"
+        Me.MergeFillCheckBox.Size = New System.Drawing.Size(175, 17)
+        Me.MergeFillCheckBox.TabIndex = 19
+        Me.MergeFillCheckBox.Tag = "29476"
+        Me.MergeFillCheckBox.Text = "合并内容返回值到一行"
+        Me.MergeFillCheckBox.UseSelectable = True
         '
-        'NinthCheckBox
+        'ListMultiCheckBox
         '
-        Me.NinthCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.NinthCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.NinthCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.NinthCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.NinthCheckBox.Location = New System.Drawing.Point(501, 69)
-        Me.NinthCheckBox.Name = "chkListMulti"
-        Me.NinthCheckBox.Size = New System.Drawing.Size(196, 17)
-        Me.NinthCheckBox.TabIndex = 19
-        Me.NinthCheckBox.Tag = "25627"
-        Me.NinthCheckBox.Text = "可多选 25627"
-        Me.NinthCheckBox.UseSelectable = True
+        Me.ListMultiCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.ListMultiCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me.ListMultiCheckBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ListMultiCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ListMultiCheckBox.Location = New System.Drawing.Point(501, 69)
+        Me.ListMultiCheckBox.Name = "chkListMulti"
+        Me.ListMultiCheckBox.Size = New System.Drawing.Size(196, 17)
+        Me.ListMultiCheckBox.TabIndex = 19
+        Me.ListMultiCheckBox.Tag = "25627"
+        Me.ListMultiCheckBox.Text = "可多选 25627"
+        Me.ListMultiCheckBox.UseSelectable = True
         '
-        'KeyedPopupGrid
+        'ListGrid
         '
-        Me.KeyedPopupGrid.AllowUserToAddRows = False
-        Me.KeyedPopupGrid.AllowUserToDeleteRows = False
+        Me.ListGrid.AllowUserToAddRows = False
+        Me.ListGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.KeyedPopupGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle2
-        Me.KeyedPopupGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.ListGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle2
+        Me.ListGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.KeyedPopupGrid.AutoSort = True
-        Me.KeyedPopupGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.KeyedPopupGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.KeyedPopupGrid.CanPaste2Popup = False
-        Me.KeyedPopupGrid.ChkMultiSelect = False
-        Me.KeyedPopupGrid.ClickCellToChecked = True
-        Me.KeyedPopupGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.ListGrid.AutoSort = True
+        Me.ListGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.ListGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.ListGrid.CanPaste2Popup = False
+        Me.ListGrid.ChkMultiSelect = False
+        Me.ListGrid.ClickCellToChecked = True
+        Me.ListGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle92.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle92.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle92.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle92.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle92.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle92.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.KeyedPopupGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle92
-        Me.KeyedPopupGrid.ColumnHeadersHeight = 30
-        Me.KeyedPopupGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.KeyedPopupGrid.CtrlShiftSelectMode = False
+        Me.ListGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle92
+        Me.ListGrid.ColumnHeadersHeight = 30
+        Me.ListGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.ListGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle93.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle93.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle93.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -815,284 +815,284 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle93.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle93.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle93.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.KeyedPopupGrid.DefaultCellStyle = DataGridViewCellStyle93
-        Me.KeyedPopupGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.KeyedPopupGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.KeyedPopupGrid.ImageValue = Nothing
-        Me.KeyedPopupGrid.Location = New System.Drawing.Point(8, 25)
-        Me.KeyedPopupGrid.MultiSelectChecked = False
-        Me.KeyedPopupGrid.Name = "grdList"
+        Me.ListGrid.DefaultCellStyle = DataGridViewCellStyle93
+        Me.ListGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.ListGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.ListGrid.ImageValue = Nothing
+        Me.ListGrid.Location = New System.Drawing.Point(8, 25)
+        Me.ListGrid.MultiSelectChecked = False
+        Me.ListGrid.Name = "grdList"
         DataGridViewCellStyle94.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle94.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle94.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle94.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle94.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.KeyedPopupGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle94
-        Me.KeyedPopupGrid.RowHeadersWidth = 30
+        Me.ListGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle94
+        Me.ListGrid.RowHeadersWidth = 30
         DataGridViewCellStyle95.BackColor = System.Drawing.SystemColors.Window
-        Me.KeyedPopupGrid.RowsDefaultCellStyle = DataGridViewCellStyle95
-        Me.KeyedPopupGrid.RowTemplate.Height = 23
-        Me.KeyedPopupGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.KeyedPopupGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.KeyedPopupGrid.Size = New System.Drawing.Size(487, 321)
-        Me.KeyedPopupGrid.TabIndex = 20
-        Me.KeyedPopupGrid.Value = Nothing
-        Me.KeyedPopupGrid.ValueIsIcon = False
+        Me.ListGrid.RowsDefaultCellStyle = DataGridViewCellStyle95
+        Me.ListGrid.RowTemplate.Height = 23
+        Me.ListGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.ListGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.ListGrid.Size = New System.Drawing.Size(487, 321)
+        Me.ListGrid.TabIndex = 20
+        Me.ListGrid.Value = Nothing
+        Me.ListGrid.ValueIsIcon = False
         '
-        'FourthGroupBox
+        'TreeGroupBox
         '
-        Me.FourthGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.FourthGroupBox.Controls.Add(Me.SeventeenthCheckBox)
-        Me.FourthGroupBox.Controls.Add(Me.SecondNoEditComboBox)
-        Me.FourthGroupBox.Controls.Add(Me.EleventhLabel)
-        Me.FourthGroupBox.Controls.Add(Me.TenthCheckBox)
-        Me.FourthGroupBox.Controls.Add(Me.EleventhCheckBox)
-        Me.FourthGroupBox.Controls.Add(Me.TwelfthCheckBox)
-        Me.FourthGroupBox.Controls.Add(Me.FifthGroupBox)
-        Me.FourthGroupBox.Controls.Add(Me.SixthGroupBox)
-        Me.FourthGroupBox.Controls.Add(Me.ThirteenthCheckBox)
-        Me.FourthGroupBox.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.FourthGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.FourthGroupBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FourthGroupBox.Location = New System.Drawing.Point(0, 0)
-        Me.FourthGroupBox.Name = "frmTree"
-        Me.FourthGroupBox.Size = New System.Drawing.Size(699, 355)
-        Me.FourthGroupBox.TabIndex = 21
-        Me.FourthGroupBox.TabStop = False
-        Me.FourthGroupBox.Tag = "25661"
-        Me.FourthGroupBox.Text = "填充方式"
+        Me.TreeGroupBox.BackColor = System.Drawing.Color.Transparent
+        Me.TreeGroupBox.Controls.Add(Me.SortByNodeCheckBox)
+        Me.TreeGroupBox.Controls.Add(Me.TreeAutoPopupComboBox)
+        Me.TreeGroupBox.Controls.Add(Me.MetroLabel3)
+        Me.TreeGroupBox.Controls.Add(Me.TreeMiaCheckBox)
+        Me.TreeGroupBox.Controls.Add(Me.CheckDescendantCheckBox)
+        Me.TreeGroupBox.Controls.Add(Me.TreeMultiSelCheckBox)
+        Me.TreeGroupBox.Controls.Add(Me.GroupBox2)
+        Me.TreeGroupBox.Controls.Add(Me.ReturnGroupBox)
+        Me.TreeGroupBox.Controls.Add(Me.NoMatchTreeCheckBox)
+        Me.TreeGroupBox.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TreeGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.TreeGroupBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.TreeGroupBox.Location = New System.Drawing.Point(0, 0)
+        Me.TreeGroupBox.Name = "frmTree"
+        Me.TreeGroupBox.Size = New System.Drawing.Size(699, 355)
+        Me.TreeGroupBox.TabIndex = 21
+        Me.TreeGroupBox.TabStop = False
+        Me.TreeGroupBox.Tag = "25661"
+        Me.TreeGroupBox.Text = "填充方式"
         '
-        'SeventeenthCheckBox
+        'SortByNodeCheckBox
         '
-        Me.SeventeenthCheckBox.AccessibleDescription = ""
-        Me.SeventeenthCheckBox.AutoSize = True
-        Me.SeventeenthCheckBox.Location = New System.Drawing.Point(66, 88)
-        Me.SeventeenthCheckBox.Name = "chkSortByNode"
-        Me.SeventeenthCheckBox.Size = New System.Drawing.Size(156, 17)
-        Me.SeventeenthCheckBox.TabIndex = 43
-        Me.SeventeenthCheckBox.Tag = "R58831"
-        Me.SeventeenthCheckBox.Text = "返回值按树节点顺序排序"
-        Me.SeventeenthCheckBox.UseSelectable = True
+        Me.SortByNodeCheckBox.AccessibleDescription = ""
+        Me.SortByNodeCheckBox.AutoSize = True
+        Me.SortByNodeCheckBox.Location = New System.Drawing.Point(66, 88)
+        Me.SortByNodeCheckBox.Name = "chkSortByNode"
+        Me.SortByNodeCheckBox.Size = New System.Drawing.Size(156, 17)
+        Me.SortByNodeCheckBox.TabIndex = 43
+        Me.SortByNodeCheckBox.Tag = "R58831"
+        Me.SortByNodeCheckBox.Text = "返回值按树节点顺序排序"
+        Me.SortByNodeCheckBox.UseSelectable = True
         '
-        'SecondNoEditComboBox
+        'TreeAutoPopupComboBox
         '
-        Me.SecondNoEditComboBox.DisplayMember = "text"
-        Me.SecondNoEditComboBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.SecondNoEditComboBox.FontSize = MetroFramework.MetroComboBoxSize.Small
-        Me.SecondNoEditComboBox.ItemData = Nothing
-        Me.SecondNoEditComboBox.ItemHeight = 19
-        Me.SecondNoEditComboBox.Location = New System.Drawing.Point(398, 16)
-        Me.SecondNoEditComboBox.Name = "cboAutoPopup_Tree"
-        Me.SecondNoEditComboBox.Size = New System.Drawing.Size(72, 25)
-        Me.SecondNoEditComboBox.TabIndex = 42
-        Me.SecondNoEditComboBox.UseSelectable = True
-        Me.SecondNoEditComboBox.ValueMember = "item"
+        Me.TreeAutoPopupComboBox.DisplayMember = "text"
+        Me.TreeAutoPopupComboBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.TreeAutoPopupComboBox.FontSize = MetroFramework.MetroComboBoxSize.Small
+        Me.TreeAutoPopupComboBox.ItemData = Nothing
+        Me.TreeAutoPopupComboBox.ItemHeight = 19
+        Me.TreeAutoPopupComboBox.Location = New System.Drawing.Point(398, 16)
+        Me.TreeAutoPopupComboBox.Name = "cboAutoPopup_Tree"
+        Me.TreeAutoPopupComboBox.Size = New System.Drawing.Size(72, 25)
+        Me.TreeAutoPopupComboBox.TabIndex = 42
+        Me.TreeAutoPopupComboBox.UseSelectable = True
+        Me.TreeAutoPopupComboBox.ValueMember = "item"
         '
-        'EleventhLabel
+        'MetroLabel3
         '
-        Me.EleventhLabel.AutoSize = True
-        Me.EleventhLabel.BackColor = System.Drawing.Color.Transparent
-        Me.EleventhLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.EleventhLabel.Location = New System.Drawing.Point(313, 20)
-        Me.EleventhLabel.Name = "MetroLabel3"
-        Me.EleventhLabel.Size = New System.Drawing.Size(68, 17)
-        Me.EleventhLabel.TabIndex = 41
-        Me.EleventhLabel.Tag = "58819"
-        Me.EleventhLabel.Text = "自动弹出："
-        Me.EleventhLabel.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.MetroLabel3.AutoSize = True
+        Me.MetroLabel3.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel3.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel3.Location = New System.Drawing.Point(313, 20)
+        Me.MetroLabel3.Name = "MetroLabel3"
+        Me.MetroLabel3.Size = New System.Drawing.Size(68, 17)
+        Me.MetroLabel3.TabIndex = 41
+        Me.MetroLabel3.Tag = "58819"
+        Me.MetroLabel3.Text = "自动弹出："
+        Me.MetroLabel3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'TenthCheckBox
+        'TreeMiaCheckBox
         '
-        Me.TenthCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.TenthCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TenthCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TenthCheckBox.Location = New System.Drawing.Point(43, 20)
-        Me.TenthCheckBox.Name = "chkTreeMia"
-        Me.TenthCheckBox.Size = New System.Drawing.Size(257, 20)
-        Me.TenthCheckBox.TabIndex = 39
-        Me.TenthCheckBox.Tag = "R36132"
-        Me.TenthCheckBox.Text = "填报时允许手工输入 36132"
-        Me.TenthCheckBox.UseSelectable = True
+        Me.TreeMiaCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me.TreeMiaCheckBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.TreeMiaCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.TreeMiaCheckBox.Location = New System.Drawing.Point(43, 20)
+        Me.TreeMiaCheckBox.Name = "chkTreeMia"
+        Me.TreeMiaCheckBox.Size = New System.Drawing.Size(257, 20)
+        Me.TreeMiaCheckBox.TabIndex = 39
+        Me.TreeMiaCheckBox.Tag = "R36132"
+        Me.TreeMiaCheckBox.Text = "填报时允许手工输入 36132"
+        Me.TreeMiaCheckBox.UseSelectable = True
         '
-        'EleventhCheckBox
+        'CheckDescendantCheckBox
         '
-        Me.EleventhCheckBox.AccessibleDescription = ""
-        Me.EleventhCheckBox.AutoSize = True
-        Me.EleventhCheckBox.Location = New System.Drawing.Point(66, 65)
-        Me.EleventhCheckBox.Name = "chkCheckDescendant"
-        Me.EleventhCheckBox.Size = New System.Drawing.Size(216, 17)
-        Me.EleventhCheckBox.TabIndex = 38
-        Me.EleventhCheckBox.Tag = "58804"
-        Me.EleventhCheckBox.Text = "勾选父节点时，自动勾选所有子节点"
-        Me.EleventhCheckBox.UseSelectable = True
+        Me.CheckDescendantCheckBox.AccessibleDescription = ""
+        Me.CheckDescendantCheckBox.AutoSize = True
+        Me.CheckDescendantCheckBox.Location = New System.Drawing.Point(66, 65)
+        Me.CheckDescendantCheckBox.Name = "chkCheckDescendant"
+        Me.CheckDescendantCheckBox.Size = New System.Drawing.Size(216, 17)
+        Me.CheckDescendantCheckBox.TabIndex = 38
+        Me.CheckDescendantCheckBox.Tag = "58804"
+        Me.CheckDescendantCheckBox.Text = "勾选父节点时，自动勾选所有子节点"
+        Me.CheckDescendantCheckBox.UseSelectable = True
         '
-        'TwelfthCheckBox
+        'TreeMultiSelCheckBox
         '
-        Me.TwelfthCheckBox.AutoSize = True
-        Me.TwelfthCheckBox.Location = New System.Drawing.Point(43, 44)
-        Me.TwelfthCheckBox.Name = "chkTreeMultiSel"
-        Me.TwelfthCheckBox.Size = New System.Drawing.Size(60, 17)
-        Me.TwelfthCheckBox.TabIndex = 37
-        Me.TwelfthCheckBox.Tag = "25627"
-        Me.TwelfthCheckBox.Text = "可多选"
-        Me.TwelfthCheckBox.UseSelectable = True
+        Me.TreeMultiSelCheckBox.AutoSize = True
+        Me.TreeMultiSelCheckBox.Location = New System.Drawing.Point(43, 44)
+        Me.TreeMultiSelCheckBox.Name = "chkTreeMultiSel"
+        Me.TreeMultiSelCheckBox.Size = New System.Drawing.Size(60, 17)
+        Me.TreeMultiSelCheckBox.TabIndex = 37
+        Me.TreeMultiSelCheckBox.Tag = "25627"
+        Me.TreeMultiSelCheckBox.Text = "可多选"
+        Me.TreeMultiSelCheckBox.UseSelectable = True
         '
-        'FifthGroupBox
+        'GroupBox2
         '
-        Me.FifthGroupBox.Controls.Add(Me.ThirdRadioButton)
-        Me.FifthGroupBox.Controls.Add(Me.FourthRadioButton)
-        Me.FifthGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.FifthGroupBox.Location = New System.Drawing.Point(43, 115)
-        Me.FifthGroupBox.Name = "GroupBox2"
-        Me.FifthGroupBox.Size = New System.Drawing.Size(540, 55)
-        Me.FifthGroupBox.TabIndex = 36
-        Me.FifthGroupBox.TabStop = False
-        Me.FifthGroupBox.Tag = "25662"
-        Me.FifthGroupBox.Text = "当选择了树形中的多个选项时"
+        Me.GroupBox2.Controls.Add(Me.TreeFillOneRadio)
+        Me.GroupBox2.Controls.Add(Me.TreeFillTwoRadio)
+        Me.GroupBox2.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.GroupBox2.Location = New System.Drawing.Point(43, 115)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(540, 55)
+        Me.GroupBox2.TabIndex = 36
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Tag = "25662"
+        Me.GroupBox2.Text = "当选择了树形中的多个选项时"
         '
-        'ThirdRadioButton
+        'TreeFillOneRadio
         '
-        Me.ThirdRadioButton.BackColor = System.Drawing.Color.Transparent
-        Me.ThirdRadioButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ThirdRadioButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ThirdRadioButton.Location = New System.Drawing.Point(21, 20)
-        Me.ThirdRadioButton.Name = "_optTreeFill_0"
-        Me.ThirdRadioButton.Size = New System.Drawing.Size(173, 20)
-        Me.ThirdRadioButton.TabIndex = 33
-        Me.ThirdRadioButton.TabStop = True
-        Me.ThirdRadioButton.Tag = "25663"
-        Me.ThirdRadioButton.Text = "填充到同一单元格"
-        Me.ThirdRadioButton.UseSelectable = True
+        Me.TreeFillOneRadio.BackColor = System.Drawing.Color.Transparent
+        Me.TreeFillOneRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.TreeFillOneRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.TreeFillOneRadio.Location = New System.Drawing.Point(21, 20)
+        Me.TreeFillOneRadio.Name = "_optTreeFill_0"
+        Me.TreeFillOneRadio.Size = New System.Drawing.Size(173, 20)
+        Me.TreeFillOneRadio.TabIndex = 33
+        Me.TreeFillOneRadio.TabStop = True
+        Me.TreeFillOneRadio.Tag = "25663"
+        Me.TreeFillOneRadio.Text = "填充到同一单元格"
+        Me.TreeFillOneRadio.UseSelectable = True
         '
-        'FourthRadioButton
+        'TreeFillTwoRadio
         '
-        Me.FourthRadioButton.BackColor = System.Drawing.Color.Transparent
-        Me.FourthRadioButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.FourthRadioButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FourthRadioButton.Location = New System.Drawing.Point(270, 21)
-        Me.FourthRadioButton.Name = "_optTreeFill_1"
-        Me.FourthRadioButton.Size = New System.Drawing.Size(264, 19)
-        Me.FourthRadioButton.TabIndex = 32
-        Me.FourthRadioButton.TabStop = True
-        Me.FourthRadioButton.Tag = "25664"
-        Me.FourthRadioButton.Text = "分别填充到多行（列）"
-        Me.FourthRadioButton.UseSelectable = True
+        Me.TreeFillTwoRadio.BackColor = System.Drawing.Color.Transparent
+        Me.TreeFillTwoRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.TreeFillTwoRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.TreeFillTwoRadio.Location = New System.Drawing.Point(270, 21)
+        Me.TreeFillTwoRadio.Name = "_optTreeFill_1"
+        Me.TreeFillTwoRadio.Size = New System.Drawing.Size(264, 19)
+        Me.TreeFillTwoRadio.TabIndex = 32
+        Me.TreeFillTwoRadio.TabStop = True
+        Me.TreeFillTwoRadio.Tag = "25664"
+        Me.TreeFillTwoRadio.Text = "分别填充到多行（列）"
+        Me.TreeFillTwoRadio.UseSelectable = True
         '
-        'SixthGroupBox
+        'ReturnGroupBox
         '
-        Me.SixthGroupBox.Controls.Add(Me.FifthRadioButton)
-        Me.SixthGroupBox.Controls.Add(Me.SixthRadioButton)
-        Me.SixthGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.SixthGroupBox.Location = New System.Drawing.Point(43, 176)
-        Me.SixthGroupBox.Name = "grpRtn"
-        Me.SixthGroupBox.Size = New System.Drawing.Size(540, 56)
-        Me.SixthGroupBox.TabIndex = 35
-        Me.SixthGroupBox.TabStop = False
-        Me.SixthGroupBox.Tag = "29432"
-        Me.SixthGroupBox.Text = "树形返回类型"
+        Me.ReturnGroupBox.Controls.Add(Me.RadioKey)
+        Me.ReturnGroupBox.Controls.Add(Me.RadioText)
+        Me.ReturnGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.ReturnGroupBox.Location = New System.Drawing.Point(43, 176)
+        Me.ReturnGroupBox.Name = "grpRtn"
+        Me.ReturnGroupBox.Size = New System.Drawing.Size(540, 56)
+        Me.ReturnGroupBox.TabIndex = 35
+        Me.ReturnGroupBox.TabStop = False
+        Me.ReturnGroupBox.Tag = "29432"
+        Me.ReturnGroupBox.Text = "树形返回类型"
         '
-        'FifthRadioButton
+        'RadioKey
         '
-        Me.FifthRadioButton.AutoSize = True
-        Me.FifthRadioButton.Location = New System.Drawing.Point(270, 22)
-        Me.FifthRadioButton.Name = "Radio_key"
-        Me.FifthRadioButton.Size = New System.Drawing.Size(48, 17)
-        Me.FifthRadioButton.TabIndex = 1
-        Me.FifthRadioButton.Tag = "29433"
-        Me.FifthRadioButton.Text = "键值"
-        Me.FifthRadioButton.UseSelectable = True
+        Me.RadioKey.AutoSize = True
+        Me.RadioKey.Location = New System.Drawing.Point(270, 22)
+        Me.RadioKey.Name = "Radio_key"
+        Me.RadioKey.Size = New System.Drawing.Size(48, 17)
+        Me.RadioKey.TabIndex = 1
+        Me.RadioKey.Tag = "29433"
+        Me.RadioKey.Text = "键值"
+        Me.RadioKey.UseSelectable = True
         '
-        'SixthRadioButton
+        'RadioText
         '
-        Me.SixthRadioButton.AutoSize = True
-        Me.SixthRadioButton.Checked = True
-        Me.SixthRadioButton.Location = New System.Drawing.Point(21, 22)
-        Me.SixthRadioButton.Name = "Radio_text"
-        Me.SixthRadioButton.Size = New System.Drawing.Size(72, 17)
-        Me.SixthRadioButton.TabIndex = 0
-        Me.SixthRadioButton.TabStop = True
-        Me.SixthRadioButton.Tag = "R54361"
-        Me.SixthRadioButton.Text = "显示字段"
-        Me.SixthRadioButton.UseSelectable = True
+        Me.RadioText.AutoSize = True
+        Me.RadioText.Checked = True
+        Me.RadioText.Location = New System.Drawing.Point(21, 22)
+        Me.RadioText.Name = "Radio_text"
+        Me.RadioText.Size = New System.Drawing.Size(72, 17)
+        Me.RadioText.TabIndex = 0
+        Me.RadioText.TabStop = True
+        Me.RadioText.Tag = "R54361"
+        Me.RadioText.Text = "显示字段"
+        Me.RadioText.UseSelectable = True
         '
-        'ThirteenthCheckBox
+        'NoMatchTreeCheckBox
         '
-        Me.ThirteenthCheckBox.Location = New System.Drawing.Point(43, 238)
-        Me.ThirteenthCheckBox.Name = "chkNoMatchTree"
-        Me.ThirteenthCheckBox.Size = New System.Drawing.Size(400, 24)
-        Me.ThirteenthCheckBox.TabIndex = 34
-        Me.ThirteenthCheckBox.Tag = "R25691"
-        Me.ThirteenthCheckBox.Text = "动态筛选条件不做同行匹配R25691"
-        Me.ThirteenthCheckBox.UseSelectable = True
+        Me.NoMatchTreeCheckBox.Location = New System.Drawing.Point(43, 238)
+        Me.NoMatchTreeCheckBox.Name = "chkNoMatchTree"
+        Me.NoMatchTreeCheckBox.Size = New System.Drawing.Size(400, 24)
+        Me.NoMatchTreeCheckBox.TabIndex = 34
+        Me.NoMatchTreeCheckBox.Tag = "R25691"
+        Me.NoMatchTreeCheckBox.Text = "动态筛选条件不做同行匹配R25691"
+        Me.NoMatchTreeCheckBox.UseSelectable = True
         '
-        'SecondTabPage
+        'BarcodeTabPage
         '
-        Me.SecondTabPage.BackColor = System.Drawing.SystemColors.Window
-        Me.SecondTabPage.Controls.Add(Me.FirstGroupBox)
-        Me.SecondTabPage.Controls.Add(Me.SecondGroupBox)
-        Me.SecondTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.SecondTabPage.Name = "Page2dBarcode"
-        Me.SecondTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.SecondTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.SecondTabPage.TabIndex = 2
-        Me.SecondTabPage.Tag = "R29435"
-        Me.SecondTabPage.Text = "Page2dBarcode"
+        Me.BarcodeTabPage.BackColor = System.Drawing.SystemColors.Window
+        Me.BarcodeTabPage.Controls.Add(Me.BarcodeGroupBox)
+        Me.BarcodeTabPage.Controls.Add(Me.UseTypeGroupBox)
+        Me.BarcodeTabPage.Location = New System.Drawing.Point(4, 22)
+        Me.BarcodeTabPage.Name = "Page2dBarcode"
+        Me.BarcodeTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me.BarcodeTabPage.Size = New System.Drawing.Size(718, 541)
+        Me.BarcodeTabPage.TabIndex = 2
+        Me.BarcodeTabPage.Tag = "R29435"
+        Me.BarcodeTabPage.Text = "Page2dBarcode"
         '
-        'FirstGroupBox
+        'BarcodeGroupBox
         '
-        Me.FirstGroupBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.BarcodeGroupBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FirstGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.FirstGroupBox.Controls.Add(Me.SecondButton)
-        Me.FirstGroupBox.Controls.Add(Me.PopupGrid)
-        Me.FirstGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.FirstGroupBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FirstGroupBox.Location = New System.Drawing.Point(5, 166)
-        Me.FirstGroupBox.Name = "GroupBox3"
-        Me.FirstGroupBox.Size = New System.Drawing.Size(705, 347)
-        Me.FirstGroupBox.TabIndex = 38
-        Me.FirstGroupBox.TabStop = False
-        Me.FirstGroupBox.Tag = "R29441"
-        Me.FirstGroupBox.Text = "表单字段绑定"
+        Me.BarcodeGroupBox.BackColor = System.Drawing.Color.Transparent
+        Me.BarcodeGroupBox.Controls.Add(Me.MatchBarcodeButton)
+        Me.BarcodeGroupBox.Controls.Add(Me.BarcodeBindGrid)
+        Me.BarcodeGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.BarcodeGroupBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.BarcodeGroupBox.Location = New System.Drawing.Point(5, 166)
+        Me.BarcodeGroupBox.Name = "GroupBox3"
+        Me.BarcodeGroupBox.Size = New System.Drawing.Size(705, 347)
+        Me.BarcodeGroupBox.TabIndex = 38
+        Me.BarcodeGroupBox.TabStop = False
+        Me.BarcodeGroupBox.Tag = "R29441"
+        Me.BarcodeGroupBox.Text = "表单字段绑定"
         '
-        'SecondButton
+        'MatchBarcodeButton
         '
-        Me.SecondButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondButton.Location = New System.Drawing.Point(604, 25)
-        Me.SecondButton.Name = "btnMatchBarcode"
-        Me.SecondButton.Size = New System.Drawing.Size(98, 23)
-        Me.SecondButton.TabIndex = 25
-        Me.SecondButton.Tag = "R36156"
-        Me.SecondButton.Text = "Fast matching"
-        Me.SecondButton.UseSelectable = True
+        Me.MatchBarcodeButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MatchBarcodeButton.Location = New System.Drawing.Point(604, 25)
+        Me.MatchBarcodeButton.Name = "btnMatchBarcode"
+        Me.MatchBarcodeButton.Size = New System.Drawing.Size(98, 23)
+        Me.MatchBarcodeButton.TabIndex = 25
+        Me.MatchBarcodeButton.Tag = "R36156"
+        Me.MatchBarcodeButton.Text = "Fast matching"
+        Me.MatchBarcodeButton.UseSelectable = True
         '
-        'PopupGrid
+        'BarcodeBindGrid
         '
-        Me.PopupGrid.AllowUserToAddRows = False
-        Me.PopupGrid.AllowUserToDeleteRows = False
+        Me.BarcodeBindGrid.AllowUserToAddRows = False
+        Me.BarcodeBindGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle97.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.PopupGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle97
-        Me.PopupGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.BarcodeBindGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle97
+        Me.BarcodeBindGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.PopupGrid.AutoSort = True
-        Me.PopupGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.PopupGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.PopupGrid.CanPaste2Popup = False
-        Me.PopupGrid.ChkMultiSelect = False
-        Me.PopupGrid.ClickCellToChecked = True
-        Me.PopupGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.BarcodeBindGrid.AutoSort = True
+        Me.BarcodeBindGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.BarcodeBindGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.BarcodeBindGrid.CanPaste2Popup = False
+        Me.BarcodeBindGrid.ChkMultiSelect = False
+        Me.BarcodeBindGrid.ClickCellToChecked = True
+        Me.BarcodeBindGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle54.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle54.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle54.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle54.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle54.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle54.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.PopupGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle54
-        Me.PopupGrid.ColumnHeadersHeight = 30
-        Me.PopupGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.PopupGrid.CtrlShiftSelectMode = False
+        Me.BarcodeBindGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle54
+        Me.BarcodeBindGrid.ColumnHeadersHeight = 30
+        Me.BarcodeBindGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.BarcodeBindGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle98.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle98.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle98.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -1100,125 +1100,125 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle98.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle98.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle98.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.PopupGrid.DefaultCellStyle = DataGridViewCellStyle98
-        Me.PopupGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.PopupGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.PopupGrid.ImageValue = Nothing
-        Me.PopupGrid.Location = New System.Drawing.Point(8, 25)
-        Me.PopupGrid.MultiSelectChecked = False
-        Me.PopupGrid.Name = "grd2dBarcodeBind"
+        Me.BarcodeBindGrid.DefaultCellStyle = DataGridViewCellStyle98
+        Me.BarcodeBindGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.BarcodeBindGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.BarcodeBindGrid.ImageValue = Nothing
+        Me.BarcodeBindGrid.Location = New System.Drawing.Point(8, 25)
+        Me.BarcodeBindGrid.MultiSelectChecked = False
+        Me.BarcodeBindGrid.Name = "grd2dBarcodeBind"
         DataGridViewCellStyle99.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle99.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle99.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle99.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle99.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.PopupGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle99
-        Me.PopupGrid.RowHeadersWidth = 30
+        Me.BarcodeBindGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle99
+        Me.BarcodeBindGrid.RowHeadersWidth = 30
         DataGridViewCellStyle100.BackColor = System.Drawing.SystemColors.Window
-        Me.PopupGrid.RowsDefaultCellStyle = DataGridViewCellStyle100
-        Me.PopupGrid.RowTemplate.Height = 23
-        Me.PopupGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.PopupGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.PopupGrid.Size = New System.Drawing.Size(590, 311)
-        Me.PopupGrid.TabIndex = 16
-        Me.PopupGrid.Value = Nothing
-        Me.PopupGrid.ValueIsIcon = False
+        Me.BarcodeBindGrid.RowsDefaultCellStyle = DataGridViewCellStyle100
+        Me.BarcodeBindGrid.RowTemplate.Height = 23
+        Me.BarcodeBindGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.BarcodeBindGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.BarcodeBindGrid.Size = New System.Drawing.Size(590, 311)
+        Me.BarcodeBindGrid.TabIndex = 16
+        Me.BarcodeBindGrid.Value = Nothing
+        Me.BarcodeBindGrid.ValueIsIcon = False
         '
-        'SecondGroupBox
+        'UseTypeGroupBox
         '
-        Me.SecondGroupBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.UseTypeGroupBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondGroupBox.Controls.Add(Me.FifthCheckBox)
-        Me.SecondGroupBox.Controls.Add(Me.FirstCheckBox)
-        Me.SecondGroupBox.Controls.Add(Me.FirstLabel)
-        Me.SecondGroupBox.Controls.Add(Me.SecondLabel)
-        Me.SecondGroupBox.Controls.Add(Me.FirstRadioButton)
-        Me.SecondGroupBox.Controls.Add(Me.SecondRadioButton)
-        Me.SecondGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.SecondGroupBox.Location = New System.Drawing.Point(6, 6)
-        Me.SecondGroupBox.Name = "GrpUseType"
-        Me.SecondGroupBox.Size = New System.Drawing.Size(705, 154)
-        Me.SecondGroupBox.TabIndex = 37
-        Me.SecondGroupBox.TabStop = False
-        Me.SecondGroupBox.Tag = "R29436"
-        Me.SecondGroupBox.Text = "作用类别"
+        Me.UseTypeGroupBox.Controls.Add(Me.ContainFldNameCheckBox)
+        Me.UseTypeGroupBox.Controls.Add(Me.InputStrCheckBox)
+        Me.UseTypeGroupBox.Controls.Add(Me.Label4)
+        Me.UseTypeGroupBox.Controls.Add(Me.Label3)
+        Me.UseTypeGroupBox.Controls.Add(Me.UseTypeOneRadio)
+        Me.UseTypeGroupBox.Controls.Add(Me.UseTypeTwoRadio)
+        Me.UseTypeGroupBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.UseTypeGroupBox.Location = New System.Drawing.Point(6, 6)
+        Me.UseTypeGroupBox.Name = "GrpUseType"
+        Me.UseTypeGroupBox.Size = New System.Drawing.Size(705, 154)
+        Me.UseTypeGroupBox.TabIndex = 37
+        Me.UseTypeGroupBox.TabStop = False
+        Me.UseTypeGroupBox.Tag = "R29436"
+        Me.UseTypeGroupBox.Text = "作用类别"
         '
-        'FifthCheckBox
+        'ContainFldNameCheckBox
         '
-        Me.FifthCheckBox.AutoSize = True
-        Me.FifthCheckBox.Location = New System.Drawing.Point(39, 63)
-        Me.FifthCheckBox.Name = "chkContainFldName"
-        Me.FifthCheckBox.Size = New System.Drawing.Size(84, 17)
-        Me.FifthCheckBox.TabIndex = 39
-        Me.FifthCheckBox.Tag = "58811"
-        Me.FifthCheckBox.Text = "包含字段名"
-        Me.FifthCheckBox.UseSelectable = True
+        Me.ContainFldNameCheckBox.AutoSize = True
+        Me.ContainFldNameCheckBox.Location = New System.Drawing.Point(39, 63)
+        Me.ContainFldNameCheckBox.Name = "chkContainFldName"
+        Me.ContainFldNameCheckBox.Size = New System.Drawing.Size(84, 17)
+        Me.ContainFldNameCheckBox.TabIndex = 39
+        Me.ContainFldNameCheckBox.Tag = "58811"
+        Me.ContainFldNameCheckBox.Text = "包含字段名"
+        Me.ContainFldNameCheckBox.UseSelectable = True
         '
-        'FirstCheckBox
+        'InputStrCheckBox
         '
-        Me.FirstCheckBox.AutoSize = True
-        Me.FirstCheckBox.Location = New System.Drawing.Point(39, 128)
-        Me.FirstCheckBox.Name = "chkInputStr"
-        Me.FirstCheckBox.Size = New System.Drawing.Size(336, 17)
-        Me.FirstCheckBox.TabIndex = 39
-        Me.FirstCheckBox.Text = "使用扫码器录入，将扫码器回传的字符串填充到绑定字段中"
-        Me.FirstCheckBox.UseSelectable = True
+        Me.InputStrCheckBox.AutoSize = True
+        Me.InputStrCheckBox.Location = New System.Drawing.Point(39, 128)
+        Me.InputStrCheckBox.Name = "chkInputStr"
+        Me.InputStrCheckBox.Size = New System.Drawing.Size(336, 17)
+        Me.InputStrCheckBox.TabIndex = 39
+        Me.InputStrCheckBox.Text = "使用扫码器录入，将扫码器回传的字符串填充到绑定字段中"
+        Me.InputStrCheckBox.UseSelectable = True
         '
-        'FirstLabel
+        'Label4
         '
-        Me.FirstLabel.AutoSize = True
-        Me.FirstLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.FirstLabel.Location = New System.Drawing.Point(37, 108)
-        Me.FirstLabel.Name = "Label4"
-        Me.FirstLabel.Size = New System.Drawing.Size(410, 17)
-        Me.FirstLabel.TabIndex = 35
-        Me.FirstLabel.Tag = "R29440"
-        Me.FirstLabel.Text = "扫描其它介质上已存在的二维码,获得输入,并解析为本表单上其它字段的内容"
+        Me.Label4.AutoSize = True
+        Me.Label4.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.Label4.Location = New System.Drawing.Point(37, 108)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(410, 17)
+        Me.Label4.TabIndex = 35
+        Me.Label4.Tag = "R29440"
+        Me.Label4.Text = "扫描其它介质上已存在的二维码,获得输入,并解析为本表单上其它字段的内容"
         '
-        'SecondLabel
+        'Label3
         '
-        Me.SecondLabel.AutoSize = True
-        Me.SecondLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.SecondLabel.Location = New System.Drawing.Point(37, 43)
-        Me.SecondLabel.Name = "Label3"
-        Me.SecondLabel.Size = New System.Drawing.Size(350, 17)
-        Me.SecondLabel.TabIndex = 34
-        Me.SecondLabel.Tag = "R29438"
-        Me.SecondLabel.Text = "不可输入,根据本表单其他字段内容自动生成,显示在表单上供扫描"
+        Me.Label3.AutoSize = True
+        Me.Label3.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.Label3.Location = New System.Drawing.Point(37, 43)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(350, 17)
+        Me.Label3.TabIndex = 34
+        Me.Label3.Tag = "R29438"
+        Me.Label3.Text = "不可输入,根据本表单其他字段内容自动生成,显示在表单上供扫描"
         '
-        'FirstRadioButton
+        'UseTypeOneRadio
         '
-        Me.FirstRadioButton.BackColor = System.Drawing.Color.Transparent
-        Me.FirstRadioButton.Checked = True
-        Me.FirstRadioButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.FirstRadioButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FirstRadioButton.Location = New System.Drawing.Point(21, 20)
-        Me.FirstRadioButton.Name = "optUseType1"
-        Me.FirstRadioButton.Size = New System.Drawing.Size(532, 20)
-        Me.FirstRadioButton.TabIndex = 33
-        Me.FirstRadioButton.TabStop = True
-        Me.FirstRadioButton.Tag = "R29437"
-        Me.FirstRadioButton.Text = "生成显示"
-        Me.FirstRadioButton.UseSelectable = True
+        Me.UseTypeOneRadio.BackColor = System.Drawing.Color.Transparent
+        Me.UseTypeOneRadio.Checked = True
+        Me.UseTypeOneRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.UseTypeOneRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.UseTypeOneRadio.Location = New System.Drawing.Point(21, 20)
+        Me.UseTypeOneRadio.Name = "optUseType1"
+        Me.UseTypeOneRadio.Size = New System.Drawing.Size(532, 20)
+        Me.UseTypeOneRadio.TabIndex = 33
+        Me.UseTypeOneRadio.TabStop = True
+        Me.UseTypeOneRadio.Tag = "R29437"
+        Me.UseTypeOneRadio.Text = "生成显示"
+        Me.UseTypeOneRadio.UseSelectable = True
         '
-        'SecondRadioButton
+        'UseTypeTwoRadio
         '
-        Me.SecondRadioButton.BackColor = System.Drawing.Color.Transparent
-        Me.SecondRadioButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SecondRadioButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.SecondRadioButton.Location = New System.Drawing.Point(21, 86)
-        Me.SecondRadioButton.Name = "optUseType2"
-        Me.SecondRadioButton.Size = New System.Drawing.Size(532, 19)
-        Me.SecondRadioButton.TabIndex = 32
-        Me.SecondRadioButton.Tag = "R29439"
-        Me.SecondRadioButton.Text = "扫描录入"
-        Me.SecondRadioButton.UseSelectable = True
+        Me.UseTypeTwoRadio.BackColor = System.Drawing.Color.Transparent
+        Me.UseTypeTwoRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.UseTypeTwoRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.UseTypeTwoRadio.Location = New System.Drawing.Point(21, 86)
+        Me.UseTypeTwoRadio.Name = "optUseType2"
+        Me.UseTypeTwoRadio.Size = New System.Drawing.Size(532, 19)
+        Me.UseTypeTwoRadio.TabIndex = 32
+        Me.UseTypeTwoRadio.Tag = "R29439"
+        Me.UseTypeTwoRadio.Text = "扫描录入"
+        Me.UseTypeTwoRadio.UseSelectable = True
         '
         'ThirdTabPage
         '
         Me.ThirdTabPage.BackColor = System.Drawing.SystemColors.Window
-        Me.ThirdTabPage.Controls.Add(Me.ThirdLabel)
-        Me.ThirdTabPage.Controls.Add(Me.FirstButton)
+        Me.ThirdTabPage.Controls.Add(Me.Label5)
+        Me.ThirdTabPage.Controls.Add(Me.InitAutoIdButton)
         Me.ThirdTabPage.Location = New System.Drawing.Point(4, 22)
         Me.ThirdTabPage.Name = "P3"
         Me.ThirdTabPage.Padding = New System.Windows.Forms.Padding(3)
@@ -1227,75 +1227,75 @@ Partial Class ComboGridDialog
         Me.ThirdTabPage.Tag = "47204"
         Me.ThirdTabPage.Text = "高级"
         '
-        'ThirdLabel
+        'Label5
         '
-        Me.ThirdLabel.AutoSize = True
-        Me.ThirdLabel.Location = New System.Drawing.Point(96, 25)
-        Me.ThirdLabel.Name = "Label5"
-        Me.ThirdLabel.Size = New System.Drawing.Size(191, 20)
-        Me.ThirdLabel.TabIndex = 1
-        Me.ThirdLabel.Tag = "58802"
-        Me.ThirdLabel.Text = "（按现有数据设置起始编号）"
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(96, 25)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(191, 20)
+        Me.Label5.TabIndex = 1
+        Me.Label5.Tag = "58802"
+        Me.Label5.Text = "（按现有数据设置起始编号）"
         '
-        'FirstButton
+        'InitAutoIdButton
         '
-        Me.FirstButton.Location = New System.Drawing.Point(15, 25)
-        Me.FirstButton.Name = "btnInitAutoId"
-        Me.FirstButton.Size = New System.Drawing.Size(75, 25)
-        Me.FirstButton.TabIndex = 0
-        Me.FirstButton.Tag = "58801"
-        Me.FirstButton.Text = "初始化"
-        Me.FirstButton.UseSelectable = True
+        Me.InitAutoIdButton.Location = New System.Drawing.Point(15, 25)
+        Me.InitAutoIdButton.Name = "btnInitAutoId"
+        Me.InitAutoIdButton.Size = New System.Drawing.Size(75, 25)
+        Me.InitAutoIdButton.TabIndex = 0
+        Me.InitAutoIdButton.Tag = "58801"
+        Me.InitAutoIdButton.Text = "初始化"
+        Me.InitAutoIdButton.UseSelectable = True
         '
-        'FourthTabPage
+        'PageInfoCollection
         '
-        Me.FourthTabPage.BackColor = System.Drawing.SystemColors.Window
-        Me.FourthTabPage.Controls.Add(Me.FifthLabel)
-        Me.FourthTabPage.Controls.Add(Me.SelectionGrid)
-        Me.FourthTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.FourthTabPage.Name = "pageInfoCollection"
-        Me.FourthTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.FourthTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.FourthTabPage.TabIndex = 4
-        Me.FourthTabPage.Text = "信息采集设备"
+        Me.PageInfoCollection.BackColor = System.Drawing.SystemColors.Window
+        Me.PageInfoCollection.Controls.Add(Me.Label7)
+        Me.PageInfoCollection.Controls.Add(Me.InfoCollectionGrid)
+        Me.PageInfoCollection.Location = New System.Drawing.Point(4, 22)
+        Me.PageInfoCollection.Name = "pageInfoCollection"
+        Me.PageInfoCollection.Padding = New System.Windows.Forms.Padding(3)
+        Me.PageInfoCollection.Size = New System.Drawing.Size(718, 541)
+        Me.PageInfoCollection.TabIndex = 4
+        Me.PageInfoCollection.Text = "信息采集设备"
         '
-        'FifthLabel
+        'Label7
         '
-        Me.FifthLabel.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.FifthLabel.Location = New System.Drawing.Point(7, 13)
-        Me.FifthLabel.Name = "Label7"
-        Me.FifthLabel.Size = New System.Drawing.Size(599, 42)
-        Me.FifthLabel.TabIndex = 6
-        Me.FifthLabel.Tag = "58810"
-        Me.FifthLabel.Text = "系统设置当中通过设置云服务的密钥，可以在移动端当中通过相机或者上传图片的方式" &
+        Me.Label7.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.Label7.Location = New System.Drawing.Point(7, 13)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(599, 42)
+        Me.Label7.TabIndex = 6
+        Me.Label7.Tag = "58810"
+        Me.Label7.Text = "系统设置当中通过设置云服务的密钥，可以在移动端当中通过相机或者上传图片的方式" &
     "识别身份证，可以填充的字段见下方标注。"
-        Me.FifthLabel.WrapToLine = True
+        Me.Label7.WrapToLine = True
         '
-        'SelectionGrid
+        'InfoCollectionGrid
         '
-        Me.SelectionGrid.AllowUserToAddRows = False
-        Me.SelectionGrid.AllowUserToDeleteRows = False
+        Me.InfoCollectionGrid.AllowUserToAddRows = False
+        Me.InfoCollectionGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle101.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.SelectionGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle101
-        Me.SelectionGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.InfoCollectionGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle101
+        Me.InfoCollectionGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SelectionGrid.AutoSort = True
-        Me.SelectionGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.SelectionGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.SelectionGrid.CanPaste2Popup = False
-        Me.SelectionGrid.ChkMultiSelect = False
-        Me.SelectionGrid.ClickCellToChecked = True
-        Me.SelectionGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
+        Me.InfoCollectionGrid.AutoSort = True
+        Me.InfoCollectionGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.InfoCollectionGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.InfoCollectionGrid.CanPaste2Popup = False
+        Me.InfoCollectionGrid.ChkMultiSelect = False
+        Me.InfoCollectionGrid.ClickCellToChecked = True
+        Me.InfoCollectionGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
         DataGridViewCellStyle102.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle102.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle102.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle102.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle102.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle102.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.SelectionGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle102
-        Me.SelectionGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.SelectionGrid.CtrlShiftSelectMode = False
+        Me.InfoCollectionGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle102
+        Me.InfoCollectionGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.InfoCollectionGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle103.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle103.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle103.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -1303,196 +1303,196 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle103.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle103.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle103.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.SelectionGrid.DefaultCellStyle = DataGridViewCellStyle103
-        Me.SelectionGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.SelectionGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.SelectionGrid.ImageValue = Nothing
-        Me.SelectionGrid.Location = New System.Drawing.Point(6, 58)
-        Me.SelectionGrid.MultiSelectChecked = False
-        Me.SelectionGrid.Name = "grdInfoCollection"
+        Me.InfoCollectionGrid.DefaultCellStyle = DataGridViewCellStyle103
+        Me.InfoCollectionGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.InfoCollectionGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.InfoCollectionGrid.ImageValue = Nothing
+        Me.InfoCollectionGrid.Location = New System.Drawing.Point(6, 58)
+        Me.InfoCollectionGrid.MultiSelectChecked = False
+        Me.InfoCollectionGrid.Name = "grdInfoCollection"
         DataGridViewCellStyle104.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle104.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle104.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle104.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle104.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.SelectionGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle104
-        Me.SelectionGrid.RowHeadersWidth = 30
+        Me.InfoCollectionGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle104
+        Me.InfoCollectionGrid.RowHeadersWidth = 30
         DataGridViewCellStyle105.BackColor = System.Drawing.SystemColors.Window
-        Me.SelectionGrid.RowsDefaultCellStyle = DataGridViewCellStyle105
-        Me.SelectionGrid.RowTemplate.Height = 23
-        Me.SelectionGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.SelectionGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.SelectionGrid.Size = New System.Drawing.Size(688, 412)
-        Me.SelectionGrid.TabIndex = 3
-        Me.SelectionGrid.Value = Nothing
-        Me.SelectionGrid.ValueIsIcon = False
+        Me.InfoCollectionGrid.RowsDefaultCellStyle = DataGridViewCellStyle105
+        Me.InfoCollectionGrid.RowTemplate.Height = 23
+        Me.InfoCollectionGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.InfoCollectionGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.InfoCollectionGrid.Size = New System.Drawing.Size(688, 412)
+        Me.InfoCollectionGrid.TabIndex = 3
+        Me.InfoCollectionGrid.Value = Nothing
+        Me.InfoCollectionGrid.ValueIsIcon = False
         '
-        'FifthTabPage
+        'PageSignature
         '
-        Me.FifthTabPage.BackColor = System.Drawing.SystemColors.Window
-        Me.FifthTabPage.Controls.Add(Me.FourthCheckBox)
-        Me.FifthTabPage.Controls.Add(Me.ThirdCheckBox)
-        Me.FifthTabPage.Controls.Add(Me.FourthLabel)
-        Me.FifthTabPage.Controls.Add(Me.CheckTree)
-        Me.FifthTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.FifthTabPage.Name = "pageSignature"
-        Me.FifthTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.FifthTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.FifthTabPage.TabIndex = 5
-        Me.FifthTabPage.Tag = "R58805"
-        Me.FifthTabPage.Text = "R58805电子签名"
+        Me.PageSignature.BackColor = System.Drawing.SystemColors.Window
+        Me.PageSignature.Controls.Add(Me.HwCheckBox)
+        Me.PageSignature.Controls.Add(Me.SignPadCheckBox)
+        Me.PageSignature.Controls.Add(Me.Label6)
+        Me.PageSignature.Controls.Add(Me.SignTree)
+        Me.PageSignature.Location = New System.Drawing.Point(4, 22)
+        Me.PageSignature.Name = "pageSignature"
+        Me.PageSignature.Padding = New System.Windows.Forms.Padding(3)
+        Me.PageSignature.Size = New System.Drawing.Size(718, 541)
+        Me.PageSignature.TabIndex = 5
+        Me.PageSignature.Tag = "R58805"
+        Me.PageSignature.Text = "R58805电子签名"
         '
-        'FourthCheckBox
+        'HwCheckBox
         '
-        Me.FourthCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FourthCheckBox.AutoSize = True
-        Me.FourthCheckBox.Location = New System.Drawing.Point(39, 405)
-        Me.FourthCheckBox.Name = "chkHW"
-        Me.FourthCheckBox.Size = New System.Drawing.Size(174, 17)
-        Me.FourthCheckBox.TabIndex = 8
-        Me.FourthCheckBox.Tag = "R58818"
-        Me.FourthCheckBox.Text = "使用汉王签名板（ESP370）"
-        Me.FourthCheckBox.UseSelectable = True
+        Me.HwCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.HwCheckBox.AutoSize = True
+        Me.HwCheckBox.Location = New System.Drawing.Point(39, 405)
+        Me.HwCheckBox.Name = "chkHW"
+        Me.HwCheckBox.Size = New System.Drawing.Size(174, 17)
+        Me.HwCheckBox.TabIndex = 8
+        Me.HwCheckBox.Tag = "R58818"
+        Me.HwCheckBox.Text = "使用汉王签名板（ESP370）"
+        Me.HwCheckBox.UseSelectable = True
         '
-        'ThirdCheckBox
+        'SignPadCheckBox
         '
-        Me.ThirdCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ThirdCheckBox.AutoSize = True
-        Me.ThirdCheckBox.Location = New System.Drawing.Point(24, 383)
-        Me.ThirdCheckBox.Name = "chkSignPad"
-        Me.ThirdCheckBox.Size = New System.Drawing.Size(139, 17)
-        Me.ThirdCheckBox.TabIndex = 7
-        Me.ThirdCheckBox.Tag = "R58807"
-        Me.ThirdCheckBox.Text = "R58807使用手写签名"
-        Me.ThirdCheckBox.UseSelectable = True
+        Me.SignPadCheckBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.SignPadCheckBox.AutoSize = True
+        Me.SignPadCheckBox.Location = New System.Drawing.Point(24, 383)
+        Me.SignPadCheckBox.Name = "chkSignPad"
+        Me.SignPadCheckBox.Size = New System.Drawing.Size(139, 17)
+        Me.SignPadCheckBox.TabIndex = 7
+        Me.SignPadCheckBox.Tag = "R58807"
+        Me.SignPadCheckBox.Text = "R58807使用手写签名"
+        Me.SignPadCheckBox.UseSelectable = True
         '
-        'FourthLabel
+        'Label6
         '
-        Me.FourthLabel.AutoSize = True
-        Me.FourthLabel.Location = New System.Drawing.Point(24, 18)
-        Me.FourthLabel.Name = "Label6"
-        Me.FourthLabel.Size = New System.Drawing.Size(534, 20)
-        Me.FourthLabel.TabIndex = 6
-        Me.FourthLabel.Tag = "R58806"
-        Me.FourthLabel.Text = "R58806选择被签名保护的字段，如果签名之后修改被选择的字段，会导致签名失效。"
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(24, 18)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(534, 20)
+        Me.Label6.TabIndex = 6
+        Me.Label6.Tag = "R58806"
+        Me.Label6.Text = "R58806选择被签名保护的字段，如果签名之后修改被选择的字段，会导致签名失效。"
         '
-        'CheckTree
+        'SignTree
         '
-        Me.CheckTree.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.SignTree.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.CheckTree.CheckBoxes = True
-        Me.CheckTree.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.CheckTree.FullRowSelect = True
-        Me.CheckTree.HideSelection = False
-        Me.CheckTree.HotTracking = True
-        Me.CheckTree.ItemHeight = 23
-        Me.CheckTree.LeafOnly = False
-        Me.CheckTree.Location = New System.Drawing.Point(24, 42)
-        Me.CheckTree.MultiSelect = True
-        Me.CheckTree.Name = "tvSign"
-        Me.CheckTree.NeedDrawNodeCustom = False
-        Me.CheckTree.ShowLines = False
-        Me.CheckTree.Size = New System.Drawing.Size(649, 332)
-        Me.CheckTree.TabIndex = 5
+        Me.SignTree.CheckBoxes = True
+        Me.SignTree.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.SignTree.FullRowSelect = True
+        Me.SignTree.HideSelection = False
+        Me.SignTree.HotTracking = True
+        Me.SignTree.ItemHeight = 23
+        Me.SignTree.LeafOnly = False
+        Me.SignTree.Location = New System.Drawing.Point(24, 42)
+        Me.SignTree.MultiSelect = True
+        Me.SignTree.Name = "tvSign"
+        Me.SignTree.NeedDrawNodeCustom = False
+        Me.SignTree.ShowLines = False
+        Me.SignTree.Size = New System.Drawing.Size(649, 332)
+        Me.SignTree.TabIndex = 5
         '
-        'SixthTabPage
+        'PageOcr
         '
-        Me.SixthTabPage.Controls.Add(Me.MainTabControl2)
-        Me.SixthTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.SixthTabPage.Margin = New System.Windows.Forms.Padding(2)
-        Me.SixthTabPage.Name = "pageOCR"
-        Me.SixthTabPage.Padding = New System.Windows.Forms.Padding(2)
-        Me.SixthTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.SixthTabPage.TabIndex = 6
-        Me.SixthTabPage.Text = "文字识别"
-        Me.SixthTabPage.UseVisualStyleBackColor = True
+        Me.PageOcr.Controls.Add(Me.OcrTabControl)
+        Me.PageOcr.Location = New System.Drawing.Point(4, 22)
+        Me.PageOcr.Margin = New System.Windows.Forms.Padding(2)
+        Me.PageOcr.Name = "pageOCR"
+        Me.PageOcr.Padding = New System.Windows.Forms.Padding(2)
+        Me.PageOcr.Size = New System.Drawing.Size(718, 541)
+        Me.PageOcr.TabIndex = 6
+        Me.PageOcr.Text = "文字识别"
+        Me.PageOcr.UseVisualStyleBackColor = True
         '
-        'MainTabControl2
+        'OcrTabControl
         '
-        Me.MainTabControl2.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.OcrTabControl.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.MainTabControl2.Controls.Add(Me.SeventhTabPage)
-        Me.MainTabControl2.Controls.Add(Me.EighthTabPage)
-        Me.MainTabControl2.Location = New System.Drawing.Point(3, 3)
-        Me.MainTabControl2.Name = "tab"
-        Me.MainTabControl2.SelectedIndex = 0
-        Me.MainTabControl2.Size = New System.Drawing.Size(694, 513)
-        Me.MainTabControl2.TabIndex = 9
+        Me.OcrTabControl.Controls.Add(Me.OcrMainTabPage)
+        Me.OcrTabControl.Controls.Add(Me.OcrDetailTabPage)
+        Me.OcrTabControl.Location = New System.Drawing.Point(3, 3)
+        Me.OcrTabControl.Name = "tab"
+        Me.OcrTabControl.SelectedIndex = 0
+        Me.OcrTabControl.Size = New System.Drawing.Size(694, 513)
+        Me.OcrTabControl.TabIndex = 9
         '
-        'SeventhTabPage
+        'OcrMainTabPage
         '
-        Me.SeventhTabPage.Controls.Add(Me.ThirdButton)
-        Me.SeventhTabPage.Controls.Add(Me.FirstComboBox)
-        Me.SeventhTabPage.Controls.Add(Me.EighthLabel)
-        Me.SeventhTabPage.Controls.Add(Me.SecondGrid)
-        Me.SeventhTabPage.Location = New System.Drawing.Point(4, 26)
-        Me.SeventhTabPage.Margin = New System.Windows.Forms.Padding(2)
-        Me.SeventhTabPage.Name = "tabOCRMain"
-        Me.SeventhTabPage.Padding = New System.Windows.Forms.Padding(2)
-        Me.SeventhTabPage.Size = New System.Drawing.Size(686, 483)
-        Me.SeventhTabPage.TabIndex = 0
-        Me.SeventhTabPage.Text = "单项返回内容"
-        Me.SeventhTabPage.UseVisualStyleBackColor = True
+        Me.OcrMainTabPage.Controls.Add(Me.MatchOcrMainButton)
+        Me.OcrMainTabPage.Controls.Add(Me.OcrMainComboBox)
+        Me.OcrMainTabPage.Controls.Add(Me.OcrMainLabel)
+        Me.OcrMainTabPage.Controls.Add(Me.OcrMainGrid)
+        Me.OcrMainTabPage.Location = New System.Drawing.Point(4, 26)
+        Me.OcrMainTabPage.Margin = New System.Windows.Forms.Padding(2)
+        Me.OcrMainTabPage.Name = "tabOCRMain"
+        Me.OcrMainTabPage.Padding = New System.Windows.Forms.Padding(2)
+        Me.OcrMainTabPage.Size = New System.Drawing.Size(686, 483)
+        Me.OcrMainTabPage.TabIndex = 0
+        Me.OcrMainTabPage.Text = "单项返回内容"
+        Me.OcrMainTabPage.UseVisualStyleBackColor = True
         '
-        'ThirdButton
+        'MatchOcrMainButton
         '
-        Me.ThirdButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ThirdButton.Location = New System.Drawing.Point(588, 8)
-        Me.ThirdButton.Name = "btnMatchOCRMain"
-        Me.ThirdButton.Size = New System.Drawing.Size(98, 23)
-        Me.ThirdButton.TabIndex = 26
-        Me.ThirdButton.Tag = "R36156"
-        Me.ThirdButton.Text = "Fast matching"
-        Me.ThirdButton.UseSelectable = True
+        Me.MatchOcrMainButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MatchOcrMainButton.Location = New System.Drawing.Point(588, 8)
+        Me.MatchOcrMainButton.Name = "btnMatchOCRMain"
+        Me.MatchOcrMainButton.Size = New System.Drawing.Size(98, 23)
+        Me.MatchOcrMainButton.TabIndex = 26
+        Me.MatchOcrMainButton.Tag = "R36156"
+        Me.MatchOcrMainButton.Text = "Fast matching"
+        Me.MatchOcrMainButton.UseSelectable = True
         '
-        'FirstComboBox
+        'OcrMainComboBox
         '
-        Me.FirstComboBox.FormattingEnabled = True
-        Me.FirstComboBox.ItemHeight = 22
-        Me.FirstComboBox.Location = New System.Drawing.Point(98, 8)
-        Me.FirstComboBox.Margin = New System.Windows.Forms.Padding(2)
-        Me.FirstComboBox.Name = "cboOCRMain"
-        Me.FirstComboBox.Size = New System.Drawing.Size(148, 28)
-        Me.FirstComboBox.TabIndex = 2
-        Me.FirstComboBox.UseSelectable = True
+        Me.OcrMainComboBox.FormattingEnabled = True
+        Me.OcrMainComboBox.ItemHeight = 22
+        Me.OcrMainComboBox.Location = New System.Drawing.Point(98, 8)
+        Me.OcrMainComboBox.Margin = New System.Windows.Forms.Padding(2)
+        Me.OcrMainComboBox.Name = "cboOCRMain"
+        Me.OcrMainComboBox.Size = New System.Drawing.Size(148, 28)
+        Me.OcrMainComboBox.TabIndex = 2
+        Me.OcrMainComboBox.UseSelectable = True
         '
-        'EighthLabel
+        'OcrMainLabel
         '
-        Me.EighthLabel.AutoSize = True
-        Me.EighthLabel.Location = New System.Drawing.Point(3, 12)
-        Me.EighthLabel.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
-        Me.EighthLabel.Name = "lbOCRMain"
-        Me.EighthLabel.Size = New System.Drawing.Size(93, 20)
-        Me.EighthLabel.TabIndex = 1
-        Me.EighthLabel.Text = "可填充数据表"
+        Me.OcrMainLabel.AutoSize = True
+        Me.OcrMainLabel.Location = New System.Drawing.Point(3, 12)
+        Me.OcrMainLabel.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
+        Me.OcrMainLabel.Name = "lbOCRMain"
+        Me.OcrMainLabel.Size = New System.Drawing.Size(93, 20)
+        Me.OcrMainLabel.TabIndex = 1
+        Me.OcrMainLabel.Text = "可填充数据表"
         '
-        'SecondGrid
+        'OcrMainGrid
         '
-        Me.SecondGrid.AllowUserToAddRows = False
-        Me.SecondGrid.AllowUserToDeleteRows = False
+        Me.OcrMainGrid.AllowUserToAddRows = False
+        Me.OcrMainGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle106.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.SecondGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle106
-        Me.SecondGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.OcrMainGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle106
+        Me.OcrMainGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondGrid.AutoSort = True
-        Me.SecondGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.SecondGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.SecondGrid.CanPaste2Popup = False
-        Me.SecondGrid.ChkMultiSelect = False
-        Me.SecondGrid.ClickCellToChecked = True
-        Me.SecondGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
+        Me.OcrMainGrid.AutoSort = True
+        Me.OcrMainGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.OcrMainGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.OcrMainGrid.CanPaste2Popup = False
+        Me.OcrMainGrid.ChkMultiSelect = False
+        Me.OcrMainGrid.ClickCellToChecked = True
+        Me.OcrMainGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
         DataGridViewCellStyle8.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle8.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
         DataGridViewCellStyle8.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle8.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle8.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle8.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.SecondGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle8
-        Me.SecondGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.SecondGrid.CtrlShiftSelectMode = False
+        Me.OcrMainGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle8
+        Me.OcrMainGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.OcrMainGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle107.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle107.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle107.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -1500,100 +1500,100 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle107.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle107.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle107.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.SecondGrid.DefaultCellStyle = DataGridViewCellStyle107
-        Me.SecondGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.SecondGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.SecondGrid.ImageValue = Nothing
-        Me.SecondGrid.Location = New System.Drawing.Point(3, 38)
-        Me.SecondGrid.MultiSelectChecked = False
-        Me.SecondGrid.Name = "grdOCRMain"
+        Me.OcrMainGrid.DefaultCellStyle = DataGridViewCellStyle107
+        Me.OcrMainGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.OcrMainGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.OcrMainGrid.ImageValue = Nothing
+        Me.OcrMainGrid.Location = New System.Drawing.Point(3, 38)
+        Me.OcrMainGrid.MultiSelectChecked = False
+        Me.OcrMainGrid.Name = "grdOCRMain"
         DataGridViewCellStyle108.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
         DataGridViewCellStyle108.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle108.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle108.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle108.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.SecondGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle108
-        Me.SecondGrid.RowHeadersWidth = 30
-        Me.SecondGrid.RowTemplate.Height = 23
-        Me.SecondGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.SecondGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.SecondGrid.Size = New System.Drawing.Size(684, 442)
-        Me.SecondGrid.TabIndex = 0
-        Me.SecondGrid.Value = Nothing
-        Me.SecondGrid.ValueIsIcon = False
+        Me.OcrMainGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle108
+        Me.OcrMainGrid.RowHeadersWidth = 30
+        Me.OcrMainGrid.RowTemplate.Height = 23
+        Me.OcrMainGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.OcrMainGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.OcrMainGrid.Size = New System.Drawing.Size(684, 442)
+        Me.OcrMainGrid.TabIndex = 0
+        Me.OcrMainGrid.Value = Nothing
+        Me.OcrMainGrid.ValueIsIcon = False
         '
-        'EighthTabPage
+        'OcrDetailTabPage
         '
-        Me.EighthTabPage.Controls.Add(Me.FourthButton)
-        Me.EighthTabPage.Controls.Add(Me.SecondComboBox)
-        Me.EighthTabPage.Controls.Add(Me.NinthLabel)
-        Me.EighthTabPage.Controls.Add(Me.ThirdGrid)
-        Me.EighthTabPage.Location = New System.Drawing.Point(4, 26)
-        Me.EighthTabPage.Margin = New System.Windows.Forms.Padding(2)
-        Me.EighthTabPage.Name = "tabOCRDetail"
-        Me.EighthTabPage.Padding = New System.Windows.Forms.Padding(2)
-        Me.EighthTabPage.Size = New System.Drawing.Size(686, 483)
-        Me.EighthTabPage.TabIndex = 1
-        Me.EighthTabPage.Text = "明细返回内容"
-        Me.EighthTabPage.UseVisualStyleBackColor = True
+        Me.OcrDetailTabPage.Controls.Add(Me.MatchOcrDetailButton)
+        Me.OcrDetailTabPage.Controls.Add(Me.OcrDetailComboBox)
+        Me.OcrDetailTabPage.Controls.Add(Me.MetroLabel2)
+        Me.OcrDetailTabPage.Controls.Add(Me.OcrDetailGrid)
+        Me.OcrDetailTabPage.Location = New System.Drawing.Point(4, 26)
+        Me.OcrDetailTabPage.Margin = New System.Windows.Forms.Padding(2)
+        Me.OcrDetailTabPage.Name = "tabOCRDetail"
+        Me.OcrDetailTabPage.Padding = New System.Windows.Forms.Padding(2)
+        Me.OcrDetailTabPage.Size = New System.Drawing.Size(686, 483)
+        Me.OcrDetailTabPage.TabIndex = 1
+        Me.OcrDetailTabPage.Text = "明细返回内容"
+        Me.OcrDetailTabPage.UseVisualStyleBackColor = True
         '
-        'FourthButton
+        'MatchOcrDetailButton
         '
-        Me.FourthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FourthButton.Location = New System.Drawing.Point(588, 8)
-        Me.FourthButton.Name = "btnMatchOCRDetail"
-        Me.FourthButton.Size = New System.Drawing.Size(98, 23)
-        Me.FourthButton.TabIndex = 26
-        Me.FourthButton.Tag = "R36156"
-        Me.FourthButton.Text = "Fast matching"
-        Me.FourthButton.UseSelectable = True
+        Me.MatchOcrDetailButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MatchOcrDetailButton.Location = New System.Drawing.Point(588, 8)
+        Me.MatchOcrDetailButton.Name = "btnMatchOCRDetail"
+        Me.MatchOcrDetailButton.Size = New System.Drawing.Size(98, 23)
+        Me.MatchOcrDetailButton.TabIndex = 26
+        Me.MatchOcrDetailButton.Tag = "R36156"
+        Me.MatchOcrDetailButton.Text = "Fast matching"
+        Me.MatchOcrDetailButton.UseSelectable = True
         '
-        'SecondComboBox
+        'OcrDetailComboBox
         '
-        Me.SecondComboBox.FormattingEnabled = True
-        Me.SecondComboBox.ItemHeight = 22
-        Me.SecondComboBox.Location = New System.Drawing.Point(98, 8)
-        Me.SecondComboBox.Margin = New System.Windows.Forms.Padding(2)
-        Me.SecondComboBox.Name = "cboOCRDetail"
-        Me.SecondComboBox.Size = New System.Drawing.Size(148, 28)
-        Me.SecondComboBox.TabIndex = 4
-        Me.SecondComboBox.UseSelectable = True
+        Me.OcrDetailComboBox.FormattingEnabled = True
+        Me.OcrDetailComboBox.ItemHeight = 22
+        Me.OcrDetailComboBox.Location = New System.Drawing.Point(98, 8)
+        Me.OcrDetailComboBox.Margin = New System.Windows.Forms.Padding(2)
+        Me.OcrDetailComboBox.Name = "cboOCRDetail"
+        Me.OcrDetailComboBox.Size = New System.Drawing.Size(148, 28)
+        Me.OcrDetailComboBox.TabIndex = 4
+        Me.OcrDetailComboBox.UseSelectable = True
         '
-        'NinthLabel
+        'MetroLabel2
         '
-        Me.NinthLabel.AutoSize = True
-        Me.NinthLabel.Location = New System.Drawing.Point(3, 12)
-        Me.NinthLabel.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
-        Me.NinthLabel.Name = "MetroLabel2"
-        Me.NinthLabel.Size = New System.Drawing.Size(93, 20)
-        Me.NinthLabel.TabIndex = 3
-        Me.NinthLabel.Text = "可填充数据表"
+        Me.MetroLabel2.AutoSize = True
+        Me.MetroLabel2.Location = New System.Drawing.Point(3, 12)
+        Me.MetroLabel2.Margin = New System.Windows.Forms.Padding(2, 0, 2, 0)
+        Me.MetroLabel2.Name = "MetroLabel2"
+        Me.MetroLabel2.Size = New System.Drawing.Size(93, 20)
+        Me.MetroLabel2.TabIndex = 3
+        Me.MetroLabel2.Text = "可填充数据表"
         '
-        'ThirdGrid
+        'OcrDetailGrid
         '
-        Me.ThirdGrid.AllowUserToAddRows = False
-        Me.ThirdGrid.AllowUserToDeleteRows = False
+        Me.OcrDetailGrid.AllowUserToAddRows = False
+        Me.OcrDetailGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle109.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.ThirdGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle109
-        Me.ThirdGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.OcrDetailGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle109
+        Me.OcrDetailGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ThirdGrid.AutoSort = True
-        Me.ThirdGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.ThirdGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.ThirdGrid.CanPaste2Popup = False
-        Me.ThirdGrid.ChkMultiSelect = False
-        Me.ThirdGrid.ClickCellToChecked = True
-        Me.ThirdGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
+        Me.OcrDetailGrid.AutoSort = True
+        Me.OcrDetailGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.OcrDetailGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.OcrDetailGrid.CanPaste2Popup = False
+        Me.OcrDetailGrid.ChkMultiSelect = False
+        Me.OcrDetailGrid.ClickCellToChecked = True
+        Me.OcrDetailGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
         DataGridViewCellStyle110.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle110.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
         DataGridViewCellStyle110.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle110.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle110.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle110.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.ThirdGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle110
-        Me.ThirdGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.ThirdGrid.CtrlShiftSelectMode = False
+        Me.OcrDetailGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle110
+        Me.OcrDetailGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.OcrDetailGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle111.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle111.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle111.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -1601,172 +1601,172 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle111.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle111.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle111.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ThirdGrid.DefaultCellStyle = DataGridViewCellStyle111
-        Me.ThirdGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.ThirdGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.ThirdGrid.ImageValue = Nothing
-        Me.ThirdGrid.Location = New System.Drawing.Point(3, 38)
-        Me.ThirdGrid.MultiSelectChecked = False
-        Me.ThirdGrid.Name = "grdOCRDetail"
+        Me.OcrDetailGrid.DefaultCellStyle = DataGridViewCellStyle111
+        Me.OcrDetailGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.OcrDetailGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.OcrDetailGrid.ImageValue = Nothing
+        Me.OcrDetailGrid.Location = New System.Drawing.Point(3, 38)
+        Me.OcrDetailGrid.MultiSelectChecked = False
+        Me.OcrDetailGrid.Name = "grdOCRDetail"
         DataGridViewCellStyle112.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
         DataGridViewCellStyle112.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle112.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle112.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle112.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.ThirdGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle112
-        Me.ThirdGrid.RowHeadersWidth = 30
-        Me.ThirdGrid.RowTemplate.Height = 23
-        Me.ThirdGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ThirdGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ThirdGrid.Size = New System.Drawing.Size(684, 442)
-        Me.ThirdGrid.TabIndex = 0
-        Me.ThirdGrid.Value = Nothing
-        Me.ThirdGrid.ValueIsIcon = False
+        Me.OcrDetailGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle112
+        Me.OcrDetailGrid.RowHeadersWidth = 30
+        Me.OcrDetailGrid.RowTemplate.Height = 23
+        Me.OcrDetailGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.OcrDetailGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.OcrDetailGrid.Size = New System.Drawing.Size(684, 442)
+        Me.OcrDetailGrid.TabIndex = 0
+        Me.OcrDetailGrid.Value = Nothing
+        Me.OcrDetailGrid.ValueIsIcon = False
         '
-        'NinthTabPage
+        'ScanFillTabPage
         '
-        Me.NinthTabPage.Controls.Add(Me.SixthButton)
-        Me.NinthTabPage.Controls.Add(Me.SeventhButton)
-        Me.NinthTabPage.Controls.Add(Me.EighthButton)
-        Me.NinthTabPage.Controls.Add(Me.TwelfthLabel)
-        Me.NinthTabPage.Controls.Add(Me.FifteenthCheckBox)
-        Me.NinthTabPage.Controls.Add(Me.FirstTextBox)
-        Me.NinthTabPage.Controls.Add(Me.ThirteenthLabel)
-        Me.NinthTabPage.Controls.Add(Me.FilterPopupGrid)
-        Me.NinthTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.NinthTabPage.Name = "ScanFill"
-        Me.NinthTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.NinthTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.NinthTabPage.TabIndex = 7
-        Me.NinthTabPage.Text = "二维码填报属性"
-        Me.NinthTabPage.UseVisualStyleBackColor = True
+        Me.ScanFillTabPage.Controls.Add(Me.DeleteButton)
+        Me.ScanFillTabPage.Controls.Add(Me.AddButton)
+        Me.ScanFillTabPage.Controls.Add(Me.LinkTmpButton)
+        Me.ScanFillTabPage.Controls.Add(Me.MetroLabel5)
+        Me.ScanFillTabPage.Controls.Add(Me.OuterLinkCheckBox)
+        Me.ScanFillTabPage.Controls.Add(Me.LinkTmpTextBox)
+        Me.ScanFillTabPage.Controls.Add(Me.MetroLabel4)
+        Me.ScanFillTabPage.Controls.Add(Me.ScanFillGrid)
+        Me.ScanFillTabPage.Location = New System.Drawing.Point(4, 22)
+        Me.ScanFillTabPage.Name = "ScanFill"
+        Me.ScanFillTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me.ScanFillTabPage.Size = New System.Drawing.Size(718, 541)
+        Me.ScanFillTabPage.TabIndex = 7
+        Me.ScanFillTabPage.Text = "二维码填报属性"
+        Me.ScanFillTabPage.UseVisualStyleBackColor = True
         '
-        'SixthButton
+        'DeleteButton
         '
-        Me.SixthButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SixthButton.Location = New System.Drawing.Point(612, 121)
-        Me.SixthButton.Name = "btnDel"
-        Me.SixthButton.Size = New System.Drawing.Size(98, 23)
-        Me.SixthButton.TabIndex = 41
-        Me.SixthButton.Tag = "24019"
-        Me.SixthButton.Text = "删除"
-        Me.SixthButton.UseSelectable = True
+        Me.DeleteButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.DeleteButton.Location = New System.Drawing.Point(612, 121)
+        Me.DeleteButton.Name = "btnDel"
+        Me.DeleteButton.Size = New System.Drawing.Size(98, 23)
+        Me.DeleteButton.TabIndex = 41
+        Me.DeleteButton.Tag = "24019"
+        Me.DeleteButton.Text = "删除"
+        Me.DeleteButton.UseSelectable = True
         '
-        'SeventhButton
+        'AddButton
         '
-        Me.SeventhButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SeventhButton.Location = New System.Drawing.Point(612, 88)
-        Me.SeventhButton.Name = "btnAdd"
-        Me.SeventhButton.Size = New System.Drawing.Size(98, 23)
-        Me.SeventhButton.TabIndex = 40
-        Me.SeventhButton.Tag = "24018"
-        Me.SeventhButton.Text = "添加"
-        Me.SeventhButton.UseSelectable = True
+        Me.AddButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.AddButton.Location = New System.Drawing.Point(612, 88)
+        Me.AddButton.Name = "btnAdd"
+        Me.AddButton.Size = New System.Drawing.Size(98, 23)
+        Me.AddButton.TabIndex = 40
+        Me.AddButton.Tag = "24018"
+        Me.AddButton.Text = "添加"
+        Me.AddButton.UseSelectable = True
         '
-        'EighthButton
+        'LinkTmpButton
         '
-        Me.EighthButton.Location = New System.Drawing.Point(524, 14)
-        Me.EighthButton.Name = "btnLinkTmp"
-        Me.EighthButton.Size = New System.Drawing.Size(37, 23)
-        Me.EighthButton.TabIndex = 40
-        Me.EighthButton.Tag = "R0"
-        Me.EighthButton.Text = "..."
-        Me.EighthButton.UseSelectable = True
+        Me.LinkTmpButton.Location = New System.Drawing.Point(524, 14)
+        Me.LinkTmpButton.Name = "btnLinkTmp"
+        Me.LinkTmpButton.Size = New System.Drawing.Size(37, 23)
+        Me.LinkTmpButton.TabIndex = 40
+        Me.LinkTmpButton.Tag = "R0"
+        Me.LinkTmpButton.Text = "..."
+        Me.LinkTmpButton.UseSelectable = True
         '
-        'TwelfthLabel
+        'MetroLabel5
         '
-        Me.TwelfthLabel.AutoSize = True
-        Me.TwelfthLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.TwelfthLabel.Location = New System.Drawing.Point(16, 68)
-        Me.TwelfthLabel.Name = "MetroLabel5"
-        Me.TwelfthLabel.Size = New System.Drawing.Size(378, 17)
-        Me.TwelfthLabel.TabIndex = 39
-        Me.TwelfthLabel.Tag = "58830"
-        Me.TwelfthLabel.Text = "将以下本模板的数据包含在二维码中, 作为传递到被填报模板的输入项:"
+        Me.MetroLabel5.AutoSize = True
+        Me.MetroLabel5.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel5.Location = New System.Drawing.Point(16, 68)
+        Me.MetroLabel5.Name = "MetroLabel5"
+        Me.MetroLabel5.Size = New System.Drawing.Size(378, 17)
+        Me.MetroLabel5.TabIndex = 39
+        Me.MetroLabel5.Tag = "58830"
+        Me.MetroLabel5.Text = "将以下本模板的数据包含在二维码中, 作为传递到被填报模板的输入项:"
         '
-        'FifteenthCheckBox
+        'OuterLinkCheckBox
         '
-        Me.FifteenthCheckBox.AutoSize = True
-        Me.FifteenthCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.FifteenthCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.FifteenthCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.FifteenthCheckBox.Location = New System.Drawing.Point(20, 42)
-        Me.FifteenthCheckBox.Name = "chkOuterLink"
-        Me.FifteenthCheckBox.Size = New System.Drawing.Size(72, 17)
-        Me.FifteenthCheckBox.TabIndex = 38
-        Me.FifteenthCheckBox.Tag = "58827"
-        Me.FifteenthCheckBox.Text = "匿名填报"
-        Me.FifteenthCheckBox.UseSelectable = True
+        Me.OuterLinkCheckBox.AutoSize = True
+        Me.OuterLinkCheckBox.BackColor = System.Drawing.Color.Transparent
+        Me.OuterLinkCheckBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.OuterLinkCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.OuterLinkCheckBox.Location = New System.Drawing.Point(20, 42)
+        Me.OuterLinkCheckBox.Name = "chkOuterLink"
+        Me.OuterLinkCheckBox.Size = New System.Drawing.Size(72, 17)
+        Me.OuterLinkCheckBox.TabIndex = 38
+        Me.OuterLinkCheckBox.Tag = "58827"
+        Me.OuterLinkCheckBox.Text = "匿名填报"
+        Me.OuterLinkCheckBox.UseSelectable = True
         '
-        'FirstTextBox
-        '
-        '
+        'LinkTmpTextBox
         '
         '
-        Me.FirstTextBox.CustomButton.Image = Nothing
-        Me.FirstTextBox.CustomButton.Location = New System.Drawing.Point(337, 1)
-        Me.FirstTextBox.CustomButton.Name = ""
-        Me.FirstTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.FirstTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.FirstTextBox.CustomButton.TabIndex = 1
-        Me.FirstTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.FirstTextBox.CustomButton.UseSelectable = True
-        Me.FirstTextBox.CustomButton.Visible = False
-        Me.FirstTextBox.Lines = New String(-1) {}
-        Me.FirstTextBox.Location = New System.Drawing.Point(157, 13)
-        Me.FirstTextBox.MaxLength = 32767
-        Me.FirstTextBox.Name = "txtLinkTmp"
-        Me.FirstTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.FirstTextBox.ReadOnly = True
-        Me.FirstTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.FirstTextBox.SelectedText = ""
-        Me.FirstTextBox.SelectionLength = 0
-        Me.FirstTextBox.SelectionStart = 0
-        Me.FirstTextBox.ShortcutsEnabled = True
-        Me.FirstTextBox.Size = New System.Drawing.Size(361, 25)
-        Me.FirstTextBox.TabIndex = 37
-        Me.FirstTextBox.UseSelectable = True
-        Me.FirstTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.FirstTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.FirstTextBox.WordWrap = True
         '
-        'ThirteenthLabel
         '
-        Me.ThirteenthLabel.AutoSize = True
-        Me.ThirteenthLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.ThirteenthLabel.Location = New System.Drawing.Point(16, 16)
-        Me.ThirteenthLabel.Name = "MetroLabel4"
-        Me.ThirteenthLabel.Size = New System.Drawing.Size(128, 17)
-        Me.ThirteenthLabel.TabIndex = 36
-        Me.ThirteenthLabel.Tag = "58829"
-        Me.ThirteenthLabel.Text = "指定扫码后填报的模板"
+        Me.LinkTmpTextBox.CustomButton.Image = Nothing
+        Me.LinkTmpTextBox.CustomButton.Location = New System.Drawing.Point(337, 1)
+        Me.LinkTmpTextBox.CustomButton.Name = ""
+        Me.LinkTmpTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.LinkTmpTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.LinkTmpTextBox.CustomButton.TabIndex = 1
+        Me.LinkTmpTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.LinkTmpTextBox.CustomButton.UseSelectable = True
+        Me.LinkTmpTextBox.CustomButton.Visible = False
+        Me.LinkTmpTextBox.Lines = New String(-1) {}
+        Me.LinkTmpTextBox.Location = New System.Drawing.Point(157, 13)
+        Me.LinkTmpTextBox.MaxLength = 32767
+        Me.LinkTmpTextBox.Name = "txtLinkTmp"
+        Me.LinkTmpTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.LinkTmpTextBox.ReadOnly = True
+        Me.LinkTmpTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.LinkTmpTextBox.SelectedText = ""
+        Me.LinkTmpTextBox.SelectionLength = 0
+        Me.LinkTmpTextBox.SelectionStart = 0
+        Me.LinkTmpTextBox.ShortcutsEnabled = True
+        Me.LinkTmpTextBox.Size = New System.Drawing.Size(361, 25)
+        Me.LinkTmpTextBox.TabIndex = 37
+        Me.LinkTmpTextBox.UseSelectable = True
+        Me.LinkTmpTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.LinkTmpTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.LinkTmpTextBox.WordWrap = True
         '
-        'FilterPopupGrid
+        'MetroLabel4
         '
-        Me.FilterPopupGrid.AllowUserToAddRows = False
-        Me.FilterPopupGrid.AllowUserToDeleteRows = False
+        Me.MetroLabel4.AutoSize = True
+        Me.MetroLabel4.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel4.Location = New System.Drawing.Point(16, 16)
+        Me.MetroLabel4.Name = "MetroLabel4"
+        Me.MetroLabel4.Size = New System.Drawing.Size(128, 17)
+        Me.MetroLabel4.TabIndex = 36
+        Me.MetroLabel4.Tag = "58829"
+        Me.MetroLabel4.Text = "指定扫码后填报的模板"
+        '
+        'ScanFillGrid
+        '
+        Me.ScanFillGrid.AllowUserToAddRows = False
+        Me.ScanFillGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle113.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.FilterPopupGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle113
-        Me.FilterPopupGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.ScanFillGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle113
+        Me.ScanFillGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FilterPopupGrid.AutoSort = True
-        Me.FilterPopupGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.FilterPopupGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.FilterPopupGrid.CanPaste2Popup = False
-        Me.FilterPopupGrid.ChkMultiSelect = False
-        Me.FilterPopupGrid.ClickCellToChecked = True
-        Me.FilterPopupGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.ScanFillGrid.AutoSort = True
+        Me.ScanFillGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.ScanFillGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.ScanFillGrid.CanPaste2Popup = False
+        Me.ScanFillGrid.ChkMultiSelect = False
+        Me.ScanFillGrid.ClickCellToChecked = True
+        Me.ScanFillGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle114.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle114.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle114.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle114.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle114.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle114.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.FilterPopupGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle114
-        Me.FilterPopupGrid.ColumnHeadersHeight = 30
-        Me.FilterPopupGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.FilterPopupGrid.CtrlShiftSelectMode = False
+        Me.ScanFillGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle114
+        Me.ScanFillGrid.ColumnHeadersHeight = 30
+        Me.ScanFillGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.ScanFillGrid.CtrlShiftSelectMode = False
         DataGridViewCellStyle115.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle115.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle115.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -1774,29 +1774,29 @@ Partial Class ComboGridDialog
         DataGridViewCellStyle115.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle115.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle115.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.FilterPopupGrid.DefaultCellStyle = DataGridViewCellStyle115
-        Me.FilterPopupGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.FilterPopupGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.FilterPopupGrid.ImageValue = Nothing
-        Me.FilterPopupGrid.Location = New System.Drawing.Point(16, 88)
-        Me.FilterPopupGrid.MultiSelectChecked = False
-        Me.FilterPopupGrid.Name = "grdScanFill"
+        Me.ScanFillGrid.DefaultCellStyle = DataGridViewCellStyle115
+        Me.ScanFillGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.ScanFillGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.ScanFillGrid.ImageValue = Nothing
+        Me.ScanFillGrid.Location = New System.Drawing.Point(16, 88)
+        Me.ScanFillGrid.MultiSelectChecked = False
+        Me.ScanFillGrid.Name = "grdScanFill"
         DataGridViewCellStyle116.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle116.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle116.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle116.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle116.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.FilterPopupGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle116
-        Me.FilterPopupGrid.RowHeadersWidth = 30
+        Me.ScanFillGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle116
+        Me.ScanFillGrid.RowHeadersWidth = 30
         DataGridViewCellStyle117.BackColor = System.Drawing.SystemColors.Window
-        Me.FilterPopupGrid.RowsDefaultCellStyle = DataGridViewCellStyle117
-        Me.FilterPopupGrid.RowTemplate.Height = 23
-        Me.FilterPopupGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.FilterPopupGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.FilterPopupGrid.Size = New System.Drawing.Size(590, 413)
-        Me.FilterPopupGrid.TabIndex = 17
-        Me.FilterPopupGrid.Value = Nothing
-        Me.FilterPopupGrid.ValueIsIcon = False
+        Me.ScanFillGrid.RowsDefaultCellStyle = DataGridViewCellStyle117
+        Me.ScanFillGrid.RowTemplate.Height = 23
+        Me.ScanFillGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.ScanFillGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.ScanFillGrid.Size = New System.Drawing.Size(590, 413)
+        Me.ScanFillGrid.TabIndex = 17
+        Me.ScanFillGrid.Value = Nothing
+        Me.ScanFillGrid.ValueIsIcon = False
         '
         'SelectStdButton
         '
@@ -1888,27 +1888,27 @@ Partial Class ComboGridDialog
         Me.FieldTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.FieldTextBox.WordWrap = True
         '
-        'SixthLabel
+        'Label1
         '
-        Me.SixthLabel.AutoSize = True
-        Me.SixthLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SixthLabel.Location = New System.Drawing.Point(7, 43)
-        Me.SixthLabel.Name = "Label1"
-        Me.SixthLabel.Size = New System.Drawing.Size(65, 20)
-        Me.SixthLabel.TabIndex = 0
-        Me.SixthLabel.Tag = "R25609"
-        Me.SixthLabel.Text = "字段名："
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Location = New System.Drawing.Point(7, 43)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(65, 20)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Tag = "R25609"
+        Me.Label1.Text = "字段名："
         '
-        'SeventhLabel
+        'Label2
         '
-        Me.SeventhLabel.AutoSize = True
-        Me.SeventhLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SeventhLabel.Location = New System.Drawing.Point(7, 74)
-        Me.SeventhLabel.Name = "Label2"
-        Me.SeventhLabel.Size = New System.Drawing.Size(79, 20)
-        Me.SeventhLabel.TabIndex = 1
-        Me.SeventhLabel.Tag = "R25621"
-        Me.SeventhLabel.Text = "数据规范："
+        Me.Label2.AutoSize = True
+        Me.Label2.BackColor = System.Drawing.Color.Transparent
+        Me.Label2.Location = New System.Drawing.Point(7, 74)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(79, 20)
+        Me.Label2.TabIndex = 1
+        Me.Label2.Tag = "R25621"
+        Me.Label2.Text = "数据规范："
         '
         'ComboGridDialog
         '
@@ -1918,15 +1918,15 @@ Partial Class ComboGridDialog
         Me.ClientSize = New System.Drawing.Size(745, 751)
         Me.Controls.Add(Me.CancelButton)
         Me.Controls.Add(Me.OkButton)
-        Me.Controls.Add(Me.SecondCheckBox)
+        Me.Controls.Add(Me.DropDownMiaCheckBox)
         Me.Controls.Add(Me.RefreshCheckBox)
         Me.Controls.Add(Me.MainTabControl)
         Me.Controls.Add(Me.SelectStdButton)
         Me.Controls.Add(Me.ClearStdButton)
         Me.Controls.Add(Me.StdNameTextBox)
         Me.Controls.Add(Me.FieldTextBox)
-        Me.Controls.Add(Me.SixthLabel)
-        Me.Controls.Add(Me.SeventhLabel)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label2)
         Me.Cursor = System.Windows.Forms.Cursors.Default
         Me.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.KeyPreview = False
@@ -1943,43 +1943,43 @@ Partial Class ComboGridDialog
         Me.AutoIdGenPanel.ResumeLayout(False)
         Me.AutoIdFieldGroupBox.ResumeLayout(False)
         CType(Me.AutoIdGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.FirstTabPage.ResumeLayout(False)
-        Me.ContentPanel.ResumeLayout(False)
-        Me.MainSplitContainer.Panel1.ResumeLayout(False)
-        Me.MainSplitContainer.Panel2.ResumeLayout(False)
-        CType(Me.MainSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.MainSplitContainer.ResumeLayout(False)
-        CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ThirdGroupBox.ResumeLayout(False)
-        Me.ThirdGroupBox.PerformLayout()
-        CType(Me.KeyedPopupGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.FourthGroupBox.ResumeLayout(False)
-        Me.FourthGroupBox.PerformLayout()
-        Me.FifthGroupBox.ResumeLayout(False)
-        Me.SixthGroupBox.ResumeLayout(False)
-        Me.SixthGroupBox.PerformLayout()
-        Me.SecondTabPage.ResumeLayout(False)
-        Me.FirstGroupBox.ResumeLayout(False)
-        CType(Me.PopupGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.SecondGroupBox.ResumeLayout(False)
-        Me.SecondGroupBox.PerformLayout()
+        Me.FieldTabPage.ResumeLayout(False)
+        Me.DynamicPanel.ResumeLayout(False)
+        Me.DynamicSplitContainer.Panel1.ResumeLayout(False)
+        Me.DynamicSplitContainer.Panel2.ResumeLayout(False)
+        CType(Me.DynamicSplitContainer, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.DynamicSplitContainer.ResumeLayout(False)
+        CType(Me.DynamicGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ListGroupBox.ResumeLayout(False)
+        Me.ListGroupBox.PerformLayout()
+        CType(Me.ListGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TreeGroupBox.ResumeLayout(False)
+        Me.TreeGroupBox.PerformLayout()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.ReturnGroupBox.ResumeLayout(False)
+        Me.ReturnGroupBox.PerformLayout()
+        Me.BarcodeTabPage.ResumeLayout(False)
+        Me.BarcodeGroupBox.ResumeLayout(False)
+        CType(Me.BarcodeBindGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.UseTypeGroupBox.ResumeLayout(False)
+        Me.UseTypeGroupBox.PerformLayout()
         Me.ThirdTabPage.ResumeLayout(False)
         Me.ThirdTabPage.PerformLayout()
-        Me.FourthTabPage.ResumeLayout(False)
-        CType(Me.SelectionGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.FifthTabPage.ResumeLayout(False)
-        Me.FifthTabPage.PerformLayout()
-        Me.SixthTabPage.ResumeLayout(False)
-        Me.MainTabControl2.ResumeLayout(False)
-        Me.SeventhTabPage.ResumeLayout(False)
-        Me.SeventhTabPage.PerformLayout()
-        CType(Me.SecondGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.EighthTabPage.ResumeLayout(False)
-        Me.EighthTabPage.PerformLayout()
-        CType(Me.ThirdGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.NinthTabPage.ResumeLayout(False)
-        Me.NinthTabPage.PerformLayout()
-        CType(Me.FilterPopupGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PageInfoCollection.ResumeLayout(False)
+        CType(Me.InfoCollectionGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PageSignature.ResumeLayout(False)
+        Me.PageSignature.PerformLayout()
+        Me.PageOcr.ResumeLayout(False)
+        Me.OcrTabControl.ResumeLayout(False)
+        Me.OcrMainTabPage.ResumeLayout(False)
+        Me.OcrMainTabPage.PerformLayout()
+        CType(Me.OcrMainGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OcrDetailTabPage.ResumeLayout(False)
+        Me.OcrDetailTabPage.PerformLayout()
+        CType(Me.OcrDetailGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ScanFillTabPage.ResumeLayout(False)
+        Me.ScanFillTabPage.PerformLayout()
+        CType(Me.ScanFillGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -1,19 +1,19 @@
 Namespace ObtaTor
 Partial Friend Class ComboGridDialog
     ''' <summary>
-    ''' One search for a fill field of the keyed grid: the list's captions and field ids, and the
-    ''' copy of the chosen caption (and its field id) into the keyed grid's current row.
+    ''' One search for a fill field of ListGrid: the list's captions and field ids, and the
+    ''' copy of the chosen caption (and its field id) into ListGrid's current row.
     ''' </summary>
     Private Class FieldSearchState
         Public Owner As ComboGridDialog
         Public LookupMap As Dictionary(Of String, String)
 
         Public Sub CopyRowFromGrid(ByVal grid As ControlLibrary.MyGrid)
-            If grid.CurrentRow Is Nothing OrElse Owner.KeyedPopupGrid.CurrentRow Is Nothing Then Return
+            If grid.CurrentRow Is Nothing OrElse Owner.ListGrid.CurrentRow Is Nothing Then Return
             Dim capt As String = CStr(grid.CurrentRow.Cells(grid.ColumnCount - 1).Value)
             If Not LookupMap.ContainsKey(capt) Then Return
-            Owner.KeyedPopupGrid.Text(Owner.KeyedPopupGrid.CurrentRowIndex, 1) = LookupMap(capt)
-            Owner.KeyedPopupGrid.Text(Owner.KeyedPopupGrid.CurrentRowIndex, 2) = capt
+            Owner.ListGrid.Text(Owner.ListGrid.CurrentRowIndex, 1) = LookupMap(capt)
+            Owner.ListGrid.Text(Owner.ListGrid.CurrentRowIndex, 2) = capt
         End Sub
     End Class
 End Class

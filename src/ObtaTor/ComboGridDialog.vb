@@ -65,7 +65,7 @@ Partial Friend Class ComboGridDialog
     Private WithEvents ContainFldNameCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents MatchBarcodeButton As MetroFramework.Controls.MetroButton
     Private WithEvents PageOcr As System.Windows.Forms.TabPage
-    Private WithEvents TabControl As System.Windows.Forms.TabControl
+    Private WithEvents OcrTabControl As System.Windows.Forms.TabControl
     Private WithEvents OcrMainTabPage As System.Windows.Forms.TabPage
     Private WithEvents OcrMainComboBox As MetroFramework.Controls.MetroComboBox
     Private WithEvents OcrMainLabel As MetroFramework.Controls.MetroLabel
@@ -100,7 +100,7 @@ Partial Friend Class ComboGridDialog
     Private WithEvents RadioKey As MetroFramework.Controls.MetroRadioButton
     Private WithEvents RadioText As MetroFramework.Controls.MetroRadioButton
     Private WithEvents NoMatchTreeCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents SplitContainer As System.Windows.Forms.SplitContainer
+    Private WithEvents DynamicSplitContainer As System.Windows.Forms.SplitContainer
     Private WithEvents LimitExpandCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents ScanFillTabPage As System.Windows.Forms.TabPage
     Private WithEvents MetroLabel5 As MetroFramework.Controls.MetroLabel
