@@ -6,7 +6,7 @@ Partial Class ComboGridDialog
 
 
 
-    Private Sub OnStdTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SelectStdButton.Click
+    Private Sub OnSelectStdClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelectStdButton.Click
         On Error GoTo err_doing
 
         ' Types at ordinal 4 and above clear the grid and reset the current row before the picker
@@ -203,7 +203,7 @@ err_doing:
 
     End Sub
 
-    Private Sub OnFormLoad2(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         On Error GoTo err_doing
 
         ' Must connect before loading, because a spacer field opens the picker during load, and
@@ -228,7 +228,7 @@ err_doing:
         _stdName = _currentField.StdName
         Dim FldStd As ESRtFldStd
         For Each FldStd In _currentField.FldStdList
-            ' Builds the comma-separated id list that OnStdTypeChanged and RefreshTypeSettings
+            ' Builds the comma-separated id list that OnSelectStdClick and RefreshTypeSettings
             ' split and match against.
             Call ObtaTor.PubFunc.AppItemToList(FldStd.StdId, _autoNumberCode, ",", False)
         Next
@@ -273,7 +273,7 @@ err_doing:
 
         If _stdType = CESEnum_StdType.Spacer Then
             ' A spacer field has no settings of its own, so the picker is opened immediately.
-            OnStdTypeChanged(SelectStdButton, New EventArgs)
+            OnSelectStdClick(SelectStdButton, New EventArgs)
             Exit Sub
         End If
 

@@ -183,7 +183,7 @@ Partial Friend Class ComboGridDialog
 
     End Function
 
-    Private Sub OnCellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles DynamicGrid.CellEndEdit
+    Private Sub OnCellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DynamicGrid.CellEndEdit
         ' The rule's dependent grids are rebuilt only when column 7 of the edited row holds text,
         ' so a blank value leaves them as they are.
         If DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 7) <> "" Then

@@ -11,7 +11,7 @@ Partial Friend Class ComboGridDialog
     ''' <summary>
     ''' 新创建一个控件，显示出来。
     ''' </summary>
-    Private Sub DataGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DynamicGrid.EditingControlShowing
+    Private Sub DynamicGrid_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles DynamicGrid.EditingControlShowing
         Me.ShowPopButtonEditingControl(sender, e)
     End Sub
 
@@ -32,8 +32,8 @@ Partial Friend Class ComboGridDialog
         Me._popButtonEditingControl.EditingControlFormattedValue = tbc.Text
         whdt.Controls.Add(Me._popButtonEditingControl)
         Me._popButtonEditingControl.EditingControlDataGridView = CType(sender, DataGridView)
-        AddHandler Me._popButtonEditingControl.Popup, AddressOf Me.DataGrid_Popup
-        AddHandler Me._popButtonEditingControl.popClear, AddressOf Me.DataGrid_PopClear
+        AddHandler Me._popButtonEditingControl.Popup, AddressOf Me.DynamicGrid_Popup
+        AddHandler Me._popButtonEditingControl.popClear, AddressOf Me.DynamicGrid_PopClear
         Me._popButtonEditingControl.Dock = DockStyle.Fill
         Me._popButtonEditingControl.BringToFront()
         whdt.Controls.Add(tbc)
@@ -58,8 +58,8 @@ Partial Friend Class ComboGridDialog
 
     Private Sub ReleasePopButtonEditingControl()
         If Me._popButtonEditingControl Is Nothing Then Exit Sub
-        RemoveHandler Me._popButtonEditingControl.Popup, AddressOf Me.DataGrid_Popup
-        RemoveHandler Me._popButtonEditingControl.popClear, AddressOf Me.DataGrid_PopClear
+        RemoveHandler Me._popButtonEditingControl.Popup, AddressOf Me.DynamicGrid_Popup
+        RemoveHandler Me._popButtonEditingControl.popClear, AddressOf Me.DynamicGrid_PopClear
         Me._popButtonEditingControl.Dispose()
         Me._popButtonEditingControl = Nothing
     End Sub
@@ -68,7 +68,7 @@ Partial Friend Class ComboGridDialog
     ''' Columns 8 and 9 depend on the column 3 condition, and column 13 on the column 4 condition,
     ''' so they are emptied along with it.
     ''' </summary>
-    Private Sub DataGrid_PopClear(ByVal rowIndex As Integer, ByVal columnIndex As Integer) Handles DynamicGrid.popClear
+    Private Sub DynamicGrid_PopClear(ByVal rowIndex As Integer, ByVal columnIndex As Integer) Handles DynamicGrid.popClear
         Me.DynamicGrid.Text(rowIndex, Me.DynamicGrid.RealColumnIndex(columnIndex)) = ""
         If Me.DynamicGrid.RealColumnIndex(columnIndex) = 3 Then
             Me.DynamicGrid.Text(rowIndex, 8) = ""
@@ -83,7 +83,7 @@ Partial Friend Class ComboGridDialog
 #End Region
 
 
-    Private Sub DataGrid_Popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles DynamicGrid.popup
+    Private Sub DynamicGrid_Popup(ByVal sender As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles DynamicGrid.popup
         Dim rtfid As String = ""
         Dim sCptFmla As String
         Dim tmpFmla As String
@@ -136,7 +136,7 @@ Partial Friend Class ComboGridDialog
     End Sub
 
 
-    Private Sub DataGrid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DynamicGrid.CellMouseClick
+    Private Sub DynamicGrid_CellMouseClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles DynamicGrid.CellMouseClick
         Me.LoadRowProperties(Me.DynamicGrid.CurrentRowIndex)
     End Sub
 
@@ -649,7 +649,7 @@ Partial Friend Class ComboGridDialog
     ''' Stores 1 or 0 in column 15, the value LoadRowProperties and SaveRowProperties test against
     ''' "1".
     ''' </summary>
-    Private Sub SeventhCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoMatchListCheckBox.CheckedChanged
+    Private Sub NoMatchListCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoMatchListCheckBox.CheckedChanged
         If DynamicGrid.CurrentRow Is Nothing Then Exit Sub
         If Me.NoMatchListCheckBox.Checked Then
             Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, 15) = 1

@@ -141,13 +141,13 @@ Partial Friend Class ComboGridDialog
         If _currentTable.Style = CESEnum_TabStyle.Normal Then
             NoMatchListCheckBox.Visible = False
             NoMatchTreeCheckBox.Visible = False
-            SetPanelVisible(False)
+            SetDistinctFromSelfVisible(False)
             LimitExpandCheckBox.Visible = False
         Else
             ListMultiCheckBox.Enabled = True
             NoMatchListCheckBox.Visible = True
             NoMatchTreeCheckBox.Visible = True
-            SetPanelVisible(True)
+            SetDistinctFromSelfVisible(True)
             LimitExpandCheckBox.Visible = True
         End If
 
@@ -166,7 +166,7 @@ Partial Friend Class ComboGridDialog
     ''' Runs when Reset is clicked. Clearing _autoNumberCode makes a later Save do nothing until a
     ''' standard is chosen again.
     ''' </summary>
-    Private Sub OnFormLoad(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearStdButton.Click
+    Private Sub OnClearStdClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearStdButton.Click
         _stdType = 0
         _stdName = ""
         _autoNumberCode = ""

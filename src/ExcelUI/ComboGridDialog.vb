@@ -123,7 +123,7 @@ Partial Friend Class ComboGridDialog
             SortByNodeCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 24)
         Else
             ' Checked is cleared before Enabled is turned off. Setting it to False raises
-            ' OnCheckBox18Changed, which writes "0" into column 18.
+            ' OnCheckDescendantChanged, which writes "0" into column 18.
             CheckDescendantCheckBox.Checked = False
             CheckDescendantCheckBox.Enabled = False
             SortByNodeCheckBox.Checked = False
@@ -166,14 +166,14 @@ Partial Friend Class ComboGridDialog
         Return Not _autoIdRepo.CheckBeenUsed(CInt(_autoNumberCode))
     End Function
 
-    Private Sub SetPanelVisible(ByVal visible As Boolean)
+    Private Sub SetDistinctFromSelfVisible(ByVal visible As Boolean)
         DistinctFromSelfCheckBox.Visible = visible
     End Sub
 
-    Private Sub SetPanelEnabled(ByVal enabled As Boolean)
+    Private Sub SetDistinctFromSelfEnabled(ByVal enabled As Boolean)
         DistinctFromSelfCheckBox.Enabled = enabled
     End Sub
-    Private Sub OnPanelCheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DistinctFromSelfCheckBox.CheckedChanged
+    Private Sub OnDistinctFromSelfChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DistinctFromSelfCheckBox.CheckedChanged
 
         Dim rowIndex As Integer
         rowIndex = DynamicGrid.CurrentRowIndex
@@ -181,7 +181,7 @@ Partial Friend Class ComboGridDialog
         DynamicGrid.[Text](rowIndex, 17) = CType(IIf(DistinctFromSelfCheckBox.Checked, "1", "0"), String)
 
     End Sub
-    Private Sub OnCheckBox18Changed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDescendantCheckBox.CheckedChanged
+    Private Sub OnCheckDescendantChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDescendantCheckBox.CheckedChanged
 
         If CheckDescendantCheckBox.Checked Then
             DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) = "1"
@@ -275,19 +275,19 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub LoadSourceDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrMainComboBox.TextChanged
+    Private Sub LoadOcrMainDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrMainComboBox.TextChanged
         Dim cboItmLst As New ArrayList
         cboItmLst = GetFieldItemsForTable(0, OcrMainComboBox.Text)
         OcrMainGrid.SetDropDown(3, cboItmLst)
     End Sub
 
-    Private Sub LoadTargetDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrDetailComboBox.TextChanged
+    Private Sub LoadOcrDetailDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrDetailComboBox.TextChanged
         Dim cboItmLst As New ArrayList
         cboItmLst = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
         OcrDetailGrid.SetDropDown(3, cboItmLst)
     End Sub
 
-    Private Sub FillTargetRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrDetailButton.Click
+    Private Sub FillOcrDetailRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrDetailButton.Click
         Dim cboItmLst As New ArrayList
         cboItmLst = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
         If cboItmLst.Count = 0 Then Return
@@ -305,7 +305,7 @@ Partial Friend Class ComboGridDialog
                 If bkLstFld = OcrDetailGrid.Text(i, 2) Then
                     With OcrDetailGrid
                         ' The item value goes into column 3 and also into column 6, the same
-                        ' pairing that OnTargetCellEdited keeps.
+                        ' pairing that OnOcrDetailCellEdited keeps.
                         .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
                     End With
                     Exit For
@@ -314,7 +314,7 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub FillSourceRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrMainButton.Click
+    Private Sub FillOcrMainRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrMainButton.Click
         Dim cboItmLst As New ArrayList
         cboItmLst = GetFieldItemsForTable(0, OcrMainComboBox.Text)
         If cboItmLst.Count = 0 Then Return
@@ -339,20 +339,20 @@ Partial Friend Class ComboGridDialog
         Next
     End Sub
 
-    Private Sub OnSourceCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrMainGrid.SelectedIndexChanged
+    Private Sub OnOcrMainCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrMainGrid.SelectedIndexChanged
         If colIndex = 3 Then
             ' Column 6 mirrors the value chosen in column 3.
             OcrMainGrid.Text(OcrMainGrid.CurrentRowIndex, 6) = vl
         End If
     End Sub
 
-    Private Sub OnTargetCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrDetailGrid.SelectedIndexChanged
+    Private Sub OnOcrDetailCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrDetailGrid.SelectedIndexChanged
         If colIndex = 3 Then
             OcrDetailGrid.Text(OcrDetailGrid.CurrentRowIndex, 6) = vl
         End If
     End Sub
 
-    Private Sub OnRefGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListGrid.KeyDown
+    Private Sub OnListGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListGrid.KeyDown
         ' 46 is Keys.Delete. The key clears the link columns of each selected row but keeps the
         ' rows.
         If CType(e.KeyCode, System.Int32) = 46 Then
@@ -366,7 +366,7 @@ Partial Friend Class ComboGridDialog
         End If
     End Sub
 
-    Private Sub OnTableGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BarcodeBindGrid.KeyDown
+    Private Sub OnBarcodeBindGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BarcodeBindGrid.KeyDown
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer
@@ -378,12 +378,12 @@ Partial Friend Class ComboGridDialog
         End If
     End Sub
 
-    Private Sub OnSourceGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrMainGrid.KeyDown
+    Private Sub OnOcrMainGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrMainGrid.KeyDown
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer
             For iRow = 0 To CType(OcrMainGrid.SelectedRows.Count - 1, Integer)
-                ' A cleared row gets "0" in columns 3 and 6, the marker FillSourceRows treats as
+                ' A cleared row gets "0" in columns 3 and 6, the marker FillOcrMainRows treats as
                 ' unset.
                 OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
                 OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
@@ -392,7 +392,7 @@ Partial Friend Class ComboGridDialog
         End If
     End Sub
 
-    Private Sub OnTargetGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrDetailGrid.KeyDown
+    Private Sub OnOcrDetailGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrDetailGrid.KeyDown
         If CType(e.KeyCode, System.Int32) = 46 Then
 
             Dim iRow As Integer

@@ -34,9 +34,9 @@ Partial Class ComboGridDialog
         ScanFillGrid.Text(rowindex, colindex + 1) = ""
     End Sub
 
-    Private Sub OnBaseCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListMultiCheckBox.CheckedChanged
+    Private Sub OnListMultiChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ListMultiCheckBox.CheckedChanged
         MergeFillCheckBox.Enabled = ListMultiCheckBox.Checked
-        ' Unchecking the base box also unchecks the secondary box, which runs its handler. Both
+        ' Unchecking ListMultiCheckBox also unchecks MergeFillCheckBox, which runs its handler. Both
         ' boxes then end unchecked.
         If MergeFillCheckBox.Enabled = False Then
             MergeFillCheckBox.Checked = False
@@ -45,7 +45,7 @@ Partial Class ComboGridDialog
         FillDirectRightCheck.Enabled = ListMultiCheckBox.Checked AndAlso Not MergeFillCheckBox.Checked
 
     End Sub
-    Private Sub OnSecondaryCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MergeFillCheckBox.CheckedChanged
+    Private Sub OnMergeFillChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MergeFillCheckBox.CheckedChanged
         SeparatorTextBox.Enabled = MergeFillCheckBox.Checked
         If MergeFillCheckBox.Checked Then
             FillDirectRightCheck.Checked = False
