@@ -122,7 +122,7 @@ err_doing:
         Dim arrFldsName() As String
         Dim arrFldsStyle() As String
         Dim arrFldsGrpSpec() As String
-        Dim jijC As Integer
+        Dim i As Integer
 
         arrFldsId = Split(_autoNumberCode, ",", , CompareMethod.Text)
         arrFldsName = Split(_stdName, ",", , CompareMethod.Text)
@@ -138,19 +138,19 @@ err_doing:
 
         ApplyColumnWidths()
 
-        '判断并移除grid中多余的行，jijC前未重新排序
-        For jijC = (DynamicGrid.RowCount - 1) To 0 Step -1
+        '判断并移除grid中多余的行，i前未重新排序
+        For i = (DynamicGrid.RowCount - 1) To 0 Step -1
             ' Ids are wrapped in commas on both sides so only whole ids match: with ids "3,12", a
             ' row holding 1 searches ",1," in ",3,12," and is removed, where a bare "1" would have
             ' matched inside "12". The loop runs backwards so RemoveAt does not shift rows it has
             ' yet to visit.
-            If InStr(1, "," & _autoNumberCode & ",", "," & DynamicGrid.Text(jijC, 5) & ",", CompareMethod.Text) <= 0 Then
-                DynamicGrid.Rows.RemoveAt(jijC)
+            If InStr(1, "," & _autoNumberCode & ",", "," & DynamicGrid.Text(i, 5) & ",", CompareMethod.Text) <= 0 Then
+                DynamicGrid.Rows.RemoveAt(i)
             End If
         Next
-        '遍历并添加到 grid中，jijC
-        For jijC = 0 To FCount
-            FCCount = DynamicGrid.FindRow(5, arrFldsId(jijC), 0) '用 ID遍历
+        '遍历并添加到 grid中，i
+        For i = 0 To FCount
+            FCCount = DynamicGrid.FindRow(5, arrFldsId(i), 0) '用 ID遍历
             '如果不存在，则添加新行
             If FCCount = -1 Then
                 DynamicGrid.RowCount = DynamicGrid.RowCount + 1
@@ -162,22 +162,22 @@ err_doing:
                 If _dtNameList = "" Then
                     dt_name = ""
                 Else
-                    dt_name = arrFldsStyle(jijC)
+                    dt_name = arrFldsStyle(i)
                 End If
                 '20161018 add 限制横排列表式表格新增的栏目说
                 Dim Allowflg As Boolean = True
                 ' A horizontal list added to a one-column table gets multi-select off. The
                 ' line-group flag below is set only for line groups in one-column tables and is
                 ' passed as MergeFill.
-                If CInt(arrFldsGrpSpec(jijC)) = CESEnum_StdType.ListRec_Horizontal And _currentTable.Style = CESEnum_TabStyle.OneColumn Then
+                If CInt(arrFldsGrpSpec(i)) = CESEnum_StdType.ListRec_Horizontal And _currentTable.Style = CESEnum_TabStyle.OneColumn Then
                     Allowflg = False
                 End If
 
                 '20190830 组
-                Dim AllowflgBaseTypeGrp As Boolean = CInt(arrFldsGrpSpec(jijC)) = CESEnum_StdType.LineGrp
+                Dim AllowflgBaseTypeGrp As Boolean = CInt(arrFldsGrpSpec(i)) = CESEnum_StdType.LineGrp
                 AllowflgBaseTypeGrp = AllowflgBaseTypeGrp And _currentTable.Style = CESEnum_TabStyle.OneColumn
 
-                Call AddFieldRow(FCCount, CInt(arrFldsGrpSpec(jijC)), CInt(arrFldsId(jijC)), arrFldsName(jijC), dt_name, "", "",
+                Call AddFieldRow(FCCount, CInt(arrFldsGrpSpec(i)), CInt(arrFldsId(i)), arrFldsName(i), dt_name, "", "",
                      "", "", 1, Allowflg, "", "", 0, 0, 1, 0, 0, -1, False, AllowflgBaseTypeGrp, "", False, False, 0)
 
 
@@ -277,7 +277,7 @@ err_doing:
             Exit Sub
         End If
 
-        Dim jijC, noCondIdx As Integer
+        Dim i, noCondIdx As Integer
         If _stdType = CESEnum_StdType.AutoIdGen Then
             '绑定为原表主键是否选中
             Dim HasBindItself As Boolean = _currentField.HasBindFld
@@ -338,15 +338,15 @@ err_doing:
             ' The first standard with an empty OpCond is held back and appended as the last row,
             ' and the rows after it move up by one. With three standards where the second has no
             ' condition, the order is 1, 3, 2. Later standards with an empty OpCond stay in place.
-            For jijC = 1 To _currentField.FldStdList.Count
-                Dim FieldsStd As ESRtFldStd = _currentField.FldStdList.Item(jijC - 1)
+            For i = 1 To _currentField.FldStdList.Count
+                Dim FieldsStd As ESRtFldStd = _currentField.FldStdList.Item(i - 1)
                 With FieldsStd
                     ' noCondIdx is 1-based, so 0 means no unconditioned standard has been seen
                     ' yet.
                     If .OpCond = "" And noCondIdx = 0 Then
-                        noCondIdx = jijC
+                        noCondIdx = i
                     Else
-                        Call AddFieldRow(jijC - 1 - IIf(noCondIdx > 0, 1, 0), .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
+                        Call AddFieldRow(i - 1 - IIf(noCondIdx > 0, 1, 0), .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
                     .ListGrpSpec, .OpCond, .TreeSeparateFill, .MultiSel, .ListFill, .OpCond, .FilterNoMatch, .TreeRtnType,
                     .DistinctFromSelf, .CheckDescendant, .StdMia, .AutoPopup, .LimitExpand, .MergeFill, .SeparatorChar, .SortByNode,
                    .DropdownMode, .FillDirect)
@@ -398,16 +398,16 @@ err_doing:
 
     Private Sub LoadBindings()
 
-        Dim jijC As Integer
+        Dim i As Integer
 
         ' Resetting to zero first drops old rows before sizing the grid to the bindings.
         AutoIdGrid.RowCount = 0
 
         AutoIdGrid.RowCount = _currentField.FldIdBinds.Count
 
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
-                Call AddIdPartRow(jijC, .Type, .Content, CType(.BindRtfId, String), .BindRtfName, .PartId)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
+                Call AddIdPartRow(i, .Type, .Content, CType(.BindRtfId, String), .BindRtfName, .PartId)
 
             End With
         Next
@@ -415,15 +415,15 @@ err_doing:
     End Sub
     '二维码编号部分
     Private Sub LoadBarcodeBindings()
-        Dim jijC As Integer
+        Dim i As Integer
 
         BarcodeBindGrid.RowCount = 0
 
         BarcodeBindGrid.RowCount = _currentField.FldIdBinds.Count
 
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
-                BarcodeBindGrid.SetRow(jijC, .Content, .BindRtfName, .PartId, .BindRtfId)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
+                BarcodeBindGrid.SetRow(i, .Content, .BindRtfName, .PartId, .BindRtfId)
 
             End With
         Next
@@ -436,12 +436,12 @@ err_doing:
 
         InfoCollectionGrid.RowCount = _currentField.FldIdBinds.Count
 
-        Dim jijC As Integer
+        Dim i As Integer
         Dim OCRPartType As String = ""
         Dim OCRFlags As String = "12345611"
 
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
                 ' This is a substring test on the digit string, not a list lookup. PartId 4, 11
                 ' and 45 all match, 7 does not.
                 If OCRFlags.Contains(.PartId.ToString) Then
@@ -450,7 +450,7 @@ err_doing:
                     OCRPartType = "" '不支持
                 End If
 
-                InfoCollectionGrid.SetRow(jijC, .Content, .BindRtfId, .PartId, .BindRtfId, OCRPartType)
+                InfoCollectionGrid.SetRow(i, .Content, .BindRtfId, .PartId, .BindRtfId, OCRPartType)
             End With
         Next
 
@@ -458,7 +458,7 @@ err_doing:
 
     Private Sub LoadOcrParts()
         Dim OCRTable As ESRtTable
-        Dim jijC As Integer
+        Dim i As Integer
         Dim stdocrm As ESStdOCRRepo = New ESStdOCRRepo
         Dim stdocr As ESStdOCR = New ESStdOCR
         Dim intTablesOcr As Integer = 0
@@ -468,8 +468,8 @@ err_doing:
         OcrDetailGrid.RowCount = 0
 
         '固定段信息处理
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
                 '0为固定段信息
 
                 If .OCRPartType = 0 Then

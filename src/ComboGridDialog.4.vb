@@ -22,21 +22,21 @@ Partial Friend Class ComboGridDialog
     Private Sub ShowPopButtonEditingControl(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs)
         If Me.DynamicGrid.CurrentCell.ReadOnly Then Exit Sub
         Dim tbc As TextBox = CType(e.Control, TextBox)
-        Dim whdt As Panel = CType(tbc.Parent, Panel)
+        Dim editPanel As Panel = CType(tbc.Parent, Panel)
         ' Clear also removes the text box, so it is added back after the pop button, which
         ' BringToFront keeps on top.
-        whdt.Controls.Clear()
+        editPanel.Controls.Clear()
         Me.ReleasePopButtonEditingControl()
-        whdt.Dock = DockStyle.Fill
+        editPanel.Dock = DockStyle.Fill
         Me._popButtonEditingControl = New ControlLibrary.DataGridViewPopButtonEditingControl
         Me._popButtonEditingControl.EditingControlFormattedValue = tbc.Text
-        whdt.Controls.Add(Me._popButtonEditingControl)
+        editPanel.Controls.Add(Me._popButtonEditingControl)
         Me._popButtonEditingControl.EditingControlDataGridView = CType(sender, DataGridView)
         AddHandler Me._popButtonEditingControl.Popup, AddressOf Me.DynamicGrid_Popup
         AddHandler Me._popButtonEditingControl.popClear, AddressOf Me.DynamicGrid_PopClear
         Me._popButtonEditingControl.Dock = DockStyle.Fill
         Me._popButtonEditingControl.BringToFront()
-        whdt.Controls.Add(tbc)
+        editPanel.Controls.Add(tbc)
         tbc.Dock = DockStyle.Fill
     End Sub
 
@@ -465,15 +465,15 @@ Partial Friend Class ComboGridDialog
     ''' </summary>
     Private Function GetStdList(ByVal streeId As Integer) As ESStdList
         Dim vsd As ESStdList
-        Dim sdlr As New ESStdListRepo
+        Dim listRepo As New ESStdListRepo
         If Me._listCache.ContainsKey(CStr(streeId)) Then
             vsd = Me._listCache.Item(CStr(streeId))
         Else
             vsd = New ESStdList
-            sdlr.Connect(SessionContext.ConnState, "", "")
-            vsd = sdlr.GetOne(streeId)
+            listRepo.Connect(SessionContext.ConnState, "", "")
+            vsd = listRepo.GetOne(streeId)
             If vsd Is Nothing Then
-                Err.Raise(sdlr.ErrNumber, , sdlr.ErrDescription)
+                Err.Raise(listRepo.ErrNumber, , listRepo.ErrDescription)
             End If
             Me._listCache.Add(CStr(streeId), vsd)
         End If

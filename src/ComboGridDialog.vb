@@ -87,19 +87,19 @@ Partial Friend Class ComboGridDialog
                     OcrMainLabel.Enabled = False
                     OcrMainComboBox.Enabled = False
                     OcrMainComboBox.Text = _currentTable.Name
-                    Dim normalTables As New ArrayList
-                    Dim alAds As New ArrayList
-                    alAds.Add(_currentTable.Name)
+                    Dim detailTableNames As New ArrayList
+                    Dim mainTableNames As New ArrayList
+                    mainTableNames.Add(_currentTable.Name)
                     For Each tmpTable In _tables
-                        ' normalTables collects the tables whose style is not Normal. They fill
+                        ' detailTableNames collects the tables whose style is not Normal. They fill
                         ' OcrDetailComboBox, and OcrDetailTabPage is removed when there are none.
                         If Not tmpTable.Style = CESEnum_TabStyle.Normal Then
                             _hasOtherTables = True
-                            normalTables.Add(tmpTable.Name)
+                            detailTableNames.Add(tmpTable.Name)
                         End If
                     Next
-                    OcrMainComboBox.DataSource = alAds
-                    OcrDetailComboBox.DataSource = normalTables
+                    OcrMainComboBox.DataSource = mainTableNames
+                    OcrDetailComboBox.DataSource = detailTableNames
                     If Not _hasOtherTables Then
                         OcrTabControl.TabPages.Remove(OcrDetailTabPage)
                     End If
@@ -325,7 +325,7 @@ Partial Friend Class ComboGridDialog
                     opFldStds.Add(opStd1)
 
                     Dim sRepeatTest As String = "REPEATTEST,"
-                    Dim useReportExt As Boolean = False
+                    Dim hasBinding As Boolean = False
                     For rowIdx = 0 To Me.BarcodeBindGrid.RowCount - 1
                         opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
                         If InStr(sRepeatTest, "," & Me.BarcodeBindGrid.Text(rowIdx, 2) & ",", vbTextCompare) > 0 Then
@@ -337,7 +337,7 @@ Partial Friend Class ComboGridDialog
                         End If
 
                         If Me.BarcodeBindGrid.Text(rowIdx, 4) <> 0 Then
-                            useReportExt = True
+                            hasBinding = True
                         End If
 
                         With opFldIdBind
@@ -347,7 +347,7 @@ Partial Friend Class ComboGridDialog
                         opStd1.BindList.Add(opFldIdBind)
                     Next
                     ' At least one row must be bound to a non-zero id.
-                    If Not useReportExt Then
+                    If Not hasBinding Then
                         ErrorControl.RaiseError(25684)
                     End If
                 End If
@@ -367,7 +367,7 @@ Partial Friend Class ComboGridDialog
                 opFldStds.Add(opStd1)
 
                 Dim sRepeatTest As String = ""
-                Dim useReportExt As Boolean = False
+                Dim hasBinding As Boolean = False
                 For rowIdx = 0 To Me.InfoCollectionGrid.RowCount - 1
                     opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
                     If PubFunc.ItemExists(Me.InfoCollectionGrid.Text(rowIdx, 2), sRepeatTest, ",") Then
@@ -380,7 +380,7 @@ Partial Friend Class ComboGridDialog
                     End If
 
                     If Me.InfoCollectionGrid.Text(rowIdx, 4) <> 0 Then
-                        useReportExt = True
+                        hasBinding = True
                     End If
 
                     ' Row index 10 is the photo row; it may bind only to an image field or stay at
@@ -399,7 +399,7 @@ Partial Friend Class ComboGridDialog
 
                     opStd1.BindList.Add(opFldIdBind)
                 Next
-                If Not useReportExt Then
+                If Not hasBinding Then
                     ErrorControl.RaiseError(25684)
                 End If
             ElseIf _stdType = CESEnum_StdType.eSign Then
@@ -450,7 +450,7 @@ Partial Friend Class ComboGridDialog
                 opFldStds.Add(opStd1)
 
                 Dim sRepeatTest As String = ""
-                Dim useReportExt As Boolean = False
+                Dim hasBinding As Boolean = False
                 For rowIdx = 0 To Me.OcrMainGrid.RowCount - 1
                     opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
                     ' Rows marked as image parts are skipped here and handled by the OcrDetailGrid
@@ -465,7 +465,7 @@ Partial Friend Class ComboGridDialog
                         End If
 
                         If Me.OcrMainGrid.Text(rowIdx, 6) <> 0 Then
-                            useReportExt = True
+                            hasBinding = True
                         End If
 
                         With opFldIdBind
@@ -494,7 +494,7 @@ Partial Friend Class ComboGridDialog
                         End If
 
                         If Me.OcrDetailGrid.Text(rowIdx, 6) <> 0 Then
-                            useReportExt = True
+                            hasBinding = True
                         End If
 
                         With opFldIdBind
@@ -506,7 +506,7 @@ Partial Friend Class ComboGridDialog
                     End If
                 Next
 
-                If Not useReportExt Then
+                If Not hasBinding Then
                     ErrorControl.RaiseError(25684)
                 End If
 
