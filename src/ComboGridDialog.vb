@@ -43,7 +43,7 @@ Partial Friend Class ComboGridDialog
                 MainTabControl.TabPages.Add(BasicTabPage)
 
                 If IsAutoNumberUnused() Then
-                    MainTabControl.TabPages.Add(ThirdTabPage)
+                    MainTabControl.TabPages.Add(AdvancedTabPage)
                 End If
             ElseIf bType = CESEnum_StdType.BarcodeFill Then
                 ''二维码配置

@@ -106,7 +106,7 @@ Partial Class ComboGridDialog
         Me.Label3 = New MetroFramework.Controls.MetroLabel()
         Me.UseTypeOneRadio = New MetroFramework.Controls.MetroRadioButton()
         Me.UseTypeTwoRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.ThirdTabPage = New System.Windows.Forms.TabPage()
+        Me.AdvancedTabPage = New System.Windows.Forms.TabPage()
         Me.Label5 = New MetroFramework.Controls.MetroLabel()
         Me.InitAutoIdButton = New MetroFramework.Controls.MetroButton()
         Me.PageInfoCollection = New System.Windows.Forms.TabPage()
@@ -167,7 +167,7 @@ Partial Class ComboGridDialog
         Me.BarcodeGroupBox.SuspendLayout()
         CType(Me.BarcodeBindGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.UseTypeGroupBox.SuspendLayout()
-        Me.ThirdTabPage.SuspendLayout()
+        Me.AdvancedTabPage.SuspendLayout()
         Me.PageInfoCollection.SuspendLayout()
         CType(Me.InfoCollectionGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.PageSignature.SuspendLayout()
@@ -245,7 +245,7 @@ Partial Class ComboGridDialog
         Me.MainTabControl.Controls.Add(Me.BasicTabPage)
         Me.MainTabControl.Controls.Add(Me.FieldTabPage)
         Me.MainTabControl.Controls.Add(Me.BarcodeTabPage)
-        Me.MainTabControl.Controls.Add(Me.ThirdTabPage)
+        Me.MainTabControl.Controls.Add(Me.AdvancedTabPage)
         Me.MainTabControl.Controls.Add(Me.PageInfoCollection)
         Me.MainTabControl.Controls.Add(Me.PageSignature)
         Me.MainTabControl.Controls.Add(Me.PageOcr)
@@ -1214,18 +1214,18 @@ Partial Class ComboGridDialog
         Me.UseTypeTwoRadio.Text = "扫描录入"
         Me.UseTypeTwoRadio.UseSelectable = True
         '
-        'ThirdTabPage
+        'AdvancedTabPage
         '
-        Me.ThirdTabPage.BackColor = System.Drawing.SystemColors.Window
-        Me.ThirdTabPage.Controls.Add(Me.Label5)
-        Me.ThirdTabPage.Controls.Add(Me.InitAutoIdButton)
-        Me.ThirdTabPage.Location = New System.Drawing.Point(4, 22)
-        Me.ThirdTabPage.Name = "P3"
-        Me.ThirdTabPage.Padding = New System.Windows.Forms.Padding(3)
-        Me.ThirdTabPage.Size = New System.Drawing.Size(718, 541)
-        Me.ThirdTabPage.TabIndex = 3
-        Me.ThirdTabPage.Tag = "47204"
-        Me.ThirdTabPage.Text = "高级"
+        Me.AdvancedTabPage.BackColor = System.Drawing.SystemColors.Window
+        Me.AdvancedTabPage.Controls.Add(Me.Label5)
+        Me.AdvancedTabPage.Controls.Add(Me.InitAutoIdButton)
+        Me.AdvancedTabPage.Location = New System.Drawing.Point(4, 22)
+        Me.AdvancedTabPage.Name = "P3"
+        Me.AdvancedTabPage.Padding = New System.Windows.Forms.Padding(3)
+        Me.AdvancedTabPage.Size = New System.Drawing.Size(718, 541)
+        Me.AdvancedTabPage.TabIndex = 3
+        Me.AdvancedTabPage.Tag = "47204"
+        Me.AdvancedTabPage.Text = "高级"
         '
         'Label5
         '
@@ -1963,8 +1963,8 @@ Partial Class ComboGridDialog
         CType(Me.BarcodeBindGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.UseTypeGroupBox.ResumeLayout(False)
         Me.UseTypeGroupBox.PerformLayout()
-        Me.ThirdTabPage.ResumeLayout(False)
-        Me.ThirdTabPage.PerformLayout()
+        Me.AdvancedTabPage.ResumeLayout(False)
+        Me.AdvancedTabPage.PerformLayout()
         Me.PageInfoCollection.ResumeLayout(False)
         CType(Me.InfoCollectionGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.PageSignature.ResumeLayout(False)

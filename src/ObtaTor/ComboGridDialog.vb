@@ -47,7 +47,7 @@ Partial Friend Class ComboGridDialog
     Private WithEvents UseTypeTwoRadio As MetroFramework.Controls.MetroRadioButton
     Private WithEvents Label4 As MetroFramework.Controls.MetroLabel
     Private WithEvents Label3 As MetroFramework.Controls.MetroLabel
-    Private WithEvents ThirdTabPage As System.Windows.Forms.TabPage
+    Private WithEvents AdvancedTabPage As System.Windows.Forms.TabPage
     Private WithEvents Label5 As MetroFramework.Controls.MetroLabel
     Private WithEvents InitAutoIdButton As MetroFramework.Controls.MetroButton
     Private WithEvents PageInfoCollection As System.Windows.Forms.TabPage
