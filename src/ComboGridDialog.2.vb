@@ -144,13 +144,13 @@ err_doing:
             ' row holding 1 searches ",1," in ",3,12," and is removed, where a bare "1" would have
             ' matched inside "12". The loop runs backwards so RemoveAt does not shift rows it has
             ' yet to visit.
-            If InStr(1, "," & _autoNumberCode & ",", "," & DynamicGrid.Text(i, 5) & ",", CompareMethod.Text) <= 0 Then
+            If InStr(1, "," & _autoNumberCode & ",", "," & DynamicGrid.Text(i, StandardOption.StandardId) & ",", CompareMethod.Text) <= 0 Then
                 DynamicGrid.Rows.RemoveAt(i)
             End If
         Next
         '遍历并添加到 grid中，i
         For i = 0 To FCount
-            FCCount = DynamicGrid.FindRow(5, arrFldsId(i), 0) '用 ID遍历
+            FCCount = DynamicGrid.FindRow(StandardOption.StandardId, arrFldsId(i), 0) '用 ID遍历
             '如果不存在，则添加新行
             If FCCount = -1 Then
                 DynamicGrid.RowCount = DynamicGrid.RowCount + 1
@@ -384,13 +384,13 @@ err_doing:
         If _stdType = CESEnum_StdType.ListRec_Parallel Then
             ' The parallel list shows the order column and splits the width 190 + 186 that the
             ' description column otherwise takes alone (370).
-            DynamicGrid.Columns(DynamicGrid.ColumnIndex(3)).Width = 190
-            DynamicGrid.Columns(DynamicGrid.ColumnIndex(4)).Visible = True
-            DynamicGrid.Columns(DynamicGrid.ColumnIndex(4)).Width = 186
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.StdFilter)).Width = 190
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.OpCond)).Visible = True
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.OpCond)).Width = 186
 
         Else
-            DynamicGrid.Columns(DynamicGrid.ColumnIndex(3)).Width = 370
-            DynamicGrid.Columns(DynamicGrid.ColumnIndex(4)).Visible = False
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.StdFilter)).Width = 370
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.OpCond)).Visible = False
 
         End If
     End Sub
@@ -592,7 +592,7 @@ err_doing:
         AutoIdGrid.SetRow(index, GetIdPartTypeName(type), FormatIdPartValue(type, content), bindrtfname, CInt(type), partid, bindrtfid)
         ' Only form-variable parts may edit the binding column.
         If type <> CESEnum_IdPartType.BindRtfFldId Then
-            AutoIdGrid.CellReadonly(index, 3) = True
+            AutoIdGrid.CellReadonly(index, BindingColumn.BindRtfName) = True
         End If
 
     End Sub

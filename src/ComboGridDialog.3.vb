@@ -110,7 +110,7 @@ Partial Friend Class ComboGridDialog
             Dim cbDatas As ArrayList
             cbDatas = GetFieldItems(CESEnum_StdType.IdCard)
 
-            .SetDropDown(2, cbDatas)
+            .SetDropDown(PartFieldColumn.FldName, cbDatas)
 
         End With
 
@@ -128,7 +128,7 @@ Partial Friend Class ComboGridDialog
             cbCellData = New ArrayList()
             ' The options come from the combo box text as it is when this runs.
             cbCellData = GetFieldItemsForTable(1, OcrMainComboBox.Text)
-            .SetDropDown(3, cbCellData)
+            .SetDropDown(PartContentColumn.FldName, cbCellData)
 
         End With
 
@@ -145,7 +145,7 @@ Partial Friend Class ComboGridDialog
             Dim cbCellDataI As ArrayList
             cbCellDataI = New ArrayList()
             cbCellDataI = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
-            .SetDropDown(3, cbCellDataI)
+            .SetDropDown(PartContentColumn.FldName, cbCellDataI)
 
         End With
 
@@ -186,7 +186,7 @@ Partial Friend Class ComboGridDialog
     Private Sub OnCellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DynamicGrid.CellEndEdit
         ' The rule's dependent grids are rebuilt only when column 7 of the edited row holds text,
         ' so a blank value leaves them as they are.
-        If DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 7) <> "" Then
+        If DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.DtName) <> "" Then
             LoadKeySetMapping(DynamicGrid.CurrentRowIndex)
         End If
     End Sub

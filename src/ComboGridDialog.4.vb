@@ -70,12 +70,12 @@ Partial Friend Class ComboGridDialog
     ''' </summary>
     Private Sub DynamicGrid_PopClear(ByVal rowIndex As Integer, ByVal columnIndex As Integer) Handles DynamicGrid.popClear
         Me.DynamicGrid.Text(rowIndex, Me.DynamicGrid.RealColumnIndex(columnIndex)) = ""
-        If Me.DynamicGrid.RealColumnIndex(columnIndex) = 3 Then
-            Me.DynamicGrid.Text(rowIndex, 8) = ""
-            Me.DynamicGrid.Text(rowIndex, 9) = ""
+        If Me.DynamicGrid.RealColumnIndex(columnIndex) = StandardOption.StdFilter Then
+            Me.DynamicGrid.Text(rowIndex, StandardOption.StdFilterSpec) = ""
+            Me.DynamicGrid.Text(rowIndex, StandardOption.StdFilterListGrp) = ""
             Me.ResetConditionCheckBoxes()
-        ElseIf Me.DynamicGrid.RealColumnIndex(columnIndex) = 4 Then
-            Me.DynamicGrid.Text(rowIndex, 13) = ""
+        ElseIf Me.DynamicGrid.RealColumnIndex(columnIndex) = StandardOption.OpCond Then
+            Me.DynamicGrid.Text(rowIndex, StandardOption.OpCondSpec) = ""
         End If
     End Sub
 
@@ -93,12 +93,12 @@ Partial Friend Class ComboGridDialog
         ' The value before editing is kept so that the grid and its dependent columns change only
         ' when the editor actually changed the formula.
         tmpFmla = sCptFmla
-        If Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
+        If Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = StandardOption.StdFilter Then
             cptDesc = DpiScaler.LocalizeText("R25649")
             ' Only the column 3 condition passes the row's column 7 value; column 4 is edited with
             ' an empty one.
-            rtfid = Me.DynamicGrid.Text(e.RowIndex, 7)
-        ElseIf Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
+            rtfid = Me.DynamicGrid.Text(e.RowIndex, StandardOption.DtName)
+        ElseIf Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = StandardOption.OpCond Then
             cptDesc = DpiScaler.LocalizeText("R25688", "应用条件")
         End If
 
@@ -106,9 +106,9 @@ Partial Friend Class ComboGridDialog
 
         If tmpFmla <> sCptFmla Then
             Me.DynamicGrid.Text(e.RowIndex, Me.DynamicGrid.RealColumnIndex(e.ColumnIndex)) = sCptFmla
-            If Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 3 Then
-                Me.DynamicGrid.Text(e.RowIndex, 8) = ""
-                Me.DynamicGrid.Text(e.RowIndex, 9) = ""
+            If Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = StandardOption.StdFilter Then
+                Me.DynamicGrid.Text(e.RowIndex, StandardOption.StdFilterSpec) = ""
+                Me.DynamicGrid.Text(e.RowIndex, StandardOption.StdFilterListGrp) = ""
                 ' An empty condition unchecks and disables the dependent checkbox in whichever
                 ' group is visible. A non-empty one only re-enables it.
                 If sCptFmla = "" Then
@@ -128,8 +128,8 @@ Partial Friend Class ComboGridDialog
                         Me.NoMatchListCheckBox.Enabled = True
                     End If
                 End If
-            ElseIf Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = 4 Then
-                Me.DynamicGrid.Text(e.RowIndex, 13) = ""
+            ElseIf Me.DynamicGrid.RealColumnIndex(e.ColumnIndex) = StandardOption.OpCond Then
+                Me.DynamicGrid.Text(e.RowIndex, StandardOption.OpCondSpec) = ""
             End If
         End If
 
@@ -148,7 +148,7 @@ Partial Friend Class ComboGridDialog
         Me.SaveRowProperties()
         Dim fType As CESEnum_StdType
         ' Column 6 holds the numeric field type; a non-numeric value makes CInt throw.
-        fType = CInt(Me.DynamicGrid.Text(rowIndex, 6))
+        fType = CInt(Me.DynamicGrid.Text(rowIndex, StandardOption.StdType))
         Me.UpdateRadioPanels(fType)
         If fType = CESEnum_StdType.SrtpTableCell Then
 
@@ -156,19 +156,19 @@ Partial Friend Class ComboGridDialog
             If Me._currentTable.Style = CESEnum_TabStyle.SrtsMaster Then
                 Me.TreeFillOneRadio.Checked = True
             Else
-                If Me.DynamicGrid.Text(rowIndex, 10) Then
+                If Me.DynamicGrid.Text(rowIndex, StandardOption.TreeSeparateFill) Then
                     Me.TreeFillTwoRadio.Checked = True
                 Else
                     Me.TreeFillOneRadio.Checked = True
                 End If
                 '单元格的属性
 
-                If Me.DynamicGrid.Text(rowIndex, 15) = "1" Then
+                If Me.DynamicGrid.Text(rowIndex, StandardOption.FilterNoMatch) = "1" Then
                     Me.NoMatchTreeCheckBox.Checked = True
                     Me.NoMatchTreeCheckBox.Enabled = True
                 Else
                     Me.NoMatchTreeCheckBox.Checked = False
-                    If Me.DynamicGrid.Text(rowIndex, 3) = "" Then
+                    If Me.DynamicGrid.Text(rowIndex, StandardOption.StdFilter) = "" Then
                         Me.NoMatchTreeCheckBox.Enabled = False
                     Else
                         Me.NoMatchTreeCheckBox.Enabled = True
@@ -177,32 +177,32 @@ Partial Friend Class ComboGridDialog
             End If
 
             '单元格属性
-            Select Case Me.GetTreeStyle(CInt(Me.DynamicGrid.Text(rowIndex, 5)))
+            Select Case Me.GetTreeStyle(CInt(Me.DynamicGrid.Text(rowIndex, StandardOption.StandardId)))
                 Case CESEnum_TreeStyle.StdTreeName
                     Me.ReturnGroupBox.Visible = False
                 Case CESEnum_TreeStyle.StdCodeDivide
                     Me.ReturnGroupBox.Visible = True
                     Me.RadioKey.Text = DpiScaler.LocalizeText("54363", "编码字段:")
-                    Me.RadioKey.Checked = (Me.DynamicGrid.Text(rowIndex, 16) = "1")
-                    Me.RadioText.Checked = Not (Me.DynamicGrid.Text(rowIndex, 16) = "1")
+                    Me.RadioKey.Checked = (Me.DynamicGrid.Text(rowIndex, StandardOption.TreeRtnType) = "1")
+                    Me.RadioText.Checked = Not (Me.DynamicGrid.Text(rowIndex, StandardOption.TreeRtnType) = "1")
                 Case CESEnum_TreeStyle.StdListFldValue
                     Me.ReturnGroupBox.Visible = True
                     Me.RadioKey.Text = DpiScaler.LocalizeText("R54362", "关键字段:")
-                    Me.RadioKey.Checked = (Me.DynamicGrid.Text(rowIndex, 16) = "1")
-                    Me.RadioText.Checked = Not (Me.DynamicGrid.Text(rowIndex, 16) = "1")
+                    Me.RadioKey.Checked = (Me.DynamicGrid.Text(rowIndex, StandardOption.TreeRtnType) = "1")
+                    Me.RadioText.Checked = Not (Me.DynamicGrid.Text(rowIndex, StandardOption.TreeRtnType) = "1")
             End Select
 
-            Me.TreeMultiSelCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 11))
+            Me.TreeMultiSelCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.MultiSel))
 
-            Me.TreeMiaCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 19))
-            Me.TreeAutoPopupComboBox.ItemData = Me.DynamicGrid.Text(rowIndex, 20)
+            Me.TreeMiaCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.StandardMia))
+            Me.TreeAutoPopupComboBox.ItemData = Me.DynamicGrid.Text(rowIndex, StandardOption.AutoPopup)
             '设置补下限和自动补0
             If Me.TreeMultiSelCheckBox.Checked Then
                 Me.CheckDescendantCheckBox.Enabled = True
                 ' Any column 18 value other than "0" counts as checked.
-                Me.CheckDescendantCheckBox.Checked = Not (Me.DynamicGrid.Text(rowIndex, 18) = "0")
+                Me.CheckDescendantCheckBox.Checked = Not (Me.DynamicGrid.Text(rowIndex, StandardOption.CheckDescendant) = "0")
                 Me.SortByNodeCheckBox.Enabled = True
-                Me.SortByNodeCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 24))
+                Me.SortByNodeCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.SortByNode))
             Else
                 Me.CheckDescendantCheckBox.Checked = False
                 Me.CheckDescendantCheckBox.Enabled = False
@@ -211,28 +211,28 @@ Partial Friend Class ComboGridDialog
             End If
         Else
             '单元格的属性
-            If Me.DynamicGrid.Text(rowIndex, 15) = "1" Then
+            If Me.DynamicGrid.Text(rowIndex, StandardOption.FilterNoMatch) = "1" Then
                 Me.NoMatchListCheckBox.Checked = True
                 Me.NoMatchListCheckBox.Enabled = True
             Else
                 Me.NoMatchListCheckBox.Checked = False
-                If Me.DynamicGrid.Text(rowIndex, 3) = "" Then
+                If Me.DynamicGrid.Text(rowIndex, StandardOption.StdFilter) = "" Then
                     Me.NoMatchListCheckBox.Enabled = False
                 Else
                     Me.NoMatchListCheckBox.Enabled = True
                 End If
             End If
-            Me.ListMultiCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 11))
+            Me.ListMultiCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.MultiSel))
             ' Columns 17 and 26 are read as numbers, with nonzero meaning checked. An empty value
             ' makes CDbl throw.
-            Me.DistinctFromSelfCheckBox.Checked = Not (CDbl(Me.DynamicGrid.Text(rowIndex, 17)) = 0)
-            Me.ListMiaCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 19))
-            Me.ListAutoPopupComboBox.ItemData = Me.DynamicGrid.Text(rowIndex, 20)
-            Me.LimitExpandCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 21))
-            Me.MergeFillCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 22))
-            Me.SeparatorTextBox.Text = Me.DynamicGrid.Text(rowIndex, 23)
-            Me.ListDropdownCheck.Checked = CBool(Me.DynamicGrid.Text(rowIndex, 25))
-            Me.FillDirectRightCheck.Checked = Not (CDbl(Me.DynamicGrid.Text(rowIndex, 26)) = 0)
+            Me.DistinctFromSelfCheckBox.Checked = Not (CDbl(Me.DynamicGrid.Text(rowIndex, StandardOption.DistinctFromSelf)) = 0)
+            Me.ListMiaCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.StandardMia))
+            Me.ListAutoPopupComboBox.ItemData = Me.DynamicGrid.Text(rowIndex, StandardOption.AutoPopup)
+            Me.LimitExpandCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.LimitExpand))
+            Me.MergeFillCheckBox.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.MergeFill))
+            Me.SeparatorTextBox.Text = Me.DynamicGrid.Text(rowIndex, StandardOption.SeparatorChar)
+            Me.ListDropdownCheck.Checked = CBool(Me.DynamicGrid.Text(rowIndex, StandardOption.DropdownMode))
+            Me.FillDirectRightCheck.Checked = Not (CDbl(Me.DynamicGrid.Text(rowIndex, StandardOption.FillDirect)) = 0)
             Me.LoadKeySetMapping(rowIndex)
         End If
         Me._currentRow = rowIndex
@@ -260,33 +260,33 @@ Partial Friend Class ComboGridDialog
                 Exit Sub
             End If
             If Me._currentRow < 0 Then Exit Sub
-            Dim fType As CESEnum_StdType = CInt(Me.DynamicGrid.Text(Me._currentRow, 6))
+            Dim fType As CESEnum_StdType = CInt(Me.DynamicGrid.Text(Me._currentRow, StandardOption.StdType))
             If fType = CESEnum_StdType.SrtpTableCell Then
                 Dim fldForList As Integer = 0
                 If Me.TreeFillTwoRadio.Checked Then fldForList = 1
                 ' Column 10 holds 1 when TreeFillTwoRadio is selected and 0 otherwise.
                 ' LoadRowProperties reads it back as a Boolean.
-                Me.DynamicGrid.Text(Me._currentRow, 10) = fldForList
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.TreeSeparateFill) = fldForList
                 '更新单元格的属性
-                Me.NoMatchTreeCheckBox.Checked = IIf(Me.DynamicGrid.Text(Me._currentRow, 15) = "1", True, False)
-                Me.DynamicGrid.Text(Me._currentRow, 11) = Me.TreeMultiSelCheckBox.Checked
-                Me.DynamicGrid.Text(Me._currentRow, 19) = Me.TreeMiaCheckBox.Checked
-                Me.DynamicGrid.Text(Me._currentRow, 20) = Me.TreeAutoPopupComboBox.ItemData
-                Me.DynamicGrid.Text(Me._currentRow, 24) = Me.SortByNodeCheckBox.Checked
+                Me.NoMatchTreeCheckBox.Checked = IIf(Me.DynamicGrid.Text(Me._currentRow, StandardOption.FilterNoMatch) = "1", True, False)
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.MultiSel) = Me.TreeMultiSelCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.StandardMia) = Me.TreeMiaCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.AutoPopup) = Me.TreeAutoPopupComboBox.ItemData
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.SortByNode) = Me.SortByNodeCheckBox.Checked
             Else
-                Me.DynamicGrid.Text(Me._currentRow, 11) = Me.ListMultiCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.MultiSel) = Me.ListMultiCheckBox.Checked
                 '条件
                 Dim conTag As String = Me.BuildKeySetFormula()
-                Me.DynamicGrid.Text(Me._currentRow, 12) = conTag
-                Me.DynamicGrid.Text(Me._currentRow, 19) = Me.ListMiaCheckBox.Checked
-                Me.NoMatchListCheckBox.Checked = IIf(Me.DynamicGrid.Text(Me._currentRow, 15) = "1", True, False)
-                Me.DynamicGrid.Text(Me._currentRow, 20) = Me.ListAutoPopupComboBox.ItemData
-                Me.DynamicGrid.Text(Me._currentRow, 21) = Me.LimitExpandCheckBox.Checked
-                Me.DynamicGrid.Text(Me._currentRow, 22) = Me.MergeFillCheckBox.Checked
-                Me.DynamicGrid.Text(Me._currentRow, 23) = Me.SeparatorTextBox.Text
-                Me.DynamicGrid.Text(Me._currentRow, 25) = Me.ListDropdownCheck.Checked
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.ListFill) = conTag
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.StandardMia) = Me.ListMiaCheckBox.Checked
+                Me.NoMatchListCheckBox.Checked = IIf(Me.DynamicGrid.Text(Me._currentRow, StandardOption.FilterNoMatch) = "1", True, False)
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.AutoPopup) = Me.ListAutoPopupComboBox.ItemData
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.LimitExpand) = Me.LimitExpandCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.MergeFill) = Me.MergeFillCheckBox.Checked
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.SeparatorChar) = Me.SeparatorTextBox.Text
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.DropdownMode) = Me.ListDropdownCheck.Checked
                 ' Stored as 1 or 0 and read back by comparing the number with 0.
-                Me.DynamicGrid.Text(Me._currentRow, 26) = IIf(Me.FillDirectRightCheck.Checked, 1, 0)
+                Me.DynamicGrid.Text(Me._currentRow, StandardOption.FillDirect) = IIf(Me.FillDirectRightCheck.Checked, 1, 0)
             End If
         End If
     End Sub
@@ -307,40 +307,40 @@ Partial Friend Class ComboGridDialog
         If rowCount = 0 Then
             Return result
         End If
-        Dim sdl As ESStdList = Me.GetStdList(CInt(Me.DynamicGrid.Text(Me._currentRow, 5)))
+        Dim sdl As ESStdList = Me.GetStdList(CInt(Me.DynamicGrid.Text(Me._currentRow, StandardOption.StandardId)))
 
         For i = 0 To rowCount - 1
             ' Rows whose list field is "0", empty, or no longer in the dictionary add nothing.
-            If Not Me.ListGrid.Text(i, 1) = "0" AndAlso Not Me.ListGrid.Text(i, 1) = "" AndAlso Not IsNothing(sdl.ListFld(Me.ListGrid.Text(i, 1))) Then
+            If Not Me.ListGrid.Text(i, ListColumn.eColListFld) = "0" AndAlso Not Me.ListGrid.Text(i, ListColumn.eColListFld) = "" AndAlso Not IsNothing(sdl.ListFld(Me.ListGrid.Text(i, ListColumn.eColListFld))) Then
                 ' Grid row i is checked against field i of the current table, so the grid rows
                 ' must stay in the same order as _currentTable.Fields.
-                If Me._currentTable.Fields.Item(i).BaseType <> CESEnum_BaseType.SbtBool AndAlso sdl.ListFld(Me.ListGrid.Text(i, 1)).BaseType = CESEnum_BaseType.SbtBool Then
+                If Me._currentTable.Fields.Item(i).BaseType <> CESEnum_BaseType.SbtBool AndAlso sdl.ListFld(Me.ListGrid.Text(i, ListColumn.eColListFld)).BaseType = CESEnum_BaseType.SbtBool Then
                     '停泊字段是普通的数据类型，而该字典的字段为BOOL
-                    ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.ErrMsg(25690, New Object() {Me.ListGrid.Text(i, 4)}), Me.Text)
+                    ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.ErrMsg(25690, New Object() {Me.ListGrid.Text(i, ListColumn.eColThisRtfName)}), Me.Text)
                     If Len(sFmla) > 0 Then
                         sFmla = sFmla & ","
                     End If
-                    sFmla = sFmla & "0->" & Me.ListGrid.Text(i, 5)
+                    sFmla = sFmla & "0->" & Me.ListGrid.Text(i, ListColumn.eColThisRtfid)
                 Else
-                    If Me._currentTable.Fields.Item(i).BaseType = CESEnum_BaseType.SbtNumber AndAlso sdl.ListFld(Me.ListGrid.Text(i, 1)).BaseType <> CESEnum_BaseType.SbtNumber Then
+                    If Me._currentTable.Fields.Item(i).BaseType = CESEnum_BaseType.SbtNumber AndAlso sdl.ListFld(Me.ListGrid.Text(i, ListColumn.eColListFld)).BaseType <> CESEnum_BaseType.SbtNumber Then
                         Dim sTmp As String = DpiScaler.LocalizeText(CStr(29456), "@ 只能与数据类型为数字的字段绑定")
                         ObtaTor.ErrorControl.EchoMsg(ObtaTor.ErrorControl.GetErrMsg(sTmp, New Object() {Me._currentTable.Fields.Item(i).Name}), Me.Text)
                         If Len(sFmla) > 0 Then
                             sFmla = sFmla & ","
                         End If
-                        sFmla = sFmla & "0->" & Me.ListGrid.Text(i, 5)
+                        sFmla = sFmla & "0->" & Me.ListGrid.Text(i, ListColumn.eColThisRtfid)
                     Else
                         If Len(sFmla) > 0 Then
                             sFmla = sFmla & ","
                         End If
-                        sFmla = sFmla & Me.ListGrid.Text(i, 1)
+                        sFmla = sFmla & Me.ListGrid.Text(i, ListColumn.eColListFld)
                         ' The ":1" flag is written only for rows other than the current field.
                         ' That field's column 6 is set from ListMiaCheckBox when the mapping is
                         ' loaded.
-                        If Not CDbl(Me.ListGrid.Text(i, 5)) = Me._currentField.Id AndAlso CBool(Me.ListGrid.Text(i, 6)) Then
+                        If Not CDbl(Me.ListGrid.Text(i, ListColumn.eColThisRtfid)) = Me._currentField.Id AndAlso CBool(Me.ListGrid.Text(i, ListColumn.eColLocked)) Then
                             sFmla = sFmla & ":1"
                         End If
-                        sFmla = sFmla & "->" & Me.ListGrid.Text(i, 5)
+                        sFmla = sFmla & "->" & Me.ListGrid.Text(i, ListColumn.eColThisRtfid)
                     End If
                 End If
 
@@ -364,10 +364,10 @@ Partial Friend Class ComboGridDialog
         Dim crIdx As Integer
         Dim colsCnt As Integer
         '修改字典串
-        Dim vsd As ESStdList = Me.GetStdList(CInt(Me.DynamicGrid.Text(rowIndex, 5)))
+        Dim vsd As ESStdList = Me.GetStdList(CInt(Me.DynamicGrid.Text(rowIndex, StandardOption.StandardId)))
         colsCnt = vsd.CountListFld
         Dim tmpSet As String
-        Dim sRetFormat As String = Me.DynamicGrid.Text(rowIndex, 12)
+        Dim sRetFormat As String = Me.DynamicGrid.Text(rowIndex, StandardOption.ListFill)
         tmpSet = ""
 
         Dim strCols As String = "0:"
@@ -385,7 +385,7 @@ Partial Friend Class ComboGridDialog
             listFld = Nothing
         Next
 
-        Me.DynamicGrid.Text(rowIndex, 14) = tmpSet    '表中的语法作为副表的父关联
+        Me.DynamicGrid.Text(rowIndex, StandardOption.DefaultListFill) = tmpSet    '表中的语法作为副表的父关联
 
         '获取同步列
         dctFld = New Dictionary(Of String, String)
@@ -402,14 +402,14 @@ Partial Friend Class ComboGridDialog
         '对停泊设置属性(字典串的值)
         For i = 0 To Me.ListGrid.RowCount - 1
             '重置字典串的填充
-            Me.ListGrid.Text(i, 6) = False
-            Me.ListGrid.Value(i, 1) = 0
-            Me.ListGrid.Value(i, 2) = ""
-            If Not CDbl(Me.ListGrid.Text(i, 5)) = Me._currentField.Id Then
-                Me.ListGrid.Text(i, 6) = False
+            Me.ListGrid.Text(i, ListColumn.eColLocked) = False
+            Me.ListGrid.Value(i, ListColumn.eColListFld) = 0
+            Me.ListGrid.Value(i, ListColumn.eColListFldName) = ""
+            If Not CDbl(Me.ListGrid.Text(i, ListColumn.eColThisRtfid)) = Me._currentField.Id Then
+                Me.ListGrid.Text(i, ListColumn.eColLocked) = False
             Else
-                Me.ListGrid.Text(i, 6) = Not Me.ListMiaCheckBox.Checked
-                Me.ListGrid.CellReadonly(i, 6) = True
+                Me.ListGrid.Text(i, ListColumn.eColLocked) = Not Me.ListMiaCheckBox.Checked
+                Me.ListGrid.CellReadonly(i, ListColumn.eColLocked) = True
             End If
         Next
 
@@ -417,10 +417,10 @@ Partial Friend Class ComboGridDialog
         ' field.
         If Len(sRetFormat) = 0 Then
             For i = 0 To Me.ListGrid.RowCount - 1
-                If CDbl(Me.ListGrid.Text(i, 5)) = Me._currentField.Id Then
+                If CDbl(Me.ListGrid.Text(i, ListColumn.eColThisRtfid)) = Me._currentField.Id Then
                     '最后一定填充
-                    Me.ListGrid.Value(i, 1) = CLng(iFld)
-                    Me.ListGrid.Value(i, 2) = retFld
+                    Me.ListGrid.Value(i, ListColumn.eColListFld) = CLng(iFld)
+                    Me.ListGrid.Value(i, ListColumn.eColListFldName) = retFld
                     Exit Sub
                 End If
             Next
@@ -429,20 +429,20 @@ Partial Friend Class ComboGridDialog
             For i = 0 To Me.ListGrid.RowCount - 1
                 ' Dictionary lookup is ordinal and ignores Option Compare Text, so column 5 must
                 ' hold the id exactly as it was written into the formula.
-                If dctFld.ContainsKey(Me.ListGrid.Text(i, 5)) Then
-                    cellFlds = Split(dctFld.Item(Me.ListGrid.Text(i, 5)), ":")
+                If dctFld.ContainsKey(Me.ListGrid.Text(i, ListColumn.eColThisRtfid)) Then
+                    cellFlds = Split(dctFld.Item(Me.ListGrid.Text(i, ListColumn.eColThisRtfid)), ":")
                     '由于可能列被合并掉，所以要增加检查
                     If Not IsNothing(vsd.ListFld(cellFlds(0))) Then
-                        Me.ListGrid.Value(i, 1) = CLng(cellFlds(0))
-                        Me.ListGrid.Value(i, 2) = vsd.ListFld(cellFlds(0)).DispName
+                        Me.ListGrid.Value(i, ListColumn.eColListFld) = CLng(cellFlds(0))
+                        Me.ListGrid.Value(i, ListColumn.eColListFldName) = vsd.ListFld(cellFlds(0)).DispName
                         '设置停泊分栏的值
-                        If CDbl(Me.ListGrid.Text(i, 5)) <> Me._currentField.Id Then
+                        If CDbl(Me.ListGrid.Text(i, ListColumn.eColThisRtfid)) <> Me._currentField.Id Then
                             ' A ":1" suffix sets column 6: "listFieldId:1" gives True, and a bare
                             ' id gives False.
                             If UBound(cellFlds) = 1 Then
-                                Me.ListGrid.Text(i, 6) = CDbl(cellFlds(1)) = 1
+                                Me.ListGrid.Text(i, ListColumn.eColLocked) = CDbl(cellFlds(1)) = 1
                             Else
-                                Me.ListGrid.Text(i, 6) = False
+                                Me.ListGrid.Text(i, ListColumn.eColLocked) = False
                             End If
                         End If
                     End If
@@ -515,7 +515,7 @@ Partial Friend Class ComboGridDialog
                 ' The selection returns two parts separated by "|": the first goes to the clicked
                 ' column and the second to column 6. A result without "|" throws.
                 Me.AutoIdGrid.Text(Me.AutoIdGrid.CurrentRowIndex, nwcolidx) = retValue.Split("|"c)(0)
-                Me.AutoIdGrid.Text(Me.AutoIdGrid.CurrentRowIndex, 6) = retValue.Split("|"c)(1)
+                Me.AutoIdGrid.Text(Me.AutoIdGrid.CurrentRowIndex, BindingColumn.BindRtfId) = retValue.Split("|"c)(1)
 
             End If
         End If
@@ -523,7 +523,7 @@ Partial Friend Class ComboGridDialog
 
     Private Sub AutoIdGrid_PopClear(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles AutoIdGrid.popClear
         Me.AutoIdGrid.Text(rowIndex, colIndex) = ""
-        Me.AutoIdGrid.Text(rowIndex, 6) = ""
+        Me.AutoIdGrid.Text(rowIndex, BindingColumn.BindRtfId) = ""
     End Sub
 
     '得到不同显示场景中的字典列集合
@@ -652,9 +652,9 @@ Partial Friend Class ComboGridDialog
     Private Sub NoMatchListCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NoMatchListCheckBox.CheckedChanged
         If DynamicGrid.CurrentRow Is Nothing Then Exit Sub
         If Me.NoMatchListCheckBox.Checked Then
-            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, 15) = 1
+            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, StandardOption.FilterNoMatch) = 1
         Else
-            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, 15) = 0
+            Me.DynamicGrid.Text(Me.DynamicGrid.CurrentRowIndex, StandardOption.FilterNoMatch) = 0
         End If
     End Sub
 End Class

@@ -230,13 +230,13 @@ Partial Friend Class ComboGridDialog
                         opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
                         ' Only rows with 5 in column 4 need column 6; other rows keep their stored
                         ' bind and are added unchanged.
-                        If Me.AutoIdGrid.Text(rowIdx, 4) = 5 Then
-                            If Me.AutoIdGrid.Text(rowIdx, 6) = "" Then
+                        If Me.AutoIdGrid.Text(rowIdx, BindingColumn.PartType) = 5 Then
+                            If Me.AutoIdGrid.Text(rowIdx, BindingColumn.BindRtfId) = "" Then
                                 ErrorControl.RaiseError(25684)
                             End If
                             With opFldIdBind
-                                .BindRtfId = Me.AutoIdGrid.Text(rowIdx, 6)
-                                .BindRtfName = Me.AutoIdGrid.Text(rowIdx, 3)
+                                .BindRtfId = Me.AutoIdGrid.Text(rowIdx, BindingColumn.BindRtfId)
+                                .BindRtfName = Me.AutoIdGrid.Text(rowIdx, BindingColumn.BindRtfName)
                             End With
                         End If
                         opStd1.BindList.Add(opFldIdBind)
@@ -286,23 +286,23 @@ Partial Friend Class ComboGridDialog
                         ' Unlike the other paths, these binds are new objects rather than the
                         ' field's stored ones.
                         opFldIdBind = New ESRtFldStd_BindTo
-                        If String.IsNullOrEmpty(Me.ScanFillGrid.Text(rowIdx, 4)) Then
+                        If String.IsNullOrEmpty(Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.ToFldName)) Then
                             ErrorControl.RaiseError(58824, DpiScaler.LocalizeText("R58824", "请选择目的模板数据项"))
                         End If
                         ' vbTextCompare makes the duplicate test ignore case.
-                        If InStr(sRepeatTest, "," & Me.ScanFillGrid.Text(rowIdx, 4) & ",", vbTextCompare) > 0 Then
+                        If InStr(sRepeatTest, "," & Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.ToFldName) & ",", vbTextCompare) > 0 Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
                         ' Only rows with column 5 filled are recorded. Rows with it empty are
                         ' checked against earlier ids but not against each other.
-                        If Not String.IsNullOrEmpty(Me.ScanFillGrid.Text(rowIdx, 5)) Then
-                            sRepeatTest &= Me.ScanFillGrid.Text(rowIdx, 4) & ","
+                        If Not String.IsNullOrEmpty(Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.ToFldId)) Then
+                            sRepeatTest &= Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.ToFldName) & ","
                         End If
                         With opFldIdBind
-                            .BindRtfId = Me.ScanFillGrid.Text(rowIdx, 2)
-                            .BindRtfName = Me.ScanFillGrid.Text(rowIdx, 1)
-                            .PartId = PubFunc.Str2Int(Me.ScanFillGrid.Text(rowIdx, 5))
-                            .Content = Me.ScanFillGrid.Text(rowIdx, 4)
+                            .BindRtfId = Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.FldId)
+                            .BindRtfName = Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.FldName)
+                            .PartId = PubFunc.Str2Int(Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.ToFldId))
+                            .Content = Me.ScanFillGrid.Text(rowIdx, FieldMapColumn.ToFldName)
                         End With
                         opStd1.BindList.Add(opFldIdBind)
                     Next
@@ -328,21 +328,21 @@ Partial Friend Class ComboGridDialog
                     Dim hasBinding As Boolean = False
                     For rowIdx = 0 To Me.BarcodeBindGrid.RowCount - 1
                         opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
-                        If InStr(sRepeatTest, "," & Me.BarcodeBindGrid.Text(rowIdx, 2) & ",", vbTextCompare) > 0 Then
+                        If InStr(sRepeatTest, "," & Me.BarcodeBindGrid.Text(rowIdx, PartColumn.FldName) & ",", vbTextCompare) > 0 Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
                         ' Rows bound to 0 are not recorded, so several unbound rows do not clash.
-                        If (Me.BarcodeBindGrid.Text(rowIdx, 4) <> 0) Then
-                            sRepeatTest &= Me.BarcodeBindGrid.Text(rowIdx, 2) & ","
+                        If (Me.BarcodeBindGrid.Text(rowIdx, PartColumn.RtfId) <> 0) Then
+                            sRepeatTest &= Me.BarcodeBindGrid.Text(rowIdx, PartColumn.FldName) & ","
                         End If
 
-                        If Me.BarcodeBindGrid.Text(rowIdx, 4) <> 0 Then
+                        If Me.BarcodeBindGrid.Text(rowIdx, PartColumn.RtfId) <> 0 Then
                             hasBinding = True
                         End If
 
                         With opFldIdBind
-                            .BindRtfId = Me.BarcodeBindGrid.Text(rowIdx, 4)
-                            .BindRtfName = Me.BarcodeBindGrid.Text(rowIdx, 2)
+                            .BindRtfId = Me.BarcodeBindGrid.Text(rowIdx, PartColumn.RtfId)
+                            .BindRtfName = Me.BarcodeBindGrid.Text(rowIdx, PartColumn.FldName)
                         End With
                         opStd1.BindList.Add(opFldIdBind)
                     Next
@@ -370,16 +370,16 @@ Partial Friend Class ComboGridDialog
                 Dim hasBinding As Boolean = False
                 For rowIdx = 0 To Me.InfoCollectionGrid.RowCount - 1
                     opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
-                    If PubFunc.ItemExists(Me.InfoCollectionGrid.Text(rowIdx, 2), sRepeatTest, ",") Then
+                    If PubFunc.ItemExists(Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.FldName), sRepeatTest, ",") Then
                         ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                     End If
                     ' "0" means unbound and is not recorded, so several unbound rows do not count
                     ' as duplicates.
-                    If (Me.InfoCollectionGrid.Text(rowIdx, 2) <> "0") Then
-                        PubFunc.AppItemToList(Me.InfoCollectionGrid.Text(rowIdx, 2), sRepeatTest, ",", True)
+                    If (Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.FldName) <> "0") Then
+                        PubFunc.AppItemToList(Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.FldName), sRepeatTest, ",", True)
                     End If
 
-                    If Me.InfoCollectionGrid.Text(rowIdx, 4) <> 0 Then
+                    If Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.RtfId) <> 0 Then
                         hasBinding = True
                     End If
 
@@ -387,14 +387,14 @@ Partial Friend Class ComboGridDialog
                     ' 0.
                     If rowIdx = 10 Then
                         '照片
-                        If Me.InfoCollectionGrid.Text(rowIdx, 4) <> 0 And GetFieldBaseType(Me.InfoCollectionGrid.Text(rowIdx, 4)) <> CESEnum_BaseType.Image Then
+                        If Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.RtfId) <> 0 And GetFieldBaseType(Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.RtfId)) <> CESEnum_BaseType.Image Then
                             ErrorControl.RaiseError(29448, DpiScaler.LocalizeText("R29448", "照片只能与数据类型为图片的字段绑定"))
                         End If
                     End If
 
                     With opFldIdBind
-                        .BindRtfId = Me.InfoCollectionGrid.Text(rowIdx, 4)
-                        .BindRtfName = Me.InfoCollectionGrid.Text(rowIdx, 2)
+                        .BindRtfId = Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.RtfId)
+                        .BindRtfName = Me.InfoCollectionGrid.Text(rowIdx, PartFieldColumn.FldName)
                     End With
 
                     opStd1.BindList.Add(opFldIdBind)
@@ -457,20 +457,20 @@ Partial Friend Class ComboGridDialog
                     ' loop; text parts are saved with OCRPartType 0.
                     If opFldIdBind.OCRPartType <> 1 Then
                         '不是图片内容框
-                        If PubFunc.ItemExists(Me.OcrMainGrid.Text(rowIdx, 3), sRepeatTest, ",") Then
+                        If PubFunc.ItemExists(Me.OcrMainGrid.Text(rowIdx, PartContentColumn.FldName), sRepeatTest, ",") Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
-                        If (Me.OcrMainGrid.Text(rowIdx, 3) <> "0") Then
-                            PubFunc.AppItemToList(Me.OcrMainGrid.Text(rowIdx, 3), sRepeatTest, ",", True)
+                        If (Me.OcrMainGrid.Text(rowIdx, PartContentColumn.FldName) <> "0") Then
+                            PubFunc.AppItemToList(Me.OcrMainGrid.Text(rowIdx, PartContentColumn.FldName), sRepeatTest, ",", True)
                         End If
 
-                        If Me.OcrMainGrid.Text(rowIdx, 6) <> 0 Then
+                        If Me.OcrMainGrid.Text(rowIdx, PartContentColumn.RtfId) <> 0 Then
                             hasBinding = True
                         End If
 
                         With opFldIdBind
-                            .BindRtfId = Me.OcrMainGrid.Text(rowIdx, 6)
-                            .BindRtfName = Me.OcrMainGrid.Text(rowIdx, 3)
+                            .BindRtfId = Me.OcrMainGrid.Text(rowIdx, PartContentColumn.RtfId)
+                            .BindRtfName = Me.OcrMainGrid.Text(rowIdx, PartContentColumn.FldName)
                             .OCRPartType = 0
                         End With
 
@@ -486,20 +486,20 @@ Partial Friend Class ComboGridDialog
                     ' text part cannot also be bound by an image part.
                     If opFldIdBind.OCRPartType <> 0 Then
                         '不是文字内容框
-                        If PubFunc.ItemExists(Me.OcrDetailGrid.Text(rowIdx, 3), sRepeatTest, ",") Then
+                        If PubFunc.ItemExists(Me.OcrDetailGrid.Text(rowIdx, PartContentColumn.FldName), sRepeatTest, ",") Then
                             ErrorControl.RaiseError(58800, DpiScaler.LocalizeText("R58800", "两个不同的表单变量不能绑定同一个字段"))
                         End If
-                        If (Me.OcrDetailGrid.Text(rowIdx, 3) <> "0") Then
-                            PubFunc.AppItemToList(Me.OcrDetailGrid.Text(rowIdx, 3), sRepeatTest, ",", True)
+                        If (Me.OcrDetailGrid.Text(rowIdx, PartContentColumn.FldName) <> "0") Then
+                            PubFunc.AppItemToList(Me.OcrDetailGrid.Text(rowIdx, PartContentColumn.FldName), sRepeatTest, ",", True)
                         End If
 
-                        If Me.OcrDetailGrid.Text(rowIdx, 6) <> 0 Then
+                        If Me.OcrDetailGrid.Text(rowIdx, PartContentColumn.RtfId) <> 0 Then
                             hasBinding = True
                         End If
 
                         With opFldIdBind
-                            .BindRtfId = Me.OcrDetailGrid.Text(rowIdx, 6)
-                            .BindRtfName = Me.OcrDetailGrid.Text(rowIdx, 3)
+                            .BindRtfId = Me.OcrDetailGrid.Text(rowIdx, PartContentColumn.RtfId)
+                            .BindRtfName = Me.OcrDetailGrid.Text(rowIdx, PartContentColumn.FldName)
                             .OCRPartType = 1
                         End With
                         opStd1.BindList.Add(opFldIdBind)
@@ -513,8 +513,8 @@ Partial Friend Class ComboGridDialog
             Else
                 For rowIdx = 0 To Me.DynamicGrid.RowCount - 1
 
-                    If Me.DynamicGrid.Text(rowIdx, 6) = 5 Then
-                        If String.IsNullOrEmpty(Me.DynamicGrid.Text(rowIdx, 12)) Then
+                    If Me.DynamicGrid.Text(rowIdx, StandardOption.StdType) = 5 Then
+                        If String.IsNullOrEmpty(Me.DynamicGrid.Text(rowIdx, StandardOption.ListFill)) Then
                             Me.DynamicGrid.SelectedRow(rowIdx)
                             ' The failing row is selected and its style shown before raising, so
                             ' the user lands on the row to fix.
@@ -525,7 +525,7 @@ Partial Friend Class ComboGridDialog
                     End If
                     ' On a Normal-style table, a row with 5 in column 6 that allows multi-select
                     ' must also have merge fill set in column 22.
-                    If Me.DynamicGrid.Text(rowIdx, 6) = 5 AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DynamicGrid.Text(rowIdx, 11)) AndAlso Not CBool(Me.DynamicGrid.Text(rowIdx, 22)) Then
+                    If Me.DynamicGrid.Text(rowIdx, StandardOption.StdType) = 5 AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.MultiSel)) AndAlso Not CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.MergeFill)) Then
                         Me.DynamicGrid.SelectedRow(rowIdx)
                         LoadRowProperties(rowIdx)
 
@@ -536,31 +536,31 @@ Partial Friend Class ComboGridDialog
 
                     opStd = New ESRtFldStd
                     With opStd
-                        .StdId = CInt(Me.DynamicGrid.Text(rowIdx, 5))
-                        .StdName = Me.DynamicGrid.Text(rowIdx, 1)
-                        .StdType = CInt(Me.DynamicGrid.Text(rowIdx, 6))
-                        .StdFilter = Me.DynamicGrid.Text(rowIdx, 3)
-                        .StdFilterSpec = Me.DynamicGrid.Text(rowIdx, 8)
-                        .ListGrpSpec = Me.DynamicGrid.Text(rowIdx, 9)
-                        .DtName = Me.DynamicGrid.Text(rowIdx, 7)
-                        .TreeSeparateFill = CBool(Me.DynamicGrid.Text(rowIdx, 10))
-                        .MultiSel = Me.DynamicGrid.Text(rowIdx, 11)
-                        .ListFill = Me.DynamicGrid.Text(rowIdx, 12)
-                        .FilterNoMatch = IIf(Me.DynamicGrid.Text(rowIdx, 15) = "1", True, False)
-                        .TreeRtnType = IIf(Me.DynamicGrid.Text(rowIdx, 16) = "1", 1, 0)
-                        .DistinctFromSelf = IIf(Me.DynamicGrid.Text(rowIdx, 17) = "1", 1, 0)
-                        .CheckDescendant = IIf(Me.DynamicGrid.Text(rowIdx, 18) = "0", 0, 1)
-                        .StdMia = Me.DynamicGrid.Text(rowIdx, 19)
-                        .AutoPopup = Me.DynamicGrid.Text(rowIdx, 20)
-                        .LimitExpand = Me.DynamicGrid.Text(rowIdx, 21)
-                        .MergeFill = Me.DynamicGrid.Text(rowIdx, 22)
-                        .SeparatorChar = Me.DynamicGrid.Text(rowIdx, 23)
-                        .SortByNode = Me.DynamicGrid.Text(rowIdx, 24)
-                        .DropdownMode = Me.DynamicGrid.Text(rowIdx, 25)
-                        .FillDirect = Me.DynamicGrid.Text(rowIdx, 26)
+                        .StdId = CInt(Me.DynamicGrid.Text(rowIdx, StandardOption.StandardId))
+                        .StdName = Me.DynamicGrid.Text(rowIdx, StandardOption.StdName)
+                        .StdType = CInt(Me.DynamicGrid.Text(rowIdx, StandardOption.StdType))
+                        .StdFilter = Me.DynamicGrid.Text(rowIdx, StandardOption.StdFilter)
+                        .StdFilterSpec = Me.DynamicGrid.Text(rowIdx, StandardOption.StdFilterSpec)
+                        .ListGrpSpec = Me.DynamicGrid.Text(rowIdx, StandardOption.StdFilterListGrp)
+                        .DtName = Me.DynamicGrid.Text(rowIdx, StandardOption.DtName)
+                        .TreeSeparateFill = CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.TreeSeparateFill))
+                        .MultiSel = Me.DynamicGrid.Text(rowIdx, StandardOption.MultiSel)
+                        .ListFill = Me.DynamicGrid.Text(rowIdx, StandardOption.ListFill)
+                        .FilterNoMatch = IIf(Me.DynamicGrid.Text(rowIdx, StandardOption.FilterNoMatch) = "1", True, False)
+                        .TreeRtnType = IIf(Me.DynamicGrid.Text(rowIdx, StandardOption.TreeRtnType) = "1", 1, 0)
+                        .DistinctFromSelf = IIf(Me.DynamicGrid.Text(rowIdx, StandardOption.DistinctFromSelf) = "1", 1, 0)
+                        .CheckDescendant = IIf(Me.DynamicGrid.Text(rowIdx, StandardOption.CheckDescendant) = "0", 0, 1)
+                        .StdMia = Me.DynamicGrid.Text(rowIdx, StandardOption.StandardMia)
+                        .AutoPopup = Me.DynamicGrid.Text(rowIdx, StandardOption.AutoPopup)
+                        .LimitExpand = Me.DynamicGrid.Text(rowIdx, StandardOption.LimitExpand)
+                        .MergeFill = Me.DynamicGrid.Text(rowIdx, StandardOption.MergeFill)
+                        .SeparatorChar = Me.DynamicGrid.Text(rowIdx, StandardOption.SeparatorChar)
+                        .SortByNode = Me.DynamicGrid.Text(rowIdx, StandardOption.SortByNode)
+                        .DropdownMode = Me.DynamicGrid.Text(rowIdx, StandardOption.DropdownMode)
+                        .FillDirect = Me.DynamicGrid.Text(rowIdx, StandardOption.FillDirect)
 
                         If _stdType = CESEnum_StdType.FldFill Then
-                            .OpCond = Me.DynamicGrid.Text(rowIdx, 4)
+                            .OpCond = Me.DynamicGrid.Text(rowIdx, StandardOption.OpCond)
                             If .OpCond = "" Then
                                 ' A lone row without a condition shows a message and leaves
                                 ' without saving, and the dialog stays open.
@@ -585,7 +585,7 @@ Partial Friend Class ComboGridDialog
                                 ' gets 0, row 2 gets 1, and row 1 gets 3 and is saved after row 2.
                                 .No = rowIdx - emptyFillOpCondRowCount
                                 ' An empty column 13 also forces OpCondSpec to be cleared.
-                                If (Me.DynamicGrid.Text(rowIdx, 13) = "") Then
+                                If (Me.DynamicGrid.Text(rowIdx, StandardOption.OpCondSpec) = "") Then
                                     reSaveOpCond = True
                                 End If
                             End If

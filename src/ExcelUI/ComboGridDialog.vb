@@ -16,16 +16,16 @@ Partial Friend Class ComboGridDialog
         If NoMatchTreeCheckBox.Checked Then
             ' Column 15 holds the flag as 1 or 0. The guard skips the write when no row is
             ' current.
-            DynamicGrid.[Text](DynamicGrid.CurrentRowIndex, 15) = 1
+            DynamicGrid.[Text](DynamicGrid.CurrentRowIndex, StandardOption.FilterNoMatch) = 1
         Else
-            DynamicGrid.[Text](DynamicGrid.CurrentRowIndex, 15) = 0
+            DynamicGrid.[Text](DynamicGrid.CurrentRowIndex, StandardOption.FilterNoMatch) = 0
         End If
 
     End Sub
 
     Private Sub OnRadioChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioText.CheckedChanged
         ' The value is inverted: checked stores "0" and unchecked stores "1".
-        DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 16) = CStr(IIf(RadioText.Checked, 0, 1))
+        DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.TreeRtnType) = CStr(IIf(RadioText.Checked, 0, 1))
     End Sub
     ''' <summary>
     ''' 清空设置
@@ -33,7 +33,7 @@ Partial Friend Class ComboGridDialog
     Private Sub ResetRowValues(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles BarcodeBindGrid.popClear
         BarcodeBindGrid.Text(rowIndex, colIndex) = ""
         ' Clearing any column also resets the id in column 4 to 0.
-        BarcodeBindGrid.Text(rowIndex, 4) = 0
+        BarcodeBindGrid.Text(rowIndex, PartColumn.RtfId) = 0
     End Sub
 
     ''' <summary>
@@ -94,13 +94,13 @@ Partial Friend Class ComboGridDialog
         ' The current cell's display index is passed through RealColumnIndex before the write.
         Dim tmpColindex2 As Integer = BarcodeBindGrid.RealColumnIndex(BarcodeBindGrid.CurrentCell.ColumnIndex)
         BarcodeBindGrid.Text(BarcodeBindGrid.CurrentRowIndex, tmpColindex2) = stid.Split("|")(0)
-        BarcodeBindGrid.Text(BarcodeBindGrid.CurrentRowIndex, 4) = stid.Split("|")(1)
+        BarcodeBindGrid.Text(BarcodeBindGrid.CurrentRowIndex, PartColumn.RtfId) = stid.Split("|")(1)
     End Sub
 
     Private Sub OnCellValueSet(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles InfoCollectionGrid.SelectedIndexChanged
         ' Only the column 2 drop-down is handled, and its selected value is copied into column 4.
-        If colIndex <> 2 Then Return
-        InfoCollectionGrid.Text(InfoCollectionGrid.CurrentRowIndex, 4) = vl
+        If colIndex <> PartFieldColumn.FldName Then Return
+        InfoCollectionGrid.Text(InfoCollectionGrid.CurrentRowIndex, PartFieldColumn.RtfId) = vl
     End Sub
 
     Private Sub UpdateBindingControls(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TreeMultiSelCheckBox.CheckedChanged
@@ -118,9 +118,9 @@ Partial Friend Class ComboGridDialog
             CheckDescendantCheckBox.Enabled = True
             ' Any column 18 value other than "0" counts as checked. Column 24 is converted to
             ' Boolean implicitly.
-            CheckDescendantCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) <> "0"
+            CheckDescendantCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.CheckDescendant) <> "0"
             SortByNodeCheckBox.Enabled = True
-            SortByNodeCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 24)
+            SortByNodeCheckBox.Checked = DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.SortByNode)
         Else
             ' Checked is cleared before Enabled is turned off. Setting it to False raises
             ' OnCheckDescendantChanged, which writes "0" into column 18.
@@ -178,15 +178,15 @@ Partial Friend Class ComboGridDialog
         Dim rowIndex As Integer
         rowIndex = DynamicGrid.CurrentRowIndex
         ' Column 17 stores the check state as "1" or "0".
-        DynamicGrid.[Text](rowIndex, 17) = CType(IIf(DistinctFromSelfCheckBox.Checked, "1", "0"), String)
+        DynamicGrid.[Text](rowIndex, StandardOption.DistinctFromSelf) = CType(IIf(DistinctFromSelfCheckBox.Checked, "1", "0"), String)
 
     End Sub
     Private Sub OnCheckDescendantChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDescendantCheckBox.CheckedChanged
 
         If CheckDescendantCheckBox.Checked Then
-            DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) = "1"
+            DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.CheckDescendant) = "1"
         Else
-            DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 18) = "0"
+            DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.CheckDescendant) = "0"
         End If
 
     End Sub
@@ -213,8 +213,8 @@ Partial Friend Class ComboGridDialog
         For myRow = 0 To ListGrid.RowCount - 1
             ' Rows are matched on the field id in column 5. Column 6 stores the opposite of the
             ' check box.
-            If ListGrid.Text(myRow, 5) = _currentField.Id Then
-                ListGrid.Text(myRow, 6) = Not ListMiaCheckBox.Checked
+            If ListGrid.Text(myRow, ListColumn.eColThisRtfid) = _currentField.Id Then
+                ListGrid.Text(myRow, ListColumn.eColLocked) = Not ListMiaCheckBox.Checked
             End If
         Next
     End Sub
@@ -231,18 +231,18 @@ Partial Friend Class ComboGridDialog
 
     ''' <summary>设置填充值</summary>
     Private Sub ResolveFieldNames(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchButton.Click
-        Dim lst As ESStdList = Me.GetStdList(DynamicGrid.Text(DynamicGrid.CurrentRowIndex, 5))
+        Dim lst As ESStdList = Me.GetStdList(DynamicGrid.Text(DynamicGrid.CurrentRowIndex, StandardOption.StandardId))
         Dim myRow, iRow As Integer
 
         For myRow = 0 To ListGrid.Rows.Count - 1
             ' Only rows with an empty or "0" id in column 1 are filled. They are matched by the
             ' display name in column 4, and the first match wins.
-            If ListGrid.Text(myRow, 1) = "" OrElse ListGrid.Text(myRow, 1) = "0" Then
+            If ListGrid.Text(myRow, ListColumn.eColListFld) = "" OrElse ListGrid.Text(myRow, ListColumn.eColListFld) = "0" Then
 
                 For iRow = 0 To lst.CountListFld - 1
-                    If lst.ListFld(iRow).DispName = ListGrid.Text(myRow, 4) Then
-                        ListGrid.Text(myRow, 1) = lst.ListFld(iRow).FldId
-                        ListGrid.Text(myRow, 2) = lst.ListFld(iRow).DispName
+                    If lst.ListFld(iRow).DispName = ListGrid.Text(myRow, ListColumn.eColThisRtfName) Then
+                        ListGrid.Text(myRow, ListColumn.eColListFld) = lst.ListFld(iRow).FldId
+                        ListGrid.Text(myRow, ListColumn.eColListFldName) = lst.ListFld(iRow).DispName
                         Exit For
                     End If
                 Next
@@ -259,16 +259,16 @@ Partial Friend Class ComboGridDialog
 
         For i = 0 To BarcodeBindGrid.Rows.Count - 1
             ' Only rows with an empty column 2 are filled.
-            If BarcodeBindGrid.Text(i, 2) <> "" Then Continue For
+            If BarcodeBindGrid.Text(i, PartColumn.FldName) <> "" Then Continue For
             For iItem = 0 To cboItmLst.Count - 1
                 cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
                 If cboItmCur.Text = "" Then Continue For
                 ' Items are compared on the segment after the first "." ("T.Name.X" gives "Name").
                 bkLstFld = cboItmCur.Text.Split(".")(1)
                 bkLstFldId = CType(cboItmCur.Item, Integer)
-                If bkLstFld = BarcodeBindGrid.Text(i, 1) Then
-                    BarcodeBindGrid.Text(i, 2) = bkLstFld
-                    BarcodeBindGrid.Text(i, 4) = bkLstFldId
+                If bkLstFld = BarcodeBindGrid.Text(i, PartColumn.PartName) Then
+                    BarcodeBindGrid.Text(i, PartColumn.FldName) = bkLstFld
+                    BarcodeBindGrid.Text(i, PartColumn.RtfId) = bkLstFldId
                     Exit For
                 End If
             Next
@@ -278,13 +278,13 @@ Partial Friend Class ComboGridDialog
     Private Sub LoadOcrMainDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrMainComboBox.TextChanged
         Dim cboItmLst As New ArrayList
         cboItmLst = GetFieldItemsForTable(0, OcrMainComboBox.Text)
-        OcrMainGrid.SetDropDown(3, cboItmLst)
+        OcrMainGrid.SetDropDown(PartContentColumn.FldName, cboItmLst)
     End Sub
 
     Private Sub LoadOcrDetailDropDown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OcrDetailComboBox.TextChanged
         Dim cboItmLst As New ArrayList
         cboItmLst = GetFieldItemsForTable(1, OcrDetailComboBox.Text)
-        OcrDetailGrid.SetDropDown(3, cboItmLst)
+        OcrDetailGrid.SetDropDown(PartContentColumn.FldName, cboItmLst)
     End Sub
 
     Private Sub FillOcrDetailRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MatchOcrDetailButton.Click
@@ -297,16 +297,16 @@ Partial Friend Class ComboGridDialog
         For i = 0 To OcrDetailGrid.Rows.Count - 1
             ' Only rows whose column 3 is still "0" are filled. The Delete handlers reset that
             ' column to "0", so cleared rows become fillable again.
-            If OcrDetailGrid.Text(i, 3) <> "0" Then Continue For
+            If OcrDetailGrid.Text(i, PartContentColumn.FldName) <> "0" Then Continue For
             For iItem = 0 To cboItmLst.Count - 1
                 cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
                 If cboItmCur.Text = "" Then Continue For
                 bkLstFld = cboItmCur.Text.Split(".")(1)
-                If bkLstFld = OcrDetailGrid.Text(i, 2) Then
+                If bkLstFld = OcrDetailGrid.Text(i, PartContentColumn.Content) Then
                     With OcrDetailGrid
                         ' The item value goes into column 3 and also into column 6, the same
                         ' pairing that OnOcrDetailCellEdited keeps.
-                        .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
+                        .SetRow(i, .Text(i, PartContentColumn.PartName), .Text(i, PartContentColumn.Content), cboItmCur.Item, .Text(i, PartContentColumn.PartId), .Text(i, PartContentColumn.PartType), cboItmCur.Item)
                     End With
                     Exit For
                 End If
@@ -322,16 +322,16 @@ Partial Friend Class ComboGridDialog
         Dim bkLstFld As String
         Dim cboItmCur As ControlLibrary.CboItem
         For i = 0 To OcrMainGrid.Rows.Count - 1
-            If OcrMainGrid.Text(i, 3) <> "0" Then Continue For
+            If OcrMainGrid.Text(i, PartContentColumn.FldName) <> "0" Then Continue For
             For iItem = 0 To cboItmLst.Count - 1
                 cboItmCur = CType(cboItmLst.Item(iItem), ControlLibrary.CboItem)
                 If cboItmCur.Text = "" Then Continue For
                 bkLstFld = cboItmCur.Text.Split(".")(1)
                 ' Full-width parentheses are stripped from the source name before comparing, so
                 ' "（Name）" matches "T.Name".
-                If bkLstFld = OcrMainGrid.Text(i, 1).Replace("（", "").Replace("）", "") Then
+                If bkLstFld = OcrMainGrid.Text(i, PartContentColumn.PartName).Replace("（", "").Replace("）", "") Then
                     With OcrMainGrid
-                        .SetRow(i, .Text(i, 1), .Text(i, 2), cboItmCur.Item, .Text(i, 4), .Text(i, 5), cboItmCur.Item)
+                        .SetRow(i, .Text(i, PartContentColumn.PartName), .Text(i, PartContentColumn.Content), cboItmCur.Item, .Text(i, PartContentColumn.PartId), .Text(i, PartContentColumn.PartType), cboItmCur.Item)
                     End With
                     Exit For
                 End If
@@ -340,15 +340,15 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     Private Sub OnOcrMainCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrMainGrid.SelectedIndexChanged
-        If colIndex = 3 Then
+        If colIndex = PartContentColumn.FldName Then
             ' Column 6 mirrors the value chosen in column 3.
-            OcrMainGrid.Text(OcrMainGrid.CurrentRowIndex, 6) = vl
+            OcrMainGrid.Text(OcrMainGrid.CurrentRowIndex, PartContentColumn.RtfId) = vl
         End If
     End Sub
 
     Private Sub OnOcrDetailCellEdited(ByVal rowIndex As Integer, ByVal colIndex As Integer, ByVal vl As Object, ByVal tx As String) Handles OcrDetailGrid.SelectedIndexChanged
-        If colIndex = 3 Then
-            OcrDetailGrid.Text(OcrDetailGrid.CurrentRowIndex, 6) = vl
+        If colIndex = PartContentColumn.FldName Then
+            OcrDetailGrid.Text(OcrDetailGrid.CurrentRowIndex, PartContentColumn.RtfId) = vl
         End If
     End Sub
 
@@ -359,8 +359,8 @@ Partial Friend Class ComboGridDialog
 
             Dim iRow As Integer
             For iRow = 0 To CType(ListGrid.SelectedRows.Count - 1, Integer)
-                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 1) = ""
-                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
+                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, ListColumn.eColListFld) = ""
+                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, ListColumn.eColListFldName) = ""
             Next
 
         End If
@@ -371,8 +371,8 @@ Partial Friend Class ComboGridDialog
 
             Dim iRow As Integer
             For iRow = 0 To CType(BarcodeBindGrid.SelectedRows.Count - 1, Integer)
-                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 2) = ""
-                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 4) = 0
+                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartColumn.FldName) = ""
+                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartColumn.RtfId) = 0
             Next
 
         End If
@@ -385,8 +385,8 @@ Partial Friend Class ComboGridDialog
             For iRow = 0 To CType(OcrMainGrid.SelectedRows.Count - 1, Integer)
                 ' A cleared row gets "0" in columns 3 and 6, the marker FillOcrMainRows treats as
                 ' unset.
-                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
-                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
+                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.FldName) = "0"
+                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.RtfId) = "0"
             Next
 
         End If
@@ -397,17 +397,17 @@ Partial Friend Class ComboGridDialog
 
             Dim iRow As Integer
             For iRow = 0 To CType(OcrDetailGrid.SelectedRows.Count - 1, Integer)
-                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 3) = "0"
-                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, 6) = "0"
+                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.FldName) = "0"
+                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.RtfId) = "0"
             Next
 
         End If
     End Sub
 
     Private Sub OnRowCleared(ByVal rowIndex As Integer, ByVal colIndex As Integer) Handles ListGrid.popClear
-        If colIndex <> 2 Then Return
-        ListGrid.Text(rowIndex, 1) = ""
-        ListGrid.Text(rowIndex, 2) = ""
+        If colIndex <> ListColumn.eColListFldName Then Return
+        ListGrid.Text(rowIndex, ListColumn.eColListFld) = ""
+        ListGrid.Text(rowIndex, ListColumn.eColListFldName) = ""
     End Sub
 
     Private Sub OnFieldSearchPopup(ByVal b As Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles ListGrid.popup
@@ -415,12 +415,12 @@ Partial Friend Class ComboGridDialog
         ' row back when the search form confirms.
         Dim state As New FieldSearchState
         state.Owner = Me
-        If e.ColumnIndex <> 2 Then Exit Sub
+        If e.ColumnIndex <> ListColumn.eColListFldName Then Exit Sub
         Dim tabs As New DataTable
         tabs.Columns.Add(DpiScaler.LocalizeText("R29460", "填充字段"))
         Dim selectStdFrm As ObtaTor.frmPub_SearchGrid
         ' The list is taken from column 5 of row _currentRow, not from the grid's current row.
-        Dim tab As ESStdList = GetStdList(DynamicGrid.Text(_currentRow, 5))
+        Dim tab As ESStdList = GetStdList(DynamicGrid.Text(_currentRow, StandardOption.StandardId))
         state.LookupMap = New Dictionary(Of String, String)
         For i As Integer = 0 To tab.CountListFld - 1
             Dim listFld As CESType_ListFld
@@ -491,8 +491,8 @@ Partial Friend Class ComboGridDialog
         Dim i As Integer
 
         For i = 0 To ScanFillGrid.Rows.Count - 1
-            ScanFillGrid.Text(i, 5) = ""
-            ScanFillGrid.Text(i, 4) = ""
+            ScanFillGrid.Text(i, FieldMapColumn.ToFldId) = ""
+            ScanFillGrid.Text(i, FieldMapColumn.ToFldName) = ""
         Next
     End Sub
 
@@ -553,7 +553,7 @@ Partial Friend Class ComboGridDialog
                 For ivar As Integer = 0 To ScanFillGrid.Rows.Count - 1
                     ' An id already present in column 2 is skipped, so repeated batch adds do not
                     ' create duplicate rows.
-                    If strfld(itran) = ScanFillGrid.GetText(ivar, 2) Then '有相同的则跳出循环
+                    If strfld(itran) = ScanFillGrid.GetText(ivar, FieldMapColumn.FldId) Then '有相同的则跳出循环
                         ishave = True
                         Exit For
                     End If
@@ -569,9 +569,9 @@ Partial Friend Class ComboGridDialog
                     ' Template fields are matched on the field-name suffix, so "Order.Qty" matches
                     ' "Lines.Qty". The first key in enumeration order wins.
                     If _fieldLookup(tabfldid).EndsWith("." & objDic(strfld(itran)).Split(".")(1)) Then
-                        ScanFillGrid.Text(ScanFillGrid.RowCount - 1, 5) = tabfldid
+                        ScanFillGrid.Text(ScanFillGrid.RowCount - 1, FieldMapColumn.ToFldId) = tabfldid
 
-                        ScanFillGrid.Text(ScanFillGrid.RowCount - 1, 4) = _fieldLookup(tabfldid).Substring(_fieldLookup(tabfldid).IndexOf("."c) + 1)
+                        ScanFillGrid.Text(ScanFillGrid.RowCount - 1, FieldMapColumn.ToFldName) = _fieldLookup(tabfldid).Substring(_fieldLookup(tabfldid).IndexOf("."c) + 1)
                         Exit For
                     End If
                 Next

@@ -12,8 +12,8 @@ Partial Friend Class ComboGridDialog
             If grid.CurrentRow Is Nothing OrElse Owner.ListGrid.CurrentRow Is Nothing Then Return
             Dim capt As String = CStr(grid.CurrentRow.Cells(grid.ColumnCount - 1).Value)
             If Not LookupMap.ContainsKey(capt) Then Return
-            Owner.ListGrid.Text(Owner.ListGrid.CurrentRowIndex, 1) = LookupMap(capt)
-            Owner.ListGrid.Text(Owner.ListGrid.CurrentRowIndex, 2) = capt
+            Owner.ListGrid.Text(Owner.ListGrid.CurrentRowIndex, ListColumn.eColListFld) = LookupMap(capt)
+            Owner.ListGrid.Text(Owner.ListGrid.CurrentRowIndex, ListColumn.eColListFldName) = capt
         End Sub
     End Class
 End Class
