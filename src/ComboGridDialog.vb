@@ -230,7 +230,7 @@ Partial Friend Class ComboGridDialog
                         opFldIdBind = _currentField.FldIdBinds.Item(rowIdx)
                         ' Only rows with 5 in column 4 need column 6; other rows keep their stored
                         ' bind and are added unchanged.
-                        If Me.AutoIdGrid.Text(rowIdx, BindingColumn.PartType) = 5 Then
+                        If Me.AutoIdGrid.Text(rowIdx, BindingColumn.PartType) = CESEnum_IdPartType.BindRtfFldId Then
                             If Me.AutoIdGrid.Text(rowIdx, BindingColumn.BindRtfId) = "" Then
                                 ErrorControl.RaiseError(25684)
                             End If
@@ -513,7 +513,7 @@ Partial Friend Class ComboGridDialog
             Else
                 For rowIdx = 0 To Me.DynamicGrid.RowCount - 1
 
-                    If Me.DynamicGrid.Text(rowIdx, StandardOption.StdType) = 5 Then
+                    If Me.DynamicGrid.Text(rowIdx, StandardOption.StdType) = CESEnum_StdType.StdList Then
                         If String.IsNullOrEmpty(Me.DynamicGrid.Text(rowIdx, StandardOption.ListFill)) Then
                             Me.DynamicGrid.SelectedRow(rowIdx)
                             ' The failing row is selected and its style shown before raising, so
@@ -525,7 +525,7 @@ Partial Friend Class ComboGridDialog
                     End If
                     ' On a Normal-style table, a row with 5 in column 6 that allows multi-select
                     ' must also have merge fill set in column 22.
-                    If Me.DynamicGrid.Text(rowIdx, StandardOption.StdType) = 5 AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.MultiSel)) AndAlso Not CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.MergeFill)) Then
+                    If Me.DynamicGrid.Text(rowIdx, StandardOption.StdType) = CESEnum_StdType.StdList AndAlso _currentTable.Style = CESEnum_TabStyle.Normal AndAlso CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.MultiSel)) AndAlso Not CBool(Me.DynamicGrid.Text(rowIdx, StandardOption.MergeFill)) Then
                         Me.DynamicGrid.SelectedRow(rowIdx)
                         LoadRowProperties(rowIdx)
 

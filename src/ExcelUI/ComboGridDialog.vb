@@ -353,9 +353,9 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     Private Sub OnListGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListGrid.KeyDown
-        ' 46 is Keys.Delete. The key clears the link columns of each selected row but keeps the
+        ' The Delete key clears the link columns of each selected row but keeps the
         ' rows.
-        If CType(e.KeyCode, System.Int32) = 46 Then
+        If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
             For iRow = 0 To CType(ListGrid.SelectedRows.Count - 1, Integer)
@@ -367,7 +367,7 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     Private Sub OnBarcodeBindGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles BarcodeBindGrid.KeyDown
-        If CType(e.KeyCode, System.Int32) = 46 Then
+        If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
             For iRow = 0 To CType(BarcodeBindGrid.SelectedRows.Count - 1, Integer)
@@ -379,7 +379,7 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     Private Sub OnOcrMainGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrMainGrid.KeyDown
-        If CType(e.KeyCode, System.Int32) = 46 Then
+        If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
             For iRow = 0 To CType(OcrMainGrid.SelectedRows.Count - 1, Integer)
@@ -393,7 +393,7 @@ Partial Friend Class ComboGridDialog
     End Sub
 
     Private Sub OnOcrDetailGridDelete(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles OcrDetailGrid.KeyDown
-        If CType(e.KeyCode, System.Int32) = 46 Then
+        If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
             For iRow = 0 To CType(OcrDetailGrid.SelectedRows.Count - 1, Integer)
