@@ -178,7 +178,7 @@ Partial Friend Class ComboGridDialog
         Dim rowIndex As Integer
         rowIndex = DynamicGrid.CurrentRowIndex
         ' Column 17 stores the check state as "1" or "0".
-        DynamicGrid.[Text](rowIndex, StandardOption.DistinctFromSelf) = CType(IIf(DistinctFromSelfCheckBox.Checked, "1", "0"), String)
+        DynamicGrid.[Text](rowIndex, StandardOption.DistinctFromSelf) = IIf(DistinctFromSelfCheckBox.Checked, "1", "0")
 
     End Sub
     Private Sub OnCheckDescendantChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckDescendantCheckBox.CheckedChanged
@@ -358,9 +358,9 @@ Partial Friend Class ComboGridDialog
         If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(ListGrid.SelectedRows.Count - 1, Integer)
-                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, ListColumn.eColListFld) = ""
-                ListGrid.Text(CType(ListGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, ListColumn.eColListFldName) = ""
+            For iRow = 0 To ListGrid.SelectedRows.Count - 1
+                ListGrid.Text(ListGrid.SelectedRows.Item(iRow).Index, ListColumn.eColListFld) = ""
+                ListGrid.Text(ListGrid.SelectedRows.Item(iRow).Index, ListColumn.eColListFldName) = ""
             Next
 
         End If
@@ -370,9 +370,9 @@ Partial Friend Class ComboGridDialog
         If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(BarcodeBindGrid.SelectedRows.Count - 1, Integer)
-                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartColumn.FldName) = ""
-                BarcodeBindGrid.Text(CType(BarcodeBindGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartColumn.RtfId) = 0
+            For iRow = 0 To BarcodeBindGrid.SelectedRows.Count - 1
+                BarcodeBindGrid.Text(BarcodeBindGrid.SelectedRows.Item(iRow).Index, PartColumn.FldName) = ""
+                BarcodeBindGrid.Text(BarcodeBindGrid.SelectedRows.Item(iRow).Index, PartColumn.RtfId) = 0
             Next
 
         End If
@@ -382,11 +382,11 @@ Partial Friend Class ComboGridDialog
         If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(OcrMainGrid.SelectedRows.Count - 1, Integer)
+            For iRow = 0 To OcrMainGrid.SelectedRows.Count - 1
                 ' A cleared row gets "0" in columns 3 and 6, the marker FillOcrMainRows treats as
                 ' unset.
-                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.FldName) = "0"
-                OcrMainGrid.Text(CType(OcrMainGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.RtfId) = "0"
+                OcrMainGrid.Text(OcrMainGrid.SelectedRows.Item(iRow).Index, PartContentColumn.FldName) = "0"
+                OcrMainGrid.Text(OcrMainGrid.SelectedRows.Item(iRow).Index, PartContentColumn.RtfId) = "0"
             Next
 
         End If
@@ -396,9 +396,9 @@ Partial Friend Class ComboGridDialog
         If e.KeyCode = Keys.Delete Then
 
             Dim iRow As Integer
-            For iRow = 0 To CType(OcrDetailGrid.SelectedRows.Count - 1, Integer)
-                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.FldName) = "0"
-                OcrDetailGrid.Text(CType(OcrDetailGrid.SelectedRows.Item(iRow), DataGridViewRow).Index, PartContentColumn.RtfId) = "0"
+            For iRow = 0 To OcrDetailGrid.SelectedRows.Count - 1
+                OcrDetailGrid.Text(OcrDetailGrid.SelectedRows.Item(iRow).Index, PartContentColumn.FldName) = "0"
+                OcrDetailGrid.Text(OcrDetailGrid.SelectedRows.Item(iRow).Index, PartContentColumn.RtfId) = "0"
             Next
 
         End If
