@@ -6,7 +6,7 @@ Partial Class ComboGridDialog
 
 
 
-    Private Sub OnStdTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SelectStdButton.Click
+    Private Sub OnSelectStdClick(ByVal sender As Object, ByVal e As EventArgs) Handles SelectStdButton.Click
         On Error GoTo err_doing
 
         ' Types at ordinal 4 and above clear the grid and reset the current row before the picker
@@ -104,8 +104,8 @@ err_doing:
             ' Otherwise the ids picked earlier in this session are kept.
             If _currentField.StdType = CESEnum_StdType.SignTure Then
                 _bindRtfIds = _currentField.FldStdList.Item(0).FldSign.BindRtfIds
-                ThirdCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
-                FourthCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
+                SignPadCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
+                HwCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
             End If
             LoadTreeNodes(_bindRtfIds)
             Exit Sub
@@ -122,7 +122,7 @@ err_doing:
         Dim arrFldsName() As String
         Dim arrFldsStyle() As String
         Dim arrFldsGrpSpec() As String
-        Dim jijC As Integer
+        Dim i As Integer
 
         arrFldsId = Split(_autoNumberCode, ",", , CompareMethod.Text)
         arrFldsName = Split(_stdName, ",", , CompareMethod.Text)
@@ -138,23 +138,23 @@ err_doing:
 
         ApplyColumnWidths()
 
-        '判断并移除grid中多余的行，jijC前未重新排序
-        For jijC = (DataGrid.RowCount - 1) To 0 Step -1
+        '判断并移除grid中多余的行，i前未重新排序
+        For i = (DynamicGrid.RowCount - 1) To 0 Step -1
             ' Ids are wrapped in commas on both sides so only whole ids match: with ids "3,12", a
             ' row holding 1 searches ",1," in ",3,12," and is removed, where a bare "1" would have
             ' matched inside "12". The loop runs backwards so RemoveAt does not shift rows it has
             ' yet to visit.
-            If InStr(1, "," & _autoNumberCode & ",", "," & DataGrid.Text(jijC, 5) & ",", CompareMethod.Text) <= 0 Then
-                DataGrid.Rows.RemoveAt(jijC)
+            If InStr(1, "," & _autoNumberCode & ",", "," & DynamicGrid.Text(i, StandardOption.StandardId) & ",", CompareMethod.Text) <= 0 Then
+                DynamicGrid.Rows.RemoveAt(i)
             End If
         Next
-        '遍历并添加到 grid中，jijC
-        For jijC = 0 To FCount
-            FCCount = DataGrid.FindRow(5, arrFldsId(jijC), 0) '用 ID遍历
+        '遍历并添加到 grid中，i
+        For i = 0 To FCount
+            FCCount = DynamicGrid.FindRow(StandardOption.StandardId, arrFldsId(i), 0) '用 ID遍历
             '如果不存在，则添加新行
             If FCCount = -1 Then
-                DataGrid.RowCount = DataGrid.RowCount + 1
-                FCCount = DataGrid.RowCount - 1
+                DynamicGrid.RowCount = DynamicGrid.RowCount + 1
+                FCCount = DynamicGrid.RowCount - 1
 
                 Dim dt_name As String
                 ' An empty _dtNameList is never indexed, because it splits into a single element
@@ -162,22 +162,22 @@ err_doing:
                 If _dtNameList = "" Then
                     dt_name = ""
                 Else
-                    dt_name = arrFldsStyle(jijC)
+                    dt_name = arrFldsStyle(i)
                 End If
                 '20161018 add 限制横排列表式表格新增的栏目说
                 Dim Allowflg As Boolean = True
                 ' A horizontal list added to a one-column table gets multi-select off. The
                 ' line-group flag below is set only for line groups in one-column tables and is
                 ' passed as MergeFill.
-                If CInt(arrFldsGrpSpec(jijC)) = CESEnum_StdType.ListRec_Horizontal And _currentTable.Style = CESEnum_TabStyle.OneColumn Then
+                If CInt(arrFldsGrpSpec(i)) = CESEnum_StdType.ListRec_Horizontal And _currentTable.Style = CESEnum_TabStyle.OneColumn Then
                     Allowflg = False
                 End If
 
                 '20190830 组
-                Dim AllowflgBaseTypeGrp As Boolean = CInt(arrFldsGrpSpec(jijC)) = CESEnum_StdType.LineGrp
+                Dim AllowflgBaseTypeGrp As Boolean = CInt(arrFldsGrpSpec(i)) = CESEnum_StdType.LineGrp
                 AllowflgBaseTypeGrp = AllowflgBaseTypeGrp And _currentTable.Style = CESEnum_TabStyle.OneColumn
 
-                Call AddFieldRow(FCCount, CInt(arrFldsGrpSpec(jijC)), CInt(arrFldsId(jijC)), arrFldsName(jijC), dt_name, "", "",
+                Call AddFieldRow(FCCount, CInt(arrFldsGrpSpec(i)), CInt(arrFldsId(i)), arrFldsName(i), dt_name, "", "",
                      "", "", 1, Allowflg, "", "", 0, 0, 1, 0, 0, -1, False, AllowflgBaseTypeGrp, "", False, False, 0)
 
 
@@ -194,16 +194,16 @@ err_doing:
 
         '自动选中第一行
         If index > -1 Then
-            DataGrid.SelectedRow(index)
+            DynamicGrid.SelectedRow(index)
             LoadRowProperties(index)
         Else
-            LoadRowProperties(DataGrid.CurrentRowIndex)
+            LoadRowProperties(DynamicGrid.CurrentRowIndex)
         End If
 
 
     End Sub
 
-    Private Sub OnFormLoad2(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         On Error GoTo err_doing
 
         ' Must connect before loading, because a spacer field opens the picker during load, and
@@ -228,7 +228,7 @@ err_doing:
         _stdName = _currentField.StdName
         Dim FldStd As ESRtFldStd
         For Each FldStd In _currentField.FldStdList
-            ' Builds the comma-separated id list that OnStdTypeChanged and RefreshTypeSettings
+            ' Builds the comma-separated id list that OnSelectStdClick and RefreshTypeSettings
             ' split and match against.
             Call ObtaTor.PubFunc.AppItemToList(FldStd.StdId, _autoNumberCode, ",", False)
         Next
@@ -243,8 +243,8 @@ err_doing:
         ListSetting(1, 1) = DpiScaler.LocalizeText("R60085", "否")
         ListSetting(0, 2) = 1
         ListSetting(1, 2) = DpiScaler.LocalizeText("R60032", "是")
-        NoEditComboBox.AddRange(ListSetting)
-        SecondNoEditComboBox.AddRange(ListSetting)
+        ListAutoPopupComboBox.AddRange(ListSetting)
+        TreeAutoPopupComboBox.AddRange(ListSetting)
 
 
         Call UpdateStdPanels(_stdType)
@@ -266,18 +266,18 @@ err_doing:
         End If
 
         If _stdType = CESEnum_StdType.NameOfAFile Then
-            SecondCheckBox.Visible = True
-            SecondCheckBox.Checked = _currentField.StdMia
+            DropDownMiaCheckBox.Visible = True
+            DropDownMiaCheckBox.Checked = _currentField.StdMia
             Exit Sub
         End If
 
         If _stdType = CESEnum_StdType.Spacer Then
             ' A spacer field has no settings of its own, so the picker is opened immediately.
-            OnStdTypeChanged(SelectStdButton, New EventArgs)
+            OnSelectStdClick(SelectStdButton, New EventArgs)
             Exit Sub
         End If
 
-        Dim jijC, noCondIdx As Integer
+        Dim i, noCondIdx As Integer
         If _stdType = CESEnum_StdType.AutoIdGen Then
             '绑定为原表主键是否选中
             Dim HasBindItself As Boolean = _currentField.HasBindFld
@@ -307,15 +307,15 @@ err_doing:
                 ' IIf picks which radio button to check. The single G1 H8W18 mode maps to the
                 ' first button, every other mode to the second.
                 IIf(_currentField.FldStdList.Item(0).UseTypeOf2dBarcode = CesEnum_UseTypeOf2dBarcode.Single_G1_H8W18,
-                    FirstRadioButton, SecondRadioButton).Checked = True
-                FirstCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeMia
-                FifthCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeContainFldName '20221229
+                    UseTypeOneRadio, UseTypeTwoRadio).Checked = True
+                InputStrCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeMia
+                ContainFldNameCheckBox.Checked = _currentField.FldStdList.Item(0).BarcodeContainFldName '20221229
 
                 LoadBarcodeBindings()
             Else
-                FifteenthCheckBox.Checked = (_currentField.FldStdList.Item(0).LinkType = CesEnum_2dBarcodeLinkType.SubTabbleIdNo)
+                OuterLinkCheckBox.Checked = (_currentField.FldStdList.Item(0).LinkType = CesEnum_2dBarcodeLinkType.SubTabbleIdNo)
                 _currentTemplateId = _currentField.FldStdList.Item(0).LinkRtId
-                FirstTextBox.Text = _currentField.FldStdList.Item(0).LinkRtName
+                LinkTmpTextBox.Text = _currentField.FldStdList.Item(0).LinkRtName
                 LoadBindingRows()
             End If
         ElseIf _stdType = CESEnum_StdType.infoCollection Then
@@ -323,8 +323,8 @@ err_doing:
         ElseIf _stdType = CESEnum_StdType.SignTure Then
             If _currentField.StdType = CESEnum_StdType.SignTure Then
                 _bindRtfIds = _currentField.FldStdList.Item(0).FldSign.BindRtfIds
-                ThirdCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
-                FourthCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
+                SignPadCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseSignPad
+                HwCheckBox.Checked = _currentField.FldStdList(0).FldSign.UseHW
             End If
             LoadTreeNodes(_bindRtfIds)
         ElseIf _stdType = CESEnum_StdType.OCRSTD Then
@@ -332,21 +332,21 @@ err_doing:
         Else
             ApplyColumnWidths()
             ' Rows are created up front because AddFieldRow writes to a fixed index.
-            DataGrid.RowCount = _currentField.FldStdList.Count
+            DynamicGrid.RowCount = _currentField.FldStdList.Count
 
 
             ' The first standard with an empty OpCond is held back and appended as the last row,
             ' and the rows after it move up by one. With three standards where the second has no
             ' condition, the order is 1, 3, 2. Later standards with an empty OpCond stay in place.
-            For jijC = 1 To _currentField.FldStdList.Count
-                Dim FieldsStd As ESRtFldStd = _currentField.FldStdList.Item(jijC - 1)
+            For i = 1 To _currentField.FldStdList.Count
+                Dim FieldsStd As ESRtFldStd = _currentField.FldStdList.Item(i - 1)
                 With FieldsStd
                     ' noCondIdx is 1-based, so 0 means no unconditioned standard has been seen
                     ' yet.
                     If .OpCond = "" And noCondIdx = 0 Then
-                        noCondIdx = jijC
+                        noCondIdx = i
                     Else
-                        Call AddFieldRow(jijC - 1 - IIf(noCondIdx > 0, 1, 0), .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
+                        Call AddFieldRow(i - 1 - IIf(noCondIdx > 0, 1, 0), .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
                     .ListGrpSpec, .OpCond, .TreeSeparateFill, .MultiSel, .ListFill, .OpCond, .FilterNoMatch, .TreeRtnType,
                     .DistinctFromSelf, .CheckDescendant, .StdMia, .AutoPopup, .LimitExpand, .MergeFill, .SeparatorChar, .SortByNode,
                    .DropdownMode, .FillDirect)
@@ -359,7 +359,7 @@ err_doing:
 
             If noCondIdx > 0 Then
                 With _currentField.FldStdList.Item(noCondIdx - 1)
-                    Call AddFieldRow(DataGrid.RowCount - 1, .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
+                    Call AddFieldRow(DynamicGrid.RowCount - 1, .StdType, .StdId, .StdName, .DtName, .StdFilter, .StdFilterSpec,
                     .ListGrpSpec, .OpCond, .TreeSeparateFill, .MultiSel, .ListFill, .OpCond, .FilterNoMatch, .TreeRtnType,
                     .DistinctFromSelf, .CheckDescendant, .StdMia, .AutoPopup, .LimitExpand, .MergeFill, .SeparatorChar, .SortByNode,
                    .DropdownMode, .FillDirect)
@@ -367,7 +367,7 @@ err_doing:
                 End With
             End If
 
-            If DataGrid.RowCount = 0 Then
+            If DynamicGrid.RowCount = 0 Then
                 Exit Sub
             End If
 
@@ -384,13 +384,13 @@ err_doing:
         If _stdType = CESEnum_StdType.ListRec_Parallel Then
             ' The parallel list shows the order column and splits the width 190 + 186 that the
             ' description column otherwise takes alone (370).
-            DataGrid.Columns(DataGrid.ColumnIndex(3)).Width = 190
-            DataGrid.Columns(DataGrid.ColumnIndex(4)).Visible = True
-            DataGrid.Columns(DataGrid.ColumnIndex(4)).Width = 186
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.StdFilter)).Width = 190
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.OpCond)).Visible = True
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.OpCond)).Width = 186
 
         Else
-            DataGrid.Columns(DataGrid.ColumnIndex(3)).Width = 370
-            DataGrid.Columns(DataGrid.ColumnIndex(4)).Visible = False
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.StdFilter)).Width = 370
+            DynamicGrid.Columns(DynamicGrid.ColumnIndex(StandardOption.OpCond)).Visible = False
 
         End If
     End Sub
@@ -398,16 +398,16 @@ err_doing:
 
     Private Sub LoadBindings()
 
-        Dim jijC As Integer
+        Dim i As Integer
 
         ' Resetting to zero first drops old rows before sizing the grid to the bindings.
         AutoIdGrid.RowCount = 0
 
         AutoIdGrid.RowCount = _currentField.FldIdBinds.Count
 
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
-                Call AddIdPartRow(jijC, .Type, .Content, CType(.BindRtfId, String), .BindRtfName, .PartId)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
+                Call AddIdPartRow(i, .Type, .Content, CType(.BindRtfId, String), .BindRtfName, .PartId)
 
             End With
         Next
@@ -415,15 +415,15 @@ err_doing:
     End Sub
     '二维码编号部分
     Private Sub LoadBarcodeBindings()
-        Dim jijC As Integer
+        Dim i As Integer
 
-        PopupGrid.RowCount = 0
+        BarcodeBindGrid.RowCount = 0
 
-        PopupGrid.RowCount = _currentField.FldIdBinds.Count
+        BarcodeBindGrid.RowCount = _currentField.FldIdBinds.Count
 
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
-                PopupGrid.SetRow(jijC, .Content, .BindRtfName, .PartId, .BindRtfId)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
+                BarcodeBindGrid.SetRow(i, .Content, .BindRtfName, .PartId, .BindRtfId)
 
             End With
         Next
@@ -432,16 +432,16 @@ err_doing:
 
     Private Sub LoadIdParts()
 
-        SelectionGrid.RowCount = 0
+        InfoCollectionGrid.RowCount = 0
 
-        SelectionGrid.RowCount = _currentField.FldIdBinds.Count
+        InfoCollectionGrid.RowCount = _currentField.FldIdBinds.Count
 
-        Dim jijC As Integer
+        Dim i As Integer
         Dim OCRPartType As String = ""
         Dim OCRFlags As String = "12345611"
 
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
                 ' This is a substring test on the digit string, not a list lookup. PartId 4, 11
                 ' and 45 all match, 7 does not.
                 If OCRFlags.Contains(.PartId.ToString) Then
@@ -450,7 +450,7 @@ err_doing:
                     OCRPartType = "" '不支持
                 End If
 
-                SelectionGrid.SetRow(jijC, .Content, .BindRtfId, .PartId, .BindRtfId, OCRPartType)
+                InfoCollectionGrid.SetRow(i, .Content, .BindRtfId, .PartId, .BindRtfId, OCRPartType)
             End With
         Next
 
@@ -458,31 +458,31 @@ err_doing:
 
     Private Sub LoadOcrParts()
         Dim OCRTable As ESRtTable
-        Dim jijC As Integer
+        Dim i As Integer
         Dim stdocrm As ESStdOCRRepo = New ESStdOCRRepo
         Dim stdocr As ESStdOCR = New ESStdOCR
         Dim intTablesOcr As Integer = 0
         stdocrm.Connect(SessionContext.ConnState, "", "")
         stdocr = stdocrm.GetOne(Me._stdName)
-        SecondGrid.RowCount = 0
-        ThirdGrid.RowCount = 0
+        OcrMainGrid.RowCount = 0
+        OcrDetailGrid.RowCount = 0
 
         '固定段信息处理
-        For jijC = 0 To _currentField.FldIdBinds.Count - 1
-            With _currentField.FldIdBinds.Item(jijC)
+        For i = 0 To _currentField.FldIdBinds.Count - 1
+            With _currentField.FldIdBinds.Item(i)
                 '0为固定段信息
 
                 If .OCRPartType = 0 Then
                     ' The fixed section (type 0) is always listed. Other OCR parts are shown only
                     ' for the incremental library.
-                    SecondGrid.Rows.Add(.Content, .Content, .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
+                    OcrMainGrid.Rows.Add(.Content, .Content, .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
 
                 Else
                     If _hasOtherTables Then
                         '增量OCR 版本
                         '当只选择 0-固定段信息时候，绑定到发票明细表
 
-                        ThirdGrid.Rows.Add(.Content, ExcelAlgorithm.VatInvoiceOCRHelper.VatDetialTrans(.Content), .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
+                        OcrDetailGrid.Rows.Add(.Content, ExcelAlgorithm.VatInvoiceOCRHelper.VatDetialTrans(.Content), .BindRtfId, .PartId, .OCRPartType, .BindRtfId)
                         ' The last non-zero binding decides which detail table gets preselected.
                         If .BindRtfId <> 0 Then
                             intTablesOcr = .BindRtfId
@@ -499,7 +499,7 @@ err_doing:
             ' supplies the combo text.
             If OCRTable.Style <> CESEnum_TabStyle.OneColumn Then
                 If OCRTable.Fields.ContainsId(intTablesOcr) Then
-                    SecondComboBox.Text = OCRTable.Name
+                    OcrDetailComboBox.Text = OCRTable.Name
                     Exit Sub
                 End If
             End If
@@ -518,7 +518,7 @@ err_doing:
 
 
         For Each t In _tables
-            CheckTree.AddNode("T" & t.Id, t.Name, "", "", "", False, False, False, c, -1)
+            SignTree.AddNode("T" & t.Id, t.Name, "", "", "", False, False, False, c, -1)
             Dim F As ESRtField
             For Each F In t.Fields
                 ' Unknown and non-text fields cannot be covered by a signature and are left out of
@@ -528,13 +528,13 @@ err_doing:
                 End If
                 If bindRtfIds <> "" Then
                     If InStr(cc, "||" & t.Id.ToString & "." & F.Id.ToString & "||", CompareMethod.Text) >= 1 Then
-                        CheckTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, True, c, -1)
+                        SignTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, True, c, -1)
                     Else
-                        CheckTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
+                        SignTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
                     End If
 
                 Else
-                    CheckTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
+                    SignTree.AddNode("F" & F.Id, F.Name, "T" & t.Id, "", "", False, False, False, c, -1)
 
                 End If
 
@@ -558,12 +558,12 @@ err_doing:
         ' An empty separator defaults to a comma.
         If String.IsNullOrEmpty(SeparatorChar) Then SeparatorChar = ","
 
-        DataGrid.SetRow(index, StdName, GetStdTypeName(StdType), StdFilter, OpCond, StdId, CInt(StdType), dt_name, StdFilterSpec, ListGrpSpec, TreeSeparateFill, MultiSel, ListFill, OpCond, "",
+        DynamicGrid.SetRow(index, StdName, GetStdTypeName(StdType), StdFilter, OpCond, StdId, CInt(StdType), dt_name, StdFilterSpec, ListGrpSpec, TreeSeparateFill, MultiSel, ListFill, OpCond, "",
                    IIf(FilterNoMatch <> 0, 1, 0), TreeRtnType, DistinctFromSelf, CheckDescendant, StdMia, AutoPopup, LimitExpand, MergeFill, SeparatorChar, SortByNode, DropdownMode, FillDirect)
 
         ' With no data table name there is nothing to filter on, so the filter cell is locked.
         If dt_name = "" Then
-            DataGrid.Rows(index).Cells(2).ReadOnly = True
+            DynamicGrid.Rows(index).Cells(2).ReadOnly = True
         End If
     End Sub
 
@@ -592,7 +592,7 @@ err_doing:
         AutoIdGrid.SetRow(index, GetIdPartTypeName(type), FormatIdPartValue(type, content), bindrtfname, CInt(type), partid, bindrtfid)
         ' Only form-variable parts may edit the binding column.
         If type <> CESEnum_IdPartType.BindRtfFldId Then
-            AutoIdGrid.CellReadonly(index, 3) = True
+            AutoIdGrid.CellReadonly(index, BindingColumn.BindRtfName) = True
         End If
 
     End Sub
