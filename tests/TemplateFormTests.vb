@@ -56,8 +56,8 @@ Partial Public Class TemplateTests
         Dim name As String = t.RtName
         Dim frm As New frmDgn_TmpProp
         WhenShown(frm, Sub(f)
-                           CType(Ctl(f, "FilteredTextBox"), Control).Text = t.RtName & "x"
-                           Press(f, "PrimaryButton")
+                           CType(Ctl(f, "txtName"), Control).Text = t.RtName & "x"
+                           Press(f, "btnOK")
                        End Sub)
         Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, t.RtId, name))
         Assert.Equal(t.RtName & "x", name)

@@ -44,74 +44,74 @@ Partial Public Class frmDgn_TmpProp
 
     Private Sub InitFillCycleList()
 
-        ComboBox.AddItem(CESEnum_FillCycle.CycleNo, DpiScaler.LocalizeText("20"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleYear, DpiScaler.LocalizeText("21"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleSemiYear, DpiScaler.LocalizeText("22"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleQuarter, DpiScaler.LocalizeText("23"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleMonth, DpiScaler.LocalizeText("24"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleSemiMonth, DpiScaler.LocalizeText("25"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleTenDay, DpiScaler.LocalizeText("26"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleWeek, DpiScaler.LocalizeText("27"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleDay, DpiScaler.LocalizeText("28"), True)
-        ComboBox.AddItem(CESEnum_FillCycle.CycleWorkShift, DpiScaler.LocalizeText("29"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleNo, DpiScaler.LocalizeText("20"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleYear, DpiScaler.LocalizeText("21"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleSemiYear, DpiScaler.LocalizeText("22"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleQuarter, DpiScaler.LocalizeText("23"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleMonth, DpiScaler.LocalizeText("24"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleSemiMonth, DpiScaler.LocalizeText("25"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleTenDay, DpiScaler.LocalizeText("26"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleWeek, DpiScaler.LocalizeText("27"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleDay, DpiScaler.LocalizeText("28"), True)
+        cboCycle.AddItem(CESEnum_FillCycle.CycleWorkShift, DpiScaler.LocalizeText("29"), True)
 
-        CType(ComboBox, System.Windows.Forms.ComboBox).SelectedItem = CType(ComboBox, System.Windows.Forms.ComboBox).Items(0)
+        CType(cboCycle, System.Windows.Forms.ComboBox).SelectedItem = CType(cboCycle, System.Windows.Forms.ComboBox).Items(0)
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As System.EventArgs) Handles Me.Load
         Me.Init()
     End Sub
 
-    Private Sub OnQryOnlyChanged(sender As Object, e As System.EventArgs) Handles ToggleCheckBox19.CheckedChanged
+    Private Sub OnQryOnlyChanged(sender As Object, e As System.EventArgs) Handles rboQryOnly.CheckedChanged
         ' Both pages are removed every time. They return only when query-only is off, which keeps
         ' them hidden while it is on.
         MainTabControl.TabPages.Remove(_lockExpTab)
-        MainTabControl.TabPages.Remove(NotesTab)
-        If Not ToggleCheckBox19.Checked Then
+        MainTabControl.TabPages.Remove(tpgHid)
+        If Not rboQryOnly.Checked Then
             ' The query tab is removed and added again last so the page order is lock, notes,
             ' query.
             MainTabControl.TabPages.Remove(_queryTab)
             MainTabControl.TabPages.Add(_lockExpTab)
-            MainTabControl.TabPages.Add(NotesTab)
+            MainTabControl.TabPages.Add(tpgHid)
             MainTabControl.TabPages.Add(_queryTab)
 
             ' Clearing 18 also runs OnQrySaveLocalChanged, which resets QrySaveLocal to 0 and
             ' clears 13.
-            ToggleCheckBox18.Checked = False
-            ThirteenthOptionCheckBox.Checked = False
+            rboSaveToLocal.Checked = False
+            chkQryClosePromptSave.Checked = False
         End If
-        _template.QryOnly = IIf(ToggleCheckBox19.Checked, 1, 0)
+        _template.QryOnly = IIf(rboQryOnly.Checked, 1, 0)
 
-        ToggleCheckBox18.Visible = ToggleCheckBox19.Checked
+        rboSaveToLocal.Visible = rboQryOnly.Checked
         ' This follows 18, not 19. 18 was just cleared when query-only is off, so 13 is hidden
         ' then.
-        ThirteenthOptionCheckBox.Visible = ToggleCheckBox18.Checked
+        chkQryClosePromptSave.Visible = rboSaveToLocal.Checked
     End Sub
 
-    Private Sub OnQrySaveLocalChanged(sender As Object, e As System.EventArgs) Handles ToggleCheckBox18.CheckedChanged
-        _templateProps.QrySaveLocal = IIf(ToggleCheckBox18.Checked, 1, 0)
-        If Not ToggleCheckBox18.Checked Then
-            ThirteenthOptionCheckBox.Checked = False
+    Private Sub OnQrySaveLocalChanged(sender As Object, e As System.EventArgs) Handles rboSaveToLocal.CheckedChanged
+        _templateProps.QrySaveLocal = IIf(rboSaveToLocal.Checked, 1, 0)
+        If Not rboSaveToLocal.Checked Then
+            chkQryClosePromptSave.Checked = False
         End If
-        ThirteenthOptionCheckBox.Visible = ToggleCheckBox18.Checked
+        chkQryClosePromptSave.Visible = rboSaveToLocal.Checked
     End Sub
 
-    Private Sub OnQryClosePromptChanged(sender As Object, e As System.EventArgs) Handles ThirteenthOptionCheckBox.CheckedChanged
-        _templateProps.QryClosePromptSave = IIf(ThirteenthOptionCheckBox.Checked, 1, 0)
+    Private Sub OnQryClosePromptChanged(sender As Object, e As System.EventArgs) Handles chkQryClosePromptSave.CheckedChanged
+        _templateProps.QryClosePromptSave = IIf(chkQryClosePromptSave.Checked, 1, 0)
     End Sub
 
-    Private Sub ClearRowText(rowIndex As Int32, colIndex As Int32) Handles DataGrid.popClear
+    Private Sub ClearRowText(rowIndex As Int32, colIndex As Int32) Handles GrdAuth.popClear
         ' Columns 4 and 5 are DeptIds and DeptNames. Column 5 gets the same placeholder as a reset
         ' in the department popup.
-        DataGrid.Text(rowIndex, 4) = ""
-        DataGrid.Text(rowIndex, 5) = DpiScaler.LocalizeText(52977)
+        GrdAuth.Text(rowIndex, 4) = ""
+        GrdAuth.Text(rowIndex, 5) = DpiScaler.LocalizeText(52977)
         _isDirty = True
     End Sub
 
-    Private Sub OnDeptPopupClick(sender As Object, e As ControlLibrary.BtnPopupEventArgs) Handles DataGrid.popup
+    Private Sub OnDeptPopupClick(sender As Object, e As ControlLibrary.BtnPopupEventArgs) Handles GrdAuth.popup
         ' Column 34 is the position of AuthColumn.AuthType; rows whose type is "1" keep their
         ' department permissions unchanged.
-        If DataGrid.Text(e.RowIndex, 34) = "1" Then
+        If GrdAuth.Text(e.RowIndex, 34) = "1" Then
             '1这个角色是设计者，不模改，所以不能编辑它的模板实例的权限
             Exit Sub
         End If
@@ -120,9 +120,9 @@ Partial Public Class frmDgn_TmpProp
 
         ' After OK the row is cleared first. An empty result leaves it with the placeholder from
         ' resource 52977.
-        If SelectionDialogs.SelectDept(DataGrid.Text(e.RowIndex, AuthColumn.DeptIds), lepupDeptIds, True, "", False, False, False, False) Then
-            DataGrid.Text(e.RowIndex, AuthColumn.DeptIds) = ""
-            DataGrid.Text(e.RowIndex, AuthColumn.DeptNames) = DpiScaler.LocalizeText(52977)
+        If SelectionDialogs.SelectDept(GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds), lepupDeptIds, True, "", False, False, False, False) Then
+            GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds) = ""
+            GrdAuth.Text(e.RowIndex, AuthColumn.DeptNames) = DpiScaler.LocalizeText(52977)
             _isDirty = True
         Else
             Exit Sub
@@ -133,16 +133,16 @@ Partial Public Class frmDgn_TmpProp
             ' fails.
             mshupDeptIds = lepupDeptIds.Split("|")
 
-            DataGrid.Text(e.RowIndex, AuthColumn.DeptIds) = mshupDeptIds(0).ToString
-            DataGrid.Text(e.RowIndex, AuthColumn.DeptNames) = mshupDeptIds(1).ToString
+            GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds) = mshupDeptIds(0).ToString
+            GrdAuth.Text(e.RowIndex, AuthColumn.DeptNames) = mshupDeptIds(1).ToString
             _isDirty = True
         End If
 
     End Sub
 
-    Private Sub ApplyDeptCheckStates(sender As System.Object, e As System.EventArgs) Handles ToggleCheckBox20.CheckedChanged
-        _bindDocTypeGroup.Enabled = ToggleCheckBox20.Checked
-        _docMatchGroup.Enabled = ToggleCheckBox20.Checked
+    Private Sub ApplyDeptCheckStates(sender As System.Object, e As System.EventArgs) Handles rboIsCAX.CheckedChanged
+        _bindDocTypeGroup.Enabled = rboIsCAX.Checked
+        _docMatchGroup.Enabled = rboIsCAX.Checked
 
         Dim i As Integer
         ' Indexes run from Count-1 down to 1, e.g. Count=5 touches controls 4, 3, 2, 1. Control 0
@@ -158,7 +158,7 @@ Partial Public Class frmDgn_TmpProp
             CType(_bindDocTypeGroup.Controls(_bindDocTypeGroup.Controls.Count - i), CheckBox).Checked = False
         Next
 
-        If ToggleCheckBox20.Checked Then
+        If rboIsCAX.Checked Then
             ' Controls(1) is the default match option while binding is on. Turning binding off
             ' clears both options.
             CType(_docMatchGroup.Controls(1), RadioButton).Checked = True
@@ -168,20 +168,20 @@ Partial Public Class frmDgn_TmpProp
         End If
 
         ' Binding forces PromptNext off and disabled, and CloseAfterSave on. Clearing
-        ' ToggleCheckBox14 also disables and clears EleventhOptionCheckBox through its handler.
-        If ToggleCheckBox20.Checked Then
-            ToggleCheckBox14.Enabled = False
-            ToggleCheckBox14.Checked = False
-            ToggleCheckBox09.Checked = True
+        ' chkPromptNext also disables and clears chkPromptNextSilent through its handler.
+        If rboIsCAX.Checked Then
+            chkPromptNext.Enabled = False
+            chkPromptNext.Checked = False
+            chkAftSvAutoClose.Checked = True
         Else
-            ' Turning binding off re-enables the options but leaves ToggleCheckBox09 checked.
-            ToggleCheckBox14.Enabled = True
-            ToggleCheckBox09.Enabled = True
+            ' Turning binding off re-enables the options but leaves chkAftSvAutoClose checked.
+            chkPromptNext.Enabled = True
+            chkAftSvAutoClose.Enabled = True
         End If
     End Sub
 
 
-    Private Sub OnProtectTypeClick(sender As System.Object, e As System.EventArgs) Handles ActionButton03.Click
+    Private Sub OnProtectTypeClick(sender As System.Object, e As System.EventArgs) Handles btnProtect.Click
         '这个是添加的时候预先设置模板的范围。
 
         Dim frm As New frmDgn_TmpProtect
@@ -189,28 +189,28 @@ Partial Public Class frmDgn_TmpProp
         If frm.ShowAndReturn(_currentTemplateId, lep) = Windows.Forms.DialogResult.OK Then
             Select Case lep
                 Case CESEnum_ProtectType.Protect_Value
-                    ChoiceRadioButton01.Checked = True
+                    rboProSome.Checked = True
                 Case CESEnum_ProtectType.Protect_OrgRange
-                    ChoiceRadioButton02.Checked = True
+                    rboProAll.Checked = True
                 Case CESEnum_ProtectType.Protect_Unlimited
-                    ChoiceRadioButton03.Checked = True
+                    rboNoPro.Checked = True
             End Select
             _template.Prop.ProtectType = lep
         End If
     End Sub
 
-    Private Sub OnPromptNextChanged(sender As System.Object, e As System.EventArgs) Handles ToggleCheckBox14.CheckedChanged
-        _templateProps.PromptNext = ToggleCheckBox14.Checked
-        If ToggleCheckBox14.Checked Then
-            EleventhOptionCheckBox.Enabled = True
+    Private Sub OnPromptNextChanged(sender As System.Object, e As System.EventArgs) Handles chkPromptNext.CheckedChanged
+        _templateProps.PromptNext = chkPromptNext.Checked
+        If chkPromptNext.Checked Then
+            chkPromptNextSilent.Enabled = True
         Else
-            EleventhOptionCheckBox.Enabled = False
-            EleventhOptionCheckBox.Checked = False
+            chkPromptNextSilent.Enabled = False
+            chkPromptNextSilent.Checked = False
         End If
     End Sub
 
-    Private Sub OnCloseAfterSaveChanged(sender As System.Object, e As System.EventArgs) Handles ToggleCheckBox09.CheckedChanged
-        _templateProps.CloseAfterSave = ToggleCheckBox09.Checked
+    Private Sub OnCloseAfterSaveChanged(sender As System.Object, e As System.EventArgs) Handles chkAftSvAutoClose.CheckedChanged
+        _templateProps.CloseAfterSave = chkAftSvAutoClose.Checked
     End Sub
 
     ''' <summary>
@@ -276,67 +276,67 @@ Partial Public Class frmDgn_TmpProp
     End Enum
 
 
-    Private Sub OnGridCellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid.CellContentClick
+    Private Sub OnGridCellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellContentClick
         ' Column 6 is Fill and 10 is Read. The edited value is read because CellContentClick fires
         ' before a check box change is committed to the cell.
-        If DataGrid.RealColumnIndex(e.ColumnIndex) = 6 Then
+        If GrdAuth.RealColumnIndex(e.ColumnIndex) = 6 Then
             ' Ticking Fill copies its state to Create, Update, Delete and SaveLocal (columns 7, 8,
             ' 9, 14).
-            DataGrid.Text(e.RowIndex, 7) = DataGrid.EditedFormattedValue(e.RowIndex, 6)
-            DataGrid.Text(e.RowIndex, 8) = DataGrid.EditedFormattedValue(e.RowIndex, 6)
-            DataGrid.Text(e.RowIndex, 9) = DataGrid.EditedFormattedValue(e.RowIndex, 6)
-            DataGrid.Text(e.RowIndex, 14) = DataGrid.EditedFormattedValue(e.RowIndex, 6)
+            GrdAuth.Text(e.RowIndex, 7) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
+            GrdAuth.Text(e.RowIndex, 8) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
+            GrdAuth.Text(e.RowIndex, 9) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
+            GrdAuth.Text(e.RowIndex, 14) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
         End If
-        If DataGrid.RealColumnIndex(e.ColumnIndex) = 10 Then
+        If GrdAuth.RealColumnIndex(e.ColumnIndex) = 10 Then
             ' Ticking Read copies its state to Export and ExportList (columns 15, 16).
-            DataGrid.Text(e.RowIndex, 15) = DataGrid.EditedFormattedValue(e.RowIndex, 10)
-            DataGrid.Text(e.RowIndex, 16) = DataGrid.EditedFormattedValue(e.RowIndex, 10)
+            GrdAuth.Text(e.RowIndex, 15) = GrdAuth.EditedFormattedValue(e.RowIndex, 10)
+            GrdAuth.Text(e.RowIndex, 16) = GrdAuth.EditedFormattedValue(e.RowIndex, 10)
         End If
     End Sub
 
-    Private Sub OnNoPromptAfterSaveChanged(sender As System.Object, e As System.EventArgs) Handles ToggleCheckBox21.CheckedChanged
+    Private Sub OnNoPromptAfterSaveChanged(sender As System.Object, e As System.EventArgs) Handles chkNoPrompSave.CheckedChanged
         '这个有可能在打印前，因为打印后，没有解析出RULE，没法使用OnAftSave的RULE。
 
-        _templateProps.NoPromptAfterSave = IIf(ToggleCheckBox21.Checked, 1, 0)
+        _templateProps.NoPromptAfterSave = IIf(chkNoPrompSave.Checked, 1, 0)
     End Sub
 
-    Private Sub OnNameKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles SecondaryFilteredTextBox.KeyPress
+    Private Sub OnNameKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtNum.KeyPress
         ' At 50 characters after trimming, every key except Backspace is dropped.
-        If Trim(SecondaryFilteredTextBox.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
+        If Trim(txtNum.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub OnDescKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles FilteredTextBox.KeyPress
-        If Trim(FilteredTextBox.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
+    Private Sub OnDescKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
+        If Trim(txtName.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub OnMakeThumbnailChanged(sender As System.Object, e As System.EventArgs) Handles VirtualCheckBox01.CheckedChanged
-        _templateProps.MakeThumbnail = IIf(VirtualCheckBox01.Checked, 1, 0)
-        ' Unchecking cascades. Disabling 19 clears it, and its own handler then disables and
-        ' clears FifthPlainCheckBox.
-        NineteenthOptionCheckBox.Enabled = VirtualCheckBox01.Checked
-        If Not NineteenthOptionCheckBox.Enabled Then
-            NineteenthOptionCheckBox.Checked = False
+    Private Sub OnMakeThumbnailChanged(sender As System.Object, e As System.EventArgs) Handles ChkMakeThumbnail.CheckedChanged
+        _templateProps.MakeThumbnail = IIf(ChkMakeThumbnail.Checked, 1, 0)
+        ' Unchecking cascades. Disabling chkThumbShowInGrid clears it, and its own handler then disables and
+        ' clears chkMouseEnterShowPic.
+        chkThumbShowInGrid.Enabled = ChkMakeThumbnail.Checked
+        If Not chkThumbShowInGrid.Enabled Then
+            chkThumbShowInGrid.Checked = False
         End If
     End Sub
 
-    Private Sub OnThumbSubOptionChanged(sender As System.Object, e As System.EventArgs) Handles NineteenthOptionCheckBox.CheckedChanged
-        FifthPlainCheckBox.Enabled = NineteenthOptionCheckBox.Checked
-        If Not FifthPlainCheckBox.Enabled Then
-            FifthPlainCheckBox.Checked = False
+    Private Sub OnThumbSubOptionChanged(sender As System.Object, e As System.EventArgs) Handles chkThumbShowInGrid.CheckedChanged
+        chkMouseEnterShowPic.Enabled = chkThumbShowInGrid.Checked
+        If Not chkMouseEnterShowPic.Enabled Then
+            chkMouseEnterShowPic.Checked = False
         End If
     End Sub
 
-    Private Sub OnIgnoreFileChanged(sender As System.Object, e As System.EventArgs) Handles ToggleCheckBox22.CheckedChanged
-        _templateProps.IgnoreFile = IIf(ToggleCheckBox22.Checked, 1, 0)
+    Private Sub OnIgnoreFileChanged(sender As System.Object, e As System.EventArgs) Handles chkIgnoreFile.CheckedChanged
+        _templateProps.IgnoreFile = IIf(chkIgnoreFile.Checked, 1, 0)
     End Sub
 
 
-    Private Sub OnLockDeleteExpClick(sender As System.Object, e As System.EventArgs) Handles VirtualButton.Click
-        Dim lepExpText As String = SecondNotesBox.Text
+    Private Sub OnLockDeleteExpClick(sender As System.Object, e As System.EventArgs) Handles cmdLockDeleteExp.Click
+        Dim lepExpText As String = txtLockDeleteExp.Text
         ' The dialog edits the lock-delete text, tables and join condition on _template. Only the
         ' lock-delete box is then redrawn.
         If CMControl.ShowExpDialog(_template.LockDeleteExpText, False, Enum_ExpDataType.Rule, Enum_esExpUseFor.EXP4LockDeleteTmp, Enum_ExpDataType.Rule, _template.LockDeleteDts, _currentTemplateId, "模板锁定条件", True, 0, "", "", _template.LockDeleteJoinCond, True) Then
@@ -344,25 +344,25 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnLockDeleteEnabledChanged(sender As System.Object, e As System.EventArgs) Handles FirstOptionCheckBox.CheckedChanged
-        SecondNotesBox.Enabled = FirstOptionCheckBox.Checked
-        VirtualButton.Enabled = FirstOptionCheckBox.Checked
+    Private Sub OnLockDeleteEnabledChanged(sender As System.Object, e As System.EventArgs) Handles ChkLockDeleteExp.CheckedChanged
+        txtLockDeleteExp.Enabled = ChkLockDeleteExp.Checked
+        cmdLockDeleteExp.Enabled = ChkLockDeleteExp.Checked
 
         ' Turning the condition off drops all three parts together, so a later re-enable starts
         ' from an empty rule.
-        If Not FirstOptionCheckBox.Checked Then
+        If Not ChkLockDeleteExp.Checked Then
             '不需要判断“不为空”，可以反复执行。没有现象。
-            SecondNotesBox.Text = ""
+            txtLockDeleteExp.Text = ""
             _template.LockDeleteDts = ""
             _template.LockDeleteJoinCond = ""
             _template.LockDeleteExpText = ""
         End If
 
-        _template.IfLockDeleteByExp = FirstOptionCheckBox.Checked
+        _template.IfLockDeleteByExp = ChkLockDeleteExp.Checked
     End Sub
 
 
-    Private Sub OnCopyAuthClick(sender As System.Object, e As System.EventArgs) Handles FirstActionButton.Click
+    Private Sub OnCopyAuthClick(sender As System.Object, e As System.EventArgs) Handles btnCpyAuthToOther.Click
         Try
             ' Unsaved permission edits must be confirmed and saved before copying, because
             ' CopyAuth copies from _template. Cancel aborts the copy.
@@ -420,12 +420,12 @@ Partial Public Class frmDgn_TmpProp
 
     End Sub
 
-    Private Sub OnProtectOnOpenChanged(sender As System.Object, e As System.EventArgs) Handles FourthOptionCheckBox.CheckedChanged
-        _templateProps.ProtectOnOpen = IIf(FourthOptionCheckBox.Checked, 1, 0)
+    Private Sub OnProtectOnOpenChanged(sender As System.Object, e As System.EventArgs) Handles chkProOnOpen.CheckedChanged
+        _templateProps.ProtectOnOpen = IIf(chkProOnOpen.Checked, 1, 0)
     End Sub
 
-    Private Sub OnDisableEventChanged(sender As System.Object, e As System.EventArgs) Handles FifthOptionCheckBox.CheckedChanged
-        _templateProps.DisableExlEventWhenGetFinger = IIf(FifthOptionCheckBox.Checked, 1, 0)
+    Private Sub OnDisableEventChanged(sender As System.Object, e As System.EventArgs) Handles chkDisableExlEventWhenGetFinger.CheckedChanged
+        _templateProps.DisableExlEventWhenGetFinger = IIf(chkDisableExlEventWhenGetFinger.Checked, 1, 0)
     End Sub
 
     ''' <summary>
@@ -486,14 +486,14 @@ Partial Public Class frmDgn_TmpProp
     Private Sub RefreshLockDescs(Optional mode As Integer = -1)
         Select Case mode
             Case 0
-                RenderRuleDesc(_template.LockExpText, _template.LockJoinCond, _template.LockDts, FirstNotesBox)
+                RenderRuleDesc(_template.LockExpText, _template.LockJoinCond, _template.LockDts, txtLockExp)
                 Exit Sub
             Case 1
-                RenderRuleDesc(_template.LockDeleteExpText, _template.LockDeleteJoinCond, _template.LockDeleteDts, SecondNotesBox)
+                RenderRuleDesc(_template.LockDeleteExpText, _template.LockDeleteJoinCond, _template.LockDeleteDts, txtLockDeleteExp)
                 Exit Sub
             Case -1
-                RenderRuleDesc(_template.LockExpText, _template.LockJoinCond, _template.LockDts, FirstNotesBox)
-                RenderRuleDesc(_template.LockDeleteExpText, _template.LockDeleteJoinCond, _template.LockDeleteDts, SecondNotesBox)
+                RenderRuleDesc(_template.LockExpText, _template.LockJoinCond, _template.LockDts, txtLockExp)
+                RenderRuleDesc(_template.LockDeleteExpText, _template.LockDeleteJoinCond, _template.LockDeleteDts, txtLockDeleteExp)
                 Exit Sub
             Case Else
         End Select
@@ -525,7 +525,7 @@ Partial Public Class frmDgn_TmpProp
     End Sub
     Private Sub RenderUrmDesc(ruleText As String, joinCond As String, ByRef dts As String)
         If String.IsNullOrEmpty(ruleText) Then
-            ThirdNotesBox.Text = ""
+            txtHidExp.Text = ""
             Exit Sub
         End If
 
@@ -539,18 +539,18 @@ Partial Public Class frmDgn_TmpProp
 
         rule.MakeDescLockExp()
 
-        RuleFormulaHelper.RenderRichText(ThirdNotesBox, rule.RuleDesc)
+        RuleFormulaHelper.RenderRichText(txtHidExp, rule.RuleDesc)
 
     End Sub
 
-    Private Sub OnFileTypeQrChecked(sender As System.Object, e As System.EventArgs) Handles SeventhOptionCheckBox.CheckedChanged
-        If Not SeventhOptionCheckBox.Checked Then
+    Private Sub OnFileTypeQrChecked(sender As System.Object, e As System.EventArgs) Handles chkExcel.CheckedChanged
+        If Not chkExcel.Checked Then
             ValidateFileTypes()
         End If
     End Sub
 
-    Private Sub OnFileTypeQqChecked(sender As System.Object, e As System.EventArgs) Handles SixthOptionCheckBox.CheckedChanged
-        If Not SixthOptionCheckBox.Checked Then
+    Private Sub OnFileTypeQqChecked(sender As System.Object, e As System.EventArgs) Handles chkPdf.CheckedChanged
+        If Not chkPdf.Checked Then
             ValidateFileTypes()
         End If
     End Sub
@@ -559,7 +559,7 @@ Partial Public Class frmDgn_TmpProp
     ''' Unchecking either type only warns when none is left. The box is not re-checked.
     ''' </summary>
     Private Function ValidateFileTypes() As Boolean
-        If Not SeventhOptionCheckBox.Checked AndAlso Not SixthOptionCheckBox.Checked Then
+        If Not chkExcel.Checked AndAlso Not chkPdf.Checked Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText("R61604", "请至少选择一种文件类型。"))
             Return False
         Else
@@ -567,24 +567,24 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Function
 
-    Private Sub OnTimingSaveChanged(sender As System.Object, e As System.EventArgs) Handles TenthOptionCheckBox.CheckedChanged
-        CountSpinner.Enabled = TenthOptionCheckBox.Checked
-        SecondComboBox.Enabled = TenthOptionCheckBox.Checked
+    Private Sub OnTimingSaveChanged(sender As System.Object, e As System.EventArgs) Handles chkTimingSave.CheckedChanged
+        txtInterval.Enabled = chkTimingSave.Checked
+        cboInterval.Enabled = chkTimingSave.Checked
 
-        _templateProps.TimingSave = TenthOptionCheckBox.Checked
+        _templateProps.TimingSave = chkTimingSave.Checked
     End Sub
 
-    Private Sub OnTimingIntervalChanged(sender As System.Object, e As System.EventArgs) Handles CountSpinner.ValueChanged
+    Private Sub OnTimingIntervalChanged(sender As System.Object, e As System.EventArgs) Handles txtInterval.ValueChanged
         ' Convert.ToInt32 rounds a decimal to the nearest even integer, e.g. 2.5 gives 2.
-        _templateProps.TimingSaveInterval = Convert.ToInt32(CountSpinner.Value)
+        _templateProps.TimingSaveInterval = Convert.ToInt32(txtInterval.Value)
     End Sub
 
-    Private Sub OnTimingUnitChanged(sender As Object, e As System.EventArgs) Handles SecondComboBox.SelectedIndexChanged
-        _templateProps.TimingSaveIntervalUnit = SecondComboBox.ItemData
+    Private Sub OnTimingUnitChanged(sender As Object, e As System.EventArgs) Handles cboInterval.SelectedIndexChanged
+        _templateProps.TimingSaveIntervalUnit = cboInterval.ItemData
     End Sub
 
-    Private Sub OnPromptNextSilentChanged(sender As System.Object, e As System.EventArgs) Handles EleventhOptionCheckBox.CheckedChanged
-        _templateProps.PromptNextSilent = EleventhOptionCheckBox.Checked
+    Private Sub OnPromptNextSilentChanged(sender As System.Object, e As System.EventArgs) Handles chkPromptNextSilent.CheckedChanged
+        _templateProps.PromptNextSilent = chkPromptNextSilent.Checked
     End Sub
 
     Private Function IsColumnAuthorized(index As Integer) As Boolean
@@ -593,7 +593,7 @@ Partial Public Class frmDgn_TmpProp
     End Function
 
 
-    Private Sub OnSelectImageClick(sender As System.Object, e As System.EventArgs) Handles ThirdActionButton.Click
+    Private Sub OnSelectImageClick(sender As System.Object, e As System.EventArgs) Handles btnSelFile.Click
         Dim lepFilePath As String
         ' The list becomes "ico;*.jpg;*.bmp;...". Only the separators gain "*.".
         Dim lepFilter As String = "ico,jpg,bmp,gif,jpeg,png,emf,wmf,jfif,dib,rle,bmz,gfa,emz,wmz,pcz,pct,pict,cdr,cgm,eps,wpg,pcd,pcx,mix,tif,tiff,fpx"
@@ -613,7 +613,7 @@ Partial Public Class frmDgn_TmpProp
         Try
             ' LoadAsync returns before decoding. Load errors are not caught here, and _imagePath
             ' is set even if the file later fails to load.
-            LogoPicture.LoadAsync(lepFilePath)
+            picLogo.LoadAsync(lepFilePath)
             _imagePath = lepFilePath
         Catch ex As Exception
 
@@ -621,12 +621,12 @@ Partial Public Class frmDgn_TmpProp
 
     End Sub
 
-    Private Sub OnClearImageClick(sender As System.Object, e As System.EventArgs) Handles FourthActionButton.Click
+    Private Sub OnClearImageClick(sender As System.Object, e As System.EventArgs) Handles btnClearLogo.Click
         _imagePath = ""
-        LogoPicture.Image = Nothing
+        picLogo.Image = Nothing
     End Sub
 
-    Private Sub OnWaterMarkClick(sender As System.Object, e As System.EventArgs) Handles FifthActionButton.Click
+    Private Sub OnWaterMarkClick(sender As System.Object, e As System.EventArgs) Handles btnWaterMarkingSetting.Click
         ' Created on first use so the dialog always gets an object to edit.
         If _template.Prop.ESWaterMarking Is Nothing Then
             _template.Prop.ESWaterMarking = New ESWaterMarking
@@ -638,24 +638,24 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnPerRoleRadioChanged(sender As System.Object, e As System.EventArgs) Handles FourthChoiceRadio.Click, FifthChoiceRadio.Click, SixthChoiceRadio.Click
-        ' The watermark button is usable only while FourthChoiceRadio is selected.
-        FifthActionButton.Enabled = FourthChoiceRadio.Checked
+    Private Sub OnPerRoleRadioChanged(sender As System.Object, e As System.EventArgs) Handles optCustomWaterMarking.Click, optSysWaterMarking.Click, optNoWaterMarking.Click
+        ' The watermark button is usable only while optCustomWaterMarking is selected.
+        btnWaterMarkingSetting.Enabled = optCustomWaterMarking.Checked
 
     End Sub
 
-    Private Sub OnAutoSaveFillToggled(sender As System.Object, e As System.EventArgs) Handles SixteenthOptionCheckBox.CheckedChanged
+    Private Sub OnAutoSaveFillToggled(sender As System.Object, e As System.EventArgs) Handles chkAutoSaveFillRtf.CheckedChanged
         ' Turning auto save off also drops the saved field ids.
-        If Not SixteenthOptionCheckBox.Checked Then
+        If Not chkAutoSaveFillRtf.Checked Then
             _templateProps.AutoSaveFillRtfIds = ""
-            FourthNotesBox.Text = ""
-            SixthActionButton.Enabled = False
+            txtAutoSaveFillRtfIds.Text = ""
+            btnAutoSaveFillRtf.Enabled = False
         Else
-            SixthActionButton.Enabled = True
+            btnAutoSaveFillRtf.Enabled = True
         End If
     End Sub
 
-    Private Sub OnPickFillFieldsClick(sender As System.Object, e As System.EventArgs) Handles SixthActionButton.Click
+    Private Sub OnPickFillFieldsClick(sender As System.Object, e As System.EventArgs) Handles btnAutoSaveFillRtf.Click
         Dim lep As New System.Collections.Generic.Dictionary(Of String, String)
 
         Dim tablex As ESRtTable
@@ -685,7 +685,7 @@ Partial Public Class frmDgn_TmpProp
             End If
 
             _templateProps.AutoSaveFillRtfIds = lepIds
-            FourthNotesBox.Text = ResolveFillAliases(lepIds)
+            txtAutoSaveFillRtfIds.Text = ResolveFillAliases(lepIds)
         End If
 
     End Sub
@@ -735,12 +735,12 @@ Partial Public Class frmDgn_TmpProp
 
     End Function
 
-    Private Sub OnMbEnableChanged(sender As System.Object, e As System.EventArgs) Handles SeventeenthOptionCheckBox.CheckedChanged
-        _template.MbEnable = SeventeenthOptionCheckBox.Checked
+    Private Sub OnMbEnableChanged(sender As System.Object, e As System.EventArgs) Handles chkMbEnable.CheckedChanged
+        _template.MbEnable = chkMbEnable.Checked
     End Sub
 
-    Private Sub OnSubOptionToggled(sender As System.Object, e As System.EventArgs) Handles EighteenthOptionCheckBox.CheckedChanged
-        SixthPlainCheckBox.Enabled = EighteenthOptionCheckBox.Checked
+    Private Sub OnSubOptionToggled(sender As System.Object, e As System.EventArgs) Handles chkEnableShareDoc.CheckedChanged
+        chkLockSyncData.Enabled = chkEnableShareDoc.Checked
     End Sub
 
 

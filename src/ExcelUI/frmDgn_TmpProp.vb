@@ -5,11 +5,11 @@ Partial Public Class frmDgn_TmpProp
     Inherits BaseDialogForm
 
     ''' <summary>
-    ''' Keeps SecondaryNoteTextBox as a comma-separated list of "&lt;Parent.Child&gt;" entries for
+    ''' Keeps txtFormat as a comma-separated list of "&lt;Parent.Child&gt;" entries for
     ''' the checked leaf nodes. It also keeps _fieldDisplayNames in step, keyed by node name.
     ''' </summary>
-    Private Sub UpdateSelectedNodes(ByVal treeNode As System.Windows.Forms.TreeNode) Handles TreeView.NodeCheckChanged
-        ''根据选中情况，把部门名-部门Id加入/加出SecondaryNoteTextBox
+    Private Sub UpdateSelectedNodes(ByVal treeNode As System.Windows.Forms.TreeNode) Handles tvDigestitem.NodeCheckChanged
+        ''根据选中情况，把部门名-部门Id加入/加出txtFormat
         Dim i As Integer
         Dim tmpParent As TreeNode
         Dim sItemText As String
@@ -17,10 +17,10 @@ Partial Public Class frmDgn_TmpProp
         Dim sOldtxtAuthUser As String
 
         tmptxtAuthUser = ""
-        sOldtxtAuthUser = SecondaryNoteTextBox.Text
+        sOldtxtAuthUser = txtFormat.Text
 
         If treeNode.Checked Then
-            ''加入SecondaryNoteTextBox
+            ''加入txtFormat
             If (treeNode.Nodes.Count = 0) Then
                 ''没有下级
                 If (treeNode.Parent Is Nothing) Then Exit Sub
@@ -52,16 +52,16 @@ Partial Public Class frmDgn_TmpProp
             If (sOldtxtAuthUser = "") Then
                 ' Each entry is built with a leading comma, so Mid(...,2) drops the first one when
                 ' the box starts empty. For example, ",<A.b>,<A.c>" becomes "<A.b>,<A.c>".
-                Me.SecondaryNoteTextBox.Text = IIf(tmptxtAuthUser = "", "", Mid(tmptxtAuthUser, 2))
+                Me.txtFormat.Text = IIf(tmptxtAuthUser = "", "", Mid(tmptxtAuthUser, 2))
             Else
                 ' The new fragment is appended only if it is not already in the list as a whole.
                 ' It keeps its leading comma, which becomes the separator after the old text.
                 If Not PubFunc.ItemExists(Mid(tmptxtAuthUser, 2), sOldtxtAuthUser, "") Then
-                    Me.SecondaryNoteTextBox.Text = Me.SecondaryNoteTextBox.Text & tmptxtAuthUser
+                    Me.txtFormat.Text = Me.txtFormat.Text & tmptxtAuthUser
                 End If
             End If
         Else
-            ''从SecondaryNoteTextBox中去除
+            ''从txtFormat中去除
             Dim iPos As Integer
             Dim sFindText As String
 
@@ -126,11 +126,11 @@ Partial Public Class frmDgn_TmpProp
                     End If
                 Next
             End If
-            Me.SecondaryNoteTextBox.Text = sOldtxtAuthUser
+            Me.txtFormat.Text = sOldtxtAuthUser
         End If
     End Sub
     ''追加角色
-    Private Sub OnAddUserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OctonaryButton.Click
+    Private Sub OnAddUserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddRole.Click
         Dim sExistsList As String
         Dim sNewList As String = ""
         Dim us As UserSimples = Nothing
@@ -165,10 +165,10 @@ Partial Public Class frmDgn_TmpProp
             ' added without this check.
             If (iType = 1) Then
                 ''iAuthBy=0才是角色
-                For iRowN = 0 To DataGrid.Rows.Count - 1
+                For iRowN = 0 To GrdAuth.Rows.Count - 1
                     ''检测
-                    If (CStr(Me.DataGrid.Text(iRowN, 29)) = tmpAcis(i)) _
-                        And (CDbl(Me.DataGrid.Text(iRowN, 34)) = iType) _
+                    If (CStr(Me.GrdAuth.Text(iRowN, 29)) = tmpAcis(i)) _
+                        And (CDbl(Me.GrdAuth.Text(iRowN, 34)) = iType) _
                         Then
                         bnewR = False
                         Exit For
@@ -179,7 +179,7 @@ Partial Public Class frmDgn_TmpProp
             Dim iR As Integer
             If (bnewR) Then
                 '无aciid
-                iR = Me.DataGrid.Rows.Count
+                iR = Me.GrdAuth.Rows.Count
                 aci = New AclEntry
                 With aci
                     ' Column 29 and AuthBy decide the meaning of the id: AuthBy 0 is a role and
@@ -213,26 +213,26 @@ Partial Public Class frmDgn_TmpProp
 
     ''获取查阅全部数据的用户
     Private Function CollectRowIds() As String
-        If (DataGrid.Rows.Count = 0) Then
+        If (GrdAuth.Rows.Count = 0) Then
             CollectRowIds = ""
             Exit Function
         End If
 
         Dim i As Integer
         Dim sList As String = ""
-        For i = 0 To DataGrid.Rows.Count - 1
+        For i = 0 To GrdAuth.Rows.Count - 1
             ' Only role rows (AuthBy 0) whose role can read all data are collected. Their ids are
             ' joined with commas.
-            If CDbl(DataGrid.Text(i, 34)) = 0 Then
-                If TemplateService.CanReadAllData(CInt(DataGrid.Text(i, 29))) Then
-                    PubFunc.AppItemToList(DataGrid.Text(i, 29), sList, ",", False)
+            If CDbl(GrdAuth.Text(i, 34)) = 0 Then
+                If TemplateService.CanReadAllData(CInt(GrdAuth.Text(i, 29))) Then
+                    PubFunc.AppItemToList(GrdAuth.Text(i, 29), sList, ",", False)
                 End If
             End If
         Next
         CollectRowIds = sList
     End Function
     ''追加人员
-    Private Sub OnAddGlobalClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeptenaryButton.Click
+    Private Sub OnAddGlobalClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddUser.Click
         Dim sExistGl As Boolean
         Dim iGlUserId As Integer
         Dim iAdminUserId As Integer
@@ -263,25 +263,25 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
     ''屏蔽模板
-    Private Sub OnRemoveRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SenaryButton.Click
-        If (Me.DataGrid.CurrentRow Is Nothing) Then Exit Sub
-        Me.DataGrid.Rows.Remove(Me.DataGrid.CurrentRow)
+    Private Sub OnRemoveRowClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelItem.Click
+        If (Me.GrdAuth.CurrentRow Is Nothing) Then Exit Sub
+        Me.GrdAuth.Rows.Remove(Me.GrdAuth.CurrentRow)
         Me._isDirty = True
     End Sub
 
     ''' <summary>
     ''' Any finished cell edit marks the dialog dirty, even when the value did not change.
     ''' </summary>
-    Private Sub OnCellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGrid.CellEndEdit
+    Private Sub OnCellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellEndEdit
         Me._isDirty = True
     End Sub
 
     ''全体内容编辑
-    Private Sub OnHeaderCheckChanged(ByVal sender As Object, ByVal e As ControlLibrary.DataGridViewCheckBoxHeaderEventArgs) Handles DataGrid.CheckBoxHeaderClicked
+    Private Sub OnHeaderCheckChanged(ByVal sender As Object, ByVal e As ControlLibrary.DataGridViewCheckBoxHeaderEventArgs) Handles GrdAuth.CheckBoxHeaderClicked
         ''整列处理
         Dim i As Integer
         ' A header click applies the state to every row, whether or not that row changed.
-        For i = 0 To Me.DataGrid.RowCount - 1
+        For i = 0 To Me.GrdAuth.RowCount - 1
             Me.SetRowCheckState(i, e.ColumnIndex, e.CheckState)
         Next i
         Me._isDirty = True
@@ -294,18 +294,18 @@ Partial Public Class frmDgn_TmpProp
     ''' </summary>
     Private Sub SetRowCheckState(ByVal iR As Integer, ByVal iC As Integer, ByVal tmpState As Object)
         If (iC = 6) Then
-            Me.DataGrid.Text(iR, 7) = tmpState
-            Me.DataGrid.Text(iR, 8) = tmpState
-            Me.DataGrid.Text(iR, 9) = tmpState
-            Me.DataGrid.Text(iR, 14) = tmpState
+            Me.GrdAuth.Text(iR, 7) = tmpState
+            Me.GrdAuth.Text(iR, 8) = tmpState
+            Me.GrdAuth.Text(iR, 9) = tmpState
+            Me.GrdAuth.Text(iR, 14) = tmpState
         End If
         If (iC = 10) Then
-            Me.DataGrid.Text(iR, 15) = tmpState
-            Me.DataGrid.Text(iR, 16) = tmpState
+            Me.GrdAuth.Text(iR, 15) = tmpState
+            Me.GrdAuth.Text(iR, 16) = tmpState
         End If
     End Sub
 
-    Private Sub OnCopyFromClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TertiaryButton.Click
+    Private Sub OnCopyFromClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCpyAuth.Click
         ''授权同样美格式
         Dim tmpSeltmps As TemplateList
         tmpSeltmps = New TemplateList
@@ -336,19 +336,19 @@ Partial Public Class frmDgn_TmpProp
                 ErrorControl.EchoError(Me._templateRepo.ErrNumber, Me._templateRepo.ErrDescription, "", True, 0)
             End If
 
-            Me.FillAclRows(DataGrid, Me._template.Acl)
+            Me.FillAclRows(GrdAuth, Me._template.Acl)
 
             ' After a copy, the dialog counts as not modified.
             Me._isDirty = False
         End If
     End Sub
-    Private Sub OnDesignClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles QuaternaryButton.Click
+    Private Sub OnDesignClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDsnAuth.Click
         Dim frmDd As frmDgn_TmpDesigner
         frmDd = New frmDgn_TmpDesigner
         frmDd.ShowAndReturn(Me._currentTemplateId, Me._currentTemplateCode, False)
     End Sub
 
-    Private Sub OnAuthClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuinaryButton.Click
+    Private Sub OnAuthClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdvAuth.Click
         Me.RebuildAcl()
 
         Dim frmA As frmDgn_TmpAuth
@@ -360,7 +360,7 @@ Partial Public Class frmDgn_TmpProp
         ' the current rows.
         If (frmA.ShowAndReturn(Me._currentTemplateId, Me._currentTemplateCode, Me._template.Acl, False, tmpAcl) = Windows.Forms.DialogResult.OK) Then
             Me._template.Acl = tmpAcl
-            Me.FillAclRows(DataGrid, Me._template.Acl)
+            Me.FillAclRows(GrdAuth, Me._template.Acl)
             Me._isDirty = True
         End If
         frmA = Nothing
@@ -372,7 +372,7 @@ Partial Public Class frmDgn_TmpProp
         Dim tmpAci As AclEntry
         ' Rebuilds the ACL from the grid so the authorisation dialog sees edits that are not yet
         ' saved. The loop is 1-based to match ReadAclRow.
-        For i = 1 To Me.DataGrid.Rows.Count
+        For i = 1 To Me.GrdAuth.Rows.Count
             tmpAci = New AclEntry
             tmpAci = Me.ReadAclRow(i)
             Me._template.Acl.Add(tmpAci)
@@ -387,7 +387,7 @@ Partial Public Class frmDgn_TmpProp
         tmpAci = New AclEntry
 
         iR = iR - 1
-        With Me.DataGrid
+        With Me.GrdAuth
             tmpAci.AuthId = .Text(iR, 28)
             tmpAci.AuthBy = .Text(iR, 34)
 
@@ -438,98 +438,98 @@ Partial Public Class frmDgn_TmpProp
         End With
         ReadAclRow = tmpAci
     End Function
-    Private Sub OnSelLockedCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleCheckBox04.CheckedChanged
-        _templateProps.SelLockedCell = IIf(Me.ToggleCheckBox04.Checked = True, 1, 0)
+    Private Sub OnSelLockedCellChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkOnProSltCell.CheckedChanged
+        _templateProps.SelLockedCell = IIf(Me.chkOnProSltCell.Checked = True, 1, 0)
     End Sub
 
-    Private Sub OnLockFormulaChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox03.CheckedChanged
-        _templateProps.LockFormula = IIf(Me.ToggleCheckBox03.Checked = True, 1, 0)
+    Private Sub OnLockFormulaChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkOnProExcelFml.CheckedChanged
+        _templateProps.LockFormula = IIf(Me.chkOnProExcelFml.Checked = True, 1, 0)
         ' The two calculation options can be enabled only while LockFormula is on and
-        ' ChoiceRadioButton03 is not checked. Turning LockFormula off also clears both options and
+        ' rboNoPro is not checked. Turning LockFormula off also clears both options and
         ' their stored values.
-        Me.EighthOptionCheckBox.Enabled = Me.ToggleCheckBox03.Checked AndAlso Not Me.ChoiceRadioButton03.Checked
-        If Not Me.ToggleCheckBox03.Checked Then
-            Me.EighthOptionCheckBox.Checked = False
+        Me.chkOnProCalculationFml.Enabled = Me.chkOnProExcelFml.Checked AndAlso Not Me.rboNoPro.Checked
+        If Not Me.chkOnProExcelFml.Checked Then
+            Me.chkOnProCalculationFml.Checked = False
             _templateProps.CalculationFormula = False
         End If
 
-        Me.NinthOptionCheckBox.Enabled = Me.ToggleCheckBox03.Checked AndAlso Not Me.ChoiceRadioButton03.Checked
-        If Not Me.ToggleCheckBox03.Checked Then
-            Me.NinthOptionCheckBox.Checked = False
+        Me.chkOnProCalculationFmlUpd.Enabled = Me.chkOnProExcelFml.Checked AndAlso Not Me.rboNoPro.Checked
+        If Not Me.chkOnProExcelFml.Checked Then
+            Me.chkOnProCalculationFmlUpd.Checked = False
             _templateProps.CalculationFormulaUpd = False
         End If
     End Sub
-    Private Sub OnCalculationFormulaChanged(ByVal sender As Object, ByVal e As EventArgs) Handles EighthOptionCheckBox.CheckedChanged
-        _templateProps.CalculationFormula = IIf(Me.EighthOptionCheckBox.Checked = True, 1, 0)
+    Private Sub OnCalculationFormulaChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkOnProCalculationFml.CheckedChanged
+        _templateProps.CalculationFormula = IIf(Me.chkOnProCalculationFml.Checked = True, 1, 0)
     End Sub
 
-    Private Sub OnCalculationFormulaUpdChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NinthOptionCheckBox.CheckedChanged
-        _templateProps.CalculationFormulaUpd = IIf(Me.NinthOptionCheckBox.Checked = True, 1, 0)
+    Private Sub OnCalculationFormulaUpdChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkOnProCalculationFmlUpd.CheckedChanged
+        _templateProps.CalculationFormulaUpd = IIf(Me.chkOnProCalculationFmlUpd.Checked = True, 1, 0)
     End Sub
 
-    Private Sub OnSetFormatChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox02.CheckedChanged
-        _templateProps.SetFormat = IIf(Me.ToggleCheckBox02.Checked = True, 1, 0)
+    Private Sub OnSetFormatChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkOnProChnCell.CheckedChanged
+        _templateProps.SetFormat = IIf(Me.chkOnProChnCell.Checked = True, 1, 0)
     End Sub
-    Private Sub OnNoPasteChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox07.CheckedChanged
-        _templateProps.NoPaste = IIf(Me.ToggleCheckBox07.Checked = True, 1, 0)
-    End Sub
-
-    Private Sub OnPasteVOnlyChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox06.CheckedChanged
-        _templateProps.PasteVOnly = IIf(Me.ToggleCheckBox06.Checked = True, 1, 0)
+    Private Sub OnNoPasteChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkFlActFbnPst.CheckedChanged
+        _templateProps.NoPaste = IIf(Me.chkFlActFbnPst.Checked = True, 1, 0)
     End Sub
 
-    Private Sub OnCheckValidChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox13.CheckedChanged
-        _templateProps.CheckValid = IIf(Me.ToggleCheckBox13.Checked = True, 1, 0)
+    Private Sub OnPasteVOnlyChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkFlActpstCtt.CheckedChanged
+        _templateProps.PasteVOnly = IIf(Me.chkFlActpstCtt.Checked = True, 1, 0)
     End Sub
-    Private Sub OnCheckDataTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox12.CheckedChanged
-        _templateProps.CheckDataType = IIf(Me.ToggleCheckBox12.Checked = True, 1, 0)
+
+    Private Sub OnCheckValidChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreSvChkCell.CheckedChanged
+        _templateProps.CheckValid = IIf(Me.chkPreSvChkCell.Checked = True, 1, 0)
     End Sub
-    Private Sub OnSaveFileChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox11.CheckedChanged
-        _templateProps.SaveFile = IIf(Me.ToggleCheckBox11.Checked = True, 1, 0)
-        Me.ToggleCheckBox22.Enabled = Me.ToggleCheckBox11.Checked
+    Private Sub OnCheckDataTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreSvChkDttp.CheckedChanged
+        _templateProps.CheckDataType = IIf(Me.chkPreSvChkDttp.Checked = True, 1, 0)
+    End Sub
+    Private Sub OnSaveFileChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkPreSvSvxls.CheckedChanged
+        _templateProps.SaveFile = IIf(Me.chkPreSvSvxls.Checked = True, 1, 0)
+        Me.chkIgnoreFile.Enabled = Me.chkPreSvSvxls.Checked
         ' IgnoreFile depends on SaveFile. Turning SaveFile off clears IgnoreFile and unchecks and
         ' disables its box.
-        If Not Me.ToggleCheckBox11.Checked Then
+        If Not Me.chkPreSvSvxls.Checked Then
             _templateProps.IgnoreFile = False
-            Me.ToggleCheckBox22.Checked = False
+            Me.chkIgnoreFile.Checked = False
         End If
     End Sub
-    Private Sub OnUseWfPrintReadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TwelfthOptionCheckBox.CheckedChanged
-        _templateProps.UseWfPrintRead = IIf(Me.TwelfthOptionCheckBox.Checked = True, 1, 0)
+    Private Sub OnUseWfPrintReadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkUseWfPrintRead.CheckedChanged
+        _templateProps.UseWfPrintRead = IIf(Me.chkUseWfPrintRead.Checked = True, 1, 0)
     End Sub
-    Private Sub OnPopWinOnSaveChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox10.CheckedChanged
-        _templateProps.PopWinOnSave = IIf(Me.ToggleCheckBox10.Checked = True, 1, 0)
+    Private Sub OnPopWinOnSaveChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkOnSvPopWin.CheckedChanged
+        _templateProps.PopWinOnSave = IIf(Me.chkOnSvPopWin.Checked = True, 1, 0)
     End Sub
-    Private Sub OnNoSaveNoPrintChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SecondOptionCheckBox.CheckedChanged
-        _templateProps.NoSaveNoPrint = IIf(Me.SecondOptionCheckBox.Checked = True, 1, 0)
+    Private Sub OnNoSaveNoPrintChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkFbnPntBfSv.CheckedChanged
+        _templateProps.NoSaveNoPrint = IIf(Me.chkFbnPntBfSv.Checked = True, 1, 0)
     End Sub
-    Private Sub OnLocalUnprotectChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox08.CheckedChanged
-        _templateProps.LocalUnprotect = IIf(Me.ToggleCheckBox08.Checked = True, 1, 0)
+    Private Sub OnLocalUnprotectChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkSvCpy.CheckedChanged
+        _templateProps.LocalUnprotect = IIf(Me.chkSvCpy.Checked = True, 1, 0)
     End Sub
 
-    Private Sub OnWebFillableChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox16.CheckedChanged
+    Private Sub OnWebFillableChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkWebFillable.CheckedChanged
         ' These two properties store the Boolean directly, while the other options store 1 or 0.
-        _templateProps.WebFillable = Me.ToggleCheckBox16.Checked
+        _templateProps.WebFillable = Me.chkWebFillable.Checked
     End Sub
-    Private Sub OnCanDownloadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox15.CheckedChanged
-        _templateProps.CanDownload = Me.ToggleCheckBox15.Checked
+    Private Sub OnCanDownloadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkCanDownload.CheckedChanged
+        _templateProps.CanDownload = Me.chkCanDownload.Checked
     End Sub
-    Private Sub OnLockByExpChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToggleCheckBox17.CheckedChanged
-        Me.FirstNotesBox.Enabled = Me.ToggleCheckBox17.Checked
-        Me.ActionButton02.Enabled = Me.ToggleCheckBox17.Checked
+    Private Sub OnLockByExpChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkLockExp.CheckedChanged
+        Me.txtLockExp.Enabled = Me.chkLockExp.Checked
+        Me.btnExp.Enabled = Me.chkLockExp.Checked
 
         ' Turning lock-by-expression off clears the expression text, datasets and join condition,
         ' so nothing stale is saved with IfLockByExp = False.
-        If Not Me.ToggleCheckBox17.Checked Then
-            Me.FirstNotesBox.Text = ""
+        If Not Me.chkLockExp.Checked Then
+            Me.txtLockExp.Text = ""
             Me._template.LockDts = ""
             Me._template.LockJoinCond = ""
             Me._template.LockExpText = ""
         End If
-        Me._template.IfLockByExp = Me.ToggleCheckBox17.Checked
+        Me._template.IfLockByExp = Me.chkLockExp.Checked
     End Sub
-    Private Sub OnLockExpEditClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActionButton02.Click
-        Dim tmpVal As String = Me.FirstNotesBox.Text
+    Private Sub OnLockExpEditClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExp.Click
+        Dim tmpVal As String = Me.txtLockExp.Text
 
         If CMControl.ShowExpDialog(Me._template.LockExpText, False, Enum_ExpDataType.g_ciExp_Text, _
                                      Enum_esExpUseFor.g_ciExpUseFor_TmpLckDuBackground, Enum_ExpDataType.g_ciExp_Text, _
@@ -540,22 +540,22 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnHidByExpChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles FourteenthOptionCheckBox.CheckedChanged
-        Me.ThirdNotesBox.Enabled = Me.FourteenthOptionCheckBox.Checked
-        Me.SecondActionButton.Enabled = Me.FourteenthOptionCheckBox.Checked
+    Private Sub OnHidByExpChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chkHidExp.CheckedChanged
+        Me.txtHidExp.Enabled = Me.chkHidExp.Checked
+        Me.btnHidExp.Enabled = Me.chkHidExp.Checked
 
         ' Same rule as the lock condition: turning hiding off clears every part of the hide
         ' expression.
-        If Not Me.FourteenthOptionCheckBox.Checked Then
-            Me.ThirdNotesBox.Text = ""
+        If Not Me.chkHidExp.Checked Then
+            Me.txtHidExp.Text = ""
             Me._template.HidDts = ""
             Me._template.HidJoinCond = ""
             Me._template.HidExpText = ""
         End If
-        Me._template.IfHidByExp = Me.FourteenthOptionCheckBox.Checked
+        Me._template.IfHidByExp = Me.chkHidExp.Checked
     End Sub
-    Private Sub OnHidExpEditClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondActionButton.Click
-        Dim tmpVal As String = Me.ThirdNotesBox.Text
+    Private Sub OnHidExpEditClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHidExp.Click
+        Dim tmpVal As String = Me.txtHidExp.Text
         If CMControl.ShowExpDialog(Me._template.HidExpText, False, Enum_ExpDataType.g_ciExp_Text, _
                                      Enum_esExpUseFor.g_ciExpUseFor_TmpHidDuBackground, Enum_ExpDataType.g_ciExp_Text, _
                                      Me._template.HidDts, Me._currentTemplateId, DpiScaler.LocalizeText("R48853", "模板隐藏条件"), True, 0, _
@@ -564,23 +564,23 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnRepTypeNoneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChoiceRadioButton08.CheckedChanged
-        If ChoiceRadioButton08.Checked Then
-            ''需要将ComboBox设置为第一项
-            Me.ComboBox.SelectedItem = Me.ComboBox.Items(0)
+    Private Sub OnRepTypeNoneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboForm.CheckedChanged
+        If rboForm.Checked Then
+            ''需要将cboCycle设置为第一项
+            Me.cboCycle.SelectedItem = Me.cboCycle.Items(0)
             Me._groupBox7.Enabled = False
             _templateProps.RepType = 1
         End If
     End Sub
 
-    Private Sub OnRepTypeSecondChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChoiceRadioButton07.CheckedChanged
-        If ChoiceRadioButton07.Checked Then
+    Private Sub OnRepTypeSecondChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboAccount.CheckedChanged
+        If rboAccount.Checked Then
             Me._groupBox7.Enabled = True
             _templateProps.RepType = 2
         End If
     End Sub
-    Private Sub OnRepTypeThirdChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChoiceRadioButton06.CheckedChanged
-        If Me.ChoiceRadioButton06.Checked Then
+    Private Sub OnRepTypeThirdChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboStaticReport.CheckedChanged
+        If Me.rboStaticReport.Checked Then
             Me._groupBox7.Enabled = True
             _templateProps.RepType = 3
         End If

@@ -2,70 +2,7 @@ Namespace ObtaTor
 Partial Class frmDgn_TmpProp
     Inherits BaseDialogForm
 
-    Private WithEvents PrimaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents SecondaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents PrimaryTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents FilteredTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents SecondaryFilteredTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents PrimaryLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents SecondaryLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents TertiaryLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents QuaternaryLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents PrimaryCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents SecondaryCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents TertiaryCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents PrimaryRadioButton As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents TertiaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents QuaternaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents QuinaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents SenaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents SeptenaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents OctonaryButton As MetroFramework.Controls.MetroButton
-    Private WithEvents ToggleCheckBox02 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox03 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox04 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents NoteTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ToggleCheckBox05 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ChoiceRadioButton01 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton02 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton03 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ToggleCheckBox06 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox07 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox08 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox09 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox10 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox11 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox12 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox13 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents SecondaryNoteTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ChoiceRadioButton04 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton05 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents TreeView As ControlLibrary.MyTree
-    Private WithEvents ToggleCheckBox14 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents DataGrid As ControlLibrary.MyGrid
-    Private WithEvents ActionButton01 As MetroFramework.Controls.MetroButton
-    Private WithEvents ToggleCheckBox15 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox16 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ActionButton02 As MetroFramework.Controls.MetroButton
-    Private WithEvents ToggleCheckBox17 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ChoiceRadioButton06 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton07 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton08 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton09 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ChoiceRadioButton10 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ComboBox As ControlLibrary.MyNoEditCbo
-    Private WithEvents ChoiceRadioButton11 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ToggleCheckBox18 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox19 As MetroFramework.Controls.MetroCheckBox
     Private WithEvents MainTabControl As System.Windows.Forms.TabControl
-    Private WithEvents StatusLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents ToggleCheckBox20 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ActionButton03 As MetroFramework.Controls.MetroButton
-    Private WithEvents ToggleCheckBox21 As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents VirtualCheckBox01 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ToggleCheckBox22 As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents VirtualButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents VirtualLabel As MetroFramework.Controls.MetroLabel
     Friend WithEvents lblMarkTmpClassic As MetroFramework.Controls.MetroLabel
 End Class
 End Namespace

@@ -9,11 +9,11 @@ Partial Public Class frmDgn_TmpProp
     ''结构型变量
 
     Public Sub Init()
-        ' Without a feature licence, the feature tab and FifthOptionCheckBox are hidden. The
+        ' Without a feature licence, the feature tab and chkDisableExlEventWhenGetFinger are hidden. The
         ' special print choice below is also omitted.
         If (SessionContext.ConnState.loginInfo.feature <= 0) Then
             MainTabControl.TabPages.Remove(_featureTab)
-            FifthOptionCheckBox.Visible = False
+            chkDisableExlEventWhenGetFinger.Visible = False
         End If
         _templateRepo.Connect(SessionContext.ConnState, "", "")
         ' If the template cannot be read, the error is shown and Init stops with the controls
@@ -36,12 +36,12 @@ Partial Public Class frmDgn_TmpProp
 
         With _template
             _templateProps = .Prop
-            SecondaryFilteredTextBox.Text = .RtNo
-            FilteredTextBox.Text = .RtName
-            PrimaryTextBox.Text = .ClassFullName
+            txtNum.Text = .RtNo
+            txtName.Text = .RtName
+            txtSort.Text = .ClassFullName
             If .HasLogo Then
                 Try
-                    LogoPicture.LoadAsync(.LogoPath)
+                    picLogo.LoadAsync(.LogoPath)
                     ' _imagePath is set only when LoadAsync returns without throwing.
                     ' SaveButtonClick writes _imagePath back to LogoPath.
                     Me._imagePath = .LogoPath
@@ -49,18 +49,18 @@ Partial Public Class frmDgn_TmpProp
 
                 End Try
             End If
-            TertiaryLabel.Text = .UpdTime.ToString
-            QuaternaryLabel.Text = .UpdUName
-            SecondaryLabel.Text = .CreUName
-            PrimaryLabel.Text = .CreTime.ToString
-            ToggleCheckBox19.Checked = .QryOnly
-            ToggleCheckBox18.Checked = _templateProps.QrySaveLocal
+            lblLstUptTime.Text = .UpdTime.ToString
+            lblLstUpt.Text = .UpdUName
+            lblCreator.Text = .CreUName
+            lblCrtTime.Text = .CreTime.ToString
+            rboQryOnly.Checked = .QryOnly
+            rboSaveToLocal.Checked = _templateProps.QrySaveLocal
             ' Each visibility depends on the box set just before it. The local-save option shows
             ' only for query-only templates, and the close prompt only when local save is on.
-            Me.ToggleCheckBox18.Visible = Me.ToggleCheckBox19.Checked
-            ThirteenthOptionCheckBox.Checked = _templateProps.QryClosePromptSave
-            Me.ThirteenthOptionCheckBox.Visible = Me.ToggleCheckBox18.Checked
-            ToggleCheckBox20.Checked = False
+            Me.rboSaveToLocal.Visible = Me.rboQryOnly.Checked
+            chkQryClosePromptSave.Checked = _templateProps.QryClosePromptSave
+            Me.chkQryClosePromptSave.Visible = Me.rboSaveToLocal.Checked
+            rboIsCAX.Checked = False
             ' Both groups start disabled. The CAX branch below only sets their boxes.
             _bindDocTypeGroup.Enabled = False
             _docMatchGroup.Enabled = False
@@ -75,7 +75,7 @@ Partial Public Class frmDgn_TmpProp
                 End If
             Else
                 If (.IsCaxForm) Then
-                    Me.ToggleCheckBox20.Checked = True
+                    Me.rboIsCAX.Checked = True
                     If _caxProperties.BindDocType <> "" Then
                         Dim arrStr As String() = _caxProperties.BindDocType.Split(",")
                         For i As Integer = 0 To arrStr.Length - 1
@@ -98,8 +98,8 @@ Partial Public Class frmDgn_TmpProp
                     ' If every bind-type box is unauthorized, the CAX toggle is unchecked and
                     ' locked off. Saving then clears the CAX properties.
                     If num = (_bindDocTypeGroup.Controls.Count - 1) Then
-                        Me.ToggleCheckBox20.Checked = False
-                        ToggleCheckBox20.Enabled = False
+                        Me.rboIsCAX.Checked = False
+                        rboIsCAX.Enabled = False
                     End If
                     ' DocMatch selects the radio at index Count - 1 - DocMatch. With 3 radios,
                     ' DocMatch 0 checks index 2. Saving stores the checked radio's TabIndex, so
@@ -108,68 +108,68 @@ Partial Public Class frmDgn_TmpProp
                 End If
             End If
             Call SetupAclGridColumns()
-            Call FillAclRows(DataGrid, .Acl)
+            Call FillAclRows(GrdAuth, .Acl)
 
             Select Case .Prop.ProtectType
                 Case CESEnum_ProtectType.PT_None
-                    ChoiceRadioButton03.Checked = True
+                    rboNoPro.Checked = True
                 Case CESEnum_ProtectType.PT_WholeBook
-                    ChoiceRadioButton02.Checked = True
+                    rboProAll.Checked = True
                 Case CESEnum_ProtectType.PT_SomeSheet
-                    ChoiceRadioButton01.Checked = True
+                    rboProSome.Checked = True
                 Case Else
 
             End Select
             If .Prop.ProtectPwd = "" Then
-                ToggleCheckBox05.Checked = False
-                NoteTextBox.Enabled = False
+                chkProCode.Checked = False
+                txtProCode.Enabled = False
             Else
-                ToggleCheckBox05.Checked = True
-                NoteTextBox.Text = .Prop.ProtectPwd
+                chkProCode.Checked = True
+                txtProCode.Text = .Prop.ProtectPwd
             End If
 
-            ToggleCheckBox04.Checked = .Prop.SelLockedCell
-            ToggleCheckBox03.Checked = .Prop.LockFormula
-            EighthOptionCheckBox.Checked = .Prop.CalculationFormula
-            NinthOptionCheckBox.Checked = .Prop.CalculationFormulaUpd
-            ToggleCheckBox02.Checked = .Prop.SetFormat
-            FourthOptionCheckBox.Checked = .Prop.ProtectOnOpen
-            ToggleCheckBox07.Checked = .Prop.NoPaste
-            ToggleCheckBox06.Checked = .Prop.PasteVOnly
-            VirtualCheckBox01.Checked = .Prop.MakeThumbnail
-            FifthOptionCheckBox.Checked = .Prop.DisableExlEventWhenGetFinger
-            NineteenthOptionCheckBox.Checked = .Prop.ThumbShowInGrid
-            FifthPlainCheckBox.Checked = .Prop.MouseEnterShowPic
-            NinthPlainCheckBox.Checked = .Prop.PasteKeepFormula
-            TenthPlainCheckBox.Checked = .Prop.ShowRelDocMark
+            chkOnProSltCell.Checked = .Prop.SelLockedCell
+            chkOnProExcelFml.Checked = .Prop.LockFormula
+            chkOnProCalculationFml.Checked = .Prop.CalculationFormula
+            chkOnProCalculationFmlUpd.Checked = .Prop.CalculationFormulaUpd
+            chkOnProChnCell.Checked = .Prop.SetFormat
+            chkProOnOpen.Checked = .Prop.ProtectOnOpen
+            chkFlActFbnPst.Checked = .Prop.NoPaste
+            chkFlActpstCtt.Checked = .Prop.PasteVOnly
+            ChkMakeThumbnail.Checked = .Prop.MakeThumbnail
+            chkDisableExlEventWhenGetFinger.Checked = .Prop.DisableExlEventWhenGetFinger
+            chkThumbShowInGrid.Checked = .Prop.ThumbShowInGrid
+            chkMouseEnterShowPic.Checked = .Prop.MouseEnterShowPic
+            chkPasteKeepFormula.Checked = .Prop.PasteKeepFormula
+            chkShowRelDocMark.Checked = .Prop.ShowRelDocMark
 
-            ToggleCheckBox22.Checked = _templateProps.IgnoreFile
-            ToggleCheckBox12.Checked = .Prop.CheckDataType
-            ToggleCheckBox13.Checked = .Prop.CheckValid
-            ToggleCheckBox11.Checked = .Prop.SaveFile
-            ToggleCheckBox10.Checked = .Prop.PopWinOnSave
-            ToggleCheckBox14.Checked = _templateProps.PromptNext
-            EleventhOptionCheckBox.Checked = _templateProps.PromptNextSilent
-            ToggleCheckBox09.Checked = _templateProps.CloseAfterSave
+            chkIgnoreFile.Checked = _templateProps.IgnoreFile
+            chkPreSvChkDttp.Checked = .Prop.CheckDataType
+            chkPreSvChkCell.Checked = .Prop.CheckValid
+            chkPreSvSvxls.Checked = .Prop.SaveFile
+            chkOnSvPopWin.Checked = .Prop.PopWinOnSave
+            chkPromptNext.Checked = _templateProps.PromptNext
+            chkPromptNextSilent.Checked = _templateProps.PromptNextSilent
+            chkAftSvAutoClose.Checked = _templateProps.CloseAfterSave
 
             Dim objNoEditCbo As ControlLibrary.MyNoEditCbo
 
-            objNoEditCbo = SecondComboBox
+            objNoEditCbo = cboInterval
             With objNoEditCbo
                 .AddItem(CESEnum_TimeUnit.TimeUnit_sec, DpiScaler.LocalizeText("R59107", "秒"), True)
                 .AddItem(CESEnum_TimeUnit.TimeUnit_min, DpiScaler.LocalizeText("R59106", "分钟"), True)
             End With
 
-            TenthOptionCheckBox.Checked = .Prop.TimingSave
-            CountSpinner.Text = .Prop.TimingSaveInterval
-            Me.SecondComboBox.ItemData = .Prop.TimingSaveIntervalUnit
+            chkTimingSave.Checked = .Prop.TimingSave
+            txtInterval.Text = .Prop.TimingSaveInterval
+            Me.cboInterval.ItemData = .Prop.TimingSaveIntervalUnit
 
-            Me.FourthNotesBox.Text = ResolveFillAliases(.Prop.AutoSaveFillRtfIds)
+            Me.txtAutoSaveFillRtfIds.Text = ResolveFillAliases(.Prop.AutoSaveFillRtfIds)
             ' The auto-save option is derived from whether the resolved fill list is non-empty. It
             ' has no stored flag of its own.
-            Me.SixteenthOptionCheckBox.Checked = Not String.IsNullOrEmpty(Me.FourthNotesBox.Text)
+            Me.chkAutoSaveFillRtf.Checked = Not String.IsNullOrEmpty(Me.txtAutoSaveFillRtfIds.Text)
             '提示打印
-            objNoEditCbo = NoEditComboBox
+            objNoEditCbo = cboPntItem
             With objNoEditCbo
 
                 .AddItem(CESEnum_PromptPrint.PP_NoPrint, " ", True) '加入一个空选项
@@ -179,75 +179,75 @@ Partial Public Class frmDgn_TmpProp
                 End If
             End With
             If .Prop.PromptPrint = CESEnum_PromptPrint.PP_NoPrint Then     '不提示打印
-                ThirdOptionCheckBox.Checked = False
-                NoEditComboBox.Enabled = False
+                chkSuccSvPntTip.Checked = False
+                cboPntItem.Enabled = False
             Else
-                ThirdOptionCheckBox.Checked = True
+                chkSuccSvPntTip.Checked = True
                 Dim iSel As Integer = 0
                 Integer.TryParse(CInt(.Prop.PromptPrint), iSel)
-                If iSel <= (NoEditComboBox.Items.Count - 1) Then
+                If iSel <= (cboPntItem.Items.Count - 1) Then
                     ' SelectedIndex is taken straight from the enum value, so each enum value must
                     ' equal its item's position: PP_NoPrint at 0, then normal, then special.
                     ' PP_SpecialPrint is only added when feature > 0, so the range check above can
                     ' leave nothing selected.
-                    NoEditComboBox.SelectedIndex = .Prop.PromptPrint
+                    cboPntItem.SelectedIndex = .Prop.PromptPrint
                 End If
             End If
-            SecondOptionCheckBox.Checked = .Prop.NoSaveNoPrint
-            ToggleCheckBox08.Checked = .Prop.LocalUnprotect
+            chkFbnPntBfSv.Checked = .Prop.NoSaveNoPrint
+            chkSvCpy.Checked = .Prop.LocalUnprotect
 
-            ToggleCheckBox21.Checked = _templateProps.NoPromptAfterSave
-            TwelfthOptionCheckBox.Checked = .Prop.UseWfPrintRead   '降维打印
+            chkNoPrompSave.Checked = _templateProps.NoPromptAfterSave
+            chkUseWfPrintRead.Checked = .Prop.UseWfPrintRead   '降维打印
             '最多打印次数
-            SecondCountSpinner.Value = .Prop.PrintTimes
+            txtPrintTimes.Value = .Prop.PrintTimes
 
 
-            ToggleCheckBox16.Checked = .Prop.WebFillable
-            ToggleCheckBox15.Checked = .Prop.CanDownload
-            SeventeenthOptionCheckBox.Checked = .MbEnable
+            chkWebFillable.Checked = .Prop.WebFillable
+            chkCanDownload.Checked = .Prop.CanDownload
+            chkMbEnable.Checked = .MbEnable
             ' An empty condition text means the option is off and its edit controls are disabled.
             ' The two blocks below follow the same rule.
             If .LockExpText = "" Then
-                ToggleCheckBox17.Checked = False
-                ActionButton02.Enabled = False
-                FirstNotesBox.Enabled = False
+                chkLockExp.Checked = False
+                btnExp.Enabled = False
+                txtLockExp.Enabled = False
             Else
-                ToggleCheckBox17.Checked = True
-                ActionButton02.Enabled = True
-                FirstNotesBox.Enabled = True
+                chkLockExp.Checked = True
+                btnExp.Enabled = True
+                txtLockExp.Enabled = True
             End If
 
             If .LockDeleteExpText = "" Then
-                FirstOptionCheckBox.Checked = False
-                VirtualButton.Enabled = False
-                SecondNotesBox.Enabled = False
+                ChkLockDeleteExp.Checked = False
+                cmdLockDeleteExp.Enabled = False
+                txtLockDeleteExp.Enabled = False
             Else
-                FirstOptionCheckBox.Checked = True
-                VirtualButton.Enabled = True
-                SecondNotesBox.Enabled = True
+                ChkLockDeleteExp.Checked = True
+                cmdLockDeleteExp.Enabled = True
+                txtLockDeleteExp.Enabled = True
             End If
 
             If .HidExpText = "" Then
-                FourteenthOptionCheckBox.Checked = False
-                SecondActionButton.Enabled = False
-                ThirdNotesBox.Enabled = False
+                chkHidExp.Checked = False
+                btnHidExp.Enabled = False
+                txtHidExp.Enabled = False
             Else
-                FourteenthOptionCheckBox.Checked = True
-                SecondActionButton.Enabled = True
-                ThirdNotesBox.Enabled = True
+                chkHidExp.Checked = True
+                btnHidExp.Enabled = True
+                txtHidExp.Enabled = True
             End If
             Call RenderUrmDesc(_template.HidExpText, _template.HidJoinCond, _template.HidDts)
 
             RefreshLockDescs(-1)
             '索引模式
             If .IndexType = 0 Then
-                ChoiceRadioButton05.Checked = True
+                rboDefault.Checked = True
             Else
-                ChoiceRadioButton04.Checked = True
+                rboCustomer.Checked = True
             End If
-            SecondaryNoteTextBox.Text = .IndexDesc
+            txtFormat.Text = .IndexDesc
             ' The index description is editable only for IndexType 1.
-            SecondaryNoteTextBox.Enabled = (.IndexType = 1)
+            txtFormat.Enabled = (.IndexType = 1)
 
             LoadSysVarNodes()
             LoadRtTableNodes()
@@ -256,19 +256,19 @@ Partial Public Class frmDgn_TmpProp
             ' Only values 1 to 3 check a radio. Any other value leaves the group unchecked.
             Select Case .Prop.RepType
                 Case 1 ''最新版为变更次数
-                    ChoiceRadioButton08.Checked = True
+                    rboForm.Checked = True
                 Case 2 ''最新版为整数版本
-                    ChoiceRadioButton07.Checked = True
+                    rboAccount.Checked = True
                 Case 3 '原来的'最新版为浮点版本
-                    ChoiceRadioButton06.Checked = True
+                    rboStaticReport.Checked = True
                 Case Else
 
             End Select
             Select Case .Prop.CycleType
                 Case 0 ''单次模板
-                    ChoiceRadioButton10.Checked = True
+                    rboNaturlyMonth.Checked = True
                 Case 1 ''多次模板
-                    ChoiceRadioButton09.Checked = True
+                    rboAccountMonth.Checked = True
             End Select
 
             LoadPropertiesToControls()
@@ -276,32 +276,32 @@ Partial Public Class frmDgn_TmpProp
         End With
     End Sub
 
-    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PrimaryButton.Click
+    Private Sub SaveButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         If Not ValidateInput() Then
             Exit Sub
         End If
 
-        ' Copied whether or not ToggleCheckBox05 is checked. Validation only requires it to be
+        ' Copied whether or not chkProCode is checked. Validation only requires it to be
         ' non-empty when the box is checked.
-        _templateProps.ProtectPwd = NoteTextBox.Text   ''隐藏密码
+        _templateProps.ProtectPwd = txtProCode.Text   ''隐藏密码
         With _template
             If .QryOnly Then
                 ' For query-only templates, a checked lock, delete-lock or hide box clears that
                 ' stored condition before saving.
-                If ToggleCheckBox17.Checked Then
+                If chkLockExp.Checked Then
                     .IfLockByExp = False
                     .LockDts = ""
                     .LockJoinCond = ""
                     .LockExpText = ""
                 End If
-                If FirstOptionCheckBox.Checked Then
+                If ChkLockDeleteExp.Checked Then
                     .IfLockDeleteByExp = False
                     .LockDeleteDts = ""
                     .LockDeleteJoinCond = ""
                     .LockDeleteExpText = ""
                 End If
-                If FourteenthOptionCheckBox.Checked Then
+                If chkHidExp.Checked Then
                     .IfHidByExp = False
                     .HidDts = ""
                     .HidJoinCond = ""
@@ -309,18 +309,18 @@ Partial Public Class frmDgn_TmpProp
                 End If
             End If
 
-            .Prop.PrintTimes = SecondCountSpinner.Value
+            .Prop.PrintTimes = txtPrintTimes.Value
 
             '显示缩略图
-            .Prop.ThumbShowInGrid = NineteenthOptionCheckBox.Enabled AndAlso NineteenthOptionCheckBox.Checked
-            .Prop.MouseEnterShowPic = FifthPlainCheckBox.Enabled AndAlso FifthPlainCheckBox.Checked
+            .Prop.ThumbShowInGrid = chkThumbShowInGrid.Enabled AndAlso chkThumbShowInGrid.Checked
+            .Prop.MouseEnterShowPic = chkMouseEnterShowPic.Enabled AndAlso chkMouseEnterShowPic.Checked
 
-            .RtNo = SecondaryFilteredTextBox.Text
-            .RtName = FilteredTextBox.Text
+            .RtNo = txtNum.Text
+            .RtName = txtName.Text
             .LogoPath = Me._imagePath
             ' Only an empty class text changes the class fields. Any other text leaves ClassName
             ' and ClassId as loaded.
-            If Len(PrimaryTextBox.Text) = 0 Then   '清除空格后仍然无值，则按无分类
+            If Len(txtSort.Text) = 0 Then   '清除空格后仍然无值，则按无分类
                 .ClassFullName = ""
                 .ClassName = ""
                 .ClassId = 0
@@ -335,7 +335,7 @@ Partial Public Class frmDgn_TmpProp
                 .Prop.SetFormat = False
             End If
             Dim m_BindCol As String
-            If ToggleCheckBox20.Checked Then
+            If rboIsCAX.Checked Then
                 m_BindCol = ""
                 .IsCaxForm = True
                 ' Walks indexes Count - 1 down to 1 and never reads index 0, matching the load
@@ -365,8 +365,8 @@ Partial Public Class frmDgn_TmpProp
                 _caxProperties.DocMatch = 0
                 _caxProperties.Op = 0
             End If
-            .IndexType = IIf(ChoiceRadioButton05.Checked, 0, 1)
-            .IndexDesc = SecondaryNoteTextBox.Text
+            .IndexType = IIf(rboDefault.Checked, 0, 1)
+            .IndexDesc = txtFormat.Text
             .IndexSpec = ResolveIndexSpec()
 
         End With
@@ -390,97 +390,97 @@ Partial Public Class frmDgn_TmpProp
 
         Select Case _template.Prop.ExportFileType
             Case CESEnum_ExportFileType.EXT_2FileType
-                SeventhOptionCheckBox.Checked = True
-                SixthOptionCheckBox.Checked = True
+                chkExcel.Checked = True
+                chkPdf.Checked = True
 
             Case CESEnum_ExportFileType.EXT_WordOnly
-                SeventhOptionCheckBox.Checked = True
-                SixthOptionCheckBox.Checked = False
+                chkExcel.Checked = True
+                chkPdf.Checked = False
 
             Case CESEnum_ExportFileType.EXT_ExcellOnly
-                SixthOptionCheckBox.Checked = True
-                SeventhOptionCheckBox.Checked = False
+                chkPdf.Checked = True
+                chkExcel.Checked = False
         End Select
 
-        ' InheritNFS wins over SaveFileInNFS. ThirdChoiceRadio means both are off, and saving then
+        ' InheritNFS wins over SaveFileInNFS. rdoDB means both are off, and saving then
         ' writes both as False.
         If _template.Prop.InheritNFS Then
-            SecondChoiceRadio.Checked = True
+            rdoInheritNFS.Checked = True
         ElseIf _template.Prop.SaveFileInNFS Then
-            FirstChoiceRadio.Checked = True
+            rdoNFS.Checked = True
         Else
-            ThirdChoiceRadio.Checked = True
+            rdoDB.Checked = True
         End If
 
         '帐套外发是否加保护
-        FirstPlainCheckBox.Checked = _templateProps.ProtectOnExport
-        SecondPlainCheckBox.Checked = _templateProps.ProtectOnExportChg
+        chkProOnExport.Checked = _templateProps.ProtectOnExport
+        chkProOnExportChg.Checked = _templateProps.ProtectOnExportChg
         '外发是否保留权限控制锚点
-        ThirdPlainCheckBox.Checked = _templateProps.AllowSysCol
+        chkAllowSysCol.Checked = _templateProps.AllowSysCol
         '合并主配单
-        FifteenthOptionCheckBox.Checked = Not _templateProps.MergeLink
+        chkNotMergeLink.Checked = Not _templateProps.MergeLink
         '自定义菜单是否可用
-        TwentiethOptionCheckBox.Checked = _templateProps.ForbiddenCopyNew
+        chkForbiddenCopyNew.Checked = _templateProps.ForbiddenCopyNew
         If _template.Prop.WaterMarkingUseType = CESEnum_WaterMarkingUseType.NoneMark Then
-            SixthChoiceRadio.Checked = True
+            optNoWaterMarking.Checked = True
         ElseIf _template.Prop.WaterMarkingUseType = CESEnum_WaterMarkingUseType.UserMark Then
-            FourthChoiceRadio.Checked = True
+            optCustomWaterMarking.Checked = True
         ElseIf _template.Prop.WaterMarkingUseType = CESEnum_WaterMarkingUseType.CtlMark Then
-            FifthChoiceRadio.Checked = True
+            optSysWaterMarking.Checked = True
         End If
         ' Called after the watermark radios are set, so the handler runs against the loaded
         ' choice.
-        OnPerRoleRadioChanged(FourthChoiceRadio, New System.EventArgs())
+        OnPerRoleRadioChanged(optCustomWaterMarking, New System.EventArgs())
         '导出EXCEL是否启用
-        FourthPlainCheckBox.Checked = _templateProps.ExportSysCol
-        EighteenthOptionCheckBox.Checked = _templateProps.EnableShareDoc
+        chkExportSysCol.Checked = _templateProps.ExportSysCol
+        chkEnableShareDoc.Checked = _templateProps.EnableShareDoc
         ' Saving ANDs LockSyncData with EnableShareDoc, so the sub-option is only kept while
         ' sharing is on.
-        SixthPlainCheckBox.Enabled = EighteenthOptionCheckBox.Checked
-        SixthPlainCheckBox.Checked = _templateProps.LockSyncData
-        EighthPlainCheckBox.Checked = _template.Prop.RelDocSelfDel
-        SeventhPlainCheckBox.Checked = _template.Prop.RelDocAdminDel
+        chkLockSyncData.Enabled = chkEnableShareDoc.Checked
+        chkLockSyncData.Checked = _templateProps.LockSyncData
+        chkRelDocSelfDel.Checked = _template.Prop.RelDocSelfDel
+        chkRelDocAdminDel.Checked = _template.Prop.RelDocAdminDel
 
     End Sub
 
     Private Sub SavePropertiesFromControls()
         ' With neither export box checked, ExportFileType keeps its previous value.
-        If SeventhOptionCheckBox.Checked AndAlso SixthOptionCheckBox.Checked Then
+        If chkExcel.Checked AndAlso chkPdf.Checked Then
             _template.Prop.ExportFileType = CESEnum_ExportFileType.EXT_2FileType
-        ElseIf SeventhOptionCheckBox.Checked Then
+        ElseIf chkExcel.Checked Then
             _template.Prop.ExportFileType = CESEnum_ExportFileType.EXT_WordOnly
-        ElseIf SixthOptionCheckBox.Checked Then
+        ElseIf chkPdf.Checked Then
             _template.Prop.ExportFileType = CESEnum_ExportFileType.EXT_ExcellOnly
         End If
-        _template.Prop.InheritNFS = SecondChoiceRadio.Checked
-        _template.Prop.SaveFileInNFS = FirstChoiceRadio.Checked
+        _template.Prop.InheritNFS = rdoInheritNFS.Checked
+        _template.Prop.SaveFileInNFS = rdoNFS.Checked
 
-        _template.Prop.ProtectOnExport = FirstPlainCheckBox.Checked
-        _template.Prop.ProtectOnExportChg = SecondPlainCheckBox.Checked
-        _template.Prop.AllowSysCol = ThirdPlainCheckBox.Checked
-        _template.Prop.MergeLink = Not FifteenthOptionCheckBox.Checked
-        _template.Prop.ForbiddenCopyNew = TwentiethOptionCheckBox.Checked
+        _template.Prop.ProtectOnExport = chkProOnExport.Checked
+        _template.Prop.ProtectOnExportChg = chkProOnExportChg.Checked
+        _template.Prop.AllowSysCol = chkAllowSysCol.Checked
+        _template.Prop.MergeLink = Not chkNotMergeLink.Checked
+        _template.Prop.ForbiddenCopyNew = chkForbiddenCopyNew.Checked
         ' With no watermark radio checked, the stored type is left unchanged.
-        If SixthChoiceRadio.Checked Then
+        If optNoWaterMarking.Checked Then
             _template.Prop.WaterMarkingUseType = CESEnum_WaterMarkingUseType.NoneMark
-        ElseIf FourthChoiceRadio.Checked Then
+        ElseIf optCustomWaterMarking.Checked Then
             _template.Prop.WaterMarkingUseType = CESEnum_WaterMarkingUseType.UserMark
-        ElseIf FifthChoiceRadio.Checked Then
+        ElseIf optSysWaterMarking.Checked Then
             _template.Prop.WaterMarkingUseType = CESEnum_WaterMarkingUseType.CtlMark
         End If
-        _template.Prop.ExportSysCol = FourthPlainCheckBox.Checked
-        _template.Prop.EnableShareDoc = EighteenthOptionCheckBox.Checked
-        _template.Prop.LockSyncData = EighteenthOptionCheckBox.Checked AndAlso SixthPlainCheckBox.Checked
+        _template.Prop.ExportSysCol = chkExportSysCol.Checked
+        _template.Prop.EnableShareDoc = chkEnableShareDoc.Checked
+        _template.Prop.LockSyncData = chkEnableShareDoc.Checked AndAlso chkLockSyncData.Checked
 
-        _template.Prop.RelDocSelfDel = EighthPlainCheckBox.Checked
-        _template.Prop.RelDocAdminDel = SeventhPlainCheckBox.Checked
+        _template.Prop.RelDocSelfDel = chkRelDocSelfDel.Checked
+        _template.Prop.RelDocAdminDel = chkRelDocAdminDel.Checked
 
 
-        _template.Prop.PasteKeepFormula = NinthPlainCheckBox.Checked
-        _template.Prop.ShowRelDocMark = TenthPlainCheckBox.Checked
+        _template.Prop.PasteKeepFormula = chkPasteKeepFormula.Checked
+        _template.Prop.ShowRelDocMark = chkShowRelDocMark.Checked
     End Sub
 
-    Private Sub CancelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SecondaryButton.Click
+    Private Sub CancelButtonClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub
@@ -494,32 +494,32 @@ Partial Public Class frmDgn_TmpProp
         Dim v2 As String
 
         Dim blnRt As Boolean = False
-        ' ProtectType is never set from the radio buttons here. ChoiceRadioButton01 passes only if
+        ' ProtectType is never set from the radio buttons here. rboProSome passes only if
         ' the stored value is already PT_SomeSheet.
-        If ChoiceRadioButton01.Checked AndAlso _template.Prop.ProtectType <> CESEnum_ProtectType.PT_SomeSheet Then
+        If rboProSome.Checked AndAlso _template.Prop.ProtectType <> CESEnum_ProtectType.PT_SomeSheet Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText("R58304", "请设置模板保护的工作表"), True)
             Return blnRt
         End If
 
         ' The cleaned text is written back to the boxes, so the saved number and name are the
         ' cleaned values.
-        SecondaryFilteredTextBox.Text = PubFunc.ClearSpecChar(SecondaryFilteredTextBox.Text)
-        FilteredTextBox.Text = PubFunc.ClearSpecChar(FilteredTextBox.Text)
-        If SecondaryFilteredTextBox.Text = "" OrElse FilteredTextBox.Text = "" Then
+        txtNum.Text = PubFunc.ClearSpecChar(txtNum.Text)
+        txtName.Text = PubFunc.ClearSpecChar(txtName.Text)
+        If txtNum.Text = "" OrElse txtName.Text = "" Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText(52900), True)
             MainTabControl.SelectedTab = MainTabControl.TabPages(0)
             Return blnRt
         End If
         ' At most 50 characters pass this check.
-        If SecondaryFilteredTextBox.Text.Length > 50 Then
+        If txtNum.Text.Length > 50 Then
             ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R56030", "模板编号的长度不应大于 @ 个字符。"), 50))
             Return blnRt
-        ElseIf FilteredTextBox.Text.Length > 50 Then
+        ElseIf txtName.Text.Length > 50 Then
             ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R56030", "模板名称的长度不应大于 @ 个字符。"), 50))
             Return blnRt
         End If
 
-        If ThirdOptionCheckBox.Checked AndAlso Trim(NoEditComboBox.Text) = "" Then
+        If chkSuccSvPntTip.Checked AndAlso Trim(cboPntItem.Text) = "" Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText(52988), True)
             MainTabControl.SelectedTab = _promptPrintTab
             Return blnRt
@@ -528,34 +528,34 @@ Partial Public Class frmDgn_TmpProp
         Dim strAllowDup As String = ""
 
         ' On failure, IsUnique fills strAllowDup with the message that is shown.
-        If Not _templateRepo.IsUnique(_template, FilteredTextBox.Text, SecondaryFilteredTextBox.Text, strAllowDup) Then
+        If Not _templateRepo.IsUnique(_template, txtName.Text, txtNum.Text, strAllowDup) Then
             ErrorControl.EchoMsg(strAllowDup, True)
             Return blnRt
-        ElseIf DataGrid.Rows.Count = 0 Then
+        ElseIf GrdAuth.Rows.Count = 0 Then
             ' Answering Yes returns True at once. The password, condition, role-overlap and
             ' file-type checks below are then not run.
             If ErrorControl.EchoMsg(DpiScaler.LocalizeText("R59123", "未添加可以填报、查阅本模板的角色，任何人都不能使用本模板。是否保存？"), MessageBoxButtons.YesNo, DpiScaler.LocalizeText(14)).Equals(System.Windows.Forms.DialogResult.Yes) Then
                 Return True
             Else
                 Me.MainTabControl.SelectedTab = _roleTab
-                Me.OctonaryButton.Focus()
+                Me.btnAddRole.Focus()
                 Return blnRt
             End If
 
-        ElseIf ToggleCheckBox05.Checked AndAlso NoteTextBox.Text = "" Then
+        ElseIf chkProCode.Checked AndAlso txtProCode.Text = "" Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText(52901), True)
             Return blnRt
-        ElseIf ToggleCheckBox17.Checked AndAlso _template.LockExpText = "" Then
+        ElseIf chkLockExp.Checked AndAlso _template.LockExpText = "" Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText(52902), True)
             MainTabControl.SelectedTab = _lockExpTab
             Return blnRt
-        ElseIf FirstOptionCheckBox.Checked AndAlso _template.LockDeleteExpText = "" Then
+        ElseIf ChkLockDeleteExp.Checked AndAlso _template.LockDeleteExpText = "" Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText(52902), True)
             MainTabControl.SelectedTab = _lockExpTab
             Return blnRt
-        ElseIf FourteenthOptionCheckBox.Checked AndAlso _template.HidExpText = "" Then
+        ElseIf chkHidExp.Checked AndAlso _template.HidExpText = "" Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText("R48852", "您既然选择了要按条件隐藏，就请输入隐藏条件。"), True)
-            MainTabControl.SelectedTab = NotesTab
+            MainTabControl.SelectedTab = tpgHid
             Return blnRt
         End If
 
@@ -565,30 +565,30 @@ Partial Public Class frmDgn_TmpProp
         ' Each row's column 2 is compared with every earlier row. A match whose column 5 lists
         ' overlap is rejected. Rows ("A", "u1,u2") and ("A", "u2") share u2 and fail. Option
         ' Compare Text makes the match case-insensitive.
-        For intRow = 0 To DataGrid.Rows.Count - 1
+        For intRow = 0 To GrdAuth.Rows.Count - 1
             If v1 <> "" Then
                 mArr1 = Split(v1, "|", , CompareMethod.Text)
                 mArr2 = Split(v2, "|", , CompareMethod.Text)   '分解成单个的名字
                 For intCol = 0 To UBound(mArr1)
-                    If mArr1(intCol) = DataGrid.Text(intRow, 2) And Not Me.AreListsDisjoint(mArr2(intCol), DataGrid.Text(intRow, 5)) Then
+                    If mArr1(intCol) = GrdAuth.Text(intRow, 2) And Not Me.AreListsDisjoint(mArr2(intCol), GrdAuth.Text(intRow, 5)) Then
                         ErrorControl.EchoMsg(DpiScaler.LocalizeText(52993), True)
-                        Me.OctonaryButton.Focus()
+                        Me.btnAddRole.Focus()
                         Return blnRt
                     End If
                 Next intCol
                 ' Earlier values are kept "|"-joined in parallel, so mArr1(n) and mArr2(n) stay
                 ' aligned only while no cell contains "|".
-                v1 = v1 & "|" & DataGrid.Text(intRow, 2)
-                v2 = v2 & "|" & DataGrid.Text(intRow, 5) '将该角色的用户群加入到已知角色的用户群中
+                v1 = v1 & "|" & GrdAuth.Text(intRow, 2)
+                v2 = v2 & "|" & GrdAuth.Text(intRow, 5) '将该角色的用户群加入到已知角色的用户群中
             Else
                 '放入名字
-                v1 = DataGrid.Text(intRow, 2)
-                v2 = DataGrid.Text(intRow, 5)
+                v1 = GrdAuth.Text(intRow, 2)
+                v2 = GrdAuth.Text(intRow, 5)
             End If
         Next intRow
 
         If Not ValidateFileTypes() Then
-            Me.MainTabControl.SelectedTab = DetailsTab
+            Me.MainTabControl.SelectedTab = tpgAdvanced
             Return blnRt
         End If
 
@@ -640,7 +640,7 @@ Partial Public Class frmDgn_TmpProp
 
     Private Function ResolveIndexSpec() As String
         '将用户在界面框中输入的网页区域的内容，其中的表单域的名字，替换成不含前导、后缀的标识
-        Dim strAns As String = SecondaryNoteTextBox.Text   '网页区域的表达式。若用户改变表单的域名，则不会同步到本表达式
+        Dim strAns As String = txtFormat.Text   '网页区域的表达式。若用户改变表单的域名，则不会同步到本表达式
         Dim strKey As String
 
         If Len(strAns) > 0 And _fieldDisplayNames.Count > 0 Then

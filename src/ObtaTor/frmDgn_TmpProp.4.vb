@@ -42,7 +42,7 @@ Partial Public Class frmDgn_TmpProp
 
         ' The "sysVar" root must be added before the loop, since every variable node names it as
         ' its parent.
-        Me.TreeView.AddNode("sysVar", DpiScaler.LocalizeText("52985"), "", "", "", False, False, False, tClr, -1)
+        Me.tvDigestitem.AddNode("sysVar", DpiScaler.LocalizeText("52985"), "", "", "", False, False, False, tClr, -1)
 
         pvarUse = Me._template.IndexSpec
 
@@ -68,7 +68,7 @@ Partial Public Class frmDgn_TmpProp
 
             ' Shows only the second dot-separated part, e.g. "Sys.User" shows "User" and "a.b.c"
             ' shows "b". A name without a dot throws here.
-            Me.TreeView.AddNode(pvarVar, _
+            Me.tvDigestitem.AddNode(pvarVar, _
                         Split(pvarMsg, ".")(1), _
                         "sysVar", _
                         "", _
@@ -135,7 +135,7 @@ Partial Public Class frmDgn_TmpProp
                     pvarNode = "T" & .Id
                     pvarMsg = .Name
 
-                    Me.TreeView.AddNode(pvarNode, pvarMsg, "", "", True, False, False, False, tClr, -1)
+                    Me.tvDigestitem.AddNode(pvarNode, pvarMsg, "", "", True, False, False, False, tClr, -1)
                     '
                     ' add all field
                     '
@@ -157,7 +157,7 @@ Partial Public Class frmDgn_TmpProp
                             pvarUsed = InStr(1, pvarUse, "<" & pvarFldNode & ">", CompareMethod.Text) <> 0
                         End If
 
-                        Me.TreeView.AddNode(pvarFldNode, _
+                        Me.tvDigestitem.AddNode(pvarFldNode, _
                                     .Fields.Item(j).Name, _
                                     pvarNode, "", "", False, False, pvarUsed, tClr, -1)
 
@@ -180,7 +180,7 @@ Partial Public Class frmDgn_TmpProp
     ''' Columns of width 0 carry entry data kept out of view.
     ''' </summary>
     Private Sub SetupAclGridColumns()
-        With Me.DataGrid
+        With Me.GrdAuth
             ' Clearing rows and columns first lets this run again without doubling the columns.
             .Rows.Clear()
             .ClearCols()
@@ -252,7 +252,7 @@ Partial Public Class frmDgn_TmpProp
         Dim pvarItm As AclEntry
 
         ' Empties the grid so row indexes start at 0 and match pIdx in AddAclRow.
-        Me.DataGrid.RowCount = 0
+        Me.GrdAuth.RowCount = 0
 
         For pIdx = 0 To poRules.Count - 1
             pvarItm = poRules.Item(pIdx)
@@ -261,7 +261,7 @@ Partial Public Class frmDgn_TmpProp
         Next
 
         ' autosize
-        Me.DataGrid.AutoResizeColumns()
+        Me.GrdAuth.AutoResizeColumns()
     End Sub
 
     ''' <summary>
@@ -272,7 +272,7 @@ Partial Public Class frmDgn_TmpProp
     Private Sub AddAclRow(pIdx As Integer, pvarItm As AclEntry)
         Try
 
-            With Me.DataGrid
+            With Me.GrdAuth
                 ' Column 5 is derived: it is checked when any of C, U or D is set, e.g. C=False,
                 ' U=True, D=False gives True. Column 28 takes RoleId when AuthBy is 0 and UserId
                 ' otherwise, and column 33 keeps AuthBy itself.
@@ -328,14 +328,14 @@ Partial Public Class frmDgn_TmpProp
         End Try
     End Sub
 
-    Private Sub OnClassPickClick(sender As Object, e As EventArgs) Handles ActionButton01.Click
+    Private Sub OnClassPickClick(sender As Object, e As EventArgs) Handles btnClass.Click
         Try
 
             With Me._template
                 ' The text box changes only when the dialog returns True. A cancel leaves it as it
                 ' was.
                 If CMControl.ShowSelectTmpClassDialog(.ClassId, .ClassFullName, .ClassName, True, False, "") Then
-                    Me.PrimaryTextBox.Text = .ClassFullName
+                    Me.txtSort.Text = .ClassFullName
                 End If
             End With
 
@@ -347,83 +347,83 @@ Partial Public Class frmDgn_TmpProp
 
     ''' <summary>
     ''' CheckedChanged fires both when this button is checked and when it is cleared, so ProtectType
-    ''' is written only on the checked side. EighthOptionCheckBox and NinthOptionCheckBox also need
-    ''' ToggleCheckBox03 checked. ActionButton03 follows ChoiceRadioButton01 in every protect
+    ''' is written only on the checked side. chkOnProCalculationFml and chkOnProCalculationFmlUpd also need
+    ''' chkOnProExcelFml checked. btnProtect follows rboProSome in every protect
     ''' handler.
     ''' </summary>
     Private Sub OnProtectNoneChanged(sender As Object, e As EventArgs) Handles _
-        ChoiceRadioButton03.CheckedChanged
+        rboNoPro.CheckedChanged
         '
         ' public to all auth
         '
-        If Me.ChoiceRadioButton03.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectNone
+        If Me.rboNoPro.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectNone
 
-        Me.ToggleCheckBox05.Enabled = Not ChoiceRadioButton03.Checked
-        Me.ToggleCheckBox04.Enabled = Not ChoiceRadioButton03.Checked
-        Me.ToggleCheckBox03.Enabled = Not ChoiceRadioButton03.Checked
+        Me.chkProCode.Enabled = Not rboNoPro.Checked
+        Me.chkOnProSltCell.Enabled = Not rboNoPro.Checked
+        Me.chkOnProExcelFml.Enabled = Not rboNoPro.Checked
 
-        Me.EighthOptionCheckBox.Enabled = Not ChoiceRadioButton03.Checked AndAlso ToggleCheckBox03.Checked
-        Me.NinthOptionCheckBox.Enabled = Not ChoiceRadioButton03.Checked AndAlso ToggleCheckBox03.Checked
+        Me.chkOnProCalculationFml.Enabled = Not rboNoPro.Checked AndAlso chkOnProExcelFml.Checked
+        Me.chkOnProCalculationFmlUpd.Enabled = Not rboNoPro.Checked AndAlso chkOnProExcelFml.Checked
 
-        Me.ToggleCheckBox02.Enabled = Not ChoiceRadioButton03.Checked
-        Me.ActionButton03.Enabled = Me.ChoiceRadioButton01.Checked
+        Me.chkOnProChnCell.Enabled = Not rboNoPro.Checked
+        Me.btnProtect.Enabled = Me.rboProSome.Checked
 
-        ' NoteTextBox follows ToggleCheckBox05's checked state, not its enabled state, and loses
+        ' txtProCode follows chkProCode's checked state, not its enabled state, and loses
         ' its text when the box is unchecked.
-        If Not ToggleCheckBox05.Checked Then NoteTextBox.Text = ""
+        If Not chkProCode.Checked Then txtProCode.Text = ""
 
-        Me.NoteTextBox.Enabled = ToggleCheckBox05.Checked
+        Me.txtProCode.Enabled = chkProCode.Checked
     End Sub
 
-    Private Sub OnProtectOneChanged(sender As Object, e As EventArgs) Handles ChoiceRadioButton02.CheckedChanged
+    Private Sub OnProtectOneChanged(sender As Object, e As EventArgs) Handles rboProAll.CheckedChanged
         ' Written only when this button becomes checked. The clearing call leaves ProtectType to
         ' the handler of the newly checked button.
-        If Me.ChoiceRadioButton02.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectByPwd
-        Me.ToggleCheckBox05.Enabled = ChoiceRadioButton02.Checked
-        Me.ToggleCheckBox04.Enabled = ChoiceRadioButton02.Checked
-        Me.ToggleCheckBox03.Enabled = ChoiceRadioButton02.Checked
-        ' Both need this protect choice and ToggleCheckBox03 checked.
-        Me.EighthOptionCheckBox.Enabled = ChoiceRadioButton02.Checked AndAlso ToggleCheckBox03.Checked
-        Me.NinthOptionCheckBox.Enabled = ChoiceRadioButton02.Checked AndAlso ToggleCheckBox03.Checked
+        If Me.rboProAll.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectByPwd
+        Me.chkProCode.Enabled = rboProAll.Checked
+        Me.chkOnProSltCell.Enabled = rboProAll.Checked
+        Me.chkOnProExcelFml.Enabled = rboProAll.Checked
+        ' Both need this protect choice and chkOnProExcelFml checked.
+        Me.chkOnProCalculationFml.Enabled = rboProAll.Checked AndAlso chkOnProExcelFml.Checked
+        Me.chkOnProCalculationFmlUpd.Enabled = rboProAll.Checked AndAlso chkOnProExcelFml.Checked
 
-        Me.ToggleCheckBox02.Enabled = ChoiceRadioButton02.Checked
-        Me.ActionButton03.Enabled = Me.ChoiceRadioButton01.Checked
+        Me.chkOnProChnCell.Enabled = rboProAll.Checked
+        Me.btnProtect.Enabled = Me.rboProSome.Checked
     End Sub
 
-    Private Sub OnProtectTwoChanged(sender As Object, e As EventArgs) Handles ChoiceRadioButton01.CheckedChanged
+    Private Sub OnProtectTwoChanged(sender As Object, e As EventArgs) Handles rboProSome.CheckedChanged
         ' Written only when this button becomes checked, as in the other protect handlers.
-        If Me.ChoiceRadioButton01.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectByRole
+        If Me.rboProSome.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectByRole
 
-        Me.ToggleCheckBox05.Enabled = ChoiceRadioButton01.Checked
-        Me.ToggleCheckBox04.Enabled = ChoiceRadioButton01.Checked
-        Me.ToggleCheckBox03.Enabled = ChoiceRadioButton01.Checked
+        Me.chkProCode.Enabled = rboProSome.Checked
+        Me.chkOnProSltCell.Enabled = rboProSome.Checked
+        Me.chkOnProExcelFml.Enabled = rboProSome.Checked
 
 
-        Me.EighthOptionCheckBox.Enabled = ChoiceRadioButton01.Checked AndAlso ToggleCheckBox03.Checked
-        Me.NinthOptionCheckBox.Enabled = ChoiceRadioButton01.Checked AndAlso ToggleCheckBox03.Checked
+        Me.chkOnProCalculationFml.Enabled = rboProSome.Checked AndAlso chkOnProExcelFml.Checked
+        Me.chkOnProCalculationFmlUpd.Enabled = rboProSome.Checked AndAlso chkOnProExcelFml.Checked
 
-        Me.ToggleCheckBox02.Enabled = ChoiceRadioButton01.Checked
-        Me.ActionButton03.Enabled = Me.ChoiceRadioButton01.Checked
+        Me.chkOnProChnCell.Enabled = rboProSome.Checked
+        Me.btnProtect.Enabled = Me.rboProSome.Checked
     End Sub
 
-    Private Sub OnExtraOptionChanged(sender As Object, e As EventArgs) Handles ToggleCheckBox05.CheckedChanged
+    Private Sub OnExtraOptionChanged(sender As Object, e As EventArgs) Handles chkProCode.CheckedChanged
 
         ' Same rule as in OnProtectNoneChanged: the note is cleared and locked whenever this box
         ' is unchecked.
-        If Not ToggleCheckBox05.Checked Then NoteTextBox.Text = ""
+        If Not chkProCode.Checked Then txtProCode.Text = ""
 
-        Me.NoteTextBox.Enabled = ToggleCheckBox05.Checked
+        Me.txtProCode.Enabled = chkProCode.Checked
 
     End Sub
 
 
-    Private Sub OnPromptToggled(sender As Object, e As EventArgs) Handles ThirdOptionCheckBox.CheckedChanged
+    Private Sub OnPromptToggled(sender As Object, e As EventArgs) Handles chkSuccSvPntTip.CheckedChanged
 
         ' promptly print
         '
-        If Me.ThirdOptionCheckBox.Checked = False Then
-            NoEditComboBox.Enabled = False
-            NoEditComboBox.ItemData = 0
+        If Me.chkSuccSvPntTip.Checked = False Then
+            cboPntItem.Enabled = False
+            cboPntItem.ItemData = 0
 
             ' Set after the combo is reset, so PromptNone is the final value even if that reset
             ' raises SelectedIndexChanged.
@@ -432,25 +432,25 @@ Partial Public Class frmDgn_TmpProp
 
             ' With nothing selected, PromptPrint keeps its current value until a selection is
             ' made.
-            If NoEditComboBox.SelectedIndex >= 0 Then
-                _templateProps.PromptPrint = NoEditComboBox.ItemData
+            If cboPntItem.SelectedIndex >= 0 Then
+                _templateProps.PromptPrint = cboPntItem.ItemData
             End If
 
-            NoEditComboBox.Enabled = True
+            cboPntItem.Enabled = True
         End If
 
     End Sub
 
-    Private Sub OnPromptSelectionChanged(sender As Object, e As EventArgs) Handles NoEditComboBox.SelectedIndexChanged
-        _templateProps.PromptPrint = NoEditComboBox.ItemData
+    Private Sub OnPromptSelectionChanged(sender As Object, e As EventArgs) Handles cboPntItem.SelectedIndexChanged
+        _templateProps.PromptPrint = cboPntItem.ItemData
     End Sub
 
-    Private Sub OnPicNoChanged(sender As Object, e As EventArgs) Handles ChoiceRadioButton05.CheckedChanged
-        Me.SecondaryNoteTextBox.Enabled = Not ChoiceRadioButton05.Checked
+    Private Sub OnPicNoChanged(sender As Object, e As EventArgs) Handles rboDefault.CheckedChanged
+        Me.txtFormat.Enabled = Not rboDefault.Checked
     End Sub
 
-    Private Sub OnPicYesChanged(sender As Object, e As EventArgs) Handles ChoiceRadioButton04.CheckedChanged
-        Me.SecondaryNoteTextBox.Enabled = ChoiceRadioButton04.Checked
+    Private Sub OnPicYesChanged(sender As Object, e As EventArgs) Handles rboCustomer.CheckedChanged
+        Me.txtFormat.Enabled = rboCustomer.Checked
     End Sub
 
 End Class

@@ -13,215 +13,215 @@ Partial Class frmDgn_TmpProp
         Dim DataGridViewCellStyle3 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.SecondaryButton = New MetroFramework.Controls.MetroButton()
-        Me.PrimaryButton = New MetroFramework.Controls.MetroButton()
+        Me.btnCancel = New MetroFramework.Controls.MetroButton()
+        Me.btnOK = New MetroFramework.Controls.MetroButton()
         Me.MainTabControl = New System.Windows.Forms.TabControl()
         Me._tabPage4 = New System.Windows.Forms.TabPage()
-        Me.FourthActionButton = New MetroFramework.Controls.MetroButton()
-        Me.LogoPicture = New System.Windows.Forms.PictureBox()
-        Me.ThirdActionButton = New MetroFramework.Controls.MetroButton()
-        Me.ThirteenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox18 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox19 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ActionButton01 = New MetroFramework.Controls.MetroButton()
-        Me.PrimaryLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SecondaryLabel = New MetroFramework.Controls.MetroLabel()
-        Me.TertiaryLabel = New MetroFramework.Controls.MetroLabel()
-        Me.QuaternaryLabel = New MetroFramework.Controls.MetroLabel()
+        Me.btnClearLogo = New MetroFramework.Controls.MetroButton()
+        Me.picLogo = New System.Windows.Forms.PictureBox()
+        Me.btnSelFile = New MetroFramework.Controls.MetroButton()
+        Me.chkQryClosePromptSave = New MetroFramework.Controls.MetroCheckBox()
+        Me.rboSaveToLocal = New MetroFramework.Controls.MetroCheckBox()
+        Me.rboQryOnly = New MetroFramework.Controls.MetroCheckBox()
+        Me.btnClass = New MetroFramework.Controls.MetroButton()
+        Me.lblCrtTime = New MetroFramework.Controls.MetroLabel()
+        Me.lblCreator = New MetroFramework.Controls.MetroLabel()
+        Me.lblLstUptTime = New MetroFramework.Controls.MetroLabel()
+        Me.lblLstUpt = New MetroFramework.Controls.MetroLabel()
         Me._label4 = New MetroFramework.Controls.MetroLabel()
         Me._label5 = New MetroFramework.Controls.MetroLabel()
         Me._label6 = New MetroFramework.Controls.MetroLabel()
         Me._label7 = New MetroFramework.Controls.MetroLabel()
-        Me.PrimaryTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.FilteredTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.SecondaryFilteredTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.SeventhCaptionLabel = New MetroFramework.Controls.MetroLabel()
+        Me.txtSort = New MetroFramework.Controls.MetroTextBox()
+        Me.txtName = New MetroFramework.Controls.MetroTextBox()
+        Me.txtNum = New MetroFramework.Controls.MetroTextBox()
+        Me.MetroLabel5 = New MetroFramework.Controls.MetroLabel()
         Me.lblMarkTmpClassic = New MetroFramework.Controls.MetroLabel()
         Me._label2 = New MetroFramework.Controls.MetroLabel()
         Me._label3 = New MetroFramework.Controls.MetroLabel()
         Me._tabPage1 = New System.Windows.Forms.TabPage()
-        Me.ToggleCheckBox20 = New MetroFramework.Controls.MetroCheckBox()
+        Me.rboIsCAX = New MetroFramework.Controls.MetroCheckBox()
         Me._docMatchGroup = New ControlLibrary.MyGroupBox(Me._components)
-        Me.ChoiceRadioButton11 = New MetroFramework.Controls.MetroRadioButton()
-        Me.PrimaryRadioButton = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboVer = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboDoc = New MetroFramework.Controls.MetroRadioButton()
         Me._bindDocTypeGroup = New ControlLibrary.MyGroupBox(Me._components)
-        Me.StatusLabel = New MetroFramework.Controls.MetroLabel()
-        Me.PrimaryCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SecondaryCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.TertiaryCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.Label1 = New MetroFramework.Controls.MetroLabel()
+        Me.chkSolidWork = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkProE = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkAutoCAD = New MetroFramework.Controls.MetroCheckBox()
         Me._roleTab = New System.Windows.Forms.TabPage()
-        Me.FirstActionButton = New MetroFramework.Controls.MetroButton()
-        Me.DataGrid = New ControlLibrary.MyGrid()
-        Me.TertiaryButton = New MetroFramework.Controls.MetroButton()
-        Me.QuaternaryButton = New MetroFramework.Controls.MetroButton()
-        Me.QuinaryButton = New MetroFramework.Controls.MetroButton()
-        Me.SenaryButton = New MetroFramework.Controls.MetroButton()
-        Me.SeptenaryButton = New MetroFramework.Controls.MetroButton()
-        Me.OctonaryButton = New MetroFramework.Controls.MetroButton()
+        Me.btnCpyAuthToOther = New MetroFramework.Controls.MetroButton()
+        Me.GrdAuth = New ControlLibrary.MyGrid()
+        Me.btnCpyAuth = New MetroFramework.Controls.MetroButton()
+        Me.btnDsnAuth = New MetroFramework.Controls.MetroButton()
+        Me.btnAdvAuth = New MetroFramework.Controls.MetroButton()
+        Me.btnDelItem = New MetroFramework.Controls.MetroButton()
+        Me.btnAddUser = New MetroFramework.Controls.MetroButton()
+        Me.btnAddRole = New MetroFramework.Controls.MetroButton()
         Me._label8 = New MetroFramework.Controls.MetroLabel()
         Me._promptPrintTab = New System.Windows.Forms.TabPage()
-        Me.FirstGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SecondCountSpinner = New System.Windows.Forms.NumericUpDown()
-        Me.FourthCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.ThirdCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.NoEditComboBox = New ControlLibrary.MyNoEditCbo()
-        Me.TwelfthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SecondOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ThirdOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.grpPrint = New ControlLibrary.MyGroupBox(Me._components)
+        Me.txtPrintTimes = New System.Windows.Forms.NumericUpDown()
+        Me.MetroLabel2 = New MetroFramework.Controls.MetroLabel()
+        Me.MetroLabel1 = New MetroFramework.Controls.MetroLabel()
+        Me.cboPntItem = New ControlLibrary.MyNoEditCbo()
+        Me.chkUseWfPrintRead = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkFbnPntBfSv = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkSuccSvPntTip = New MetroFramework.Controls.MetroCheckBox()
         Me._groupBox4 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SixthPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.EighteenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.EleventhOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkLockSyncData = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkEnableShareDoc = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkPromptNextSilent = New MetroFramework.Controls.MetroCheckBox()
         Me.SecondCaptionLabel = New MetroFramework.Controls.MetroLabel()
         Me.FirstCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.CountSpinner = New System.Windows.Forms.NumericUpDown()
-        Me.SecondComboBox = New ControlLibrary.MyNoEditCbo()
-        Me.TenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox22 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox21 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox14 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox08 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox09 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox10 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox11 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox12 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox13 = New MetroFramework.Controls.MetroCheckBox()
+        Me.txtInterval = New System.Windows.Forms.NumericUpDown()
+        Me.cboInterval = New ControlLibrary.MyNoEditCbo()
+        Me.chkTimingSave = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkIgnoreFile = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkNoPrompSave = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkPromptNext = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkSvCpy = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkAftSvAutoClose = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkOnSvPopWin = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkPreSvSvxls = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkPreSvChkDttp = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkPreSvChkCell = New MetroFramework.Controls.MetroCheckBox()
         Me._groupBox5 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.NinthPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.TwentiethOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FifthPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.NineteenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FifthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.VirtualCheckBox01 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox06 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox07 = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkPasteKeepFormula = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkForbiddenCopyNew = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkMouseEnterShowPic = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkThumbShowInGrid = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkDisableExlEventWhenGetFinger = New MetroFramework.Controls.MetroCheckBox()
+        Me.ChkMakeThumbnail = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkFlActpstCtt = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkFlActFbnPst = New MetroFramework.Controls.MetroCheckBox()
         Me._groupBox3 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.NinthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.EighthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FourthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ActionButton03 = New MetroFramework.Controls.MetroButton()
-        Me.ToggleCheckBox02 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox03 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox04 = New MetroFramework.Controls.MetroCheckBox()
-        Me.NoteTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.ToggleCheckBox05 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ChoiceRadioButton01 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ChoiceRadioButton02 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ChoiceRadioButton03 = New MetroFramework.Controls.MetroRadioButton()
+        Me.chkOnProCalculationFmlUpd = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkOnProCalculationFml = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkProOnOpen = New MetroFramework.Controls.MetroCheckBox()
+        Me.btnProtect = New MetroFramework.Controls.MetroButton()
+        Me.chkOnProChnCell = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkOnProExcelFml = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkOnProSltCell = New MetroFramework.Controls.MetroCheckBox()
+        Me.txtProCode = New MetroFramework.Controls.MetroTextBox()
+        Me.chkProCode = New MetroFramework.Controls.MetroCheckBox()
+        Me.rboProSome = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboProAll = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboNoPro = New MetroFramework.Controls.MetroRadioButton()
         Me._featureTab = New System.Windows.Forms.TabPage()
-        Me.SeventeenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox15 = New MetroFramework.Controls.MetroCheckBox()
-        Me.ToggleCheckBox16 = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkMbEnable = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkCanDownload = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkWebFillable = New MetroFramework.Controls.MetroCheckBox()
         Me._lockExpTab = New System.Windows.Forms.TabPage()
-        Me.SecondNotesBox = New System.Windows.Forms.RichTextBox()
-        Me.FirstNotesBox = New System.Windows.Forms.RichTextBox()
-        Me.VirtualButton = New MetroFramework.Controls.MetroButton()
-        Me.VirtualLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FirstOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ActionButton02 = New MetroFramework.Controls.MetroButton()
+        Me.txtLockDeleteExp = New System.Windows.Forms.RichTextBox()
+        Me.txtLockExp = New System.Windows.Forms.RichTextBox()
+        Me.cmdLockDeleteExp = New MetroFramework.Controls.MetroButton()
+        Me.lblDeleteMarkExpTip = New MetroFramework.Controls.MetroLabel()
+        Me.ChkLockDeleteExp = New MetroFramework.Controls.MetroCheckBox()
+        Me.btnExp = New MetroFramework.Controls.MetroButton()
         Me._label10 = New MetroFramework.Controls.MetroLabel()
-        Me.ToggleCheckBox17 = New MetroFramework.Controls.MetroCheckBox()
-        Me.NotesTab = New System.Windows.Forms.TabPage()
-        Me.ThirdNotesBox = New System.Windows.Forms.RichTextBox()
-        Me.SecondActionButton = New MetroFramework.Controls.MetroButton()
-        Me.SixthCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FourteenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkLockExp = New MetroFramework.Controls.MetroCheckBox()
+        Me.tpgHid = New System.Windows.Forms.TabPage()
+        Me.txtHidExp = New System.Windows.Forms.RichTextBox()
+        Me.btnHidExp = New MetroFramework.Controls.MetroButton()
+        Me.MetroLabel4 = New MetroFramework.Controls.MetroLabel()
+        Me.chkHidExp = New MetroFramework.Controls.MetroCheckBox()
         Me._queryTab = New System.Windows.Forms.TabPage()
         Me._label12 = New MetroFramework.Controls.MetroLabel()
         Me._groupBox6 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SecondaryNoteTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.ChoiceRadioButton04 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ChoiceRadioButton05 = New MetroFramework.Controls.MetroRadioButton()
-        Me.TreeView = New ControlLibrary.MyTree()
+        Me.txtFormat = New MetroFramework.Controls.MetroTextBox()
+        Me.rboCustomer = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboDefault = New MetroFramework.Controls.MetroRadioButton()
+        Me.tvDigestitem = New ControlLibrary.MyTree()
         Me._label9 = New MetroFramework.Controls.MetroLabel()
         Me._tabPage8 = New System.Windows.Forms.TabPage()
         Me._groupBox7 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.ChoiceRadioButton09 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ChoiceRadioButton10 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ComboBox = New ControlLibrary.MyNoEditCbo()
+        Me.rboAccountMonth = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboNaturlyMonth = New MetroFramework.Controls.MetroRadioButton()
+        Me.cboCycle = New ControlLibrary.MyNoEditCbo()
         Me._groupBox8 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.ChoiceRadioButton06 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ChoiceRadioButton07 = New MetroFramework.Controls.MetroRadioButton()
-        Me.ChoiceRadioButton08 = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboStaticReport = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboAccount = New MetroFramework.Controls.MetroRadioButton()
+        Me.rboForm = New MetroFramework.Controls.MetroRadioButton()
         Me._label11 = New MetroFramework.Controls.MetroLabel()
-        Me.DetailsTab = New System.Windows.Forms.TabPage()
-        Me.FourthGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.TenthPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ThirdPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FourthPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ThirdGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SeventhPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.EighthPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SixthActionButton = New MetroFramework.Controls.MetroButton()
-        Me.NinthCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SecondChoiceRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.FourthNotesBox = New System.Windows.Forms.RichTextBox()
-        Me.FifteenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SixteenthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.ThirdChoiceRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.FirstChoiceRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.SecondGroupBox = New ControlLibrary.MyGroupBox(Me._components)
-        Me.FourthChoiceRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.FifthChoiceRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.SixthChoiceRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.FifthActionButton = New MetroFramework.Controls.MetroButton()
-        Me.SecondPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.FirstPlainCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.EighthCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.FifthCaptionLabel = New MetroFramework.Controls.MetroLabel()
-        Me.SixthOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
-        Me.SeventhOptionCheckBox = New MetroFramework.Controls.MetroCheckBox()
+        Me.tpgAdvanced = New System.Windows.Forms.TabPage()
+        Me.MyGroupBox5 = New ControlLibrary.MyGroupBox(Me._components)
+        Me.chkShowRelDocMark = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkAllowSysCol = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkExportSysCol = New MetroFramework.Controls.MetroCheckBox()
+        Me.MyGroupBox3 = New ControlLibrary.MyGroupBox(Me._components)
+        Me.chkRelDocAdminDel = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkRelDocSelfDel = New MetroFramework.Controls.MetroCheckBox()
+        Me.btnAutoSaveFillRtf = New MetroFramework.Controls.MetroButton()
+        Me.MetroLabel7 = New MetroFramework.Controls.MetroLabel()
+        Me.rdoInheritNFS = New MetroFramework.Controls.MetroRadioButton()
+        Me.txtAutoSaveFillRtfIds = New System.Windows.Forms.RichTextBox()
+        Me.chkNotMergeLink = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkAutoSaveFillRtf = New MetroFramework.Controls.MetroCheckBox()
+        Me.rdoDB = New MetroFramework.Controls.MetroRadioButton()
+        Me.rdoNFS = New MetroFramework.Controls.MetroRadioButton()
+        Me.grpFileType = New ControlLibrary.MyGroupBox(Me._components)
+        Me.optCustomWaterMarking = New MetroFramework.Controls.MetroRadioButton()
+        Me.optSysWaterMarking = New MetroFramework.Controls.MetroRadioButton()
+        Me.optNoWaterMarking = New MetroFramework.Controls.MetroRadioButton()
+        Me.btnWaterMarkingSetting = New MetroFramework.Controls.MetroButton()
+        Me.chkProOnExportChg = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkProOnExport = New MetroFramework.Controls.MetroCheckBox()
+        Me.MetroLabel6 = New MetroFramework.Controls.MetroLabel()
+        Me.MetroLabel3 = New MetroFramework.Controls.MetroLabel()
+        Me.chkPdf = New MetroFramework.Controls.MetroCheckBox()
+        Me.chkExcel = New MetroFramework.Controls.MetroCheckBox()
         Me.MainTabControl.SuspendLayout()
         Me._tabPage4.SuspendLayout()
-        CType(Me.LogoPicture, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picLogo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me._tabPage1.SuspendLayout()
         Me._docMatchGroup.SuspendLayout()
         Me._bindDocTypeGroup.SuspendLayout()
         Me._roleTab.SuspendLayout()
-        CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GrdAuth, System.ComponentModel.ISupportInitialize).BeginInit()
         Me._promptPrintTab.SuspendLayout()
-        Me.FirstGroupBox.SuspendLayout()
-        CType(Me.SecondCountSpinner, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.grpPrint.SuspendLayout()
+        CType(Me.txtPrintTimes, System.ComponentModel.ISupportInitialize).BeginInit()
         Me._groupBox4.SuspendLayout()
-        CType(Me.CountSpinner, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtInterval, System.ComponentModel.ISupportInitialize).BeginInit()
         Me._groupBox5.SuspendLayout()
         Me._groupBox3.SuspendLayout()
         Me._featureTab.SuspendLayout()
         Me._lockExpTab.SuspendLayout()
-        Me.NotesTab.SuspendLayout()
+        Me.tpgHid.SuspendLayout()
         Me._queryTab.SuspendLayout()
         Me._groupBox6.SuspendLayout()
         Me._tabPage8.SuspendLayout()
         Me._groupBox7.SuspendLayout()
         Me._groupBox8.SuspendLayout()
-        Me.DetailsTab.SuspendLayout()
-        Me.FourthGroupBox.SuspendLayout()
-        Me.ThirdGroupBox.SuspendLayout()
-        Me.SecondGroupBox.SuspendLayout()
+        Me.tpgAdvanced.SuspendLayout()
+        Me.MyGroupBox5.SuspendLayout()
+        Me.MyGroupBox3.SuspendLayout()
+        Me.grpFileType.SuspendLayout()
         Me.SuspendLayout()
         '
-        'SecondaryButton
+        'btnCancel
         '
-        Me.SecondaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondaryButton.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.SecondaryButton.Location = New System.Drawing.Point(523, 647)
-        Me.SecondaryButton.Name = "btnCancel"
-        Me.SecondaryButton.Size = New System.Drawing.Size(75, 25)
-        Me.SecondaryButton.TabIndex = 1
-        Me.SecondaryButton.Tag = "R2"
-        Me.SecondaryButton.Text = "取消R2"
-        Me.SecondaryButton.UseSelectable = True
+        Me.btnCancel.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnCancel.Location = New System.Drawing.Point(523, 647)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(75, 25)
+        Me.btnCancel.TabIndex = 1
+        Me.btnCancel.Tag = "R2"
+        Me.btnCancel.Text = "取消R2"
+        Me.btnCancel.UseSelectable = True
         '
-        'PrimaryButton
+        'btnOK
         '
-        Me.PrimaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.PrimaryButton.Location = New System.Drawing.Point(442, 647)
-        Me.PrimaryButton.Name = "btnOK"
-        Me.PrimaryButton.Size = New System.Drawing.Size(75, 25)
-        Me.PrimaryButton.TabIndex = 0
-        Me.PrimaryButton.Tag = "R1"
-        Me.PrimaryButton.Text = "确定R1"
-        Me.PrimaryButton.UseSelectable = True
+        Me.btnOK.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnOK.Location = New System.Drawing.Point(442, 647)
+        Me.btnOK.Name = "btnOK"
+        Me.btnOK.Size = New System.Drawing.Size(75, 25)
+        Me.btnOK.TabIndex = 0
+        Me.btnOK.Tag = "R1"
+        Me.btnOK.Text = "确定R1"
+        Me.btnOK.UseSelectable = True
         '
         'MainTabControl
         '
@@ -234,10 +234,10 @@ Partial Class frmDgn_TmpProp
         Me.MainTabControl.Controls.Add(Me._promptPrintTab)
         Me.MainTabControl.Controls.Add(Me._featureTab)
         Me.MainTabControl.Controls.Add(Me._lockExpTab)
-        Me.MainTabControl.Controls.Add(Me.NotesTab)
+        Me.MainTabControl.Controls.Add(Me.tpgHid)
         Me.MainTabControl.Controls.Add(Me._queryTab)
         Me.MainTabControl.Controls.Add(Me._tabPage8)
-        Me.MainTabControl.Controls.Add(Me.DetailsTab)
+        Me.MainTabControl.Controls.Add(Me.tpgAdvanced)
         Me.MainTabControl.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me.MainTabControl.Location = New System.Drawing.Point(11, 42)
         Me.MainTabControl.Name = "TabControl"
@@ -249,25 +249,25 @@ Partial Class frmDgn_TmpProp
         '_tabPage4
         '
         Me._tabPage4.BackColor = System.Drawing.Color.White
-        Me._tabPage4.Controls.Add(Me.FourthActionButton)
-        Me._tabPage4.Controls.Add(Me.LogoPicture)
-        Me._tabPage4.Controls.Add(Me.ThirdActionButton)
-        Me._tabPage4.Controls.Add(Me.ThirteenthOptionCheckBox)
-        Me._tabPage4.Controls.Add(Me.ToggleCheckBox18)
-        Me._tabPage4.Controls.Add(Me.ToggleCheckBox19)
-        Me._tabPage4.Controls.Add(Me.ActionButton01)
-        Me._tabPage4.Controls.Add(Me.PrimaryLabel)
-        Me._tabPage4.Controls.Add(Me.SecondaryLabel)
-        Me._tabPage4.Controls.Add(Me.TertiaryLabel)
-        Me._tabPage4.Controls.Add(Me.QuaternaryLabel)
+        Me._tabPage4.Controls.Add(Me.btnClearLogo)
+        Me._tabPage4.Controls.Add(Me.picLogo)
+        Me._tabPage4.Controls.Add(Me.btnSelFile)
+        Me._tabPage4.Controls.Add(Me.chkQryClosePromptSave)
+        Me._tabPage4.Controls.Add(Me.rboSaveToLocal)
+        Me._tabPage4.Controls.Add(Me.rboQryOnly)
+        Me._tabPage4.Controls.Add(Me.btnClass)
+        Me._tabPage4.Controls.Add(Me.lblCrtTime)
+        Me._tabPage4.Controls.Add(Me.lblCreator)
+        Me._tabPage4.Controls.Add(Me.lblLstUptTime)
+        Me._tabPage4.Controls.Add(Me.lblLstUpt)
         Me._tabPage4.Controls.Add(Me._label4)
         Me._tabPage4.Controls.Add(Me._label5)
         Me._tabPage4.Controls.Add(Me._label6)
         Me._tabPage4.Controls.Add(Me._label7)
-        Me._tabPage4.Controls.Add(Me.PrimaryTextBox)
-        Me._tabPage4.Controls.Add(Me.FilteredTextBox)
-        Me._tabPage4.Controls.Add(Me.SecondaryFilteredTextBox)
-        Me._tabPage4.Controls.Add(Me.SeventhCaptionLabel)
+        Me._tabPage4.Controls.Add(Me.txtSort)
+        Me._tabPage4.Controls.Add(Me.txtName)
+        Me._tabPage4.Controls.Add(Me.txtNum)
+        Me._tabPage4.Controls.Add(Me.MetroLabel5)
         Me._tabPage4.Controls.Add(Me.lblMarkTmpClassic)
         Me._tabPage4.Controls.Add(Me._label2)
         Me._tabPage4.Controls.Add(Me._label3)
@@ -279,111 +279,111 @@ Partial Class frmDgn_TmpProp
         Me._tabPage4.Tag = "48701"
         Me._tabPage4.Text = "基本信息R48701"
         '
-        'FourthActionButton
+        'btnClearLogo
         '
-        Me.FourthActionButton.Location = New System.Drawing.Point(214, 160)
-        Me.FourthActionButton.Name = "btnClearLogo"
-        Me.FourthActionButton.Size = New System.Drawing.Size(32, 25)
-        Me.FourthActionButton.TabIndex = 88
-        Me.FourthActionButton.Text = "x"
-        Me.FourthActionButton.UseSelectable = True
+        Me.btnClearLogo.Location = New System.Drawing.Point(214, 160)
+        Me.btnClearLogo.Name = "btnClearLogo"
+        Me.btnClearLogo.Size = New System.Drawing.Size(32, 25)
+        Me.btnClearLogo.TabIndex = 88
+        Me.btnClearLogo.Text = "x"
+        Me.btnClearLogo.UseSelectable = True
         '
-        'LogoPicture
+        'picLogo
         '
-        Me.LogoPicture.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.LogoPicture.Location = New System.Drawing.Point(114, 129)
-        Me.LogoPicture.Name = "picLogo"
-        Me.LogoPicture.Size = New System.Drawing.Size(56, 56)
-        Me.LogoPicture.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
-        Me.LogoPicture.TabIndex = 40
-        Me.LogoPicture.TabStop = False
+        Me.picLogo.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.picLogo.Location = New System.Drawing.Point(114, 129)
+        Me.picLogo.Name = "picLogo"
+        Me.picLogo.Size = New System.Drawing.Size(56, 56)
+        Me.picLogo.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.picLogo.TabIndex = 40
+        Me.picLogo.TabStop = False
         '
-        'ThirdActionButton
+        'btnSelFile
         '
-        Me.ThirdActionButton.Location = New System.Drawing.Point(176, 160)
-        Me.ThirdActionButton.Name = "btnSelFile"
-        Me.ThirdActionButton.Size = New System.Drawing.Size(32, 25)
-        Me.ThirdActionButton.TabIndex = 39
-        Me.ThirdActionButton.Text = "..."
-        Me.ThirdActionButton.UseSelectable = True
+        Me.btnSelFile.Location = New System.Drawing.Point(176, 160)
+        Me.btnSelFile.Name = "btnSelFile"
+        Me.btnSelFile.Size = New System.Drawing.Size(32, 25)
+        Me.btnSelFile.TabIndex = 39
+        Me.btnSelFile.Text = "..."
+        Me.btnSelFile.UseSelectable = True
         '
-        'ThirteenthOptionCheckBox
+        'chkQryClosePromptSave
         '
-        Me.ThirteenthOptionCheckBox.AutoSize = True
-        Me.ThirteenthOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.ThirteenthOptionCheckBox.Location = New System.Drawing.Point(152, 252)
-        Me.ThirteenthOptionCheckBox.Name = "chkQryClosePromptSave"
-        Me.ThirteenthOptionCheckBox.Size = New System.Drawing.Size(108, 17)
-        Me.ThirteenthOptionCheckBox.TabIndex = 19
-        Me.ThirteenthOptionCheckBox.Tag = "48848"
-        Me.ThirteenthOptionCheckBox.Text = "关闭时提示保存"
-        Me.ThirteenthOptionCheckBox.UseSelectable = True
+        Me.chkQryClosePromptSave.AutoSize = True
+        Me.chkQryClosePromptSave.BackColor = System.Drawing.Color.Transparent
+        Me.chkQryClosePromptSave.Location = New System.Drawing.Point(152, 252)
+        Me.chkQryClosePromptSave.Name = "chkQryClosePromptSave"
+        Me.chkQryClosePromptSave.Size = New System.Drawing.Size(108, 17)
+        Me.chkQryClosePromptSave.TabIndex = 19
+        Me.chkQryClosePromptSave.Tag = "48848"
+        Me.chkQryClosePromptSave.Text = "关闭时提示保存"
+        Me.chkQryClosePromptSave.UseSelectable = True
         '
-        'ToggleCheckBox18
+        'rboSaveToLocal
         '
-        Me.ToggleCheckBox18.AutoSize = True
-        Me.ToggleCheckBox18.BackColor = System.Drawing.Color.Transparent
-        Me.ToggleCheckBox18.Location = New System.Drawing.Point(132, 229)
-        Me.ToggleCheckBox18.Name = "rboSaveToLocal"
-        Me.ToggleCheckBox18.Size = New System.Drawing.Size(219, 17)
-        Me.ToggleCheckBox18.TabIndex = 18
-        Me.ToggleCheckBox18.Tag = "48715"
-        Me.ToggleCheckBox18.Text = "允许保存为本地文件(未实现)R48715"
-        Me.ToggleCheckBox18.UseSelectable = True
+        Me.rboSaveToLocal.AutoSize = True
+        Me.rboSaveToLocal.BackColor = System.Drawing.Color.Transparent
+        Me.rboSaveToLocal.Location = New System.Drawing.Point(132, 229)
+        Me.rboSaveToLocal.Name = "rboSaveToLocal"
+        Me.rboSaveToLocal.Size = New System.Drawing.Size(219, 17)
+        Me.rboSaveToLocal.TabIndex = 18
+        Me.rboSaveToLocal.Tag = "48715"
+        Me.rboSaveToLocal.Text = "允许保存为本地文件(未实现)R48715"
+        Me.rboSaveToLocal.UseSelectable = True
         '
-        'ToggleCheckBox19
+        'rboQryOnly
         '
-        Me.ToggleCheckBox19.AutoSize = True
-        Me.ToggleCheckBox19.BackColor = System.Drawing.Color.Transparent
-        Me.ToggleCheckBox19.Location = New System.Drawing.Point(114, 204)
-        Me.ToggleCheckBox19.Name = "rboQryOnly"
-        Me.ToggleCheckBox19.Size = New System.Drawing.Size(235, 17)
-        Me.ToggleCheckBox19.TabIndex = 17
-        Me.ToggleCheckBox19.Tag = "48714"
-        Me.ToggleCheckBox19.Text = "本模板只用做查询，不保存数据R48714"
-        Me.ToggleCheckBox19.UseSelectable = True
+        Me.rboQryOnly.AutoSize = True
+        Me.rboQryOnly.BackColor = System.Drawing.Color.Transparent
+        Me.rboQryOnly.Location = New System.Drawing.Point(114, 204)
+        Me.rboQryOnly.Name = "rboQryOnly"
+        Me.rboQryOnly.Size = New System.Drawing.Size(235, 17)
+        Me.rboQryOnly.TabIndex = 17
+        Me.rboQryOnly.Tag = "48714"
+        Me.rboQryOnly.Text = "本模板只用做查询，不保存数据R48714"
+        Me.rboQryOnly.UseSelectable = True
         '
-        'ActionButton01
+        'btnClass
         '
-        Me.ActionButton01.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ActionButton01.Location = New System.Drawing.Point(479, 98)
-        Me.ActionButton01.Name = "btnClass"
-        Me.ActionButton01.Size = New System.Drawing.Size(31, 25)
-        Me.ActionButton01.TabIndex = 16
-        Me.ActionButton01.Text = "..."
-        Me.ActionButton01.UseSelectable = True
+        Me.btnClass.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnClass.Location = New System.Drawing.Point(479, 98)
+        Me.btnClass.Name = "btnClass"
+        Me.btnClass.Size = New System.Drawing.Size(31, 25)
+        Me.btnClass.TabIndex = 16
+        Me.btnClass.Text = "..."
+        Me.btnClass.UseSelectable = True
         '
-        'PrimaryLabel
+        'lblCrtTime
         '
-        Me.PrimaryLabel.BackColor = System.Drawing.Color.Transparent
-        Me.PrimaryLabel.Location = New System.Drawing.Point(114, 371)
-        Me.PrimaryLabel.Name = "lblCrtTime"
-        Me.PrimaryLabel.Size = New System.Drawing.Size(308, 20)
-        Me.PrimaryLabel.TabIndex = 15
+        Me.lblCrtTime.BackColor = System.Drawing.Color.Transparent
+        Me.lblCrtTime.Location = New System.Drawing.Point(114, 371)
+        Me.lblCrtTime.Name = "lblCrtTime"
+        Me.lblCrtTime.Size = New System.Drawing.Size(308, 20)
+        Me.lblCrtTime.TabIndex = 15
         '
-        'SecondaryLabel
+        'lblCreator
         '
-        Me.SecondaryLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SecondaryLabel.Location = New System.Drawing.Point(114, 341)
-        Me.SecondaryLabel.Name = "lblCreator"
-        Me.SecondaryLabel.Size = New System.Drawing.Size(308, 20)
-        Me.SecondaryLabel.TabIndex = 14
+        Me.lblCreator.BackColor = System.Drawing.Color.Transparent
+        Me.lblCreator.Location = New System.Drawing.Point(114, 341)
+        Me.lblCreator.Name = "lblCreator"
+        Me.lblCreator.Size = New System.Drawing.Size(308, 20)
+        Me.lblCreator.TabIndex = 14
         '
-        'TertiaryLabel
+        'lblLstUptTime
         '
-        Me.TertiaryLabel.BackColor = System.Drawing.Color.Transparent
-        Me.TertiaryLabel.Location = New System.Drawing.Point(114, 311)
-        Me.TertiaryLabel.Name = "lblLstUptTime"
-        Me.TertiaryLabel.Size = New System.Drawing.Size(308, 20)
-        Me.TertiaryLabel.TabIndex = 13
+        Me.lblLstUptTime.BackColor = System.Drawing.Color.Transparent
+        Me.lblLstUptTime.Location = New System.Drawing.Point(114, 311)
+        Me.lblLstUptTime.Name = "lblLstUptTime"
+        Me.lblLstUptTime.Size = New System.Drawing.Size(308, 20)
+        Me.lblLstUptTime.TabIndex = 13
         '
-        'QuaternaryLabel
+        'lblLstUpt
         '
-        Me.QuaternaryLabel.BackColor = System.Drawing.Color.Transparent
-        Me.QuaternaryLabel.Location = New System.Drawing.Point(114, 281)
-        Me.QuaternaryLabel.Name = "lblLstUpt"
-        Me.QuaternaryLabel.Size = New System.Drawing.Size(308, 20)
-        Me.QuaternaryLabel.TabIndex = 12
+        Me.lblLstUpt.BackColor = System.Drawing.Color.Transparent
+        Me.lblLstUpt.Location = New System.Drawing.Point(114, 281)
+        Me.lblLstUpt.Name = "lblLstUpt"
+        Me.lblLstUpt.Size = New System.Drawing.Size(308, 20)
+        Me.lblLstUpt.TabIndex = 12
         '
         '_label4
         '
@@ -429,116 +429,116 @@ Partial Class frmDgn_TmpProp
         Me._label7.Tag = "48716"
         Me._label7.Text = "上次修改：R48716"
         '
-        'PrimaryTextBox
+        'txtSort
         '
-        Me.PrimaryTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtSort.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         '
         '
         '
-        Me.PrimaryTextBox.CustomButton.Image = Nothing
-        Me.PrimaryTextBox.CustomButton.Location = New System.Drawing.Point(335, 1)
-        Me.PrimaryTextBox.CustomButton.Name = ""
-        Me.PrimaryTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.PrimaryTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.PrimaryTextBox.CustomButton.TabIndex = 1
-        Me.PrimaryTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.PrimaryTextBox.CustomButton.UseSelectable = True
-        Me.PrimaryTextBox.CustomButton.Visible = False
-        Me.PrimaryTextBox.Lines = New String(-1) {}
-        Me.PrimaryTextBox.Location = New System.Drawing.Point(114, 98)
-        Me.PrimaryTextBox.MaxLength = 32767
-        Me.PrimaryTextBox.Name = "txtSort"
-        Me.PrimaryTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.PrimaryTextBox.ReadOnly = True
-        Me.PrimaryTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.PrimaryTextBox.SelectedText = ""
-        Me.PrimaryTextBox.SelectionLength = 0
-        Me.PrimaryTextBox.SelectionStart = 0
-        Me.PrimaryTextBox.ShortcutsEnabled = True
-        Me.PrimaryTextBox.Size = New System.Drawing.Size(359, 25)
-        Me.PrimaryTextBox.TabIndex = 5
-        Me.PrimaryTextBox.UseSelectable = True
-        Me.PrimaryTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.PrimaryTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.PrimaryTextBox.WordWrap = True
+        Me.txtSort.CustomButton.Image = Nothing
+        Me.txtSort.CustomButton.Location = New System.Drawing.Point(335, 1)
+        Me.txtSort.CustomButton.Name = ""
+        Me.txtSort.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.txtSort.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.txtSort.CustomButton.TabIndex = 1
+        Me.txtSort.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.txtSort.CustomButton.UseSelectable = True
+        Me.txtSort.CustomButton.Visible = False
+        Me.txtSort.Lines = New String(-1) {}
+        Me.txtSort.Location = New System.Drawing.Point(114, 98)
+        Me.txtSort.MaxLength = 32767
+        Me.txtSort.Name = "txtSort"
+        Me.txtSort.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.txtSort.ReadOnly = True
+        Me.txtSort.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.txtSort.SelectedText = ""
+        Me.txtSort.SelectionLength = 0
+        Me.txtSort.SelectionStart = 0
+        Me.txtSort.ShortcutsEnabled = True
+        Me.txtSort.Size = New System.Drawing.Size(359, 25)
+        Me.txtSort.TabIndex = 5
+        Me.txtSort.UseSelectable = True
+        Me.txtSort.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.txtSort.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.txtSort.WordWrap = True
         '
-        'FilteredTextBox
+        'txtName
         '
-        Me.FilteredTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtName.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         '
         '
         '
-        Me.FilteredTextBox.CustomButton.Image = Nothing
-        Me.FilteredTextBox.CustomButton.Location = New System.Drawing.Point(335, 1)
-        Me.FilteredTextBox.CustomButton.Name = ""
-        Me.FilteredTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.FilteredTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.FilteredTextBox.CustomButton.TabIndex = 1
-        Me.FilteredTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.FilteredTextBox.CustomButton.UseSelectable = True
-        Me.FilteredTextBox.CustomButton.Visible = False
-        Me.FilteredTextBox.Lines = New String(-1) {}
-        Me.FilteredTextBox.Location = New System.Drawing.Point(114, 64)
-        Me.FilteredTextBox.MaxLength = 32767
-        Me.FilteredTextBox.Name = "txtName"
-        Me.FilteredTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.FilteredTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.FilteredTextBox.SelectedText = ""
-        Me.FilteredTextBox.SelectionLength = 0
-        Me.FilteredTextBox.SelectionStart = 0
-        Me.FilteredTextBox.ShortcutsEnabled = True
-        Me.FilteredTextBox.Size = New System.Drawing.Size(359, 25)
-        Me.FilteredTextBox.TabIndex = 4
-        Me.FilteredTextBox.UseSelectable = True
-        Me.FilteredTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.FilteredTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.FilteredTextBox.WordWrap = True
+        Me.txtName.CustomButton.Image = Nothing
+        Me.txtName.CustomButton.Location = New System.Drawing.Point(335, 1)
+        Me.txtName.CustomButton.Name = ""
+        Me.txtName.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.txtName.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.txtName.CustomButton.TabIndex = 1
+        Me.txtName.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.txtName.CustomButton.UseSelectable = True
+        Me.txtName.CustomButton.Visible = False
+        Me.txtName.Lines = New String(-1) {}
+        Me.txtName.Location = New System.Drawing.Point(114, 64)
+        Me.txtName.MaxLength = 32767
+        Me.txtName.Name = "txtName"
+        Me.txtName.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.txtName.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.txtName.SelectedText = ""
+        Me.txtName.SelectionLength = 0
+        Me.txtName.SelectionStart = 0
+        Me.txtName.ShortcutsEnabled = True
+        Me.txtName.Size = New System.Drawing.Size(359, 25)
+        Me.txtName.TabIndex = 4
+        Me.txtName.UseSelectable = True
+        Me.txtName.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.txtName.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.txtName.WordWrap = True
         '
-        'SecondaryFilteredTextBox
+        'txtNum
         '
-        Me.SecondaryFilteredTextBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtNum.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         '
         '
         '
-        Me.SecondaryFilteredTextBox.CustomButton.Image = Nothing
-        Me.SecondaryFilteredTextBox.CustomButton.Location = New System.Drawing.Point(335, 1)
-        Me.SecondaryFilteredTextBox.CustomButton.Name = ""
-        Me.SecondaryFilteredTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.SecondaryFilteredTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.SecondaryFilteredTextBox.CustomButton.TabIndex = 1
-        Me.SecondaryFilteredTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.SecondaryFilteredTextBox.CustomButton.UseSelectable = True
-        Me.SecondaryFilteredTextBox.CustomButton.Visible = False
-        Me.SecondaryFilteredTextBox.Lines = New String(-1) {}
-        Me.SecondaryFilteredTextBox.Location = New System.Drawing.Point(114, 34)
-        Me.SecondaryFilteredTextBox.MaxLength = 32767
-        Me.SecondaryFilteredTextBox.Name = "txtNum"
-        Me.SecondaryFilteredTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.SecondaryFilteredTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.SecondaryFilteredTextBox.SelectedText = ""
-        Me.SecondaryFilteredTextBox.SelectionLength = 0
-        Me.SecondaryFilteredTextBox.SelectionStart = 0
-        Me.SecondaryFilteredTextBox.ShortcutsEnabled = True
-        Me.SecondaryFilteredTextBox.Size = New System.Drawing.Size(359, 25)
-        Me.SecondaryFilteredTextBox.TabIndex = 3
-        Me.SecondaryFilteredTextBox.UseSelectable = True
-        Me.SecondaryFilteredTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.SecondaryFilteredTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.SecondaryFilteredTextBox.WordWrap = True
+        Me.txtNum.CustomButton.Image = Nothing
+        Me.txtNum.CustomButton.Location = New System.Drawing.Point(335, 1)
+        Me.txtNum.CustomButton.Name = ""
+        Me.txtNum.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.txtNum.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.txtNum.CustomButton.TabIndex = 1
+        Me.txtNum.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.txtNum.CustomButton.UseSelectable = True
+        Me.txtNum.CustomButton.Visible = False
+        Me.txtNum.Lines = New String(-1) {}
+        Me.txtNum.Location = New System.Drawing.Point(114, 34)
+        Me.txtNum.MaxLength = 32767
+        Me.txtNum.Name = "txtNum"
+        Me.txtNum.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.txtNum.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.txtNum.SelectedText = ""
+        Me.txtNum.SelectionLength = 0
+        Me.txtNum.SelectionStart = 0
+        Me.txtNum.ShortcutsEnabled = True
+        Me.txtNum.Size = New System.Drawing.Size(359, 25)
+        Me.txtNum.TabIndex = 3
+        Me.txtNum.UseSelectable = True
+        Me.txtNum.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.txtNum.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.txtNum.WordWrap = True
         '
-        'SeventhCaptionLabel
+        'MetroLabel5
         '
-        Me.SeventhCaptionLabel.AutoSize = True
-        Me.SeventhCaptionLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SeventhCaptionLabel.Location = New System.Drawing.Point(30, 129)
-        Me.SeventhCaptionLabel.Name = "MetroLabel5"
-        Me.SeventhCaptionLabel.Size = New System.Drawing.Size(51, 20)
-        Me.SeventhCaptionLabel.TabIndex = 2
-        Me.SeventhCaptionLabel.Tag = "59114"
-        Me.SeventhCaptionLabel.Text = "图标："
+        Me.MetroLabel5.AutoSize = True
+        Me.MetroLabel5.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel5.Location = New System.Drawing.Point(30, 129)
+        Me.MetroLabel5.Name = "MetroLabel5"
+        Me.MetroLabel5.Size = New System.Drawing.Size(51, 20)
+        Me.MetroLabel5.TabIndex = 2
+        Me.MetroLabel5.Tag = "59114"
+        Me.MetroLabel5.Text = "图标："
         '
         'lblMarkTmpClassic
         '
@@ -576,7 +576,7 @@ Partial Class frmDgn_TmpProp
         '_tabPage1
         '
         Me._tabPage1.BackColor = System.Drawing.Color.White
-        Me._tabPage1.Controls.Add(Me.ToggleCheckBox20)
+        Me._tabPage1.Controls.Add(Me.rboIsCAX)
         Me._tabPage1.Controls.Add(Me._docMatchGroup)
         Me._tabPage1.Controls.Add(Me._bindDocTypeGroup)
         Me._tabPage1.Location = New System.Drawing.Point(4, 26)
@@ -587,23 +587,23 @@ Partial Class frmDgn_TmpProp
         Me._tabPage1.Tag = "48702"
         Me._tabPage1.Text = "CAD表单属性R48702"
         '
-        'ToggleCheckBox20
+        'rboIsCAX
         '
-        Me.ToggleCheckBox20.AutoSize = True
-        Me.ToggleCheckBox20.Location = New System.Drawing.Point(18, 21)
-        Me.ToggleCheckBox20.Name = "rboIsCAX"
-        Me.ToggleCheckBox20.Size = New System.Drawing.Size(128, 17)
-        Me.ToggleCheckBox20.TabIndex = 3
-        Me.ToggleCheckBox20.Tag = "48713"
-        Me.ToggleCheckBox20.Text = "是CAD表单R48713"
-        Me.ToggleCheckBox20.UseSelectable = True
+        Me.rboIsCAX.AutoSize = True
+        Me.rboIsCAX.Location = New System.Drawing.Point(18, 21)
+        Me.rboIsCAX.Name = "rboIsCAX"
+        Me.rboIsCAX.Size = New System.Drawing.Size(128, 17)
+        Me.rboIsCAX.TabIndex = 3
+        Me.rboIsCAX.Tag = "48713"
+        Me.rboIsCAX.Text = "是CAD表单R48713"
+        Me.rboIsCAX.UseSelectable = True
         '
         '_docMatchGroup
         '
         Me._docMatchGroup.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me._docMatchGroup.Controls.Add(Me.ChoiceRadioButton11)
-        Me._docMatchGroup.Controls.Add(Me.PrimaryRadioButton)
+        Me._docMatchGroup.Controls.Add(Me.rboVer)
+        Me._docMatchGroup.Controls.Add(Me.rboDoc)
         Me._docMatchGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._docMatchGroup.Location = New System.Drawing.Point(18, 226)
         Me._docMatchGroup.Name = "grpFormDocMatch"
@@ -613,38 +613,38 @@ Partial Class frmDgn_TmpProp
         Me._docMatchGroup.Tag = "48736"
         Me._docMatchGroup.Text = "表单和文档如何匹配R48736"
         '
-        'ChoiceRadioButton11
+        'rboVer
         '
-        Me.ChoiceRadioButton11.AutoSize = True
-        Me.ChoiceRadioButton11.Location = New System.Drawing.Point(29, 60)
-        Me.ChoiceRadioButton11.Name = "rboVer"
-        Me.ChoiceRadioButton11.Size = New System.Drawing.Size(163, 17)
-        Me.ChoiceRadioButton11.TabIndex = 1
-        Me.ChoiceRadioButton11.TabStop = True
-        Me.ChoiceRadioButton11.Tag = "48738"
-        Me.ChoiceRadioButton11.Text = "每个版本一份表单R48738"
-        Me.ChoiceRadioButton11.UseSelectable = True
+        Me.rboVer.AutoSize = True
+        Me.rboVer.Location = New System.Drawing.Point(29, 60)
+        Me.rboVer.Name = "rboVer"
+        Me.rboVer.Size = New System.Drawing.Size(163, 17)
+        Me.rboVer.TabIndex = 1
+        Me.rboVer.TabStop = True
+        Me.rboVer.Tag = "48738"
+        Me.rboVer.Text = "每个版本一份表单R48738"
+        Me.rboVer.UseSelectable = True
         '
-        'PrimaryRadioButton
+        'rboDoc
         '
-        Me.PrimaryRadioButton.AutoSize = True
-        Me.PrimaryRadioButton.Location = New System.Drawing.Point(29, 37)
-        Me.PrimaryRadioButton.Name = "rboDoc"
-        Me.PrimaryRadioButton.Size = New System.Drawing.Size(271, 17)
-        Me.PrimaryRadioButton.TabIndex = 0
-        Me.PrimaryRadioButton.TabStop = True
-        Me.PrimaryRadioButton.Tag = "48737"
-        Me.PrimaryRadioButton.Text = "每个文档一份表单，始终对应最新版本R48737"
-        Me.PrimaryRadioButton.UseSelectable = True
+        Me.rboDoc.AutoSize = True
+        Me.rboDoc.Location = New System.Drawing.Point(29, 37)
+        Me.rboDoc.Name = "rboDoc"
+        Me.rboDoc.Size = New System.Drawing.Size(271, 17)
+        Me.rboDoc.TabIndex = 0
+        Me.rboDoc.TabStop = True
+        Me.rboDoc.Tag = "48737"
+        Me.rboDoc.Text = "每个文档一份表单，始终对应最新版本R48737"
+        Me.rboDoc.UseSelectable = True
         '
         '_bindDocTypeGroup
         '
         Me._bindDocTypeGroup.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me._bindDocTypeGroup.Controls.Add(Me.StatusLabel)
-        Me._bindDocTypeGroup.Controls.Add(Me.PrimaryCheckBox)
-        Me._bindDocTypeGroup.Controls.Add(Me.SecondaryCheckBox)
-        Me._bindDocTypeGroup.Controls.Add(Me.TertiaryCheckBox)
+        Me._bindDocTypeGroup.Controls.Add(Me.Label1)
+        Me._bindDocTypeGroup.Controls.Add(Me.chkSolidWork)
+        Me._bindDocTypeGroup.Controls.Add(Me.chkProE)
+        Me._bindDocTypeGroup.Controls.Add(Me.chkAutoCAD)
         Me._bindDocTypeGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._bindDocTypeGroup.Location = New System.Drawing.Point(18, 58)
         Me._bindDocTypeGroup.Name = "grpCaxTypes"
@@ -654,60 +654,60 @@ Partial Class frmDgn_TmpProp
         Me._bindDocTypeGroup.Tag = "48720"
         Me._bindDocTypeGroup.Text = "挂钩CAD软件R48720"
         '
-        'StatusLabel
+        'Label1
         '
-        Me.StatusLabel.AutoSize = True
-        Me.StatusLabel.Location = New System.Drawing.Point(27, 29)
-        Me.StatusLabel.Name = "Label1"
-        Me.StatusLabel.Size = New System.Drawing.Size(333, 20)
-        Me.StatusLabel.TabIndex = 3
-        Me.StatusLabel.Tag = "48838"
-        Me.StatusLabel.Text = "以下打勾的CAD文档提交时，需同步填报本模板表单"
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(27, 29)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(333, 20)
+        Me.Label1.TabIndex = 3
+        Me.Label1.Tag = "48838"
+        Me.Label1.Text = "以下打勾的CAD文档提交时，需同步填报本模板表单"
         '
-        'PrimaryCheckBox
+        'chkSolidWork
         '
-        Me.PrimaryCheckBox.AutoSize = True
-        Me.PrimaryCheckBox.Location = New System.Drawing.Point(29, 100)
-        Me.PrimaryCheckBox.Name = "chkSolidWork"
-        Me.PrimaryCheckBox.Size = New System.Drawing.Size(91, 17)
-        Me.PrimaryCheckBox.TabIndex = 2
-        Me.PrimaryCheckBox.Tag = "R48835"
-        Me.PrimaryCheckBox.Text = "SolidWorks"
-        Me.PrimaryCheckBox.UseSelectable = True
+        Me.chkSolidWork.AutoSize = True
+        Me.chkSolidWork.Location = New System.Drawing.Point(29, 100)
+        Me.chkSolidWork.Name = "chkSolidWork"
+        Me.chkSolidWork.Size = New System.Drawing.Size(91, 17)
+        Me.chkSolidWork.TabIndex = 2
+        Me.chkSolidWork.Tag = "R48835"
+        Me.chkSolidWork.Text = "SolidWorks"
+        Me.chkSolidWork.UseSelectable = True
         '
-        'SecondaryCheckBox
+        'chkProE
         '
-        Me.SecondaryCheckBox.AutoSize = True
-        Me.SecondaryCheckBox.Location = New System.Drawing.Point(29, 77)
-        Me.SecondaryCheckBox.Name = "chkProE"
-        Me.SecondaryCheckBox.Size = New System.Drawing.Size(100, 17)
-        Me.SecondaryCheckBox.TabIndex = 1
-        Me.SecondaryCheckBox.Tag = "R48834"
-        Me.SecondaryCheckBox.Text = "Pro/Engineer"
-        Me.SecondaryCheckBox.UseSelectable = True
+        Me.chkProE.AutoSize = True
+        Me.chkProE.Location = New System.Drawing.Point(29, 77)
+        Me.chkProE.Name = "chkProE"
+        Me.chkProE.Size = New System.Drawing.Size(100, 17)
+        Me.chkProE.TabIndex = 1
+        Me.chkProE.Tag = "R48834"
+        Me.chkProE.Text = "Pro/Engineer"
+        Me.chkProE.UseSelectable = True
         '
-        'TertiaryCheckBox
+        'chkAutoCAD
         '
-        Me.TertiaryCheckBox.AutoSize = True
-        Me.TertiaryCheckBox.Location = New System.Drawing.Point(29, 54)
-        Me.TertiaryCheckBox.Name = "chkAutoCAD"
-        Me.TertiaryCheckBox.Size = New System.Drawing.Size(76, 17)
-        Me.TertiaryCheckBox.TabIndex = 0
-        Me.TertiaryCheckBox.Tag = "R48721"
-        Me.TertiaryCheckBox.Text = "AutoCAD"
-        Me.TertiaryCheckBox.UseSelectable = True
+        Me.chkAutoCAD.AutoSize = True
+        Me.chkAutoCAD.Location = New System.Drawing.Point(29, 54)
+        Me.chkAutoCAD.Name = "chkAutoCAD"
+        Me.chkAutoCAD.Size = New System.Drawing.Size(76, 17)
+        Me.chkAutoCAD.TabIndex = 0
+        Me.chkAutoCAD.Tag = "R48721"
+        Me.chkAutoCAD.Text = "AutoCAD"
+        Me.chkAutoCAD.UseSelectable = True
         '
         '_roleTab
         '
         Me._roleTab.BackColor = System.Drawing.Color.White
-        Me._roleTab.Controls.Add(Me.FirstActionButton)
-        Me._roleTab.Controls.Add(Me.DataGrid)
-        Me._roleTab.Controls.Add(Me.TertiaryButton)
-        Me._roleTab.Controls.Add(Me.QuaternaryButton)
-        Me._roleTab.Controls.Add(Me.QuinaryButton)
-        Me._roleTab.Controls.Add(Me.SenaryButton)
-        Me._roleTab.Controls.Add(Me.SeptenaryButton)
-        Me._roleTab.Controls.Add(Me.OctonaryButton)
+        Me._roleTab.Controls.Add(Me.btnCpyAuthToOther)
+        Me._roleTab.Controls.Add(Me.GrdAuth)
+        Me._roleTab.Controls.Add(Me.btnCpyAuth)
+        Me._roleTab.Controls.Add(Me.btnDsnAuth)
+        Me._roleTab.Controls.Add(Me.btnAdvAuth)
+        Me._roleTab.Controls.Add(Me.btnDelItem)
+        Me._roleTab.Controls.Add(Me.btnAddUser)
+        Me._roleTab.Controls.Add(Me.btnAddRole)
         Me._roleTab.Controls.Add(Me._label8)
         Me._roleTab.Location = New System.Drawing.Point(4, 26)
         Me._roleTab.Name = "tpgTMPAuth"
@@ -717,42 +717,42 @@ Partial Class frmDgn_TmpProp
         Me._roleTab.Tag = "48703"
         Me._roleTab.Text = "模板权限R48703"
         '
-        'FirstActionButton
+        'btnCpyAuthToOther
         '
-        Me.FirstActionButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.FirstActionButton.Location = New System.Drawing.Point(184, 522)
-        Me.FirstActionButton.Name = "btnCpyAuthToOther"
-        Me.FirstActionButton.Size = New System.Drawing.Size(162, 25)
-        Me.FirstActionButton.TabIndex = 11
-        Me.FirstActionButton.Tag = "59101"
-        Me.FirstActionButton.Text = "将权限复制到其他模板..."
-        Me.FirstActionButton.UseSelectable = True
+        Me.btnCpyAuthToOther.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnCpyAuthToOther.Location = New System.Drawing.Point(184, 522)
+        Me.btnCpyAuthToOther.Name = "btnCpyAuthToOther"
+        Me.btnCpyAuthToOther.Size = New System.Drawing.Size(162, 25)
+        Me.btnCpyAuthToOther.TabIndex = 11
+        Me.btnCpyAuthToOther.Tag = "59101"
+        Me.btnCpyAuthToOther.Text = "将权限复制到其他模板..."
+        Me.btnCpyAuthToOther.UseSelectable = True
         '
-        'DataGrid
+        'GrdAuth
         '
-        Me.DataGrid.AllowUserToAddRows = False
-        Me.DataGrid.AllowUserToDeleteRows = False
+        Me.GrdAuth.AllowUserToAddRows = False
+        Me.GrdAuth.AllowUserToDeleteRows = False
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.DataGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
-        Me.DataGrid.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.GrdAuth.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.GrdAuth.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.DataGrid.AutoSort = True
-        Me.DataGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.DataGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.DataGrid.CanPaste2Popup = False
-        Me.DataGrid.ChkMultiSelect = False
-        Me.DataGrid.ClickCellToChecked = True
-        Me.DataGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
+        Me.GrdAuth.AutoSort = True
+        Me.GrdAuth.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.GrdAuth.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.GrdAuth.CanPaste2Popup = False
+        Me.GrdAuth.ChkMultiSelect = False
+        Me.GrdAuth.ClickCellToChecked = True
+        Me.GrdAuth.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.EnableWithoutHeaderText
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle2.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle2.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.DataGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
-        Me.DataGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.DataGrid.CtrlShiftSelectMode = False
+        Me.GrdAuth.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.GrdAuth.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.GrdAuth.CtrlShiftSelectMode = False
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle3.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -760,97 +760,97 @@ Partial Class frmDgn_TmpProp
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGrid.DefaultCellStyle = DataGridViewCellStyle3
-        Me.DataGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.DataGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.DataGrid.ImageValue = Nothing
-        Me.DataGrid.Location = New System.Drawing.Point(16, 31)
-        Me.DataGrid.MultiSelect = False
-        Me.DataGrid.MultiSelectChecked = False
-        Me.DataGrid.Name = "GrdAuth"
+        Me.GrdAuth.DefaultCellStyle = DataGridViewCellStyle3
+        Me.GrdAuth.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.GrdAuth.GridColor = System.Drawing.SystemColors.Control
+        Me.GrdAuth.ImageValue = Nothing
+        Me.GrdAuth.Location = New System.Drawing.Point(16, 31)
+        Me.GrdAuth.MultiSelect = False
+        Me.GrdAuth.MultiSelectChecked = False
+        Me.GrdAuth.Name = "GrdAuth"
         DataGridViewCellStyle4.BackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle4.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle4.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle4.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle4.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.DataGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
-        Me.DataGrid.RowHeadersVisible = False
-        Me.DataGrid.RowHeadersWidth = 30
+        Me.GrdAuth.RowHeadersDefaultCellStyle = DataGridViewCellStyle4
+        Me.GrdAuth.RowHeadersVisible = False
+        Me.GrdAuth.RowHeadersWidth = 30
         DataGridViewCellStyle5.BackColor = System.Drawing.SystemColors.Window
-        Me.DataGrid.RowsDefaultCellStyle = DataGridViewCellStyle5
-        Me.DataGrid.RowTemplate.Height = 23
-        Me.DataGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.DataGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.DataGrid.Size = New System.Drawing.Size(458, 485)
-        Me.DataGrid.TabIndex = 10
-        Me.DataGrid.Value = Nothing
-        Me.DataGrid.ValueIsIcon = False
+        Me.GrdAuth.RowsDefaultCellStyle = DataGridViewCellStyle5
+        Me.GrdAuth.RowTemplate.Height = 23
+        Me.GrdAuth.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.GrdAuth.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.GrdAuth.Size = New System.Drawing.Size(458, 485)
+        Me.GrdAuth.TabIndex = 10
+        Me.GrdAuth.Value = Nothing
+        Me.GrdAuth.ValueIsIcon = False
         '
-        'TertiaryButton
+        'btnCpyAuth
         '
-        Me.TertiaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TertiaryButton.Location = New System.Drawing.Point(16, 522)
-        Me.TertiaryButton.Name = "btnCpyAuth"
-        Me.TertiaryButton.Size = New System.Drawing.Size(162, 25)
-        Me.TertiaryButton.TabIndex = 9
-        Me.TertiaryButton.Tag = "48742"
-        Me.TertiaryButton.Text = "从其它模板复制权限...R48742"
-        Me.TertiaryButton.UseSelectable = True
+        Me.btnCpyAuth.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.btnCpyAuth.Location = New System.Drawing.Point(16, 522)
+        Me.btnCpyAuth.Name = "btnCpyAuth"
+        Me.btnCpyAuth.Size = New System.Drawing.Size(162, 25)
+        Me.btnCpyAuth.TabIndex = 9
+        Me.btnCpyAuth.Tag = "48742"
+        Me.btnCpyAuth.Text = "从其它模板复制权限...R48742"
+        Me.btnCpyAuth.UseSelectable = True
         '
-        'QuaternaryButton
+        'btnDsnAuth
         '
-        Me.QuaternaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.QuaternaryButton.Location = New System.Drawing.Point(480, 460)
-        Me.QuaternaryButton.Name = "btnDsnAuth"
-        Me.QuaternaryButton.Size = New System.Drawing.Size(84, 25)
-        Me.QuaternaryButton.TabIndex = 8
-        Me.QuaternaryButton.Tag = "48503"
-        Me.QuaternaryButton.Text = "设计权限R48503"
-        Me.QuaternaryButton.UseSelectable = True
+        Me.btnDsnAuth.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDsnAuth.Location = New System.Drawing.Point(480, 460)
+        Me.btnDsnAuth.Name = "btnDsnAuth"
+        Me.btnDsnAuth.Size = New System.Drawing.Size(84, 25)
+        Me.btnDsnAuth.TabIndex = 8
+        Me.btnDsnAuth.Tag = "48503"
+        Me.btnDsnAuth.Text = "设计权限R48503"
+        Me.btnDsnAuth.UseSelectable = True
         '
-        'QuinaryButton
+        'btnAdvAuth
         '
-        Me.QuinaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.QuinaryButton.Location = New System.Drawing.Point(480, 491)
-        Me.QuinaryButton.Name = "btnAdvAuth"
-        Me.QuinaryButton.Size = New System.Drawing.Size(84, 25)
-        Me.QuinaryButton.TabIndex = 7
-        Me.QuinaryButton.Tag = "48741"
-        Me.QuinaryButton.Text = "高级权限R48741"
-        Me.QuinaryButton.UseSelectable = True
+        Me.btnAdvAuth.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAdvAuth.Location = New System.Drawing.Point(480, 491)
+        Me.btnAdvAuth.Name = "btnAdvAuth"
+        Me.btnAdvAuth.Size = New System.Drawing.Size(84, 25)
+        Me.btnAdvAuth.TabIndex = 7
+        Me.btnAdvAuth.Tag = "48741"
+        Me.btnAdvAuth.Text = "高级权限R48741"
+        Me.btnAdvAuth.UseSelectable = True
         '
-        'SenaryButton
+        'btnDelItem
         '
-        Me.SenaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SenaryButton.Location = New System.Drawing.Point(480, 89)
-        Me.SenaryButton.Name = "btnDelItem"
-        Me.SenaryButton.Size = New System.Drawing.Size(84, 25)
-        Me.SenaryButton.TabIndex = 6
-        Me.SenaryButton.Tag = "52923"
-        Me.SenaryButton.Text = "删除项目R52923"
-        Me.SenaryButton.UseSelectable = True
+        Me.btnDelItem.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDelItem.Location = New System.Drawing.Point(480, 89)
+        Me.btnDelItem.Name = "btnDelItem"
+        Me.btnDelItem.Size = New System.Drawing.Size(84, 25)
+        Me.btnDelItem.TabIndex = 6
+        Me.btnDelItem.Tag = "52923"
+        Me.btnDelItem.Text = "删除项目R52923"
+        Me.btnDelItem.UseSelectable = True
         '
-        'SeptenaryButton
+        'btnAddUser
         '
-        Me.SeptenaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SeptenaryButton.Location = New System.Drawing.Point(480, 60)
-        Me.SeptenaryButton.Name = "btnAddUser"
-        Me.SeptenaryButton.Size = New System.Drawing.Size(84, 25)
-        Me.SeptenaryButton.TabIndex = 5
-        Me.SeptenaryButton.Tag = "52992"
-        Me.SeptenaryButton.Text = "添加用户R52992"
-        Me.SeptenaryButton.UseSelectable = True
+        Me.btnAddUser.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAddUser.Location = New System.Drawing.Point(480, 60)
+        Me.btnAddUser.Name = "btnAddUser"
+        Me.btnAddUser.Size = New System.Drawing.Size(84, 25)
+        Me.btnAddUser.TabIndex = 5
+        Me.btnAddUser.Tag = "52992"
+        Me.btnAddUser.Text = "添加用户R52992"
+        Me.btnAddUser.UseSelectable = True
         '
-        'OctonaryButton
+        'btnAddRole
         '
-        Me.OctonaryButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.OctonaryButton.Location = New System.Drawing.Point(480, 31)
-        Me.OctonaryButton.Name = "btnAddRole"
-        Me.OctonaryButton.Size = New System.Drawing.Size(84, 25)
-        Me.OctonaryButton.TabIndex = 4
-        Me.OctonaryButton.Tag = "52922"
-        Me.OctonaryButton.Text = "添加角色R52922"
-        Me.OctonaryButton.UseSelectable = True
+        Me.btnAddRole.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnAddRole.Location = New System.Drawing.Point(480, 31)
+        Me.btnAddRole.Name = "btnAddRole"
+        Me.btnAddRole.Size = New System.Drawing.Size(84, 25)
+        Me.btnAddRole.TabIndex = 4
+        Me.btnAddRole.Tag = "52922"
+        Me.btnAddRole.Text = "添加角色R52922"
+        Me.btnAddRole.UseSelectable = True
         '
         '_label8
         '
@@ -865,7 +865,7 @@ Partial Class frmDgn_TmpProp
         '_promptPrintTab
         '
         Me._promptPrintTab.BackColor = System.Drawing.Color.White
-        Me._promptPrintTab.Controls.Add(Me.FirstGroupBox)
+        Me._promptPrintTab.Controls.Add(Me.grpPrint)
         Me._promptPrintTab.Controls.Add(Me._groupBox4)
         Me._promptPrintTab.Controls.Add(Me._groupBox5)
         Me._promptPrintTab.Controls.Add(Me._groupBox3)
@@ -876,109 +876,109 @@ Partial Class frmDgn_TmpProp
         Me._promptPrintTab.Tag = "48704"
         Me._promptPrintTab.Text = "填报设置R48704"
         '
-        'FirstGroupBox
+        'grpPrint
         '
-        Me.FirstGroupBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.grpPrint.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FirstGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.FirstGroupBox.Controls.Add(Me.SecondCountSpinner)
-        Me.FirstGroupBox.Controls.Add(Me.FourthCaptionLabel)
-        Me.FirstGroupBox.Controls.Add(Me.ThirdCaptionLabel)
-        Me.FirstGroupBox.Controls.Add(Me.NoEditComboBox)
-        Me.FirstGroupBox.Controls.Add(Me.TwelfthOptionCheckBox)
-        Me.FirstGroupBox.Controls.Add(Me.SecondOptionCheckBox)
-        Me.FirstGroupBox.Controls.Add(Me.ThirdOptionCheckBox)
-        Me.FirstGroupBox.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.FirstGroupBox.Location = New System.Drawing.Point(263, 356)
-        Me.FirstGroupBox.Name = "grpPrint"
-        Me.FirstGroupBox.Size = New System.Drawing.Size(304, 206)
-        Me.FirstGroupBox.TabIndex = 3
-        Me.FirstGroupBox.TabStop = False
-        Me.FirstGroupBox.Tag = "R48774"
-        Me.FirstGroupBox.Text = "打印设置"
+        Me.grpPrint.BackColor = System.Drawing.Color.Transparent
+        Me.grpPrint.Controls.Add(Me.txtPrintTimes)
+        Me.grpPrint.Controls.Add(Me.MetroLabel2)
+        Me.grpPrint.Controls.Add(Me.MetroLabel1)
+        Me.grpPrint.Controls.Add(Me.cboPntItem)
+        Me.grpPrint.Controls.Add(Me.chkUseWfPrintRead)
+        Me.grpPrint.Controls.Add(Me.chkFbnPntBfSv)
+        Me.grpPrint.Controls.Add(Me.chkSuccSvPntTip)
+        Me.grpPrint.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.grpPrint.Location = New System.Drawing.Point(263, 356)
+        Me.grpPrint.Name = "grpPrint"
+        Me.grpPrint.Size = New System.Drawing.Size(304, 206)
+        Me.grpPrint.TabIndex = 3
+        Me.grpPrint.TabStop = False
+        Me.grpPrint.Tag = "R48774"
+        Me.grpPrint.Text = "打印设置"
         '
-        'SecondCountSpinner
+        'txtPrintTimes
         '
-        Me.SecondCountSpinner.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.SecondCountSpinner.Location = New System.Drawing.Point(94, 111)
-        Me.SecondCountSpinner.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
-        Me.SecondCountSpinner.Name = "txtPrintTimes"
-        Me.SecondCountSpinner.Size = New System.Drawing.Size(54, 23)
-        Me.SecondCountSpinner.TabIndex = 54
+        Me.txtPrintTimes.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.txtPrintTimes.Location = New System.Drawing.Point(94, 111)
+        Me.txtPrintTimes.Maximum = New Decimal(New Integer() {9999, 0, 0, 0})
+        Me.txtPrintTimes.Name = "txtPrintTimes"
+        Me.txtPrintTimes.Size = New System.Drawing.Size(54, 23)
+        Me.txtPrintTimes.TabIndex = 54
         '
-        'FourthCaptionLabel
+        'MetroLabel2
         '
-        Me.FourthCaptionLabel.AutoSize = True
-        Me.FourthCaptionLabel.BackColor = System.Drawing.Color.Transparent
-        Me.FourthCaptionLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.FourthCaptionLabel.Location = New System.Drawing.Point(157, 114)
-        Me.FourthCaptionLabel.Name = "MetroLabel2"
-        Me.FourthCaptionLabel.Size = New System.Drawing.Size(127, 17)
-        Me.FourthCaptionLabel.TabIndex = 14
-        Me.FourthCaptionLabel.Tag = "48847"
-        Me.FourthCaptionLabel.Text = "次 （0表示不作限制）"
+        Me.MetroLabel2.AutoSize = True
+        Me.MetroLabel2.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel2.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel2.Location = New System.Drawing.Point(157, 114)
+        Me.MetroLabel2.Name = "MetroLabel2"
+        Me.MetroLabel2.Size = New System.Drawing.Size(127, 17)
+        Me.MetroLabel2.TabIndex = 14
+        Me.MetroLabel2.Tag = "48847"
+        Me.MetroLabel2.Text = "次 （0表示不作限制）"
         '
-        'ThirdCaptionLabel
+        'MetroLabel1
         '
-        Me.ThirdCaptionLabel.AutoSize = True
-        Me.ThirdCaptionLabel.BackColor = System.Drawing.Color.Transparent
-        Me.ThirdCaptionLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.ThirdCaptionLabel.Location = New System.Drawing.Point(17, 114)
-        Me.ThirdCaptionLabel.Name = "MetroLabel1"
-        Me.ThirdCaptionLabel.Size = New System.Drawing.Size(56, 17)
-        Me.ThirdCaptionLabel.TabIndex = 12
-        Me.ThirdCaptionLabel.Tag = "48846"
-        Me.ThirdCaptionLabel.Text = "最多打印"
+        Me.MetroLabel1.AutoSize = True
+        Me.MetroLabel1.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel1.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel1.Location = New System.Drawing.Point(17, 114)
+        Me.MetroLabel1.Name = "MetroLabel1"
+        Me.MetroLabel1.Size = New System.Drawing.Size(56, 17)
+        Me.MetroLabel1.TabIndex = 12
+        Me.MetroLabel1.Tag = "48846"
+        Me.MetroLabel1.Text = "最多打印"
         '
-        'NoEditComboBox
+        'cboPntItem
         '
-        Me.NoEditComboBox.DisplayMember = "text"
-        Me.NoEditComboBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.NoEditComboBox.FontSize = MetroFramework.MetroComboBoxSize.Small
-        Me.NoEditComboBox.FormattingEnabled = True
-        Me.NoEditComboBox.ItemData = Nothing
-        Me.NoEditComboBox.ItemHeight = 19
-        Me.NoEditComboBox.Location = New System.Drawing.Point(40, 37)
-        Me.NoEditComboBox.Name = "cboPntItem"
-        Me.NoEditComboBox.Size = New System.Drawing.Size(258, 25)
-        Me.NoEditComboBox.TabIndex = 11
-        Me.NoEditComboBox.UseSelectable = True
-        Me.NoEditComboBox.ValueMember = "item"
+        Me.cboPntItem.DisplayMember = "text"
+        Me.cboPntItem.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.cboPntItem.FontSize = MetroFramework.MetroComboBoxSize.Small
+        Me.cboPntItem.FormattingEnabled = True
+        Me.cboPntItem.ItemData = Nothing
+        Me.cboPntItem.ItemHeight = 19
+        Me.cboPntItem.Location = New System.Drawing.Point(40, 37)
+        Me.cboPntItem.Name = "cboPntItem"
+        Me.cboPntItem.Size = New System.Drawing.Size(258, 25)
+        Me.cboPntItem.TabIndex = 11
+        Me.cboPntItem.UseSelectable = True
+        Me.cboPntItem.ValueMember = "item"
         '
-        'TwelfthOptionCheckBox
+        'chkUseWfPrintRead
         '
-        Me.TwelfthOptionCheckBox.AutoSize = True
-        Me.TwelfthOptionCheckBox.Location = New System.Drawing.Point(21, 86)
-        Me.TwelfthOptionCheckBox.Name = "chkUseWfPrintRead"
-        Me.TwelfthOptionCheckBox.Size = New System.Drawing.Size(192, 17)
-        Me.TwelfthOptionCheckBox.TabIndex = 10
-        Me.TwelfthOptionCheckBox.Tag = "48845"
-        Me.TwelfthOptionCheckBox.Text = "查看时使用工作流任务打印权限"
-        Me.TwelfthOptionCheckBox.UseSelectable = True
+        Me.chkUseWfPrintRead.AutoSize = True
+        Me.chkUseWfPrintRead.Location = New System.Drawing.Point(21, 86)
+        Me.chkUseWfPrintRead.Name = "chkUseWfPrintRead"
+        Me.chkUseWfPrintRead.Size = New System.Drawing.Size(192, 17)
+        Me.chkUseWfPrintRead.TabIndex = 10
+        Me.chkUseWfPrintRead.Tag = "48845"
+        Me.chkUseWfPrintRead.Text = "查看时使用工作流任务打印权限"
+        Me.chkUseWfPrintRead.UseSelectable = True
         '
-        'SecondOptionCheckBox
+        'chkFbnPntBfSv
         '
-        Me.SecondOptionCheckBox.AutoSize = True
-        Me.SecondOptionCheckBox.Location = New System.Drawing.Point(21, 65)
-        Me.SecondOptionCheckBox.Name = "chkFbnPntBfSv"
-        Me.SecondOptionCheckBox.Size = New System.Drawing.Size(151, 17)
-        Me.SecondOptionCheckBox.TabIndex = 10
-        Me.SecondOptionCheckBox.Tag = "48772"
-        Me.SecondOptionCheckBox.Text = "未保存禁止打印R48772"
-        Me.SecondOptionCheckBox.UseSelectable = True
+        Me.chkFbnPntBfSv.AutoSize = True
+        Me.chkFbnPntBfSv.Location = New System.Drawing.Point(21, 65)
+        Me.chkFbnPntBfSv.Name = "chkFbnPntBfSv"
+        Me.chkFbnPntBfSv.Size = New System.Drawing.Size(151, 17)
+        Me.chkFbnPntBfSv.TabIndex = 10
+        Me.chkFbnPntBfSv.Tag = "48772"
+        Me.chkFbnPntBfSv.Text = "未保存禁止打印R48772"
+        Me.chkFbnPntBfSv.UseSelectable = True
         '
-        'ThirdOptionCheckBox
+        'chkSuccSvPntTip
         '
-        Me.ThirdOptionCheckBox.AutoSize = True
-        Me.ThirdOptionCheckBox.Checked = True
-        Me.ThirdOptionCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ThirdOptionCheckBox.Location = New System.Drawing.Point(21, 19)
-        Me.ThirdOptionCheckBox.Name = "chkSuccSvPntTip"
-        Me.ThirdOptionCheckBox.Size = New System.Drawing.Size(175, 17)
-        Me.ThirdOptionCheckBox.TabIndex = 9
-        Me.ThirdOptionCheckBox.Tag = "48771"
-        Me.ThirdOptionCheckBox.Text = "保存成功后提示打印R48771"
-        Me.ThirdOptionCheckBox.UseSelectable = True
+        Me.chkSuccSvPntTip.AutoSize = True
+        Me.chkSuccSvPntTip.Checked = True
+        Me.chkSuccSvPntTip.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkSuccSvPntTip.Location = New System.Drawing.Point(21, 19)
+        Me.chkSuccSvPntTip.Name = "chkSuccSvPntTip"
+        Me.chkSuccSvPntTip.Size = New System.Drawing.Size(175, 17)
+        Me.chkSuccSvPntTip.TabIndex = 9
+        Me.chkSuccSvPntTip.Tag = "48771"
+        Me.chkSuccSvPntTip.Text = "保存成功后提示打印R48771"
+        Me.chkSuccSvPntTip.UseSelectable = True
         '
         '_groupBox4
         '
@@ -986,23 +986,23 @@ Partial Class frmDgn_TmpProp
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me._groupBox4.BackColor = System.Drawing.Color.Transparent
-        Me._groupBox4.Controls.Add(Me.SixthPlainCheckBox)
-        Me._groupBox4.Controls.Add(Me.EighteenthOptionCheckBox)
-        Me._groupBox4.Controls.Add(Me.EleventhOptionCheckBox)
+        Me._groupBox4.Controls.Add(Me.chkLockSyncData)
+        Me._groupBox4.Controls.Add(Me.chkEnableShareDoc)
+        Me._groupBox4.Controls.Add(Me.chkPromptNextSilent)
         Me._groupBox4.Controls.Add(Me.SecondCaptionLabel)
         Me._groupBox4.Controls.Add(Me.FirstCaptionLabel)
-        Me._groupBox4.Controls.Add(Me.CountSpinner)
-        Me._groupBox4.Controls.Add(Me.SecondComboBox)
-        Me._groupBox4.Controls.Add(Me.TenthOptionCheckBox)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox22)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox21)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox14)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox08)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox09)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox10)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox11)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox12)
-        Me._groupBox4.Controls.Add(Me.ToggleCheckBox13)
+        Me._groupBox4.Controls.Add(Me.txtInterval)
+        Me._groupBox4.Controls.Add(Me.cboInterval)
+        Me._groupBox4.Controls.Add(Me.chkTimingSave)
+        Me._groupBox4.Controls.Add(Me.chkIgnoreFile)
+        Me._groupBox4.Controls.Add(Me.chkNoPrompSave)
+        Me._groupBox4.Controls.Add(Me.chkPromptNext)
+        Me._groupBox4.Controls.Add(Me.chkSvCpy)
+        Me._groupBox4.Controls.Add(Me.chkAftSvAutoClose)
+        Me._groupBox4.Controls.Add(Me.chkOnSvPopWin)
+        Me._groupBox4.Controls.Add(Me.chkPreSvSvxls)
+        Me._groupBox4.Controls.Add(Me.chkPreSvChkDttp)
+        Me._groupBox4.Controls.Add(Me.chkPreSvChkCell)
         Me._groupBox4.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._groupBox4.Location = New System.Drawing.Point(263, 11)
         Me._groupBox4.Name = "grpSetSave"
@@ -1012,44 +1012,44 @@ Partial Class frmDgn_TmpProp
         Me._groupBox4.Tag = "48763"
         Me._groupBox4.Text = "保存设置R48763"
         '
-        'SixthPlainCheckBox
+        'chkLockSyncData
         '
-        Me.SixthPlainCheckBox.AutoSize = True
-        Me.SixthPlainCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.SixthPlainCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SixthPlainCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.SixthPlainCheckBox.Location = New System.Drawing.Point(40, 316)
-        Me.SixthPlainCheckBox.Name = "chkLockSyncData"
-        Me.SixthPlainCheckBox.Size = New System.Drawing.Size(180, 17)
-        Me.SixthPlainCheckBox.TabIndex = 64
-        Me.SixthPlainCheckBox.Tag = "48858"
-        Me.SixthPlainCheckBox.Text = "其他人填写的数据同步时锁定"
-        Me.SixthPlainCheckBox.UseSelectable = True
+        Me.chkLockSyncData.AutoSize = True
+        Me.chkLockSyncData.BackColor = System.Drawing.Color.Transparent
+        Me.chkLockSyncData.Cursor = System.Windows.Forms.Cursors.Default
+        Me.chkLockSyncData.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.chkLockSyncData.Location = New System.Drawing.Point(40, 316)
+        Me.chkLockSyncData.Name = "chkLockSyncData"
+        Me.chkLockSyncData.Size = New System.Drawing.Size(180, 17)
+        Me.chkLockSyncData.TabIndex = 64
+        Me.chkLockSyncData.Tag = "48858"
+        Me.chkLockSyncData.Text = "其他人填写的数据同步时锁定"
+        Me.chkLockSyncData.UseSelectable = True
         '
-        'EighteenthOptionCheckBox
+        'chkEnableShareDoc
         '
-        Me.EighteenthOptionCheckBox.AutoSize = True
-        Me.EighteenthOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.EighteenthOptionCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.EighteenthOptionCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.EighteenthOptionCheckBox.Location = New System.Drawing.Point(21, 293)
-        Me.EighteenthOptionCheckBox.Name = "chkEnableShareDoc"
-        Me.EighteenthOptionCheckBox.Size = New System.Drawing.Size(120, 17)
-        Me.EighteenthOptionCheckBox.TabIndex = 64
-        Me.EighteenthOptionCheckBox.Tag = "48857"
-        Me.EighteenthOptionCheckBox.Text = "允许多人共同修改"
-        Me.EighteenthOptionCheckBox.UseSelectable = True
+        Me.chkEnableShareDoc.AutoSize = True
+        Me.chkEnableShareDoc.BackColor = System.Drawing.Color.Transparent
+        Me.chkEnableShareDoc.Cursor = System.Windows.Forms.Cursors.Default
+        Me.chkEnableShareDoc.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.chkEnableShareDoc.Location = New System.Drawing.Point(21, 293)
+        Me.chkEnableShareDoc.Name = "chkEnableShareDoc"
+        Me.chkEnableShareDoc.Size = New System.Drawing.Size(120, 17)
+        Me.chkEnableShareDoc.TabIndex = 64
+        Me.chkEnableShareDoc.Tag = "48857"
+        Me.chkEnableShareDoc.Text = "允许多人共同修改"
+        Me.chkEnableShareDoc.UseSelectable = True
         '
-        'EleventhOptionCheckBox
+        'chkPromptNextSilent
         '
-        Me.EleventhOptionCheckBox.AutoSize = True
-        Me.EleventhOptionCheckBox.Location = New System.Drawing.Point(40, 152)
-        Me.EleventhOptionCheckBox.Name = "chkPromptNextSilent"
-        Me.EleventhOptionCheckBox.Size = New System.Drawing.Size(108, 17)
-        Me.EleventhOptionCheckBox.TabIndex = 10
-        Me.EleventhOptionCheckBox.Tag = "48844"
-        Me.EleventhOptionCheckBox.Text = "不提示直接填报"
-        Me.EleventhOptionCheckBox.UseSelectable = True
+        Me.chkPromptNextSilent.AutoSize = True
+        Me.chkPromptNextSilent.Location = New System.Drawing.Point(40, 152)
+        Me.chkPromptNextSilent.Name = "chkPromptNextSilent"
+        Me.chkPromptNextSilent.Size = New System.Drawing.Size(108, 17)
+        Me.chkPromptNextSilent.TabIndex = 10
+        Me.chkPromptNextSilent.Tag = "48844"
+        Me.chkPromptNextSilent.Text = "不提示直接填报"
+        Me.chkPromptNextSilent.UseSelectable = True
         '
         'SecondCaptionLabel
         '
@@ -1073,161 +1073,161 @@ Partial Class frmDgn_TmpProp
         Me.FirstCaptionLabel.Tag = "R59104"
         Me.FirstCaptionLabel.Text = "执行频率：每"
         '
-        'CountSpinner
+        'txtInterval
         '
-        Me.CountSpinner.Enabled = False
-        Me.CountSpinner.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.CountSpinner.Location = New System.Drawing.Point(134, 264)
-        Me.CountSpinner.Maximum = New Decimal(New Integer() {32767, 0, 0, 0})
-        Me.CountSpinner.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.CountSpinner.Name = "txtInterval"
-        Me.CountSpinner.Size = New System.Drawing.Size(54, 23)
-        Me.CountSpinner.TabIndex = 53
-        Me.CountSpinner.Value = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.txtInterval.Enabled = False
+        Me.txtInterval.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.txtInterval.Location = New System.Drawing.Point(134, 264)
+        Me.txtInterval.Maximum = New Decimal(New Integer() {32767, 0, 0, 0})
+        Me.txtInterval.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.txtInterval.Name = "txtInterval"
+        Me.txtInterval.Size = New System.Drawing.Size(54, 23)
+        Me.txtInterval.TabIndex = 53
+        Me.txtInterval.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
-        'SecondComboBox
+        'cboInterval
         '
-        Me.SecondComboBox.DisplayMember = "text"
-        Me.SecondComboBox.Enabled = False
-        Me.SecondComboBox.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.SecondComboBox.FontSize = MetroFramework.MetroComboBoxSize.Small
-        Me.SecondComboBox.FormattingEnabled = True
-        Me.SecondComboBox.ItemData = Nothing
-        Me.SecondComboBox.ItemHeight = 19
-        Me.SecondComboBox.Location = New System.Drawing.Point(194, 263)
-        Me.SecondComboBox.Name = "cboInterval"
-        Me.SecondComboBox.Size = New System.Drawing.Size(62, 25)
-        Me.SecondComboBox.TabIndex = 52
-        Me.SecondComboBox.UseSelectable = True
-        Me.SecondComboBox.ValueMember = "item"
+        Me.cboInterval.DisplayMember = "text"
+        Me.cboInterval.Enabled = False
+        Me.cboInterval.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.cboInterval.FontSize = MetroFramework.MetroComboBoxSize.Small
+        Me.cboInterval.FormattingEnabled = True
+        Me.cboInterval.ItemData = Nothing
+        Me.cboInterval.ItemHeight = 19
+        Me.cboInterval.Location = New System.Drawing.Point(194, 263)
+        Me.cboInterval.Name = "cboInterval"
+        Me.cboInterval.Size = New System.Drawing.Size(62, 25)
+        Me.cboInterval.TabIndex = 52
+        Me.cboInterval.UseSelectable = True
+        Me.cboInterval.ValueMember = "item"
         '
-        'TenthOptionCheckBox
+        'chkTimingSave
         '
-        Me.TenthOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.TenthOptionCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TenthOptionCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TenthOptionCheckBox.Location = New System.Drawing.Point(21, 243)
-        Me.TenthOptionCheckBox.Name = "chkTimingSave"
-        Me.TenthOptionCheckBox.Size = New System.Drawing.Size(243, 19)
-        Me.TenthOptionCheckBox.TabIndex = 51
-        Me.TenthOptionCheckBox.Tag = "R59108"
-        Me.TenthOptionCheckBox.Text = "定时保存"
-        Me.TenthOptionCheckBox.UseSelectable = True
+        Me.chkTimingSave.BackColor = System.Drawing.Color.Transparent
+        Me.chkTimingSave.Cursor = System.Windows.Forms.Cursors.Default
+        Me.chkTimingSave.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.chkTimingSave.Location = New System.Drawing.Point(21, 243)
+        Me.chkTimingSave.Name = "chkTimingSave"
+        Me.chkTimingSave.Size = New System.Drawing.Size(243, 19)
+        Me.chkTimingSave.TabIndex = 51
+        Me.chkTimingSave.Tag = "R59108"
+        Me.chkTimingSave.Text = "定时保存"
+        Me.chkTimingSave.UseSelectable = True
         '
-        'ToggleCheckBox22
+        'chkIgnoreFile
         '
-        Me.ToggleCheckBox22.AutoSize = True
-        Me.ToggleCheckBox22.Enabled = False
-        Me.ToggleCheckBox22.Location = New System.Drawing.Point(40, 86)
-        Me.ToggleCheckBox22.Name = "chkIgnoreFile"
-        Me.ToggleCheckBox22.Size = New System.Drawing.Size(233, 17)
-        Me.ToggleCheckBox22.TabIndex = 11
-        Me.ToggleCheckBox22.Tag = "25852"
-        Me.ToggleCheckBox22.Text = "打开时，忽略服务器中的Excel文件副本"
-        Me.ToggleCheckBox22.UseSelectable = True
+        Me.chkIgnoreFile.AutoSize = True
+        Me.chkIgnoreFile.Enabled = False
+        Me.chkIgnoreFile.Location = New System.Drawing.Point(40, 86)
+        Me.chkIgnoreFile.Name = "chkIgnoreFile"
+        Me.chkIgnoreFile.Size = New System.Drawing.Size(233, 17)
+        Me.chkIgnoreFile.TabIndex = 11
+        Me.chkIgnoreFile.Tag = "25852"
+        Me.chkIgnoreFile.Text = "打开时，忽略服务器中的Excel文件副本"
+        Me.chkIgnoreFile.UseSelectable = True
         '
-        'ToggleCheckBox21
+        'chkNoPrompSave
         '
-        Me.ToggleCheckBox21.AutoSize = True
-        Me.ToggleCheckBox21.Location = New System.Drawing.Point(21, 221)
-        Me.ToggleCheckBox21.Name = "chkNoPrompSave"
-        Me.ToggleCheckBox21.Size = New System.Drawing.Size(163, 17)
-        Me.ToggleCheckBox21.TabIndex = 10
-        Me.ToggleCheckBox21.Tag = "R48836"
-        Me.ToggleCheckBox21.Text = "保存成功后不提示R48836"
-        Me.ToggleCheckBox21.UseSelectable = True
+        Me.chkNoPrompSave.AutoSize = True
+        Me.chkNoPrompSave.Location = New System.Drawing.Point(21, 221)
+        Me.chkNoPrompSave.Name = "chkNoPrompSave"
+        Me.chkNoPrompSave.Size = New System.Drawing.Size(163, 17)
+        Me.chkNoPrompSave.TabIndex = 10
+        Me.chkNoPrompSave.Tag = "R48836"
+        Me.chkNoPrompSave.Text = "保存成功后不提示R48836"
+        Me.chkNoPrompSave.UseSelectable = True
         '
-        'ToggleCheckBox14
+        'chkPromptNext
         '
-        Me.ToggleCheckBox14.AutoSize = True
-        Me.ToggleCheckBox14.Checked = True
-        Me.ToggleCheckBox14.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.ToggleCheckBox14.Location = New System.Drawing.Point(21, 130)
-        Me.ToggleCheckBox14.Name = "chkPromptNext"
-        Me.ToggleCheckBox14.Size = New System.Drawing.Size(175, 17)
-        Me.ToggleCheckBox14.TabIndex = 9
-        Me.ToggleCheckBox14.Tag = "48769"
-        Me.ToggleCheckBox14.Text = "填报保存后是否继续R48769"
-        Me.ToggleCheckBox14.UseSelectable = True
+        Me.chkPromptNext.AutoSize = True
+        Me.chkPromptNext.Checked = True
+        Me.chkPromptNext.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkPromptNext.Location = New System.Drawing.Point(21, 130)
+        Me.chkPromptNext.Name = "chkPromptNext"
+        Me.chkPromptNext.Size = New System.Drawing.Size(175, 17)
+        Me.chkPromptNext.TabIndex = 9
+        Me.chkPromptNext.Tag = "48769"
+        Me.chkPromptNext.Text = "填报保存后是否继续R48769"
+        Me.chkPromptNext.UseSelectable = True
         '
-        'ToggleCheckBox08
+        'chkSvCpy
         '
-        Me.ToggleCheckBox08.AutoSize = True
-        Me.ToggleCheckBox08.Location = New System.Drawing.Point(21, 199)
-        Me.ToggleCheckBox08.Name = "chkSvCpy"
-        Me.ToggleCheckBox08.Size = New System.Drawing.Size(235, 17)
-        Me.ToggleCheckBox08.TabIndex = 7
-        Me.ToggleCheckBox08.Tag = "48773"
-        Me.ToggleCheckBox08.Text = "保存本地副本时去除工作表保护R48773"
-        Me.ToggleCheckBox08.UseSelectable = True
+        Me.chkSvCpy.AutoSize = True
+        Me.chkSvCpy.Location = New System.Drawing.Point(21, 199)
+        Me.chkSvCpy.Name = "chkSvCpy"
+        Me.chkSvCpy.Size = New System.Drawing.Size(235, 17)
+        Me.chkSvCpy.TabIndex = 7
+        Me.chkSvCpy.Tag = "48773"
+        Me.chkSvCpy.Text = "保存本地副本时去除工作表保护R48773"
+        Me.chkSvCpy.UseSelectable = True
         '
-        'ToggleCheckBox09
+        'chkAftSvAutoClose
         '
-        Me.ToggleCheckBox09.AutoSize = True
-        Me.ToggleCheckBox09.Location = New System.Drawing.Point(21, 177)
-        Me.ToggleCheckBox09.Name = "chkAftSvAutoClose"
-        Me.ToggleCheckBox09.Size = New System.Drawing.Size(163, 17)
-        Me.ToggleCheckBox09.TabIndex = 4
-        Me.ToggleCheckBox09.Tag = "48770"
-        Me.ToggleCheckBox09.Text = "保存后，自动关闭R48770"
-        Me.ToggleCheckBox09.UseSelectable = True
+        Me.chkAftSvAutoClose.AutoSize = True
+        Me.chkAftSvAutoClose.Location = New System.Drawing.Point(21, 177)
+        Me.chkAftSvAutoClose.Name = "chkAftSvAutoClose"
+        Me.chkAftSvAutoClose.Size = New System.Drawing.Size(163, 17)
+        Me.chkAftSvAutoClose.TabIndex = 4
+        Me.chkAftSvAutoClose.Tag = "48770"
+        Me.chkAftSvAutoClose.Text = "保存后，自动关闭R48770"
+        Me.chkAftSvAutoClose.UseSelectable = True
         '
-        'ToggleCheckBox10
+        'chkOnSvPopWin
         '
-        Me.ToggleCheckBox10.AutoSize = True
-        Me.ToggleCheckBox10.Location = New System.Drawing.Point(21, 108)
-        Me.ToggleCheckBox10.Name = "chkOnSvPopWin"
-        Me.ToggleCheckBox10.Size = New System.Drawing.Size(187, 17)
-        Me.ToggleCheckBox10.TabIndex = 3
-        Me.ToggleCheckBox10.Tag = "48768"
-        Me.ToggleCheckBox10.Text = "保存时，弹出确认窗口R48768"
-        Me.ToggleCheckBox10.UseSelectable = True
+        Me.chkOnSvPopWin.AutoSize = True
+        Me.chkOnSvPopWin.Location = New System.Drawing.Point(21, 108)
+        Me.chkOnSvPopWin.Name = "chkOnSvPopWin"
+        Me.chkOnSvPopWin.Size = New System.Drawing.Size(187, 17)
+        Me.chkOnSvPopWin.TabIndex = 3
+        Me.chkOnSvPopWin.Tag = "48768"
+        Me.chkOnSvPopWin.Text = "保存时，弹出确认窗口R48768"
+        Me.chkOnSvPopWin.UseSelectable = True
         '
-        'ToggleCheckBox11
+        'chkPreSvSvxls
         '
-        Me.ToggleCheckBox11.AutoSize = True
-        Me.ToggleCheckBox11.Location = New System.Drawing.Point(21, 64)
-        Me.ToggleCheckBox11.Name = "chkPreSvSvxls"
-        Me.ToggleCheckBox11.Size = New System.Drawing.Size(240, 17)
-        Me.ToggleCheckBox11.TabIndex = 2
-        Me.ToggleCheckBox11.Tag = "48767"
-        Me.ToggleCheckBox11.Text = "保存时，同时保存一份Excel文件R48767"
-        Me.ToggleCheckBox11.UseSelectable = True
+        Me.chkPreSvSvxls.AutoSize = True
+        Me.chkPreSvSvxls.Location = New System.Drawing.Point(21, 64)
+        Me.chkPreSvSvxls.Name = "chkPreSvSvxls"
+        Me.chkPreSvSvxls.Size = New System.Drawing.Size(240, 17)
+        Me.chkPreSvSvxls.TabIndex = 2
+        Me.chkPreSvSvxls.Tag = "48767"
+        Me.chkPreSvSvxls.Text = "保存时，同时保存一份Excel文件R48767"
+        Me.chkPreSvSvxls.UseSelectable = True
         '
-        'ToggleCheckBox12
+        'chkPreSvChkDttp
         '
-        Me.ToggleCheckBox12.AutoSize = True
-        Me.ToggleCheckBox12.Location = New System.Drawing.Point(21, 42)
-        Me.ToggleCheckBox12.Name = "chkPreSvChkDttp"
-        Me.ToggleCheckBox12.Size = New System.Drawing.Size(187, 17)
-        Me.ToggleCheckBox12.TabIndex = 1
-        Me.ToggleCheckBox12.Tag = "48766"
-        Me.ToggleCheckBox12.Text = "保存前，检查数据类型R48766"
-        Me.ToggleCheckBox12.UseSelectable = True
+        Me.chkPreSvChkDttp.AutoSize = True
+        Me.chkPreSvChkDttp.Location = New System.Drawing.Point(21, 42)
+        Me.chkPreSvChkDttp.Name = "chkPreSvChkDttp"
+        Me.chkPreSvChkDttp.Size = New System.Drawing.Size(187, 17)
+        Me.chkPreSvChkDttp.TabIndex = 1
+        Me.chkPreSvChkDttp.Tag = "48766"
+        Me.chkPreSvChkDttp.Text = "保存前，检查数据类型R48766"
+        Me.chkPreSvChkDttp.UseSelectable = True
         '
-        'ToggleCheckBox13
+        'chkPreSvChkCell
         '
-        Me.ToggleCheckBox13.AutoSize = True
-        Me.ToggleCheckBox13.Location = New System.Drawing.Point(21, 20)
-        Me.ToggleCheckBox13.Name = "chkPreSvChkCell"
-        Me.ToggleCheckBox13.Size = New System.Drawing.Size(211, 17)
-        Me.ToggleCheckBox13.TabIndex = 0
-        Me.ToggleCheckBox13.Tag = "48764"
-        Me.ToggleCheckBox13.Text = "保存前，检查单元格有效性R48764"
-        Me.ToggleCheckBox13.UseSelectable = True
+        Me.chkPreSvChkCell.AutoSize = True
+        Me.chkPreSvChkCell.Location = New System.Drawing.Point(21, 20)
+        Me.chkPreSvChkCell.Name = "chkPreSvChkCell"
+        Me.chkPreSvChkCell.Size = New System.Drawing.Size(211, 17)
+        Me.chkPreSvChkCell.TabIndex = 0
+        Me.chkPreSvChkCell.Tag = "48764"
+        Me.chkPreSvChkCell.Text = "保存前，检查单元格有效性R48764"
+        Me.chkPreSvChkCell.UseSelectable = True
         '
         '_groupBox5
         '
         Me._groupBox5.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me._groupBox5.BackColor = System.Drawing.Color.Transparent
-        Me._groupBox5.Controls.Add(Me.NinthPlainCheckBox)
-        Me._groupBox5.Controls.Add(Me.TwentiethOptionCheckBox)
-        Me._groupBox5.Controls.Add(Me.FifthPlainCheckBox)
-        Me._groupBox5.Controls.Add(Me.NineteenthOptionCheckBox)
-        Me._groupBox5.Controls.Add(Me.FifthOptionCheckBox)
-        Me._groupBox5.Controls.Add(Me.VirtualCheckBox01)
-        Me._groupBox5.Controls.Add(Me.ToggleCheckBox06)
-        Me._groupBox5.Controls.Add(Me.ToggleCheckBox07)
+        Me._groupBox5.Controls.Add(Me.chkPasteKeepFormula)
+        Me._groupBox5.Controls.Add(Me.chkForbiddenCopyNew)
+        Me._groupBox5.Controls.Add(Me.chkMouseEnterShowPic)
+        Me._groupBox5.Controls.Add(Me.chkThumbShowInGrid)
+        Me._groupBox5.Controls.Add(Me.chkDisableExlEventWhenGetFinger)
+        Me._groupBox5.Controls.Add(Me.ChkMakeThumbnail)
+        Me._groupBox5.Controls.Add(Me.chkFlActpstCtt)
+        Me._groupBox5.Controls.Add(Me.chkFlActFbnPst)
         Me._groupBox5.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._groupBox5.Location = New System.Drawing.Point(13, 356)
         Me._groupBox5.Name = "grpFillOp"
@@ -1237,113 +1237,113 @@ Partial Class frmDgn_TmpProp
         Me._groupBox5.Tag = "48760"
         Me._groupBox5.Text = "填报行为R48760"
         '
-        'NinthPlainCheckBox
+        'chkPasteKeepFormula
         '
-        Me.NinthPlainCheckBox.AutoSize = True
-        Me.NinthPlainCheckBox.Location = New System.Drawing.Point(19, 64)
-        Me.NinthPlainCheckBox.Name = "chkPasteKeepFormula"
-        Me.NinthPlainCheckBox.Size = New System.Drawing.Size(197, 17)
-        Me.NinthPlainCheckBox.TabIndex = 64
-        Me.NinthPlainCheckBox.Tag = "48860"
-        Me.NinthPlainCheckBox.Text = "模板不保护时仍然保护excel公式"
-        Me.NinthPlainCheckBox.UseSelectable = True
+        Me.chkPasteKeepFormula.AutoSize = True
+        Me.chkPasteKeepFormula.Location = New System.Drawing.Point(19, 64)
+        Me.chkPasteKeepFormula.Name = "chkPasteKeepFormula"
+        Me.chkPasteKeepFormula.Size = New System.Drawing.Size(197, 17)
+        Me.chkPasteKeepFormula.TabIndex = 64
+        Me.chkPasteKeepFormula.Tag = "48860"
+        Me.chkPasteKeepFormula.Text = "模板不保护时仍然保护excel公式"
+        Me.chkPasteKeepFormula.UseSelectable = True
         '
-        'TwentiethOptionCheckBox
+        'chkForbiddenCopyNew
         '
-        Me.TwentiethOptionCheckBox.AutoSize = True
-        Me.TwentiethOptionCheckBox.Location = New System.Drawing.Point(19, 179)
-        Me.TwentiethOptionCheckBox.Name = "chkForbiddenCopyNew"
-        Me.TwentiethOptionCheckBox.Size = New System.Drawing.Size(120, 17)
-        Me.TwentiethOptionCheckBox.TabIndex = 63
-        Me.TwentiethOptionCheckBox.Tag = "48856"
-        Me.TwentiethOptionCheckBox.Text = "禁用复制新增功能"
-        Me.TwentiethOptionCheckBox.UseSelectable = True
+        Me.chkForbiddenCopyNew.AutoSize = True
+        Me.chkForbiddenCopyNew.Location = New System.Drawing.Point(19, 179)
+        Me.chkForbiddenCopyNew.Name = "chkForbiddenCopyNew"
+        Me.chkForbiddenCopyNew.Size = New System.Drawing.Size(120, 17)
+        Me.chkForbiddenCopyNew.TabIndex = 63
+        Me.chkForbiddenCopyNew.Tag = "48856"
+        Me.chkForbiddenCopyNew.Text = "禁用复制新增功能"
+        Me.chkForbiddenCopyNew.UseSelectable = True
         '
-        'FifthPlainCheckBox
+        'chkMouseEnterShowPic
         '
-        Me.FifthPlainCheckBox.AutoSize = True
-        Me.FifthPlainCheckBox.Enabled = False
-        Me.FifthPlainCheckBox.Location = New System.Drawing.Point(62, 133)
-        Me.FifthPlainCheckBox.Name = "chkMouseEnterShowPic"
-        Me.FifthPlainCheckBox.Size = New System.Drawing.Size(156, 17)
-        Me.FifthPlainCheckBox.TabIndex = 4
-        Me.FifthPlainCheckBox.Tag = "59120"
-        Me.FifthPlainCheckBox.Text = "鼠标滑进单元格显示原图"
-        Me.FifthPlainCheckBox.UseSelectable = True
+        Me.chkMouseEnterShowPic.AutoSize = True
+        Me.chkMouseEnterShowPic.Enabled = False
+        Me.chkMouseEnterShowPic.Location = New System.Drawing.Point(62, 133)
+        Me.chkMouseEnterShowPic.Name = "chkMouseEnterShowPic"
+        Me.chkMouseEnterShowPic.Size = New System.Drawing.Size(156, 17)
+        Me.chkMouseEnterShowPic.TabIndex = 4
+        Me.chkMouseEnterShowPic.Tag = "59120"
+        Me.chkMouseEnterShowPic.Text = "鼠标滑进单元格显示原图"
+        Me.chkMouseEnterShowPic.UseSelectable = True
         '
-        'NineteenthOptionCheckBox
+        'chkThumbShowInGrid
         '
-        Me.NineteenthOptionCheckBox.AutoSize = True
-        Me.NineteenthOptionCheckBox.Enabled = False
-        Me.NineteenthOptionCheckBox.Location = New System.Drawing.Point(40, 110)
-        Me.NineteenthOptionCheckBox.Name = "chkThumbShowInGrid"
-        Me.NineteenthOptionCheckBox.Size = New System.Drawing.Size(156, 17)
-        Me.NineteenthOptionCheckBox.TabIndex = 3
-        Me.NineteenthOptionCheckBox.Tag = "59119"
-        Me.NineteenthOptionCheckBox.Text = "缩略图显示到我的工作台"
-        Me.NineteenthOptionCheckBox.UseSelectable = True
+        Me.chkThumbShowInGrid.AutoSize = True
+        Me.chkThumbShowInGrid.Enabled = False
+        Me.chkThumbShowInGrid.Location = New System.Drawing.Point(40, 110)
+        Me.chkThumbShowInGrid.Name = "chkThumbShowInGrid"
+        Me.chkThumbShowInGrid.Size = New System.Drawing.Size(156, 17)
+        Me.chkThumbShowInGrid.TabIndex = 3
+        Me.chkThumbShowInGrid.Tag = "59119"
+        Me.chkThumbShowInGrid.Text = "缩略图显示到我的工作台"
+        Me.chkThumbShowInGrid.UseSelectable = True
         '
-        'FifthOptionCheckBox
+        'chkDisableExlEventWhenGetFinger
         '
-        Me.FifthOptionCheckBox.AutoSize = True
-        Me.FifthOptionCheckBox.Location = New System.Drawing.Point(19, 156)
-        Me.FifthOptionCheckBox.Name = "chkDisableExlEventWhenGetFinger"
-        Me.FifthOptionCheckBox.Size = New System.Drawing.Size(161, 17)
-        Me.FifthOptionCheckBox.TabIndex = 2
-        Me.FifthOptionCheckBox.Tag = "48841"
-        Me.FifthOptionCheckBox.Text = "指纹录入时屏蔽Excel事件"
-        Me.FifthOptionCheckBox.UseSelectable = True
+        Me.chkDisableExlEventWhenGetFinger.AutoSize = True
+        Me.chkDisableExlEventWhenGetFinger.Location = New System.Drawing.Point(19, 156)
+        Me.chkDisableExlEventWhenGetFinger.Name = "chkDisableExlEventWhenGetFinger"
+        Me.chkDisableExlEventWhenGetFinger.Size = New System.Drawing.Size(161, 17)
+        Me.chkDisableExlEventWhenGetFinger.TabIndex = 2
+        Me.chkDisableExlEventWhenGetFinger.Tag = "48841"
+        Me.chkDisableExlEventWhenGetFinger.Text = "指纹录入时屏蔽Excel事件"
+        Me.chkDisableExlEventWhenGetFinger.UseSelectable = True
         '
-        'VirtualCheckBox01
+        'ChkMakeThumbnail
         '
-        Me.VirtualCheckBox01.AutoSize = True
-        Me.VirtualCheckBox01.Location = New System.Drawing.Point(19, 87)
-        Me.VirtualCheckBox01.Name = "ChkMakeThumbnail"
-        Me.VirtualCheckBox01.Size = New System.Drawing.Size(144, 17)
-        Me.VirtualCheckBox01.TabIndex = 2
-        Me.VirtualCheckBox01.Tag = "48837"
-        Me.VirtualCheckBox01.Text = "填报时图片生成缩略图"
-        Me.VirtualCheckBox01.UseSelectable = True
+        Me.ChkMakeThumbnail.AutoSize = True
+        Me.ChkMakeThumbnail.Location = New System.Drawing.Point(19, 87)
+        Me.ChkMakeThumbnail.Name = "ChkMakeThumbnail"
+        Me.ChkMakeThumbnail.Size = New System.Drawing.Size(144, 17)
+        Me.ChkMakeThumbnail.TabIndex = 2
+        Me.ChkMakeThumbnail.Tag = "48837"
+        Me.ChkMakeThumbnail.Text = "填报时图片生成缩略图"
+        Me.ChkMakeThumbnail.UseSelectable = True
         '
-        'ToggleCheckBox06
+        'chkFlActpstCtt
         '
-        Me.ToggleCheckBox06.AutoSize = True
-        Me.ToggleCheckBox06.Location = New System.Drawing.Point(19, 42)
-        Me.ToggleCheckBox06.Name = "chkFlActpstCtt"
-        Me.ToggleCheckBox06.Size = New System.Drawing.Size(247, 17)
-        Me.ToggleCheckBox06.TabIndex = 1
-        Me.ToggleCheckBox06.Tag = "48762"
-        Me.ToggleCheckBox06.Text = "拷贝粘贴只粘贴内容，不粘帖格式R48762"
-        Me.ToggleCheckBox06.UseSelectable = True
+        Me.chkFlActpstCtt.AutoSize = True
+        Me.chkFlActpstCtt.Location = New System.Drawing.Point(19, 42)
+        Me.chkFlActpstCtt.Name = "chkFlActpstCtt"
+        Me.chkFlActpstCtt.Size = New System.Drawing.Size(247, 17)
+        Me.chkFlActpstCtt.TabIndex = 1
+        Me.chkFlActpstCtt.Tag = "48762"
+        Me.chkFlActpstCtt.Text = "拷贝粘贴只粘贴内容，不粘帖格式R48762"
+        Me.chkFlActpstCtt.UseSelectable = True
         '
-        'ToggleCheckBox07
+        'chkFlActFbnPst
         '
-        Me.ToggleCheckBox07.AutoSize = True
-        Me.ToggleCheckBox07.Location = New System.Drawing.Point(19, 20)
-        Me.ToggleCheckBox07.Name = "chkFlActFbnPst"
-        Me.ToggleCheckBox07.Size = New System.Drawing.Size(151, 17)
-        Me.ToggleCheckBox07.TabIndex = 0
-        Me.ToggleCheckBox07.Tag = "48761"
-        Me.ToggleCheckBox07.Text = "填报时禁止粘贴R48761"
-        Me.ToggleCheckBox07.UseSelectable = True
+        Me.chkFlActFbnPst.AutoSize = True
+        Me.chkFlActFbnPst.Location = New System.Drawing.Point(19, 20)
+        Me.chkFlActFbnPst.Name = "chkFlActFbnPst"
+        Me.chkFlActFbnPst.Size = New System.Drawing.Size(151, 17)
+        Me.chkFlActFbnPst.TabIndex = 0
+        Me.chkFlActFbnPst.Tag = "48761"
+        Me.chkFlActFbnPst.Text = "填报时禁止粘贴R48761"
+        Me.chkFlActFbnPst.UseSelectable = True
         '
         '_groupBox3
         '
         Me._groupBox3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me._groupBox3.BackColor = System.Drawing.Color.Transparent
-        Me._groupBox3.Controls.Add(Me.NinthOptionCheckBox)
-        Me._groupBox3.Controls.Add(Me.EighthOptionCheckBox)
-        Me._groupBox3.Controls.Add(Me.FourthOptionCheckBox)
-        Me._groupBox3.Controls.Add(Me.ActionButton03)
-        Me._groupBox3.Controls.Add(Me.ToggleCheckBox02)
-        Me._groupBox3.Controls.Add(Me.ToggleCheckBox03)
-        Me._groupBox3.Controls.Add(Me.ToggleCheckBox04)
-        Me._groupBox3.Controls.Add(Me.NoteTextBox)
-        Me._groupBox3.Controls.Add(Me.ToggleCheckBox05)
-        Me._groupBox3.Controls.Add(Me.ChoiceRadioButton01)
-        Me._groupBox3.Controls.Add(Me.ChoiceRadioButton02)
-        Me._groupBox3.Controls.Add(Me.ChoiceRadioButton03)
+        Me._groupBox3.Controls.Add(Me.chkOnProCalculationFmlUpd)
+        Me._groupBox3.Controls.Add(Me.chkOnProCalculationFml)
+        Me._groupBox3.Controls.Add(Me.chkProOnOpen)
+        Me._groupBox3.Controls.Add(Me.btnProtect)
+        Me._groupBox3.Controls.Add(Me.chkOnProChnCell)
+        Me._groupBox3.Controls.Add(Me.chkOnProExcelFml)
+        Me._groupBox3.Controls.Add(Me.chkOnProSltCell)
+        Me._groupBox3.Controls.Add(Me.txtProCode)
+        Me._groupBox3.Controls.Add(Me.chkProCode)
+        Me._groupBox3.Controls.Add(Me.rboProSome)
+        Me._groupBox3.Controls.Add(Me.rboProAll)
+        Me._groupBox3.Controls.Add(Me.rboNoPro)
         Me._groupBox3.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._groupBox3.Location = New System.Drawing.Point(13, 11)
         Me._groupBox3.Name = "grpFillPro"
@@ -1353,167 +1353,167 @@ Partial Class frmDgn_TmpProp
         Me._groupBox3.Tag = "48750"
         Me._groupBox3.Text = "填报保护R48750"
         '
-        'NinthOptionCheckBox
+        'chkOnProCalculationFmlUpd
         '
-        Me.NinthOptionCheckBox.AutoSize = True
-        Me.NinthOptionCheckBox.Location = New System.Drawing.Point(40, 236)
-        Me.NinthOptionCheckBox.Name = "chkOnProCalculationFmlUpd"
-        Me.NinthOptionCheckBox.Size = New System.Drawing.Size(161, 17)
-        Me.NinthOptionCheckBox.TabIndex = 2
-        Me.NinthOptionCheckBox.Tag = "R48843"
-        Me.NinthOptionCheckBox.Text = "修改时重新计算Excel公式"
-        Me.NinthOptionCheckBox.UseSelectable = True
+        Me.chkOnProCalculationFmlUpd.AutoSize = True
+        Me.chkOnProCalculationFmlUpd.Location = New System.Drawing.Point(40, 236)
+        Me.chkOnProCalculationFmlUpd.Name = "chkOnProCalculationFmlUpd"
+        Me.chkOnProCalculationFmlUpd.Size = New System.Drawing.Size(161, 17)
+        Me.chkOnProCalculationFmlUpd.TabIndex = 2
+        Me.chkOnProCalculationFmlUpd.Tag = "R48843"
+        Me.chkOnProCalculationFmlUpd.Text = "修改时重新计算Excel公式"
+        Me.chkOnProCalculationFmlUpd.UseSelectable = True
         '
-        'EighthOptionCheckBox
+        'chkOnProCalculationFml
         '
-        Me.EighthOptionCheckBox.AutoSize = True
-        Me.EighthOptionCheckBox.Location = New System.Drawing.Point(40, 214)
-        Me.EighthOptionCheckBox.Name = "chkOnProCalculationFml"
-        Me.EighthOptionCheckBox.Size = New System.Drawing.Size(161, 17)
-        Me.EighthOptionCheckBox.TabIndex = 2
-        Me.EighthOptionCheckBox.Tag = "R48842"
-        Me.EighthOptionCheckBox.Text = "查看时重新计算Excel公式"
-        Me.EighthOptionCheckBox.UseSelectable = True
+        Me.chkOnProCalculationFml.AutoSize = True
+        Me.chkOnProCalculationFml.Location = New System.Drawing.Point(40, 214)
+        Me.chkOnProCalculationFml.Name = "chkOnProCalculationFml"
+        Me.chkOnProCalculationFml.Size = New System.Drawing.Size(161, 17)
+        Me.chkOnProCalculationFml.TabIndex = 2
+        Me.chkOnProCalculationFml.Tag = "R48842"
+        Me.chkOnProCalculationFml.Text = "查看时重新计算Excel公式"
+        Me.chkOnProCalculationFml.UseSelectable = True
         '
-        'FourthOptionCheckBox
+        'chkProOnOpen
         '
-        Me.FourthOptionCheckBox.AutoSize = True
-        Me.FourthOptionCheckBox.Location = New System.Drawing.Point(19, 280)
-        Me.FourthOptionCheckBox.Name = "chkProOnOpen"
-        Me.FourthOptionCheckBox.Size = New System.Drawing.Size(120, 17)
-        Me.FourthOptionCheckBox.TabIndex = 2
-        Me.FourthOptionCheckBox.Tag = "48840"
-        Me.FourthOptionCheckBox.Text = "查看时保护工作簿"
-        Me.FourthOptionCheckBox.UseSelectable = True
+        Me.chkProOnOpen.AutoSize = True
+        Me.chkProOnOpen.Location = New System.Drawing.Point(19, 280)
+        Me.chkProOnOpen.Name = "chkProOnOpen"
+        Me.chkProOnOpen.Size = New System.Drawing.Size(120, 17)
+        Me.chkProOnOpen.TabIndex = 2
+        Me.chkProOnOpen.Tag = "48840"
+        Me.chkProOnOpen.Text = "查看时保护工作簿"
+        Me.chkProOnOpen.UseSelectable = True
         '
-        'ActionButton03
+        'btnProtect
         '
-        Me.ActionButton03.Location = New System.Drawing.Point(37, 90)
-        Me.ActionButton03.Name = "btnProtect"
-        Me.ActionButton03.Size = New System.Drawing.Size(168, 23)
-        Me.ActionButton03.TabIndex = 8
-        Me.ActionButton03.Tag = "48839"
-        Me.ActionButton03.Text = "设置需要保护的工作表"
-        Me.ActionButton03.UseSelectable = True
+        Me.btnProtect.Location = New System.Drawing.Point(37, 90)
+        Me.btnProtect.Name = "btnProtect"
+        Me.btnProtect.Size = New System.Drawing.Size(168, 23)
+        Me.btnProtect.TabIndex = 8
+        Me.btnProtect.Tag = "48839"
+        Me.btnProtect.Text = "设置需要保护的工作表"
+        Me.btnProtect.UseSelectable = True
         '
-        'ToggleCheckBox02
+        'chkOnProChnCell
         '
-        Me.ToggleCheckBox02.AutoSize = True
-        Me.ToggleCheckBox02.Location = New System.Drawing.Point(19, 258)
-        Me.ToggleCheckBox02.Name = "chkOnProChnCell"
-        Me.ToggleCheckBox02.Size = New System.Drawing.Size(199, 17)
-        Me.ToggleCheckBox02.TabIndex = 7
-        Me.ToggleCheckBox02.Tag = "48757"
-        Me.ToggleCheckBox02.Text = "保护时，单元格格式可调R48757"
-        Me.ToggleCheckBox02.UseSelectable = True
+        Me.chkOnProChnCell.AutoSize = True
+        Me.chkOnProChnCell.Location = New System.Drawing.Point(19, 258)
+        Me.chkOnProChnCell.Name = "chkOnProChnCell"
+        Me.chkOnProChnCell.Size = New System.Drawing.Size(199, 17)
+        Me.chkOnProChnCell.TabIndex = 7
+        Me.chkOnProChnCell.Tag = "48757"
+        Me.chkOnProChnCell.Text = "保护时，单元格格式可调R48757"
+        Me.chkOnProChnCell.UseSelectable = True
         '
-        'ToggleCheckBox03
+        'chkOnProExcelFml
         '
-        Me.ToggleCheckBox03.AutoSize = True
-        Me.ToggleCheckBox03.Location = New System.Drawing.Point(19, 190)
-        Me.ToggleCheckBox03.Name = "chkOnProExcelFml"
-        Me.ToggleCheckBox03.Size = New System.Drawing.Size(192, 17)
-        Me.ToggleCheckBox03.TabIndex = 6
-        Me.ToggleCheckBox03.Tag = "48756"
-        Me.ToggleCheckBox03.Text = "保护时，锁定Excel公式R48756"
-        Me.ToggleCheckBox03.UseSelectable = True
+        Me.chkOnProExcelFml.AutoSize = True
+        Me.chkOnProExcelFml.Location = New System.Drawing.Point(19, 190)
+        Me.chkOnProExcelFml.Name = "chkOnProExcelFml"
+        Me.chkOnProExcelFml.Size = New System.Drawing.Size(192, 17)
+        Me.chkOnProExcelFml.TabIndex = 6
+        Me.chkOnProExcelFml.Tag = "48756"
+        Me.chkOnProExcelFml.Text = "保护时，锁定Excel公式R48756"
+        Me.chkOnProExcelFml.UseSelectable = True
         '
-        'ToggleCheckBox04
+        'chkOnProSltCell
         '
-        Me.ToggleCheckBox04.AutoSize = True
-        Me.ToggleCheckBox04.Location = New System.Drawing.Point(19, 168)
-        Me.ToggleCheckBox04.Name = "chkOnProSltCell"
-        Me.ToggleCheckBox04.Size = New System.Drawing.Size(211, 17)
-        Me.ToggleCheckBox04.TabIndex = 5
-        Me.ToggleCheckBox04.Tag = "48755"
-        Me.ToggleCheckBox04.Text = "保护时，可选定锁定单元格R48755"
-        Me.ToggleCheckBox04.UseSelectable = True
+        Me.chkOnProSltCell.AutoSize = True
+        Me.chkOnProSltCell.Location = New System.Drawing.Point(19, 168)
+        Me.chkOnProSltCell.Name = "chkOnProSltCell"
+        Me.chkOnProSltCell.Size = New System.Drawing.Size(211, 17)
+        Me.chkOnProSltCell.TabIndex = 5
+        Me.chkOnProSltCell.Tag = "48755"
+        Me.chkOnProSltCell.Text = "保护时，可选定锁定单元格R48755"
+        Me.chkOnProSltCell.UseSelectable = True
         '
-        'NoteTextBox
-        '
-        '
+        'txtProCode
         '
         '
-        Me.NoteTextBox.CustomButton.Image = Nothing
-        Me.NoteTextBox.CustomButton.Location = New System.Drawing.Point(144, 1)
-        Me.NoteTextBox.CustomButton.Name = ""
-        Me.NoteTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.NoteTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.NoteTextBox.CustomButton.TabIndex = 1
-        Me.NoteTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.NoteTextBox.CustomButton.UseSelectable = True
-        Me.NoteTextBox.CustomButton.Visible = False
-        Me.NoteTextBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.NoteTextBox.Lines = New String(-1) {}
-        Me.NoteTextBox.Location = New System.Drawing.Point(37, 141)
-        Me.NoteTextBox.MaxLength = 32767
-        Me.NoteTextBox.Name = "txtProCode"
-        Me.NoteTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
-        Me.NoteTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.NoteTextBox.SelectedText = ""
-        Me.NoteTextBox.SelectionLength = 0
-        Me.NoteTextBox.SelectionStart = 0
-        Me.NoteTextBox.ShortcutsEnabled = True
-        Me.NoteTextBox.Size = New System.Drawing.Size(168, 25)
-        Me.NoteTextBox.TabIndex = 4
-        Me.NoteTextBox.UseSelectable = True
-        Me.NoteTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.NoteTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.NoteTextBox.WordWrap = True
         '
-        'ToggleCheckBox05
         '
-        Me.ToggleCheckBox05.AutoSize = True
-        Me.ToggleCheckBox05.Location = New System.Drawing.Point(19, 119)
-        Me.ToggleCheckBox05.Name = "chkProCode"
-        Me.ToggleCheckBox05.Size = New System.Drawing.Size(139, 17)
-        Me.ToggleCheckBox05.TabIndex = 3
-        Me.ToggleCheckBox05.Tag = "48754"
-        Me.ToggleCheckBox05.Text = "自设保护密码R48754"
-        Me.ToggleCheckBox05.UseSelectable = True
+        Me.txtProCode.CustomButton.Image = Nothing
+        Me.txtProCode.CustomButton.Location = New System.Drawing.Point(144, 1)
+        Me.txtProCode.CustomButton.Name = ""
+        Me.txtProCode.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.txtProCode.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.txtProCode.CustomButton.TabIndex = 1
+        Me.txtProCode.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.txtProCode.CustomButton.UseSelectable = True
+        Me.txtProCode.CustomButton.Visible = False
+        Me.txtProCode.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.txtProCode.Lines = New String(-1) {}
+        Me.txtProCode.Location = New System.Drawing.Point(37, 141)
+        Me.txtProCode.MaxLength = 32767
+        Me.txtProCode.Name = "txtProCode"
+        Me.txtProCode.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtProCode.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.txtProCode.SelectedText = ""
+        Me.txtProCode.SelectionLength = 0
+        Me.txtProCode.SelectionStart = 0
+        Me.txtProCode.ShortcutsEnabled = True
+        Me.txtProCode.Size = New System.Drawing.Size(168, 25)
+        Me.txtProCode.TabIndex = 4
+        Me.txtProCode.UseSelectable = True
+        Me.txtProCode.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.txtProCode.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.txtProCode.WordWrap = True
         '
-        'ChoiceRadioButton01
+        'chkProCode
         '
-        Me.ChoiceRadioButton01.AutoSize = True
-        Me.ChoiceRadioButton01.Location = New System.Drawing.Point(19, 68)
-        Me.ChoiceRadioButton01.Name = "rboProSome"
-        Me.ChoiceRadioButton01.Size = New System.Drawing.Size(151, 17)
-        Me.ChoiceRadioButton01.TabIndex = 2
-        Me.ChoiceRadioButton01.TabStop = True
-        Me.ChoiceRadioButton01.Tag = "48753"
-        Me.ChoiceRadioButton01.Text = "保护部分工作表R48753"
-        Me.ChoiceRadioButton01.UseSelectable = True
+        Me.chkProCode.AutoSize = True
+        Me.chkProCode.Location = New System.Drawing.Point(19, 119)
+        Me.chkProCode.Name = "chkProCode"
+        Me.chkProCode.Size = New System.Drawing.Size(139, 17)
+        Me.chkProCode.TabIndex = 3
+        Me.chkProCode.Tag = "48754"
+        Me.chkProCode.Text = "自设保护密码R48754"
+        Me.chkProCode.UseSelectable = True
         '
-        'ChoiceRadioButton02
+        'rboProSome
         '
-        Me.ChoiceRadioButton02.AutoSize = True
-        Me.ChoiceRadioButton02.Location = New System.Drawing.Point(19, 45)
-        Me.ChoiceRadioButton02.Name = "rboProAll"
-        Me.ChoiceRadioButton02.Size = New System.Drawing.Size(151, 17)
-        Me.ChoiceRadioButton02.TabIndex = 1
-        Me.ChoiceRadioButton02.TabStop = True
-        Me.ChoiceRadioButton02.Tag = "48752"
-        Me.ChoiceRadioButton02.Text = "保护全部工作表R48752"
-        Me.ChoiceRadioButton02.UseSelectable = True
+        Me.rboProSome.AutoSize = True
+        Me.rboProSome.Location = New System.Drawing.Point(19, 68)
+        Me.rboProSome.Name = "rboProSome"
+        Me.rboProSome.Size = New System.Drawing.Size(151, 17)
+        Me.rboProSome.TabIndex = 2
+        Me.rboProSome.TabStop = True
+        Me.rboProSome.Tag = "48753"
+        Me.rboProSome.Text = "保护部分工作表R48753"
+        Me.rboProSome.UseSelectable = True
         '
-        'ChoiceRadioButton03
+        'rboProAll
         '
-        Me.ChoiceRadioButton03.AutoSize = True
-        Me.ChoiceRadioButton03.Location = New System.Drawing.Point(19, 22)
-        Me.ChoiceRadioButton03.Name = "rboNoPro"
-        Me.ChoiceRadioButton03.Size = New System.Drawing.Size(103, 17)
-        Me.ChoiceRadioButton03.TabIndex = 0
-        Me.ChoiceRadioButton03.TabStop = True
-        Me.ChoiceRadioButton03.Tag = "48751"
-        Me.ChoiceRadioButton03.Text = "不保护R48751"
-        Me.ChoiceRadioButton03.UseSelectable = True
+        Me.rboProAll.AutoSize = True
+        Me.rboProAll.Location = New System.Drawing.Point(19, 45)
+        Me.rboProAll.Name = "rboProAll"
+        Me.rboProAll.Size = New System.Drawing.Size(151, 17)
+        Me.rboProAll.TabIndex = 1
+        Me.rboProAll.TabStop = True
+        Me.rboProAll.Tag = "48752"
+        Me.rboProAll.Text = "保护全部工作表R48752"
+        Me.rboProAll.UseSelectable = True
+        '
+        'rboNoPro
+        '
+        Me.rboNoPro.AutoSize = True
+        Me.rboNoPro.Location = New System.Drawing.Point(19, 22)
+        Me.rboNoPro.Name = "rboNoPro"
+        Me.rboNoPro.Size = New System.Drawing.Size(103, 17)
+        Me.rboNoPro.TabIndex = 0
+        Me.rboNoPro.TabStop = True
+        Me.rboNoPro.Tag = "48751"
+        Me.rboNoPro.Text = "不保护R48751"
+        Me.rboNoPro.UseSelectable = True
         '
         '_featureTab
         '
         Me._featureTab.BackColor = System.Drawing.Color.White
-        Me._featureTab.Controls.Add(Me.SeventeenthOptionCheckBox)
-        Me._featureTab.Controls.Add(Me.ToggleCheckBox15)
-        Me._featureTab.Controls.Add(Me.ToggleCheckBox16)
+        Me._featureTab.Controls.Add(Me.chkMbEnable)
+        Me._featureTab.Controls.Add(Me.chkCanDownload)
+        Me._featureTab.Controls.Add(Me.chkWebFillable)
         Me._featureTab.Location = New System.Drawing.Point(4, 26)
         Me._featureTab.Name = "tpgWeb"
         Me._featureTab.Padding = New System.Windows.Forms.Padding(3)
@@ -1522,53 +1522,53 @@ Partial Class frmDgn_TmpProp
         Me._featureTab.Tag = "48705"
         Me._featureTab.Text = "web填报R48705"
         '
-        'SeventeenthOptionCheckBox
+        'chkMbEnable
         '
-        Me.SeventeenthOptionCheckBox.AutoSize = True
-        Me.SeventeenthOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.SeventeenthOptionCheckBox.Location = New System.Drawing.Point(43, 87)
-        Me.SeventeenthOptionCheckBox.Name = "chkMbEnable"
-        Me.SeventeenthOptionCheckBox.Size = New System.Drawing.Size(96, 17)
-        Me.SeventeenthOptionCheckBox.TabIndex = 2
-        Me.SeventeenthOptionCheckBox.Tag = "59118"
-        Me.SeventeenthOptionCheckBox.Text = "允许手机填报"
-        Me.SeventeenthOptionCheckBox.UseSelectable = True
+        Me.chkMbEnable.AutoSize = True
+        Me.chkMbEnable.BackColor = System.Drawing.Color.Transparent
+        Me.chkMbEnable.Location = New System.Drawing.Point(43, 87)
+        Me.chkMbEnable.Name = "chkMbEnable"
+        Me.chkMbEnable.Size = New System.Drawing.Size(96, 17)
+        Me.chkMbEnable.TabIndex = 2
+        Me.chkMbEnable.Tag = "59118"
+        Me.chkMbEnable.Text = "允许手机填报"
+        Me.chkMbEnable.UseSelectable = True
         '
-        'ToggleCheckBox15
+        'chkCanDownload
         '
-        Me.ToggleCheckBox15.AutoSize = True
-        Me.ToggleCheckBox15.BackColor = System.Drawing.Color.Transparent
-        Me.ToggleCheckBox15.Location = New System.Drawing.Point(43, 64)
-        Me.ToggleCheckBox15.Name = "chkCanDownload"
-        Me.ToggleCheckBox15.Size = New System.Drawing.Size(187, 17)
-        Me.ToggleCheckBox15.TabIndex = 1
-        Me.ToggleCheckBox15.Tag = "48781"
-        Me.ToggleCheckBox15.Text = "允许通过web下载模板R48781"
-        Me.ToggleCheckBox15.UseSelectable = True
+        Me.chkCanDownload.AutoSize = True
+        Me.chkCanDownload.BackColor = System.Drawing.Color.Transparent
+        Me.chkCanDownload.Location = New System.Drawing.Point(43, 64)
+        Me.chkCanDownload.Name = "chkCanDownload"
+        Me.chkCanDownload.Size = New System.Drawing.Size(187, 17)
+        Me.chkCanDownload.TabIndex = 1
+        Me.chkCanDownload.Tag = "48781"
+        Me.chkCanDownload.Text = "允许通过web下载模板R48781"
+        Me.chkCanDownload.UseSelectable = True
         '
-        'ToggleCheckBox16
+        'chkWebFillable
         '
-        Me.ToggleCheckBox16.AutoSize = True
-        Me.ToggleCheckBox16.BackColor = System.Drawing.Color.Transparent
-        Me.ToggleCheckBox16.Location = New System.Drawing.Point(43, 41)
-        Me.ToggleCheckBox16.Name = "chkWebFillable"
-        Me.ToggleCheckBox16.Size = New System.Drawing.Size(163, 17)
-        Me.ToggleCheckBox16.TabIndex = 0
-        Me.ToggleCheckBox16.Tag = "48780"
-        Me.ToggleCheckBox16.Text = "允许通过web填报R48780"
-        Me.ToggleCheckBox16.UseSelectable = True
+        Me.chkWebFillable.AutoSize = True
+        Me.chkWebFillable.BackColor = System.Drawing.Color.Transparent
+        Me.chkWebFillable.Location = New System.Drawing.Point(43, 41)
+        Me.chkWebFillable.Name = "chkWebFillable"
+        Me.chkWebFillable.Size = New System.Drawing.Size(163, 17)
+        Me.chkWebFillable.TabIndex = 0
+        Me.chkWebFillable.Tag = "48780"
+        Me.chkWebFillable.Text = "允许通过web填报R48780"
+        Me.chkWebFillable.UseSelectable = True
         '
         '_lockExpTab
         '
         Me._lockExpTab.BackColor = System.Drawing.Color.White
-        Me._lockExpTab.Controls.Add(Me.SecondNotesBox)
-        Me._lockExpTab.Controls.Add(Me.FirstNotesBox)
-        Me._lockExpTab.Controls.Add(Me.VirtualButton)
-        Me._lockExpTab.Controls.Add(Me.VirtualLabel)
-        Me._lockExpTab.Controls.Add(Me.FirstOptionCheckBox)
-        Me._lockExpTab.Controls.Add(Me.ActionButton02)
+        Me._lockExpTab.Controls.Add(Me.txtLockDeleteExp)
+        Me._lockExpTab.Controls.Add(Me.txtLockExp)
+        Me._lockExpTab.Controls.Add(Me.cmdLockDeleteExp)
+        Me._lockExpTab.Controls.Add(Me.lblDeleteMarkExpTip)
+        Me._lockExpTab.Controls.Add(Me.ChkLockDeleteExp)
+        Me._lockExpTab.Controls.Add(Me.btnExp)
         Me._lockExpTab.Controls.Add(Me._label10)
-        Me._lockExpTab.Controls.Add(Me.ToggleCheckBox17)
+        Me._lockExpTab.Controls.Add(Me.chkLockExp)
         Me._lockExpTab.Location = New System.Drawing.Point(4, 26)
         Me._lockExpTab.Name = "tpglock"
         Me._lockExpTab.Padding = New System.Windows.Forms.Padding(3)
@@ -1577,72 +1577,72 @@ Partial Class frmDgn_TmpProp
         Me._lockExpTab.Tag = "48706"
         Me._lockExpTab.Text = "锁定条件R48706"
         '
-        'SecondNotesBox
+        'txtLockDeleteExp
         '
-        Me.SecondNotesBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.txtLockDeleteExp.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondNotesBox.Location = New System.Drawing.Point(50, 325)
-        Me.SecondNotesBox.Name = "txtLockDeleteExp"
-        Me.SecondNotesBox.ReadOnly = True
-        Me.SecondNotesBox.Size = New System.Drawing.Size(500, 231)
-        Me.SecondNotesBox.TabIndex = 7
-        Me.SecondNotesBox.Text = ""
+        Me.txtLockDeleteExp.Location = New System.Drawing.Point(50, 325)
+        Me.txtLockDeleteExp.Name = "txtLockDeleteExp"
+        Me.txtLockDeleteExp.ReadOnly = True
+        Me.txtLockDeleteExp.Size = New System.Drawing.Size(500, 231)
+        Me.txtLockDeleteExp.TabIndex = 7
+        Me.txtLockDeleteExp.Text = ""
         '
-        'FirstNotesBox
+        'txtLockExp
         '
-        Me.FirstNotesBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtLockExp.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.FirstNotesBox.Location = New System.Drawing.Point(50, 93)
-        Me.FirstNotesBox.Name = "txtLockExp"
-        Me.FirstNotesBox.ReadOnly = True
-        Me.FirstNotesBox.Size = New System.Drawing.Size(500, 157)
-        Me.FirstNotesBox.TabIndex = 3
-        Me.FirstNotesBox.Text = ""
+        Me.txtLockExp.Location = New System.Drawing.Point(50, 93)
+        Me.txtLockExp.Name = "txtLockExp"
+        Me.txtLockExp.ReadOnly = True
+        Me.txtLockExp.Size = New System.Drawing.Size(500, 157)
+        Me.txtLockExp.TabIndex = 3
+        Me.txtLockExp.Text = ""
         '
-        'VirtualButton
+        'cmdLockDeleteExp
         '
-        Me.VirtualButton.Location = New System.Drawing.Point(50, 296)
-        Me.VirtualButton.Name = "cmdLockDeleteExp"
-        Me.VirtualButton.Size = New System.Drawing.Size(109, 23)
-        Me.VirtualButton.TabIndex = 6
-        Me.VirtualButton.Tag = "48792"
-        Me.VirtualButton.Text = "表达式R48792"
-        Me.VirtualButton.UseSelectable = True
+        Me.cmdLockDeleteExp.Location = New System.Drawing.Point(50, 296)
+        Me.cmdLockDeleteExp.Name = "cmdLockDeleteExp"
+        Me.cmdLockDeleteExp.Size = New System.Drawing.Size(109, 23)
+        Me.cmdLockDeleteExp.TabIndex = 6
+        Me.cmdLockDeleteExp.Tag = "48792"
+        Me.cmdLockDeleteExp.Text = "表达式R48792"
+        Me.cmdLockDeleteExp.UseSelectable = True
         '
-        'VirtualLabel
+        'lblDeleteMarkExpTip
         '
-        Me.VirtualLabel.AutoSize = True
-        Me.VirtualLabel.BackColor = System.Drawing.Color.Transparent
-        Me.VirtualLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.VirtualLabel.Location = New System.Drawing.Point(47, 275)
-        Me.VirtualLabel.Name = "lblDeleteMarkExpTip"
-        Me.VirtualLabel.Size = New System.Drawing.Size(323, 17)
-        Me.VirtualLabel.TabIndex = 5
-        Me.VirtualLabel.Tag = "48791"
-        Me.VirtualLabel.Text = "可单击下方的[表达式]按钮，输入锁定条件表达式。R48791"
+        Me.lblDeleteMarkExpTip.AutoSize = True
+        Me.lblDeleteMarkExpTip.BackColor = System.Drawing.Color.Transparent
+        Me.lblDeleteMarkExpTip.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.lblDeleteMarkExpTip.Location = New System.Drawing.Point(47, 275)
+        Me.lblDeleteMarkExpTip.Name = "lblDeleteMarkExpTip"
+        Me.lblDeleteMarkExpTip.Size = New System.Drawing.Size(323, 17)
+        Me.lblDeleteMarkExpTip.TabIndex = 5
+        Me.lblDeleteMarkExpTip.Tag = "48791"
+        Me.lblDeleteMarkExpTip.Text = "可单击下方的[表达式]按钮，输入锁定条件表达式。R48791"
         '
-        'FirstOptionCheckBox
+        'ChkLockDeleteExp
         '
-        Me.FirstOptionCheckBox.AutoSize = True
-        Me.FirstOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.FirstOptionCheckBox.Location = New System.Drawing.Point(26, 256)
-        Me.FirstOptionCheckBox.Name = "ChkLockDeleteExp"
-        Me.FirstOptionCheckBox.Size = New System.Drawing.Size(312, 17)
-        Me.FirstOptionCheckBox.TabIndex = 4
-        Me.FirstOptionCheckBox.Tag = "25853"
-        Me.FirstOptionCheckBox.Text = "满足下列条件的表单将被锁定，可以修改，但不能删除"
-        Me.FirstOptionCheckBox.UseSelectable = True
+        Me.ChkLockDeleteExp.AutoSize = True
+        Me.ChkLockDeleteExp.BackColor = System.Drawing.Color.Transparent
+        Me.ChkLockDeleteExp.Location = New System.Drawing.Point(26, 256)
+        Me.ChkLockDeleteExp.Name = "ChkLockDeleteExp"
+        Me.ChkLockDeleteExp.Size = New System.Drawing.Size(312, 17)
+        Me.ChkLockDeleteExp.TabIndex = 4
+        Me.ChkLockDeleteExp.Tag = "25853"
+        Me.ChkLockDeleteExp.Text = "满足下列条件的表单将被锁定，可以修改，但不能删除"
+        Me.ChkLockDeleteExp.UseSelectable = True
         '
-        'ActionButton02
+        'btnExp
         '
-        Me.ActionButton02.Location = New System.Drawing.Point(50, 64)
-        Me.ActionButton02.Name = "btnExp"
-        Me.ActionButton02.Size = New System.Drawing.Size(108, 23)
-        Me.ActionButton02.TabIndex = 2
-        Me.ActionButton02.Tag = "48792"
-        Me.ActionButton02.Text = "表达式R48792"
-        Me.ActionButton02.UseSelectable = True
+        Me.btnExp.Location = New System.Drawing.Point(50, 64)
+        Me.btnExp.Name = "btnExp"
+        Me.btnExp.Size = New System.Drawing.Size(108, 23)
+        Me.btnExp.TabIndex = 2
+        Me.btnExp.Tag = "48792"
+        Me.btnExp.Text = "表达式R48792"
+        Me.btnExp.UseSelectable = True
         '
         '_label10
         '
@@ -1656,77 +1656,77 @@ Partial Class frmDgn_TmpProp
         Me._label10.Tag = "48791"
         Me._label10.Text = "可单击下方的[表达式]按钮，输入锁定条件表达式。R48791"
         '
-        'ToggleCheckBox17
+        'chkLockExp
         '
-        Me.ToggleCheckBox17.AutoSize = True
-        Me.ToggleCheckBox17.BackColor = System.Drawing.Color.Transparent
-        Me.ToggleCheckBox17.Location = New System.Drawing.Point(26, 19)
-        Me.ToggleCheckBox17.Name = "chkLockExp"
-        Me.ToggleCheckBox17.Size = New System.Drawing.Size(319, 17)
-        Me.ToggleCheckBox17.TabIndex = 0
-        Me.ToggleCheckBox17.Tag = "48790"
-        Me.ToggleCheckBox17.Text = "满足下面条件的表单将锁定，不能修改和删除。R48790"
-        Me.ToggleCheckBox17.UseSelectable = True
+        Me.chkLockExp.AutoSize = True
+        Me.chkLockExp.BackColor = System.Drawing.Color.Transparent
+        Me.chkLockExp.Location = New System.Drawing.Point(26, 19)
+        Me.chkLockExp.Name = "chkLockExp"
+        Me.chkLockExp.Size = New System.Drawing.Size(319, 17)
+        Me.chkLockExp.TabIndex = 0
+        Me.chkLockExp.Tag = "48790"
+        Me.chkLockExp.Text = "满足下面条件的表单将锁定，不能修改和删除。R48790"
+        Me.chkLockExp.UseSelectable = True
         '
-        'NotesTab
+        'tpgHid
         '
-        Me.NotesTab.Controls.Add(Me.ThirdNotesBox)
-        Me.NotesTab.Controls.Add(Me.SecondActionButton)
-        Me.NotesTab.Controls.Add(Me.SixthCaptionLabel)
-        Me.NotesTab.Controls.Add(Me.FourteenthOptionCheckBox)
-        Me.NotesTab.Location = New System.Drawing.Point(4, 26)
-        Me.NotesTab.Name = "tpgHid"
-        Me.NotesTab.Padding = New System.Windows.Forms.Padding(3)
-        Me.NotesTab.Size = New System.Drawing.Size(579, 569)
-        Me.NotesTab.TabIndex = 9
-        Me.NotesTab.Tag = "48849"
-        Me.NotesTab.Text = "隐藏条件"
-        Me.NotesTab.UseVisualStyleBackColor = True
+        Me.tpgHid.Controls.Add(Me.txtHidExp)
+        Me.tpgHid.Controls.Add(Me.btnHidExp)
+        Me.tpgHid.Controls.Add(Me.MetroLabel4)
+        Me.tpgHid.Controls.Add(Me.chkHidExp)
+        Me.tpgHid.Location = New System.Drawing.Point(4, 26)
+        Me.tpgHid.Name = "tpgHid"
+        Me.tpgHid.Padding = New System.Windows.Forms.Padding(3)
+        Me.tpgHid.Size = New System.Drawing.Size(579, 569)
+        Me.tpgHid.TabIndex = 9
+        Me.tpgHid.Tag = "48849"
+        Me.tpgHid.Text = "隐藏条件"
+        Me.tpgHid.UseVisualStyleBackColor = True
         '
-        'ThirdNotesBox
+        'txtHidExp
         '
-        Me.ThirdNotesBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.txtHidExp.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ThirdNotesBox.Location = New System.Drawing.Point(50, 93)
-        Me.ThirdNotesBox.Name = "txtHidExp"
-        Me.ThirdNotesBox.ReadOnly = True
-        Me.ThirdNotesBox.Size = New System.Drawing.Size(500, 157)
-        Me.ThirdNotesBox.TabIndex = 7
-        Me.ThirdNotesBox.Text = ""
+        Me.txtHidExp.Location = New System.Drawing.Point(50, 93)
+        Me.txtHidExp.Name = "txtHidExp"
+        Me.txtHidExp.ReadOnly = True
+        Me.txtHidExp.Size = New System.Drawing.Size(500, 157)
+        Me.txtHidExp.TabIndex = 7
+        Me.txtHidExp.Text = ""
         '
-        'SecondActionButton
+        'btnHidExp
         '
-        Me.SecondActionButton.Location = New System.Drawing.Point(50, 64)
-        Me.SecondActionButton.Name = "btnHidExp"
-        Me.SecondActionButton.Size = New System.Drawing.Size(108, 23)
-        Me.SecondActionButton.TabIndex = 6
-        Me.SecondActionButton.Tag = "48792"
-        Me.SecondActionButton.Text = "表达式R48792"
-        Me.SecondActionButton.UseSelectable = True
+        Me.btnHidExp.Location = New System.Drawing.Point(50, 64)
+        Me.btnHidExp.Name = "btnHidExp"
+        Me.btnHidExp.Size = New System.Drawing.Size(108, 23)
+        Me.btnHidExp.TabIndex = 6
+        Me.btnHidExp.Tag = "48792"
+        Me.btnHidExp.Text = "表达式R48792"
+        Me.btnHidExp.UseSelectable = True
         '
-        'SixthCaptionLabel
+        'MetroLabel4
         '
-        Me.SixthCaptionLabel.AutoSize = True
-        Me.SixthCaptionLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SixthCaptionLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.SixthCaptionLabel.Location = New System.Drawing.Point(47, 39)
-        Me.SixthCaptionLabel.Name = "MetroLabel4"
-        Me.SixthCaptionLabel.Size = New System.Drawing.Size(268, 17)
-        Me.SixthCaptionLabel.TabIndex = 5
-        Me.SixthCaptionLabel.Tag = "48851"
-        Me.SixthCaptionLabel.Text = "可单击下方的[表达式]按钮，输入隐藏条件表达式"
+        Me.MetroLabel4.AutoSize = True
+        Me.MetroLabel4.BackColor = System.Drawing.Color.Transparent
+        Me.MetroLabel4.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MetroLabel4.Location = New System.Drawing.Point(47, 39)
+        Me.MetroLabel4.Name = "MetroLabel4"
+        Me.MetroLabel4.Size = New System.Drawing.Size(268, 17)
+        Me.MetroLabel4.TabIndex = 5
+        Me.MetroLabel4.Tag = "48851"
+        Me.MetroLabel4.Text = "可单击下方的[表达式]按钮，输入隐藏条件表达式"
         '
-        'FourteenthOptionCheckBox
+        'chkHidExp
         '
-        Me.FourteenthOptionCheckBox.AutoSize = True
-        Me.FourteenthOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.FourteenthOptionCheckBox.Location = New System.Drawing.Point(26, 19)
-        Me.FourteenthOptionCheckBox.Name = "chkHidExp"
-        Me.FourteenthOptionCheckBox.Size = New System.Drawing.Size(312, 17)
-        Me.FourteenthOptionCheckBox.TabIndex = 4
-        Me.FourteenthOptionCheckBox.Tag = "48850"
-        Me.FourteenthOptionCheckBox.Text = "满足下面条件的表单将隐藏，在我的工作台中不可见。"
-        Me.FourteenthOptionCheckBox.UseSelectable = True
+        Me.chkHidExp.AutoSize = True
+        Me.chkHidExp.BackColor = System.Drawing.Color.Transparent
+        Me.chkHidExp.Location = New System.Drawing.Point(26, 19)
+        Me.chkHidExp.Name = "chkHidExp"
+        Me.chkHidExp.Size = New System.Drawing.Size(312, 17)
+        Me.chkHidExp.TabIndex = 4
+        Me.chkHidExp.Tag = "48850"
+        Me.chkHidExp.Text = "满足下面条件的表单将隐藏，在我的工作台中不可见。"
+        Me.chkHidExp.UseSelectable = True
         '
         '_queryTab
         '
@@ -1758,10 +1758,10 @@ Partial Class frmDgn_TmpProp
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me._groupBox6.BackColor = System.Drawing.Color.Transparent
-        Me._groupBox6.Controls.Add(Me.SecondaryNoteTextBox)
-        Me._groupBox6.Controls.Add(Me.ChoiceRadioButton04)
-        Me._groupBox6.Controls.Add(Me.ChoiceRadioButton05)
-        Me._groupBox6.Controls.Add(Me.TreeView)
+        Me._groupBox6.Controls.Add(Me.txtFormat)
+        Me._groupBox6.Controls.Add(Me.rboCustomer)
+        Me._groupBox6.Controls.Add(Me.rboDefault)
+        Me._groupBox6.Controls.Add(Me.tvDigestitem)
         Me._groupBox6.Controls.Add(Me._label9)
         Me._groupBox6.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._groupBox6.Location = New System.Drawing.Point(15, 81)
@@ -1772,86 +1772,86 @@ Partial Class frmDgn_TmpProp
         Me._groupBox6.Tag = "48801"
         Me._groupBox6.Text = "定义摘要信息的构成R48801"
         '
-        'SecondaryNoteTextBox
+        'txtFormat
         '
-        Me.SecondaryNoteTextBox.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.txtFormat.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         '
         '
         '
-        Me.SecondaryNoteTextBox.CustomButton.Image = Nothing
-        Me.SecondaryNoteTextBox.CustomButton.Location = New System.Drawing.Point(-132, 1)
-        Me.SecondaryNoteTextBox.CustomButton.Name = ""
-        Me.SecondaryNoteTextBox.CustomButton.Size = New System.Drawing.Size(377, 377)
-        Me.SecondaryNoteTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.SecondaryNoteTextBox.CustomButton.TabIndex = 1
-        Me.SecondaryNoteTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.SecondaryNoteTextBox.CustomButton.UseSelectable = True
-        Me.SecondaryNoteTextBox.CustomButton.Visible = False
-        Me.SecondaryNoteTextBox.Lines = New String(-1) {}
-        Me.SecondaryNoteTextBox.Location = New System.Drawing.Point(295, 89)
-        Me.SecondaryNoteTextBox.MaxLength = 32767
-        Me.SecondaryNoteTextBox.Multiline = True
-        Me.SecondaryNoteTextBox.Name = "txtFormat"
-        Me.SecondaryNoteTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.SecondaryNoteTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.SecondaryNoteTextBox.SelectedText = ""
-        Me.SecondaryNoteTextBox.SelectionLength = 0
-        Me.SecondaryNoteTextBox.SelectionStart = 0
-        Me.SecondaryNoteTextBox.ShortcutsEnabled = True
-        Me.SecondaryNoteTextBox.Size = New System.Drawing.Size(246, 379)
-        Me.SecondaryNoteTextBox.TabIndex = 4
-        Me.SecondaryNoteTextBox.UseSelectable = True
-        Me.SecondaryNoteTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.SecondaryNoteTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.SecondaryNoteTextBox.WordWrap = True
+        Me.txtFormat.CustomButton.Image = Nothing
+        Me.txtFormat.CustomButton.Location = New System.Drawing.Point(-132, 1)
+        Me.txtFormat.CustomButton.Name = ""
+        Me.txtFormat.CustomButton.Size = New System.Drawing.Size(377, 377)
+        Me.txtFormat.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.txtFormat.CustomButton.TabIndex = 1
+        Me.txtFormat.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.txtFormat.CustomButton.UseSelectable = True
+        Me.txtFormat.CustomButton.Visible = False
+        Me.txtFormat.Lines = New String(-1) {}
+        Me.txtFormat.Location = New System.Drawing.Point(295, 89)
+        Me.txtFormat.MaxLength = 32767
+        Me.txtFormat.Multiline = True
+        Me.txtFormat.Name = "txtFormat"
+        Me.txtFormat.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.txtFormat.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.txtFormat.SelectedText = ""
+        Me.txtFormat.SelectionLength = 0
+        Me.txtFormat.SelectionStart = 0
+        Me.txtFormat.ShortcutsEnabled = True
+        Me.txtFormat.Size = New System.Drawing.Size(246, 379)
+        Me.txtFormat.TabIndex = 4
+        Me.txtFormat.UseSelectable = True
+        Me.txtFormat.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.txtFormat.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.txtFormat.WordWrap = True
         '
-        'ChoiceRadioButton04
+        'rboCustomer
         '
-        Me.ChoiceRadioButton04.AutoSize = True
-        Me.ChoiceRadioButton04.BackColor = System.Drawing.Color.Transparent
-        Me.ChoiceRadioButton04.Location = New System.Drawing.Point(295, 66)
-        Me.ChoiceRadioButton04.Name = "rboCustomer"
-        Me.ChoiceRadioButton04.Size = New System.Drawing.Size(127, 17)
-        Me.ChoiceRadioButton04.TabIndex = 3
-        Me.ChoiceRadioButton04.TabStop = True
-        Me.ChoiceRadioButton04.Tag = "48811"
-        Me.ChoiceRadioButton04.Text = "自定义格式R48811"
-        Me.ChoiceRadioButton04.UseSelectable = True
+        Me.rboCustomer.AutoSize = True
+        Me.rboCustomer.BackColor = System.Drawing.Color.Transparent
+        Me.rboCustomer.Location = New System.Drawing.Point(295, 66)
+        Me.rboCustomer.Name = "rboCustomer"
+        Me.rboCustomer.Size = New System.Drawing.Size(127, 17)
+        Me.rboCustomer.TabIndex = 3
+        Me.rboCustomer.TabStop = True
+        Me.rboCustomer.Tag = "48811"
+        Me.rboCustomer.Text = "自定义格式R48811"
+        Me.rboCustomer.UseSelectable = True
         '
-        'ChoiceRadioButton05
+        'rboDefault
         '
-        Me.ChoiceRadioButton05.AutoSize = True
-        Me.ChoiceRadioButton05.BackColor = System.Drawing.Color.Transparent
-        Me.ChoiceRadioButton05.Location = New System.Drawing.Point(295, 43)
-        Me.ChoiceRadioButton05.Name = "rboDefault"
-        Me.ChoiceRadioButton05.Size = New System.Drawing.Size(115, 17)
-        Me.ChoiceRadioButton05.TabIndex = 2
-        Me.ChoiceRadioButton05.TabStop = True
-        Me.ChoiceRadioButton05.Tag = "48810"
-        Me.ChoiceRadioButton05.Text = "默认格式R48810"
-        Me.ChoiceRadioButton05.UseSelectable = True
+        Me.rboDefault.AutoSize = True
+        Me.rboDefault.BackColor = System.Drawing.Color.Transparent
+        Me.rboDefault.Location = New System.Drawing.Point(295, 43)
+        Me.rboDefault.Name = "rboDefault"
+        Me.rboDefault.Size = New System.Drawing.Size(115, 17)
+        Me.rboDefault.TabIndex = 2
+        Me.rboDefault.TabStop = True
+        Me.rboDefault.Tag = "48810"
+        Me.rboDefault.Text = "默认格式R48810"
+        Me.rboDefault.UseSelectable = True
         '
-        'TreeView
+        'tvDigestitem
         '
-        Me.TreeView.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.tvDigestitem.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
             Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TreeView.CheckBoxes = True
-        Me.TreeView.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.TreeView.FullRowSelect = True
-        Me.TreeView.HideSelection = False
-        Me.TreeView.HotTracking = True
-        Me.TreeView.Indent = 21
-        Me.TreeView.ItemHeight = 23
-        Me.TreeView.LeafOnly = False
-        Me.TreeView.Location = New System.Drawing.Point(10, 43)
-        Me.TreeView.MultiSelect = True
-        Me.TreeView.Name = "tvDigestitem"
-        Me.TreeView.NeedDrawNodeCustom = False
-        Me.TreeView.ShowLines = False
-        Me.TreeView.Size = New System.Drawing.Size(269, 425)
-        Me.TreeView.TabIndex = 1
+        Me.tvDigestitem.CheckBoxes = True
+        Me.tvDigestitem.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.tvDigestitem.FullRowSelect = True
+        Me.tvDigestitem.HideSelection = False
+        Me.tvDigestitem.HotTracking = True
+        Me.tvDigestitem.Indent = 21
+        Me.tvDigestitem.ItemHeight = 23
+        Me.tvDigestitem.LeafOnly = False
+        Me.tvDigestitem.Location = New System.Drawing.Point(10, 43)
+        Me.tvDigestitem.MultiSelect = True
+        Me.tvDigestitem.Name = "tvDigestitem"
+        Me.tvDigestitem.NeedDrawNodeCustom = False
+        Me.tvDigestitem.ShowLines = False
+        Me.tvDigestitem.Size = New System.Drawing.Size(269, 425)
+        Me.tvDigestitem.TabIndex = 1
         '
         '_label9
         '
@@ -1882,9 +1882,9 @@ Partial Class frmDgn_TmpProp
         '
         Me._groupBox7.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me._groupBox7.Controls.Add(Me.ChoiceRadioButton09)
-        Me._groupBox7.Controls.Add(Me.ChoiceRadioButton10)
-        Me._groupBox7.Controls.Add(Me.ComboBox)
+        Me._groupBox7.Controls.Add(Me.rboAccountMonth)
+        Me._groupBox7.Controls.Add(Me.rboNaturlyMonth)
+        Me._groupBox7.Controls.Add(Me.cboCycle)
         Me._groupBox7.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._groupBox7.Location = New System.Drawing.Point(220, 199)
         Me._groupBox7.Name = "grpCycle"
@@ -1894,49 +1894,49 @@ Partial Class frmDgn_TmpProp
         Me._groupBox7.Tag = "48830"
         Me._groupBox7.Text = "统计周期R48830"
         '
-        'ChoiceRadioButton09
+        'rboAccountMonth
         '
-        Me.ChoiceRadioButton09.AutoSize = True
-        Me.ChoiceRadioButton09.Location = New System.Drawing.Point(24, 113)
-        Me.ChoiceRadioButton09.Name = "rboAccountMonth"
-        Me.ChoiceRadioButton09.Size = New System.Drawing.Size(219, 17)
-        Me.ChoiceRadioButton09.TabIndex = 2
-        Me.ChoiceRadioButton09.TabStop = True
-        Me.ChoiceRadioButton09.Tag = "48832"
-        Me.ChoiceRadioButton09.Text = "按财务月(从上月结帐日开始)R48832"
-        Me.ChoiceRadioButton09.UseSelectable = True
+        Me.rboAccountMonth.AutoSize = True
+        Me.rboAccountMonth.Location = New System.Drawing.Point(24, 113)
+        Me.rboAccountMonth.Name = "rboAccountMonth"
+        Me.rboAccountMonth.Size = New System.Drawing.Size(219, 17)
+        Me.rboAccountMonth.TabIndex = 2
+        Me.rboAccountMonth.TabStop = True
+        Me.rboAccountMonth.Tag = "48832"
+        Me.rboAccountMonth.Text = "按财务月(从上月结帐日开始)R48832"
+        Me.rboAccountMonth.UseSelectable = True
         '
-        'ChoiceRadioButton10
+        'rboNaturlyMonth
         '
-        Me.ChoiceRadioButton10.AutoSize = True
-        Me.ChoiceRadioButton10.Location = New System.Drawing.Point(24, 79)
-        Me.ChoiceRadioButton10.Name = "rboNaturlyMonth"
-        Me.ChoiceRadioButton10.Size = New System.Drawing.Size(178, 17)
-        Me.ChoiceRadioButton10.TabIndex = 1
-        Me.ChoiceRadioButton10.TabStop = True
-        Me.ChoiceRadioButton10.Tag = "48831"
-        Me.ChoiceRadioButton10.Text = "按自然月(从1号开始)R48831"
-        Me.ChoiceRadioButton10.UseSelectable = True
+        Me.rboNaturlyMonth.AutoSize = True
+        Me.rboNaturlyMonth.Location = New System.Drawing.Point(24, 79)
+        Me.rboNaturlyMonth.Name = "rboNaturlyMonth"
+        Me.rboNaturlyMonth.Size = New System.Drawing.Size(178, 17)
+        Me.rboNaturlyMonth.TabIndex = 1
+        Me.rboNaturlyMonth.TabStop = True
+        Me.rboNaturlyMonth.Tag = "48831"
+        Me.rboNaturlyMonth.Text = "按自然月(从1号开始)R48831"
+        Me.rboNaturlyMonth.UseSelectable = True
         '
-        'ComboBox
+        'cboCycle
         '
-        Me.ComboBox.DisplayMember = "text"
-        Me.ComboBox.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.ComboBox.FormattingEnabled = True
-        Me.ComboBox.ItemData = Nothing
-        Me.ComboBox.ItemHeight = 22
-        Me.ComboBox.Location = New System.Drawing.Point(24, 38)
-        Me.ComboBox.Name = "cboCycle"
-        Me.ComboBox.Size = New System.Drawing.Size(241, 28)
-        Me.ComboBox.TabIndex = 0
-        Me.ComboBox.UseSelectable = True
-        Me.ComboBox.ValueMember = "item"
+        Me.cboCycle.DisplayMember = "text"
+        Me.cboCycle.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.cboCycle.FormattingEnabled = True
+        Me.cboCycle.ItemData = Nothing
+        Me.cboCycle.ItemHeight = 22
+        Me.cboCycle.Location = New System.Drawing.Point(24, 38)
+        Me.cboCycle.Name = "cboCycle"
+        Me.cboCycle.Size = New System.Drawing.Size(241, 28)
+        Me.cboCycle.TabIndex = 0
+        Me.cboCycle.UseSelectable = True
+        Me.cboCycle.ValueMember = "item"
         '
         '_groupBox8
         '
-        Me._groupBox8.Controls.Add(Me.ChoiceRadioButton06)
-        Me._groupBox8.Controls.Add(Me.ChoiceRadioButton07)
-        Me._groupBox8.Controls.Add(Me.ChoiceRadioButton08)
+        Me._groupBox8.Controls.Add(Me.rboStaticReport)
+        Me._groupBox8.Controls.Add(Me.rboAccount)
+        Me._groupBox8.Controls.Add(Me.rboForm)
         Me._groupBox8.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me._groupBox8.Location = New System.Drawing.Point(19, 199)
         Me._groupBox8.Name = "grpOldAttrSort"
@@ -1946,41 +1946,41 @@ Partial Class frmDgn_TmpProp
         Me._groupBox8.Tag = "48821"
         Me._groupBox8.Text = "类别R48821"
         '
-        'ChoiceRadioButton06
+        'rboStaticReport
         '
-        Me.ChoiceRadioButton06.AutoSize = True
-        Me.ChoiceRadioButton06.Location = New System.Drawing.Point(22, 113)
-        Me.ChoiceRadioButton06.Name = "rboStaticReport"
-        Me.ChoiceRadioButton06.Size = New System.Drawing.Size(115, 17)
-        Me.ChoiceRadioButton06.TabIndex = 2
-        Me.ChoiceRadioButton06.TabStop = True
-        Me.ChoiceRadioButton06.Tag = "48824"
-        Me.ChoiceRadioButton06.Text = "统计报表R48824"
-        Me.ChoiceRadioButton06.UseSelectable = True
+        Me.rboStaticReport.AutoSize = True
+        Me.rboStaticReport.Location = New System.Drawing.Point(22, 113)
+        Me.rboStaticReport.Name = "rboStaticReport"
+        Me.rboStaticReport.Size = New System.Drawing.Size(115, 17)
+        Me.rboStaticReport.TabIndex = 2
+        Me.rboStaticReport.TabStop = True
+        Me.rboStaticReport.Tag = "48824"
+        Me.rboStaticReport.Text = "统计报表R48824"
+        Me.rboStaticReport.UseSelectable = True
         '
-        'ChoiceRadioButton07
+        'rboAccount
         '
-        Me.ChoiceRadioButton07.AutoSize = True
-        Me.ChoiceRadioButton07.Location = New System.Drawing.Point(22, 79)
-        Me.ChoiceRadioButton07.Name = "rboAccount"
-        Me.ChoiceRadioButton07.Size = New System.Drawing.Size(91, 17)
-        Me.ChoiceRadioButton07.TabIndex = 1
-        Me.ChoiceRadioButton07.TabStop = True
-        Me.ChoiceRadioButton07.Tag = "48823"
-        Me.ChoiceRadioButton07.Text = "台帐R48823"
-        Me.ChoiceRadioButton07.UseSelectable = True
+        Me.rboAccount.AutoSize = True
+        Me.rboAccount.Location = New System.Drawing.Point(22, 79)
+        Me.rboAccount.Name = "rboAccount"
+        Me.rboAccount.Size = New System.Drawing.Size(91, 17)
+        Me.rboAccount.TabIndex = 1
+        Me.rboAccount.TabStop = True
+        Me.rboAccount.Tag = "48823"
+        Me.rboAccount.Text = "台帐R48823"
+        Me.rboAccount.UseSelectable = True
         '
-        'ChoiceRadioButton08
+        'rboForm
         '
-        Me.ChoiceRadioButton08.AutoSize = True
-        Me.ChoiceRadioButton08.Location = New System.Drawing.Point(22, 42)
-        Me.ChoiceRadioButton08.Name = "rboForm"
-        Me.ChoiceRadioButton08.Size = New System.Drawing.Size(91, 17)
-        Me.ChoiceRadioButton08.TabIndex = 0
-        Me.ChoiceRadioButton08.TabStop = True
-        Me.ChoiceRadioButton08.Tag = "48822"
-        Me.ChoiceRadioButton08.Text = "表单R48822"
-        Me.ChoiceRadioButton08.UseSelectable = True
+        Me.rboForm.AutoSize = True
+        Me.rboForm.Location = New System.Drawing.Point(22, 42)
+        Me.rboForm.Name = "rboForm"
+        Me.rboForm.Size = New System.Drawing.Size(91, 17)
+        Me.rboForm.TabIndex = 0
+        Me.rboForm.TabStop = True
+        Me.rboForm.Tag = "48822"
+        Me.rboForm.Text = "表单R48822"
+        Me.rboForm.UseSelectable = True
         '
         '_label11
         '
@@ -1992,354 +1992,354 @@ Partial Class frmDgn_TmpProp
         Me._label11.Text = "以下为旧版本(2008年以前)，Excel服务器模板属性，从2009版以后就不再使用，为保持兼容性而保留。R48820"
         Me._label11.WrapToLine = True
         '
-        'DetailsTab
+        'tpgAdvanced
         '
-        Me.DetailsTab.BackColor = System.Drawing.Color.White
-        Me.DetailsTab.Controls.Add(Me.FourthGroupBox)
-        Me.DetailsTab.Controls.Add(Me.ThirdGroupBox)
-        Me.DetailsTab.Controls.Add(Me.SecondGroupBox)
-        Me.DetailsTab.Location = New System.Drawing.Point(4, 26)
-        Me.DetailsTab.Name = "tpgAdvanced"
-        Me.DetailsTab.Padding = New System.Windows.Forms.Padding(3)
-        Me.DetailsTab.Size = New System.Drawing.Size(579, 569)
-        Me.DetailsTab.TabIndex = 8
-        Me.DetailsTab.Tag = "R61600"
-        Me.DetailsTab.Text = "高级"
+        Me.tpgAdvanced.BackColor = System.Drawing.Color.White
+        Me.tpgAdvanced.Controls.Add(Me.MyGroupBox5)
+        Me.tpgAdvanced.Controls.Add(Me.MyGroupBox3)
+        Me.tpgAdvanced.Controls.Add(Me.grpFileType)
+        Me.tpgAdvanced.Location = New System.Drawing.Point(4, 26)
+        Me.tpgAdvanced.Name = "tpgAdvanced"
+        Me.tpgAdvanced.Padding = New System.Windows.Forms.Padding(3)
+        Me.tpgAdvanced.Size = New System.Drawing.Size(579, 569)
+        Me.tpgAdvanced.TabIndex = 8
+        Me.tpgAdvanced.Tag = "R61600"
+        Me.tpgAdvanced.Text = "高级"
         '
-        'FourthGroupBox
+        'MyGroupBox5
         '
-        Me.FourthGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.FourthGroupBox.Controls.Add(Me.TenthPlainCheckBox)
-        Me.FourthGroupBox.Controls.Add(Me.ThirdPlainCheckBox)
-        Me.FourthGroupBox.Controls.Add(Me.FourthPlainCheckBox)
-        Me.FourthGroupBox.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.FourthGroupBox.Location = New System.Drawing.Point(6, 431)
-        Me.FourthGroupBox.Name = "MyGroupBox5"
-        Me.FourthGroupBox.Size = New System.Drawing.Size(566, 105)
-        Me.FourthGroupBox.TabIndex = 65
-        Me.FourthGroupBox.TabStop = False
-        Me.FourthGroupBox.Tag = "23008"
-        Me.FourthGroupBox.Text = "其他"
+        Me.MyGroupBox5.BackColor = System.Drawing.Color.Transparent
+        Me.MyGroupBox5.Controls.Add(Me.chkShowRelDocMark)
+        Me.MyGroupBox5.Controls.Add(Me.chkAllowSysCol)
+        Me.MyGroupBox5.Controls.Add(Me.chkExportSysCol)
+        Me.MyGroupBox5.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.MyGroupBox5.Location = New System.Drawing.Point(6, 431)
+        Me.MyGroupBox5.Name = "MyGroupBox5"
+        Me.MyGroupBox5.Size = New System.Drawing.Size(566, 105)
+        Me.MyGroupBox5.TabIndex = 65
+        Me.MyGroupBox5.TabStop = False
+        Me.MyGroupBox5.Tag = "23008"
+        Me.MyGroupBox5.Text = "其他"
         '
-        'TenthPlainCheckBox
+        'chkShowRelDocMark
         '
-        Me.TenthPlainCheckBox.AutoSize = True
-        Me.TenthPlainCheckBox.Location = New System.Drawing.Point(25, 71)
-        Me.TenthPlainCheckBox.Name = "chkShowRelDocMark"
-        Me.TenthPlainCheckBox.Size = New System.Drawing.Size(156, 17)
-        Me.TenthPlainCheckBox.TabIndex = 10
-        Me.TenthPlainCheckBox.Tag = "59127"
-        Me.TenthPlainCheckBox.Text = "工作台显示相关文档图标"
-        Me.TenthPlainCheckBox.UseSelectable = True
+        Me.chkShowRelDocMark.AutoSize = True
+        Me.chkShowRelDocMark.Location = New System.Drawing.Point(25, 71)
+        Me.chkShowRelDocMark.Name = "chkShowRelDocMark"
+        Me.chkShowRelDocMark.Size = New System.Drawing.Size(156, 17)
+        Me.chkShowRelDocMark.TabIndex = 10
+        Me.chkShowRelDocMark.Tag = "59127"
+        Me.chkShowRelDocMark.Text = "工作台显示相关文档图标"
+        Me.chkShowRelDocMark.UseSelectable = True
         '
-        'ThirdPlainCheckBox
+        'chkAllowSysCol
         '
-        Me.ThirdPlainCheckBox.AutoSize = True
-        Me.ThirdPlainCheckBox.Location = New System.Drawing.Point(25, 48)
-        Me.ThirdPlainCheckBox.Name = "chkAllowSysCol"
-        Me.ThirdPlainCheckBox.Size = New System.Drawing.Size(132, 17)
-        Me.ThirdPlainCheckBox.TabIndex = 10
-        Me.ThirdPlainCheckBox.Tag = "48854"
-        Me.ThirdPlainCheckBox.Text = "允许用户设置系统列"
-        Me.ThirdPlainCheckBox.UseSelectable = True
+        Me.chkAllowSysCol.AutoSize = True
+        Me.chkAllowSysCol.Location = New System.Drawing.Point(25, 48)
+        Me.chkAllowSysCol.Name = "chkAllowSysCol"
+        Me.chkAllowSysCol.Size = New System.Drawing.Size(132, 17)
+        Me.chkAllowSysCol.TabIndex = 10
+        Me.chkAllowSysCol.Tag = "48854"
+        Me.chkAllowSysCol.Text = "允许用户设置系统列"
+        Me.chkAllowSysCol.UseSelectable = True
         '
-        'FourthPlainCheckBox
+        'chkExportSysCol
         '
-        Me.FourthPlainCheckBox.AutoSize = True
-        Me.FourthPlainCheckBox.Location = New System.Drawing.Point(25, 25)
-        Me.FourthPlainCheckBox.Name = "chkExportSysCol"
-        Me.FourthPlainCheckBox.Size = New System.Drawing.Size(288, 17)
-        Me.FourthPlainCheckBox.TabIndex = 10
-        Me.FourthPlainCheckBox.Tag = "59117"
-        Me.FourthPlainCheckBox.Text = "导出数据清单时允许导出时选择是否导出系统字段"
-        Me.FourthPlainCheckBox.UseSelectable = True
+        Me.chkExportSysCol.AutoSize = True
+        Me.chkExportSysCol.Location = New System.Drawing.Point(25, 25)
+        Me.chkExportSysCol.Name = "chkExportSysCol"
+        Me.chkExportSysCol.Size = New System.Drawing.Size(288, 17)
+        Me.chkExportSysCol.TabIndex = 10
+        Me.chkExportSysCol.Tag = "59117"
+        Me.chkExportSysCol.Text = "导出数据清单时允许导出时选择是否导出系统字段"
+        Me.chkExportSysCol.UseSelectable = True
         '
-        'ThirdGroupBox
+        'MyGroupBox3
         '
-        Me.ThirdGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.ThirdGroupBox.Controls.Add(Me.SeventhPlainCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.EighthPlainCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.SixthActionButton)
-        Me.ThirdGroupBox.Controls.Add(Me.NinthCaptionLabel)
-        Me.ThirdGroupBox.Controls.Add(Me.SecondChoiceRadio)
-        Me.ThirdGroupBox.Controls.Add(Me.FourthNotesBox)
-        Me.ThirdGroupBox.Controls.Add(Me.FifteenthOptionCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.SixteenthOptionCheckBox)
-        Me.ThirdGroupBox.Controls.Add(Me.ThirdChoiceRadio)
-        Me.ThirdGroupBox.Controls.Add(Me.FirstChoiceRadio)
-        Me.ThirdGroupBox.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.ThirdGroupBox.Location = New System.Drawing.Point(6, 144)
-        Me.ThirdGroupBox.Name = "MyGroupBox3"
-        Me.ThirdGroupBox.Size = New System.Drawing.Size(566, 281)
-        Me.ThirdGroupBox.TabIndex = 64
-        Me.ThirdGroupBox.TabStop = False
-        Me.ThirdGroupBox.Tag = "52974"
-        Me.ThirdGroupBox.Text = "填报"
+        Me.MyGroupBox3.BackColor = System.Drawing.Color.Transparent
+        Me.MyGroupBox3.Controls.Add(Me.chkRelDocAdminDel)
+        Me.MyGroupBox3.Controls.Add(Me.chkRelDocSelfDel)
+        Me.MyGroupBox3.Controls.Add(Me.btnAutoSaveFillRtf)
+        Me.MyGroupBox3.Controls.Add(Me.MetroLabel7)
+        Me.MyGroupBox3.Controls.Add(Me.rdoInheritNFS)
+        Me.MyGroupBox3.Controls.Add(Me.txtAutoSaveFillRtfIds)
+        Me.MyGroupBox3.Controls.Add(Me.chkNotMergeLink)
+        Me.MyGroupBox3.Controls.Add(Me.chkAutoSaveFillRtf)
+        Me.MyGroupBox3.Controls.Add(Me.rdoDB)
+        Me.MyGroupBox3.Controls.Add(Me.rdoNFS)
+        Me.MyGroupBox3.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.MyGroupBox3.Location = New System.Drawing.Point(6, 144)
+        Me.MyGroupBox3.Name = "MyGroupBox3"
+        Me.MyGroupBox3.Size = New System.Drawing.Size(566, 281)
+        Me.MyGroupBox3.TabIndex = 64
+        Me.MyGroupBox3.TabStop = False
+        Me.MyGroupBox3.Tag = "52974"
+        Me.MyGroupBox3.Text = "填报"
         '
-        'SeventhPlainCheckBox
+        'chkRelDocAdminDel
         '
-        Me.SeventhPlainCheckBox.AutoSize = True
-        Me.SeventhPlainCheckBox.Location = New System.Drawing.Point(24, 221)
-        Me.SeventhPlainCheckBox.Name = "chkRelDocAdminDel"
-        Me.SeventhPlainCheckBox.Size = New System.Drawing.Size(252, 17)
-        Me.SeventhPlainCheckBox.TabIndex = 63
-        Me.SeventhPlainCheckBox.Tag = "59122"
-        Me.SeventhPlainCheckBox.Text = "相关文档仅系统管理员和文档管理员可取消"
-        Me.SeventhPlainCheckBox.UseSelectable = True
+        Me.chkRelDocAdminDel.AutoSize = True
+        Me.chkRelDocAdminDel.Location = New System.Drawing.Point(24, 221)
+        Me.chkRelDocAdminDel.Name = "chkRelDocAdminDel"
+        Me.chkRelDocAdminDel.Size = New System.Drawing.Size(252, 17)
+        Me.chkRelDocAdminDel.TabIndex = 63
+        Me.chkRelDocAdminDel.Tag = "59122"
+        Me.chkRelDocAdminDel.Text = "相关文档仅系统管理员和文档管理员可取消"
+        Me.chkRelDocAdminDel.UseSelectable = True
         '
-        'EighthPlainCheckBox
+        'chkRelDocSelfDel
         '
-        Me.EighthPlainCheckBox.AutoSize = True
-        Me.EighthPlainCheckBox.Location = New System.Drawing.Point(24, 198)
-        Me.EighthPlainCheckBox.Name = "chkRelDocSelfDel"
-        Me.EighthPlainCheckBox.Size = New System.Drawing.Size(144, 17)
-        Me.EighthPlainCheckBox.TabIndex = 63
-        Me.EighthPlainCheckBox.Tag = "59121"
-        Me.EighthPlainCheckBox.Text = "相关文档仅本人可取消"
-        Me.EighthPlainCheckBox.UseSelectable = True
+        Me.chkRelDocSelfDel.AutoSize = True
+        Me.chkRelDocSelfDel.Location = New System.Drawing.Point(24, 198)
+        Me.chkRelDocSelfDel.Name = "chkRelDocSelfDel"
+        Me.chkRelDocSelfDel.Size = New System.Drawing.Size(144, 17)
+        Me.chkRelDocSelfDel.TabIndex = 63
+        Me.chkRelDocSelfDel.Tag = "59121"
+        Me.chkRelDocSelfDel.Text = "相关文档仅本人可取消"
+        Me.chkRelDocSelfDel.UseSelectable = True
         '
-        'SixthActionButton
+        'btnAutoSaveFillRtf
         '
-        Me.SixthActionButton.Enabled = False
-        Me.SixthActionButton.Location = New System.Drawing.Point(474, 127)
-        Me.SixthActionButton.Name = "btnAutoSaveFillRtf"
-        Me.SixthActionButton.Size = New System.Drawing.Size(31, 25)
-        Me.SixthActionButton.TabIndex = 61
-        Me.SixthActionButton.Text = "..."
-        Me.SixthActionButton.UseSelectable = True
+        Me.btnAutoSaveFillRtf.Enabled = False
+        Me.btnAutoSaveFillRtf.Location = New System.Drawing.Point(474, 127)
+        Me.btnAutoSaveFillRtf.Name = "btnAutoSaveFillRtf"
+        Me.btnAutoSaveFillRtf.Size = New System.Drawing.Size(31, 25)
+        Me.btnAutoSaveFillRtf.TabIndex = 61
+        Me.btnAutoSaveFillRtf.Text = "..."
+        Me.btnAutoSaveFillRtf.UseSelectable = True
         '
-        'NinthCaptionLabel
+        'MetroLabel7
         '
-        Me.NinthCaptionLabel.AutoSize = True
-        Me.NinthCaptionLabel.Location = New System.Drawing.Point(20, 22)
-        Me.NinthCaptionLabel.Name = "MetroLabel7"
-        Me.NinthCaptionLabel.Size = New System.Drawing.Size(121, 20)
-        Me.NinthCaptionLabel.TabIndex = 60
-        Me.NinthCaptionLabel.Tag = "R61607"
-        Me.NinthCaptionLabel.Text = "图片附件保存至："
-        Me.NinthCaptionLabel.WrapToLine = True
+        Me.MetroLabel7.AutoSize = True
+        Me.MetroLabel7.Location = New System.Drawing.Point(20, 22)
+        Me.MetroLabel7.Name = "MetroLabel7"
+        Me.MetroLabel7.Size = New System.Drawing.Size(121, 20)
+        Me.MetroLabel7.TabIndex = 60
+        Me.MetroLabel7.Tag = "R61607"
+        Me.MetroLabel7.Text = "图片附件保存至："
+        Me.MetroLabel7.WrapToLine = True
         '
-        'SecondChoiceRadio
+        'rdoInheritNFS
         '
-        Me.SecondChoiceRadio.AutoSize = True
-        Me.SecondChoiceRadio.Location = New System.Drawing.Point(41, 53)
-        Me.SecondChoiceRadio.Name = "rdoInheritNFS"
-        Me.SecondChoiceRadio.Size = New System.Drawing.Size(96, 17)
-        Me.SecondChoiceRadio.TabIndex = 58
-        Me.SecondChoiceRadio.TabStop = True
-        Me.SecondChoiceRadio.Tag = "61608"
-        Me.SecondChoiceRadio.Text = "继承系统设置"
-        Me.SecondChoiceRadio.UseSelectable = True
+        Me.rdoInheritNFS.AutoSize = True
+        Me.rdoInheritNFS.Location = New System.Drawing.Point(41, 53)
+        Me.rdoInheritNFS.Name = "rdoInheritNFS"
+        Me.rdoInheritNFS.Size = New System.Drawing.Size(96, 17)
+        Me.rdoInheritNFS.TabIndex = 58
+        Me.rdoInheritNFS.TabStop = True
+        Me.rdoInheritNFS.Tag = "61608"
+        Me.rdoInheritNFS.Text = "继承系统设置"
+        Me.rdoInheritNFS.UseSelectable = True
         '
-        'FourthNotesBox
+        'txtAutoSaveFillRtfIds
         '
-        Me.FourthNotesBox.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
-        Me.FourthNotesBox.Location = New System.Drawing.Point(41, 127)
-        Me.FourthNotesBox.Name = "txtAutoSaveFillRtfIds"
-        Me.FourthNotesBox.ReadOnly = True
-        Me.FourthNotesBox.Size = New System.Drawing.Size(427, 56)
-        Me.FourthNotesBox.TabIndex = 60
-        Me.FourthNotesBox.Text = ""
+        Me.txtAutoSaveFillRtfIds.Font = New System.Drawing.Font("微软雅黑", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.txtAutoSaveFillRtfIds.Location = New System.Drawing.Point(41, 127)
+        Me.txtAutoSaveFillRtfIds.Name = "txtAutoSaveFillRtfIds"
+        Me.txtAutoSaveFillRtfIds.ReadOnly = True
+        Me.txtAutoSaveFillRtfIds.Size = New System.Drawing.Size(427, 56)
+        Me.txtAutoSaveFillRtfIds.TabIndex = 60
+        Me.txtAutoSaveFillRtfIds.Text = ""
         '
-        'FifteenthOptionCheckBox
+        'chkNotMergeLink
         '
-        Me.FifteenthOptionCheckBox.AutoSize = True
-        Me.FifteenthOptionCheckBox.Location = New System.Drawing.Point(24, 79)
-        Me.FifteenthOptionCheckBox.Name = "chkNotMergeLink"
-        Me.FifteenthOptionCheckBox.Size = New System.Drawing.Size(428, 17)
-        Me.FifteenthOptionCheckBox.TabIndex = 62
-        Me.FifteenthOptionCheckBox.Tag = "48855"
-        Me.FifteenthOptionCheckBox.Text = "明细表超链不做合并(此选项在明细表数据量很大时会降低打开表单时的效率)"
-        Me.FifteenthOptionCheckBox.UseSelectable = True
+        Me.chkNotMergeLink.AutoSize = True
+        Me.chkNotMergeLink.Location = New System.Drawing.Point(24, 79)
+        Me.chkNotMergeLink.Name = "chkNotMergeLink"
+        Me.chkNotMergeLink.Size = New System.Drawing.Size(428, 17)
+        Me.chkNotMergeLink.TabIndex = 62
+        Me.chkNotMergeLink.Tag = "48855"
+        Me.chkNotMergeLink.Text = "明细表超链不做合并(此选项在明细表数据量很大时会降低打开表单时的效率)"
+        Me.chkNotMergeLink.UseSelectable = True
         '
-        'SixteenthOptionCheckBox
+        'chkAutoSaveFillRtf
         '
-        Me.SixteenthOptionCheckBox.AutoSize = True
-        Me.SixteenthOptionCheckBox.BackColor = System.Drawing.Color.Transparent
-        Me.SixteenthOptionCheckBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SixteenthOptionCheckBox.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.SixteenthOptionCheckBox.Location = New System.Drawing.Point(24, 102)
-        Me.SixteenthOptionCheckBox.Name = "chkAutoSaveFillRtf"
-        Me.SixteenthOptionCheckBox.Size = New System.Drawing.Size(180, 17)
-        Me.SixteenthOptionCheckBox.TabIndex = 59
-        Me.SixteenthOptionCheckBox.Tag = "59116"
-        Me.SixteenthOptionCheckBox.Text = "以下字段全部输入后自动保存"
-        Me.SixteenthOptionCheckBox.UseSelectable = True
+        Me.chkAutoSaveFillRtf.AutoSize = True
+        Me.chkAutoSaveFillRtf.BackColor = System.Drawing.Color.Transparent
+        Me.chkAutoSaveFillRtf.Cursor = System.Windows.Forms.Cursors.Default
+        Me.chkAutoSaveFillRtf.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.chkAutoSaveFillRtf.Location = New System.Drawing.Point(24, 102)
+        Me.chkAutoSaveFillRtf.Name = "chkAutoSaveFillRtf"
+        Me.chkAutoSaveFillRtf.Size = New System.Drawing.Size(180, 17)
+        Me.chkAutoSaveFillRtf.TabIndex = 59
+        Me.chkAutoSaveFillRtf.Tag = "59116"
+        Me.chkAutoSaveFillRtf.Text = "以下字段全部输入后自动保存"
+        Me.chkAutoSaveFillRtf.UseSelectable = True
         '
-        'ThirdChoiceRadio
+        'rdoDB
         '
-        Me.ThirdChoiceRadio.AutoSize = True
-        Me.ThirdChoiceRadio.Location = New System.Drawing.Point(264, 53)
-        Me.ThirdChoiceRadio.Name = "rdoDB"
-        Me.ThirdChoiceRadio.Size = New System.Drawing.Size(60, 17)
-        Me.ThirdChoiceRadio.TabIndex = 59
-        Me.ThirdChoiceRadio.TabStop = True
-        Me.ThirdChoiceRadio.Tag = "61610"
-        Me.ThirdChoiceRadio.Text = "数据库"
-        Me.ThirdChoiceRadio.UseSelectable = True
+        Me.rdoDB.AutoSize = True
+        Me.rdoDB.Location = New System.Drawing.Point(264, 53)
+        Me.rdoDB.Name = "rdoDB"
+        Me.rdoDB.Size = New System.Drawing.Size(60, 17)
+        Me.rdoDB.TabIndex = 59
+        Me.rdoDB.TabStop = True
+        Me.rdoDB.Tag = "61610"
+        Me.rdoDB.Text = "数据库"
+        Me.rdoDB.UseSelectable = True
         '
-        'FirstChoiceRadio
+        'rdoNFS
         '
-        Me.FirstChoiceRadio.AutoSize = True
-        Me.FirstChoiceRadio.Location = New System.Drawing.Point(175, 53)
-        Me.FirstChoiceRadio.Name = "rdoNFS"
-        Me.FirstChoiceRadio.Size = New System.Drawing.Size(48, 17)
-        Me.FirstChoiceRadio.TabIndex = 59
-        Me.FirstChoiceRadio.TabStop = True
-        Me.FirstChoiceRadio.Tag = "61609"
-        Me.FirstChoiceRadio.Text = "网盘"
-        Me.FirstChoiceRadio.UseSelectable = True
+        Me.rdoNFS.AutoSize = True
+        Me.rdoNFS.Location = New System.Drawing.Point(175, 53)
+        Me.rdoNFS.Name = "rdoNFS"
+        Me.rdoNFS.Size = New System.Drawing.Size(48, 17)
+        Me.rdoNFS.TabIndex = 59
+        Me.rdoNFS.TabStop = True
+        Me.rdoNFS.Tag = "61609"
+        Me.rdoNFS.Text = "网盘"
+        Me.rdoNFS.UseSelectable = True
         '
-        'SecondGroupBox
+        'grpFileType
         '
-        Me.SecondGroupBox.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.grpFileType.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SecondGroupBox.BackColor = System.Drawing.Color.Transparent
-        Me.SecondGroupBox.Controls.Add(Me.FourthChoiceRadio)
-        Me.SecondGroupBox.Controls.Add(Me.FifthChoiceRadio)
-        Me.SecondGroupBox.Controls.Add(Me.SixthChoiceRadio)
-        Me.SecondGroupBox.Controls.Add(Me.FifthActionButton)
-        Me.SecondGroupBox.Controls.Add(Me.SecondPlainCheckBox)
-        Me.SecondGroupBox.Controls.Add(Me.FirstPlainCheckBox)
-        Me.SecondGroupBox.Controls.Add(Me.EighthCaptionLabel)
-        Me.SecondGroupBox.Controls.Add(Me.FifthCaptionLabel)
-        Me.SecondGroupBox.Controls.Add(Me.SixthOptionCheckBox)
-        Me.SecondGroupBox.Controls.Add(Me.SeventhOptionCheckBox)
-        Me.SecondGroupBox.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.SecondGroupBox.Location = New System.Drawing.Point(6, 6)
-        Me.SecondGroupBox.Name = "grpFileType"
-        Me.SecondGroupBox.Size = New System.Drawing.Size(567, 132)
-        Me.SecondGroupBox.TabIndex = 4
-        Me.SecondGroupBox.TabStop = False
-        Me.SecondGroupBox.Tag = "R59109"
-        Me.SecondGroupBox.Text = "导出表单"
+        Me.grpFileType.BackColor = System.Drawing.Color.Transparent
+        Me.grpFileType.Controls.Add(Me.optCustomWaterMarking)
+        Me.grpFileType.Controls.Add(Me.optSysWaterMarking)
+        Me.grpFileType.Controls.Add(Me.optNoWaterMarking)
+        Me.grpFileType.Controls.Add(Me.btnWaterMarkingSetting)
+        Me.grpFileType.Controls.Add(Me.chkProOnExportChg)
+        Me.grpFileType.Controls.Add(Me.chkProOnExport)
+        Me.grpFileType.Controls.Add(Me.MetroLabel6)
+        Me.grpFileType.Controls.Add(Me.MetroLabel3)
+        Me.grpFileType.Controls.Add(Me.chkPdf)
+        Me.grpFileType.Controls.Add(Me.chkExcel)
+        Me.grpFileType.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.grpFileType.Location = New System.Drawing.Point(6, 6)
+        Me.grpFileType.Name = "grpFileType"
+        Me.grpFileType.Size = New System.Drawing.Size(567, 132)
+        Me.grpFileType.TabIndex = 4
+        Me.grpFileType.TabStop = False
+        Me.grpFileType.Tag = "R59109"
+        Me.grpFileType.Text = "导出表单"
         '
-        'FourthChoiceRadio
+        'optCustomWaterMarking
         '
-        Me.FourthChoiceRadio.AutoSize = True
-        Me.FourthChoiceRadio.Location = New System.Drawing.Point(341, 97)
-        Me.FourthChoiceRadio.Name = "optCustomWaterMarking"
-        Me.FourthChoiceRadio.Size = New System.Drawing.Size(84, 17)
-        Me.FourthChoiceRadio.TabIndex = 74
-        Me.FourthChoiceRadio.Tag = "59126"
-        Me.FourthChoiceRadio.Text = "自定义水印"
-        Me.FourthChoiceRadio.UseSelectable = True
+        Me.optCustomWaterMarking.AutoSize = True
+        Me.optCustomWaterMarking.Location = New System.Drawing.Point(341, 97)
+        Me.optCustomWaterMarking.Name = "optCustomWaterMarking"
+        Me.optCustomWaterMarking.Size = New System.Drawing.Size(84, 17)
+        Me.optCustomWaterMarking.TabIndex = 74
+        Me.optCustomWaterMarking.Tag = "59126"
+        Me.optCustomWaterMarking.Text = "自定义水印"
+        Me.optCustomWaterMarking.UseSelectable = True
         '
-        'FifthChoiceRadio
+        'optSysWaterMarking
         '
-        Me.FifthChoiceRadio.AutoSize = True
-        Me.FifthChoiceRadio.Location = New System.Drawing.Point(264, 97)
-        Me.FifthChoiceRadio.Name = "optSysWaterMarking"
-        Me.FifthChoiceRadio.Size = New System.Drawing.Size(72, 17)
-        Me.FifthChoiceRadio.TabIndex = 73
-        Me.FifthChoiceRadio.Tag = "59125"
-        Me.FifthChoiceRadio.Text = "系统水印"
-        Me.FifthChoiceRadio.UseSelectable = True
+        Me.optSysWaterMarking.AutoSize = True
+        Me.optSysWaterMarking.Location = New System.Drawing.Point(264, 97)
+        Me.optSysWaterMarking.Name = "optSysWaterMarking"
+        Me.optSysWaterMarking.Size = New System.Drawing.Size(72, 17)
+        Me.optSysWaterMarking.TabIndex = 73
+        Me.optSysWaterMarking.Tag = "59125"
+        Me.optSysWaterMarking.Text = "系统水印"
+        Me.optSysWaterMarking.UseSelectable = True
         '
-        'SixthChoiceRadio
+        'optNoWaterMarking
         '
-        Me.SixthChoiceRadio.AutoSize = True
-        Me.SixthChoiceRadio.Checked = True
-        Me.SixthChoiceRadio.Location = New System.Drawing.Point(175, 97)
-        Me.SixthChoiceRadio.Name = "optNoWaterMarking"
-        Me.SixthChoiceRadio.Size = New System.Drawing.Size(84, 17)
-        Me.SixthChoiceRadio.TabIndex = 72
-        Me.SixthChoiceRadio.TabStop = True
-        Me.SixthChoiceRadio.Tag = "59124"
-        Me.SixthChoiceRadio.Text = "不使用水印"
-        Me.SixthChoiceRadio.UseSelectable = True
+        Me.optNoWaterMarking.AutoSize = True
+        Me.optNoWaterMarking.Checked = True
+        Me.optNoWaterMarking.Location = New System.Drawing.Point(175, 97)
+        Me.optNoWaterMarking.Name = "optNoWaterMarking"
+        Me.optNoWaterMarking.Size = New System.Drawing.Size(84, 17)
+        Me.optNoWaterMarking.TabIndex = 72
+        Me.optNoWaterMarking.TabStop = True
+        Me.optNoWaterMarking.Tag = "59124"
+        Me.optNoWaterMarking.Text = "不使用水印"
+        Me.optNoWaterMarking.UseSelectable = True
         '
-        'FifthActionButton
+        'btnWaterMarkingSetting
         '
-        Me.FifthActionButton.Location = New System.Drawing.Point(474, 94)
-        Me.FifthActionButton.Name = "btnWaterMarkingSetting"
-        Me.FifthActionButton.Size = New System.Drawing.Size(75, 23)
-        Me.FifthActionButton.TabIndex = 71
-        Me.FifthActionButton.Tag = "R62813"
-        Me.FifthActionButton.Text = "自定义水印"
-        Me.FifthActionButton.UseSelectable = True
+        Me.btnWaterMarkingSetting.Location = New System.Drawing.Point(474, 94)
+        Me.btnWaterMarkingSetting.Name = "btnWaterMarkingSetting"
+        Me.btnWaterMarkingSetting.Size = New System.Drawing.Size(75, 23)
+        Me.btnWaterMarkingSetting.TabIndex = 71
+        Me.btnWaterMarkingSetting.Tag = "R62813"
+        Me.btnWaterMarkingSetting.Text = "自定义水印"
+        Me.btnWaterMarkingSetting.UseSelectable = True
         '
-        'SecondPlainCheckBox
+        'chkProOnExportChg
         '
-        Me.SecondPlainCheckBox.AutoSize = True
-        Me.SecondPlainCheckBox.Checked = True
-        Me.SecondPlainCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.SecondPlainCheckBox.Location = New System.Drawing.Point(25, 74)
-        Me.SecondPlainCheckBox.Name = "chkProOnExportChg"
-        Me.SecondPlainCheckBox.Size = New System.Drawing.Size(156, 17)
-        Me.SecondPlainCheckBox.TabIndex = 13
-        Me.SecondPlainCheckBox.Tag = "R59112"
-        Me.SecondPlainCheckBox.Text = "允许导出时选择是否保护"
-        Me.SecondPlainCheckBox.UseSelectable = True
+        Me.chkProOnExportChg.AutoSize = True
+        Me.chkProOnExportChg.Checked = True
+        Me.chkProOnExportChg.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkProOnExportChg.Location = New System.Drawing.Point(25, 74)
+        Me.chkProOnExportChg.Name = "chkProOnExportChg"
+        Me.chkProOnExportChg.Size = New System.Drawing.Size(156, 17)
+        Me.chkProOnExportChg.TabIndex = 13
+        Me.chkProOnExportChg.Tag = "R59112"
+        Me.chkProOnExportChg.Text = "允许导出时选择是否保护"
+        Me.chkProOnExportChg.UseSelectable = True
         '
-        'FirstPlainCheckBox
+        'chkProOnExport
         '
-        Me.FirstPlainCheckBox.AutoSize = True
-        Me.FirstPlainCheckBox.Checked = True
-        Me.FirstPlainCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.FirstPlainCheckBox.Location = New System.Drawing.Point(25, 51)
-        Me.FirstPlainCheckBox.Name = "chkProOnExport"
-        Me.FirstPlainCheckBox.Size = New System.Drawing.Size(144, 17)
-        Me.FirstPlainCheckBox.TabIndex = 13
-        Me.FirstPlainCheckBox.Tag = "R59111"
-        Me.FirstPlainCheckBox.Text = "导出表单时保护工作表"
-        Me.FirstPlainCheckBox.UseSelectable = True
+        Me.chkProOnExport.AutoSize = True
+        Me.chkProOnExport.Checked = True
+        Me.chkProOnExport.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkProOnExport.Location = New System.Drawing.Point(25, 51)
+        Me.chkProOnExport.Name = "chkProOnExport"
+        Me.chkProOnExport.Size = New System.Drawing.Size(144, 17)
+        Me.chkProOnExport.TabIndex = 13
+        Me.chkProOnExport.Tag = "R59111"
+        Me.chkProOnExport.Text = "导出表单时保护工作表"
+        Me.chkProOnExport.UseSelectable = True
         '
-        'EighthCaptionLabel
+        'MetroLabel6
         '
-        Me.EighthCaptionLabel.AutoSize = True
-        Me.EighthCaptionLabel.Location = New System.Drawing.Point(20, 94)
-        Me.EighthCaptionLabel.Name = "MetroLabel6"
-        Me.EighthCaptionLabel.Size = New System.Drawing.Size(121, 20)
-        Me.EighthCaptionLabel.TabIndex = 12
-        Me.EighthCaptionLabel.Tag = "R59115"
-        Me.EighthCaptionLabel.Text = "保护时使用水印："
-        Me.EighthCaptionLabel.WrapToLine = True
+        Me.MetroLabel6.AutoSize = True
+        Me.MetroLabel6.Location = New System.Drawing.Point(20, 94)
+        Me.MetroLabel6.Name = "MetroLabel6"
+        Me.MetroLabel6.Size = New System.Drawing.Size(121, 20)
+        Me.MetroLabel6.TabIndex = 12
+        Me.MetroLabel6.Tag = "R59115"
+        Me.MetroLabel6.Text = "保护时使用水印："
+        Me.MetroLabel6.WrapToLine = True
         '
-        'FifthCaptionLabel
+        'MetroLabel3
         '
-        Me.FifthCaptionLabel.AutoSize = True
-        Me.FifthCaptionLabel.Location = New System.Drawing.Point(20, 28)
-        Me.FifthCaptionLabel.Name = "MetroLabel3"
-        Me.FifthCaptionLabel.Size = New System.Drawing.Size(121, 20)
-        Me.FifthCaptionLabel.TabIndex = 12
-        Me.FifthCaptionLabel.Tag = "R59110"
-        Me.FifthCaptionLabel.Text = "生成文件的类型："
-        Me.FifthCaptionLabel.WrapToLine = True
+        Me.MetroLabel3.AutoSize = True
+        Me.MetroLabel3.Location = New System.Drawing.Point(20, 28)
+        Me.MetroLabel3.Name = "MetroLabel3"
+        Me.MetroLabel3.Size = New System.Drawing.Size(121, 20)
+        Me.MetroLabel3.TabIndex = 12
+        Me.MetroLabel3.Tag = "R59110"
+        Me.MetroLabel3.Text = "生成文件的类型："
+        Me.MetroLabel3.WrapToLine = True
         '
-        'SixthOptionCheckBox
+        'chkPdf
         '
-        Me.SixthOptionCheckBox.AutoSize = True
-        Me.SixthOptionCheckBox.Location = New System.Drawing.Point(251, 31)
-        Me.SixthOptionCheckBox.Name = "chkPdf"
-        Me.SixthOptionCheckBox.Size = New System.Drawing.Size(44, 17)
-        Me.SixthOptionCheckBox.TabIndex = 10
-        Me.SixthOptionCheckBox.Tag = "R61602"
-        Me.SixthOptionCheckBox.Text = "pdf"
-        Me.SixthOptionCheckBox.UseSelectable = True
+        Me.chkPdf.AutoSize = True
+        Me.chkPdf.Location = New System.Drawing.Point(251, 31)
+        Me.chkPdf.Name = "chkPdf"
+        Me.chkPdf.Size = New System.Drawing.Size(44, 17)
+        Me.chkPdf.TabIndex = 10
+        Me.chkPdf.Tag = "R61602"
+        Me.chkPdf.Text = "pdf"
+        Me.chkPdf.UseSelectable = True
         '
-        'SeventhOptionCheckBox
+        'chkExcel
         '
-        Me.SeventhOptionCheckBox.AutoSize = True
-        Me.SeventhOptionCheckBox.Checked = True
-        Me.SeventhOptionCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.SeventhOptionCheckBox.Location = New System.Drawing.Point(175, 31)
-        Me.SeventhOptionCheckBox.Name = "chkExcel"
-        Me.SeventhOptionCheckBox.Size = New System.Drawing.Size(53, 17)
-        Me.SeventhOptionCheckBox.TabIndex = 9
-        Me.SeventhOptionCheckBox.Tag = "R61606"
-        Me.SeventhOptionCheckBox.Text = "excel"
-        Me.SeventhOptionCheckBox.UseSelectable = True
+        Me.chkExcel.AutoSize = True
+        Me.chkExcel.Checked = True
+        Me.chkExcel.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkExcel.Location = New System.Drawing.Point(175, 31)
+        Me.chkExcel.Name = "chkExcel"
+        Me.chkExcel.Size = New System.Drawing.Size(53, 17)
+        Me.chkExcel.TabIndex = 9
+        Me.chkExcel.Tag = "R61606"
+        Me.chkExcel.Text = "excel"
+        Me.chkExcel.UseSelectable = True
         '
         'frmDgn_TmpProp
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.CancelButton = Me.SecondaryButton
+        Me.CancelButton = Me.btnCancel
         Me.ClientSize = New System.Drawing.Size(611, 692)
-        Me.Controls.Add(Me.SecondaryButton)
+        Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.MainTabControl)
-        Me.Controls.Add(Me.PrimaryButton)
+        Me.Controls.Add(Me.btnOK)
         Me.MaximizeBox = True
         Me.Name = "frmDgn_TmpProp"
         Me.Tag = "48700"
@@ -2347,7 +2347,7 @@ Partial Class frmDgn_TmpProp
         Me.MainTabControl.ResumeLayout(False)
         Me._tabPage4.ResumeLayout(False)
         Me._tabPage4.PerformLayout()
-        CType(Me.LogoPicture, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.picLogo, System.ComponentModel.ISupportInitialize).EndInit()
         Me._tabPage1.ResumeLayout(False)
         Me._tabPage1.PerformLayout()
         Me._docMatchGroup.ResumeLayout(False)
@@ -2356,14 +2356,14 @@ Partial Class frmDgn_TmpProp
         Me._bindDocTypeGroup.PerformLayout()
         Me._roleTab.ResumeLayout(False)
         Me._roleTab.PerformLayout()
-        CType(Me.DataGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GrdAuth, System.ComponentModel.ISupportInitialize).EndInit()
         Me._promptPrintTab.ResumeLayout(False)
-        Me.FirstGroupBox.ResumeLayout(False)
-        Me.FirstGroupBox.PerformLayout()
-        CType(Me.SecondCountSpinner, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.grpPrint.ResumeLayout(False)
+        Me.grpPrint.PerformLayout()
+        CType(Me.txtPrintTimes, System.ComponentModel.ISupportInitialize).EndInit()
         Me._groupBox4.ResumeLayout(False)
         Me._groupBox4.PerformLayout()
-        CType(Me.CountSpinner, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtInterval, System.ComponentModel.ISupportInitialize).EndInit()
         Me._groupBox5.ResumeLayout(False)
         Me._groupBox5.PerformLayout()
         Me._groupBox3.ResumeLayout(False)
@@ -2372,8 +2372,8 @@ Partial Class frmDgn_TmpProp
         Me._featureTab.PerformLayout()
         Me._lockExpTab.ResumeLayout(False)
         Me._lockExpTab.PerformLayout()
-        Me.NotesTab.ResumeLayout(False)
-        Me.NotesTab.PerformLayout()
+        Me.tpgHid.ResumeLayout(False)
+        Me.tpgHid.PerformLayout()
         Me._queryTab.ResumeLayout(False)
         Me._groupBox6.ResumeLayout(False)
         Me._groupBox6.PerformLayout()
@@ -2382,13 +2382,13 @@ Partial Class frmDgn_TmpProp
         Me._groupBox7.PerformLayout()
         Me._groupBox8.ResumeLayout(False)
         Me._groupBox8.PerformLayout()
-        Me.DetailsTab.ResumeLayout(False)
-        Me.FourthGroupBox.ResumeLayout(False)
-        Me.FourthGroupBox.PerformLayout()
-        Me.ThirdGroupBox.ResumeLayout(False)
-        Me.ThirdGroupBox.PerformLayout()
-        Me.SecondGroupBox.ResumeLayout(False)
-        Me.SecondGroupBox.PerformLayout()
+        Me.tpgAdvanced.ResumeLayout(False)
+        Me.MyGroupBox5.ResumeLayout(False)
+        Me.MyGroupBox5.PerformLayout()
+        Me.MyGroupBox3.ResumeLayout(False)
+        Me.MyGroupBox3.PerformLayout()
+        Me.grpFileType.ResumeLayout(False)
+        Me.grpFileType.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub
