@@ -140,7 +140,7 @@ Partial Public Class frmDgn_TmpProp
 
     End Sub
 
-    Private Sub ApplyDeptCheckStates(sender As System.Object, e As System.EventArgs) Handles rboIsCAX.CheckedChanged
+    Private Sub OnIsCAXChanged(sender As System.Object, e As System.EventArgs) Handles rboIsCAX.CheckedChanged
         _bindDocTypeGroup.Enabled = rboIsCAX.Checked
         _docMatchGroup.Enabled = rboIsCAX.Checked
 
@@ -276,7 +276,7 @@ Partial Public Class frmDgn_TmpProp
     End Enum
 
 
-    Private Sub OnGridCellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellContentClick
+    Private Sub OnCellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellContentClick
         ' Column 6 is Fill and 10 is Read. The edited value is read because CellContentClick fires
         ' before a check box change is committed to the cell.
         If GrdAuth.RealColumnIndex(e.ColumnIndex) = 6 Then
@@ -300,14 +300,14 @@ Partial Public Class frmDgn_TmpProp
         _templateProps.NoPromptAfterSave = IIf(chkNoPrompSave.Checked, 1, 0)
     End Sub
 
-    Private Sub OnNameKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtNum.KeyPress
+    Private Sub OnNumKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtNum.KeyPress
         ' At 50 characters after trimming, every key except Backspace is dropped.
         If Trim(txtNum.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
     End Sub
 
-    Private Sub OnDescKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
+    Private Sub OnNameKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtName.KeyPress
         If Trim(txtName.Text).Length >= 50 And e.KeyChar <> ControlChars.Back Then
             e.Handled = True
         End If
@@ -323,7 +323,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnThumbSubOptionChanged(sender As System.Object, e As System.EventArgs) Handles chkThumbShowInGrid.CheckedChanged
+    Private Sub OnThumbShowInGridChanged(sender As System.Object, e As System.EventArgs) Handles chkThumbShowInGrid.CheckedChanged
         chkMouseEnterShowPic.Enabled = chkThumbShowInGrid.Checked
         If Not chkMouseEnterShowPic.Enabled Then
             chkMouseEnterShowPic.Checked = False
@@ -362,7 +362,7 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
 
-    Private Sub OnCopyAuthClick(sender As System.Object, e As System.EventArgs) Handles btnCpyAuthToOther.Click
+    Private Sub OnCopyAuthToOtherClick(sender As System.Object, e As System.EventArgs) Handles btnCpyAuthToOther.Click
         Try
             ' Unsaved permission edits must be confirmed and saved before copying, because
             ' CopyAuth copies from _template. Cancel aborts the copy.
@@ -543,13 +543,13 @@ Partial Public Class frmDgn_TmpProp
 
     End Sub
 
-    Private Sub OnFileTypeQrChecked(sender As System.Object, e As System.EventArgs) Handles chkExcel.CheckedChanged
+    Private Sub OnFileTypeExcelChecked(sender As System.Object, e As System.EventArgs) Handles chkExcel.CheckedChanged
         If Not chkExcel.Checked Then
             ValidateFileTypes()
         End If
     End Sub
 
-    Private Sub OnFileTypeQqChecked(sender As System.Object, e As System.EventArgs) Handles chkPdf.CheckedChanged
+    Private Sub OnFileTypePdfChecked(sender As System.Object, e As System.EventArgs) Handles chkPdf.CheckedChanged
         If Not chkPdf.Checked Then
             ValidateFileTypes()
         End If
@@ -638,7 +638,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnPerRoleRadioChanged(sender As System.Object, e As System.EventArgs) Handles optCustomWaterMarking.Click, optSysWaterMarking.Click, optNoWaterMarking.Click
+    Private Sub OnWaterMarkingChanged(sender As System.Object, e As System.EventArgs) Handles optCustomWaterMarking.Click, optSysWaterMarking.Click, optNoWaterMarking.Click
         ' The watermark button is usable only while optCustomWaterMarking is selected.
         btnWaterMarkingSetting.Enabled = optCustomWaterMarking.Checked
 
@@ -739,7 +739,7 @@ Partial Public Class frmDgn_TmpProp
         _template.MbEnable = chkMbEnable.Checked
     End Sub
 
-    Private Sub OnSubOptionToggled(sender As System.Object, e As System.EventArgs) Handles chkEnableShareDoc.CheckedChanged
+    Private Sub OnEnableShareDocChanged(sender As System.Object, e As System.EventArgs) Handles chkEnableShareDoc.CheckedChanged
         chkLockSyncData.Enabled = chkEnableShareDoc.Checked
     End Sub
 

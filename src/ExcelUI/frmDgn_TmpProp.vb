@@ -130,7 +130,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
     ''追加角色
-    Private Sub OnAddUserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddRole.Click
+    Private Sub OnAddRoleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddRole.Click
         Dim sExistsList As String
         Dim sNewList As String = ""
         Dim us As UserSimples = Nothing
@@ -232,7 +232,7 @@ Partial Public Class frmDgn_TmpProp
         CollectRowIds = sList
     End Function
     ''追加人员
-    Private Sub OnAddGlobalClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddUser.Click
+    Private Sub OnAddUserClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddUser.Click
         Dim sExistGl As Boolean
         Dim iGlUserId As Integer
         Dim iAdminUserId As Integer
@@ -272,7 +272,7 @@ Partial Public Class frmDgn_TmpProp
     ''' <summary>
     ''' Any finished cell edit marks the dialog dirty, even when the value did not change.
     ''' </summary>
-    Private Sub OnCellContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellEndEdit
+    Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellEndEdit
         Me._isDirty = True
     End Sub
 
@@ -342,13 +342,13 @@ Partial Public Class frmDgn_TmpProp
             Me._isDirty = False
         End If
     End Sub
-    Private Sub OnDesignClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDsnAuth.Click
+    Private Sub OnDesignAuthClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDsnAuth.Click
         Dim frmDd As frmDgn_TmpDesigner
         frmDd = New frmDgn_TmpDesigner
         frmDd.ShowAndReturn(Me._currentTemplateId, Me._currentTemplateCode, False)
     End Sub
 
-    Private Sub OnAuthClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdvAuth.Click
+    Private Sub OnAdvancedAuthClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdvAuth.Click
         Me.RebuildAcl()
 
         Dim frmA As frmDgn_TmpAuth
@@ -564,7 +564,7 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnRepTypeNoneChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboForm.CheckedChanged
+    Private Sub OnRepTypeFormChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboForm.CheckedChanged
         If rboForm.Checked Then
             ''需要将cboCycle设置为第一项
             Me.cboCycle.SelectedItem = Me.cboCycle.Items(0)
@@ -573,13 +573,13 @@ Partial Public Class frmDgn_TmpProp
         End If
     End Sub
 
-    Private Sub OnRepTypeSecondChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboAccount.CheckedChanged
+    Private Sub OnRepTypeAccountChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboAccount.CheckedChanged
         If rboAccount.Checked Then
             Me._groupBox7.Enabled = True
             _templateProps.RepType = 2
         End If
     End Sub
-    Private Sub OnRepTypeThirdChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboStaticReport.CheckedChanged
+    Private Sub OnRepTypeStaticReportChecked(ByVal sender As Object, ByVal e As System.EventArgs) Handles rboStaticReport.CheckedChanged
         If Me.rboStaticReport.Checked Then
             Me._groupBox7.Enabled = True
             _templateProps.RepType = 3

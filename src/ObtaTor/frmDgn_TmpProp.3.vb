@@ -430,7 +430,7 @@ Partial Public Class frmDgn_TmpProp
         End If
         ' Called after the watermark radios are set, so the handler runs against the loaded
         ' choice.
-        OnPerRoleRadioChanged(optCustomWaterMarking, New System.EventArgs())
+        OnWaterMarkingChanged(optCustomWaterMarking, New System.EventArgs())
         '导出EXCEL是否启用
         chkExportSysCol.Checked = _templateProps.ExportSysCol
         chkEnableShareDoc.Checked = _templateProps.EnableShareDoc

@@ -375,7 +375,7 @@ Partial Public Class frmDgn_TmpProp
         Me.txtProCode.Enabled = chkProCode.Checked
     End Sub
 
-    Private Sub OnProtectOneChanged(sender As Object, e As EventArgs) Handles rboProAll.CheckedChanged
+    Private Sub OnProtectAllChanged(sender As Object, e As EventArgs) Handles rboProAll.CheckedChanged
         ' Written only when this button becomes checked. The clearing call leaves ProtectType to
         ' the handler of the newly checked button.
         If Me.rboProAll.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectByPwd
@@ -390,7 +390,7 @@ Partial Public Class frmDgn_TmpProp
         Me.btnProtect.Enabled = Me.rboProSome.Checked
     End Sub
 
-    Private Sub OnProtectTwoChanged(sender As Object, e As EventArgs) Handles rboProSome.CheckedChanged
+    Private Sub OnProtectSomeChanged(sender As Object, e As EventArgs) Handles rboProSome.CheckedChanged
         ' Written only when this button becomes checked, as in the other protect handlers.
         If Me.rboProSome.Checked Then _templateProps.ProtectType = CESEnum_ProtectType.CESEnum_ProtectByRole
 
@@ -406,7 +406,7 @@ Partial Public Class frmDgn_TmpProp
         Me.btnProtect.Enabled = Me.rboProSome.Checked
     End Sub
 
-    Private Sub OnExtraOptionChanged(sender As Object, e As EventArgs) Handles chkProCode.CheckedChanged
+    Private Sub OnProCodeChanged(sender As Object, e As EventArgs) Handles chkProCode.CheckedChanged
 
         ' Same rule as in OnProtectNoneChanged: the note is cleared and locked whenever this box
         ' is unchecked.
@@ -445,11 +445,11 @@ Partial Public Class frmDgn_TmpProp
         _templateProps.PromptPrint = cboPntItem.ItemData
     End Sub
 
-    Private Sub OnPicNoChanged(sender As Object, e As EventArgs) Handles rboDefault.CheckedChanged
+    Private Sub OnDefaultFormatChanged(sender As Object, e As EventArgs) Handles rboDefault.CheckedChanged
         Me.txtFormat.Enabled = Not rboDefault.Checked
     End Sub
 
-    Private Sub OnPicYesChanged(sender As Object, e As EventArgs) Handles rboCustomer.CheckedChanged
+    Private Sub OnCustomFormatChanged(sender As Object, e As EventArgs) Handles rboCustomer.CheckedChanged
         Me.txtFormat.Enabled = rboCustomer.Checked
     End Sub
 
