@@ -115,12 +115,12 @@ Partial Public Class frmDgn_TmpProp
             '1这个角色是设计者，不模改，所以不能编辑它的模板实例的权限
             Exit Sub
         End If
-        Dim lepupDeptIds = ""
-        Dim mshupDeptIds() As String
+        Dim pickedDepts = ""
+        Dim deptParts() As String
 
         ' After OK the row is cleared first. An empty result leaves it with the placeholder from
         ' resource 52977.
-        If SelectionDialogs.SelectDept(GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds), lepupDeptIds, True, "", False, False, False, False) Then
+        If SelectionDialogs.SelectDept(GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds), pickedDepts, True, "", False, False, False, False) Then
             GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds) = ""
             GrdAuth.Text(e.RowIndex, AuthColumn.DeptNames) = DpiScaler.LocalizeText(52977)
             _isDirty = True
@@ -128,13 +128,13 @@ Partial Public Class frmDgn_TmpProp
             Exit Sub
         End If
 
-        If lepupDeptIds.Length > 0 Then
+        If pickedDepts.Length > 0 Then
             ' The result holds ids and names joined by "|". Both parts must be present or index 1
             ' fails.
-            mshupDeptIds = lepupDeptIds.Split("|")
+            deptParts = pickedDepts.Split("|")
 
-            GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds) = mshupDeptIds(0).ToString
-            GrdAuth.Text(e.RowIndex, AuthColumn.DeptNames) = mshupDeptIds(1).ToString
+            GrdAuth.Text(e.RowIndex, AuthColumn.DeptIds) = deptParts(0).ToString
+            GrdAuth.Text(e.RowIndex, AuthColumn.DeptNames) = deptParts(1).ToString
             _isDirty = True
         End If
 
@@ -185,9 +185,9 @@ Partial Public Class frmDgn_TmpProp
         '这个是添加的时候预先设置模板的范围。
 
         Dim frm As New frmDgn_TmpProtect
-        Dim lep As CESEnum_ProtectType
-        If frm.ShowAndReturn(_currentTemplateId, lep) = Windows.Forms.DialogResult.OK Then
-            Select Case lep
+        Dim protectType As CESEnum_ProtectType
+        If frm.ShowAndReturn(_currentTemplateId, protectType) = Windows.Forms.DialogResult.OK Then
+            Select Case protectType
                 Case CESEnum_ProtectType.Protect_Value
                     rboProSome.Checked = True
                 Case CESEnum_ProtectType.Protect_OrgRange
@@ -195,7 +195,7 @@ Partial Public Class frmDgn_TmpProp
                 Case CESEnum_ProtectType.Protect_Unlimited
                     rboNoPro.Checked = True
             End Select
-            _template.Prop.ProtectType = lep
+            _template.Prop.ProtectType = protectType
         End If
     End Sub
 
@@ -381,21 +381,21 @@ Partial Public Class frmDgn_TmpProp
                 _isDirty = False
             End If
 
-            Dim lep As New TemplateList
+            Dim targetTmps As New TemplateList
             ' Auth admins and users in DesignAllUserIds may copy to any template. Everyone else
             ' gets only their own list.
             If SessionContext.User.IsAuthAdmin OrElse PubFunc.ItemExists(SessionContext.User.Id, SessionContext.AclRule.DesignAllUserIds, ",") Then
                 '允许抄所有的
-                lep = TemplateService.GetTemplates(False, 0)
+                targetTmps = TemplateService.GetTemplates(False, 0)
             Else
-                lep = TemplateService.GetTemplates(SessionContext.ConnState.loginInfo.userId, True, False, False, False, False, False)
+                targetTmps = TemplateService.GetTemplates(SessionContext.ConnState.loginInfo.userId, True, False, False, False, False, False)
             End If
 
             '不显示自己
-            lep.Remove(_currentTemplateId)
+            targetTmps.Remove(_currentTemplateId)
 
             ' Only the current template was available, so there is no target.
-            If lep.Count = 0 Then
+            If targetTmps.Count = 0 Then
                 ErrorControl.EchoMsg(DpiScaler.LocalizeText(52966))
                 Exit Sub
             End If
@@ -406,7 +406,7 @@ Partial Public Class frmDgn_TmpProp
 
 
             ' lepDstTmps receives the chosen destination templates.
-            If CMControl.ShowForm_SelectTmpToFill(lep, "", lepSelSrcTmps, lepDstTmps, True) Then
+            If CMControl.ShowForm_SelectTmpToFill(targetTmps, "", lepSelSrcTmps, lepDstTmps, True) Then
 
                 _templateRepo.CopyAuth(_template, lepDstTmps)
 
@@ -632,8 +632,8 @@ Partial Public Class frmDgn_TmpProp
             _template.Prop.ESWaterMarking = New ESWaterMarking
         End If
 
-        Dim lepFrm As New frmDgn_WaterMarkingSetting
-        If lepFrm.ShowAndReturn(_template.Prop.ESWaterMarking, _currentTemplateId, False) = Windows.Forms.DialogResult.OK Then
+        Dim waterMarkForm As New frmDgn_WaterMarkingSetting
+        If waterMarkForm.ShowAndReturn(_template.Prop.ESWaterMarking, _currentTemplateId, False) = Windows.Forms.DialogResult.OK Then
 
         End If
     End Sub
@@ -656,7 +656,7 @@ Partial Public Class frmDgn_TmpProp
     End Sub
 
     Private Sub OnPickFillFieldsClick(sender As System.Object, e As System.EventArgs) Handles btnAutoSaveFillRtf.Click
-        Dim lep As New System.Collections.Generic.Dictionary(Of String, String)
+        Dim fieldNames As New System.Collections.Generic.Dictionary(Of String, String)
 
         Dim tablex As ESRtTable
         Dim fieldx As ESRtField
@@ -665,20 +665,20 @@ Partial Public Class frmDgn_TmpProp
         For Each tablex In _rtTables
             If tablex.Style = CESEnum_TabStyle.simple Then
                 For Each fieldx In tablex.Fields
-                    lep.Add(tablex.Id & "." & fieldx.Id, IIf(String.IsNullOrEmpty(tablex.Alias), tablex.Name, tablex.Alias) & "." & IIf(String.IsNullOrEmpty(fieldx.Alias), fieldx.Name, fieldx.Alias))
+                    fieldNames.Add(tablex.Id & "." & fieldx.Id, IIf(String.IsNullOrEmpty(tablex.Alias), tablex.Name, tablex.Alias) & "." & IIf(String.IsNullOrEmpty(fieldx.Alias), fieldx.Name, fieldx.Alias))
                 Next
             End If
         Next
 
-        Dim lepFrm As New frmPub_ComboToGrid
+        Dim pickForm As New frmPub_ComboToGrid
 
         ' The handler belongs to this new form only. It pre-ticks rows already saved in
         ' AutoSaveFillRtfIds.
-        AddHandler lepFrm.AfterGridLoad, AddressOf CheckFillRows
+        AddHandler pickForm.AfterGridLoad, AddressOf CheckFillRows
         Dim lepIds As String = ""
 
         '选择要写回的Rtf格式的字段
-        If lepFrm.ShowAndReturn(DpiScaler.LocalizeText("R59919", "选择字段"), "", lep, lepIds, True) = Windows.Forms.DialogResult.OK Then
+        If pickForm.ShowAndReturn(DpiScaler.LocalizeText("R59919", "选择字段"), "", fieldNames, lepIds, True) = Windows.Forms.DialogResult.OK Then
             ' An empty selection leaves the previous setting unchanged.
             If String.IsNullOrEmpty(lepIds) Then
                 Exit Sub

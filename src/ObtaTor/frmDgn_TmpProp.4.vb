@@ -98,7 +98,7 @@ Partial Public Class frmDgn_TmpProp
         Dim i As Integer
         Dim j As Integer
         Dim pvarTable As ESRtTable
-        Dim ptbs As New ESRtTables
+        Dim rtTables As New ESRtTables
         '
         Dim pFilter As New CESType_FilterRtTable
 
@@ -112,12 +112,12 @@ Partial Public Class frmDgn_TmpProp
             .Style = 1
             .CreatedOnly = True
         End With
-        ptbs = TemplateService.GetRtTables(pFilter)
+        rtTables = TemplateService.GetRtTables(pFilter)
 
 
         '
-        If ptbs.Count = 0 Then
-            ptbs = Nothing
+        If rtTables.Count = 0 Then
+            rtTables = Nothing
             Exit Sub
         End If
 
@@ -125,8 +125,8 @@ Partial Public Class frmDgn_TmpProp
 
         Dim tClr As Color
 
-        For i = 0 To ptbs.Count - 1
-            pvarTable = ptbs.Item(i)
+        For i = 0 To rtTables.Count - 1
+            pvarTable = rtTables.Item(i)
 
             With pvarTable
                 ' Tables with no fields get no node at all.
@@ -171,7 +171,7 @@ Partial Public Class frmDgn_TmpProp
             End With
         Next i
 
-        ptbs = Nothing
+        rtTables = Nothing
     End Sub
 
     ''' <summary>
