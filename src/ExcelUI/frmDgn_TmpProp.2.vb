@@ -55,7 +55,7 @@ Partial Public Class frmDgn_TmpProp
         cboCycle.AddItem(CESEnum_FillCycle.CycleDay, DpiScaler.LocalizeText("28"), True)
         cboCycle.AddItem(CESEnum_FillCycle.CycleWorkShift, DpiScaler.LocalizeText("29"), True)
 
-        CType(cboCycle, System.Windows.Forms.ComboBox).SelectedItem = CType(cboCycle, System.Windows.Forms.ComboBox).Items(0)
+        cboCycle.SelectedItem = cboCycle.Items(0)
     End Sub
 
     Private Sub OnFormLoad(sender As Object, e As System.EventArgs) Handles Me.Load
@@ -448,7 +448,7 @@ Partial Public Class frmDgn_TmpProp
         If Not String.IsNullOrEmpty(dts) Then
             ' The loop walks this snapshot, so removing items from dts inside it does not skip
             ' entries.
-            Dim dtsItems() As String = DirectCast(dts, String).Split(",")
+            Dim dtsItems() As String = dts.Split(",")
 
             Dim idx As Integer
             For idx = 0 To dtsItems.Length - 1

@@ -427,7 +427,7 @@ Partial Public Class frmDgn_TmpProp
 
             ' Set after the combo is reset, so PromptNone is the final value even if that reset
             ' raises SelectedIndexChanged.
-            _templateProps.PromptPrint = CType(CESEnum_PromptPrint.CESEnum_PromptNone, CESEnum_PromptPrint)
+            _templateProps.PromptPrint = CESEnum_PromptPrint.CESEnum_PromptNone
         Else
 
             ' With nothing selected, PromptPrint keeps its current value until a selection is
