@@ -103,15 +103,15 @@ Partial Public Class frmDgn_TmpProp
     Private Sub ClearRowText(rowIndex As Int32, colIndex As Int32) Handles GrdAuth.popClear
         ' Columns 4 and 5 are DeptIds and DeptNames. Column 5 gets the same placeholder as a reset
         ' in the department popup.
-        GrdAuth.Text(rowIndex, 4) = ""
-        GrdAuth.Text(rowIndex, 5) = DpiScaler.LocalizeText(52977)
+        GrdAuth.Text(rowIndex, AuthColumn.DeptIds) = ""
+        GrdAuth.Text(rowIndex, AuthColumn.DeptNames) = DpiScaler.LocalizeText(52977)
         _isDirty = True
     End Sub
 
     Private Sub OnDeptPopupClick(sender As Object, e As ControlLibrary.BtnPopupEventArgs) Handles GrdAuth.popup
         ' Column 34 is the position of AuthColumn.AuthType; rows whose type is "1" keep their
         ' department permissions unchanged.
-        If GrdAuth.Text(e.RowIndex, 34) = "1" Then
+        If GrdAuth.Text(e.RowIndex, AuthColumn.AuthType) = "1" Then
             '1这个角色是设计者，不模改，所以不能编辑它的模板实例的权限
             Exit Sub
         End If
@@ -279,18 +279,18 @@ Partial Public Class frmDgn_TmpProp
     Private Sub OnCellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles GrdAuth.CellContentClick
         ' Column 6 is Fill and 10 is Read. The edited value is read because CellContentClick fires
         ' before a check box change is committed to the cell.
-        If GrdAuth.RealColumnIndex(e.ColumnIndex) = 6 Then
+        If GrdAuth.RealColumnIndex(e.ColumnIndex) = AuthColumn.Fill Then
             ' Ticking Fill copies its state to Create, Update, Delete and SaveLocal (columns 7, 8,
             ' 9, 14).
-            GrdAuth.Text(e.RowIndex, 7) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
-            GrdAuth.Text(e.RowIndex, 8) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
-            GrdAuth.Text(e.RowIndex, 9) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
-            GrdAuth.Text(e.RowIndex, 14) = GrdAuth.EditedFormattedValue(e.RowIndex, 6)
+            GrdAuth.Text(e.RowIndex, AuthColumn.Create) = GrdAuth.EditedFormattedValue(e.RowIndex, AuthColumn.Fill)
+            GrdAuth.Text(e.RowIndex, AuthColumn.Update) = GrdAuth.EditedFormattedValue(e.RowIndex, AuthColumn.Fill)
+            GrdAuth.Text(e.RowIndex, AuthColumn.Delete) = GrdAuth.EditedFormattedValue(e.RowIndex, AuthColumn.Fill)
+            GrdAuth.Text(e.RowIndex, AuthColumn.SaveLocal) = GrdAuth.EditedFormattedValue(e.RowIndex, AuthColumn.Fill)
         End If
-        If GrdAuth.RealColumnIndex(e.ColumnIndex) = 10 Then
+        If GrdAuth.RealColumnIndex(e.ColumnIndex) = AuthColumn.Read Then
             ' Ticking Read copies its state to Export and ExportList (columns 15, 16).
-            GrdAuth.Text(e.RowIndex, 15) = GrdAuth.EditedFormattedValue(e.RowIndex, 10)
-            GrdAuth.Text(e.RowIndex, 16) = GrdAuth.EditedFormattedValue(e.RowIndex, 10)
+            GrdAuth.Text(e.RowIndex, AuthColumn.Export) = GrdAuth.EditedFormattedValue(e.RowIndex, AuthColumn.Read)
+            GrdAuth.Text(e.RowIndex, AuthColumn.ExportList) = GrdAuth.EditedFormattedValue(e.RowIndex, AuthColumn.Read)
         End If
     End Sub
 

@@ -167,8 +167,8 @@ Partial Public Class frmDgn_TmpProp
                 ''iAuthBy=0才是角色
                 For iRowN = 0 To GrdAuth.Rows.Count - 1
                     ''检测
-                    If (CStr(Me.GrdAuth.Text(iRowN, 29)) = tmpAcis(i)) _
-                        And (CDbl(Me.GrdAuth.Text(iRowN, 34)) = iType) _
+                    If (CStr(Me.GrdAuth.Text(iRowN, AuthColumn.RoleId)) = tmpAcis(i)) _
+                        And (CDbl(Me.GrdAuth.Text(iRowN, AuthColumn.AuthType)) = iType) _
                         Then
                         bnewR = False
                         Exit For
@@ -223,9 +223,9 @@ Partial Public Class frmDgn_TmpProp
         For i = 0 To GrdAuth.Rows.Count - 1
             ' Only role rows (AuthBy 0) whose role can read all data are collected. Their ids are
             ' joined with commas.
-            If CDbl(GrdAuth.Text(i, 34)) = 0 Then
-                If TemplateService.CanReadAllData(CInt(GrdAuth.Text(i, 29))) Then
-                    PubFunc.AppItemToList(GrdAuth.Text(i, 29), sList, ",", False)
+            If CDbl(GrdAuth.Text(i, AuthColumn.AuthType)) = 0 Then
+                If TemplateService.CanReadAllData(CInt(GrdAuth.Text(i, AuthColumn.RoleId))) Then
+                    PubFunc.AppItemToList(GrdAuth.Text(i, AuthColumn.RoleId), sList, ",", False)
                 End If
             End If
         Next
@@ -293,15 +293,15 @@ Partial Public Class frmDgn_TmpProp
     ''' are.
     ''' </summary>
     Private Sub SetRowCheckState(ByVal iR As Integer, ByVal iC As Integer, ByVal tmpState As Object)
-        If (iC = 6) Then
-            Me.GrdAuth.Text(iR, 7) = tmpState
-            Me.GrdAuth.Text(iR, 8) = tmpState
-            Me.GrdAuth.Text(iR, 9) = tmpState
-            Me.GrdAuth.Text(iR, 14) = tmpState
+        If (iC = AuthColumn.Fill) Then
+            Me.GrdAuth.Text(iR, AuthColumn.Create) = tmpState
+            Me.GrdAuth.Text(iR, AuthColumn.Update) = tmpState
+            Me.GrdAuth.Text(iR, AuthColumn.Delete) = tmpState
+            Me.GrdAuth.Text(iR, AuthColumn.SaveLocal) = tmpState
         End If
-        If (iC = 10) Then
-            Me.GrdAuth.Text(iR, 15) = tmpState
-            Me.GrdAuth.Text(iR, 16) = tmpState
+        If (iC = AuthColumn.Read) Then
+            Me.GrdAuth.Text(iR, AuthColumn.Export) = tmpState
+            Me.GrdAuth.Text(iR, AuthColumn.ExportList) = tmpState
         End If
     End Sub
 
@@ -388,53 +388,53 @@ Partial Public Class frmDgn_TmpProp
 
         iR = iR - 1
         With Me.GrdAuth
-            tmpAci.AuthId = .Text(iR, 28)
-            tmpAci.AuthBy = .Text(iR, 34)
+            tmpAci.AuthId = .Text(iR, AuthColumn.AuthId)
+            tmpAci.AuthBy = .Text(iR, AuthColumn.AuthType)
 
-            tmpAci.RoleId = IIf(tmpAci.AuthBy = 0, .Text(iR, 29), 0)
-            tmpAci.RoleName = IIf(tmpAci.AuthBy = 0, .Text(iR, 2), "")
-            tmpAci.UserId = IIf(tmpAci.AuthBy <> 0, .Text(iR, 29), 0)
-            tmpAci.UserName = IIf(tmpAci.AuthBy <> 0, .Text(iR, 2), "")
-            tmpAci.DeptIds = .Text(iR, 4)
-            tmpAci.DeptNames = .Text(iR, 5)
+            tmpAci.RoleId = IIf(tmpAci.AuthBy = 0, .Text(iR, AuthColumn.RoleId), 0)
+            tmpAci.RoleName = IIf(tmpAci.AuthBy = 0, .Text(iR, AuthColumn.RoleName), "")
+            tmpAci.UserId = IIf(tmpAci.AuthBy <> 0, .Text(iR, AuthColumn.RoleId), 0)
+            tmpAci.UserName = IIf(tmpAci.AuthBy <> 0, .Text(iR, AuthColumn.RoleName), "")
+            tmpAci.DeptIds = .Text(iR, AuthColumn.DeptIds)
+            tmpAci.DeptNames = .Text(iR, AuthColumn.DeptNames)
             ' DeptScope is 1 whenever department ids are present, and 0 otherwise.
             tmpAci.DeptScope = IIf(tmpAci.DeptIds <> "", 1, 0)
 
             ' A flag is True only when the cell text equals "True", with case ignored under Option
             ' Compare Text. Empty or any other text gives False.
-            tmpAci.C = IIf(.Text(iR, 7) = "True", True, False)
-            tmpAci.U = IIf(.Text(iR, 8) = "True", True, False)
-            tmpAci.D = IIf(.Text(iR, 9) = "True", True, False)
-            tmpAci.R = IIf(.Text(iR, 10) = "True", True, False)
+            tmpAci.C = IIf(.Text(iR, AuthColumn.Create) = "True", True, False)
+            tmpAci.U = IIf(.Text(iR, AuthColumn.Update) = "True", True, False)
+            tmpAci.D = IIf(.Text(iR, AuthColumn.Delete) = "True", True, False)
+            tmpAci.R = IIf(.Text(iR, AuthColumn.Read) = "True", True, False)
 
-            tmpAci.Prt = IIf(.Text(iR, 11) = "True", True, False)
+            tmpAci.Prt = IIf(.Text(iR, AuthColumn.Print) = "True", True, False)
 
-            tmpAci.CanLock = IIf(.Text(iR, 12) = "True", True, False)
-            tmpAci.CanUnlock = IIf(.Text(iR, 13) = "True", True, False)
-            tmpAci.SaveLocal = IIf(.Text(iR, 14) = "True", True, False)
-            tmpAci.Export = IIf(.Text(iR, 15) = "True", True, False)
-            tmpAci.ExportList = IIf(.Text(iR, 16) = "True", True, False)
-            tmpAci.InitData = IIf(.Text(iR, 17) = "True", True, False)
-            tmpAci.DeleteDetails = IIf(.Text(iR, 18) = "True", True, False)
-            tmpAci.InitPic = IIf(.Text(iR, 19) = "True", True, False)
-            tmpAci.CanWatchWfProc = IIf(.Text(iR, 20) = "True", True, False)
-            tmpAci.RelaDoc = IIf(.Text(iR, 21) = "True", True, False)
+            tmpAci.CanLock = IIf(.Text(iR, AuthColumn.CanLock) = "True", True, False)
+            tmpAci.CanUnlock = IIf(.Text(iR, AuthColumn.CanUnlock) = "True", True, False)
+            tmpAci.SaveLocal = IIf(.Text(iR, AuthColumn.SaveLocal) = "True", True, False)
+            tmpAci.Export = IIf(.Text(iR, AuthColumn.Export) = "True", True, False)
+            tmpAci.ExportList = IIf(.Text(iR, AuthColumn.ExportList) = "True", True, False)
+            tmpAci.InitData = IIf(.Text(iR, AuthColumn.InitData) = "True", True, False)
+            tmpAci.DeleteDetails = IIf(.Text(iR, AuthColumn.DeleteDetails) = "True", True, False)
+            tmpAci.InitPic = IIf(.Text(iR, AuthColumn.initPic) = "True", True, False)
+            tmpAci.CanWatchWfProc = IIf(.Text(iR, AuthColumn.CanWatchWfProc) = "True", True, False)
+            tmpAci.RelaDoc = IIf(.Text(iR, AuthColumn.RelaDoc) = "True", True, False)
 
-            tmpAci.AdvRead.PartInProc = IIf(.Text(iR, 23) = "True", True, False)
-            tmpAci.AdvRead.FillBySub = IIf(.Text(iR, 24) = "True", True, False)
-            tmpAci.AdvRead.FillBySuper = IIf(.Text(iR, 25) = "True", True, False)
-            tmpAci.AdvRead.ReadScope = .Text(iR, 22)
+            tmpAci.AdvRead.PartInProc = IIf(.Text(iR, AuthColumn.PartInProc) = "True", True, False)
+            tmpAci.AdvRead.FillBySub = IIf(.Text(iR, AuthColumn.FillBySub) = "True", True, False)
+            tmpAci.AdvRead.FillBySuper = IIf(.Text(iR, AuthColumn.FillBySuper) = "True", True, False)
+            tmpAci.AdvRead.ReadScope = .Text(iR, AuthColumn.ReadScope)
 
-            tmpAci.AdvUpd.FillFlds = .Text(iR, 26)
-            tmpAci.AdvUpd.HiddenFlds = .Text(iR, 27)
-            tmpAci.AdvUpd.SelfUpd = IIf(.Text(iR, 30) = "True", True, False)
-            tmpAci.AdvRead.ByFlds = .Text(iR, 31)
-            tmpAci.AdvRead.ExpSpec = .Text(iR, 32)
-            tmpAci.AdvRead.ExpDesc = .Text(iR, 33)
-            tmpAci.AdvRead.ExpDts = .Text(iR, 35)
-            tmpAci.AdvRead.ExpJoinCond = .Text(iR, 36)
+            tmpAci.AdvUpd.FillFlds = .Text(iR, AuthColumn.FldsEditable)
+            tmpAci.AdvUpd.HiddenFlds = .Text(iR, AuthColumn.FldsHidden)
+            tmpAci.AdvUpd.SelfUpd = IIf(.Text(iR, AuthColumn.SelfUpd) = "True", True, False)
+            tmpAci.AdvRead.ByFlds = .Text(iR, AuthColumn.ByFlds)
+            tmpAci.AdvRead.ExpSpec = .Text(iR, AuthColumn.ExpSpec)
+            tmpAci.AdvRead.ExpDesc = .Text(iR, AuthColumn.ExpDesc)
+            tmpAci.AdvRead.ExpDts = .Text(iR, AuthColumn.ExpDts)
+            tmpAci.AdvRead.ExpJoinCond = .Text(iR, AuthColumn.ExpJoinCond)
 
-            tmpAci.BatchUpd = IIf(.Text(iR, 37) = "True", True, False)
+            tmpAci.BatchUpd = IIf(.Text(iR, AuthColumn.BatchUpd) = "True", True, False)
         End With
         ReadAclRow = tmpAci
     End Function

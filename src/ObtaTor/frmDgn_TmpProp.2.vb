@@ -41,7 +41,7 @@ Partial Public Class frmDgn_TmpProp
         End If
 
         ' Only the single-tab view of position 2 hides this button.
-        If tabIndex = 2 Then btnDsnAuth.Visible = False
+        If tabIndex = SettingTab.Auth Then btnDsnAuth.Visible = False
 
         ' After the removals, position 0 is the first page left, which is the requested tab in
         ' single-tab mode.

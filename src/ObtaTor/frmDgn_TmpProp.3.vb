@@ -570,7 +570,7 @@ Partial Public Class frmDgn_TmpProp
                 mArr1 = Split(v1, "|", , CompareMethod.Text)
                 mArr2 = Split(v2, "|", , CompareMethod.Text)   '分解成单个的名字
                 For intCol = 0 To UBound(mArr1)
-                    If mArr1(intCol) = GrdAuth.Text(intRow, 2) And Not Me.AreListsDisjoint(mArr2(intCol), GrdAuth.Text(intRow, 5)) Then
+                    If mArr1(intCol) = GrdAuth.Text(intRow, AuthColumn.RoleName) And Not Me.AreListsDisjoint(mArr2(intCol), GrdAuth.Text(intRow, AuthColumn.DeptNames)) Then
                         ErrorControl.EchoMsg(DpiScaler.LocalizeText(52993), True)
                         Me.btnAddRole.Focus()
                         Return blnRt
@@ -578,12 +578,12 @@ Partial Public Class frmDgn_TmpProp
                 Next intCol
                 ' Earlier values are kept "|"-joined in parallel, so mArr1(n) and mArr2(n) stay
                 ' aligned only while no cell contains "|".
-                v1 = v1 & "|" & GrdAuth.Text(intRow, 2)
-                v2 = v2 & "|" & GrdAuth.Text(intRow, 5) '将该角色的用户群加入到已知角色的用户群中
+                v1 = v1 & "|" & GrdAuth.Text(intRow, AuthColumn.RoleName)
+                v2 = v2 & "|" & GrdAuth.Text(intRow, AuthColumn.DeptNames) '将该角色的用户群加入到已知角色的用户群中
             Else
                 '放入名字
-                v1 = GrdAuth.Text(intRow, 2)
-                v2 = GrdAuth.Text(intRow, 5)
+                v1 = GrdAuth.Text(intRow, AuthColumn.RoleName)
+                v2 = GrdAuth.Text(intRow, AuthColumn.DeptNames)
             End If
         Next intRow
 

@@ -109,7 +109,7 @@ Partial Public Class frmDgn_TmpProp
 
         With pFilter
             .RtId = _template.RtId
-            .Style = 1
+            .Style = CESEnum_TabStyle.simple
             .CreatedOnly = True
         End With
         rtTables = TemplateService.GetRtTables(pFilter)
@@ -317,8 +317,8 @@ Partial Public Class frmDgn_TmpProp
                 ' Entries with AuthBy 1 have the department column (4) blanked and locked, which
                 ' overwrites the default text Rows.Add placed there.
                 If pvarItm.AuthBy = 1 Then
-                    .CellReadonly(pIdx, 4) = True
-                    .Text(pIdx, 4) = ""
+                    .CellReadonly(pIdx, AuthColumn.DeptIds) = True
+                    .Text(pIdx, AuthColumn.DeptIds) = ""
                 End If
             End With
         Catch ex As Exception
