@@ -22,9 +22,9 @@ Partial Class WorkflowTaskDialog
         auth = _currentTask.Auth
 
         With auth
-            TypeComboBox.ItemData = .AuthType
-            RequiredCheckBox.Checked = .ExceptCom
-            ArchiveCheckBox.Checked = .LogicAnd
+            cboAuthType.ItemData = .AuthType
+            chkExceptCom.Checked = .ExceptCom
+            chkAuthAnd.Checked = .LogicAnd
         End With
 
         ' With no authorisation there are no scopes to read. Skip straight to refreshing the type
@@ -37,52 +37,52 @@ Partial Class WorkflowTaskDialog
             With aScope
                 Select Case .ScopeType
                     Case CESEnum_wfScopeType.WfScope_Roles
-                        InvertCheckBox.Checked = True
-                        DescriptionTextBox.Text = .RoleDisp
+                        RoleAuthCheckBox.Checked = True
+                        txtRoleNames.Text = .RoleDisp
                     Case CESEnum_wfScopeType.WfScope_Stations
-                        SelectAllCheckBox.Checked = True
-                        SortComboBox.ItemData = .ActorType
+                        ActorAuthCheckBox.Checked = True
+                        cboActorType.ItemData = .ActorType
 
                         ' Each digit 0 to 3 found anywhere in Relation ticks one box. Characters
-                        ' are matched, not tokens, so "13" ticks HiddenCheckBox and
-                        ' PublicCheckBox, and "10" also ticks ArchivedCheckBox.
+                        ' are matched, not tokens, so "13" ticks SameDeptRelationCheckBox and
+                        ' SuperDeptRelationCheckBox, and "10" also ticks SelfRelationCheckBox.
                         For i1 = 0 To 3
                             Select Case i1
                                 Case 0
-                                    ArchivedCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
+                                    SelfRelationCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
                                 Case 1
-                                    HiddenCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
+                                    SameDeptRelationCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
                                 Case 2
-                                    LockedCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
+                                    DeptHeadRelationCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
                                 Case 3
-                                    PublicCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
+                                    SuperDeptRelationCheckBox.Checked = (InStr(1, .Relation, i1, CompareMethod.Text) > 0)
                             End Select
                         Next
                     Case CESEnum_wfScopeType.WfScope_Rtfld
-                        ExpandCheckBox.Checked = True
+                        FieldAuthCheckBox.Checked = True
 
                         If .RtfIds <> "" Then
                             ' A single id without a comma is shown as a selection in
-                            ' CategoryComboBox. A list such as "12,15" is shown as comma-joined
-                            ' "DtName.RtfName" text in TextBox11.
+                            ' cboFlds. A list such as "12,15" is shown as comma-joined
+                            ' "DtName.RtfName" text in txtFlds.
                             If InStr(1, .RtfIds, ",", CompareMethod.Text) = 0 Then
-                                TextBox11.Visible = False
-                                CategoryComboBox.Visible = True
-                                CategoryComboBox.ItemData = .RtfIds
+                                txtFlds.Visible = False
+                                cboFlds.Visible = True
+                                cboFlds.ItemData = .RtfIds
                             Else
-                                CategoryComboBox.Visible = False
-                                TextBox11.Visible = True
+                                cboFlds.Visible = False
+                                txtFlds.Visible = True
                                 uParas = Split(.RtfIds, ",", , CompareMethod.Text)
                                 For i1 = 0 To UBound(uParas)
                                     ObtaTor.PubFunc.AppItemToList(_currentTask.Flds.ItemById(uParas(i1)).DtName & "." & _currentTask.Flds.ItemById(uParas(i1)).RtfName, aCond, ",", False)
                                 Next
-                                TextBox11.Text = aCond
+                                txtFlds.Text = aCond
                             End If
                         End If
                         ' The meaning is loaded even when RtfIds is empty.
-                        LayoutComboBox.ItemData = .RtfMeaning
+                        CboMean.ItemData = .RtfMeaning
                     Case CESEnum_wfScopeType.WfScope_Users
-                        LimitCheckBox.Checked = True
+                        UserAuthCheckBox.Checked = True
                         If Not String.IsNullOrEmpty(.UserIds) Then
                             Dim uRepo As ESUserRepo
                             Dim uRs As ESUsers
@@ -100,7 +100,7 @@ Partial Class WorkflowTaskDialog
                             ' the names.
                             _selectedField = .UserIds
 
-                            EditTextBox.Text = uList
+                            txtUserName.Text = uList
                         End If
                 End Select
             End With
@@ -109,24 +109,24 @@ Partial Class WorkflowTaskDialog
 WfAFound:
         ' This runs explicitly so the controls that depend on the type match the loaded value. It
         ' also runs when AuthType is none and the scope loop was skipped.
-        Call OnAuthTypeChanged(TypeComboBox, New System.EventArgs)
+        Call OnAuthTypeChanged(cboAuthType, New System.EventArgs)
         cfgRs = Nothing
-        ' Any Flag value outside the three known manners falls back to RadioOption7, the same as
+        ' Any Flag value outside the three known manners falls back to AnyOneRadio, the same as
         ' WftCom_All.
         With _currentTask
             Select Case .Flag
                 Case CESEnum_wftaskCoManner.WftCom_All
-                    RadioOption7.Checked = True
-                    cfgRs = RadioOption7
+                    AnyOneRadio.Checked = True
+                    cfgRs = AnyOneRadio
                 Case CESEnum_wftaskCoManner.WftCom_One
-                    RadioOption6.Checked = True
-                    cfgRs = RadioOption6
+                    TogetherRadio.Checked = True
+                    cfgRs = TogetherRadio
                 Case CESEnum_wftaskCoManner.WftCom_Circle
-                    RadioOption5.Checked = True
-                    cfgRs = RadioOption5
+                    InTurnRadio.Checked = True
+                    cfgRs = InTurnRadio
                 Case Else
-                    RadioOption7.Checked = True
-                    cfgRs = RadioOption7
+                    AnyOneRadio.Checked = True
+                    cfgRs = AnyOneRadio
             End Select
             auth = Nothing
         End With
@@ -139,68 +139,68 @@ WfAFound:
 
             Select Case .IfDeadLine
                 Case CESEnum_wfdlType.WfdlType_NoM
-                    RadioOption2.Checked = True
+                    NoDeadlineRadio.Checked = True
                 Case CESEnum_wfdlType.WfdlType_TmFromR
-                    RadioOption1.Checked = True
+                    AfterReceiptRadio.Checked = True
                 Case CESEnum_wfdlType.WfdlType_Tm
-                    RadioOption3.Checked = True
+                    FixedTimeRadio.Checked = True
                 Case CESEnum_wfdlType.WfdlType_Field
-                    RadioOption8.Checked = True
+                    FieldDeadlineRadio.Checked = True
                 Case CESEnum_wfdlType.WfdlType_TmFromTm
-                    RadioOption4.Checked = True
+                    PeriodRadio.Checked = True
             End Select
 
             ' Only these types carry detail values. WfdlType_NoM leaves the detail controls
             ' untouched.
             Select Case .IfDeadLine
                 Case CESEnum_wfdlType.WfdlType_TmFromR
-                    ComboBox5.ItemData = .TdUnit
-                    TextBox2.Text = .TdNum
+                    AfterReceiptUnitCombo.ItemData = .TdUnit
+                    AfterReceiptNumBox.Text = .TdNum
                 Case CESEnum_wfdlType.WfdlType_Tm
-                    DatePicker2.Value = .DlTime
-                    DatePicker1.Value = .DlTime
+                    FixedDatePicker.Value = .DlTime
+                    FixedTimePicker.Value = .DlTime
                 Case CESEnum_wfdlType.WfdlType_TmFromTm
-                    ComboBox1.ItemData = .TdUnit
+                    PeriodUnitCombo.ItemData = .TdUnit
 
-                    TextBox1.Text = .TdNum
-                    DatePicker3.Value = .DlTime
+                    PeriodNumBox.Text = .TdNum
+                    PeriodTimePicker.Value = .DlTime
                     ' Only month and week units have a day selector to fill.
                     Select Case .TdUnit
                         Case CESEnum_wftimeUnit.Wftu_Month
-                            ComboBox2.ItemData = .DlDay
+                            cboDlDay.ItemData = .DlDay
                         Case CESEnum_wftimeUnit.Wftu_Week
-                            ComboBox3.ItemData = .DlWk
+                            cboDlWk.ItemData = .DlWk
                     End Select
                 Case CESEnum_wfdlType.WfdlType_Field
-                    ComboBox4.ItemData = .DlRtfId
+                    cboDlFld.ItemData = .DlRtfId
             End Select
 
             ' Any positive remind manner turns the reminder check box on.
-            TriStateCheckBox.Checked = (.IfRemind > 0)
+            chkRemind.Checked = (.IfRemind > 0)
             If .IfRemind = CESEnum_wfrmdManner.Reminded Then
-                SecondaryRadioButton.Checked = True
+                RemindOnceRadio.Checked = True
             ElseIf .IfRemind = CESEnum_wfrmdManner.RepeatReminded Then
-                PrimaryRadioButton.Checked = True
+                RemindRepeatRadio.Checked = True
             End If
 
             ' The unit and number are loaded whatever the remind manner is.
-            SourceComboBox.ItemData = .RmdUnit
-            PathTextBox.Text = .RmdNum
+            RemindUnitCombo.ItemData = .RmdUnit
+            RemindNumBox.Text = .RmdNum
 
-            ViewComboBox.ItemData = .ReUnit
-            SearchTextBox.Text = .ReNum
+            RepeatUnitCombo.ItemData = .ReUnit
+            RepeatNumBox.Text = .ReNum
 
             ' The reminder time window is read only when some reminding is configured.
             If .IfRemind <> CESEnum_wfrmdManner.NoReminded Then
                 If .IfRmdTime Then
-                    EndDatePicker.Value = .RmdStartTime
-                    StartDatePicker.Value = .RmdEndTime
+                    dtRemindTime0.Value = .RmdStartTime
+                    dtRemindTime1.Value = .RmdEndTime
                 End If
-                RepeatCheckBox.Checked = .IfRmdTime
+                chkRmdTime.Checked = .IfRmdTime
             End If
 
-            MasterCheckBox.Checked = .AutoCommit
-            VisibleCheckBox2.Checked = .AutoCommitExecRuleQry
+            chkAutoSubmit.Checked = .AutoCommit
+            chkAutoSubmitExecRuleQry.Checked = .AutoCommitExecRuleQry
         End With
     End Sub
     ''' <summary>
@@ -208,32 +208,32 @@ WfAFound:
     ''' </summary>
     Private Sub SaveDeadLine()
         With _currentTask.DLType
-            If RadioOption1.Checked Then
+            If AfterReceiptRadio.Checked Then
                 .IfDeadLine = CESEnum_wfdlType.WfdlType_TmFromR
-                .TdUnit = ComboBox5.ItemData : .TdNum = Val(TextBox2.Text)
-            ElseIf RadioOption3.Checked Then
+                .TdUnit = AfterReceiptUnitCombo.ItemData : .TdNum = Val(AfterReceiptNumBox.Text)
+            ElseIf FixedTimeRadio.Checked Then
                 .IfDeadLine = CESEnum_wfdlType.WfdlType_Tm
-                .DlTime = DatePicker2.Value.Date + DatePicker1.Value.TimeOfDay
-            ElseIf RadioOption4.Checked Then
+                .DlTime = FixedDatePicker.Value.Date + FixedTimePicker.Value.TimeOfDay
+            ElseIf PeriodRadio.Checked Then
                 .IfDeadLine = CESEnum_wfdlType.WfdlType_TmFromTm
-                .TdUnit = ComboBox1.ItemData : .TdNum = Val(TextBox1.Text) : .DlTime = DatePicker3.Value
-                .DlDay = ComboBox2.ItemData : .DlWk = ComboBox3.ItemData
-            ElseIf RadioOption8.Checked Then
+                .TdUnit = PeriodUnitCombo.ItemData : .TdNum = Val(PeriodNumBox.Text) : .DlTime = PeriodTimePicker.Value
+                .DlDay = cboDlDay.ItemData : .DlWk = cboDlWk.ItemData
+            ElseIf FieldDeadlineRadio.Checked Then
                 .IfDeadLine = CESEnum_wfdlType.WfdlType_Field
-                .DlRtfId = ComboBox4.ItemData
+                .DlRtfId = cboDlFld.ItemData
             Else
                 .IfDeadLine = CESEnum_wfdlType.WfdlType_NoM
             End If
-            .IfRemind = IIf(Not TriStateCheckBox.Checked, CESEnum_wfrmdManner.NoReminded, IIf(PrimaryRadioButton.Checked, CESEnum_wfrmdManner.RepeatReminded, CESEnum_wfrmdManner.Reminded))
-            .RmdUnit = SourceComboBox.ItemData : .RmdNum = Val(PathTextBox.Text)
-            .ReUnit = ViewComboBox.ItemData : .ReNum = Val(SearchTextBox.Text)
-            .IfRmdTime = .IfRemind <> CESEnum_wfrmdManner.NoReminded AndAlso RepeatCheckBox.Checked
+            .IfRemind = IIf(Not chkRemind.Checked, CESEnum_wfrmdManner.NoReminded, IIf(RemindRepeatRadio.Checked, CESEnum_wfrmdManner.RepeatReminded, CESEnum_wfrmdManner.Reminded))
+            .RmdUnit = RemindUnitCombo.ItemData : .RmdNum = Val(RemindNumBox.Text)
+            .ReUnit = RepeatUnitCombo.ItemData : .ReNum = Val(RepeatNumBox.Text)
+            .IfRmdTime = .IfRemind <> CESEnum_wfrmdManner.NoReminded AndAlso chkRmdTime.Checked
             If .IfRmdTime Then
-                .RmdStartTime = EndDatePicker.Value
-                .RmdEndTime = StartDatePicker.Value
+                .RmdStartTime = dtRemindTime0.Value
+                .RmdEndTime = dtRemindTime1.Value
             End If
-            .AutoCommit = MasterCheckBox.Checked
-            .AutoCommitExecRuleQry = VisibleCheckBox2.Checked
+            .AutoCommit = chkAutoSubmit.Checked
+            .AutoCommitExecRuleQry = chkAutoSubmitExecRuleQry.Checked
         End With
     End Sub
     Private Sub LoadLinkedWorkflow()
@@ -247,100 +247,100 @@ WfAFound:
         End If
 
         aP = _workflowRepo.GetOne(aPId, True)
-        NameTextBox2.Text = aP.PName
+        txtTransProc.Text = aP.PName
         ' The Tag keeps the workflow id because the text box shows only the name.
-        NameTextBox2.Tag = aPId
+        txtTransProc.Tag = aPId
 
         ' LoadTasks must fill the task list before its ItemData is set to the linked task id.
         Call LoadTasks(aPId)
         aPId = _currentTask.TIdNew
-        FilterComboBox.ItemData = aPId
+        cboTransTask.ItemData = aPId
     End Sub
     ''' <summary>
     ''' The mode decides which tabs exist and which options may be edited. _editMode 2 enables
-    ''' OptionsGroupBox, ApplyButton and FilterComboBox, and mode item 1 counts as past.
+    ''' frTrans, btnSelectProc and cboTransTask, and mode item 1 counts as past.
     ''' </summary>
-    Private Sub ApplyRoleVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModeComboBox.SelectedIndexChanged
+    Private Sub ApplyRoleVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTaskType.SelectedIndexChanged
         Dim enableR As Boolean
         Dim past As Boolean
         enableR = (_editMode = 2)
-        past = (ModeComboBox.ItemData = 1)
+        past = (cboTaskType.ItemData = 1)
 
-        OptionsGroupBox.Visible = enableR
-        ApplyButton.Enabled = enableR
-        FilterComboBox.Enabled = enableR
+        frTrans.Visible = enableR
+        btnSelectProc.Enabled = enableR
+        cboTransTask.Enabled = enableR
 
         ' Pages are cleared and re-added on every change so the tab order stays fixed: General,
-        ' Advanced, the four history/log pages, Settings, Preview, TabPage2.
+        ' Advanced, the four history/log pages, Settings, Preview, OtherTab.
         MainTabControl.TabPages.Clear()
-        MainTabControl.TabPages.Add(GeneralTab)
+        MainTabControl.TabPages.Add(TaskTab)
 
         If Not past Then
-            MainTabControl.TabPages.Add(AdvancedTab)
-            AdvancedCheckBox.Enabled = True
-            AdvancedCheckBox.Checked = _currentTask.OtherVisible
+            MainTabControl.TabPages.Add(ExecutorTab)
+            chkOtherVisible.Enabled = True
+            chkOtherVisible.Checked = _currentTask.OtherVisible
 
-            ActiveCheckBox2.Enabled = False
-            ActiveCheckBox2.Checked = False
+            chkTodoUserCanDel.Enabled = False
+            chkTodoUserCanDel.Checked = False
         Else
-            AdvancedCheckBox.Enabled = False
-            AdvancedCheckBox.Checked = False
+            chkOtherVisible.Enabled = False
+            chkOtherVisible.Checked = False
 
-            ActiveCheckBox2.Enabled = True
-            ActiveCheckBox2.Checked = _currentTask.TodoUserCanDel
+            chkTodoUserCanDel.Enabled = True
+            chkTodoUserCanDel.Checked = _currentTask.TodoUserCanDel
         End If
 
 
         If Not enableR Then
-            MainTabControl.TabPages.Add(HistoryTab)
-            MainTabControl.TabPages.Add(LogTab)
-            MainTabControl.TabPages.Add(ReportsTab)
-            MainTabControl.TabPages.Add(TabPage1)
+            MainTabControl.TabPages.Add(DeadlineTab)
+            MainTabControl.TabPages.Add(FieldsTab)
+            MainTabControl.TabPages.Add(RulesTab)
+            MainTabControl.TabPages.Add(NoticeTab)
         End If
-        If enableR Then MainTabControl.TabPages.Add(SettingsTab)
+        If enableR Then MainTabControl.TabPages.Add(TransferTab)
 
         If Not enableR Then
-            MainTabControl.TabPages.Add(PreviewTab)
+            MainTabControl.TabPages.Add(PromptTab)
         End If
-        MainTabControl.TabPages.Add(TabPage2)
+        MainTabControl.TabPages.Add(OtherTab)
 
-        RadioOption6.Visible = Not enableR '回传后，超时处理为整体完成的
-        SwitchCheckBox.Enabled = Not enableR And Not past
-        ToggleCheckBox.Enabled = Not enableR
-        ' OptionCheckBox follows SwitchCheckBox, so this line must come after SwitchCheckBox is
+        TogetherRadio.Visible = Not enableR '回传后，超时处理为整体完成的
+        chkReadOnly.Enabled = Not enableR And Not past
+        chkSendBack.Enabled = Not enableR
+        ' chkBackData follows chkReadOnly, so this line must come after chkReadOnly is
         ' enabled or disabled.
-        OptionCheckBox.Enabled = SwitchCheckBox.Enabled
+        chkBackData.Enabled = chkReadOnly.Enabled
 
-        ActiveCheckBox.Enabled = Not enableR
-        EnabledCheckBox.Enabled = Not enableR
+        chkCommitByData.Enabled = Not enableR
+        chkTempSave.Enabled = Not enableR
 
-        CheckBox1.Enabled = Not enableR
-        CheckBox8.Enabled = Not enableR
+        chkPrint.Enabled = Not enableR
+        chkPrintRead.Enabled = Not enableR
 
-        CheckBox7.Enabled = Not enableR
-        ShowColumnCheckBox.Enabled = Not enableR
+        chkBatchDealWi.Enabled = Not enableR
+        chkSenderIsSelfAutoCommit.Enabled = Not enableR
 
         ' Disabled options are reset here so that settings no longer editable in this mode are not
         ' kept.
-        If Not SwitchCheckBox.Enabled Then SwitchCheckBox.Checked = False
-        If Not OptionCheckBox.Enabled Then OptionCheckBox.Checked = False
+        If Not chkReadOnly.Enabled Then chkReadOnly.Checked = False
+        If Not chkBackData.Enabled Then chkBackData.Checked = False
 
-        If Not ToggleCheckBox.Enabled Then ToggleCheckBox.Checked = False
+        If Not chkSendBack.Enabled Then chkSendBack.Checked = False
 
-        ' In past mode VisibleCheckBox is cleared but stays enabled.
-        If past Then VisibleCheckBox.Checked = False
+        ' In past mode chkSaveRetData is cleared but stays enabled.
+        If past Then chkSaveRetData.Checked = False
 
-        If Not ActiveCheckBox.Enabled Then ActiveCheckBox.Checked = False
+        If Not chkCommitByData.Enabled Then chkCommitByData.Checked = False
 
-        ' When it is disabled, EnabledCheckBox is forced on rather than off.
-        If Not EnabledCheckBox.Enabled Then EnabledCheckBox.Checked = True
+        ' When it is disabled, chkTempSave is forced on rather than off.
+        If Not chkTempSave.Enabled Then chkTempSave.Checked = True
 
-        If Not CheckBox1.Enabled Then CheckBox1.Checked = False
-        If Not CheckBox8.Enabled Then CheckBox8.Checked = False
-        If Not CheckBox7.Enabled Then CheckBox7.Checked = False
+        If Not chkPrint.Enabled Then chkPrint.Checked = False
+        If Not chkPrintRead.Enabled Then chkPrintRead.Checked = False
+        If Not chkBatchDealWi.Enabled Then chkBatchDealWi.Checked = False
 
         ' This runs after the resets so the dependent tabs reflect the final check states.
-        Call UpdateTabPages(SwitchCheckBox, New System.EventArgs)
+        Call UpdateTabPages(chkReadOnly, New System.EventArgs)
         ' The choice lists are rebuilt only when the mode is neither past nor mode 2.
         If Not past And Not enableR Then Call FillChoiceLists()
     End Sub
@@ -349,39 +349,39 @@ WfAFound:
 
         ' Clear drops any earlier selection, so values must be loaded into these lists after this
         ' runs.
-        TypeComboBox.Clear()
+        cboAuthType.Clear()
         For i = 0 To 2
-            TypeComboBox.AddItem(i, DpiScaler.LocalizeText("R" & (35046 + i)), True)
+            cboAuthType.AddItem(i, DpiScaler.LocalizeText("R" & (35046 + i)), True)
         Next
-        TypeComboBox.ItemData = 1
+        cboAuthType.ItemData = 1
 
-        SortComboBox.Clear()
+        cboActorType.Clear()
         For i = 0 To 2
-            SortComboBox.AddItem(i, DpiScaler.LocalizeText("R" & (34997 + i)), True)
+            cboActorType.AddItem(i, DpiScaler.LocalizeText("R" & (34997 + i)), True)
         Next
-        SortComboBox.ItemData = 0
+        cboActorType.ItemData = 0
 
-        LayoutComboBox.Clear()
+        CboMean.Clear()
         ' Items 0 to 4 come from R35056 to R35060. Items 5 and 6 have fallback texts, and
         ' SelectedIndex -1 leaves nothing chosen.
         For i = 0 To 4
-            LayoutComboBox.AddItem(i, DpiScaler.LocalizeText("R" & (35056 + i)), True)
+            CboMean.AddItem(i, DpiScaler.LocalizeText("R" & (35056 + i)), True)
         Next
-        LayoutComboBox.AddItem(5, DpiScaler.LocalizeText("R34936", "机构编码"), True)
-        LayoutComboBox.AddItem(6, DpiScaler.LocalizeText("R34937", "机构全称"), True)
-        LayoutComboBox.SelectedIndex = -1
+        CboMean.AddItem(5, DpiScaler.LocalizeText("R34936", "机构编码"), True)
+        CboMean.AddItem(6, DpiScaler.LocalizeText("R34937", "机构全称"), True)
+        CboMean.SelectedIndex = -1
 
-        Button10.Enabled = False
+        cmdFlds.Enabled = False
 
-        ' In mode 2 RadioOption6 is hidden, so only 7 or 5 count as a valid choice; otherwise 7 is
+        ' In mode 2 TogetherRadio is hidden, so only 7 or 5 count as a valid choice; otherwise 7 is
         ' chosen.
         If _editMode = 2 Then
-            If Not (RadioOption7.Checked Or RadioOption5.Checked) Then
-                RadioOption7.Checked = True
+            If Not (AnyOneRadio.Checked Or InTurnRadio.Checked) Then
+                AnyOneRadio.Checked = True
             End If
         Else
-            If Not (RadioOption7.Checked Or RadioOption6.Checked Or RadioOption5.Checked) Then
-                RadioOption7.Checked = True
+            If Not (AnyOneRadio.Checked Or TogetherRadio.Checked Or InTurnRadio.Checked) Then
+                AnyOneRadio.Checked = True
             End If
         End If
     End Sub
@@ -402,20 +402,20 @@ WfAFound:
             _workflowFields = _currentTask.Flds
         End If
 
-        ComboBox7.Clear()
-        ComboBox6.Clear()
+        cboTab.Clear()
+        cboCol.Clear()
         For i = 0 To 1
-            ComboBox6.AddItem(i, DpiScaler.LocalizeText("R" & (35077 + i)), True)
+            cboCol.AddItem(i, DpiScaler.LocalizeText("R" & (35077 + i)), True)
         Next
-        ComboBox6.AddItem(2, DpiScaler.LocalizeText("R34975"), True) ' 两种情况使用该选项，手动处理或提交。
-        ' Option 3 is offered only when VisibleCheckBox is enabled and checked.
-        If VisibleCheckBox.Enabled Then
-            If VisibleCheckBox.Checked Then ComboBox6.AddItem(3, DpiScaler.LocalizeText("R60400"), True) ' 拒绝时清空
+        cboCol.AddItem(2, DpiScaler.LocalizeText("R34975"), True) ' 两种情况使用该选项，手动处理或提交。
+        ' Option 3 is offered only when chkSaveRetData is enabled and checked.
+        If chkSaveRetData.Enabled Then
+            If chkSaveRetData.Checked Then cboCol.AddItem(3, DpiScaler.LocalizeText("R60400"), True) ' 拒绝时清空
         End If
 
-        ComboBox6.SelectedIndex = 0
+        cboCol.SelectedIndex = 0
 
-        With TaskGrid
+        With grdFlds
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R35079"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Lab, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("rtfId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Lab, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
@@ -423,15 +423,15 @@ WfAFound:
             .AddCol(DpiScaler.LocalizeText("R35077"), 80, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Cmb, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol(DpiScaler.LocalizeText("R35078"), 60, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Cmb, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol(DpiScaler.LocalizeText("R34975"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Cmb, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            ' This column has width 0 unless VisibleCheckBox is both enabled and checked. That is
-            ' the same condition that adds option 3 to ComboBox6, so the list and the column
+            ' This column has width 0 unless chkSaveRetData is both enabled and checked. That is
+            ' the same condition that adds option 3 to cboCol, so the list and the column
             ' appear together.
-            .AddCol(DpiScaler.LocalizeText("R60400", "退回时清空"), IIf(VisibleCheckBox.Enabled AndAlso VisibleCheckBox.Checked, 100, 0), ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Cmb, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
+            .AddCol(DpiScaler.LocalizeText("R60400", "退回时清空"), IIf(chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked, 100, 0), ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Cmb, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol(DpiScaler.LocalizeText("R35081", "自动提交填充内容"), 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Txt, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("baseType", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Lab, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("TabName", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Lab, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("FldName", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditStyle_Lab, ControlLibrary.MyGrid.CESEnum_GridColDataType.DataType_Str, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
-            rsGrid = TaskGrid
+            rsGrid = grdFlds
         End With
 
         aRows = _workflowFields.Count
@@ -457,41 +457,41 @@ WfAFound:
                     ' so this removes duplicates only when rows arrive grouped by table. A table
                     ' that reappears after another table is listed again.
                     If tStr <> aStr Then
-                        ComboBox7.AddItem(tStr, "", True)
+                        cboTab.AddItem(tStr, "", True)
                         aStr = tStr
                     End If
 
                     ' Virtual fields get read-only cells in columns 6 and 7. They are also never
-                    ' offered in CategoryComboBox or ComboBox4.
+                    ' offered in cboFlds or cboDlFld.
                     If .IsVirtual Then
                         rsGrid.CellReadonly(i, 6) = True
                         rsGrid.CellReadonly(i, 7) = True
                     Else
-                        CategoryComboBox.AddItem(.RtfId, tStr & "." & newStr, True)
+                        cboFlds.AddItem(.RtfId, tStr & "." & newStr, True)
                         ' Only integer fields of one-to-N tables can drive a field-based deadline.
                         If .Style = CESEnum_TabStyle.Style_OneNRelation And .BaseType = CESEnum_BaseType.Base_Integer Then
-                            ComboBox4.AddItem(.RtfId, newStr, True)
+                            cboDlFld.AddItem(.RtfId, newStr, True)
                         End If
                     End If
                 End With
             Next
         End If
-        TaskGrid.AutoResizeColumns()
+        grdFlds.AutoResizeColumns()
         rsGrid = Nothing
 
         ' With no candidate field, the field-deadline option is disabled instead of being left
         ' with an empty list.
-        If ComboBox4.Items.Count = 0 Then
-            RadioOption8.Enabled = False
-            ComboBox4.Enabled = False
+        If cboDlFld.Items.Count = 0 Then
+            FieldDeadlineRadio.Enabled = False
+            cboDlFld.Enabled = False
         Else
-            ComboBox4.SelectedIndex = 0
+            cboDlFld.SelectedIndex = 0
         End If
 
         ' A task with no field rows cannot be edited. The dialog shows a message and closes, and
         ' Exit Sub stops any further setup here.
-        If ComboBox7.Items.Count > 0 Then
-            ComboBox7.SelectedIndex = 0
+        If cboTab.Items.Count > 0 Then
+            cboTab.SelectedIndex = 0
         Else
             Call ObtaTor.ErrorControl.EchoMsg(DpiScaler.LocalizeText("R60401"), True, DpiScaler.LocalizeText("R14"))
             Me.Close()
@@ -512,7 +512,7 @@ WfAFound:
         Dim newStr As String
         Dim rtTabRepo As ESRtTableRepo
 
-        With SelectionGrid
+        With grdTrans
             .RowCount = 0
             .ClearCols()
 
@@ -556,7 +556,7 @@ WfAFound:
 
         ' When there are no fields, the initial 2-by-2 array of empty entries is passed on
         ' unchanged.
-        CategoryComboBox.AddRange(nItems)
+        cboFlds.AddRange(nItems)
         rtFlds = Nothing
     End Sub
 End Class

@@ -44,8 +44,8 @@ Partial Public Class WorkflowTests
                                        todo.Dequeue()(top)
                                        busy = False
                                    ElseIf k = 1 AndAlso name = "WorkflowTaskDialog" Then
-                                       CallByName(Member(top, "TypeComboBox"), "ItemData", CallType.Let, 0)
-                                       Press(top, "ActionButton")
+                                       CallByName(Member(top, "cboAuthType"), "ItemData", CallType.Let, 0)
+                                       Press(top, "CmdOk")
                                    ElseIf k = 1 AndAlso (name = "TaskNameDialog" OrElse name = "WorkflowLinkDialog" OrElse name = "WfJointDialog") Then
                                        Press(top, If(name = "TaskNameDialog", "CmdOk", "cmdOk"))
                                    ElseIf k = 2 AndAlso Not {"WorkflowDesignerForm", "WorkflowTaskDialog", "TaskNameDialog", "WorkflowLinkDialog", "WfJointDialog"}.Contains(name) Then
@@ -138,7 +138,7 @@ Partial Public Class WorkflowTests
                                 Dim d As Form = Application.OpenForms(Application.OpenForms.Count - 1)
                                 If d.GetType().Name <> "WorkflowTaskDialog" Then d.Close() : Exit Sub
                                 If shown IsNot Nothing Then Exit Sub
-                                shown = CType(Member(d, "SelectionGrid"), ControlLibrary.MyGrid).Text(0, 1)
+                                shown = CType(Member(d, "grdTrans"), ControlLibrary.MyGrid).Text(0, 1)
                                 d.Close()
                             End Sub
         tm.Start()

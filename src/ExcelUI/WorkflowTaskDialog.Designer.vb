@@ -2,92 +2,38 @@ Namespace ObtaTor
 Partial Friend Class WorkflowTaskDialog
     Inherits BaseDialogForm
 
-    Private WithEvents RadioOption1 As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents AfterReceiptRadio As MetroFramework.Controls.MetroRadioButton
     Private WithEvents Panel1 As System.Windows.Forms.Panel
-    Private WithEvents TextBox1 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ComboBox1 As ControlLibrary.MyNoEditCbo
+    Private WithEvents PeriodNumBox As MetroFramework.Controls.MetroTextBox
+    Private WithEvents PeriodUnitCombo As ControlLibrary.MyNoEditCbo
     Private WithEvents Label1 As MetroFramework.Controls.MetroLabel
-    Private WithEvents RadioOption2 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents RadioOption3 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents RadioOption4 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents DatePicker1 As System.Windows.Forms.DateTimePicker
-    Private WithEvents DatePicker2 As System.Windows.Forms.DateTimePicker
-    Private WithEvents DatePicker3 As System.Windows.Forms.DateTimePicker
+    Private WithEvents NoDeadlineRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents FixedTimeRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents PeriodRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents FixedTimePicker As System.Windows.Forms.DateTimePicker
+    Private WithEvents FixedDatePicker As System.Windows.Forms.DateTimePicker
+    Private WithEvents PeriodTimePicker As System.Windows.Forms.DateTimePicker
     Private WithEvents Label2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents ComboBox2 As ControlLibrary.MyNoEditCbo
-    Private WithEvents ComboBox3 As ControlLibrary.MyNoEditCbo
-    Private WithEvents RadioOption5 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents RadioOption6 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents RadioOption7 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents RadioOption8 As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ComboBox4 As ControlLibrary.MyNoEditCbo
-    Private WithEvents TextBox2 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ComboBox5 As ControlLibrary.MyNoEditCbo
+    Private WithEvents InTurnRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents TogetherRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents AnyOneRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents FieldDeadlineRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents AfterReceiptNumBox As MetroFramework.Controls.MetroTextBox
+    Private WithEvents AfterReceiptUnitCombo As ControlLibrary.MyNoEditCbo
     Private WithEvents Label3 As MetroFramework.Controls.MetroLabel
-    Private WithEvents CheckBox1 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Private WithEvents NoticeTab As System.Windows.Forms.TabPage
     Private WithEvents Label4 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TreeView1 As ControlLibrary.MyTree
-    Private WithEvents Button1 As MetroFramework.Controls.MetroButton
-    Private WithEvents CheckBox2 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents Button2 As MetroFramework.Controls.MetroButton
-    Private WithEvents TextBox3 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents Label5 As MetroFramework.Controls.MetroLabel
-    Private WithEvents Label6 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TextBox4 As MetroFramework.Controls.MetroTextBox
     Private WithEvents Panel2 As System.Windows.Forms.Panel
-    Private WithEvents Button3 As MetroFramework.Controls.MetroButton
-    Private WithEvents Panel3 As System.Windows.Forms.Panel
-    Private WithEvents Button4 As MetroFramework.Controls.MetroButton
-    Private WithEvents Label7 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TextBox5 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents CheckBox3 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents TextBox6 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents Label8 As MetroFramework.Controls.MetroLabel
-    Private WithEvents Button5 As MetroFramework.Controls.MetroButton
+    Private WithEvents RemindTimePanel As System.Windows.Forms.Panel
     Private WithEvents Panel4 As System.Windows.Forms.Panel
-    Private WithEvents Button6 As MetroFramework.Controls.MetroButton
-    Private WithEvents Label9 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TextBox7 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents CheckBox4 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents TextBox8 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents Label10 As MetroFramework.Controls.MetroLabel
-    Private WithEvents Button7 As MetroFramework.Controls.MetroButton
     Private WithEvents Panel5 As System.Windows.Forms.Panel
-    Private WithEvents Button8 As MetroFramework.Controls.MetroButton
-    Private WithEvents Label11 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TextBox9 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents CheckBox5 As MetroFramework.Controls.MetroCheckBox
     Private WithEvents Panel6 As System.Windows.Forms.Panel
-    Private WithEvents Button9 As MetroFramework.Controls.MetroButton
-    Private WithEvents Label12 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TextBox10 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents CheckBox6 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents Panel7 As System.Windows.Forms.Panel
-    Private WithEvents Panel8 As System.Windows.Forms.Panel
-    Private WithEvents Panel9 As System.Windows.Forms.Panel
-    Private WithEvents Panel10 As System.Windows.Forms.Panel
-    Private WithEvents Panel11 As System.Windows.Forms.Panel
-    Private WithEvents Button10 As MetroFramework.Controls.MetroButton
-    Private WithEvents TextBox11 As MetroFramework.Controls.MetroTextBox
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
-    Friend WithEvents Panel12 As System.Windows.Forms.Panel
-    Friend WithEvents ComboBox6 As ControlLibrary.MyNoEditCbo
-    Friend WithEvents ComboBox7 As ControlLibrary.MyNoEditCbo
-    Private WithEvents CheckBox7 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents CheckBox8 As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents SearchBox1 As ControlLibrary.SearchBoxControl
+    Friend WithEvents FieldToolPanel As System.Windows.Forms.Panel
     Private WithEvents ComboBox8 As ControlLibrary.MyNoEditCbo
     Private WithEvents Panel13 As System.Windows.Forms.Panel
-    Private WithEvents Panel14 As System.Windows.Forms.Panel
-    Private WithEvents Button11 As MetroFramework.Controls.MetroButton
-    Private WithEvents Label13 As MetroFramework.Controls.MetroLabel
-    Private WithEvents TextBox12 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents CheckBox9 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Private WithEvents GroupBox1 As ControlLibrary.MyGroupBox
-    Private WithEvents CheckBox10 As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Private WithEvents OtherTab As System.Windows.Forms.TabPage
+    Private WithEvents MailGroupBox As ControlLibrary.MyGroupBox
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage

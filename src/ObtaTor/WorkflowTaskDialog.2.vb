@@ -39,48 +39,48 @@ Partial Friend Class WorkflowTaskDialog
     ''' Settings are written into _currentTask in place. An error part way through is reported, and
     ''' the dialog stays open with the earlier assignments already applied.
     ''' </summary>
-    Private Sub SaveTask(sender As System.Object, e As System.EventArgs) Handles ActionButton.Click
+    Private Sub SaveTask(sender As System.Object, e As System.EventArgs) Handles CmdOk.Click
         On Error GoTo EventErr
 
         If Not ValidateInput() Then Exit Sub
 
         With _currentTask
-            .TName = ClearSpecChar(NameTextBox.Text)
-            .TType = ModeComboBox.ItemData
+            .TName = ClearSpecChar(txtTaskName.Text)
+            .TType = cboTaskType.ItemData
             .RtId = _rtId
             ' If the toggle is on but neither radio button is checked, ReturnType keeps its
             ' previous value.
-            If ToggleCheckBox.Enabled AndAlso ToggleCheckBox.Checked Then
-                If TaskRadioButton.Checked Then
+            If chkSendBack.Enabled AndAlso chkSendBack.Checked Then
+                If rdoSender.Checked Then
                     .ReturnType = CESEnum_wfTaskReturnType.Application
-                ElseIf ScheduleRadioButton.Checked Then
+                ElseIf rdoStarter.Checked Then
                     .ReturnType = CESEnum_wfTaskReturnType.AuthorCheckApp
                 End If
             Else
                 .ReturnType = CESEnum_wfTaskReturnType.WithoutReturnProcess
             End If
-            .IfReadOnly = SwitchCheckBox.Enabled And SwitchCheckBox.Checked
+            .IfReadOnly = chkReadOnly.Enabled And chkReadOnly.Checked
             ' A read-only task always clears the caption and prompt, whatever their checkboxes
             ' say.
-            .SaveCaption = IIf(.IfReadOnly, mNullString, IIf(IndeterminateCheckBox.Checked, PhoneTextBox.Text, mNullString))
+            .SaveCaption = IIf(.IfReadOnly, mNullString, IIf(chkSaveCaption.Checked, txtSaveCaption.Text, mNullString))
             ' The prompt is stored with field names turned into the v* placeholders.
-            .SavePrompt = IIf(.IfReadOnly, mNullString, IIf(MixedCheckBox.Checked, ConvertMaskPlaceholders(EmailTextBox.Text), mNullString))
-            .CommitByData = ActiveCheckBox.Enabled And ActiveCheckBox.Checked
-            .CommitByDataExecRuleQry = LockCheckBox.Enabled AndAlso LockCheckBox.Checked
+            .SavePrompt = IIf(.IfReadOnly, mNullString, IIf(chkSavePrompt.Checked, ConvertMaskPlaceholders(txtSavePrompt.Text), mNullString))
+            .CommitByData = chkCommitByData.Enabled And chkCommitByData.Checked
+            .CommitByDataExecRuleQry = chkCommitByDataExecRuleQry.Enabled AndAlso chkCommitByDataExecRuleQry.Checked
             ' This reads IfReadOnly, so it must stay after that assignment.
-            .LogoutAfterCommit = Not .IfReadOnly And EnableLoggingCheckBox.Checked
-            .SaveRetData = .CanReturn And VisibleCheckBox.Checked
-            .BackData = OptionCheckBox.Enabled And OptionCheckBox.Checked
+            .LogoutAfterCommit = Not .IfReadOnly And chkLogout.Checked
+            .SaveRetData = .CanReturn And chkSaveRetData.Checked
+            .BackData = chkBackData.Enabled And chkBackData.Checked
             ' This is inverted: checked means temporary saving is allowed.
-            .NoTempSave = Not EnabledCheckBox.Checked
-            .PrtEnabled = CheckBox1.Checked
-            .PrtReadEnabled = CheckBox8.Checked
-            .CanBatchDealWi = CheckBox7.Checked
-            .SubmitByMail = CheckBox10.Checked
-            .OtherVisible = AdvancedCheckBox.Checked
-            .PrintTimes = IntervalUpDown.Value
-            .TodoUserCanDel = ActiveCheckBox2.Checked
-            .SenderIsSelfAutoCommit = ShowColumnCheckBox.Checked
+            .NoTempSave = Not chkTempSave.Checked
+            .PrtEnabled = chkPrint.Checked
+            .PrtReadEnabled = chkPrintRead.Checked
+            .CanBatchDealWi = chkBatchDealWi.Checked
+            .SubmitByMail = chkSubmitByMail.Checked
+            .OtherVisible = chkOtherVisible.Checked
+            .PrintTimes = txtPrintTimes.Value
+            .TodoUserCanDel = chkTodoUserCanDel.Checked
+            .SenderIsSelfAutoCommit = chkSenderIsSelfAutoCommit.Checked
             .TDesc = mNullString
             ' Both lists are emptied for every task type. Only the external-interface branch
             ' refills DataTrans.
@@ -95,11 +95,11 @@ Partial Friend Class WorkflowTaskDialog
 
 
             '数据合并方式
-            If RadioOption7.Checked Then
+            If AnyOneRadio.Checked Then
                 .Flag = CESEnum_wftaskCoManner.AppMerge
-            ElseIf RadioOption6.Checked Then
+            ElseIf TogetherRadio.Checked Then
                 .Flag = CESEnum_wftaskCoManner.LastAppMerge
-            ElseIf RadioOption5.Checked Then
+            ElseIf InTurnRadio.Checked Then
                 .Flag = CESEnum_wftaskCoManner.AppMergeAndLastAppMerge
             End If
 
@@ -111,9 +111,9 @@ Partial Friend Class WorkflowTaskDialog
                 SaveDataTrans()
                 ' CInt fails on an empty or non-numeric Tag and sends control to the error
                 ' handler.
-                .PIdNew = CInt(NameTextBox2.Tag)
-                .TIdNew = FilterComboBox.ItemData
-                .QuickOpen = ReadOnlyCheckBox.Checked  '快速打开
+                .PIdNew = CInt(txtTransProc.Tag)
+                .TIdNew = cboTransTask.ItemData
+                .QuickOpen = chkQuickOpen.Checked  '快速打开
             Else  '工作流、办理流
                 '报送JointCond 主表不需要，子表保存到DtName字段
                 SaveJointConds()
@@ -144,57 +144,57 @@ EventErr:
         Dim notice As CESType_wftNotice
         '通知-------------------------------------------------
         _currentTask.Notices.Clear()
-        If CheckBox2.Checked Then
+        If chkIfMsg1.Checked Then
             notice = New CESType_wftNotice
             With notice
                 .NoticeType = CESEnum_wftNoticeType.SubmitNotice '办理时通知
-                .NoticeSpec = ExpandPlaceholders(Trim(TextBox4.Text), True)
-                .NoticeTitle = ExpandPlaceholders(Trim(TextBox3.Text), True)
+                .NoticeSpec = ExpandPlaceholders(Trim(txtMessage1.Text), True)
+                .NoticeTitle = ExpandPlaceholders(Trim(txtTitle1.Text), True)
             End With
             _currentTask.Notices.Add(notice)
         End If
-        If CheckBox3.Checked Then
+        If chkIfMsg2.Checked Then
             notice = New CESType_wftNotice
             With notice
                 .NoticeType = CESEnum_wftNoticeType.CommitedNotice '提交完成通知
-                .NoticeSpec = ExpandPlaceholders(Trim(TextBox5.Text), True)
-                .NoticeTitle = ExpandPlaceholders(Trim(TextBox6.Text), True)
+                .NoticeSpec = ExpandPlaceholders(Trim(txtMessage2.Text), True)
+                .NoticeTitle = ExpandPlaceholders(Trim(txtTitle2.Text), True)
             End With
             _currentTask.Notices.Add(notice)
         End If
-        If CheckBox4.Checked Then  '拒发通知
+        If chkIfMsg3.Checked Then  '拒发通知
             notice = New CESType_wftNotice
             With notice
                 .NoticeType = CESEnum_wftNoticeType.RejectNotice
-                .NoticeSpec = ExpandPlaceholders(Trim(TextBox7.Text), True)
-                .NoticeTitle = ExpandPlaceholders(Trim(TextBox8.Text), True)
+                .NoticeSpec = ExpandPlaceholders(Trim(txtMessage3.Text), True)
+                .NoticeTitle = ExpandPlaceholders(Trim(txtTitle3.Text), True)
             End With
             _currentTask.Notices.Add(notice)
         End If
-        If CheckBox5.Checked Then
+        If chkIfMsg4.Checked Then
             notice = New CESType_wftNotice
             With notice
                 ' The field-change notices have only a spec, so their title is always empty.
                 .NoticeType = CESEnum_wftNoticeType.Att_Fld_Change  '附件字段变更通知spec=fldidlist and field checked, title=msg content
-                .NoticeSpec = ExpandPlaceholders(Trim(TextBox9.Text), True)
+                .NoticeSpec = ExpandPlaceholders(Trim(txtMessage4.Text), True)
                 .NoticeTitle = mNullString
             End With
             _currentTask.Notices.Add(notice)
         End If
-        If CheckBox6.Checked Then
+        If chkIfMsg5.Checked Then
             notice = New CESType_wftNotice
             With notice
                 .NoticeType = CESEnum_wftNoticeType.Body_Fld_Change  '主表字段变更通知spec=fldidlist and field checked, title=msg content
-                .NoticeSpec = ExpandPlaceholders(Trim(TextBox10.Text), True)
+                .NoticeSpec = ExpandPlaceholders(Trim(txtMessage5.Text), True)
                 .NoticeTitle = mNullString
             End With
             _currentTask.Notices.Add(notice)
         End If
-        If CheckBox9.Checked Then
+        If chkIfMsg6.Checked Then
             notice = New CESType_wftNotice
             With notice
                 .NoticeType = CESEnum_wftNoticeType.Dtl_Row_Change  '子表行变更通知spec=fldidlist and field checked, title=msg content
-                .NoticeSpec = ExpandPlaceholders(Trim(TextBox12.Text), True)
+                .NoticeSpec = ExpandPlaceholders(Trim(txtMessage6.Text), True)
                 .NoticeTitle = mNullString
             End With
             _currentTask.Notices.Add(notice)
@@ -207,9 +207,9 @@ EventErr:
     ''' </summary>
     Private Sub SaveJointConds()
         Dim i As Integer, fld As CESType_wftFld
-        For i = 0 To TaskGrid.RowCount - 1
-            fld = _workflowFields.ItemById(CInt(TaskGrid.Text(i, 2)))
-            If fld Is Nothing OrElse fld.Style = CESEnum_TabStyle.ST_Table OrElse TaskGrid.Text(i, 4) = mNullString OrElse TaskGrid.Text(i, 4) = "False" Then Continue For
+        For i = 0 To grdFlds.RowCount - 1
+            fld = _workflowFields.ItemById(CInt(grdFlds.Text(i, 2)))
+            If fld Is Nothing OrElse fld.Style = CESEnum_TabStyle.ST_Table OrElse grdFlds.Text(i, 4) = mNullString OrElse grdFlds.Text(i, 4) = "False" Then Continue For
             _currentTask.JointConds.Add(New CESType_wftJointCond With {.RtfId = fld.RtfId, .RtfName = fld.RtfName, .DtName = fld.DtName})
         Next
     End Sub
@@ -222,21 +222,21 @@ EventErr:
         _currentTask.Rules.Clear()
         rule = Nothing
         If Not _currentTask.IfReadOnly Then
-            If ItemsGrid.RowCount > 0 Then
-                For i = 0 To ((ItemsGrid.RowCount - 1))
-                    If ItemsGrid.Checked(i) Then
+            If grdRuleRead.RowCount > 0 Then
+                For i = 0 To ((grdRuleRead.RowCount - 1))
+                    If grdRuleRead.Checked(i) Then
                         rule = New CESType_wftRule
-                        rule.RuleId = ItemsGrid.Text(i, 2)
+                        rule.RuleId = grdRuleRead.Text(i, 2)
                         _currentTask.Rules.Add(rule)
                     End If
                 Next
             End If
             '允许任意办理者办理
-            If DetailsGrid.RowCount > 0 Then
-                For i = 0 To ((DetailsGrid.RowCount - 1))
-                    If DetailsGrid.Checked(i) Then
+            If grdRuleWrite.RowCount > 0 Then
+                For i = 0 To ((grdRuleWrite.RowCount - 1))
+                    If grdRuleWrite.Checked(i) Then
                         rule = New CESType_wftRule
-                        rule.RuleId = DetailsGrid.Text(i, 2)
+                        rule.RuleId = grdRuleWrite.Text(i, 2)
                         _currentTask.Rules.Add(rule)
                     End If
                 Next
@@ -248,21 +248,21 @@ EventErr:
         Dim i As Integer, tran As CESType_wftDataTran, trans As New cWftDataTrans
 
         ' An empty grid leaves DataTrans as it is. SaveTask has already cleared it.
-        If SelectionGrid.RowCount > 0 Then
+        If grdTrans.RowCount > 0 Then
             trans = _currentTask.DataTrans
             trans.Clear()
-            For i = 0 To ((SelectionGrid.RowCount - 1))
+            For i = 0 To ((grdTrans.RowCount - 1))
                 ' Rows with an empty source name in column 1 are skipped.
-                If SelectionGrid.Text(i, 1) <> mNullString Then
+                If grdTrans.Text(i, 1) <> mNullString Then
                     tran = New CESType_wftDataTran
                     With tran
-                        .RtfNameFrom = SelectionGrid.Text(i, 1)
-                        .RtfIdFrom = SelectionGrid.Text(i, 7)
-                        .DtName = SelectionGrid.Text(i, 3)
-                        .RtfNameTo = SelectionGrid.Text(i, 4)
-                        .RtfIdTo = SelectionGrid.Text(i, 5)
+                        .RtfNameFrom = grdTrans.Text(i, 1)
+                        .RtfIdFrom = grdTrans.Text(i, 7)
+                        .DtName = grdTrans.Text(i, 3)
+                        .RtfNameTo = grdTrans.Text(i, 4)
+                        .RtfIdTo = grdTrans.Text(i, 5)
                         ' A true value in the index column stores 1, and false stores 0.
-                        .IfIndex = IIf(SelectionGrid.Rows(i).Cells(SelectionGrid.ColumnIndex(6)).Value, 1, 0)
+                        .IfIndex = IIf(grdTrans.Rows(i).Cells(grdTrans.ColumnIndex(6)).Value, 1, 0)
                     End With
                     trans.Add(tran)
                 End If
@@ -284,9 +284,9 @@ EventErr:
         ' Existing Flds entries are updated, never cleared, so a field no longer in the grid keeps
         ' its old settings. Rows with the same RtfId in column 2 update one entry, and the last
         ' row wins.
-        If TaskGrid.RowCount > 0 Then
-            For i = 0 To (TaskGrid.RowCount - 1)
-                RtfId = TaskGrid.Text(i, 2)
+        If grdFlds.RowCount > 0 Then
+            For i = 0 To (grdFlds.RowCount - 1)
+                RtfId = grdFlds.Text(i, 2)
                 '每个字段只能有一行，因为其对应rtfid
                 If _currentTask.Flds.ContainsId(RtfId) Then
                     field = _currentTask.Flds.ItemById(RtfId)
@@ -296,13 +296,13 @@ EventErr:
                     _currentTask.Flds.Add(field)
                 End If
 
-                field = _currentTask.Flds.ItemById(TaskGrid.Text(i, 2))
+                field = _currentTask.Flds.ItemById(grdFlds.Text(i, 2))
                 '可编辑 隐藏 删基础数据 自动收集子表数据
-                field.Editable = IIf(TaskGrid.Text(i, 4) = mNullString Or TaskGrid.Text(i, 4) = "False", 0, 1)
-                field.Hidden = IIf(TaskGrid.Text(i, 5) = mNullString Or TaskGrid.Text(i, 5) = "False", 0, 1)
-                field.DelData = IIf(TaskGrid.Text(i, 6) = mNullString Or TaskGrid.Text(i, 6) = "False", 0, 1)
-                field.ClearAtBack = IIf(TaskGrid.Text(i, 7) = mNullString Or TaskGrid.Text(i, 7) = "False", 0, 1)
-                field.AutoCommitData = TaskGrid.Text(i, 8)
+                field.Editable = IIf(grdFlds.Text(i, 4) = mNullString Or grdFlds.Text(i, 4) = "False", 0, 1)
+                field.Hidden = IIf(grdFlds.Text(i, 5) = mNullString Or grdFlds.Text(i, 5) = "False", 0, 1)
+                field.DelData = IIf(grdFlds.Text(i, 6) = mNullString Or grdFlds.Text(i, 6) = "False", 0, 1)
+                field.ClearAtBack = IIf(grdFlds.Text(i, 7) = mNullString Or grdFlds.Text(i, 7) = "False", 0, 1)
+                field.AutoCommitData = grdFlds.Text(i, 8)
                 '条件下需要只读
                 If checkReadOnly Then
                     If field.Style <> CESEnum_TabStyle.Not_Na And field.Editable Then
@@ -332,11 +332,11 @@ EventErr:
 
         au = _currentTask.Auth
         With au
-            .AuthType = CType(TypeComboBox.ItemData, CESEnum_wfAuthType)
+            .AuthType = CType(cboAuthType.ItemData, CESEnum_wfAuthType)
             ' CheckState keeps all three states, so Indeterminate is stored as a separate value
             ' from Checked.
-            .ExceptCom = RequiredCheckBox.CheckState
-            .LogicAnd = ArchiveCheckBox.Checked
+            .ExceptCom = chkExceptCom.CheckState
+            .LogicAnd = chkAuthAnd.Checked
         End With
         scopes = au.Scopes
         scopes.Clear()
@@ -349,13 +349,13 @@ EventErr:
                 Dim relation As String = "", selected As Boolean
                 Select Case i
                     Case 0
-                        selected = InvertCheckBox.Checked
+                        selected = RoleAuthCheckBox.Checked
                     Case 1
-                        selected = SelectAllCheckBox.Checked
+                        selected = ActorAuthCheckBox.Checked
                     Case 2
-                        selected = ExpandCheckBox.Checked
+                        selected = FieldAuthCheckBox.Checked
                     Case 3
-                        selected = LimitCheckBox.Checked
+                        selected = UserAuthCheckBox.Checked
                 End Select
                 If selected Then
                     scope = New CESType_wftAuthScope
@@ -363,21 +363,21 @@ EventErr:
                         .ScopeType = i
                         Select Case .ScopeType
                             Case CESEnum_wfScopeType.RoleInGroup
-                                .RoleDisp = DescriptionTextBox.Text
+                                .RoleDisp = txtRoleNames.Text
                                 ifAllValid = True
                             Case CESEnum_wfScopeType.DefinedActors
-                                .ActorType = SortComboBox.ItemData
+                                .ActorType = cboActorType.ItemData
                                 For r = 0 To 3 '处理关系系数
                                     Dim related As Boolean
                                     Select Case r
                                         Case 0
-                                            related = ArchivedCheckBox.Checked
+                                            related = SelfRelationCheckBox.Checked
                                         Case 1
-                                            related = HiddenCheckBox.Checked
+                                            related = SameDeptRelationCheckBox.Checked
                                         Case 2
-                                            related = LockedCheckBox.Checked
+                                            related = DeptHeadRelationCheckBox.Checked
                                         Case 3
-                                            related = PublicCheckBox.Checked
+                                            related = SuperDeptRelationCheckBox.Checked
                                     End Select
                                     ' Relation lists the indexes of the checked boxes. For
                                     ' example, Archived and Locked give "0,2". It resets for each
@@ -386,14 +386,14 @@ EventErr:
                                 Next
                                 .RoleDisp = mNullString
                             Case CESEnum_wfScopeType.RtfMeans
-                                ' An empty TextBox11 stores the single combo id. Otherwise the
+                                ' An empty txtFlds stores the single combo id. Otherwise the
                                 ' built field-id list is stored.
-                                If TextBox11.Text = mNullString Then
-                                    .RtfIds = CategoryComboBox.ItemData
+                                If txtFlds.Text = mNullString Then
+                                    .RtfIds = cboFlds.ItemData
                                 Else
                                     .RtfIds = BuildSelectedFieldIds()
                                 End If
-                                .RtfMeaning = LayoutComboBox.ItemData
+                                .RtfMeaning = CboMean.ItemData
                                 .RoleDisp = mNullString
                                 .ActorType = 0
                             Case CESEnum_wfScopeType.Users

@@ -16,7 +16,7 @@ Partial Friend Class WorkflowTaskDialog
         Dim oTmpRule As CESType_wftRule
         Dim oTmpRules As New cWftRules
 
-        With ItemsGrid
+        With grdRuleRead
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R35086"), 250, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditBox, , DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '规则名称
             ' Width 0 keeps RuleId hidden; it exists only for the FindRow lookup below.
@@ -26,7 +26,7 @@ Partial Friend Class WorkflowTaskDialog
             .ChkMultiSelect = True
         End With
 
-        With DetailsGrid
+        With grdRuleWrite
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R35086"), 250, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditBox, , DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0) '规则名称
             .AddCol("RuleId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.EditBox, , DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
@@ -45,34 +45,34 @@ Partial Friend Class WorkflowTaskDialog
 
         For ii = 0 To oTmpRules.Count - 1
             oTmpRule = oTmpRules.Item(ii)
-            ' Gen and NewPolicy rules go to ItemsGrid with offset 0. Every other rule type goes to
-            ' DetailsGrid with offset 8, so the two grids read their operand text from different
+            ' Gen and NewPolicy rules go to grdRuleRead with offset 0. Every other rule type goes to
+            ' grdRuleWrite with offset 8, so the two grids read their operand text from different
             ' resource ranges.
             If oTmpRule.RuleType = Enum_RuleType.Gen Or oTmpRule.RuleType = Enum_RuleType.NewPolicy Then
-                ItemsGrid.RowCount += 1
-                ItemsGrid.SetRow(ItemsGrid.RowCount - 1, False, oTmpRule.RuleName, oTmpRule.RuleId, FormatRuleOperands(oTmpRule.RuleOp, 0))
+                grdRuleRead.RowCount += 1
+                grdRuleRead.SetRow(grdRuleRead.RowCount - 1, False, oTmpRule.RuleName, oTmpRule.RuleId, FormatRuleOperands(oTmpRule.RuleOp, 0))
             Else
-                DetailsGrid.RowCount += 1
-                DetailsGrid.SetRow(DetailsGrid.RowCount - 1, False, oTmpRule.RuleName, oTmpRule.RuleId, FormatRuleOperands(oTmpRule.RuleOp, 8))
+                grdRuleWrite.RowCount += 1
+                grdRuleWrite.SetRow(grdRuleWrite.RowCount - 1, False, oTmpRule.RuleName, oTmpRule.RuleId, FormatRuleOperands(oTmpRule.RuleOp, 8))
             End If
         Next
 
-        ItemsGrid.AutoResizeColumns()
-        DetailsGrid.AutoResizeColumns()
+        grdRuleRead.AutoResizeColumns()
+        grdRuleWrite.AutoResizeColumns()
 
-        ' The task's saved rules are matched by RuleId, ItemsGrid first. A rule found in neither
+        ' The task's saved rules are matched by RuleId, grdRuleRead first. A rule found in neither
         ' grid is skipped without notice.
         oTmpRules = _currentTask.Rules
 
         For jj = 0 To oTmpRules.Count - 1
             oTmpRule = oTmpRules.Item(jj)
-            ii = ItemsGrid.FindRow(2, oTmpRule.RuleId, 0)    '找到该校验规则,设置选择为true
+            ii = grdRuleRead.FindRow(2, oTmpRule.RuleId, 0)    '找到该校验规则,设置选择为true
             If ii > -1 Then
-                ItemsGrid.Checked(ii) = True
+                grdRuleRead.Checked(ii) = True
             Else
-                ii = DetailsGrid.FindRow(2, oTmpRule.RuleId, 0)    '找到该校验规则,设置选择为true
+                ii = grdRuleWrite.FindRow(2, oTmpRule.RuleId, 0)    '找到该校验规则,设置选择为true
                 If ii > -1 Then
-                    DetailsGrid.Checked(ii) = True
+                    grdRuleWrite.Checked(ii) = True
                 End If
             End If
         Next
@@ -115,10 +115,10 @@ Partial Friend Class WorkflowTaskDialog
 
         ' RowCount is set before the loop so every SetRow index already exists. A count of zero
         ' leaves the grid empty.
-        SelectionGrid.RowCount = oTmpDt.Count
+        grdTrans.RowCount = oTmpDt.Count
 
         If oTmpDt.Count > 0 Then
-            With SelectionGrid
+            With grdTrans
                 For ii = 0 To oTmpDt.Count - 1
                     oTmpDts = oTmpDt.Item(ii)
                     .SetRow(ii, "", "-->", oTmpDts.DtName, oTmpDts.RtfNameTo, oTmpDts.RtfIdTo, 0, oTmpDts.RtfIdFrom)
@@ -134,40 +134,40 @@ Partial Friend Class WorkflowTaskDialog
         Dim ii As Integer
         ' Item values are offsets from 35061, so these three combos use 0 to 4.
         For ii = 35061 To 35065
-            ComboBox5.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
-            SourceComboBox.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
-            ViewComboBox.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
+            AfterReceiptUnitCombo.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
+            RemindUnitCombo.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
+            RepeatUnitCombo.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
         Next
 
-        ComboBox5.ItemData = 0    '文本
+        AfterReceiptUnitCombo.ItemData = 0    '文本
         '时间段
         For ii = 35063 To 35065
-            ComboBox1.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
+            PeriodUnitCombo.AddItem(ii - 35061, DpiScaler.LocalizeText("R" & ii), True)
         Next
-        ComboBox1.ItemData = 2    '文本
+        PeriodUnitCombo.ItemData = 2    '文本
 
         ' The -1 entry is a blank choice placed ahead of values 0 to 6.
-        ComboBox3.AddItem(-1, " ", True)
+        cboDlWk.AddItem(-1, " ", True)
         For ii = 35066 To 35072
-            ComboBox3.AddItem(ii - 35066, DpiScaler.LocalizeText("R" & ii), True)
+            cboDlWk.AddItem(ii - 35066, DpiScaler.LocalizeText("R" & ii), True)
         Next
 
         ' Values 1 to 3 have their own text. Values 4 to 31 show the number followed by a shared
         ' suffix.
-        ComboBox2.AddItem(1, DpiScaler.LocalizeText("R35073"), True)
-        ComboBox2.AddItem(2, DpiScaler.LocalizeText("R35074"), True)
-        ComboBox2.AddItem(3, DpiScaler.LocalizeText("R35075"), True)
+        cboDlDay.AddItem(1, DpiScaler.LocalizeText("R35073"), True)
+        cboDlDay.AddItem(2, DpiScaler.LocalizeText("R35074"), True)
+        cboDlDay.AddItem(3, DpiScaler.LocalizeText("R35075"), True)
         For ii = 4 To 31
-            ComboBox2.AddItem(ii, ii & DpiScaler.LocalizeText("R35076"), True) '号
+            cboDlDay.AddItem(ii, ii & DpiScaler.LocalizeText("R35076"), True) '号
         Next
 
-        DatePicker2.Value = Now
-        EndDatePicker.Value = #12/31/1899#
-        StartDatePicker.Value = #12/31/1899 11:59:59 PM#
+        FixedDatePicker.Value = Now
+        dtRemindTime0.Value = #12/31/1899#
+        dtRemindTime1.Value = #12/31/1899 11:59:59 PM#
 
     End Sub
 
-    Private Sub ShowEditorForCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles TaskGrid.CellEnter
+    Private Sub ShowEditorForCell(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles grdFlds.CellEnter
         Dim Row As Integer, lngRow As Integer
         Dim lngTop As Integer, lngLeft As Integer
         Dim oTop As Integer, oLeft As Integer
@@ -176,26 +176,26 @@ Partial Friend Class WorkflowTaskDialog
         ' Any error while placing the editor is reported, and the editor stays hidden.
         On Error GoTo ErrExit
 
-        AmountTextBox.Visible = False
+        txtData.Visible = False
 
-        If TaskGrid.RowCount = 0 Then Exit Sub
+        If grdFlds.RowCount = 0 Then Exit Sub
         If Not _isModified Then Exit Sub
-        Row = TaskGrid.CurrentRowIndex
-        CurrCol = TaskGrid.CurrentCell.ColumnIndex
+        Row = grdFlds.CurrentRowIndex
+        CurrCol = grdFlds.CurrentCell.ColumnIndex
 
         ' The editor is only shown for rows after row 0, and only while column 4 of the row is
         ' true and the dialog is in modified state.
         If Row = 0 Then Exit Sub
-        If TaskGrid.Text(Row, 4) = False Then Exit Sub
+        If grdFlds.Text(Row, 4) = False Then Exit Sub
 
-        oTop = TaskGrid.Top : oLeft = TaskGrid.Left
+        oTop = grdFlds.Top : oLeft = grdFlds.Left
 
         ' The editor is shown over the cell only in the auto-commit column (8).
-        If CurrCol = TaskGrid.ColumnIndex(8) Then  '普通编辑框
-            AmountTextBox.Text = TaskGrid.Text(Row, 8)
-            AmountTextBox.Top = TaskGrid.Top + TaskGrid.GetCellDisplayRectangle(CurrCol, Row, False).Top
-            AmountTextBox.Left = TaskGrid.Left + TaskGrid.GetCellDisplayRectangle(CurrCol, Row, False).Left
-            AmountTextBox.Visible = True : AmountTextBox.BringToFront()
+        If CurrCol = grdFlds.ColumnIndex(8) Then  '普通编辑框
+            txtData.Text = grdFlds.Text(Row, 8)
+            txtData.Top = grdFlds.Top + grdFlds.GetCellDisplayRectangle(CurrCol, Row, False).Top
+            txtData.Left = grdFlds.Left + grdFlds.GetCellDisplayRectangle(CurrCol, Row, False).Left
+            txtData.Visible = True : txtData.BringToFront()
         End If
 
         Exit Sub
@@ -205,33 +205,33 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateRuleOptions(sender As Object, e As EventArgs) Handles RadioOption2.CheckedChanged
+    Private Sub UpdateRuleOptions(sender As Object, e As EventArgs) Handles NoDeadlineRadio.CheckedChanged
 
         ' CheckedChanged also fires when a radio button is cleared, so only the newly checked one
         ' applies its state.
         If sender.Checked Then
-            ' MasterCheckBox is enabled only when LogTab is present and the no-template option is
+            ' chkAutoSubmit is enabled only when FieldsTab is present and the no-template option is
             ' off. Its check state follows the same option.
-            MasterCheckBox.Enabled = MainTabControl.TabPages.Contains(LogTab) And (Not RadioOption2.Checked)
-            TextBox2.Enabled = RadioOption1.Checked
-            ComboBox5.Enabled = RadioOption1.Checked  '容器
-            DatePicker2.Enabled = RadioOption3.Checked
-            DatePicker1.Enabled = RadioOption3.Checked
-            TextBox1.Enabled = RadioOption4.Checked
-            ComboBox1.Enabled = RadioOption4.Checked   '值
-            ComboBox3.Enabled = RadioOption4.Checked    '容器(用于时间)
-            ComboBox2.Enabled = RadioOption4.Checked    '重复周期
-            DatePicker3.Enabled = RadioOption4.Checked
-            MasterCheckBox.CheckState = IIf(RadioOption2.Checked = False, CheckState.Checked, CheckState.Unchecked) '"启用模板" 设置未设置时启动模板为选择态
+            chkAutoSubmit.Enabled = MainTabControl.TabPages.Contains(FieldsTab) And (Not NoDeadlineRadio.Checked)
+            AfterReceiptNumBox.Enabled = AfterReceiptRadio.Checked
+            AfterReceiptUnitCombo.Enabled = AfterReceiptRadio.Checked  '容器
+            FixedDatePicker.Enabled = FixedTimeRadio.Checked
+            FixedTimePicker.Enabled = FixedTimeRadio.Checked
+            PeriodNumBox.Enabled = PeriodRadio.Checked
+            PeriodUnitCombo.Enabled = PeriodRadio.Checked   '值
+            cboDlWk.Enabled = PeriodRadio.Checked    '容器(用于时间)
+            cboDlDay.Enabled = PeriodRadio.Checked    '重复周期
+            PeriodTimePicker.Enabled = PeriodRadio.Checked
+            chkAutoSubmit.CheckState = IIf(NoDeadlineRadio.Checked = False, CheckState.Checked, CheckState.Unchecked) '"启用模板" 设置未设置时启动模板为选择态
         End If
 
     End Sub
 
-    Private Sub HandleNoOp(sender As Object, e As EventArgs) Handles ManualRadioButton.CheckedChanged
+    Private Sub HandleNoOp(sender As Object, e As EventArgs) Handles rdoSelectTask.CheckedChanged
 
     End Sub
 
-    Private Sub OnOptionChecked(sender As Object, e As EventArgs) Handles SecondaryRadioButton.CheckedChanged
+    Private Sub OnOptionChecked(sender As Object, e As EventArgs) Handles RemindOnceRadio.CheckedChanged
         If sender.Checked Then
             UpdateSecondaryControls()
         End If
@@ -239,8 +239,8 @@ ErrExit:
 
     Private Sub UpdateSecondaryControls()
 
-        ViewComboBox.Enabled = PrimaryRadioButton.Checked And PrimaryRadioButton.Enabled
-        ViewComboBox.Enabled = SearchTextBox.Enabled
+        RepeatUnitCombo.Enabled = RemindRepeatRadio.Checked And RemindRepeatRadio.Enabled
+        RepeatUnitCombo.Enabled = RepeatNumBox.Enabled
 
     End Sub
 
@@ -268,36 +268,36 @@ ErrExit:
 
     End Function
 
-    Private Sub CommitEditorText(sender As Object, e As EventArgs) Handles AmountTextBox.TextChanged
-        TaskGrid.Text(TaskGrid.CurrentRowIndex, 8) = AmountTextBox.Text
+    Private Sub CommitEditorText(sender As Object, e As EventArgs) Handles txtData.TextChanged
+        grdFlds.Text(grdFlds.CurrentRowIndex, 8) = txtData.Text
     End Sub
 
-    Private Sub HandleEditorKeyDown(sender As Object, e As KeyEventArgs) Handles AmountTextBox.KeyDown
+    Private Sub HandleEditorKeyDown(sender As Object, e As KeyEventArgs) Handles txtData.KeyDown
 
         Dim bCancel As New System.ComponentModel.CancelEventArgs
-        Dim r As Integer = TaskGrid.CurrentRowIndex, c As Integer = TaskGrid.CurrentCell.ColumnIndex
+        Dim r As Integer = grdFlds.CurrentRowIndex, c As Integer = grdFlds.CurrentCell.ColumnIndex
         Select Case e.KeyCode
 
             Case Keys.Left '左
-                ValidateEditorInput(AmountTextBox, bCancel)
+                ValidateEditorInput(txtData, bCancel)
                 If bCancel.Cancel Then Exit Sub
-                TaskGrid.Focus()
-                TaskGrid.CurrentCell = TaskGrid.Rows(r).Cells(c - 1)
+                grdFlds.Focus()
+                grdFlds.CurrentCell = grdFlds.Rows(r).Cells(c - 1)
 
             Case Keys.Up '上
-                ValidateEditorInput(AmountTextBox, bCancel)
+                ValidateEditorInput(txtData, bCancel)
                 If bCancel.Cancel Then Exit Sub
-                TaskGrid.Focus()
+                grdFlds.Focus()
                 If r > 0 Then
-                    TaskGrid.CurrentCell = TaskGrid.Rows(r - 1).Cells(c)
+                    grdFlds.CurrentCell = grdFlds.Rows(r - 1).Cells(c)
                 End If
 
             Case Keys.Down '下
-                ValidateEditorInput(AmountTextBox, bCancel)
+                ValidateEditorInput(txtData, bCancel)
                 If bCancel.Cancel Then Exit Sub
-                TaskGrid.Focus()
-                If r < TaskGrid.RowCount - 1 Then
-                    TaskGrid.CurrentCell = TaskGrid.Rows(r + 1).Cells(c)
+                grdFlds.Focus()
+                If r < grdFlds.RowCount - 1 Then
+                    grdFlds.CurrentCell = grdFlds.Rows(r + 1).Cells(c)
                 End If
         End Select
 
@@ -307,28 +307,28 @@ ErrExit:
     ''' Empty text always passes. Only data type 1 (number) and type 3 (date) are checked; any other
     ''' type is accepted as typed.
     ''' </summary>
-    Private Sub ValidateEditorInput(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles AmountTextBox.Validating
+    Private Sub ValidateEditorInput(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles txtData.Validating
         Dim Rtn As Boolean = e.Cancel
         Dim RowName As String, nDataType As Integer
 
         On Error GoTo ErrExit
 
-        If AmountTextBox.Text = "" Then Exit Sub
+        If txtData.Text = "" Then Exit Sub
 
-        RowName = TaskGrid.Text(TaskGrid.CurrentRowIndex, 3)
-        nDataType = TaskGrid.Text(TaskGrid.CurrentRowIndex, 9)
+        RowName = grdFlds.Text(grdFlds.CurrentRowIndex, 3)
+        nDataType = grdFlds.Text(grdFlds.CurrentRowIndex, 9)
 
         Select Case nDataType
             Case 1  '数字型
 
-                If Not IsNumeric(AmountTextBox.Text) Then
+                If Not IsNumeric(txtData.Text) Then
                     ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), RowName, DpiScaler.LocalizeText("R27532")), True, DpiScaler.LocalizeText("R14"))
                     Rtn = True
                 End If
 
             Case 3   '时间
 
-                If Not IsDate(AmountTextBox.Text) Then
+                If Not IsDate(txtData.Text) Then
                     ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), RowName, DpiScaler.LocalizeText("R27533")), True, DpiScaler.LocalizeText("R14"))
                     Rtn = True
                 End If
@@ -345,136 +345,136 @@ ErrExit:
         e.Cancel = Rtn
     End Sub
 
-    Private Sub UpdateFilterVisibility(sender As Object, e As EventArgs) Handles RadioOption2.CheckedChanged
+    Private Sub UpdateFilterVisibility(sender As Object, e As EventArgs) Handles NoDeadlineRadio.CheckedChanged
 
-        ' Several radio handlers write MasterCheckBox.Enabled, so the handler that runs last
+        ' Several radio handlers write chkAutoSubmit.Enabled, so the handler that runs last
         ' decides its state.
-        MasterCheckBox.Enabled = Not (RadioOption2.Checked)  '不使用模板
+        chkAutoSubmit.Enabled = Not (NoDeadlineRadio.Checked)  '不使用模板
 
-        If RadioOption2.Checked Then
-            ' Clearing TriStateCheckBox raises its own handler, which disables and clears all
+        If NoDeadlineRadio.Checked Then
+            ' Clearing chkRemind raises its own handler, which disables and clears all
             ' controls that depend on it.
-            TriStateCheckBox.Checked = False
-            TriStateCheckBox.Enabled = False
+            chkRemind.Checked = False
+            chkRemind.Enabled = False
         Else
-            TriStateCheckBox.Enabled = True
+            chkRemind.Enabled = True
         End If
     End Sub
 
-    Private Sub UpdateGroupOneControls(sender As Object, e As EventArgs) Handles RadioOption1.CheckedChanged
+    Private Sub UpdateGroupOneControls(sender As Object, e As EventArgs) Handles AfterReceiptRadio.CheckedChanged
 
-        TextBox2.Enabled = (RadioOption1.Checked)
-        ComboBox5.Enabled = (RadioOption1.Checked)
-        MasterCheckBox.Enabled = RadioOption1.Checked   '选择'固定时间(相对)' 时使用'
+        AfterReceiptNumBox.Enabled = (AfterReceiptRadio.Checked)
+        AfterReceiptUnitCombo.Enabled = (AfterReceiptRadio.Checked)
+        chkAutoSubmit.Enabled = AfterReceiptRadio.Checked   '选择'固定时间(相对)' 时使用'
     End Sub
 
-    Private Sub UpdateGroupTwoControls(sender As Object, e As EventArgs) Handles RadioOption3.CheckedChanged
+    Private Sub UpdateGroupTwoControls(sender As Object, e As EventArgs) Handles FixedTimeRadio.CheckedChanged
 
-        DatePicker2.Enabled = RadioOption3.Checked
-        DatePicker1.Enabled = RadioOption3.Checked
-        MasterCheckBox.Enabled = RadioOption3.Checked   '选择'每天(绝对)' 时使用'
-
-    End Sub
-
-    Private Sub UpdateGroupThreeControls(sender As Object, e As EventArgs) Handles RadioOption4.CheckedChanged
-
-        TextBox1.Enabled = RadioOption4.Checked
-        ComboBox1.Enabled = RadioOption4.Checked   '值
-        ComboBox3.Enabled = RadioOption4.Checked    '容器(用于时间)
-        ComboBox2.Enabled = RadioOption4.Checked    '重复周期
-        DatePicker3.Enabled = RadioOption4.Checked
-        MasterCheckBox.Enabled = RadioOption4.Checked   '选择'每月开始(相对)' 时使用'
+        FixedDatePicker.Enabled = FixedTimeRadio.Checked
+        FixedTimePicker.Enabled = FixedTimeRadio.Checked
+        chkAutoSubmit.Enabled = FixedTimeRadio.Checked   '选择'每天(绝对)' 时使用'
 
     End Sub
 
-    Private Sub UpdateDependentControls(sender As Object, e As EventArgs) Handles TriStateCheckBox.CheckedChanged
+    Private Sub UpdateGroupThreeControls(sender As Object, e As EventArgs) Handles PeriodRadio.CheckedChanged
 
-        PathTextBox.Enabled = TriStateCheckBox.Checked
-        SourceComboBox.Enabled = TriStateCheckBox.Checked
-        SecondaryRadioButton.Enabled = TriStateCheckBox.Checked
-        PrimaryRadioButton.Enabled = TriStateCheckBox.Checked
-        ' The date text and its combo need both the parent box and PrimaryRadioButton checked.
-        SearchTextBox.Enabled = (TriStateCheckBox.Checked And PrimaryRadioButton.Checked)     '手工指定下一次任务日期
-        ViewComboBox.Enabled = (TriStateCheckBox.Checked And PrimaryRadioButton.Checked)
+        PeriodNumBox.Enabled = PeriodRadio.Checked
+        PeriodUnitCombo.Enabled = PeriodRadio.Checked   '值
+        cboDlWk.Enabled = PeriodRadio.Checked    '容器(用于时间)
+        cboDlDay.Enabled = PeriodRadio.Checked    '重复周期
+        PeriodTimePicker.Enabled = PeriodRadio.Checked
+        chkAutoSubmit.Enabled = PeriodRadio.Checked   '选择'每月开始(相对)' 时使用'
 
-        RepeatCheckBox.Enabled = (TriStateCheckBox.Checked)  '允许手工指定下一实例
-        ' Unchecking clears these boxes. Their own handlers then disable Panel10 and drop the mark
+    End Sub
+
+    Private Sub UpdateDependentControls(sender As Object, e As EventArgs) Handles chkRemind.CheckedChanged
+
+        RemindNumBox.Enabled = chkRemind.Checked
+        RemindUnitCombo.Enabled = chkRemind.Checked
+        RemindOnceRadio.Enabled = chkRemind.Checked
+        RemindRepeatRadio.Enabled = chkRemind.Checked
+        ' The date text and its combo need both the parent box and RemindRepeatRadio checked.
+        RepeatNumBox.Enabled = (chkRemind.Checked And RemindRepeatRadio.Checked)     '手工指定下一次任务日期
+        RepeatUnitCombo.Enabled = (chkRemind.Checked And RemindRepeatRadio.Checked)
+
+        chkRmdTime.Enabled = (chkRemind.Checked)  '允许手工指定下一实例
+        ' Unchecking clears these boxes. Their own handlers then disable panelMessage2 and drop the mark
         ' from the N2 label.
-        If Not TriStateCheckBox.Checked Then RepeatCheckBox.Checked = False
+        If Not chkRemind.Checked Then chkRmdTime.Checked = False
 
-        Panel3.Enabled = (TriStateCheckBox.Checked)  '该实例自动算下次日期
-        If Not TriStateCheckBox.Checked Then CheckBox3.Checked = False
-
-    End Sub
-
-    Private Sub UpdateSubOptions(sender As Object, e As EventArgs) Handles PrimaryRadioButton.CheckedChanged
-
-        SearchTextBox.Enabled = PrimaryRadioButton.Checked
-        ViewComboBox.Enabled = PrimaryRadioButton.Checked   '每月开始(相对)
+        RemindTimePanel.Enabled = (chkRemind.Checked)  '该实例自动算下次日期
+        If Not chkRemind.Checked Then chkIfMsg2.Checked = False
 
     End Sub
 
-    Private Sub UpdateLinkedPanelOne(sender As Object, e As EventArgs) Handles InvertCheckBox.CheckedChanged
+    Private Sub UpdateSubOptions(sender As Object, e As EventArgs) Handles RemindRepeatRadio.CheckedChanged
+
+        RepeatNumBox.Enabled = RemindRepeatRadio.Checked
+        RepeatUnitCombo.Enabled = RemindRepeatRadio.Checked   '每月开始(相对)
+
+    End Sub
+
+    Private Sub UpdateLinkedPanelOne(sender As Object, e As EventArgs) Handles RoleAuthCheckBox.CheckedChanged
 
         ' A checked box that is disabled does not enable its dependents. This is worked out only
         ' when the check changes, not when Enabled alone changes.
-        ResetButton.Enabled = InvertCheckBox.Checked And InvertCheckBox.Enabled
-        DescriptionTextBox.Enabled = (ResetButton.Enabled)
+        cmdSelectJob.Enabled = RoleAuthCheckBox.Checked And RoleAuthCheckBox.Enabled
+        txtRoleNames.Enabled = (cmdSelectJob.Enabled)
 
     End Sub
 
-    Private Sub UpdateLinkedPanelTwo(sender As Object, e As EventArgs) Handles SelectAllCheckBox.CheckedChanged
+    Private Sub UpdateLinkedPanelTwo(sender As Object, e As EventArgs) Handles ActorAuthCheckBox.CheckedChanged
 
-        SortComboBox.Enabled = SelectAllCheckBox.Checked And SelectAllCheckBox.Enabled
-        ArchivedCheckBox.Enabled = SortComboBox.Enabled
-        HiddenCheckBox.Enabled = (SortComboBox.Enabled)
-        LockedCheckBox.Enabled = (SortComboBox.Enabled)
-        PublicCheckBox.Enabled = (SortComboBox.Enabled)
-
-    End Sub
-
-    Private Sub UpdateLinkedPanelThree(sender As Object, e As EventArgs) Handles ExpandCheckBox.CheckedChanged
-
-        LayoutComboBox.Enabled = ExpandCheckBox.Checked And ExpandCheckBox.Enabled
-        CategoryComboBox.Enabled = LayoutComboBox.Enabled
-        TextBox11.Enabled = (LayoutComboBox.Enabled)
-        Button10.Enabled = (LayoutComboBox.Enabled)
-        PathTextBox2.Enabled = ExpandCheckBox.Checked And ExpandCheckBox.Enabled
+        cboActorType.Enabled = ActorAuthCheckBox.Checked And ActorAuthCheckBox.Enabled
+        SelfRelationCheckBox.Enabled = cboActorType.Enabled
+        SameDeptRelationCheckBox.Enabled = (cboActorType.Enabled)
+        DeptHeadRelationCheckBox.Enabled = (cboActorType.Enabled)
+        SuperDeptRelationCheckBox.Enabled = (cboActorType.Enabled)
 
     End Sub
 
-    Private Sub UpdateCheckedDetail(sender As Object, e As EventArgs) Handles MixedCheckBox.CheckedChanged
+    Private Sub UpdateLinkedPanelThree(sender As Object, e As EventArgs) Handles FieldAuthCheckBox.CheckedChanged
 
-        SaveButton.Enabled = MixedCheckBox.Checked
-        EmailTextBox.Enabled = SaveButton.Enabled
+        CboMean.Enabled = FieldAuthCheckBox.Checked And FieldAuthCheckBox.Enabled
+        cboFlds.Enabled = CboMean.Enabled
+        txtFlds.Enabled = (CboMean.Enabled)
+        cmdFlds.Enabled = (CboMean.Enabled)
+        txtInputVal.Enabled = FieldAuthCheckBox.Checked And FieldAuthCheckBox.Enabled
 
     End Sub
 
-    Private Sub UpdateRadioDependents(sender As Object, e As EventArgs) Handles RadioOption8.CheckedChanged
+    Private Sub UpdateCheckedDetail(sender As Object, e As EventArgs) Handles chkSavePrompt.CheckedChanged
 
-        If RadioOption8.Checked Then
-            ComboBox4.Enabled = True
-            MasterCheckBox.Enabled = True
+        cmdSelPrompt.Enabled = chkSavePrompt.Checked
+        txtSavePrompt.Enabled = cmdSelPrompt.Enabled
+
+    End Sub
+
+    Private Sub UpdateRadioDependents(sender As Object, e As EventArgs) Handles FieldDeadlineRadio.CheckedChanged
+
+        If FieldDeadlineRadio.Checked Then
+            cboDlFld.Enabled = True
+            chkAutoSubmit.Enabled = True
         Else
-            ComboBox4.Enabled = False
-            MasterCheckBox.Enabled = False
+            cboDlFld.Enabled = False
+            chkAutoSubmit.Enabled = False
         End If
 
     End Sub
 
-    Private Sub SelectFields(sender As Object, e As EventArgs) Handles Button10.Click
+    Private Sub SelectFields(sender As Object, e As EventArgs) Handles cmdFlds.Click
         Dim Flds() As String
 
         Dim ofwf As New frmDgn_SelectFields
         Dim ii As Integer
         Dim oFlds As String = "", rGetV As String = ""
 
-        ' Existing choices are read from whichever control is visible: TextBox11 holds several
-        ' names, CategoryComboBox holds a single id.
-        If TextBox11.Visible = True Then
+        ' Existing choices are read from whichever control is visible: txtFlds holds several
+        ' names, cboFlds holds a single id.
+        If txtFlds.Visible = True Then
             rGetV = BuildSelectedFieldIds()
-        ElseIf CategoryComboBox.Visible = True Then
-            rGetV = CategoryComboBox.ItemData
+        ElseIf cboFlds.Visible = True Then
+            rGetV = cboFlds.ItemData
         End If
 
         If ofwf.ShowAndReturn(_workflowFields, rGetV) = Windows.Forms.DialogResult.OK Then
@@ -483,28 +483,28 @@ ErrExit:
                 ' UBound is not 0 when more than one id came back. Those are shown as
                 ' "DtName.RtfName" text; a single id goes back into the combo.
                 If UBound(Flds) <> 0 Then
-                    CategoryComboBox.Visible = False
-                    TextBox11.Visible = True
+                    cboFlds.Visible = False
+                    txtFlds.Visible = True
 
                     For ii = 0 To UBound(Flds)
                         AppItemToList(_workflowFields.ItemById(Flds(ii)).DtName & "." & _workflowFields.ItemById(Flds(ii)).RtfName, oFlds, ",", False)
                     Next
-                    TextBox11.Text = oFlds
+                    txtFlds.Text = oFlds
                 Else
-                    TextBox11.Visible = False
-                    TextBox11.Text = ""
-                    CategoryComboBox.Visible = True
-                    CategoryComboBox.ItemData = rGetV
+                    txtFlds.Visible = False
+                    txtFlds.Text = ""
+                    cboFlds.Visible = True
+                    cboFlds.ItemData = rGetV
                 End If
             Else
                 ' With nothing picked, the combo is reset to value 0 and the text list is cleared.
-                TextBox11.Text = "" : TextBox11.Visible = False : CategoryComboBox.Visible = True : CategoryComboBox.ItemData = 0
+                txtFlds.Text = "" : txtFlds.Visible = False : cboFlds.Visible = True : cboFlds.ItemData = 0
             End If
         End If
     End Sub
 
     ''' <summary>
-    ''' Turns the "DtName.RtfName" list in TextBox11 back into comma-separated field ids. A name
+    ''' Turns the "DtName.RtfName" list in txtFlds back into comma-separated field ids. A name
     ''' with no match in _workflowFields is dropped.
     ''' </summary>
     Private Function BuildSelectedFieldIds() As String
@@ -515,9 +515,9 @@ ErrExit:
 
         On Error GoTo ErrExit
 
-        If TextBox11.Text = "" Then Return ""
+        If txtFlds.Text = "" Then Return ""
 
-        aryFlds = Split(TextBox11.Text, ",")
+        aryFlds = Split(txtFlds.Text, ",")
         For ii = 0 To UBound(aryFlds)
             ' An entry with no "." has no mDt(1) and raises an error. The error is reported, and
             ' the function then returns Nothing because no value is assigned.
@@ -536,48 +536,48 @@ ErrExit:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Function
 
-    Private Sub RefreshNodeOneLabel(sender As Object, e As EventArgs) Handles CheckBox2.CheckedChanged
-        Panel9.Enabled = CheckBox2.Checked
+    Private Sub RefreshNodeOneLabel(sender As Object, e As EventArgs) Handles chkIfMsg1.CheckedChanged
+        panelMessage1.Enabled = chkIfMsg1.Checked
 
-        If Not TreeView1.Nodes("N1") Is Nothing Then
+        If Not tv.Nodes("N1") Is Nothing Then
             ' Node Nn shows _authTypes(n), with " √" appended while its box is checked. A node
             ' that is absent is left alone.
-            TreeView1.Nodes("N1").Text = _authTypes(1) & IIf(CheckBox2.Checked, " √", "")
+            tv.Nodes("N1").Text = _authTypes(1) & IIf(chkIfMsg1.Checked, " √", "")
         End If
 
     End Sub
 
-    Private Sub RefreshNodeTwoLabel(sender As Object, e As EventArgs) Handles CheckBox3.CheckedChanged
-        Panel10.Enabled = CheckBox3.Checked
+    Private Sub RefreshNodeTwoLabel(sender As Object, e As EventArgs) Handles chkIfMsg2.CheckedChanged
+        panelMessage2.Enabled = chkIfMsg2.Checked
 
-        If Not TreeView1.Nodes("N2") Is Nothing Then
-            TreeView1.Nodes("N2").Text = _authTypes(2) & IIf(CheckBox3.Checked, " √", "")
+        If Not tv.Nodes("N2") Is Nothing Then
+            tv.Nodes("N2").Text = _authTypes(2) & IIf(chkIfMsg2.Checked, " √", "")
         End If
     End Sub
 
 
-    Private Sub RefreshNodeThreeLabel(sender As Object, e As EventArgs) Handles CheckBox4.CheckedChanged
-        Panel11.Enabled = CheckBox4.Checked
+    Private Sub RefreshNodeThreeLabel(sender As Object, e As EventArgs) Handles chkIfMsg3.CheckedChanged
+        panelMessage3.Enabled = chkIfMsg3.Checked
 
-        If Not TreeView1.Nodes("N3") Is Nothing Then
-            TreeView1.Nodes("N3").Text = _authTypes(3) & IIf(CheckBox4.Checked, " √", "")
+        If Not tv.Nodes("N3") Is Nothing Then
+            tv.Nodes("N3").Text = _authTypes(3) & IIf(chkIfMsg3.Checked, " √", "")
         End If
 
     End Sub
 
-    Private Sub RefreshNodeFourLabel(sender As Object, e As EventArgs) Handles CheckBox5.CheckedChanged
-        Panel8.Enabled = CheckBox5.Checked
+    Private Sub RefreshNodeFourLabel(sender As Object, e As EventArgs) Handles chkIfMsg4.CheckedChanged
+        panelMessage4.Enabled = chkIfMsg4.Checked
 
-        If Not TreeView1.Nodes("N4") Is Nothing Then
-            TreeView1.Nodes("N4").Text = _authTypes(4) & IIf(CheckBox5.Checked, " √", "")
+        If Not tv.Nodes("N4") Is Nothing Then
+            tv.Nodes("N4").Text = _authTypes(4) & IIf(chkIfMsg4.Checked, " √", "")
         End If
     End Sub
 
-    Private Sub RefreshNodeFiveLabel(sender As Object, e As EventArgs) Handles CheckBox6.CheckedChanged
-        Panel7.Enabled = CheckBox6.Checked
+    Private Sub RefreshNodeFiveLabel(sender As Object, e As EventArgs) Handles chkIfMsg5.CheckedChanged
+        panelMessage5.Enabled = chkIfMsg5.Checked
 
-        If Not TreeView1.Nodes("N5") Is Nothing Then
-            TreeView1.Nodes("N5").Text = _authTypes(5) & IIf(CheckBox6.Checked, " √", "")
+        If Not tv.Nodes("N5") Is Nothing Then
+            tv.Nodes("N5").Text = _authTypes(5) & IIf(chkIfMsg5.Checked, " √", "")
         End If
     End Sub
 

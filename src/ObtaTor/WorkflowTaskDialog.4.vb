@@ -37,10 +37,10 @@ Partial Friend Class WorkflowTaskDialog
 	''' <summary>
 	''' 复选框改变时，改变对应树节点的文字
 	''' </summary>
-	Private Sub RefreshNoticeNodeCheck(b As Object, c As System.EventArgs) Handles CheckBox9.CheckedChanged
-		Panel14.Enabled = CheckBox9.Checked
-		If TreeView1.Nodes("N6") Is Nothing Then Exit Sub
-		TreeView1.Nodes("N6").Text = _authTypes(6) & IIf(CheckBox9.Checked, " √", "")
+	Private Sub RefreshNoticeNodeCheck(b As Object, c As System.EventArgs) Handles chkIfMsg6.CheckedChanged
+		panelMessage6.Enabled = chkIfMsg6.Checked
+		If tv.Nodes("N6") Is Nothing Then Exit Sub
+		tv.Nodes("N6").Text = _authTypes(6) & IIf(chkIfMsg6.Checked, " √", "")
 	End Sub
 
 	''' <summary>
@@ -50,7 +50,7 @@ Partial Friend Class WorkflowTaskDialog
 		Dim d As TreeNode
 		Dim e As CESEnum_wftNoticeType
 
-		d = TreeView1.CurrentNode
+		d = tv.CurrentNode
 		' Node names are "N1" to "N6", so the last character is the notice type; this only works
 		' while types stay single digits.
 		e = CInt(Strings.Right(d.Name, 1))
@@ -93,20 +93,20 @@ Partial Friend Class WorkflowTaskDialog
 	''' </summary>
 	Private Sub SetNoticeTexts(ByVal bd As CESEnum_wftNoticeType, ByVal bb As String, ByVal bc As String)
 		If bd = CESEnum_wftNoticeType.CESE_wftNotice_Agree Then
-			TextBox3.Text = ExpandPlaceholders(bb, False)
-			TextBox4.Text = ExpandPlaceholders(bc, False)
+			txtTitle1.Text = ExpandPlaceholders(bb, False)
+			txtMessage1.Text = ExpandPlaceholders(bc, False)
 		ElseIf bd = CESEnum_wftNoticeType.CESE_wftNotice_Against Then
-			TextBox6.Text = ExpandPlaceholders(bb, False)
-			TextBox5.Text = ExpandPlaceholders(bc, False)
+			txtTitle2.Text = ExpandPlaceholders(bb, False)
+			txtMessage2.Text = ExpandPlaceholders(bc, False)
 		ElseIf bd = CESEnum_wftNoticeType.CESE_wftNotice_Eliminate Then
-			TextBox8.Text = ExpandPlaceholders(bb, False)
-			TextBox7.Text = ExpandPlaceholders(bc, False)
+			txtTitle3.Text = ExpandPlaceholders(bb, False)
+			txtMessage3.Text = ExpandPlaceholders(bc, False)
 		ElseIf bd = CESEnum_wftNoticeType.CESE_wftNotice_Recede Then
-			TextBox9.Text = ExpandPlaceholders(bc, False)
+			txtMessage4.Text = ExpandPlaceholders(bc, False)
 		ElseIf bd = CESEnum_wftNoticeType.CESE_wftNotice_Cancel Then
-			TextBox10.Text = ExpandPlaceholders(bc, False)
+			txtMessage5.Text = ExpandPlaceholders(bc, False)
 		ElseIf bd = CESEnum_wftNoticeType.CESE_wftNotice_Wexin Then
-			TextBox12.Text = ExpandPlaceholders(bc, False)
+			txtMessage6.Text = ExpandPlaceholders(bc, False)
 		End If
 	End Sub
 
@@ -180,75 +180,75 @@ Partial Friend Class WorkflowTaskDialog
 		bf = Nothing
 	End Function
 
-	Private Sub EditNotice1Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button2.Click
+	Private Sub EditNotice1Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle1.Click
 		Dim bd As String
 
-		bd = TextBox3.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Agree, False, Label5.Text, bd) Then Exit Sub
-		TextBox3.Text = bd
+		bd = txtTitle1.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Agree, False, LblTitle1.Text, bd) Then Exit Sub
+		txtTitle1.Text = bd
 	End Sub
 
-	Private Sub EditNotice2Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button5.Click
+	Private Sub EditNotice2Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle2.Click
 		Dim bd As String
 
-		bd = TextBox6.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Against, False, Label8.Text, bd) Then Exit Sub
-		TextBox6.Text = bd
+		bd = txtTitle2.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Against, False, LblTitle2.Text, bd) Then Exit Sub
+		txtTitle2.Text = bd
 	End Sub
 
-	Private Sub EditNotice3Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button7.Click
+	Private Sub EditNotice3Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle3.Click
 		Dim bd As String
 
-		bd = TextBox8.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Eliminate, False, Label10.Text, bd) Then Exit Sub
-		TextBox8.Text = bd
+		bd = txtTitle3.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Eliminate, False, LblTitle3.Text, bd) Then Exit Sub
+		txtTitle3.Text = bd
 	End Sub
 
-	Private Sub EditNotice1ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button3.Click
+	Private Sub EditNotice1ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage1.Click
 		Dim bd As String
 
-		bd = TextBox4.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Agree, True, Label6.Text, bd) Then Exit Sub
-		TextBox4.Text = bd
+		bd = txtMessage1.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Agree, True, LblMessage1.Text, bd) Then Exit Sub
+		txtMessage1.Text = bd
 	End Sub
 
-	Private Sub EditNotice2ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button4.Click
+	Private Sub EditNotice2ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage2.Click
 		Dim bd As String
 
-		bd = TextBox5.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Against, True, Label7.Text, bd) Then Exit Sub
-		TextBox5.Text = bd
+		bd = txtMessage2.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Against, True, LblMessage2.Text, bd) Then Exit Sub
+		txtMessage2.Text = bd
 	End Sub
 
-	Private Sub EditNotice3ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button6.Click
+	Private Sub EditNotice3ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage3.Click
 		Dim bd As String
 
-		bd = TextBox7.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Eliminate, True, Label9.Text, bd) Then Exit Sub
-		TextBox7.Text = bd
+		bd = txtMessage3.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Eliminate, True, LblMessage3.Text, bd) Then Exit Sub
+		txtMessage3.Text = bd
 	End Sub
 
-	Private Sub EditNotice4Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button8.Click
+	Private Sub EditNotice4Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage4.Click
 		Dim bd As String
 
-		bd = TextBox9.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Recede, False, Label11.Text, bd) Then Exit Sub
-		TextBox9.Text = bd
+		bd = txtMessage4.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Recede, False, LblMessage4.Text, bd) Then Exit Sub
+		txtMessage4.Text = bd
 	End Sub
 
-	Private Sub EditNotice5Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button9.Click
+	Private Sub EditNotice5Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage5.Click
 		Dim bd As String
 
-		bd = TextBox10.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Cancel, False, Label12.Text, bd) Then Exit Sub
-		TextBox10.Text = bd
+		bd = txtMessage5.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Cancel, False, LblMessage5.Text, bd) Then Exit Sub
+		txtMessage5.Text = bd
 	End Sub
-	Private Sub EditNotice6Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles Button11.Click
+	Private Sub EditNotice6Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage6.Click
 		Dim bd As String
 
-		bd = TextBox12.Text
-		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Wexin, False, Label13.Text, bd) Then Exit Sub
-		TextBox12.Text = bd
+		bd = txtMessage6.Text
+		If Not EditCustomNotice(CESEnum_wftNoticeType.CESE_wftNotice_Wexin, False, LblMessage6.Text, bd) Then Exit Sub
+		txtMessage6.Text = bd
 	End Sub
 	''' <summary>
 	''' 加载原有设置
@@ -305,11 +305,11 @@ Partial Friend Class WorkflowTaskDialog
 		bk = ""
 		bl = ""
 
-		Panel9.Enabled = False
-		Panel10.Enabled = False
-		Panel11.Enabled = False
-		Panel8.Enabled = False
-		Panel7.Enabled = False
+		panelMessage1.Enabled = False
+		panelMessage2.Enabled = False
+		panelMessage3.Enabled = False
+		panelMessage4.Enabled = False
+		panelMessage5.Enabled = False
 
 		Dim bi As Boolean
 		Dim bw As Color
@@ -328,7 +328,7 @@ Partial Friend Class WorkflowTaskDialog
 				bi = False
 			End If
 			If bi Then
-				TreeView1.AddNode("N" & bf, _authTypes(bf), "", "", "", False, False, False, bw, -1)
+				tv.AddNode("N" & bf, _authTypes(bf), "", "", "", False, False, False, bw, -1)
 			End If
 			' The defaults are loaded first, and a stored title or spec replaces them only when it
 			' is non-empty.
@@ -339,17 +339,17 @@ Partial Friend Class WorkflowTaskDialog
 				' A notice stored on the task means its checkbox starts checked.
 				Select Case bn2.NoticeType
 					Case CESEnum_wftNoticeType.CESE_wftNotice_Agree
-						CheckBox2.Checked = True
+						chkIfMsg1.Checked = True
 					Case CESEnum_wftNoticeType.CESE_wftNotice_Against
-						CheckBox3.Checked = True
+						chkIfMsg2.Checked = True
 					Case CESEnum_wftNoticeType.CESE_wftNotice_Eliminate
-						CheckBox4.Checked = True
+						chkIfMsg3.Checked = True
 					Case CESEnum_wftNoticeType.CESE_wftNotice_Recede
-						CheckBox5.Checked = True
+						chkIfMsg4.Checked = True
 					Case CESEnum_wftNoticeType.CESE_wftNotice_Cancel
-						CheckBox6.Checked = True
+						chkIfMsg5.Checked = True
 					Case CESEnum_wftNoticeType.CESE_wftNotice_Wexin
-						CheckBox9.Checked = True
+						chkIfMsg6.Checked = True
 				End Select
 
 				If Len(bn2.NoticeSpec) > 0 Then bl = bn2.NoticeSpec
@@ -359,25 +359,25 @@ Partial Friend Class WorkflowTaskDialog
 			SetNoticeTexts(bf, bk, bl)
 		Next
 
-		' This runs after the stored settings are loaded, so it overrides them for CheckBox6 and
-		' CheckBox9.
+		' This runs after the stored settings are loaded, so it overrides them for chkIfMsg5 and
+		' chkIfMsg6.
 		If _defaultNoticeEnabled Then
-			CheckBox6.Checked = True
+			chkIfMsg5.Checked = True
 			If SessionContext.ConnState.loginInfo.feature >= 3 Then
-				CheckBox9.Checked = True
+				chkIfMsg6.Checked = True
 			End If
 		End If
 
 		' 默认选择第一个节点，以免前端暂时无选择
-		TreeView1.SelectedNode = TreeView1.Nodes(0)
+		tv.SelectedNode = tv.Nodes(0)
 	End Sub
-	Private Sub SyncNoticeTypeIndex(ByVal b As System.Object, ByVal c As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
+	Private Sub SyncNoticeTypeIndex(ByVal b As System.Object, ByVal c As System.Windows.Forms.TreeViewEventArgs) Handles tv.AfterSelect
 		Dim bd As TreeNode
 		Dim be As String
 		Dim bf As CESEnum_wftNoticeType
 		Dim bg As Integer
 
-		bd = TreeView1.CurrentNode
+		bd = tv.CurrentNode
 		be = bd.Name
 		' The tab pages must stay in notice-type order, because the type picks the tab index.
 		bf = CInt(Strings.Right(be, 1))
@@ -396,56 +396,56 @@ Partial Friend Class WorkflowTaskDialog
 			Case CESEnum_wftNoticeType.CESE_wftNotice_Wexin
 				bg = 5
 		End Select
-		TabControl1.SelectedIndex = bg
+		tabMessage.SelectedIndex = bg
 	End Sub
-	Private Sub ClearFlagCheck(ByVal b As System.Object, ByVal c As System.EventArgs) Handles ComboBox7.SelectedIndexChanged
+	Private Sub ClearFlagCheck(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cboTab.SelectedIndexChanged
 
 		' The checkbox is cleared so it does not show the previous row's value for the new
 		' selection.
-		ShowAdvancedCheckBox.Checked = False
+		chkAll.Checked = False
 	End Sub
-	Private Sub ClearFlagCheckOnSelect(ByVal b As System.Object, ByVal c As System.EventArgs) Handles ComboBox6.SelectedIndexChanged
-		ShowAdvancedCheckBox.Checked = False
+	Private Sub ClearFlagCheckOnSelect(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cboCol.SelectedIndexChanged
+		chkAll.Checked = False
 	End Sub
 	''' <summary>
 	''' This handles Click rather than CheckedChanged, so the programmatic clears above never write
 	''' to the grid.
 	''' </summary>
-	Private Sub ApplyGridRowEdits(ByVal b As System.Object, ByVal c As System.EventArgs) Handles ShowAdvancedCheckBox.Click
+	Private Sub ApplyGridRowEdits(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkAll.Click
 		Dim bd As Integer
-		For bd = 0 To TaskGrid.RowCount - 1
-			If ComboBox7.Text = TaskGrid.Text(bd, 1) Then
+		For bd = 0 To grdFlds.RowCount - 1
+			If cboTab.Text = grdFlds.Text(bd, 1) Then
 				' ItemData is an offset from CanEdit; for example, 0 gives column 4 and 2 gives
 				' column 6. Option Compare Text makes the name match case-insensitive.
-				TaskGrid.Text(bd, GridColumn.CanEdit + ComboBox6.ItemData) = (ShowAdvancedCheckBox.CheckState <> Windows.Forms.CheckState.Unchecked)
+				grdFlds.Text(bd, GridColumn.CanEdit + cboCol.ItemData) = (chkAll.CheckState <> Windows.Forms.CheckState.Unchecked)
 			End If
 		Next bd
 	End Sub
 
-	Private Sub UpdateColumnVisibility(ByVal b As System.Object, ByVal c As System.EventArgs) Handles VisibleCheckBox.CheckedChanged
+	Private Sub UpdateColumnVisibility(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkSaveRetData.CheckedChanged
 
 		' Column 6 is GridColumn.DelData. Width 0 and Visible = False are both set.
-		TaskGrid.Columns(6).Width = IIf(VisibleCheckBox.Enabled AndAlso VisibleCheckBox.Checked, 100, 0)
-		TaskGrid.Columns(6).Visible = VisibleCheckBox.Enabled AndAlso VisibleCheckBox.Checked
-		If VisibleCheckBox.Enabled AndAlso VisibleCheckBox.Checked Then
-			ComboBox6.AddItem(3, DpiScaler.LocalizeText("R60400"), True)
+		grdFlds.Columns(6).Width = IIf(chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked, 100, 0)
+		grdFlds.Columns(6).Visible = chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked
+		If chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked Then
+			cboCol.AddItem(3, DpiScaler.LocalizeText("R60400"), True)
 		Else
 			' Item 3 is removed only if it exists. The selection is reset so ItemData cannot keep
 			' pointing at the removed choice.
-			If ComboBox6.Items.Count > 3 Then
-				ComboBox6.RemoveIndex(3)
+			If cboCol.Items.Count > 3 Then
+				cboCol.RemoveIndex(3)
 			End If
-			ComboBox6.SelectedIndex = 0
+			cboCol.SelectedIndex = 0
 		End If
 	End Sub
 
-	Private Sub ImportWorkflowTemplate(ByVal b As System.Object, ByVal c As System.EventArgs) Handles ApplyButton.Click
+	Private Sub ImportWorkflowTemplate(ByVal b As System.Object, ByVal c As System.EventArgs) Handles btnSelectProc.Click
 
 		Dim bd As Integer
 		Dim be As frmPub_ComboToGrid
 
 		' When the tag is missing, 0 is passed as the id.
-		bd = IIf(NameTextBox2.Tag Is Nothing, 0, NameTextBox2.Tag)
+		bd = IIf(txtTransProc.Tag Is Nothing, 0, txtTransProc.Tag)
 
 		Dim bm As Integer
 		Dim bg As String
@@ -475,13 +475,13 @@ Partial Friend Class WorkflowTaskDialog
 		be = New frmPub_ComboToGrid
 		bo = ""
 		If be.ShowAndReturn(DpiScaler.LocalizeText("R62300", "选择转填流程"), DpiScaler.LocalizeText("R26802", "工作流"), bp, bo) = Windows.Forms.DialogResult.OK Then
-			NameTextBox2.Tag = bo
-			NameTextBox2.Text = bp.Item(bo)
+			txtTransProc.Tag = bo
+			txtTransProc.Text = bp.Item(bo)
 			LoadTasks(bo)
 		End If
 	End Sub
 
-	Private Sub PickSelectedUsers(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EditButton.Click
+	Private Sub PickSelectedUsers(ByVal b As System.Object, ByVal c As System.EventArgs) Handles btnSelectUser.Click
 		Dim bd As String
 		Dim be, bf, bg As String
 		Dim bh As UserSimples
@@ -492,39 +492,39 @@ Partial Friend Class WorkflowTaskDialog
 		bf = ""
 		bh = Nothing
 		If SelectionDialogs.SelectUser(_selectedField, bh, "", 0, "", True) Then
-			EditTextBox.Text = bh.UserNames
+			txtUserName.Text = bh.UserNames
 		End If
 	End Sub
 
-	Private Sub ToggleUserPanel(ByVal b As System.Object, ByVal c As System.EventArgs) Handles LimitCheckBox.CheckedChanged
-		EditButton.Enabled = LimitCheckBox.Checked
+	Private Sub ToggleUserPanel(ByVal b As System.Object, ByVal c As System.EventArgs) Handles UserAuthCheckBox.CheckedChanged
+		btnSelectUser.Enabled = UserAuthCheckBox.Checked
 	End Sub
 
-	Private Sub UpdateCheckedDependency(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EnabledCheckBox.CheckedChanged
-		' AdvancedCheckBox stays disabled and unchecked unless EnabledCheckBox is checked and
-		' ModeComboBox.ItemData is not 1.
-		If Not EnabledCheckBox.Checked OrElse ModeComboBox.ItemData = 1 Then
-			AdvancedCheckBox.Enabled = False
-			AdvancedCheckBox.Checked = False
+	Private Sub UpdateCheckedDependency(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkTempSave.CheckedChanged
+		' chkOtherVisible stays disabled and unchecked unless chkTempSave is checked and
+		' cboTaskType.ItemData is not 1.
+		If Not chkTempSave.Checked OrElse cboTaskType.ItemData = 1 Then
+			chkOtherVisible.Enabled = False
+			chkOtherVisible.Checked = False
 		Else
-			AdvancedCheckBox.Enabled = True
+			chkOtherVisible.Enabled = True
 		End If
 	End Sub
 
-	Private Sub UpdateEnabledDependency(ByVal b As System.Object, ByVal c As System.EventArgs) Handles EnabledCheckBox.EnabledChanged
-		If Not EnabledCheckBox.Enabled OrElse Not EnabledCheckBox.Checked OrElse ModeComboBox.ItemData = 1 Then
-			AdvancedCheckBox.Enabled = False
-			AdvancedCheckBox.Checked = False
+	Private Sub UpdateEnabledDependency(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkTempSave.EnabledChanged
+		If Not chkTempSave.Enabled OrElse Not chkTempSave.Checked OrElse cboTaskType.ItemData = 1 Then
+			chkOtherVisible.Enabled = False
+			chkOtherVisible.Checked = False
 		Else
-			AdvancedCheckBox.Enabled = True
+			chkOtherVisible.Enabled = True
 		End If
 	End Sub
 
-	Private Sub ClearGridCell(ByVal b As System.Int32, ByVal c As System.Int32) Handles SelectionGrid.popClear
-		SelectionGrid.Text(b, c) = ""
+	Private Sub ClearGridCell(ByVal b As System.Int32, ByVal c As System.Int32) Handles grdTrans.popClear
+		grdTrans.Text(b, c) = ""
 	End Sub
 
-	Private Sub PickRtFields(ByVal b As System.Object, ByVal c As ControlLibrary.BtnPopupEventArgs) Handles SelectionGrid.popup
+	Private Sub PickRtFields(ByVal b As System.Object, ByVal c As ControlLibrary.BtnPopupEventArgs) Handles grdTrans.popup
 		If _workflowFields.Count = 0 Then Exit Sub
 
 		Dim bd As Dictionary(Of Integer, ESRtFields)
@@ -565,73 +565,73 @@ Partial Friend Class WorkflowTaskDialog
 		' "|" would throw.
 		If be2.ShowAndReturn(bf, be, "", True) = Windows.Forms.DialogResult.OK AndAlso be <> "" Then
 
-			SelectionGrid.Text(SelectionGrid.CurrentRowIndex, 1) = be.Split("|"c)(0)
-			SelectionGrid.Text(SelectionGrid.CurrentRowIndex, 7) = be.Split("|"c)(1)
+			grdTrans.Text(grdTrans.CurrentRowIndex, 1) = be.Split("|"c)(0)
+			grdTrans.Text(grdTrans.CurrentRowIndex, 7) = be.Split("|"c)(1)
 		End If
 	End Sub
 
-	Private Sub ToggleDetailControls(ByVal b As System.Object, ByVal c As System.EventArgs) Handles RepeatCheckBox.CheckedChanged
-		EndDatePicker.Enabled = RepeatCheckBox.Checked
-		StartDatePicker.Enabled = RepeatCheckBox.Checked
+	Private Sub ToggleDetailControls(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkRmdTime.CheckedChanged
+		dtRemindTime0.Enabled = chkRmdTime.Checked
+		dtRemindTime1.Enabled = chkRmdTime.Checked
 	End Sub
 
-	Private Sub HandleValueChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles CheckBox1.CheckedChanged
+	Private Sub HandleValueChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkPrint.CheckedChanged
 		UpdateValueInputState()
 	End Sub
 
-	Private Sub HandleValueClicked(ByVal b As System.Object, ByVal c As System.EventArgs) Handles CheckBox8.CheckedChanged
+	Private Sub HandleValueClicked(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkPrintRead.CheckedChanged
 		UpdateValueInputState()
 	End Sub
 
 	Private Sub UpdateValueInputState()
 		Dim b As Boolean
 		' AndAlso binds tighter than OrElse, so each checkbox counts only when it is also enabled.
-		b = CheckBox1.Checked AndAlso CheckBox1.Enabled OrElse CheckBox8.Checked AndAlso CheckBox8.Enabled
-		IntervalUpDown.Enabled = b
+		b = chkPrint.Checked AndAlso chkPrint.Enabled OrElse chkPrintRead.Checked AndAlso chkPrintRead.Enabled
+		txtPrintTimes.Enabled = b
 		' Disabling the interval also resets it to 0.
-		If Not b Then IntervalUpDown.Value = 0
+		If Not b Then txtPrintTimes.Value = 0
 	End Sub
 
 	''' <summary>
 	''' 选择字段自动填充内码
 	''' </summary>
-	Private Sub AutoFillFieldNames(b As Object, c As System.EventArgs) Handles NextButton.Click
+	Private Sub AutoFillFieldNames(b As Object, c As System.EventArgs) Handles btnMatch.Click
 		If _workflowFields.Count = 0 Then Exit Sub
 		Dim bb, bc As Integer
 		' Only rows whose column 1 is empty are filled. Column 4 is matched to RtfName, and the
 		' first match wins.
-		For bb = 0 To SelectionGrid.Rows.Count - 1
-			If SelectionGrid.Text(bb, 1) <> "" Then Continue For
+		For bb = 0 To grdTrans.Rows.Count - 1
+			If grdTrans.Text(bb, 1) <> "" Then Continue For
 			For bc = 0 To _workflowFields.Count - 1
-				If _workflowFields(bc).RtfName = SelectionGrid.Text(bb, 4) Then
-					SelectionGrid.Text(bb, 1) = _workflowFields(bc).DtName & "." & _workflowFields(bc).RtfName
-					SelectionGrid.Text(bb, 7) = _workflowFields(bc).RtfId
+				If _workflowFields(bc).RtfName = grdTrans.Text(bb, 4) Then
+					grdTrans.Text(bb, 1) = _workflowFields(bc).DtName & "." & _workflowFields(bc).RtfName
+					grdTrans.Text(bb, 7) = _workflowFields(bc).RtfId
 					Exit For
 				End If
 			Next bc
 		Next bb
 	End Sub
 
-	Private Sub ClearRowsOnDelete(ByVal b As Object, ByVal c As System.Windows.Forms.KeyEventArgs) Handles SelectionGrid.KeyDown
+	Private Sub ClearRowsOnDelete(ByVal b As Object, ByVal c As System.Windows.Forms.KeyEventArgs) Handles grdTrans.KeyDown
 		If c.KeyCode <> Windows.Forms.Keys.Delete Then Exit Sub
 		Dim bb As Integer
-		For bb = 0 To SelectionGrid.SelectedRows.Count - 1
+		For bb = 0 To grdTrans.SelectedRows.Count - 1
 			' Delete clears the linked field in columns 1 and 7 but keeps the rows.
-			SelectionGrid.Text(SelectionGrid.SelectedRows(bb).Index, 1) = ""
-			SelectionGrid.Text(SelectionGrid.SelectedRows(bb).Index, 7) = ""
+			grdTrans.Text(grdTrans.SelectedRows(bb).Index, 1) = ""
+			grdTrans.Text(grdTrans.SelectedRows(bb).Index, 7) = ""
 		Next
 	End Sub
 
 	Private Sub UpdateTabVisibility(b As Object, c As System.EventArgs) Handles MainTabControl.SelectedIndexChanged
-		NextButton.Visible = False
+		btnMatch.Visible = False
 		If MainTabControl.SelectedIndex > -1 Then
 			' The button shows only on the page named "P5".
-			If MainTabControl.TabPages(MainTabControl.SelectedIndex).Name = "P5" Then NextButton.Visible = True _
-			Else NextButton.Visible = False
+			If MainTabControl.TabPages(MainTabControl.SelectedIndex).Name = "P5" Then btnMatch.Visible = True _
+			Else btnMatch.Visible = False
 		End If
 	End Sub
 
-	Private Sub TestNextExecutor(ByVal b As Object, ByVal c As System.EventArgs) Handles HelpButton.Click
+	Private Sub TestNextExecutor(ByVal b As Object, ByVal c As System.EventArgs) Handles btnTest.Click
 		Dim bd As cProcInstRepo
 		Dim be As String
 		Try
@@ -646,17 +646,17 @@ Partial Friend Class WorkflowTaskDialog
 			' If no executor or start user was picked, the logged-in user is used and shown.
 			If String.IsNullOrEmpty(_executorId) Then
 				_executorId = SessionContext.ConnState.loginInfo.userId
-				CommentTextBox.Text = SessionContext.ConnState.loginInfo.userName
+				txtTestUserSender.Text = SessionContext.ConnState.loginInfo.userName
 			End If
 			If String.IsNullOrEmpty(_startUserId) Then
 				_startUserId = SessionContext.ConnState.loginInfo.userId
-				FilterTextBox.Text = SessionContext.ConnState.loginInfo.userName
+				txtTestUserCreater.Text = SessionContext.ConnState.loginInfo.userName
 			End If
 			bd = New cProcInstRepo
 			bd.Connect(SessionContext.ConnState, "", "")
 			' The ids go through CInt, so a non-numeric id throws and is reported by the Catch
 			' below.
-			be = bd.TestTaskUser(_currentTask, CInt(_startUserId), CInt(_executorId), _inputValue, PathTextBox2.Text)
+			be = bd.TestTaskUser(_currentTask, CInt(_startUserId), CInt(_executorId), _inputValue, txtInputVal.Text)
 			If String.IsNullOrEmpty(be) Then
 				ErrorControl.EchoMsg(DpiScaler.LocalizeText("R34934", "没有找到执行人"))
 			Else
@@ -668,10 +668,10 @@ Partial Friend Class WorkflowTaskDialog
 	End Sub
 
 	''' <summary>
-	''' The sender decides which box and id are set, and only TestButton passes True as the last
+	''' The sender decides which box and id are set, and only btnSelTestUserCom passes True as the last
 	''' argument.
 	''' </summary>
-	Private Sub PickExecutorUser(ByVal b As Object, ByVal c As System.EventArgs) Handles PreviewButton.Click, ResetButton2.Click, TestButton.Click
+	Private Sub PickExecutorUser(ByVal b As Object, ByVal c As System.EventArgs) Handles btnSelTestUserSender.Click, btnSelTestUserCreater.Click, btnSelTestUserCom.Click
 		Dim bd As String
 
 		Dim ce As String
@@ -682,22 +682,22 @@ Partial Friend Class WorkflowTaskDialog
 		bd = ""
 		ce = ""
 		be = Nothing
-		If SelectionDialogs.SelectUser(bd, be, "", 0, "", b.Equals(TestButton)) Then
-			If b.Equals(PreviewButton) Then
-				CommentTextBox.Text = be.UserNames
+		If SelectionDialogs.SelectUser(bd, be, "", 0, "", b.Equals(btnSelTestUserCom)) Then
+			If b.Equals(btnSelTestUserSender) Then
+				txtTestUserSender.Text = be.UserNames
 				_executorId = bd
-			ElseIf b.Equals(ResetButton2) Then
-				FilterTextBox.Text = be.UserNames
+			ElseIf b.Equals(btnSelTestUserCreater) Then
+				txtTestUserCreater.Text = be.UserNames
 				_startUserId = bd
 			Else
-				ValueTextBox.Text = be.UserNames
+				txtTestUserCom.Text = be.UserNames
 				_inputValue = bd
 			End If
 		End If
 	End Sub
 
-	Private Sub UpdateFormTitle(ByVal b As Object, ByVal c As System.EventArgs) Handles NameTextBox.TextChanged
-		Me.Text = DpiScaler.LocalizeText("R35000", "流程节点属性") & "-" & NameTextBox.Text
+	Private Sub UpdateFormTitle(ByVal b As Object, ByVal c As System.EventArgs) Handles txtTaskName.TextChanged
+		Me.Text = DpiScaler.LocalizeText("R35000", "流程节点属性") & "-" & txtTaskName.Text
 		Me.Refresh()
 	End Sub
 
@@ -705,21 +705,21 @@ Partial Friend Class WorkflowTaskDialog
 	''' The same rule runs on EnabledChanged, so disabling the parent also unchecks and disables the
 	''' child.
 	''' </summary>
-	Private Sub SyncPrimaryMetroCheck(ByVal b As Object, ByVal c As System.EventArgs) Handles ActiveCheckBox.CheckedChanged
-		LockCheckBox.Enabled = ActiveCheckBox.Enabled AndAlso ActiveCheckBox.Checked
-		If Not LockCheckBox.Enabled Then LockCheckBox.Checked = False
+	Private Sub SyncPrimaryMetroCheck(ByVal b As Object, ByVal c As System.EventArgs) Handles chkCommitByData.CheckedChanged
+		chkCommitByDataExecRuleQry.Enabled = chkCommitByData.Enabled AndAlso chkCommitByData.Checked
+		If Not chkCommitByDataExecRuleQry.Enabled Then chkCommitByDataExecRuleQry.Checked = False
 	End Sub
-	Private Sub SyncSecondaryMetroCheck(ByVal b As Object, ByVal c As System.EventArgs) Handles MasterCheckBox.CheckedChanged
-		VisibleCheckBox2.Enabled = MasterCheckBox.Enabled AndAlso MasterCheckBox.Checked
-		If Not VisibleCheckBox2.Enabled Then VisibleCheckBox2.Checked = False
+	Private Sub SyncSecondaryMetroCheck(ByVal b As Object, ByVal c As System.EventArgs) Handles chkAutoSubmit.CheckedChanged
+		chkAutoSubmitExecRuleQry.Enabled = chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked
+		If Not chkAutoSubmitExecRuleQry.Enabled Then chkAutoSubmitExecRuleQry.Checked = False
 	End Sub
-	Private Sub SyncPrimaryMetroCheckOnLoad(ByVal b As Object, ByVal c As System.EventArgs) Handles ActiveCheckBox.EnabledChanged
-		LockCheckBox.Enabled = ActiveCheckBox.Enabled AndAlso ActiveCheckBox.Checked
-		If Not LockCheckBox.Enabled Then LockCheckBox.Checked = False
+	Private Sub SyncPrimaryMetroCheckOnLoad(ByVal b As Object, ByVal c As System.EventArgs) Handles chkCommitByData.EnabledChanged
+		chkCommitByDataExecRuleQry.Enabled = chkCommitByData.Enabled AndAlso chkCommitByData.Checked
+		If Not chkCommitByDataExecRuleQry.Enabled Then chkCommitByDataExecRuleQry.Checked = False
 	End Sub
-	Private Sub SyncSecondaryMetroCheckOnLoad(ByVal b As Object, ByVal c As System.EventArgs) Handles MasterCheckBox.EnabledChanged
-		VisibleCheckBox2.Enabled = MasterCheckBox.Enabled AndAlso MasterCheckBox.Checked
-		If Not VisibleCheckBox2.Enabled Then VisibleCheckBox2.Checked = False
+	Private Sub SyncSecondaryMetroCheckOnLoad(ByVal b As Object, ByVal c As System.EventArgs) Handles chkAutoSubmit.EnabledChanged
+		chkAutoSubmitExecRuleQry.Enabled = chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked
+		If Not chkAutoSubmitExecRuleQry.Enabled Then chkAutoSubmitExecRuleQry.Checked = False
 	End Sub
 End Class
 End Namespace

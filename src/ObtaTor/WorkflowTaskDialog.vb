@@ -6,96 +6,61 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents SettingsTab2 As System.Windows.Forms.TabPage
     Friend WithEvents ContentPanel2 As System.Windows.Forms.Panel
     Private WithEvents TitleLabel2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents OkButton As MetroFramework.Controls.MetroButton
-    Private WithEvents CancelButton As MetroFramework.Controls.MetroButton
-    Private WithEvents BrowseButton2 As MetroFramework.Controls.MetroButton
-    Private WithEvents AddButton As MetroFramework.Controls.MetroButton
-    Private WithEvents RemoveButton As MetroFramework.Controls.MetroButton
-    Private WithEvents AdvancedCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ShowAdvancedCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents StatusLabel2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents ApplyButton As MetroFramework.Controls.MetroButton
-    Private WithEvents NameTextBox2 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ManualRadioButton As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ScheduleRadioButton As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents TaskRadioButton As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents EditButton As MetroFramework.Controls.MetroButton
-    Private WithEvents EditTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents LimitCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents StartDatePicker As System.Windows.Forms.DateTimePicker
-    Private WithEvents EndDatePicker As System.Windows.Forms.DateTimePicker
+    Private WithEvents UserAuthCheckBox As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents PeriodLabel As System.Windows.Forms.Label
-    Private WithEvents RepeatCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents IntervalUpDown As System.Windows.Forms.NumericUpDown
-    Private WithEvents IntervalLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents UnitLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents NextButton As MetroFramework.Controls.MetroButton
-    Private WithEvents ArchiveCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents HelpButton As MetroFramework.Controls.MetroButton
-    Private WithEvents OptionsGroupBox2 As ControlLibrary.MyGroupBox
     Friend WithEvents OwnerLabel As System.Windows.Forms.Label
     Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
-    Private WithEvents PreviewButton As MetroFramework.Controls.MetroButton
-    Private WithEvents PathTextBox2 As MetroFramework.Controls.MetroTextBox
-    Private WithEvents CommentTextBox As MetroFramework.Controls.MetroTextBox
     Friend WithEvents PathLabel2 As System.Windows.Forms.Label
-    Private WithEvents ResetButton2 As MetroFramework.Controls.MetroButton
-    Private WithEvents FilterTextBox As MetroFramework.Controls.MetroTextBox
     Friend WithEvents FilterLabel As System.Windows.Forms.Label
-    Private WithEvents TestButton As MetroFramework.Controls.MetroButton
-    Private WithEvents ValueTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents TaskGrid As ControlLibrary.MyGrid
-    Private WithEvents ActiveCheckBox2 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents VisibleCheckBox2 As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents LockCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ShowColumnCheckBox As MetroFramework.Controls.MetroCheckBox
 
-    Private Sub OnAuthTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TypeComboBox.SelectedIndexChanged
+    Private Sub OnAuthTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAuthType.SelectedIndexChanged
         '特权身份
-        InvertCheckBox.Enabled = Not (TypeComboBox.ItemData = CESEnum_wfAuthType.Buzhouren)
-        SelectAllCheckBox.Enabled = Not (TypeComboBox.ItemData = CESEnum_wfAuthType.Buzhouren)
-        ExpandCheckBox.Enabled = Not (TypeComboBox.ItemData = CESEnum_wfAuthType.Buzhouren)
-        LimitCheckBox.Enabled = Not (TypeComboBox.ItemData = CESEnum_wfAuthType.Buzhouren)
-        ArchiveCheckBox.Enabled = Not (TypeComboBox.ItemData = CESEnum_wfAuthType.Buzhouren)
-        OptionsGroupBox2.Enabled = Not (TypeComboBox.ItemData = CESEnum_wfAuthType.Buzhouren)
+        RoleAuthCheckBox.Enabled = Not (cboAuthType.ItemData = CESEnum_wfAuthType.Buzhouren)
+        ActorAuthCheckBox.Enabled = Not (cboAuthType.ItemData = CESEnum_wfAuthType.Buzhouren)
+        FieldAuthCheckBox.Enabled = Not (cboAuthType.ItemData = CESEnum_wfAuthType.Buzhouren)
+        UserAuthCheckBox.Enabled = Not (cboAuthType.ItemData = CESEnum_wfAuthType.Buzhouren)
+        chkAuthAnd.Enabled = Not (cboAuthType.ItemData = CESEnum_wfAuthType.Buzhouren)
+        grpTest.Enabled = Not (cboAuthType.ItemData = CESEnum_wfAuthType.Buzhouren)
 
         ' UpdateEnabledStates reads the Enabled values set above, so it must run after them. A
         ' disabled parent box disables its dependents whatever its check state.
         Me.UpdateEnabledStates()
     End Sub
 
-    Private Sub OnTaskSourceChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ComboBox1.SelectedIndexChanged
+    Private Sub OnTaskSourceChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PeriodUnitCombo.SelectedIndexChanged
         '签字人类型和签字模式
 
         Dim bIdx As Integer, bSignMode As Integer
-        ' With ComboBox5 as sender, sign mode 0 is used and neither extra combo is shown.
-        ' Otherwise ComboBox1.ItemData picks the signer type: 4 shows ComboBox2, 3 shows
-        ' ComboBox3, and any other value leaves both hidden.
-        If sender.Equals(ComboBox5) Then '签字方式
+        ' With AfterReceiptUnitCombo as sender, sign mode 0 is used and neither extra combo is shown.
+        ' Otherwise PeriodUnitCombo.ItemData picks the signer type: 4 shows cboDlDay, 3 shows
+        ' cboDlWk, and any other value leaves both hidden.
+        If sender.Equals(AfterReceiptUnitCombo) Then '签字方式
             bSignMode = 0
-            bIdx = ComboBox5.SelectedIndex
+            bIdx = AfterReceiptUnitCombo.SelectedIndex
         Else
-            bIdx = ComboBox1.ItemData
+            bIdx = PeriodUnitCombo.ItemData
             bSignMode = 1
         End If
         ' Both are hidden first so at most one is shown at a time.
-        ComboBox2.Visible = False : ComboBox3.Visible = False
+        cboDlDay.Visible = False : cboDlWk.Visible = False
         If bSignMode = 1 Then '签字人类型
             If bIdx = 4 Then
-                ComboBox2.Visible = True : ComboBox2.BringToFront()
+                cboDlDay.Visible = True : cboDlDay.BringToFront()
             End If
             If bIdx = 3 Then
-                ComboBox3.Visible = True : ComboBox3.BringToFront()
+                cboDlWk.Visible = True : cboDlWk.BringToFront()
             End If
         End If
     End Sub
 
     Private Sub LoadTasks(ByRef lTaskType As Integer)
         Dim szText As String
-        FilterComboBox.Clear()
+        cboTransTask.Clear()
         Dim sLine As String = _workflowRepo.GetAllTasks(lTaskType)
         If sLine = "" Then
-            FilterComboBox.AddItem(-1, " ", True)
+            cboTransTask.AddItem(-1, " ", True)
         End If
         ' The list is "id:text" entries joined by "|", so "12:Review|15:Sign" gives items 12 and
         ' 15. Empty entries are skipped, and an empty list leaves one blank item with data -1.
@@ -110,160 +75,160 @@ Partial Class WorkflowTaskDialog
             ' conversion to Integer.
             lTaskId = Split(sOneLine, ":")(0)
             szText = Split(sOneLine, ":")(1)
-            FilterComboBox.AddItem(lTaskId, szText, True)
+            cboTransTask.AddItem(lTaskId, szText, True)
         Next
-        FilterComboBox.ItemData = -1
+        cboTransTask.ItemData = -1
     End Sub
 
-    Private Sub ApplyTaskSelection(ByVal sender As Object, ByVal e As EventArgs) Handles FilterComboBox.SelectedIndexChanged
+    Private Sub ApplyTaskSelection(ByVal sender As Object, ByVal e As EventArgs) Handles cboTransTask.SelectedIndexChanged
         ' Nothing changes when no task is selected or the task has no RtId. RtIdNew is set before
         ' the transforms are loaded.
-        If FilterComboBox.Text = "" Then Return
-        Dim szRtId As String = _workflowRepo.GetTaskRtId(FilterComboBox.ItemData)
+        If cboTransTask.Text = "" Then Return
+        Dim szRtId As String = _workflowRepo.GetTaskRtId(cboTransTask.ItemData)
         If szRtId = "" Then Return
         _currentTask.RtIdNew = szRtId
         Me.LoadDataTransforms(szRtId)
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles LimitCheckBox.CheckStateChanged
+    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles UserAuthCheckBox.CheckStateChanged
         Me.UpdateEnabledStates()
     End Sub
 
     Private Sub UpdateEnabledStates()
         ' A dependent control is enabled only when its box is checked or indeterminate and the box
         ' itself is enabled.
-        ResetButton.Enabled = (InvertCheckBox.CheckState <> CheckState.Unchecked) And InvertCheckBox.Enabled
-        DescriptionTextBox.Enabled = ResetButton.Enabled
+        cmdSelectJob.Enabled = (RoleAuthCheckBox.CheckState <> CheckState.Unchecked) And RoleAuthCheckBox.Enabled
+        txtRoleNames.Enabled = cmdSelectJob.Enabled
 
         '监督签字 
-        SortComboBox.Enabled = (SelectAllCheckBox.CheckState <> CheckState.Unchecked) And SelectAllCheckBox.Enabled
-        ArchivedCheckBox.Enabled = SortComboBox.Enabled
-        HiddenCheckBox.Enabled = SortComboBox.Enabled
-        LockedCheckBox.Enabled = SortComboBox.Enabled
-        PublicCheckBox.Enabled = SortComboBox.Enabled
+        cboActorType.Enabled = (ActorAuthCheckBox.CheckState <> CheckState.Unchecked) And ActorAuthCheckBox.Enabled
+        SelfRelationCheckBox.Enabled = cboActorType.Enabled
+        SameDeptRelationCheckBox.Enabled = cboActorType.Enabled
+        DeptHeadRelationCheckBox.Enabled = cboActorType.Enabled
+        SuperDeptRelationCheckBox.Enabled = cboActorType.Enabled
 
         '过程巡查
-        LayoutComboBox.Enabled = (ExpandCheckBox.CheckState <> CheckState.Unchecked) And ExpandCheckBox.Enabled
-        CategoryComboBox.Enabled = LayoutComboBox.Enabled
-        PathLabel.Enabled = LayoutComboBox.Enabled
-        DateLabel.Enabled = LayoutComboBox.Enabled
-        Button10.Enabled = LayoutComboBox.Enabled
+        CboMean.Enabled = (FieldAuthCheckBox.CheckState <> CheckState.Unchecked) And FieldAuthCheckBox.Enabled
+        cboFlds.Enabled = CboMean.Enabled
+        PathLabel.Enabled = CboMean.Enabled
+        DateLabel.Enabled = CboMean.Enabled
+        cmdFlds.Enabled = CboMean.Enabled
 
         'iesign
-        EditButton.Enabled = (Me.LimitCheckBox.Checked AndAlso Me.LimitCheckBox.Enabled)
+        btnSelectUser.Enabled = (Me.UserAuthCheckBox.Checked AndAlso Me.UserAuthCheckBox.Enabled)
 
-        EditTextBox.Enabled = EditButton.Enabled
+        txtUserName.Enabled = btnSelectUser.Enabled
     End Sub
 
-    Private Sub OnColumnToggled(ByVal sender As Object, ByVal e As EventArgs) Handles MasterCheckBox.CheckStateChanged
+    Private Sub OnColumnToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkAutoSubmit.CheckStateChanged
         '状态表
-        _isModified = ((MasterCheckBox.Enabled AndAlso MasterCheckBox.Checked) OrElse (ShowColumnCheckBox.Enabled AndAlso ShowColumnCheckBox.Checked))
-        ' Column 7 is shown at width 120 when MasterCheckBox or ShowColumnCheckBox is both enabled
+        _isModified = ((chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked) OrElse (chkSenderIsSelfAutoCommit.Enabled AndAlso chkSenderIsSelfAutoCommit.Checked))
+        ' Column 7 is shown at width 120 when chkAutoSubmit or chkSenderIsSelfAutoCommit is both enabled
         ' and checked. Otherwise it is collapsed to width 0 and hidden.
-        TaskGrid.Columns(7).Width = CInt(IIf(_isModified, 120, 0))
-        TaskGrid.Columns(7).Visible = _isModified
+        grdFlds.Columns(7).Width = CInt(IIf(_isModified, 120, 0))
+        grdFlds.Columns(7).Visible = _isModified
     End Sub
 
-    Private Sub OnColumnCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowColumnCheckBox.CheckStateChanged
+    Private Sub OnColumnCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkSenderIsSelfAutoCommit.CheckStateChanged
         ' Same rule as OnColumnToggled; keep the two in step.
-        _isModified = ((MasterCheckBox.Enabled AndAlso MasterCheckBox.Checked) OrElse (ShowColumnCheckBox.Enabled AndAlso ShowColumnCheckBox.Checked))
-        TaskGrid.Columns(7).Width = CInt(IIf(_isModified, 120, 0))
-        TaskGrid.Columns(7).Visible = _isModified
+        _isModified = ((chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked) OrElse (chkSenderIsSelfAutoCommit.Enabled AndAlso chkSenderIsSelfAutoCommit.Checked))
+        grdFlds.Columns(7).Width = CInt(IIf(_isModified, 120, 0))
+        grdFlds.Columns(7).Visible = _isModified
     End Sub
 
-    Private Sub UpdateTabPages(ByVal sender As Object, ByVal e As EventArgs) Handles SwitchCheckBox.CheckedChanged
-        ' ToggleCheckBox is disabled in edit mode 2 or when SwitchCheckBox is enabled and checked.
-        ToggleCheckBox.Enabled = (_editMode <> 2) And Not (SwitchCheckBox.Enabled And SwitchCheckBox.Checked)
+    Private Sub UpdateTabPages(ByVal sender As Object, ByVal e As EventArgs) Handles chkReadOnly.CheckedChanged
+        ' chkSendBack is disabled in edit mode 2 or when chkReadOnly is enabled and checked.
+        chkSendBack.Enabled = (_editMode <> 2) And Not (chkReadOnly.Enabled And chkReadOnly.Checked)
 
-        OptionCheckBox.Enabled = ToggleCheckBox.Enabled And SwitchCheckBox.Enabled
+        chkBackData.Enabled = chkSendBack.Enabled And chkReadOnly.Enabled
 
         '如果 保密员联合制发！
-        If SwitchCheckBox.Checked Then
-            ' Checking SwitchCheckBox forces RadioOption7. Unchecking it leaves the radio choice
+        If chkReadOnly.Checked Then
+            ' Checking chkReadOnly forces AnyOneRadio. Unchecking it leaves the radio choice
             ' as it was.
-            RadioOption7.Checked = True
+            AnyOneRadio.Checked = True
         End If
 
-        If ToggleCheckBox.Enabled Then
+        If chkSendBack.Enabled Then
             '要设置审批流顺序
-            If Not MainTabControl.TabPages.Contains(LogTab) Then
-                If MainTabControl.TabPages.Contains(HistoryTab) Then
-                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(HistoryTab) + 1, LogTab)
-                ElseIf MainTabControl.TabPages.Contains(AdvancedTab) Then
-                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(AdvancedTab) + 1, LogTab)
+            If Not MainTabControl.TabPages.Contains(FieldsTab) Then
+                If MainTabControl.TabPages.Contains(DeadlineTab) Then
+                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(DeadlineTab) + 1, FieldsTab)
+                ElseIf MainTabControl.TabPages.Contains(ExecutorTab) Then
+                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(ExecutorTab) + 1, FieldsTab)
                 Else
-                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(GeneralTab) + 1, LogTab)
+                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(TaskTab) + 1, FieldsTab)
                 End If
             End If
 
-            ' LogTab is always present at this point, so ReportsTab is inserted directly after it.
-            If Not MainTabControl.TabPages.Contains(ReportsTab) Then
-                MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(LogTab) + 1, ReportsTab)
+            ' FieldsTab is always present at this point, so RulesTab is inserted directly after it.
+            If Not MainTabControl.TabPages.Contains(RulesTab) Then
+                MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(FieldsTab) + 1, RulesTab)
             End If
 
-            ' ReportsTab is also present here, so PreviewTab falls back to sitting after it when
-            ' SettingsTab is absent.
-            If Not MainTabControl.TabPages.Contains(PreviewTab) Then
-                If MainTabControl.TabPages.Contains(SettingsTab) Then
-                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(SettingsTab) + 1, PreviewTab)
+            ' RulesTab is also present here, so PromptTab falls back to sitting after it when
+            ' TransferTab is absent.
+            If Not MainTabControl.TabPages.Contains(PromptTab) Then
+                If MainTabControl.TabPages.Contains(TransferTab) Then
+                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(TransferTab) + 1, PromptTab)
                 Else
-                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(ReportsTab) + 1, PreviewTab)
+                    MainTabControl.TabPages.Insert(MainTabControl.TabPages.IndexOf(RulesTab) + 1, PromptTab)
                 End If
             End If
         Else
 
 
-            ' LogTab is removed only in edit mode 2. When SwitchCheckBox alone disables
-            ' ToggleCheckBox, LogTab stays and only ReportsTab and PreviewTab go.
+            ' FieldsTab is removed only in edit mode 2. When chkReadOnly alone disables
+            ' chkSendBack, FieldsTab stays and only RulesTab and PromptTab go.
             If _editMode = 2 Then
-                MainTabControl.TabPages.Remove(LogTab)
+                MainTabControl.TabPages.Remove(FieldsTab)
             End If
-            MainTabControl.TabPages.Remove(ReportsTab)
-            MainTabControl.TabPages.Remove(PreviewTab)
+            MainTabControl.TabPages.Remove(RulesTab)
+            MainTabControl.TabPages.Remove(PromptTab)
         End If
         ' This reads the tab collection, so it must follow the insert and remove steps above.
-        MasterCheckBox.Enabled = MainTabControl.TabPages.Contains(LogTab) And Not RadioOption2.Checked
-        ActiveCheckBox.Enabled = ToggleCheckBox.Enabled
-        EnabledCheckBox.Enabled = (Not SwitchCheckBox.Checked) And (_editMode <> 2)
-        ' Changing ToggleCheckBox.Enabled raises no CheckedChanged, so the radio states are
+        chkAutoSubmit.Enabled = MainTabControl.TabPages.Contains(FieldsTab) And Not NoDeadlineRadio.Checked
+        chkCommitByData.Enabled = chkSendBack.Enabled
+        chkTempSave.Enabled = (Not chkReadOnly.Checked) And (_editMode <> 2)
+        ' Changing chkSendBack.Enabled raises no CheckedChanged, so the radio states are
         ' refreshed by a direct call.
-        Me.UpdateRadioStates(ToggleCheckBox, New EventArgs)
+        Me.UpdateRadioStates(chkSendBack, New EventArgs)
     End Sub
 
-    Private Sub OnFilterToggled(ByVal sender As Object, ByVal e As EventArgs) Handles TriStateCheckBox.CheckStateChanged
-        Me.PathTextBox.Enabled = Me.TriStateCheckBox.Checked
-        SourceComboBox.Enabled = Me.PathTextBox.Enabled
-        SourceComboBox.Enabled = Me.PathTextBox.Enabled
-        ViewComboBox.Enabled = Me.PathTextBox.Enabled
+    Private Sub OnFilterToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkRemind.CheckStateChanged
+        Me.RemindNumBox.Enabled = Me.chkRemind.Checked
+        RemindUnitCombo.Enabled = Me.RemindNumBox.Enabled
+        RemindUnitCombo.Enabled = Me.RemindNumBox.Enabled
+        RepeatUnitCombo.Enabled = Me.RemindNumBox.Enabled
         UpdateSecondaryControls()
     End Sub
 
-    Private Sub OnOptionToggled(ByVal sender As Object, ByVal e As EventArgs) Handles IndeterminateCheckBox.CheckStateChanged
-        PhoneTextBox.Enabled = Me.IndeterminateCheckBox.Checked
+    Private Sub OnOptionToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkSaveCaption.CheckStateChanged
+        txtSaveCaption.Enabled = Me.chkSaveCaption.Checked
     End Sub
 
-    Private Sub OnDetailToggled(ByVal sender As Object, ByVal e As EventArgs) Handles MixedCheckBox.CheckStateChanged
-        SaveButton.Enabled = Me.MixedCheckBox.Checked
-        EmailTextBox.Enabled = Me.MixedCheckBox.Checked
+    Private Sub OnDetailToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkSavePrompt.CheckStateChanged
+        cmdSelPrompt.Enabled = Me.chkSavePrompt.Checked
+        txtSavePrompt.Enabled = Me.chkSavePrompt.Checked
     End Sub
 
-    Private Sub UpdateRadioStates(ByVal sender As Object, ByVal e As EventArgs) Handles ToggleCheckBox.CheckedChanged
-        VisibleCheckBox.Enabled = (ToggleCheckBox.Enabled And ToggleCheckBox.Checked) And (ModeComboBox.ItemData <> 1)
-        ' Unchecking ToggleCheckBox also clears VisibleCheckBox, not only disables it.
-        If Not ToggleCheckBox.Checked Then VisibleCheckBox.Checked = False
+    Private Sub UpdateRadioStates(ByVal sender As Object, ByVal e As EventArgs) Handles chkSendBack.CheckedChanged
+        chkSaveRetData.Enabled = (chkSendBack.Enabled And chkSendBack.Checked) And (cboTaskType.ItemData <> 1)
+        ' Unchecking chkSendBack also clears chkSaveRetData, not only disables it.
+        If Not chkSendBack.Checked Then chkSaveRetData.Checked = False
 
-        TaskRadioButton.Enabled = ToggleCheckBox.Enabled AndAlso ToggleCheckBox.Checked
-        ScheduleRadioButton.Enabled = ToggleCheckBox.Enabled AndAlso ToggleCheckBox.Checked AndAlso ModeComboBox.ItemData <> 1
-        ' ModeComboBox data 1 disables ScheduleRadioButton and VisibleCheckBox, and forces
-        ' TaskRadioButton when that button is enabled.
-        If ModeComboBox.ItemData = 1 AndAlso TaskRadioButton.Enabled Then
-            TaskRadioButton.Checked = True
+        rdoSender.Enabled = chkSendBack.Enabled AndAlso chkSendBack.Checked
+        rdoStarter.Enabled = chkSendBack.Enabled AndAlso chkSendBack.Checked AndAlso cboTaskType.ItemData <> 1
+        ' cboTaskType data 1 disables rdoStarter and chkSaveRetData, and forces
+        ' rdoSender when that button is enabled.
+        If cboTaskType.ItemData = 1 AndAlso rdoSender.Enabled Then
+            rdoSender.Checked = True
         End If
 
-        ' This runs after the ModeComboBox rule and sets TaskRadioButton even when that button is
+        ' This runs after the cboTaskType rule and sets rdoSender even when that button is
         ' disabled.
-        If ToggleCheckBox.Checked AndAlso _currentTask.ReturnType = CESEnum_wfTaskReturnType.HuiqianBack Then
-            TaskRadioButton.Checked = True
+        If chkSendBack.Checked AndAlso _currentTask.ReturnType = CESEnum_wfTaskReturnType.HuiqianBack Then
+            rdoSender.Checked = True
         End If
 
 
@@ -272,7 +237,7 @@ Partial Class WorkflowTaskDialog
     Private Sub OnNoOp(ByVal sender As Object, ByVal e As EventArgs) Handles BrowseButton.Click
     End Sub
 
-    Private Sub EditRoles(ByVal sender As Object, ByVal e As EventArgs) Handles ResetButton.Click
+    Private Sub EditRoles(ByVal sender As Object, ByVal e As EventArgs) Handles cmdSelectJob.Click
         Dim bsRoles As cWftRoles
         Dim szText As String = ""
         bsRoles = _currentTask.Auth.Roles
@@ -280,7 +245,7 @@ Partial Class WorkflowTaskDialog
         ' True.
         If ReportDialogHelpers.SelectWorkflowRoles(bsRoles, szText) Then
             _currentTask.Auth.Roles = bsRoles
-            DescriptionTextBox.Text = szText
+            txtRoleNames.Text = szText
         End If
         bsRoles = Nothing
     End Sub
