@@ -417,12 +417,12 @@ Partial Friend Class WorkflowTaskDialog
             End If
 
             ' These handlers are attached here in Load, so each form instance gets them once.
-            AddHandler cmdDefault1.Click, AddressOf Me.OnNoticeNodeClick1
-            AddHandler cmdDefault2.Click, AddressOf Me.OnNoticeNodeClick2
-            AddHandler cmdDefault3.Click, AddressOf Me.OnNoticeNodeClick3
-            AddHandler cmdDefault4.Click, AddressOf Me.OnNoticeNodeClick4
-            AddHandler cmdDefault5.Click, AddressOf Me.OnNoticeNodeClick5
-            AddHandler cmdDefault6.Click, AddressOf Me.OnNoticeNodeClick6
+            AddHandler cmdDefault1.Click, AddressOf Me.OnDefaultNoticeClick1
+            AddHandler cmdDefault2.Click, AddressOf Me.OnDefaultNoticeClick2
+            AddHandler cmdDefault3.Click, AddressOf Me.OnDefaultNoticeClick3
+            AddHandler cmdDefault4.Click, AddressOf Me.OnDefaultNoticeClick4
+            AddHandler cmdDefault5.Click, AddressOf Me.OnDefaultNoticeClick5
+            AddHandler cmdDefault6.Click, AddressOf Me.OnDefaultNoticeClick6
 
         Catch ex As Exception
             ErrorControl.EchoError(Err.Number, Err.Description, "", True, 0)

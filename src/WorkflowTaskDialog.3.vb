@@ -260,7 +260,7 @@ WfAFound:
     ''' The mode decides which tabs exist and which options may be edited. _editMode 2 enables
     ''' frTrans, btnSelectProc and cboTransTask, and mode item 1 counts as past.
     ''' </summary>
-    Private Sub ApplyRoleVisibility(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTaskType.SelectedIndexChanged
+    Private Sub OnTaskTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTaskType.SelectedIndexChanged
         Dim enableR As Boolean
         Dim past As Boolean
         enableR = (_editMode = 2)

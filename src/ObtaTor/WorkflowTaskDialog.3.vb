@@ -205,7 +205,7 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateRuleOptions(sender As Object, e As EventArgs) Handles NoDeadlineRadio.CheckedChanged
+    Private Sub UpdateDeadlineControls(sender As Object, e As EventArgs) Handles NoDeadlineRadio.CheckedChanged
 
         ' CheckedChanged also fires when a radio button is cleared, so only the newly checked one
         ' applies its state.
@@ -231,13 +231,13 @@ ErrExit:
 
     End Sub
 
-    Private Sub OnOptionChecked(sender As Object, e As EventArgs) Handles RemindOnceRadio.CheckedChanged
+    Private Sub OnRemindOnceChanged(sender As Object, e As EventArgs) Handles RemindOnceRadio.CheckedChanged
         If sender.Checked Then
-            UpdateSecondaryControls()
+            UpdateRepeatUnitEnabled()
         End If
     End Sub
 
-    Private Sub UpdateSecondaryControls()
+    Private Sub UpdateRepeatUnitEnabled()
 
         RepeatUnitCombo.Enabled = RemindRepeatRadio.Checked And RemindRepeatRadio.Enabled
         RepeatUnitCombo.Enabled = RepeatNumBox.Enabled
@@ -345,7 +345,7 @@ ErrExit:
         e.Cancel = Rtn
     End Sub
 
-    Private Sub UpdateFilterVisibility(sender As Object, e As EventArgs) Handles NoDeadlineRadio.CheckedChanged
+    Private Sub UpdateRemindEnabled(sender As Object, e As EventArgs) Handles NoDeadlineRadio.CheckedChanged
 
         ' Several radio handlers write chkAutoSubmit.Enabled, so the handler that runs last
         ' decides its state.
@@ -361,14 +361,14 @@ ErrExit:
         End If
     End Sub
 
-    Private Sub UpdateGroupOneControls(sender As Object, e As EventArgs) Handles AfterReceiptRadio.CheckedChanged
+    Private Sub OnAfterReceiptChanged(sender As Object, e As EventArgs) Handles AfterReceiptRadio.CheckedChanged
 
         AfterReceiptNumBox.Enabled = (AfterReceiptRadio.Checked)
         AfterReceiptUnitCombo.Enabled = (AfterReceiptRadio.Checked)
         chkAutoSubmit.Enabled = AfterReceiptRadio.Checked   '选择'固定时间(相对)' 时使用'
     End Sub
 
-    Private Sub UpdateGroupTwoControls(sender As Object, e As EventArgs) Handles FixedTimeRadio.CheckedChanged
+    Private Sub OnFixedTimeChanged(sender As Object, e As EventArgs) Handles FixedTimeRadio.CheckedChanged
 
         FixedDatePicker.Enabled = FixedTimeRadio.Checked
         FixedTimePicker.Enabled = FixedTimeRadio.Checked
@@ -376,7 +376,7 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateGroupThreeControls(sender As Object, e As EventArgs) Handles PeriodRadio.CheckedChanged
+    Private Sub OnPeriodChanged(sender As Object, e As EventArgs) Handles PeriodRadio.CheckedChanged
 
         PeriodNumBox.Enabled = PeriodRadio.Checked
         PeriodUnitCombo.Enabled = PeriodRadio.Checked   '值
@@ -407,14 +407,14 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateSubOptions(sender As Object, e As EventArgs) Handles RemindRepeatRadio.CheckedChanged
+    Private Sub OnRemindRepeatChanged(sender As Object, e As EventArgs) Handles RemindRepeatRadio.CheckedChanged
 
         RepeatNumBox.Enabled = RemindRepeatRadio.Checked
         RepeatUnitCombo.Enabled = RemindRepeatRadio.Checked   '每月开始(相对)
 
     End Sub
 
-    Private Sub UpdateLinkedPanelOne(sender As Object, e As EventArgs) Handles RoleAuthCheckBox.CheckedChanged
+    Private Sub OnRoleAuthChanged(sender As Object, e As EventArgs) Handles RoleAuthCheckBox.CheckedChanged
 
         ' A checked box that is disabled does not enable its dependents. This is worked out only
         ' when the check changes, not when Enabled alone changes.
@@ -423,7 +423,7 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateLinkedPanelTwo(sender As Object, e As EventArgs) Handles ActorAuthCheckBox.CheckedChanged
+    Private Sub OnActorAuthChanged(sender As Object, e As EventArgs) Handles ActorAuthCheckBox.CheckedChanged
 
         cboActorType.Enabled = ActorAuthCheckBox.Checked And ActorAuthCheckBox.Enabled
         SelfRelationCheckBox.Enabled = cboActorType.Enabled
@@ -433,7 +433,7 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateLinkedPanelThree(sender As Object, e As EventArgs) Handles FieldAuthCheckBox.CheckedChanged
+    Private Sub OnFieldAuthChanged(sender As Object, e As EventArgs) Handles FieldAuthCheckBox.CheckedChanged
 
         CboMean.Enabled = FieldAuthCheckBox.Checked And FieldAuthCheckBox.Enabled
         cboFlds.Enabled = CboMean.Enabled
@@ -450,7 +450,7 @@ ErrExit:
 
     End Sub
 
-    Private Sub UpdateRadioDependents(sender As Object, e As EventArgs) Handles FieldDeadlineRadio.CheckedChanged
+    Private Sub OnFieldDeadlineChanged(sender As Object, e As EventArgs) Handles FieldDeadlineRadio.CheckedChanged
 
         If FieldDeadlineRadio.Checked Then
             cboDlFld.Enabled = True

@@ -69,22 +69,22 @@ Partial Friend Class WorkflowTaskDialog
 		SetNoticeTexts(bd, be, bf)
 	End Sub
 
-	Private Sub OnNoticeNodeClick1(ByVal b As Object, ByVal c As System.EventArgs)
+	Private Sub OnDefaultNoticeClick1(ByVal b As Object, ByVal c As System.EventArgs)
 		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Agree)
 	End Sub
-	Private Sub OnNoticeNodeClick2(ByVal b As Object, ByVal c As System.EventArgs)
+	Private Sub OnDefaultNoticeClick2(ByVal b As Object, ByVal c As System.EventArgs)
 		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Against)
 	End Sub
-	Private Sub OnNoticeNodeClick3(ByVal b As Object, ByVal c As System.EventArgs)
+	Private Sub OnDefaultNoticeClick3(ByVal b As Object, ByVal c As System.EventArgs)
 		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Eliminate)
 	End Sub
-	Private Sub OnNoticeNodeClick4(ByVal b As Object, ByVal c As System.EventArgs)
+	Private Sub OnDefaultNoticeClick4(ByVal b As Object, ByVal c As System.EventArgs)
 		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Recede)
 	End Sub
-	Private Sub OnNoticeNodeClick5(ByVal b As Object, ByVal c As System.EventArgs)
+	Private Sub OnDefaultNoticeClick5(ByVal b As Object, ByVal c As System.EventArgs)
 		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Cancel)
 	End Sub
-	Private Sub OnNoticeNodeClick6(ByVal b As Object, ByVal c As System.EventArgs)
+	Private Sub OnDefaultNoticeClick6(ByVal b As Object, ByVal c As System.EventArgs)
 		LoadDefaultNotice(CESEnum_wftNoticeType.CESE_wftNotice_Wexin)
 	End Sub
 
@@ -180,7 +180,7 @@ Partial Friend Class WorkflowTaskDialog
 		bf = Nothing
 	End Function
 
-	Private Sub EditNotice1Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle1.Click
+	Private Sub EditNotice1Title(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle1.Click
 		Dim bd As String
 
 		bd = txtTitle1.Text
@@ -188,7 +188,7 @@ Partial Friend Class WorkflowTaskDialog
 		txtTitle1.Text = bd
 	End Sub
 
-	Private Sub EditNotice2Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle2.Click
+	Private Sub EditNotice2Title(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle2.Click
 		Dim bd As String
 
 		bd = txtTitle2.Text
@@ -196,7 +196,7 @@ Partial Friend Class WorkflowTaskDialog
 		txtTitle2.Text = bd
 	End Sub
 
-	Private Sub EditNotice3Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle3.Click
+	Private Sub EditNotice3Title(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdTitle3.Click
 		Dim bd As String
 
 		bd = txtTitle3.Text
@@ -204,7 +204,7 @@ Partial Friend Class WorkflowTaskDialog
 		txtTitle3.Text = bd
 	End Sub
 
-	Private Sub EditNotice1ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage1.Click
+	Private Sub EditNotice1Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage1.Click
 		Dim bd As String
 
 		bd = txtMessage1.Text
@@ -212,7 +212,7 @@ Partial Friend Class WorkflowTaskDialog
 		txtMessage1.Text = bd
 	End Sub
 
-	Private Sub EditNotice2ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage2.Click
+	Private Sub EditNotice2Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage2.Click
 		Dim bd As String
 
 		bd = txtMessage2.Text
@@ -220,7 +220,7 @@ Partial Friend Class WorkflowTaskDialog
 		txtMessage2.Text = bd
 	End Sub
 
-	Private Sub EditNotice3ReverseText(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage3.Click
+	Private Sub EditNotice3Text(ByVal b As System.Object, ByVal c As System.EventArgs) Handles cmdMessage3.Click
 		Dim bd As String
 
 		bd = txtMessage3.Text
@@ -439,7 +439,7 @@ Partial Friend Class WorkflowTaskDialog
 		End If
 	End Sub
 
-	Private Sub ImportWorkflowTemplate(ByVal b As System.Object, ByVal c As System.EventArgs) Handles btnSelectProc.Click
+	Private Sub SelectTransferWorkflow(ByVal b As System.Object, ByVal c As System.EventArgs) Handles btnSelectProc.Click
 
 		Dim bd As Integer
 		Dim be As frmPub_ComboToGrid
@@ -496,7 +496,7 @@ Partial Friend Class WorkflowTaskDialog
 		End If
 	End Sub
 
-	Private Sub ToggleUserPanel(ByVal b As System.Object, ByVal c As System.EventArgs) Handles UserAuthCheckBox.CheckedChanged
+	Private Sub OnUserAuthChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles UserAuthCheckBox.CheckedChanged
 		btnSelectUser.Enabled = UserAuthCheckBox.Checked
 	End Sub
 
@@ -570,20 +570,20 @@ Partial Friend Class WorkflowTaskDialog
 		End If
 	End Sub
 
-	Private Sub ToggleDetailControls(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkRmdTime.CheckedChanged
+	Private Sub OnRemindTimeChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkRmdTime.CheckedChanged
 		dtRemindTime0.Enabled = chkRmdTime.Checked
 		dtRemindTime1.Enabled = chkRmdTime.Checked
 	End Sub
 
-	Private Sub HandleValueChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkPrint.CheckedChanged
-		UpdateValueInputState()
+	Private Sub OnPrintChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkPrint.CheckedChanged
+		UpdatePrintTimesEnabled()
 	End Sub
 
-	Private Sub HandleValueClicked(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkPrintRead.CheckedChanged
-		UpdateValueInputState()
+	Private Sub OnPrintReadChanged(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkPrintRead.CheckedChanged
+		UpdatePrintTimesEnabled()
 	End Sub
 
-	Private Sub UpdateValueInputState()
+	Private Sub UpdatePrintTimesEnabled()
 		Dim b As Boolean
 		' AndAlso binds tighter than OrElse, so each checkbox counts only when it is also enabled.
 		b = chkPrint.Checked AndAlso chkPrint.Enabled OrElse chkPrintRead.Checked AndAlso chkPrintRead.Enabled
@@ -622,7 +622,7 @@ Partial Friend Class WorkflowTaskDialog
 		Next
 	End Sub
 
-	Private Sub UpdateTabVisibility(b As Object, c As System.EventArgs) Handles MainTabControl.SelectedIndexChanged
+	Private Sub UpdateMatchButtonVisibility(b As Object, c As System.EventArgs) Handles MainTabControl.SelectedIndexChanged
 		btnMatch.Visible = False
 		If MainTabControl.SelectedIndex > -1 Then
 			' The button shows only on the page named "P5".
@@ -705,19 +705,19 @@ Partial Friend Class WorkflowTaskDialog
 	''' The same rule runs on EnabledChanged, so disabling the parent also unchecks and disables the
 	''' child.
 	''' </summary>
-	Private Sub SyncPrimaryMetroCheck(ByVal b As Object, ByVal c As System.EventArgs) Handles chkCommitByData.CheckedChanged
+	Private Sub OnCommitByDataChanged(ByVal b As Object, ByVal c As System.EventArgs) Handles chkCommitByData.CheckedChanged
 		chkCommitByDataExecRuleQry.Enabled = chkCommitByData.Enabled AndAlso chkCommitByData.Checked
 		If Not chkCommitByDataExecRuleQry.Enabled Then chkCommitByDataExecRuleQry.Checked = False
 	End Sub
-	Private Sub SyncSecondaryMetroCheck(ByVal b As Object, ByVal c As System.EventArgs) Handles chkAutoSubmit.CheckedChanged
+	Private Sub OnAutoSubmitChanged(ByVal b As Object, ByVal c As System.EventArgs) Handles chkAutoSubmit.CheckedChanged
 		chkAutoSubmitExecRuleQry.Enabled = chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked
 		If Not chkAutoSubmitExecRuleQry.Enabled Then chkAutoSubmitExecRuleQry.Checked = False
 	End Sub
-	Private Sub SyncPrimaryMetroCheckOnLoad(ByVal b As Object, ByVal c As System.EventArgs) Handles chkCommitByData.EnabledChanged
+	Private Sub OnCommitByDataEnabledChanged(ByVal b As Object, ByVal c As System.EventArgs) Handles chkCommitByData.EnabledChanged
 		chkCommitByDataExecRuleQry.Enabled = chkCommitByData.Enabled AndAlso chkCommitByData.Checked
 		If Not chkCommitByDataExecRuleQry.Enabled Then chkCommitByDataExecRuleQry.Checked = False
 	End Sub
-	Private Sub SyncSecondaryMetroCheckOnLoad(ByVal b As Object, ByVal c As System.EventArgs) Handles chkAutoSubmit.EnabledChanged
+	Private Sub OnAutoSubmitEnabledChanged(ByVal b As Object, ByVal c As System.EventArgs) Handles chkAutoSubmit.EnabledChanged
 		chkAutoSubmitExecRuleQry.Enabled = chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked
 		If Not chkAutoSubmitExecRuleQry.Enabled Then chkAutoSubmitExecRuleQry.Checked = False
 	End Sub

@@ -29,7 +29,7 @@ Partial Class WorkflowTaskDialog
         Me.UpdateEnabledStates()
     End Sub
 
-    Private Sub OnTaskSourceChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PeriodUnitCombo.SelectedIndexChanged
+    Private Sub OnPeriodUnitChanged(ByVal sender As Object, ByVal e As EventArgs) Handles PeriodUnitCombo.SelectedIndexChanged
         '签字人类型和签字模式
 
         Dim bIdx As Integer, bSignMode As Integer
@@ -90,7 +90,7 @@ Partial Class WorkflowTaskDialog
         Me.LoadDataTransforms(szRtId)
     End Sub
 
-    Private Sub OnRefreshRequested(ByVal sender As Object, ByVal e As EventArgs) Handles UserAuthCheckBox.CheckStateChanged
+    Private Sub OnUserAuthStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles UserAuthCheckBox.CheckStateChanged
         Me.UpdateEnabledStates()
     End Sub
 
@@ -120,7 +120,7 @@ Partial Class WorkflowTaskDialog
         txtUserName.Enabled = btnSelectUser.Enabled
     End Sub
 
-    Private Sub OnColumnToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkAutoSubmit.CheckStateChanged
+    Private Sub OnAutoSubmitStateChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkAutoSubmit.CheckStateChanged
         '状态表
         _isModified = ((chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked) OrElse (chkSenderIsSelfAutoCommit.Enabled AndAlso chkSenderIsSelfAutoCommit.Checked))
         ' Column 7 is shown at width 120 when chkAutoSubmit or chkSenderIsSelfAutoCommit is both enabled
@@ -129,8 +129,8 @@ Partial Class WorkflowTaskDialog
         grdFlds.Columns(7).Visible = _isModified
     End Sub
 
-    Private Sub OnColumnCheckChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkSenderIsSelfAutoCommit.CheckStateChanged
-        ' Same rule as OnColumnToggled; keep the two in step.
+    Private Sub OnSenderIsSelfAutoCommitChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkSenderIsSelfAutoCommit.CheckStateChanged
+        ' Same rule as OnAutoSubmitStateChanged; keep the two in step.
         _isModified = ((chkAutoSubmit.Enabled AndAlso chkAutoSubmit.Checked) OrElse (chkSenderIsSelfAutoCommit.Enabled AndAlso chkSenderIsSelfAutoCommit.Checked))
         grdFlds.Columns(7).Width = CInt(IIf(_isModified, 120, 0))
         grdFlds.Columns(7).Visible = _isModified
@@ -195,19 +195,19 @@ Partial Class WorkflowTaskDialog
         Me.UpdateRadioStates(chkSendBack, New EventArgs)
     End Sub
 
-    Private Sub OnFilterToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkRemind.CheckStateChanged
+    Private Sub OnRemindChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkRemind.CheckStateChanged
         Me.RemindNumBox.Enabled = Me.chkRemind.Checked
         RemindUnitCombo.Enabled = Me.RemindNumBox.Enabled
         RemindUnitCombo.Enabled = Me.RemindNumBox.Enabled
         RepeatUnitCombo.Enabled = Me.RemindNumBox.Enabled
-        UpdateSecondaryControls()
+        UpdateRepeatUnitEnabled()
     End Sub
 
-    Private Sub OnOptionToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkSaveCaption.CheckStateChanged
+    Private Sub OnSaveCaptionChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkSaveCaption.CheckStateChanged
         txtSaveCaption.Enabled = Me.chkSaveCaption.Checked
     End Sub
 
-    Private Sub OnDetailToggled(ByVal sender As Object, ByVal e As EventArgs) Handles chkSavePrompt.CheckStateChanged
+    Private Sub OnSavePromptChanged(ByVal sender As Object, ByVal e As EventArgs) Handles chkSavePrompt.CheckStateChanged
         cmdSelPrompt.Enabled = Me.chkSavePrompt.Checked
         txtSavePrompt.Enabled = Me.chkSavePrompt.Checked
     End Sub
