@@ -465,7 +465,7 @@ ErrExit:
     Private Sub SelectFields(sender As Object, e As EventArgs) Handles cmdFlds.Click
         Dim Flds() As String
 
-        Dim ofwf As New frmDgn_SelectFields
+        Dim fieldsForm As New frmDgn_SelectFields
         Dim ii As Integer
         Dim oFlds As String = "", rGetV As String = ""
 
@@ -477,7 +477,7 @@ ErrExit:
             rGetV = cboFlds.ItemData
         End If
 
-        If ofwf.ShowAndReturn(_workflowFields, rGetV) = Windows.Forms.DialogResult.OK Then
+        If fieldsForm.ShowAndReturn(_workflowFields, rGetV) = Windows.Forms.DialogResult.OK Then
             If rGetV <> "" Then    '处理以前已有的项目
                 Flds = Split(rGetV, ",")
                 ' UBound is not 0 when more than one id came back. Those are shown as
