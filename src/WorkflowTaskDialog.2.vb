@@ -331,8 +331,8 @@ Partial Friend Class WorkflowTaskDialog
                     ' This check runs only when _isModified is set. A row flagged 1 in column 9
                     ' must have an empty or numeric column 8; column 3 names the row in the
                     ' message.
-                    If Me.grdFlds.Text(i, 9) = 1 AndAlso (Not String.IsNullOrEmpty(Me.grdFlds.Text(i, 8)) AndAlso Not IsNumeric(Me.grdFlds.Text(i, 8))) Then
-                        ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), Me.grdFlds.Text(i, 3), DpiScaler.LocalizeText("R27532")), True, DpiScaler.LocalizeText("R14"))
+                    If Me.grdFlds.Text(i, GridColumn.BaseType) = 1 AndAlso (Not String.IsNullOrEmpty(Me.grdFlds.Text(i, GridColumn.AutoCommit)) AndAlso Not IsNumeric(Me.grdFlds.Text(i, GridColumn.AutoCommit))) Then
+                        ErrorControl.EchoMsg(ErrorControl.GetErrMsg(DpiScaler.LocalizeText("R27531"), Me.grdFlds.Text(i, GridColumn.FldAlias), DpiScaler.LocalizeText("R27532")), True, DpiScaler.LocalizeText("R14"))
                         Return False
                     End If
                 Next

@@ -464,8 +464,8 @@ WfAFound:
                     ' Virtual fields get read-only cells in columns 6 and 7. They are also never
                     ' offered in cboFlds or cboDlFld.
                     If .IsVirtual Then
-                        rsGrid.CellReadonly(i, 6) = True
-                        rsGrid.CellReadonly(i, 7) = True
+                        rsGrid.CellReadonly(i, GridColumn.DelData) = True
+                        rsGrid.CellReadonly(i, GridColumn.ClearAtBack) = True
                     Else
                         cboFlds.AddItem(.RtfId, tStr & "." & newStr, True)
                         ' Only integer fields of one-to-N tables can drive a field-based deadline.

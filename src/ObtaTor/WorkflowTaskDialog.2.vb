@@ -208,8 +208,8 @@ EventErr:
     Private Sub SaveJointConds()
         Dim i As Integer, fld As CESType_wftFld
         For i = 0 To grdFlds.RowCount - 1
-            fld = _workflowFields.ItemById(CInt(grdFlds.Text(i, 2)))
-            If fld Is Nothing OrElse fld.Style = CESEnum_TabStyle.ST_Table OrElse grdFlds.Text(i, 4) = mNullString OrElse grdFlds.Text(i, 4) = "False" Then Continue For
+            fld = _workflowFields.ItemById(CInt(grdFlds.Text(i, GridColumn.FldId)))
+            If fld Is Nothing OrElse fld.Style = CESEnum_TabStyle.ST_Table OrElse grdFlds.Text(i, GridColumn.CanEdit) = mNullString OrElse grdFlds.Text(i, GridColumn.CanEdit) = "False" Then Continue For
             _currentTask.JointConds.Add(New CESType_wftJointCond With {.RtfId = fld.RtfId, .RtfName = fld.RtfName, .DtName = fld.DtName})
         Next
     End Sub
@@ -286,7 +286,7 @@ EventErr:
         ' row wins.
         If grdFlds.RowCount > 0 Then
             For i = 0 To (grdFlds.RowCount - 1)
-                RtfId = grdFlds.Text(i, 2)
+                RtfId = grdFlds.Text(i, GridColumn.FldId)
                 '每个字段只能有一行，因为其对应rtfid
                 If _currentTask.Flds.ContainsId(RtfId) Then
                     field = _currentTask.Flds.ItemById(RtfId)
@@ -296,13 +296,13 @@ EventErr:
                     _currentTask.Flds.Add(field)
                 End If
 
-                field = _currentTask.Flds.ItemById(grdFlds.Text(i, 2))
+                field = _currentTask.Flds.ItemById(grdFlds.Text(i, GridColumn.FldId))
                 '可编辑 隐藏 删基础数据 自动收集子表数据
-                field.Editable = IIf(grdFlds.Text(i, 4) = mNullString Or grdFlds.Text(i, 4) = "False", 0, 1)
-                field.Hidden = IIf(grdFlds.Text(i, 5) = mNullString Or grdFlds.Text(i, 5) = "False", 0, 1)
-                field.DelData = IIf(grdFlds.Text(i, 6) = mNullString Or grdFlds.Text(i, 6) = "False", 0, 1)
-                field.ClearAtBack = IIf(grdFlds.Text(i, 7) = mNullString Or grdFlds.Text(i, 7) = "False", 0, 1)
-                field.AutoCommitData = grdFlds.Text(i, 8)
+                field.Editable = IIf(grdFlds.Text(i, GridColumn.CanEdit) = mNullString Or grdFlds.Text(i, GridColumn.CanEdit) = "False", 0, 1)
+                field.Hidden = IIf(grdFlds.Text(i, GridColumn.Hidden) = mNullString Or grdFlds.Text(i, GridColumn.Hidden) = "False", 0, 1)
+                field.DelData = IIf(grdFlds.Text(i, GridColumn.DelData) = mNullString Or grdFlds.Text(i, GridColumn.DelData) = "False", 0, 1)
+                field.ClearAtBack = IIf(grdFlds.Text(i, GridColumn.ClearAtBack) = mNullString Or grdFlds.Text(i, GridColumn.ClearAtBack) = "False", 0, 1)
+                field.AutoCommitData = grdFlds.Text(i, GridColumn.AutoCommit)
                 '条件下需要只读
                 If checkReadOnly Then
                     If field.Style <> CESEnum_TabStyle.Not_Na And field.Editable Then

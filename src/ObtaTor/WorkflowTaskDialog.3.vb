@@ -186,13 +186,13 @@ Partial Friend Class WorkflowTaskDialog
         ' The editor is only shown for rows after row 0, and only while column 4 of the row is
         ' true and the dialog is in modified state.
         If Row = 0 Then Exit Sub
-        If grdFlds.Text(Row, 4) = False Then Exit Sub
+        If grdFlds.Text(Row, GridColumn.CanEdit) = False Then Exit Sub
 
         oTop = grdFlds.Top : oLeft = grdFlds.Left
 
         ' The editor is shown over the cell only in the auto-commit column (8).
-        If CurrCol = grdFlds.ColumnIndex(8) Then  '普通编辑框
-            txtData.Text = grdFlds.Text(Row, 8)
+        If CurrCol = grdFlds.ColumnIndex(GridColumn.AutoCommit) Then  '普通编辑框
+            txtData.Text = grdFlds.Text(Row, GridColumn.AutoCommit)
             txtData.Top = grdFlds.Top + grdFlds.GetCellDisplayRectangle(CurrCol, Row, False).Top
             txtData.Left = grdFlds.Left + grdFlds.GetCellDisplayRectangle(CurrCol, Row, False).Left
             txtData.Visible = True : txtData.BringToFront()
@@ -269,7 +269,7 @@ ErrExit:
     End Function
 
     Private Sub CommitEditorText(sender As Object, e As EventArgs) Handles txtData.TextChanged
-        grdFlds.Text(grdFlds.CurrentRowIndex, 8) = txtData.Text
+        grdFlds.Text(grdFlds.CurrentRowIndex, GridColumn.AutoCommit) = txtData.Text
     End Sub
 
     Private Sub HandleEditorKeyDown(sender As Object, e As KeyEventArgs) Handles txtData.KeyDown
@@ -315,8 +315,8 @@ ErrExit:
 
         If txtData.Text = "" Then Exit Sub
 
-        RowName = grdFlds.Text(grdFlds.CurrentRowIndex, 3)
-        nDataType = grdFlds.Text(grdFlds.CurrentRowIndex, 9)
+        RowName = grdFlds.Text(grdFlds.CurrentRowIndex, GridColumn.FldAlias)
+        nDataType = grdFlds.Text(grdFlds.CurrentRowIndex, GridColumn.BaseType)
 
         Select Case nDataType
             Case 1  '数字型

@@ -414,7 +414,7 @@ Partial Friend Class WorkflowTaskDialog
 	Private Sub ApplyGridRowEdits(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkAll.Click
 		Dim bd As Integer
 		For bd = 0 To grdFlds.RowCount - 1
-			If cboTab.Text = grdFlds.Text(bd, 1) Then
+			If cboTab.Text = grdFlds.Text(bd, GridColumn.TabAlias) Then
 				' ItemData is an offset from CanEdit; for example, 0 gives column 4 and 2 gives
 				' column 6. Option Compare Text makes the name match case-insensitive.
 				grdFlds.Text(bd, GridColumn.CanEdit + cboCol.ItemData) = (chkAll.CheckState <> Windows.Forms.CheckState.Unchecked)
@@ -424,7 +424,7 @@ Partial Friend Class WorkflowTaskDialog
 
 	Private Sub UpdateColumnVisibility(ByVal b As System.Object, ByVal c As System.EventArgs) Handles chkSaveRetData.CheckedChanged
 
-		' Column 6 is GridColumn.DelData. Width 0 and Visible = False are both set.
+		' Columns counts from 0, so column 6 is GridColumn.ClearAtBack. Width 0 and Visible = False are both set.
 		grdFlds.Columns(6).Width = IIf(chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked, 100, 0)
 		grdFlds.Columns(6).Visible = chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked
 		If chkSaveRetData.Enabled AndAlso chkSaveRetData.Checked Then
