@@ -34,10 +34,11 @@ Partial Friend Class WorkflowTaskDialog
     Private WithEvents Panel13 As System.Windows.Forms.Panel
     Private WithEvents OtherTab As System.Windows.Forms.TabPage
     Private WithEvents MailGroupBox As ControlLibrary.MyGroupBox
-    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
+    Friend WithEvents NoticePage1 As System.Windows.Forms.TabPage
+    Friend WithEvents NoticePage2 As System.Windows.Forms.TabPage
+    Friend WithEvents NoticePage3 As System.Windows.Forms.TabPage
+    Friend WithEvents NoticePage4 As System.Windows.Forms.TabPage
+    Friend WithEvents NoticePage5 As System.Windows.Forms.TabPage
+    Friend WithEvents NoticePage6 As System.Windows.Forms.TabPage
 End Class
 End Namespace

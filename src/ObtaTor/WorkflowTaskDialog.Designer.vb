@@ -42,9 +42,9 @@ Partial Friend Class WorkflowTaskDialog
         PromptTab = Page("P6", "交互") : NoticeTab = Page("P7", "通知") : OtherTab = Page("p8", "其他")
 
         '任务
-        TitleLabel = Lay(TaskTab, New MetroFramework.Controls.MetroLabel, 15, 15, 80, 22, "任务名称")
+        TaskNameLabel = Lay(TaskTab, New MetroFramework.Controls.MetroLabel, 15, 15, 80, 22, "任务名称")
         txtTaskName = Lay(TaskTab, New MetroFramework.Controls.MetroTextBox, 100, 15, 220, 22)
-        SubtitleLabel = Lay(TaskTab, New MetroFramework.Controls.MetroLabel, 340, 15, 80, 22, "任务类型")
+        TaskTypeLabel = Lay(TaskTab, New MetroFramework.Controls.MetroLabel, 340, 15, 80, 22, "任务类型")
         cboTaskType = Lay(TaskTab, New ControlLibrary.MyNoEditCbo, 420, 15, 160, 22)
         chkReadOnly = Lay(TaskTab, New MetroFramework.Controls.MetroCheckBox, 15, 50, 260, 22, "保持窗体数据只读")
         chkBackData = Lay(TaskTab, New MetroFramework.Controls.MetroCheckBox, 15, 76, 260, 22, "返回数据")
@@ -67,16 +67,16 @@ Partial Friend Class WorkflowTaskDialog
         rdoSelectTask = Lay(ReturnToGroupBox, New MetroFramework.Controls.MetroRadioButton, 130, 22, 100, 22, "选择任务")
         rdoSelectTask.Visible = False
         frTrans = Lay(TaskTab, New ControlLibrary.MyGroupBox, 300, 262, 420, 110, "转添流程")
-        StatusLabel2 = Lay(frTrans, New MetroFramework.Controls.MetroLabel, 10, 24, 75, 22, "工作流")
+        TransProcLabel = Lay(frTrans, New MetroFramework.Controls.MetroLabel, 10, 24, 75, 22, "工作流")
         txtTransProc = Lay(frTrans, New MetroFramework.Controls.MetroTextBox, 90, 24, 240, 22)
         txtTransProc.ReadOnly = True
         btnSelectProc = Lay(frTrans, New MetroFramework.Controls.MetroButton, 335, 24, 30, 22, "...")
-        HintLabel = Lay(frTrans, New MetroFramework.Controls.MetroLabel, 10, 52, 75, 22, "任务")
+        TransTaskLabel = Lay(frTrans, New MetroFramework.Controls.MetroLabel, 10, 52, 75, 22, "任务")
         cboTransTask = Lay(frTrans, New ControlLibrary.MyNoEditCbo, 90, 52, 240, 22)
         chkQuickOpen = Lay(frTrans, New MetroFramework.Controls.MetroCheckBox, 10, 80, 200, 22, "快速打开")
 
         '执行人
-        CaptionLabel = Lay(ExecutorTab, New MetroFramework.Controls.MetroLabel, 15, 15, 80, 22, "授权方式")
+        AuthTypeLabel = Lay(ExecutorTab, New MetroFramework.Controls.MetroLabel, 15, 15, 80, 22, "授权方式")
         cboAuthType = Lay(ExecutorTab, New ControlLibrary.MyNoEditCbo, 100, 15, 150, 22)
         chkExceptCom = Lay(ExecutorTab, New MetroFramework.Controls.MetroCheckBox, 270, 15, 190, 22, "排除已办理的用户")
         chkAuthAnd = Lay(ExecutorTab, New MetroFramework.Controls.MetroCheckBox, 470, 15, 200, 22, "各条件同时满足")
@@ -95,7 +95,7 @@ Partial Friend Class WorkflowTaskDialog
         txtFlds = Lay(ExecutorTab, New MetroFramework.Controls.MetroTextBox, 120, 120, 200, 22)
         txtFlds.Visible = False : txtFlds.ReadOnly = True
         cmdFlds = Lay(ExecutorTab, New MetroFramework.Controls.MetroButton, 325, 120, 30, 22, "...")
-        PathLabel = Lay(ExecutorTab, New MetroFramework.Controls.MetroLabel, 365, 120, 70, 22, "字段含义")
+        MeanLabel = Lay(ExecutorTab, New MetroFramework.Controls.MetroLabel, 365, 120, 70, 22, "字段含义")
         CboMean = Lay(ExecutorTab, New ControlLibrary.MyNoEditCbo, 440, 120, 150, 22)
         DateLabel = Lay(ExecutorTab, New MetroFramework.Controls.MetroLabel, 595, 120, 10, 22)
         UserAuthCheckBox = Lay(ExecutorTab, New MetroFramework.Controls.MetroCheckBox, 15, 155, 100, 22, "指定用户")
@@ -107,16 +107,16 @@ Partial Friend Class WorkflowTaskDialog
         TogetherRadio = Lay(CoMannerGroupBox, New MetroFramework.Controls.MetroRadioButton, 170, 22, 150, 22, "会签")
         InTurnRadio = Lay(CoMannerGroupBox, New MetroFramework.Controls.MetroRadioButton, 330, 22, 150, 22, "轮流办理")
         grpTest = Lay(ExecutorTab, New ControlLibrary.MyGroupBox, 15, 250, 705, 95, "测试执行人")
-        OwnerLabel = Lay(grpTest, New Label, 10, 26, 65, 22, "发送人")
+        TestSenderLabel = Lay(grpTest, New Label, 10, 26, 65, 22, "发送人")
         txtTestUserSender = Lay(grpTest, New MetroFramework.Controls.MetroTextBox, 80, 24, 150, 22)
         btnSelTestUserSender = Lay(grpTest, New MetroFramework.Controls.MetroButton, 235, 24, 30, 22, "...")
-        DescriptionLabel = Lay(grpTest, New Label, 280, 26, 65, 22, "发起人")
+        TestCreaterLabel = Lay(grpTest, New Label, 280, 26, 65, 22, "发起人")
         txtTestUserCreater = Lay(grpTest, New MetroFramework.Controls.MetroTextBox, 350, 24, 150, 22)
         btnSelTestUserCreater = Lay(grpTest, New MetroFramework.Controls.MetroButton, 505, 24, 30, 22, "...")
-        PathLabel2 = Lay(grpTest, New Label, 10, 60, 65, 22, "已办理")
+        TestComLabel = Lay(grpTest, New Label, 10, 60, 65, 22, "已办理")
         txtTestUserCom = Lay(grpTest, New MetroFramework.Controls.MetroTextBox, 80, 58, 150, 22)
         btnSelTestUserCom = Lay(grpTest, New MetroFramework.Controls.MetroButton, 235, 58, 30, 22, "...")
-        FilterLabel = Lay(grpTest, New Label, 280, 60, 65, 22, "字段值")
+        InputValLabel = Lay(grpTest, New Label, 280, 60, 65, 22, "字段值")
         txtInputVal = Lay(grpTest, New MetroFramework.Controls.MetroTextBox, 350, 58, 150, 22)
         btnTest = Lay(grpTest, New MetroFramework.Controls.MetroButton, 560, 58, 90, 24, "测试")
 
@@ -154,7 +154,7 @@ Partial Friend Class WorkflowTaskDialog
         chkRmdTime = Lay(RemindTimePanel, New MetroFramework.Controls.MetroCheckBox, 0, 3, 100, 22, "提醒时段")
         dtRemindTime0 = Lay(RemindTimePanel, New DateTimePicker, 105, 3, 100, 22)
         dtRemindTime0.Format = DateTimePickerFormat.Time : dtRemindTime0.ShowUpDown = True
-        PeriodLabel = Lay(RemindTimePanel, New Label, 210, 5, 25, 22, "至")
+        RemindTimeToLabel = Lay(RemindTimePanel, New Label, 210, 5, 25, 22, "至")
         dtRemindTime1 = Lay(RemindTimePanel, New DateTimePicker, 240, 3, 100, 22)
         dtRemindTime1.Format = DateTimePickerFormat.Time : dtRemindTime1.ShowUpDown = True
 
@@ -171,9 +171,9 @@ Partial Friend Class WorkflowTaskDialog
         txtData.Visible = False
 
         '流转条件
-        UserLabel = Lay(RulesTab, New MetroFramework.Controls.MetroLabel, 5, 5, 200, 20, "规则")
+        RuleReadLabel = Lay(RulesTab, New MetroFramework.Controls.MetroLabel, 5, 5, 200, 20, "规则")
         grdRuleRead = Lay(RulesTab, New ControlLibrary.MyGrid, 5, 27, 725, 185)
-        VersionLabel = Lay(RulesTab, New MetroFramework.Controls.MetroLabel, 5, 218, 200, 20, "其他规则")
+        RuleWriteLabel = Lay(RulesTab, New MetroFramework.Controls.MetroLabel, 5, 218, 200, 20, "其他规则")
         grdRuleWrite = Lay(RulesTab, New ControlLibrary.MyGrid, 5, 240, 725, 170)
 
         '转填字段
@@ -192,20 +192,20 @@ Partial Friend Class WorkflowTaskDialog
         Label4 = Lay(NoticeTab, New MetroFramework.Controls.MetroLabel, 5, 5, 200, 20, "通知")
         tv = Lay(NoticeTab, New ControlLibrary.MyTree, 5, 27, 200, 385)
         tabMessage = Lay(NoticeTab, New TabControl, 215, 5, 515, 407)
-        TabPage3 = Page("N1", "1", tabMessage) : TabPage4 = Page("N2", "2", tabMessage) : TabPage5 = Page("N3", "3", tabMessage)
-        TabPage6 = Page("N4", "4", tabMessage) : TabPage7 = Page("N5", "5", tabMessage) : P7 = Page("N6", "6", tabMessage)
-        chkIfMsg1 = Lay(TabPage3, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
-        panelMessage1 = Notice(TabPage3, LblTitle1, txtTitle1, cmdTitle1, LblMessage1, txtMessage1, cmdMessage1, cmdDefault1)
-        chkIfMsg2 = Lay(TabPage4, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
-        panelMessage2 = Notice(TabPage4, LblTitle2, txtTitle2, cmdTitle2, LblMessage2, txtMessage2, cmdMessage2, cmdDefault2)
-        chkIfMsg3 = Lay(TabPage5, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
-        panelMessage3 = Notice(TabPage5, LblTitle3, txtTitle3, cmdTitle3, LblMessage3, txtMessage3, cmdMessage3, cmdDefault3)
-        chkIfMsg4 = Lay(TabPage6, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
-        panelMessage4 = Notice(TabPage6, Nothing, Nothing, Nothing, LblMessage4, txtMessage4, cmdMessage4, cmdDefault4)
-        chkIfMsg5 = Lay(TabPage7, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
-        panelMessage5 = Notice(TabPage7, Nothing, Nothing, Nothing, LblMessage5, txtMessage5, cmdMessage5, cmdDefault5)
-        chkIfMsg6 = Lay(P7, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
-        panelMessage6 = Notice(P7, Nothing, Nothing, Nothing, LblMessage6, txtMessage6, cmdMessage6, cmdDefault6)
+        NoticePage1 = Page("N1", "1", tabMessage) : NoticePage2 = Page("N2", "2", tabMessage) : NoticePage3 = Page("N3", "3", tabMessage)
+        NoticePage4 = Page("N4", "4", tabMessage) : NoticePage5 = Page("N5", "5", tabMessage) : NoticePage6 = Page("N6", "6", tabMessage)
+        chkIfMsg1 = Lay(NoticePage1, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
+        panelMessage1 = Notice(NoticePage1, LblTitle1, txtTitle1, cmdTitle1, LblMessage1, txtMessage1, cmdMessage1, cmdDefault1)
+        chkIfMsg2 = Lay(NoticePage2, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
+        panelMessage2 = Notice(NoticePage2, LblTitle2, txtTitle2, cmdTitle2, LblMessage2, txtMessage2, cmdMessage2, cmdDefault2)
+        chkIfMsg3 = Lay(NoticePage3, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
+        panelMessage3 = Notice(NoticePage3, LblTitle3, txtTitle3, cmdTitle3, LblMessage3, txtMessage3, cmdMessage3, cmdDefault3)
+        chkIfMsg4 = Lay(NoticePage4, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
+        panelMessage4 = Notice(NoticePage4, Nothing, Nothing, Nothing, LblMessage4, txtMessage4, cmdMessage4, cmdDefault4)
+        chkIfMsg5 = Lay(NoticePage5, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
+        panelMessage5 = Notice(NoticePage5, Nothing, Nothing, Nothing, LblMessage5, txtMessage5, cmdMessage5, cmdDefault5)
+        chkIfMsg6 = Lay(NoticePage6, New MetroFramework.Controls.MetroCheckBox, 10, 8, 200, 22, "启用")
+        panelMessage6 = Notice(NoticePage6, Nothing, Nothing, Nothing, LblMessage6, txtMessage6, cmdMessage6, cmdDefault6)
 
         '其他
         MailGroupBox = Lay(OtherTab, New ControlLibrary.MyGroupBox, 15, 15, 400, 60, "邮件")
@@ -247,17 +247,17 @@ Partial Friend Class WorkflowTaskDialog
         Return p
     End Function
 
-    Private WithEvents TitleLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents SubtitleLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents TaskNameLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents TaskTypeLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents ReturnToGroupBox As ControlLibrary.MyGroupBox
-    Private WithEvents HintLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents TransTaskLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents StatusLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents TaskTab As TabPage
     Private WithEvents SelfRelationCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents SameDeptRelationCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents DeptHeadRelationCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents SuperDeptRelationCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents CaptionLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents AuthTypeLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents NoteLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents ContentPanel As Panel
     Private WithEvents ErrorLabel As MetroFramework.Controls.MetroLabel
@@ -266,7 +266,7 @@ Partial Friend Class WorkflowTaskDialog
     Private WithEvents FieldAuthCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents ActorAuthCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents RoleAuthCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents PathLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents MeanLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents DateLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents FiltersGroupBox As ControlLibrary.MyGroupBox
     Private WithEvents ActionsGroupBox As ControlLibrary.MyGroupBox
@@ -284,8 +284,8 @@ Partial Friend Class WorkflowTaskDialog
     Private WithEvents DeadlineTab As TabPage
     Private WithEvents BrowseButton As MetroFramework.Controls.MetroButton
     Private WithEvents FieldsTab As TabPage
-    Private WithEvents UserLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents VersionLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents RuleReadLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents RuleWriteLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents RulesTab As TabPage
     Private WithEvents TransferTab As TabPage
     Private WithEvents PromptTab As TabPage

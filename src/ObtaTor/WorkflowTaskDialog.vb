@@ -6,14 +6,14 @@ Partial Class WorkflowTaskDialog
     Friend WithEvents SettingsTab2 As System.Windows.Forms.TabPage
     Friend WithEvents ContentPanel2 As System.Windows.Forms.Panel
     Private WithEvents TitleLabel2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents StatusLabel2 As MetroFramework.Controls.MetroLabel
+    Private WithEvents TransProcLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents UserAuthCheckBox As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents PeriodLabel As System.Windows.Forms.Label
+    Friend WithEvents RemindTimeToLabel As System.Windows.Forms.Label
     Private WithEvents UnitLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents OwnerLabel As System.Windows.Forms.Label
-    Friend WithEvents DescriptionLabel As System.Windows.Forms.Label
-    Friend WithEvents PathLabel2 As System.Windows.Forms.Label
-    Friend WithEvents FilterLabel As System.Windows.Forms.Label
+    Friend WithEvents TestSenderLabel As System.Windows.Forms.Label
+    Friend WithEvents TestCreaterLabel As System.Windows.Forms.Label
+    Friend WithEvents TestComLabel As System.Windows.Forms.Label
+    Friend WithEvents InputValLabel As System.Windows.Forms.Label
 
     Private Sub OnAuthTypeChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboAuthType.SelectedIndexChanged
         '特权身份
@@ -110,7 +110,7 @@ Partial Class WorkflowTaskDialog
         '过程巡查
         CboMean.Enabled = (FieldAuthCheckBox.CheckState <> CheckState.Unchecked) And FieldAuthCheckBox.Enabled
         cboFlds.Enabled = CboMean.Enabled
-        PathLabel.Enabled = CboMean.Enabled
+        MeanLabel.Enabled = CboMean.Enabled
         DateLabel.Enabled = CboMean.Enabled
         cmdFlds.Enabled = CboMean.Enabled
 
