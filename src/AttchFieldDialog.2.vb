@@ -18,29 +18,29 @@ Partial Friend Class AttchFieldDialog
 
         ExtDownCheckBox.Checked = b.ExtDownward
         ExtRightCheckBox.Checked = b.ExtRightward
-        ShowTablesRadio.Checked = b.Hidden
-        ShowFieldsRadio.Checked = Not b.Hidden
-        SearchTextBox.Text = b.Alias
-        FilterTextBox.BackColor = Color.FromArgb(b.LabelColor)
+        HiddenRadio.Checked = b.Hidden
+        VisibleRadio.Checked = Not b.Hidden
+        AliasTextBox.Text = b.Alias
+        LabelColorBox.BackColor = Color.FromArgb(b.LabelColor)
 
-        LeftGroup.Visible = (b.Style = CESEnum_TabStyle.TransverseExpandZone)
+        CrossShowTypeGroup.Visible = (b.Style = CESEnum_TabStyle.TransverseExpandZone)
 
-        ShowSelectedRadio.Checked = (b.ShowType = CESEnum_CrossTabShowType.OneData)
-        ShowAllRadio.Checked = (b.ShowType = CESEnum_CrossTabShowType.OneGroup)
-        ScopeCurrentRadio.Checked = (b.StatisticPos = CESEnum_StatisticPos.Right)
-        ScopeAllRadio.Checked = (b.StatisticPos = CESEnum_StatisticPos.Down)
-        ShowSystemCheck.Checked = (b.StatisticType = CESEnum_StatisticType.RowCol Or b.StatisticType = CESEnum_StatisticType.RowOnly)
-        SelectAllCheck.Checked = (b.StatisticType = CESEnum_StatisticType.RowCol Or b.StatisticType = CESEnum_StatisticType.ColOnly)
+        ByDataCountRadio.Checked = (b.ShowType = CESEnum_CrossTabShowType.OneData)
+        ByRowColRadio.Checked = (b.ShowType = CESEnum_CrossTabShowType.OneGroup)
+        StatisticAboveRadio.Checked = (b.StatisticPos = CESEnum_StatisticPos.Right)
+        StatisticBelowRadio.Checked = (b.StatisticPos = CESEnum_StatisticPos.Down)
+        SumCheck.Checked = (b.StatisticType = CESEnum_StatisticType.RowCol Or b.StatisticType = CESEnum_StatisticType.RowOnly)
+        AverageCheck.Checked = (b.StatisticType = CESEnum_StatisticType.RowCol Or b.StatisticType = CESEnum_StatisticType.ColOnly)
 
-        MatchCaseCheck.Visible = (b.Style = CESEnum_TabStyle.TransverseExpandZone)
-        MatchCaseCheck.Checked = b.NotSaveEmptyVal
+        NotSaveEmptyValCheck.Visible = (b.Style = CESEnum_TabStyle.TransverseExpandZone)
+        NotSaveEmptyValCheck.Checked = b.NotSaveEmptyVal
 
         If b.Style = CESEnum_TabStyle.ExcelRange Then
-            OptionsGroup.Visible = False
-            IncludeAttachCheck.Checked = False
+            RequiredGroup.Visible = False
+            RequiredCheck.Checked = False
         Else
-            OptionsGroup.Visible = True
-            IncludeAttachCheck.Checked = b.Required
+            RequiredGroup.Visible = True
+            RequiredCheck.Checked = b.Required
         End If
 
         SelectRowById(b.Id)
@@ -63,7 +63,7 @@ Partial Friend Class AttchFieldDialog
     Private Sub LoadFields(ByRef b As ESRtTable)
         On Error GoTo L1
 
-        TitleLabel2.Text = FormatTableCaption(b.Name)
+        TableNameLabel.Text = FormatTableCaption(b.Name)
         Dim c As List(Of Integer)
         Dim d As String = ""
 
@@ -94,7 +94,7 @@ Partial Friend Class AttchFieldDialog
         Me.FieldGrid.AutoResizeColumns()
 
         If d = "" Then
-            Me.GroupTree.Focus()
+            Me.TableTree.Focus()
             Me.FieldGrid.SelectedRow(0)
         Else
             Me.FieldGrid.SelectedRow(Me.FieldGrid.FindRow(24, d, 0))
@@ -166,7 +166,7 @@ L1:
         End If
 
         RefreshTableFields(_currentTable, True)
-        GroupTree.SelectedNode = GroupTree.GetNode(Me._currentNode.NodeKey)
+        TableTree.SelectedNode = TableTree.GetNode(Me._currentNode.NodeKey)
     End Sub
 
     Private Sub FillAttachRow(ByVal b As Integer, ByVal c As ESRtTable, ByVal e As Integer)
@@ -271,9 +271,9 @@ L1:
         With c
             d = GetLinkText(.LinkType, .FldLinks)
 
-            ' When ShowHiddenCheck is on, SetRow runs with multi-select off. The check states are
+            ' When MultiSelectCheck is on, SetRow runs with multi-select off. The check states are
             ' saved before it and restored after it.
-            If Me.ShowHiddenCheck.Checked Then
+            If Me.MultiSelectCheck.Checked Then
                 SaveOrRestoreChecks(False)
                 Me.FieldGrid.ChkMultiSelect = False
             End If
@@ -321,7 +321,7 @@ L1:
             "" _
             )
 
-            If Me.ShowHiddenCheck.Checked Then
+            If Me.MultiSelectCheck.Checked Then
                 Me.FieldGrid.ChkMultiSelect = True
                 SaveOrRestoreChecks(True)
             End If
@@ -420,7 +420,7 @@ L1:
     End Sub
 
     Private Sub LoadGroupGrid(ByRef b As ESRtTable)
-        With Me.ResultGrid
+        With Me.GroupGrid
             .RowCount = 0
 
             Dim c As Integer = b.Fields.Count, i As Integer
@@ -441,9 +441,9 @@ L1:
                 End If
             Next
 
-            If Me.ResultGrid.RowCount = 0 Then
-                Me.ResultGrid.RowCount = 1
-                Me.ResultGrid.SetRow(0, 0, 1)
+            If Me.GroupGrid.RowCount = 0 Then
+                Me.GroupGrid.RowCount = 1
+                Me.GroupGrid.SetRow(0, 0, 1)
             End If
 
             UpdateGridButtons()
@@ -553,7 +553,7 @@ L1:
         g.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R35960", "升序"), 1))
         g.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R35961", "降序"), 2))
 
-        With Me.ResultGrid
+        With Me.GroupGrid
             .ClearCols()
             .AddCol(DpiScaler.LocalizeText("R21306", "分组字段"), 100, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.egsDropDownListList _
             , ControlLibrary.MyGrid.CESEnum_GridColDataType.egdtString, DataGridViewContentAlignment.MiddleCenter _

@@ -126,7 +126,7 @@ Partial Friend Class AttchFieldDialog
 	Private Sub EditField(ByVal sQueryPK As String, Optional ByRef firstIndex As Integer = 0, Optional ByVal bIsAttchField As Boolean = False)
 		Dim sPK As String = sQueryPK
 
-		Me.GroupTree.Focus()
+		Me.TableTree.Focus()
 		Me.FieldGrid.Focus()
 
 		'是附件字段
@@ -166,7 +166,7 @@ Partial Friend Class AttchFieldDialog
 			If daForm._nameChanged Then
 				' Node keys are built from kind and id, so a rename changes only the node text,
 				' not its key.
-				Me.GroupTree.GetNode(BuildNodeKey(NodeKind.Field, dsp.Id)).Text = dsp.Name
+				Me.TableTree.GetNode(BuildNodeKey(NodeKind.Field, dsp.Id)).Text = dsp.Name
 				If Me._currentNode.NodeKey = BuildNodeKey(NodeKind.Field, dsp.Id) Then
 					Me._currentNode.SelectedName = dsp.Name
 				End If
@@ -297,12 +297,12 @@ Partial Friend Class AttchFieldDialog
 		End If
 
 		Me._currentTable.AttchFields.Remove(aAttchField)
-		Me.GroupTree.Remove(BuildNodeKey(NodeKind.AttchFld, aAttchField.Id))
+		Me.TableTree.Remove(BuildNodeKey(NodeKind.AttchFld, aAttchField.Id))
 	End Sub
 
 #End Region
 
-	Private Sub OnGridMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupTree.MouseUp
+	Private Sub OnGridMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TableTree.MouseUp
 		On Error GoTo L0
 		'当右键点击时, 不改变树节点的选择状态
 		If e.Button = MouseButtons.Right Then

@@ -137,8 +137,8 @@ Partial Friend Class AttchFieldDialog
 
 
     Private Sub BindGrids()
-        SourceBox.Grid=FieldGrid
-        TargetBox.Grid=TableGrid
+        FieldSearchBox.Grid=FieldGrid
+        TableSearchBox.Grid=TableGrid
     End Sub
 
 
@@ -181,8 +181,8 @@ Partial Friend Class AttchFieldDialog
 
     End Sub
 
-    Private Sub OnMultiSelectChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowHiddenCheck.CheckedChanged
-        FieldGrid.ChkMultiSelect=ShowHiddenCheck.Checked
+    Private Sub OnMultiSelectChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultiSelectCheck.CheckedChanged
+        FieldGrid.ChkMultiSelect=MultiSelectCheck.Checked
         ' Turning multi-select off refreshes the grid and the toolbar; turning it on needs nothing
         ' more here.
         If FieldGrid.ChkMultiSelect Then
@@ -434,18 +434,18 @@ Partial Friend Class AttchFieldDialog
 
 #Region "dgn-event"
 
-    Private Sub OnStatisticCheckChanged(sender As System.Object, e As System.EventArgs) Handles ScopeAllRadio.CheckedChanged
+    Private Sub OnStatisticCheckChanged(sender As System.Object, e As System.EventArgs) Handles StatisticBelowRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         ' Checking marks the dialog dirty only when the stored position is 0. The dependent checks
         ' follow this box either way.
         If sender.Checked AndAlso _currentTable.StatisticPos = 0 Then
             MarkDirty()
         End If
-        ShowSystemCheck.Enabled=sender.Checked
-        SelectAllCheck.Enabled = sender.Checked
+        SumCheck.Enabled=sender.Checked
+        AverageCheck.Enabled = sender.Checked
     End Sub
 
-    Private Sub OnSecondStatisticChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ScopeCurrentRadio.CheckedChanged
+    Private Sub OnSecondStatisticChanged(ByVal sender As Object, ByVal e As EventArgs) Handles StatisticAboveRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         If Not sender.Checked Then Exit Sub
         ' The dialog is marked dirty only when this box is checked while the stored position is 1.
@@ -454,31 +454,31 @@ Partial Friend Class AttchFieldDialog
         End If
     End Sub
 
-    Private Sub OnReloadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowSystemCheck.CheckedChanged
+    Private Sub OnReloadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SumCheck.CheckedChanged
         ' Events raised while the dialog is still loading must not mark it dirty.
         If Not _changeTrackingEnabled Then Exit Sub
         MarkDirty()
     End Sub
 
-    Private Sub OnReloadRequested(ByVal sender As Object, ByVal e As EventArgs) Handles SelectAllCheck.CheckedChanged
+    Private Sub OnReloadRequested(ByVal sender As Object, ByVal e As EventArgs) Handles AverageCheck.CheckedChanged
         If Not _changeTrackingEnabled Then Exit Sub  '未初始化完毕不执行
         MarkDirty()
     End Sub
 
-    Private Sub PickBackColor(ByVal sender As Object, ByVal e As EventArgs) Handles FilterTextBox.Click
+    Private Sub PickBackColor(ByVal sender As Object, ByVal e As EventArgs) Handles LabelColorBox.Click
         Dim dlg As ColorDialog=ColorPicker
         If dlg.ShowDialog()= Windows.Forms.DialogResult.OK Then
             If dlg.Color= Color.Black Then
                 dlg.Color= Color.White
             End If
-            FilterTextBox.BackColor=dlg.Color
+            LabelColorBox.BackColor=dlg.Color
             MarkDirty()
         End If
         dlg=Nothing
-        ShowFieldsRadio.Focus()  '使聚焦到一个不可操作的位置
+        VisibleRadio.Focus()  '使聚焦到一个不可操作的位置
     End Sub
 
-    Private Sub OpenComputeDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ExportMenuItem.Click
+    Private Sub OpenComputeDialog(ByVal sender As Object, ByVal e As EventArgs) Handles AddComputeFieldItem.Click
         Try
             Dim tmp As New frmDgn_AttchFldCompute
             ' On OK the attached fields are resynced from the table. Any error is shown and not
@@ -491,7 +491,7 @@ Partial Friend Class AttchFieldDialog
         End Try
     End Sub
 
-    Private Sub OpenJoinDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ExportAllMenuItem.Click
+    Private Sub OpenJoinDialog(ByVal sender As Object, ByVal e As EventArgs) Handles AddJoinFieldItem.Click
         Try
             Dim tmp As New frmDgn_AttchFldJoin
             If tmp.ShowAndReturn(_currentTable, Nothing)= Windows.Forms.DialogResult.OK Then
@@ -557,7 +557,7 @@ Partial Friend Class AttchFieldDialog
         End If
     End Sub
 
-    Private Sub OnEditorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MatchCaseCheck.CheckedChanged
+    Private Sub OnEditorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NotSaveEmptyValCheck.CheckedChanged
         MarkDirty()
     End Sub
 
@@ -568,8 +568,8 @@ Partial Friend Class AttchFieldDialog
                                            If _currentIndex > 0 Then
                                                Dim node As TreeNode
                                                Dim key As String = BuildNodeKey(NodeKind.Field, _currentIndex.ToString())
-                                               node = GroupTree.GetNode(key)
-                                               GroupTree.SelectedNode = node
+                                               node = TableTree.GetNode(key)
+                                               TableTree.SelectedNode = node
                                                ' The index is reset before EditField so the initial
                                                ' selection happens only once.
                                                _currentIndex = 0

@@ -8,60 +8,60 @@ Partial Friend Class AttchFieldDialog
 
 #Region "界面元素"
     Private WithEvents MainSplit As System.Windows.Forms.SplitContainer
-    Private WithEvents ShowTablesRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ShowFieldsRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents SearchTextBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents StatusLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents HiddenRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents VisibleRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents AliasTextBox As MetroFramework.Controls.MetroTextBox
+    Private WithEvents AliasLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents SheetCombo As ControlLibrary.MyNoEditCbo
-    Friend WithEvents OptionsGroup As ControlLibrary.MyGroupBox
-    Friend WithEvents IncludeAttachCheck As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents DescriptionLabel As MetroFramework.Controls.MetroLabel
+    Friend WithEvents RequiredGroup As ControlLibrary.MyGroupBox
+    Friend WithEvents RequiredCheck As MetroFramework.Controls.MetroCheckBox
+    Friend WithEvents RequiredHintLabel As MetroFramework.Controls.MetroLabel
 
 #End Region
 
 #Region "界面元素 2015-11-12"
-    Private WithEvents RefreshButton As System.Windows.Forms.ToolStripButton
-    Private WithEvents ContextMenu As System.Windows.Forms.ContextMenuStrip
-    Private WithEvents SortAscMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents SortDescMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents HideColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents ShowColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents FreezeColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents UnfreezeColumnMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents FilterMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents ClearFilterMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents CopyMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Private WithEvents PasteMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents UnCreateButton As System.Windows.Forms.ToolStripButton
+    Private WithEvents TreeMenu As System.Windows.Forms.ContextMenuStrip
+    Private WithEvents TreeMenuItem0 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents TreeMenuItem9 As System.Windows.Forms.ToolStripMenuItem
 
-    Friend WithEvents ResultGrid As ControlLibrary.MyGrid
-    Friend WithEvents ConfirmButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents CancelButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents SelectAllButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents ClearButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents SourceBox As ControlLibrary.SearchBoxControl
-    Friend WithEvents TargetBox As ControlLibrary.SearchBoxControl
-    Friend WithEvents ShowHiddenCheck As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents TitleLabel2 As MetroFramework.Controls.MetroLabel
+    Friend WithEvents GroupGrid As ControlLibrary.MyGrid
+    Friend WithEvents AddRowButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents MoveDownButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents MoveUpButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents RemoveRowButton As MetroFramework.Controls.MetroButton
+    Friend WithEvents FieldSearchBox As ControlLibrary.SearchBoxControl
+    Friend WithEvents TableSearchBox As ControlLibrary.SearchBoxControl
+    Friend WithEvents MultiSelectCheck As MetroFramework.Controls.MetroCheckBox
+    Private WithEvents TableNameLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents HintLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents CountLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents IconList As System.Windows.Forms.ImageList
     Private WithEvents MainToolStrip As ControlLibrary.MyToolStrip
-    Private WithEvents ShowAllRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ShowSelectedRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents LeftGroup As ControlLibrary.MyGroupBox
-    Friend WithEvents RightGroup As ControlLibrary.MyGroupBox
-    Private WithEvents ScopeAllRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents ScopeCurrentRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents SelectAllCheck As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ShowSystemCheck As MetroFramework.Controls.MetroCheckBox
-    Friend WithEvents ExportDropDown As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExportAllMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExportSeparator As System.Windows.Forms.ToolStripSeparator
-    Private WithEvents PathLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents FilterTextBox As MetroFramework.Controls.MetroTextBox
+    Private WithEvents ByRowColRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents ByDataCountRadio As MetroFramework.Controls.MetroRadioButton
+    Friend WithEvents CrossShowTypeGroup As ControlLibrary.MyGroupBox
+    Friend WithEvents StatisticGroup As ControlLibrary.MyGroupBox
+    Private WithEvents StatisticBelowRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents StatisticAboveRadio As MetroFramework.Controls.MetroRadioButton
+    Private WithEvents AverageCheck As MetroFramework.Controls.MetroCheckBox
+    Private WithEvents SumCheck As MetroFramework.Controls.MetroCheckBox
+    Friend WithEvents AttachFieldDropDown As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents AddComputeFieldItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddJoinFieldItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AttachSeparator As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents LabelColorLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents LabelColorBox As MetroFramework.Controls.MetroTextBox
     Friend WithEvents ColorPicker As System.Windows.Forms.ColorDialog
-    Friend WithEvents MatchCaseCheck As MetroFramework.Controls.MetroCheckBox
+    Friend WithEvents NotSaveEmptyValCheck As MetroFramework.Controls.MetroCheckBox
 
 #End Region
 
@@ -95,7 +95,7 @@ Partial Friend Class AttchFieldDialog
 
     Private Sub AddTableNodes()
         '添加全部表
-        GroupTree.Clear()
+        TableTree.Clear()
         AddTreeNode(NodeKind.Tables, 0, DpiScaler.LocalizeText("R35939", "全部表"), "", "", False)
 
         '加载每个表数据
@@ -123,7 +123,7 @@ Partial Friend Class AttchFieldDialog
         '添加排序
         AddTreeNode(NodeKind.OrderFolder, table.Id, DpiScaler.LocalizeText("R35942", "默认排序"), tableKey, "", False)
         ' This expands the table node after its three folders exist, so they show at once.
-        GroupTree.GetNode(tableKey).Expand()
+        TableTree.GetNode(tableKey).Expand()
 
         '添加字段
         RefreshTableFields(table)
@@ -139,13 +139,13 @@ Partial Friend Class AttchFieldDialog
         '清除所有字段
         If clearFirst Then
             ' clearFirst expects the fields folder to already hold at least one child node.
-            nextNode = GroupTree.GetNode(folderKey).Nodes(0)
+            nextNode = TableTree.GetNode(folderKey).Nodes(0)
             While Not nextNode Is Nothing
                 currentNode = nextNode
                 ' The next sibling is taken before removal, because a removed node no longer links
                 ' to its neighbours.
                 nextNode = currentNode.NextNode
-                GroupTree.Remove(currentNode.Name)
+                TableTree.Remove(currentNode.Name)
             End While
             nextNode = Nothing
             currentNode = Nothing
@@ -240,7 +240,7 @@ Partial Friend Class AttchFieldDialog
             InitializeGridColumns()
             ' Node 0 is the "all tables" node, because AddTableNodes clears the tree and adds it
             ' first.
-            SelectTreeNode2(GroupTree.Nodes(0).Name)
+            SelectTreeNode2(TableTree.Nodes(0).Name)
             BindGrids()
             ' This is reached only if every loading step above succeeded; if any of them throws,
             ' the flag is not set here.

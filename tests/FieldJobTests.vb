@@ -64,7 +64,7 @@ Public Class FieldJobTests
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "T" & rtId)
         Dim renamed As String = "R" & rtId, created As Boolean, deleteIds As String = "", changed As Boolean
         Dim msgs As New List(Of String)
-        Dim tableNode As Action(Of Form) = Sub(f) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree).SelectedNode = CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree).GetNode("N1_" & t.Id)
+        Dim tableNode As Action(Of Form) = Sub(f) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree).SelectedNode = CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree).GetNode("N1_" & t.Id)
         Using FieldTests.Drive("AttchFieldDialog", msgs,
                     tableNode,
                     Sub(f) CType(FieldTests.Member(f, "TableNameTextBox"), Control).Text = renamed,
@@ -88,7 +88,7 @@ Public Class FieldJobTests
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "P" & rtId)
         Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
-        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
         Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
         Using FieldTests.Drive("AttchFieldDialog", msgs,
                     Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
@@ -114,7 +114,7 @@ Public Class FieldJobTests
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "E" & rtId)
         Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String)
-        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
         Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
         Using FieldTests.Drive("AttchFieldDialog", msgs,
                     Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
@@ -136,7 +136,7 @@ Public Class FieldJobTests
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "Q" & rtId)
         Dim deleteIds As String = "", changed As Boolean, msgs As New List(Of String), locked As Boolean = True
-        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
         Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
         Using FieldTests.Drive("AttchFieldDialog", msgs,
                     Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
@@ -188,12 +188,12 @@ Public Class FieldJobTests
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "C" & rtId)
         Dim msgs As New List(Of String), name As String = "", deleteIds As String = "", changed As Boolean
-        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
         Dim grid = Function(f As Form) CType(FieldTests.Member(f, "FieldGrid"), ControlLibrary.MyGrid)
         Using FieldTests.Drive("AttchFieldDialog|frmDgn_AttchFldCompute", msgs,
                     Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
-                    Sub(f) CType(FieldTests.Member(f, "ShowHiddenCheck"), CheckBox).Checked = True,
-                    Sub(f) CType(FieldTests.Member(f, "ExportMenuItem"), ToolStripMenuItem).PerformClick(),
+                    Sub(f) CType(FieldTests.Member(f, "MultiSelectCheck"), CheckBox).Checked = True,
+                    Sub(f) CType(FieldTests.Member(f, "AddComputeFieldItem"), ToolStripMenuItem).PerformClick(),
                     Sub(f)
                         CType(FieldTests.Member(f, "txtName"), Control).Text = "合计"
                         CType(FieldTests.Member(f, "txtExpr"), Control).Text = "1+1"
@@ -214,7 +214,7 @@ Public Class FieldJobTests
         Dim msgs As New List(Of String), name As String = "", deleteIds As String = "", changed As Boolean
         ' A click on a tree node: the tree takes the focus, then the node is selected.
         Dim node As Func(Of String, Action(Of Form)) = Function(key) Sub(f)
-                                                                    Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+                                                                    Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
                                                                     tree.Focus()
                                                                     tree.SelectedNode = tree.GetNode(key)
                                                                 End Sub
@@ -233,7 +233,7 @@ Public Class FieldJobTests
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "T" & rtId)
         Dim msgs As New List(Of String), shown As String = "", deleteIds As String = "", changed As Boolean
-        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "GroupTree"), ControlLibrary.MyNewTree)
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
         Using FieldTests.Drive("AttchFieldDialog", msgs,
                     Sub(f) CType(FieldTests.Member(f, "TableGrid"), ControlLibrary.MyGrid).Text(0, 1) = "N" & rtId,
                     Sub(f) tree(f).SelectedNode = tree(f).GetNode("N1_" & t.Id),

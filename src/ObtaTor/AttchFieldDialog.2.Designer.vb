@@ -42,24 +42,24 @@ Partial Class AttchFieldDialog
         Me.DeleteButton = New System.Windows.Forms.ToolStripButton()
         Me.DeleteSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.CreateButton = New System.Windows.Forms.ToolStripButton()
-        Me.RefreshButton = New System.Windows.Forms.ToolStripButton()
+        Me.UnCreateButton = New System.Windows.Forms.ToolStripButton()
         Me.CreateSeparator = New System.Windows.Forms.ToolStripSeparator()
         Me.SaveButton = New System.Windows.Forms.ToolStripButton()
-        Me.ExportSeparator = New System.Windows.Forms.ToolStripSeparator()
-        Me.ExportDropDown = New System.Windows.Forms.ToolStripDropDownButton()
-        Me.ExportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExportAllMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AttachSeparator = New System.Windows.Forms.ToolStripSeparator()
+        Me.AttachFieldDropDown = New System.Windows.Forms.ToolStripDropDownButton()
+        Me.AddComputeFieldItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddJoinFieldItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.MainTabs = New System.Windows.Forms.TabControl()
         Me.TabPage0 = New System.Windows.Forms.TabPage()
-        Me.RightGroup = New ControlLibrary.MyGroupBox(Me._components)
-        Me.SelectAllCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.ShowSystemCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.ScopeAllRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.ScopeCurrentRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.OptionsGroup = New ControlLibrary.MyGroupBox(Me._components)
-        Me.MatchCaseCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.IncludeAttachCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.DescriptionLabel = New MetroFramework.Controls.MetroLabel()
+        Me.StatisticGroup = New ControlLibrary.MyGroupBox(Me._components)
+        Me.AverageCheck = New MetroFramework.Controls.MetroCheckBox()
+        Me.SumCheck = New MetroFramework.Controls.MetroCheckBox()
+        Me.StatisticBelowRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.StatisticAboveRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.RequiredGroup = New ControlLibrary.MyGroupBox(Me._components)
+        Me.NotSaveEmptyValCheck = New MetroFramework.Controls.MetroCheckBox()
+        Me.RequiredCheck = New MetroFramework.Controls.MetroCheckBox()
+        Me.RequiredHintLabel = New MetroFramework.Controls.MetroLabel()
         Me.TableNameTextBox = New MetroFramework.Controls.MetroTextBox()
         Me.CreatedCheckBox = New MetroFramework.Controls.MetroCheckBox()
         Me.Frame3 = New ControlLibrary.MyGroupBox(Me._components)
@@ -70,37 +70,37 @@ Partial Class AttchFieldDialog
         Me.Label2 = New MetroFramework.Controls.MetroLabel()
         Me.Label3 = New MetroFramework.Controls.MetroLabel()
         Me.Frame2 = New ControlLibrary.MyGroupBox(Me._components)
-        Me.FilterTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.PathLabel = New MetroFramework.Controls.MetroLabel()
-        Me.LeftGroup = New ControlLibrary.MyGroupBox(Me._components)
-        Me.ShowAllRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.ShowSelectedRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.ShowTablesRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.ShowFieldsRadio = New MetroFramework.Controls.MetroRadioButton()
-        Me.SearchTextBox = New MetroFramework.Controls.MetroTextBox()
-        Me.StatusLabel = New MetroFramework.Controls.MetroLabel()
+        Me.LabelColorBox = New MetroFramework.Controls.MetroTextBox()
+        Me.LabelColorLabel = New MetroFramework.Controls.MetroLabel()
+        Me.CrossShowTypeGroup = New ControlLibrary.MyGroupBox(Me._components)
+        Me.ByRowColRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.ByDataCountRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.HiddenRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.VisibleRadio = New MetroFramework.Controls.MetroRadioButton()
+        Me.AliasTextBox = New MetroFramework.Controls.MetroTextBox()
+        Me.AliasLabel = New MetroFramework.Controls.MetroLabel()
         Me.Label1 = New MetroFramework.Controls.MetroLabel()
         Me.FieldsTab = New System.Windows.Forms.TabPage()
-        Me.ShowHiddenCheck = New MetroFramework.Controls.MetroCheckBox()
-        Me.SourceBox = New ControlLibrary.SearchBoxControl()
-        Me.TitleLabel2 = New MetroFramework.Controls.MetroLabel()
+        Me.MultiSelectCheck = New MetroFramework.Controls.MetroCheckBox()
+        Me.FieldSearchBox = New ControlLibrary.SearchBoxControl()
+        Me.TableNameLabel = New MetroFramework.Controls.MetroLabel()
         Me.FieldGrid = New ControlLibrary.MyGrid()
-        Me.OrderTab = New System.Windows.Forms.TabPage()
-        Me.TargetBox = New ControlLibrary.SearchBoxControl()
-        Me.TitleLabel = New MetroFramework.Controls.MetroLabel()
+        Me.TablesTab = New System.Windows.Forms.TabPage()
+        Me.TableSearchBox = New ControlLibrary.SearchBoxControl()
+        Me.AllTablesLabel = New MetroFramework.Controls.MetroLabel()
         Me.TableGrid = New ControlLibrary.MyGrid()
-        Me.OrdersTab = New System.Windows.Forms.TabPage()
-        Me.OrdersPanel = New System.Windows.Forms.Panel()
-        Me.CancelButton = New MetroFramework.Controls.MetroButton()
-        Me.SelectAllButton = New MetroFramework.Controls.MetroButton()
-        Me.ClearButton = New MetroFramework.Controls.MetroButton()
-        Me.ConfirmButton = New MetroFramework.Controls.MetroButton()
-        Me.ResultGrid = New ControlLibrary.MyGrid()
-        Me.Divider2 = New MetroFramework.Controls.MetroLabel()
-        Me.OrderTypeIcon1 = New System.Windows.Forms.PictureBox()
-        Me.OrderNoCaption1 = New MetroFramework.Controls.MetroLabel()
         Me.GroupTab = New System.Windows.Forms.TabPage()
         Me.GroupPanel = New System.Windows.Forms.Panel()
+        Me.MoveDownButton = New MetroFramework.Controls.MetroButton()
+        Me.MoveUpButton = New MetroFramework.Controls.MetroButton()
+        Me.RemoveRowButton = New MetroFramework.Controls.MetroButton()
+        Me.AddRowButton = New MetroFramework.Controls.MetroButton()
+        Me.GroupGrid = New ControlLibrary.MyGrid()
+        Me.Divider2 = New MetroFramework.Controls.MetroLabel()
+        Me.GroupIcon = New System.Windows.Forms.PictureBox()
+        Me.GroupCaption = New MetroFramework.Controls.MetroLabel()
+        Me.OrderTab = New System.Windows.Forms.TabPage()
+        Me.OrderPanel = New System.Windows.Forms.Panel()
         Me.OrderNoCombo1 = New ControlLibrary.MyNoEditCbo()
         Me.OrderTypeCombo1 = New ControlLibrary.MyNoEditCbo()
         Me.OrderNoCombo2 = New ControlLibrary.MyNoEditCbo()
@@ -111,20 +111,20 @@ Partial Class AttchFieldDialog
         Me.FieldLabel0 = New MetroFramework.Controls.MetroLabel()
         Me.FieldLabel1 = New MetroFramework.Controls.MetroLabel()
         Me.FieldLabel2 = New MetroFramework.Controls.MetroLabel()
-        Me.OrderTypeIcon0 = New System.Windows.Forms.PictureBox()
-        Me.OrderNoCaption0 = New MetroFramework.Controls.MetroLabel()
-        Me.GroupTree = New ControlLibrary.MyNewTree()
-        Me.ContextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
-        Me.SortAscMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SortDescMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.HideColumnMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ShowColumnMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FreezeColumnMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.UnfreezeColumnMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.FilterMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ClearFilterMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.CopyMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.PasteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OrderIcon = New System.Windows.Forms.PictureBox()
+        Me.OrderCaption = New MetroFramework.Controls.MetroLabel()
+        Me.TableTree = New ControlLibrary.MyNewTree()
+        Me.TreeMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me.TreeMenuItem0 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem5 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem6 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem8 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TreeMenuItem9 = New System.Windows.Forms.ToolStripMenuItem()
         Me.IconList = New System.Windows.Forms.ImageList(Me._components)
         Me.TreeIcons = New System.Windows.Forms.ImageList(Me._components)
         Me.LogoImage = New System.Windows.Forms.PictureBox()
@@ -154,23 +154,23 @@ Partial Class AttchFieldDialog
         Me.MainToolStrip.SuspendLayout()
         Me.MainTabs.SuspendLayout()
         Me.TabPage0.SuspendLayout()
-        Me.RightGroup.SuspendLayout()
-        Me.OptionsGroup.SuspendLayout()
+        Me.StatisticGroup.SuspendLayout()
+        Me.RequiredGroup.SuspendLayout()
         Me.Frame3.SuspendLayout()
         Me.Frame2.SuspendLayout()
-        Me.LeftGroup.SuspendLayout()
+        Me.CrossShowTypeGroup.SuspendLayout()
         Me.FieldsTab.SuspendLayout()
         CType(Me.FieldGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.OrderTab.SuspendLayout()
+        Me.TablesTab.SuspendLayout()
         CType(Me.TableGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.OrdersTab.SuspendLayout()
-        Me.OrdersPanel.SuspendLayout()
-        CType(Me.ResultGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.OrderTypeIcon1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.GroupTab.SuspendLayout()
         Me.GroupPanel.SuspendLayout()
-        CType(Me.OrderTypeIcon0, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ContextMenu.SuspendLayout()
+        CType(Me.GroupGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GroupIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.OrderTab.SuspendLayout()
+        Me.OrderPanel.SuspendLayout()
+        CType(Me.OrderIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TreeMenu.SuspendLayout()
         CType(Me.LogoImage, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.MenuBar.SuspendLayout()
         CType(Me.MainSplit, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -181,7 +181,7 @@ Partial Class AttchFieldDialog
         '
         'tb
         '
-        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BackButton, Me.BackSeparator, Me.FieldsButton, Me.FieldsSeparator, Me.PropButton, Me.PropSeparator, Me.LinkButton, Me.LinkSeparator, Me.UpButton, Me.UpSeparator, Me.DownButton, Me.DownSeparator, Me.RefInfoButton, Me.RefInfoSeparator, Me.DeleteButton, Me.DeleteSeparator, Me.CreateButton, Me.RefreshButton, Me.CreateSeparator, Me.SaveButton, Me.ExportSeparator, Me.ExportDropDown})
+        Me.MainToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BackButton, Me.BackSeparator, Me.FieldsButton, Me.FieldsSeparator, Me.PropButton, Me.PropSeparator, Me.LinkButton, Me.LinkSeparator, Me.UpButton, Me.UpSeparator, Me.DownButton, Me.DownSeparator, Me.RefInfoButton, Me.RefInfoSeparator, Me.DeleteButton, Me.DeleteSeparator, Me.CreateButton, Me.UnCreateButton, Me.CreateSeparator, Me.SaveButton, Me.AttachSeparator, Me.AttachFieldDropDown})
         Me.MainToolStrip.LayoutStyle = System.Windows.Forms.ToolStripLayoutStyle.HorizontalStackWithOverflow
         Me.MainToolStrip.Location = New System.Drawing.Point(0, 0)
         Me.MainToolStrip.Name = "tb"
@@ -321,12 +321,12 @@ Partial Class AttchFieldDialog
         '
         'unCreate
         '
-        Me.RefreshButton.Image = CType(resources.GetObject("unCreate.Image"), System.Drawing.Image)
-        Me.RefreshButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.RefreshButton.Name = "unCreate"
-        Me.RefreshButton.Size = New System.Drawing.Size(76, 22)
-        Me.RefreshButton.Tag = "35763"
-        Me.RefreshButton.Text = "取消创建"
+        Me.UnCreateButton.Image = CType(resources.GetObject("unCreate.Image"), System.Drawing.Image)
+        Me.UnCreateButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.UnCreateButton.Name = "unCreate"
+        Me.UnCreateButton.Size = New System.Drawing.Size(76, 22)
+        Me.UnCreateButton.Tag = "35763"
+        Me.UnCreateButton.Text = "取消创建"
         '
         '_tb_Button19
         '
@@ -345,32 +345,32 @@ Partial Class AttchFieldDialog
         '
         '_tb_Button21
         '
-        Me.ExportSeparator.Name = "_tb_Button21"
-        Me.ExportSeparator.Size = New System.Drawing.Size(6, 25)
+        Me.AttachSeparator.Name = "_tb_Button21"
+        Me.AttachSeparator.Size = New System.Drawing.Size(6, 25)
         '
         'attch
         '
-        Me.ExportDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ExportMenuItem, Me.ExportAllMenuItem})
-        Me.ExportDropDown.Image = CType(resources.GetObject("attch.Image"), System.Drawing.Image)
-        Me.ExportDropDown.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ExportDropDown.Name = "attch"
-        Me.ExportDropDown.Size = New System.Drawing.Size(85, 22)
-        Me.ExportDropDown.Tag = "21334"
-        Me.ExportDropDown.Text = "附加字段"
+        Me.AttachFieldDropDown.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddComputeFieldItem, Me.AddJoinFieldItem})
+        Me.AttachFieldDropDown.Image = CType(resources.GetObject("attch.Image"), System.Drawing.Image)
+        Me.AttachFieldDropDown.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.AttachFieldDropDown.Name = "attch"
+        Me.AttachFieldDropDown.Size = New System.Drawing.Size(85, 22)
+        Me.AttachFieldDropDown.Tag = "21334"
+        Me.AttachFieldDropDown.Text = "附加字段"
         '
         'btnAddComputeFld
         '
-        Me.ExportMenuItem.Name = "btnAddComputeFld"
-        Me.ExportMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.ExportMenuItem.Tag = "21335"
-        Me.ExportMenuItem.Text = "计算字段"
+        Me.AddComputeFieldItem.Name = "btnAddComputeFld"
+        Me.AddComputeFieldItem.Size = New System.Drawing.Size(124, 22)
+        Me.AddComputeFieldItem.Tag = "21335"
+        Me.AddComputeFieldItem.Text = "计算字段"
         '
         'btnAddJoinFld
         '
-        Me.ExportAllMenuItem.Name = "btnAddJoinFld"
-        Me.ExportAllMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.ExportAllMenuItem.Tag = "21336"
-        Me.ExportAllMenuItem.Text = "引用字段"
+        Me.AddJoinFieldItem.Name = "btnAddJoinFld"
+        Me.AddJoinFieldItem.Size = New System.Drawing.Size(124, 22)
+        Me.AddJoinFieldItem.Tag = "21336"
+        Me.AddJoinFieldItem.Text = "引用字段"
         '
         'tabs
         '
@@ -380,9 +380,9 @@ Partial Class AttchFieldDialog
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.MainTabs.Controls.Add(Me.TabPage0)
         Me.MainTabs.Controls.Add(Me.FieldsTab)
-        Me.MainTabs.Controls.Add(Me.OrderTab)
-        Me.MainTabs.Controls.Add(Me.OrdersTab)
+        Me.MainTabs.Controls.Add(Me.TablesTab)
         Me.MainTabs.Controls.Add(Me.GroupTab)
+        Me.MainTabs.Controls.Add(Me.OrderTab)
         Me.MainTabs.ItemSize = New System.Drawing.Size(42, 18)
         Me.MainTabs.Location = New System.Drawing.Point(-3, 26)
         Me.MainTabs.Multiline = True
@@ -394,8 +394,8 @@ Partial Class AttchFieldDialog
         '_tabs_TabPage0
         '
         Me.TabPage0.BackColor = System.Drawing.SystemColors.Window
-        Me.TabPage0.Controls.Add(Me.RightGroup)
-        Me.TabPage0.Controls.Add(Me.OptionsGroup)
+        Me.TabPage0.Controls.Add(Me.StatisticGroup)
+        Me.TabPage0.Controls.Add(Me.RequiredGroup)
         Me.TabPage0.Controls.Add(Me.TableNameTextBox)
         Me.TabPage0.Controls.Add(Me.CreatedCheckBox)
         Me.TabPage0.Controls.Add(Me.Frame3)
@@ -410,122 +410,122 @@ Partial Class AttchFieldDialog
         '
         'grp
         '
-        Me.RightGroup.Controls.Add(Me.SelectAllCheck)
-        Me.RightGroup.Controls.Add(Me.ShowSystemCheck)
-        Me.RightGroup.Controls.Add(Me.ScopeAllRadio)
-        Me.RightGroup.Controls.Add(Me.ScopeCurrentRadio)
-        Me.RightGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.RightGroup.Location = New System.Drawing.Point(483, 82)
-        Me.RightGroup.Name = "grp"
-        Me.RightGroup.Size = New System.Drawing.Size(278, 148)
-        Me.RightGroup.TabIndex = 52
-        Me.RightGroup.TabStop = False
-        Me.RightGroup.Tag = "21330"
-        Me.RightGroup.Text = "统计显示位置"
+        Me.StatisticGroup.Controls.Add(Me.AverageCheck)
+        Me.StatisticGroup.Controls.Add(Me.SumCheck)
+        Me.StatisticGroup.Controls.Add(Me.StatisticBelowRadio)
+        Me.StatisticGroup.Controls.Add(Me.StatisticAboveRadio)
+        Me.StatisticGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.StatisticGroup.Location = New System.Drawing.Point(483, 82)
+        Me.StatisticGroup.Name = "grp"
+        Me.StatisticGroup.Size = New System.Drawing.Size(278, 148)
+        Me.StatisticGroup.TabIndex = 52
+        Me.StatisticGroup.TabStop = False
+        Me.StatisticGroup.Tag = "21330"
+        Me.StatisticGroup.Text = "统计显示位置"
         '
         'chkAverage
         '
-        Me.SelectAllCheck.BackColor = System.Drawing.Color.Transparent
-        Me.SelectAllCheck.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SelectAllCheck.Enabled = False
-        Me.SelectAllCheck.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.SelectAllCheck.Location = New System.Drawing.Point(46, 81)
-        Me.SelectAllCheck.Name = "chkAverage"
-        Me.SelectAllCheck.Size = New System.Drawing.Size(185, 21)
-        Me.SelectAllCheck.TabIndex = 60
-        Me.SelectAllCheck.Tag = "61"
-        Me.SelectAllCheck.Text = "求平均"
-        Me.SelectAllCheck.UseSelectable = True
+        Me.AverageCheck.BackColor = System.Drawing.Color.Transparent
+        Me.AverageCheck.Cursor = System.Windows.Forms.Cursors.Default
+        Me.AverageCheck.Enabled = False
+        Me.AverageCheck.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.AverageCheck.Location = New System.Drawing.Point(46, 81)
+        Me.AverageCheck.Name = "chkAverage"
+        Me.AverageCheck.Size = New System.Drawing.Size(185, 21)
+        Me.AverageCheck.TabIndex = 60
+        Me.AverageCheck.Tag = "61"
+        Me.AverageCheck.Text = "求平均"
+        Me.AverageCheck.UseSelectable = True
         '
         'chkSum
         '
-        Me.ShowSystemCheck.BackColor = System.Drawing.Color.Transparent
-        Me.ShowSystemCheck.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ShowSystemCheck.Enabled = False
-        Me.ShowSystemCheck.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ShowSystemCheck.Location = New System.Drawing.Point(46, 58)
-        Me.ShowSystemCheck.Name = "chkSum"
-        Me.ShowSystemCheck.Size = New System.Drawing.Size(185, 21)
-        Me.ShowSystemCheck.TabIndex = 60
-        Me.ShowSystemCheck.Tag = "60"
-        Me.ShowSystemCheck.Text = "求和"
-        Me.ShowSystemCheck.UseSelectable = True
+        Me.SumCheck.BackColor = System.Drawing.Color.Transparent
+        Me.SumCheck.Cursor = System.Windows.Forms.Cursors.Default
+        Me.SumCheck.Enabled = False
+        Me.SumCheck.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.SumCheck.Location = New System.Drawing.Point(46, 58)
+        Me.SumCheck.Name = "chkSum"
+        Me.SumCheck.Size = New System.Drawing.Size(185, 21)
+        Me.SumCheck.TabIndex = 60
+        Me.SumCheck.Tag = "60"
+        Me.SumCheck.Text = "求和"
+        Me.SumCheck.UseSelectable = True
         '
         'rdoStatisticBelow
         '
-        Me.ScopeAllRadio.BackColor = System.Drawing.Color.Transparent
-        Me.ScopeAllRadio.Checked = True
-        Me.ScopeAllRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ScopeAllRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ScopeAllRadio.Location = New System.Drawing.Point(24, 108)
-        Me.ScopeAllRadio.Name = "rdoStatisticBelow"
-        Me.ScopeAllRadio.Size = New System.Drawing.Size(113, 23)
-        Me.ScopeAllRadio.TabIndex = 59
-        Me.ScopeAllRadio.TabStop = True
-        Me.ScopeAllRadio.Tag = "21331"
-        Me.ScopeAllRadio.Text = "表格下方"
-        Me.ScopeAllRadio.UseSelectable = True
+        Me.StatisticBelowRadio.BackColor = System.Drawing.Color.Transparent
+        Me.StatisticBelowRadio.Checked = True
+        Me.StatisticBelowRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.StatisticBelowRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.StatisticBelowRadio.Location = New System.Drawing.Point(24, 108)
+        Me.StatisticBelowRadio.Name = "rdoStatisticBelow"
+        Me.StatisticBelowRadio.Size = New System.Drawing.Size(113, 23)
+        Me.StatisticBelowRadio.TabIndex = 59
+        Me.StatisticBelowRadio.TabStop = True
+        Me.StatisticBelowRadio.Tag = "21331"
+        Me.StatisticBelowRadio.Text = "表格下方"
+        Me.StatisticBelowRadio.UseSelectable = True
         '
         'rdoStatisticAbove
         '
-        Me.ScopeCurrentRadio.BackColor = System.Drawing.Color.Transparent
-        Me.ScopeCurrentRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ScopeCurrentRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ScopeCurrentRadio.Location = New System.Drawing.Point(24, 29)
-        Me.ScopeCurrentRadio.Name = "rdoStatisticAbove"
-        Me.ScopeCurrentRadio.Size = New System.Drawing.Size(113, 23)
-        Me.ScopeCurrentRadio.TabIndex = 59
-        Me.ScopeCurrentRadio.TabStop = True
-        Me.ScopeCurrentRadio.Tag = "21332"
-        Me.ScopeCurrentRadio.Text = "表格上方"
-        Me.ScopeCurrentRadio.UseSelectable = True
+        Me.StatisticAboveRadio.BackColor = System.Drawing.Color.Transparent
+        Me.StatisticAboveRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.StatisticAboveRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.StatisticAboveRadio.Location = New System.Drawing.Point(24, 29)
+        Me.StatisticAboveRadio.Name = "rdoStatisticAbove"
+        Me.StatisticAboveRadio.Size = New System.Drawing.Size(113, 23)
+        Me.StatisticAboveRadio.TabIndex = 59
+        Me.StatisticAboveRadio.TabStop = True
+        Me.StatisticAboveRadio.Tag = "21332"
+        Me.StatisticAboveRadio.Text = "表格上方"
+        Me.StatisticAboveRadio.UseSelectable = True
         '
         'frmRequired
         '
-        Me.OptionsGroup.Controls.Add(Me.MatchCaseCheck)
-        Me.OptionsGroup.Controls.Add(Me.IncludeAttachCheck)
-        Me.OptionsGroup.Controls.Add(Me.DescriptionLabel)
-        Me.OptionsGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.OptionsGroup.Location = New System.Drawing.Point(28, 450)
-        Me.OptionsGroup.Name = "frmRequired"
-        Me.OptionsGroup.Size = New System.Drawing.Size(449, 106)
-        Me.OptionsGroup.TabIndex = 51
-        Me.OptionsGroup.TabStop = False
-        Me.OptionsGroup.Tag = "21302"
-        Me.OptionsGroup.Text = "填报设置"
+        Me.RequiredGroup.Controls.Add(Me.NotSaveEmptyValCheck)
+        Me.RequiredGroup.Controls.Add(Me.RequiredCheck)
+        Me.RequiredGroup.Controls.Add(Me.RequiredHintLabel)
+        Me.RequiredGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.RequiredGroup.Location = New System.Drawing.Point(28, 450)
+        Me.RequiredGroup.Name = "frmRequired"
+        Me.RequiredGroup.Size = New System.Drawing.Size(449, 106)
+        Me.RequiredGroup.TabIndex = 51
+        Me.RequiredGroup.TabStop = False
+        Me.RequiredGroup.Tag = "21302"
+        Me.RequiredGroup.Text = "填报设置"
         '
         'chkNotSaveEmptyVal
         '
-        Me.MatchCaseCheck.AutoSize = True
-        Me.MatchCaseCheck.Location = New System.Drawing.Point(26, 75)
-        Me.MatchCaseCheck.Name = "chkNotSaveEmptyVal"
-        Me.MatchCaseCheck.Size = New System.Drawing.Size(84, 17)
-        Me.MatchCaseCheck.TabIndex = 1
-        Me.MatchCaseCheck.Tag = "21339"
-        Me.MatchCaseCheck.Text = "不保存空值"
-        Me.MatchCaseCheck.UseSelectable = True
+        Me.NotSaveEmptyValCheck.AutoSize = True
+        Me.NotSaveEmptyValCheck.Location = New System.Drawing.Point(26, 75)
+        Me.NotSaveEmptyValCheck.Name = "chkNotSaveEmptyVal"
+        Me.NotSaveEmptyValCheck.Size = New System.Drawing.Size(84, 17)
+        Me.NotSaveEmptyValCheck.TabIndex = 1
+        Me.NotSaveEmptyValCheck.Tag = "21339"
+        Me.NotSaveEmptyValCheck.Text = "不保存空值"
+        Me.NotSaveEmptyValCheck.UseSelectable = True
         '
         'chkRequired
         '
-        Me.IncludeAttachCheck.AutoSize = True
-        Me.IncludeAttachCheck.Location = New System.Drawing.Point(26, 31)
-        Me.IncludeAttachCheck.Name = "chkRequired"
-        Me.IncludeAttachCheck.Size = New System.Drawing.Size(48, 17)
-        Me.IncludeAttachCheck.TabIndex = 1
-        Me.IncludeAttachCheck.Tag = "35966"
-        Me.IncludeAttachCheck.Text = "必填"
-        Me.IncludeAttachCheck.UseSelectable = True
+        Me.RequiredCheck.AutoSize = True
+        Me.RequiredCheck.Location = New System.Drawing.Point(26, 31)
+        Me.RequiredCheck.Name = "chkRequired"
+        Me.RequiredCheck.Size = New System.Drawing.Size(48, 17)
+        Me.RequiredCheck.TabIndex = 1
+        Me.RequiredCheck.Tag = "35966"
+        Me.RequiredCheck.Text = "必填"
+        Me.RequiredCheck.UseSelectable = True
         '
         'Label5
         '
-        Me.DescriptionLabel.AutoSize = True
-        Me.DescriptionLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.DescriptionLabel.Location = New System.Drawing.Point(39, 51)
-        Me.DescriptionLabel.Name = "Label5"
-        Me.DescriptionLabel.Size = New System.Drawing.Size(224, 17)
-        Me.DescriptionLabel.TabIndex = 0
-        Me.DescriptionLabel.Tag = "21303"
-        Me.DescriptionLabel.Text = "要求填报时至少输入一行，否则不能保存"
+        Me.RequiredHintLabel.AutoSize = True
+        Me.RequiredHintLabel.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.RequiredHintLabel.Location = New System.Drawing.Point(39, 51)
+        Me.RequiredHintLabel.Name = "Label5"
+        Me.RequiredHintLabel.Size = New System.Drawing.Size(224, 17)
+        Me.RequiredHintLabel.TabIndex = 0
+        Me.RequiredHintLabel.Tag = "21303"
+        Me.RequiredHintLabel.Text = "要求填报时至少输入一行，否则不能保存"
         '
         'txtTableName
         '
@@ -675,13 +675,13 @@ Partial Class AttchFieldDialog
         'Frame2
         '
         Me.Frame2.BackColor = System.Drawing.Color.Transparent
-        Me.Frame2.Controls.Add(Me.FilterTextBox)
-        Me.Frame2.Controls.Add(Me.PathLabel)
-        Me.Frame2.Controls.Add(Me.LeftGroup)
-        Me.Frame2.Controls.Add(Me.ShowTablesRadio)
-        Me.Frame2.Controls.Add(Me.ShowFieldsRadio)
-        Me.Frame2.Controls.Add(Me.SearchTextBox)
-        Me.Frame2.Controls.Add(Me.StatusLabel)
+        Me.Frame2.Controls.Add(Me.LabelColorBox)
+        Me.Frame2.Controls.Add(Me.LabelColorLabel)
+        Me.Frame2.Controls.Add(Me.CrossShowTypeGroup)
+        Me.Frame2.Controls.Add(Me.HiddenRadio)
+        Me.Frame2.Controls.Add(Me.VisibleRadio)
+        Me.Frame2.Controls.Add(Me.AliasTextBox)
+        Me.Frame2.Controls.Add(Me.AliasLabel)
         Me.Frame2.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me.Frame2.ForeColor = System.Drawing.SystemColors.ControlText
         Me.Frame2.Location = New System.Drawing.Point(28, 236)
@@ -694,163 +694,163 @@ Partial Class AttchFieldDialog
         '
         'txtLabelColor
         '
-        Me.FilterTextBox.BackColor = System.Drawing.Color.White
+        Me.LabelColorBox.BackColor = System.Drawing.Color.White
         '
         '
         '
-        Me.FilterTextBox.CustomButton.Image = Nothing
-        Me.FilterTextBox.CustomButton.Location = New System.Drawing.Point(247, 1)
-        Me.FilterTextBox.CustomButton.Name = ""
-        Me.FilterTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.FilterTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.FilterTextBox.CustomButton.TabIndex = 1
-        Me.FilterTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.FilterTextBox.CustomButton.UseSelectable = True
-        Me.FilterTextBox.CustomButton.Visible = False
-        Me.FilterTextBox.Lines = New String(-1) {}
-        Me.FilterTextBox.Location = New System.Drawing.Point(117, 111)
-        Me.FilterTextBox.MaxLength = 32767
-        Me.FilterTextBox.Name = "txtLabelColor"
-        Me.FilterTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.FilterTextBox.ReadOnly = True
-        Me.FilterTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.FilterTextBox.SelectedText = ""
-        Me.FilterTextBox.SelectionLength = 0
-        Me.FilterTextBox.SelectionStart = 0
-        Me.FilterTextBox.ShortcutsEnabled = True
-        Me.FilterTextBox.Size = New System.Drawing.Size(271, 25)
-        Me.FilterTextBox.TabIndex = 63
-        Me.FilterTextBox.UseCustomBackColor = True
-        Me.FilterTextBox.UseSelectable = True
-        Me.FilterTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.FilterTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.FilterTextBox.WordWrap = True
+        Me.LabelColorBox.CustomButton.Image = Nothing
+        Me.LabelColorBox.CustomButton.Location = New System.Drawing.Point(247, 1)
+        Me.LabelColorBox.CustomButton.Name = ""
+        Me.LabelColorBox.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.LabelColorBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.LabelColorBox.CustomButton.TabIndex = 1
+        Me.LabelColorBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.LabelColorBox.CustomButton.UseSelectable = True
+        Me.LabelColorBox.CustomButton.Visible = False
+        Me.LabelColorBox.Lines = New String(-1) {}
+        Me.LabelColorBox.Location = New System.Drawing.Point(117, 111)
+        Me.LabelColorBox.MaxLength = 32767
+        Me.LabelColorBox.Name = "txtLabelColor"
+        Me.LabelColorBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.LabelColorBox.ReadOnly = True
+        Me.LabelColorBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.LabelColorBox.SelectedText = ""
+        Me.LabelColorBox.SelectionLength = 0
+        Me.LabelColorBox.SelectionStart = 0
+        Me.LabelColorBox.ShortcutsEnabled = True
+        Me.LabelColorBox.Size = New System.Drawing.Size(271, 25)
+        Me.LabelColorBox.TabIndex = 63
+        Me.LabelColorBox.UseCustomBackColor = True
+        Me.LabelColorBox.UseSelectable = True
+        Me.LabelColorBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.LabelColorBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.LabelColorBox.WordWrap = True
         '
         'MetroLabel1
         '
-        Me.PathLabel.AutoSize = True
-        Me.PathLabel.BackColor = System.Drawing.Color.Transparent
-        Me.PathLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PathLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PathLabel.Location = New System.Drawing.Point(39, 113)
-        Me.PathLabel.Name = "MetroLabel1"
-        Me.PathLabel.Size = New System.Drawing.Size(79, 20)
-        Me.PathLabel.TabIndex = 62
-        Me.PathLabel.Tag = "21333"
-        Me.PathLabel.Text = "标签颜色："
+        Me.LabelColorLabel.AutoSize = True
+        Me.LabelColorLabel.BackColor = System.Drawing.Color.Transparent
+        Me.LabelColorLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.LabelColorLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.LabelColorLabel.Location = New System.Drawing.Point(39, 113)
+        Me.LabelColorLabel.Name = "MetroLabel1"
+        Me.LabelColorLabel.Size = New System.Drawing.Size(79, 20)
+        Me.LabelColorLabel.TabIndex = 62
+        Me.LabelColorLabel.Tag = "21333"
+        Me.LabelColorLabel.Text = "标签颜色："
         '
         'grpShowType
         '
-        Me.LeftGroup.Controls.Add(Me.ShowAllRadio)
-        Me.LeftGroup.Controls.Add(Me.ShowSelectedRadio)
-        Me.LeftGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
-        Me.LeftGroup.Location = New System.Drawing.Point(34, 145)
-        Me.LeftGroup.Name = "grpShowType"
-        Me.LeftGroup.Size = New System.Drawing.Size(354, 47)
-        Me.LeftGroup.TabIndex = 52
-        Me.LeftGroup.TabStop = False
-        Me.LeftGroup.Tag = "21327"
-        Me.LeftGroup.Text = "交叉表显示方式"
+        Me.CrossShowTypeGroup.Controls.Add(Me.ByRowColRadio)
+        Me.CrossShowTypeGroup.Controls.Add(Me.ByDataCountRadio)
+        Me.CrossShowTypeGroup.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
+        Me.CrossShowTypeGroup.Location = New System.Drawing.Point(34, 145)
+        Me.CrossShowTypeGroup.Name = "grpShowType"
+        Me.CrossShowTypeGroup.Size = New System.Drawing.Size(354, 47)
+        Me.CrossShowTypeGroup.TabIndex = 52
+        Me.CrossShowTypeGroup.TabStop = False
+        Me.CrossShowTypeGroup.Tag = "21327"
+        Me.CrossShowTypeGroup.Text = "交叉表显示方式"
         '
         'rdoByRowCol
         '
-        Me.ShowAllRadio.BackColor = System.Drawing.Color.Transparent
-        Me.ShowAllRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ShowAllRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ShowAllRadio.Location = New System.Drawing.Point(211, 18)
-        Me.ShowAllRadio.Name = "rdoByRowCol"
-        Me.ShowAllRadio.Size = New System.Drawing.Size(113, 23)
-        Me.ShowAllRadio.TabIndex = 59
-        Me.ShowAllRadio.TabStop = True
-        Me.ShowAllRadio.Tag = "21329"
-        Me.ShowAllRadio.Text = "按行列"
-        Me.ShowAllRadio.UseSelectable = True
+        Me.ByRowColRadio.BackColor = System.Drawing.Color.Transparent
+        Me.ByRowColRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ByRowColRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ByRowColRadio.Location = New System.Drawing.Point(211, 18)
+        Me.ByRowColRadio.Name = "rdoByRowCol"
+        Me.ByRowColRadio.Size = New System.Drawing.Size(113, 23)
+        Me.ByRowColRadio.TabIndex = 59
+        Me.ByRowColRadio.TabStop = True
+        Me.ByRowColRadio.Tag = "21329"
+        Me.ByRowColRadio.Text = "按行列"
+        Me.ByRowColRadio.UseSelectable = True
         '
         'rdoByDataCount
         '
-        Me.ShowSelectedRadio.BackColor = System.Drawing.Color.Transparent
-        Me.ShowSelectedRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ShowSelectedRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ShowSelectedRadio.Location = New System.Drawing.Point(83, 18)
-        Me.ShowSelectedRadio.Name = "rdoByDataCount"
-        Me.ShowSelectedRadio.Size = New System.Drawing.Size(113, 23)
-        Me.ShowSelectedRadio.TabIndex = 59
-        Me.ShowSelectedRadio.TabStop = True
-        Me.ShowSelectedRadio.Tag = "21328"
-        Me.ShowSelectedRadio.Text = "按数据条数"
-        Me.ShowSelectedRadio.UseSelectable = True
+        Me.ByDataCountRadio.BackColor = System.Drawing.Color.Transparent
+        Me.ByDataCountRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ByDataCountRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ByDataCountRadio.Location = New System.Drawing.Point(83, 18)
+        Me.ByDataCountRadio.Name = "rdoByDataCount"
+        Me.ByDataCountRadio.Size = New System.Drawing.Size(113, 23)
+        Me.ByDataCountRadio.TabIndex = 59
+        Me.ByDataCountRadio.TabStop = True
+        Me.ByDataCountRadio.Tag = "21328"
+        Me.ByDataCountRadio.Text = "按数据条数"
+        Me.ByDataCountRadio.UseSelectable = True
         '
         'optHidden
         '
-        Me.ShowTablesRadio.BackColor = System.Drawing.Color.Transparent
-        Me.ShowTablesRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ShowTablesRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ShowTablesRadio.Location = New System.Drawing.Point(24, 28)
-        Me.ShowTablesRadio.Name = "optHidden"
-        Me.ShowTablesRadio.Size = New System.Drawing.Size(113, 23)
-        Me.ShowTablesRadio.TabIndex = 59
-        Me.ShowTablesRadio.TabStop = True
-        Me.ShowTablesRadio.Tag = "35922"
-        Me.ShowTablesRadio.Text = "隐藏 35922"
-        Me.ShowTablesRadio.UseSelectable = True
+        Me.HiddenRadio.BackColor = System.Drawing.Color.Transparent
+        Me.HiddenRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.HiddenRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.HiddenRadio.Location = New System.Drawing.Point(24, 28)
+        Me.HiddenRadio.Name = "optHidden"
+        Me.HiddenRadio.Size = New System.Drawing.Size(113, 23)
+        Me.HiddenRadio.TabIndex = 59
+        Me.HiddenRadio.TabStop = True
+        Me.HiddenRadio.Tag = "35922"
+        Me.HiddenRadio.Text = "隐藏 35922"
+        Me.HiddenRadio.UseSelectable = True
         '
         'optVisible
         '
-        Me.ShowFieldsRadio.BackColor = System.Drawing.Color.Transparent
-        Me.ShowFieldsRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ShowFieldsRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ShowFieldsRadio.Location = New System.Drawing.Point(24, 49)
-        Me.ShowFieldsRadio.Name = "optVisible"
-        Me.ShowFieldsRadio.Size = New System.Drawing.Size(121, 24)
-        Me.ShowFieldsRadio.TabIndex = 58
-        Me.ShowFieldsRadio.TabStop = True
-        Me.ShowFieldsRadio.Tag = "35923"
-        Me.ShowFieldsRadio.Text = "显示 35923"
-        Me.ShowFieldsRadio.UseSelectable = True
+        Me.VisibleRadio.BackColor = System.Drawing.Color.Transparent
+        Me.VisibleRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.VisibleRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.VisibleRadio.Location = New System.Drawing.Point(24, 49)
+        Me.VisibleRadio.Name = "optVisible"
+        Me.VisibleRadio.Size = New System.Drawing.Size(121, 24)
+        Me.VisibleRadio.TabIndex = 58
+        Me.VisibleRadio.TabStop = True
+        Me.VisibleRadio.Tag = "35923"
+        Me.VisibleRadio.Text = "显示 35923"
+        Me.VisibleRadio.UseSelectable = True
         '
         'txtAlias
         '
         '
         '
         '
-        Me.SearchTextBox.CustomButton.Image = Nothing
-        Me.SearchTextBox.CustomButton.Location = New System.Drawing.Point(247, 1)
-        Me.SearchTextBox.CustomButton.Name = ""
-        Me.SearchTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
-        Me.SearchTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.SearchTextBox.CustomButton.TabIndex = 1
-        Me.SearchTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.SearchTextBox.CustomButton.UseSelectable = True
-        Me.SearchTextBox.CustomButton.Visible = False
-        Me.SearchTextBox.Lines = New String(-1) {}
-        Me.SearchTextBox.Location = New System.Drawing.Point(117, 78)
-        Me.SearchTextBox.MaxLength = 32767
-        Me.SearchTextBox.Name = "txtAlias"
-        Me.SearchTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.SearchTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.SearchTextBox.SelectedText = ""
-        Me.SearchTextBox.SelectionLength = 0
-        Me.SearchTextBox.SelectionStart = 0
-        Me.SearchTextBox.ShortcutsEnabled = True
-        Me.SearchTextBox.Size = New System.Drawing.Size(271, 25)
-        Me.SearchTextBox.TabIndex = 60
-        Me.SearchTextBox.UseSelectable = True
-        Me.SearchTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.SearchTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.SearchTextBox.WordWrap = True
+        Me.AliasTextBox.CustomButton.Image = Nothing
+        Me.AliasTextBox.CustomButton.Location = New System.Drawing.Point(247, 1)
+        Me.AliasTextBox.CustomButton.Name = ""
+        Me.AliasTextBox.CustomButton.Size = New System.Drawing.Size(23, 23)
+        Me.AliasTextBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.AliasTextBox.CustomButton.TabIndex = 1
+        Me.AliasTextBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.AliasTextBox.CustomButton.UseSelectable = True
+        Me.AliasTextBox.CustomButton.Visible = False
+        Me.AliasTextBox.Lines = New String(-1) {}
+        Me.AliasTextBox.Location = New System.Drawing.Point(117, 78)
+        Me.AliasTextBox.MaxLength = 32767
+        Me.AliasTextBox.Name = "txtAlias"
+        Me.AliasTextBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.AliasTextBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.AliasTextBox.SelectedText = ""
+        Me.AliasTextBox.SelectionLength = 0
+        Me.AliasTextBox.SelectionStart = 0
+        Me.AliasTextBox.ShortcutsEnabled = True
+        Me.AliasTextBox.Size = New System.Drawing.Size(271, 25)
+        Me.AliasTextBox.TabIndex = 60
+        Me.AliasTextBox.UseSelectable = True
+        Me.AliasTextBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.AliasTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.AliasTextBox.WordWrap = True
         '
         'Label4
         '
-        Me.StatusLabel.AutoSize = True
-        Me.StatusLabel.BackColor = System.Drawing.Color.Transparent
-        Me.StatusLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.StatusLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.StatusLabel.Location = New System.Drawing.Point(39, 80)
-        Me.StatusLabel.Name = "Label4"
-        Me.StatusLabel.Size = New System.Drawing.Size(123, 20)
-        Me.StatusLabel.TabIndex = 61
-        Me.StatusLabel.Tag = "35924"
-        Me.StatusLabel.Text = "显示别名： 35924"
+        Me.AliasLabel.AutoSize = True
+        Me.AliasLabel.BackColor = System.Drawing.Color.Transparent
+        Me.AliasLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.AliasLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.AliasLabel.Location = New System.Drawing.Point(39, 80)
+        Me.AliasLabel.Name = "Label4"
+        Me.AliasLabel.Size = New System.Drawing.Size(123, 20)
+        Me.AliasLabel.TabIndex = 61
+        Me.AliasLabel.Tag = "35924"
+        Me.AliasLabel.Text = "显示别名： 35924"
         '
         'Label1
         '
@@ -868,9 +868,9 @@ Partial Class AttchFieldDialog
         '_tabs_TabPage1
         '
         Me.FieldsTab.BackColor = System.Drawing.SystemColors.Window
-        Me.FieldsTab.Controls.Add(Me.ShowHiddenCheck)
-        Me.FieldsTab.Controls.Add(Me.SourceBox)
-        Me.FieldsTab.Controls.Add(Me.TitleLabel2)
+        Me.FieldsTab.Controls.Add(Me.MultiSelectCheck)
+        Me.FieldsTab.Controls.Add(Me.FieldSearchBox)
+        Me.FieldsTab.Controls.Add(Me.TableNameLabel)
         Me.FieldsTab.Controls.Add(Me.FieldGrid)
         Me.FieldsTab.Location = New System.Drawing.Point(4, 4)
         Me.FieldsTab.Name = "_tabs_TabPage1"
@@ -881,45 +881,45 @@ Partial Class AttchFieldDialog
         '
         'chkMultiSelect
         '
-        Me.ShowHiddenCheck.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.ShowHiddenCheck.AutoSize = True
-        Me.ShowHiddenCheck.Location = New System.Drawing.Point(315, 13)
-        Me.ShowHiddenCheck.Name = "chkMultiSelect"
-        Me.ShowHiddenCheck.Size = New System.Drawing.Size(99, 17)
-        Me.ShowHiddenCheck.TabIndex = 54
-        Me.ShowHiddenCheck.Tag = "21319"
-        Me.ShowHiddenCheck.Text = "可多选 21319"
-        Me.ShowHiddenCheck.UseSelectable = True
+        Me.MultiSelectCheck.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.MultiSelectCheck.AutoSize = True
+        Me.MultiSelectCheck.Location = New System.Drawing.Point(315, 13)
+        Me.MultiSelectCheck.Name = "chkMultiSelect"
+        Me.MultiSelectCheck.Size = New System.Drawing.Size(99, 17)
+        Me.MultiSelectCheck.TabIndex = 54
+        Me.MultiSelectCheck.Tag = "21319"
+        Me.MultiSelectCheck.Text = "可多选 21319"
+        Me.MultiSelectCheck.UseSelectable = True
         '
         'SearchBoxFlds
         '
-        Me.SourceBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.SourceBox.AutoValidate = System.Windows.Forms.AutoValidate.EnableAllowFocusChange
-        Me.SourceBox.BackColor = System.Drawing.SystemColors.Control
-        Me.SourceBox.CanCollopse = False
-        Me.SourceBox.CanUpDownWhenNoResult = False
-        Me.SourceBox.CircularSearch = True
-        Me.SourceBox.Collopsed = False
-        Me.SourceBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.SourceBox.Grid = Nothing
-        Me.SourceBox.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.SourceBox.Location = New System.Drawing.Point(456, 11)
-        Me.SourceBox.Margin = New System.Windows.Forms.Padding(0)
-        Me.SourceBox.Name = "SearchBoxFlds"
-        Me.SourceBox.SearchTxtContent = ""
-        Me.SourceBox.SelectedIndex = 1
-        Me.SourceBox.Size = New System.Drawing.Size(326, 21)
-        Me.SourceBox.TabIndex = 53
+        Me.FieldSearchBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.FieldSearchBox.AutoValidate = System.Windows.Forms.AutoValidate.EnableAllowFocusChange
+        Me.FieldSearchBox.BackColor = System.Drawing.SystemColors.Control
+        Me.FieldSearchBox.CanCollopse = False
+        Me.FieldSearchBox.CanUpDownWhenNoResult = False
+        Me.FieldSearchBox.CircularSearch = True
+        Me.FieldSearchBox.Collopsed = False
+        Me.FieldSearchBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FieldSearchBox.Grid = Nothing
+        Me.FieldSearchBox.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.FieldSearchBox.Location = New System.Drawing.Point(456, 11)
+        Me.FieldSearchBox.Margin = New System.Windows.Forms.Padding(0)
+        Me.FieldSearchBox.Name = "SearchBoxFlds"
+        Me.FieldSearchBox.SearchTxtContent = ""
+        Me.FieldSearchBox.SelectedIndex = 1
+        Me.FieldSearchBox.Size = New System.Drawing.Size(326, 21)
+        Me.FieldSearchBox.TabIndex = 53
         '
         'lblTabName
         '
-        Me.TitleLabel2.AutoSize = True
-        Me.TitleLabel2.BackColor = System.Drawing.Color.Transparent
-        Me.TitleLabel2.Location = New System.Drawing.Point(10, 12)
-        Me.TitleLabel2.Name = "lblTabName"
-        Me.TitleLabel2.Size = New System.Drawing.Size(45, 20)
-        Me.TitleLabel2.TabIndex = 52
-        Me.TitleLabel2.Text = "Label"
+        Me.TableNameLabel.AutoSize = True
+        Me.TableNameLabel.BackColor = System.Drawing.Color.Transparent
+        Me.TableNameLabel.Location = New System.Drawing.Point(10, 12)
+        Me.TableNameLabel.Name = "lblTabName"
+        Me.TableNameLabel.Size = New System.Drawing.Size(45, 20)
+        Me.TableNameLabel.TabIndex = 52
+        Me.TableNameLabel.Text = "Label"
         '
         'grdFld
         '
@@ -980,49 +980,49 @@ Partial Class AttchFieldDialog
         '
         '_tabs_TabPage2
         '
-        Me.OrderTab.BackColor = System.Drawing.SystemColors.Window
-        Me.OrderTab.Controls.Add(Me.TargetBox)
-        Me.OrderTab.Controls.Add(Me.TitleLabel)
-        Me.OrderTab.Controls.Add(Me.TableGrid)
-        Me.OrderTab.Location = New System.Drawing.Point(4, 4)
-        Me.OrderTab.Name = "_tabs_TabPage2"
-        Me.OrderTab.Size = New System.Drawing.Size(785, 571)
-        Me.OrderTab.TabIndex = 2
-        Me.OrderTab.Tag = "R35911"
-        Me.OrderTab.Text = "35911"
+        Me.TablesTab.BackColor = System.Drawing.SystemColors.Window
+        Me.TablesTab.Controls.Add(Me.TableSearchBox)
+        Me.TablesTab.Controls.Add(Me.AllTablesLabel)
+        Me.TablesTab.Controls.Add(Me.TableGrid)
+        Me.TablesTab.Location = New System.Drawing.Point(4, 4)
+        Me.TablesTab.Name = "_tabs_TabPage2"
+        Me.TablesTab.Size = New System.Drawing.Size(785, 571)
+        Me.TablesTab.TabIndex = 2
+        Me.TablesTab.Tag = "R35911"
+        Me.TablesTab.Text = "35911"
         '
         'SearchBoxTables
         '
-        Me.TargetBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.TargetBox.AutoValidate = System.Windows.Forms.AutoValidate.EnableAllowFocusChange
-        Me.TargetBox.BackColor = System.Drawing.SystemColors.Control
-        Me.TargetBox.CanCollopse = False
-        Me.TargetBox.CanUpDownWhenNoResult = False
-        Me.TargetBox.CircularSearch = True
-        Me.TargetBox.Collopsed = False
-        Me.TargetBox.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TargetBox.Grid = Nothing
-        Me.TargetBox.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.TargetBox.Location = New System.Drawing.Point(477, 14)
-        Me.TargetBox.Margin = New System.Windows.Forms.Padding(0)
-        Me.TargetBox.Name = "SearchBoxTables"
-        Me.TargetBox.SearchTxtContent = ""
-        Me.TargetBox.SelectedIndex = 1
-        Me.TargetBox.Size = New System.Drawing.Size(305, 21)
-        Me.TargetBox.TabIndex = 6
+        Me.TableSearchBox.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.TableSearchBox.AutoValidate = System.Windows.Forms.AutoValidate.EnableAllowFocusChange
+        Me.TableSearchBox.BackColor = System.Drawing.SystemColors.Control
+        Me.TableSearchBox.CanCollopse = False
+        Me.TableSearchBox.CanUpDownWhenNoResult = False
+        Me.TableSearchBox.CircularSearch = True
+        Me.TableSearchBox.Collopsed = False
+        Me.TableSearchBox.Cursor = System.Windows.Forms.Cursors.Default
+        Me.TableSearchBox.Grid = Nothing
+        Me.TableSearchBox.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.TableSearchBox.Location = New System.Drawing.Point(477, 14)
+        Me.TableSearchBox.Margin = New System.Windows.Forms.Padding(0)
+        Me.TableSearchBox.Name = "SearchBoxTables"
+        Me.TableSearchBox.SearchTxtContent = ""
+        Me.TableSearchBox.SelectedIndex = 1
+        Me.TableSearchBox.Size = New System.Drawing.Size(305, 21)
+        Me.TableSearchBox.TabIndex = 6
         '
         'Label21
         '
-        Me.TitleLabel.AutoSize = True
-        Me.TitleLabel.BackColor = System.Drawing.Color.Transparent
-        Me.TitleLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TitleLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TitleLabel.Location = New System.Drawing.Point(10, 13)
-        Me.TitleLabel.Name = "Label21"
-        Me.TitleLabel.Size = New System.Drawing.Size(133, 20)
-        Me.TitleLabel.TabIndex = 5
-        Me.TitleLabel.Tag = "35928"
-        Me.TitleLabel.Text = "全部数据表：35928"
+        Me.AllTablesLabel.AutoSize = True
+        Me.AllTablesLabel.BackColor = System.Drawing.Color.Transparent
+        Me.AllTablesLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.AllTablesLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.AllTablesLabel.Location = New System.Drawing.Point(10, 13)
+        Me.AllTablesLabel.Name = "Label21"
+        Me.AllTablesLabel.Size = New System.Drawing.Size(133, 20)
+        Me.AllTablesLabel.TabIndex = 5
+        Me.AllTablesLabel.Tag = "35928"
+        Me.AllTablesLabel.Text = "全部数据表：35928"
         '
         'grdTable
         '
@@ -1082,95 +1082,95 @@ Partial Class AttchFieldDialog
         '
         '_tabs_TabPage3
         '
-        Me.OrdersTab.BackColor = System.Drawing.SystemColors.Window
-        Me.OrdersTab.Controls.Add(Me.OrdersPanel)
-        Me.OrdersTab.Location = New System.Drawing.Point(4, 4)
-        Me.OrdersTab.Name = "_tabs_TabPage3"
-        Me.OrdersTab.Size = New System.Drawing.Size(785, 571)
-        Me.OrdersTab.TabIndex = 3
-        Me.OrdersTab.Tag = "R35912"
-        Me.OrdersTab.Text = "35912"
+        Me.GroupTab.BackColor = System.Drawing.SystemColors.Window
+        Me.GroupTab.Controls.Add(Me.GroupPanel)
+        Me.GroupTab.Location = New System.Drawing.Point(4, 4)
+        Me.GroupTab.Name = "_tabs_TabPage3"
+        Me.GroupTab.Size = New System.Drawing.Size(785, 571)
+        Me.GroupTab.TabIndex = 3
+        Me.GroupTab.Tag = "R35912"
+        Me.GroupTab.Text = "35912"
         '
         '_fraTab_3
         '
-        Me.OrdersPanel.BackColor = System.Drawing.Color.Transparent
-        Me.OrdersPanel.Controls.Add(Me.CancelButton)
-        Me.OrdersPanel.Controls.Add(Me.SelectAllButton)
-        Me.OrdersPanel.Controls.Add(Me.ClearButton)
-        Me.OrdersPanel.Controls.Add(Me.ConfirmButton)
-        Me.OrdersPanel.Controls.Add(Me.ResultGrid)
-        Me.OrdersPanel.Controls.Add(Me.Divider2)
-        Me.OrdersPanel.Controls.Add(Me.OrderTypeIcon1)
-        Me.OrdersPanel.Controls.Add(Me.OrderNoCaption1)
-        Me.OrdersPanel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.OrdersPanel.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.OrdersPanel.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.OrdersPanel.Location = New System.Drawing.Point(0, 0)
-        Me.OrdersPanel.Name = "_fraTab_3"
-        Me.OrdersPanel.Size = New System.Drawing.Size(785, 571)
-        Me.OrdersPanel.TabIndex = 8
+        Me.GroupPanel.BackColor = System.Drawing.Color.Transparent
+        Me.GroupPanel.Controls.Add(Me.MoveDownButton)
+        Me.GroupPanel.Controls.Add(Me.MoveUpButton)
+        Me.GroupPanel.Controls.Add(Me.RemoveRowButton)
+        Me.GroupPanel.Controls.Add(Me.AddRowButton)
+        Me.GroupPanel.Controls.Add(Me.GroupGrid)
+        Me.GroupPanel.Controls.Add(Me.Divider2)
+        Me.GroupPanel.Controls.Add(Me.GroupIcon)
+        Me.GroupPanel.Controls.Add(Me.GroupCaption)
+        Me.GroupPanel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.GroupPanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupPanel.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.GroupPanel.Location = New System.Drawing.Point(0, 0)
+        Me.GroupPanel.Name = "_fraTab_3"
+        Me.GroupPanel.Size = New System.Drawing.Size(785, 571)
+        Me.GroupPanel.TabIndex = 8
         '
         'btnDown
         '
-        Me.CancelButton.Location = New System.Drawing.Point(491, 163)
-        Me.CancelButton.Name = "btnDown"
-        Me.CancelButton.Size = New System.Drawing.Size(75, 25)
-        Me.CancelButton.TabIndex = 40
-        Me.CancelButton.Tag = "24706"
-        Me.CancelButton.Text = "下移"
-        Me.CancelButton.UseSelectable = True
+        Me.MoveDownButton.Location = New System.Drawing.Point(491, 163)
+        Me.MoveDownButton.Name = "btnDown"
+        Me.MoveDownButton.Size = New System.Drawing.Size(75, 25)
+        Me.MoveDownButton.TabIndex = 40
+        Me.MoveDownButton.Tag = "24706"
+        Me.MoveDownButton.Text = "下移"
+        Me.MoveDownButton.UseSelectable = True
         '
         'btnUp
         '
-        Me.SelectAllButton.Location = New System.Drawing.Point(491, 132)
-        Me.SelectAllButton.Name = "btnUp"
-        Me.SelectAllButton.Size = New System.Drawing.Size(75, 25)
-        Me.SelectAllButton.TabIndex = 40
-        Me.SelectAllButton.Tag = "24705"
-        Me.SelectAllButton.Text = "上移"
-        Me.SelectAllButton.UseSelectable = True
+        Me.MoveUpButton.Location = New System.Drawing.Point(491, 132)
+        Me.MoveUpButton.Name = "btnUp"
+        Me.MoveUpButton.Size = New System.Drawing.Size(75, 25)
+        Me.MoveUpButton.TabIndex = 40
+        Me.MoveUpButton.Tag = "24705"
+        Me.MoveUpButton.Text = "上移"
+        Me.MoveUpButton.UseSelectable = True
         '
         'btnRemove
         '
-        Me.ClearButton.Location = New System.Drawing.Point(491, 101)
-        Me.ClearButton.Name = "btnRemove"
-        Me.ClearButton.Size = New System.Drawing.Size(75, 25)
-        Me.ClearButton.TabIndex = 40
-        Me.ClearButton.Tag = "24704"
-        Me.ClearButton.Text = "删除"
-        Me.ClearButton.UseSelectable = True
+        Me.RemoveRowButton.Location = New System.Drawing.Point(491, 101)
+        Me.RemoveRowButton.Name = "btnRemove"
+        Me.RemoveRowButton.Size = New System.Drawing.Size(75, 25)
+        Me.RemoveRowButton.TabIndex = 40
+        Me.RemoveRowButton.Tag = "24704"
+        Me.RemoveRowButton.Text = "删除"
+        Me.RemoveRowButton.UseSelectable = True
         '
         'btnAdd
         '
-        Me.ConfirmButton.Location = New System.Drawing.Point(491, 70)
-        Me.ConfirmButton.Name = "btnAdd"
-        Me.ConfirmButton.Size = New System.Drawing.Size(75, 25)
-        Me.ConfirmButton.TabIndex = 39
-        Me.ConfirmButton.Tag = "24703"
-        Me.ConfirmButton.Text = "增加"
-        Me.ConfirmButton.UseSelectable = True
+        Me.AddRowButton.Location = New System.Drawing.Point(491, 70)
+        Me.AddRowButton.Name = "btnAdd"
+        Me.AddRowButton.Size = New System.Drawing.Size(75, 25)
+        Me.AddRowButton.TabIndex = 39
+        Me.AddRowButton.Tag = "24703"
+        Me.AddRowButton.Text = "增加"
+        Me.AddRowButton.UseSelectable = True
         '
         'grdGrp
         '
-        Me.ResultGrid.AllowUserToAddRows = False
-        Me.ResultGrid.AllowUserToDeleteRows = False
+        Me.GroupGrid.AllowUserToAddRows = False
+        Me.GroupGrid.AllowUserToDeleteRows = False
         DataGridViewCellStyle11.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(247, Byte), Integer), CType(CType(248, Byte), Integer))
-        Me.ResultGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle11
-        Me.ResultGrid.AutoSort = True
-        Me.ResultGrid.BackgroundColor = System.Drawing.SystemColors.Window
-        Me.ResultGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.ResultGrid.CanPaste2Popup = False
-        Me.ResultGrid.ChkMultiSelect = False
-        Me.ResultGrid.ClickCellToChecked = True
-        Me.ResultGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
+        Me.GroupGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle11
+        Me.GroupGrid.AutoSort = True
+        Me.GroupGrid.BackgroundColor = System.Drawing.SystemColors.Window
+        Me.GroupGrid.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.GroupGrid.CanPaste2Popup = False
+        Me.GroupGrid.ChkMultiSelect = False
+        Me.GroupGrid.ClickCellToChecked = True
+        Me.GroupGrid.ClipboardCopyMode = System.Windows.Forms.DataGridViewClipboardCopyMode.Disable
         DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle12.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
         DataGridViewCellStyle12.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle12.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle12.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle12.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.ResultGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle12
-        Me.ResultGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.GroupGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle12
+        Me.GroupGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle13.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle13.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
@@ -1178,30 +1178,30 @@ Partial Class AttchFieldDialog
         DataGridViewCellStyle13.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(204, Byte), Integer), CType(CType(232, Byte), Integer), CType(CType(255, Byte), Integer))
         DataGridViewCellStyle13.SelectionForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle13.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ResultGrid.DefaultCellStyle = DataGridViewCellStyle13
-        Me.ResultGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
-        Me.ResultGrid.GridColor = System.Drawing.SystemColors.Control
-        Me.ResultGrid.ImageValue = Nothing
-        Me.ResultGrid.Location = New System.Drawing.Point(18, 70)
-        Me.ResultGrid.MultiSelect = False
-        Me.ResultGrid.MultiSelectChecked = False
-        Me.ResultGrid.Name = "grdGrp"
+        Me.GroupGrid.DefaultCellStyle = DataGridViewCellStyle13
+        Me.GroupGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditOnEnter
+        Me.GroupGrid.GridColor = System.Drawing.SystemColors.Control
+        Me.GroupGrid.ImageValue = Nothing
+        Me.GroupGrid.Location = New System.Drawing.Point(18, 70)
+        Me.GroupGrid.MultiSelect = False
+        Me.GroupGrid.MultiSelectChecked = False
+        Me.GroupGrid.Name = "grdGrp"
         DataGridViewCellStyle14.BackColor = System.Drawing.Color.FromArgb(CType(CType(239, Byte), Integer), CType(CType(239, Byte), Integer), CType(CType(240, Byte), Integer))
         DataGridViewCellStyle14.Font = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         DataGridViewCellStyle14.ForeColor = System.Drawing.SystemColors.WindowText
         DataGridViewCellStyle14.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle14.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        Me.ResultGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle14
-        Me.ResultGrid.RowHeadersWidth = 30
+        Me.GroupGrid.RowHeadersDefaultCellStyle = DataGridViewCellStyle14
+        Me.GroupGrid.RowHeadersWidth = 30
         DataGridViewCellStyle15.BackColor = System.Drawing.SystemColors.Window
-        Me.ResultGrid.RowsDefaultCellStyle = DataGridViewCellStyle15
-        Me.ResultGrid.RowTemplate.Height = 23
-        Me.ResultGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ResultGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ResultGrid.Size = New System.Drawing.Size(467, 485)
-        Me.ResultGrid.TabIndex = 38
-        Me.ResultGrid.Value = Nothing
-        Me.ResultGrid.ValueIsIcon = False
+        Me.GroupGrid.RowsDefaultCellStyle = DataGridViewCellStyle15
+        Me.GroupGrid.RowTemplate.Height = 23
+        Me.GroupGrid.RowTemplate.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.GroupGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.GroupGrid.Size = New System.Drawing.Size(467, 485)
+        Me.GroupGrid.TabIndex = 38
+        Me.GroupGrid.Value = Nothing
+        Me.GroupGrid.ValueIsIcon = False
         '
         'Line2
         '
@@ -1213,58 +1213,58 @@ Partial Class AttchFieldDialog
         '
         '_Image1_1
         '
-        Me.OrderTypeIcon1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.OrderTypeIcon1.Image = CType(resources.GetObject("_Image1_1.Image"), System.Drawing.Image)
-        Me.OrderTypeIcon1.Location = New System.Drawing.Point(20, 20)
-        Me.OrderTypeIcon1.Name = "_Image1_1"
-        Me.OrderTypeIcon1.Size = New System.Drawing.Size(16, 16)
-        Me.OrderTypeIcon1.TabIndex = 37
-        Me.OrderTypeIcon1.TabStop = False
+        Me.GroupIcon.Cursor = System.Windows.Forms.Cursors.Default
+        Me.GroupIcon.Image = CType(resources.GetObject("_Image1_1.Image"), System.Drawing.Image)
+        Me.GroupIcon.Location = New System.Drawing.Point(20, 20)
+        Me.GroupIcon.Name = "_Image1_1"
+        Me.GroupIcon.Size = New System.Drawing.Size(16, 16)
+        Me.GroupIcon.TabIndex = 37
+        Me.GroupIcon.TabStop = False
         '
         '_Label8_1
         '
-        Me.OrderNoCaption1.BackColor = System.Drawing.Color.Transparent
-        Me.OrderNoCaption1.Cursor = System.Windows.Forms.Cursors.Default
-        Me.OrderNoCaption1.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.OrderNoCaption1.Location = New System.Drawing.Point(56, 20)
-        Me.OrderNoCaption1.Name = "_Label8_1"
-        Me.OrderNoCaption1.Size = New System.Drawing.Size(429, 21)
-        Me.OrderNoCaption1.TabIndex = 33
-        Me.OrderNoCaption1.Tag = "35929"
-        Me.OrderNoCaption1.Text = "我的工作台中数据，将按以下字段分组：35929"
+        Me.GroupCaption.BackColor = System.Drawing.Color.Transparent
+        Me.GroupCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.GroupCaption.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.GroupCaption.Location = New System.Drawing.Point(56, 20)
+        Me.GroupCaption.Name = "_Label8_1"
+        Me.GroupCaption.Size = New System.Drawing.Size(429, 21)
+        Me.GroupCaption.TabIndex = 33
+        Me.GroupCaption.Tag = "35929"
+        Me.GroupCaption.Text = "我的工作台中数据，将按以下字段分组：35929"
         '
         '_tabs_TabPage4
         '
-        Me.GroupTab.BackColor = System.Drawing.SystemColors.Window
-        Me.GroupTab.Controls.Add(Me.GroupPanel)
-        Me.GroupTab.Location = New System.Drawing.Point(4, 4)
-        Me.GroupTab.Name = "_tabs_TabPage4"
-        Me.GroupTab.Size = New System.Drawing.Size(785, 571)
-        Me.GroupTab.TabIndex = 4
-        Me.GroupTab.Tag = "R35913"
-        Me.GroupTab.Text = "35913"
+        Me.OrderTab.BackColor = System.Drawing.SystemColors.Window
+        Me.OrderTab.Controls.Add(Me.OrderPanel)
+        Me.OrderTab.Location = New System.Drawing.Point(4, 4)
+        Me.OrderTab.Name = "_tabs_TabPage4"
+        Me.OrderTab.Size = New System.Drawing.Size(785, 571)
+        Me.OrderTab.TabIndex = 4
+        Me.OrderTab.Tag = "R35913"
+        Me.OrderTab.Text = "35913"
         '
         '_fraTab_4
         '
-        Me.GroupPanel.BackColor = System.Drawing.Color.Transparent
-        Me.GroupPanel.Controls.Add(Me.OrderNoCombo1)
-        Me.GroupPanel.Controls.Add(Me.OrderTypeCombo1)
-        Me.GroupPanel.Controls.Add(Me.OrderNoCombo2)
-        Me.GroupPanel.Controls.Add(Me.OrderTypeCombo2)
-        Me.GroupPanel.Controls.Add(Me.OrderNoCombo3)
-        Me.GroupPanel.Controls.Add(Me.OrderTypeCombo3)
-        Me.GroupPanel.Controls.Add(Me.Divider1)
-        Me.GroupPanel.Controls.Add(Me.FieldLabel0)
-        Me.GroupPanel.Controls.Add(Me.FieldLabel1)
-        Me.GroupPanel.Controls.Add(Me.FieldLabel2)
-        Me.GroupPanel.Controls.Add(Me.OrderTypeIcon0)
-        Me.GroupPanel.Controls.Add(Me.OrderNoCaption0)
-        Me.GroupPanel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.GroupPanel.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.GroupPanel.Location = New System.Drawing.Point(0, 0)
-        Me.GroupPanel.Name = "_fraTab_4"
-        Me.GroupPanel.Size = New System.Drawing.Size(785, 571)
-        Me.GroupPanel.TabIndex = 9
+        Me.OrderPanel.BackColor = System.Drawing.Color.Transparent
+        Me.OrderPanel.Controls.Add(Me.OrderNoCombo1)
+        Me.OrderPanel.Controls.Add(Me.OrderTypeCombo1)
+        Me.OrderPanel.Controls.Add(Me.OrderNoCombo2)
+        Me.OrderPanel.Controls.Add(Me.OrderTypeCombo2)
+        Me.OrderPanel.Controls.Add(Me.OrderNoCombo3)
+        Me.OrderPanel.Controls.Add(Me.OrderTypeCombo3)
+        Me.OrderPanel.Controls.Add(Me.Divider1)
+        Me.OrderPanel.Controls.Add(Me.FieldLabel0)
+        Me.OrderPanel.Controls.Add(Me.FieldLabel1)
+        Me.OrderPanel.Controls.Add(Me.FieldLabel2)
+        Me.OrderPanel.Controls.Add(Me.OrderIcon)
+        Me.OrderPanel.Controls.Add(Me.OrderCaption)
+        Me.OrderPanel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.OrderPanel.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.OrderPanel.Location = New System.Drawing.Point(0, 0)
+        Me.OrderPanel.Name = "_fraTab_4"
+        Me.OrderPanel.Size = New System.Drawing.Size(785, 571)
+        Me.OrderPanel.TabIndex = 9
         '
         '_cboOrdNo_1
         '
@@ -1393,104 +1393,104 @@ Partial Class AttchFieldDialog
         '
         '_Image1_0
         '
-        Me.OrderTypeIcon0.Cursor = System.Windows.Forms.Cursors.Default
-        Me.OrderTypeIcon0.Image = CType(resources.GetObject("_Image1_0.Image"), System.Drawing.Image)
-        Me.OrderTypeIcon0.Location = New System.Drawing.Point(22, 20)
-        Me.OrderTypeIcon0.Name = "_Image1_0"
-        Me.OrderTypeIcon0.Size = New System.Drawing.Size(16, 16)
-        Me.OrderTypeIcon0.TabIndex = 20
-        Me.OrderTypeIcon0.TabStop = False
+        Me.OrderIcon.Cursor = System.Windows.Forms.Cursors.Default
+        Me.OrderIcon.Image = CType(resources.GetObject("_Image1_0.Image"), System.Drawing.Image)
+        Me.OrderIcon.Location = New System.Drawing.Point(22, 20)
+        Me.OrderIcon.Name = "_Image1_0"
+        Me.OrderIcon.Size = New System.Drawing.Size(16, 16)
+        Me.OrderIcon.TabIndex = 20
+        Me.OrderIcon.TabStop = False
         '
         '_Label8_0
         '
-        Me.OrderNoCaption0.BackColor = System.Drawing.Color.Transparent
-        Me.OrderNoCaption0.Cursor = System.Windows.Forms.Cursors.Default
-        Me.OrderNoCaption0.ForeColor = System.Drawing.SystemColors.WindowText
-        Me.OrderNoCaption0.Location = New System.Drawing.Point(58, 20)
-        Me.OrderNoCaption0.Name = "_Label8_0"
-        Me.OrderNoCaption0.Size = New System.Drawing.Size(429, 21)
-        Me.OrderNoCaption0.TabIndex = 16
-        Me.OrderNoCaption0.Tag = "35935"
-        Me.OrderNoCaption0.Text = "我的工作台中的数据，将按以下字段排序：35935"
+        Me.OrderCaption.BackColor = System.Drawing.Color.Transparent
+        Me.OrderCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.OrderCaption.ForeColor = System.Drawing.SystemColors.WindowText
+        Me.OrderCaption.Location = New System.Drawing.Point(58, 20)
+        Me.OrderCaption.Name = "_Label8_0"
+        Me.OrderCaption.Size = New System.Drawing.Size(429, 21)
+        Me.OrderCaption.TabIndex = 16
+        Me.OrderCaption.Tag = "35935"
+        Me.OrderCaption.Text = "我的工作台中的数据，将按以下字段排序：35935"
         '
         'tv
         '
-        Me.GroupTree.ContextMenuStrip = Me.ContextMenu
-        Me.GroupTree.CreateNewTree = False
-        Me.GroupTree.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.GroupTree.ImgTreeList = Me.IconList
-        Me.GroupTree.Location = New System.Drawing.Point(0, 0)
-        Me.GroupTree.Name = "tv"
-        Me.GroupTree.Scrollable = True
-        Me.GroupTree.SelectedNode = Nothing
-        Me.GroupTree.Size = New System.Drawing.Size(200, 602)
-        Me.GroupTree.TabIndex = 0
+        Me.TableTree.ContextMenuStrip = Me.TreeMenu
+        Me.TableTree.CreateNewTree = False
+        Me.TableTree.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableTree.ImgTreeList = Me.IconList
+        Me.TableTree.Location = New System.Drawing.Point(0, 0)
+        Me.TableTree.Name = "tv"
+        Me.TableTree.Scrollable = True
+        Me.TableTree.SelectedNode = Nothing
+        Me.TableTree.Size = New System.Drawing.Size(200, 602)
+        Me.TableTree.TabIndex = 0
         '
         'treeMenu
         '
-        Me.ContextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SortAscMenuItem, Me.SortDescMenuItem, Me.HideColumnMenuItem, Me.ShowColumnMenuItem, Me.FreezeColumnMenuItem, Me.UnfreezeColumnMenuItem, Me.FilterMenuItem, Me.ClearFilterMenuItem, Me.CopyMenuItem, Me.PasteMenuItem})
-        Me.ContextMenu.Name = "treeMenu"
-        Me.ContextMenu.Size = New System.Drawing.Size(115, 224)
+        Me.TreeMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TreeMenuItem0, Me.TreeMenuItem1, Me.TreeMenuItem2, Me.TreeMenuItem3, Me.TreeMenuItem4, Me.TreeMenuItem5, Me.TreeMenuItem6, Me.TreeMenuItem7, Me.TreeMenuItem8, Me.TreeMenuItem9})
+        Me.TreeMenu.Name = "treeMenu"
+        Me.TreeMenu.Size = New System.Drawing.Size(115, 224)
         '
         'mnuTreePop0
         '
-        Me.SortAscMenuItem.Name = "mnuTreePop0"
-        Me.SortAscMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.SortAscMenuItem.Text = "pop01"
+        Me.TreeMenuItem0.Name = "mnuTreePop0"
+        Me.TreeMenuItem0.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem0.Text = "pop01"
         '
         'mnuTreePop1
         '
-        Me.SortDescMenuItem.Name = "mnuTreePop1"
-        Me.SortDescMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.SortDescMenuItem.Text = "pop02"
+        Me.TreeMenuItem1.Name = "mnuTreePop1"
+        Me.TreeMenuItem1.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem1.Text = "pop02"
         '
         'mnuTreePop2
         '
-        Me.HideColumnMenuItem.Name = "mnuTreePop2"
-        Me.HideColumnMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.HideColumnMenuItem.Text = "pop03"
+        Me.TreeMenuItem2.Name = "mnuTreePop2"
+        Me.TreeMenuItem2.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem2.Text = "pop03"
         '
         'mnuTreePop3
         '
-        Me.ShowColumnMenuItem.Name = "mnuTreePop3"
-        Me.ShowColumnMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.ShowColumnMenuItem.Text = "pop04"
+        Me.TreeMenuItem3.Name = "mnuTreePop3"
+        Me.TreeMenuItem3.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem3.Text = "pop04"
         '
         'mnuTreePop4
         '
-        Me.FreezeColumnMenuItem.Name = "mnuTreePop4"
-        Me.FreezeColumnMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.FreezeColumnMenuItem.Text = "pop05"
+        Me.TreeMenuItem4.Name = "mnuTreePop4"
+        Me.TreeMenuItem4.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem4.Text = "pop05"
         '
         'mnuTreePop5
         '
-        Me.UnfreezeColumnMenuItem.Name = "mnuTreePop5"
-        Me.UnfreezeColumnMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.UnfreezeColumnMenuItem.Text = "pop06"
+        Me.TreeMenuItem5.Name = "mnuTreePop5"
+        Me.TreeMenuItem5.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem5.Text = "pop06"
         '
         'mnuTreePop6
         '
-        Me.FilterMenuItem.Name = "mnuTreePop6"
-        Me.FilterMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.FilterMenuItem.Text = "pop07"
+        Me.TreeMenuItem6.Name = "mnuTreePop6"
+        Me.TreeMenuItem6.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem6.Text = "pop07"
         '
         'mnuTreePop7
         '
-        Me.ClearFilterMenuItem.Name = "mnuTreePop7"
-        Me.ClearFilterMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.ClearFilterMenuItem.Text = "pop08"
+        Me.TreeMenuItem7.Name = "mnuTreePop7"
+        Me.TreeMenuItem7.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem7.Text = "pop08"
         '
         'mnuTreePop8
         '
-        Me.CopyMenuItem.Name = "mnuTreePop8"
-        Me.CopyMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.CopyMenuItem.Text = "pop09"
+        Me.TreeMenuItem8.Name = "mnuTreePop8"
+        Me.TreeMenuItem8.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem8.Text = "pop09"
         '
         'mnuTreePop9
         '
-        Me.PasteMenuItem.Name = "mnuTreePop9"
-        Me.PasteMenuItem.Size = New System.Drawing.Size(114, 22)
-        Me.PasteMenuItem.Text = "pop10"
+        Me.TreeMenuItem9.Name = "mnuTreePop9"
+        Me.TreeMenuItem9.Size = New System.Drawing.Size(114, 22)
+        Me.TreeMenuItem9.Text = "pop10"
         '
         'imgTv
         '
@@ -1683,7 +1683,7 @@ Partial Class AttchFieldDialog
         '
         'SplitContainer1.Panel1
         '
-        Me.MainSplit.Panel1.Controls.Add(Me.GroupTree)
+        Me.MainSplit.Panel1.Controls.Add(Me.TableTree)
         Me.MainSplit.Panel1.Controls.Add(Me.MenuBar)
         '
         'SplitContainer1.Panel2
@@ -1713,29 +1713,29 @@ Partial Class AttchFieldDialog
         Me.MainTabs.ResumeLayout(False)
         Me.TabPage0.ResumeLayout(False)
         Me.TabPage0.PerformLayout()
-        Me.RightGroup.ResumeLayout(False)
-        Me.OptionsGroup.ResumeLayout(False)
-        Me.OptionsGroup.PerformLayout()
+        Me.StatisticGroup.ResumeLayout(False)
+        Me.RequiredGroup.ResumeLayout(False)
+        Me.RequiredGroup.PerformLayout()
         Me.Frame3.ResumeLayout(False)
         Me.Frame3.PerformLayout()
         Me.Frame2.ResumeLayout(False)
         Me.Frame2.PerformLayout()
-        Me.LeftGroup.ResumeLayout(False)
+        Me.CrossShowTypeGroup.ResumeLayout(False)
         Me.FieldsTab.ResumeLayout(False)
         Me.FieldsTab.PerformLayout()
         CType(Me.FieldGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.OrderTab.ResumeLayout(False)
-        Me.OrderTab.PerformLayout()
+        Me.TablesTab.ResumeLayout(False)
+        Me.TablesTab.PerformLayout()
         CType(Me.TableGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.OrdersTab.ResumeLayout(False)
-        Me.OrdersPanel.ResumeLayout(False)
-        CType(Me.ResultGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.OrderTypeIcon1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupTab.ResumeLayout(False)
         Me.GroupPanel.ResumeLayout(False)
-        Me.GroupPanel.PerformLayout()
-        CType(Me.OrderTypeIcon0, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ContextMenu.ResumeLayout(False)
+        CType(Me.GroupGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GroupIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.OrderTab.ResumeLayout(False)
+        Me.OrderPanel.ResumeLayout(False)
+        Me.OrderPanel.PerformLayout()
+        CType(Me.OrderIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TreeMenu.ResumeLayout(False)
         CType(Me.LogoImage, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MenuBar.ResumeLayout(False)
         Me.MenuBar.PerformLayout()

@@ -113,7 +113,7 @@ Partial Friend Class AttchFieldDialog
         ' skipped then.
         If bChangeSort Then '如果有排序顺序变化，重新排节点
             AddTableNodes()
-            GroupTree.SelectedNode = GroupTree.Nodes.Item(0)
+            TableTree.SelectedNode = TableTree.Nodes.Item(0)
         End If
         If bRename Then
             For i = il To TableGrid.RowCount - 1
@@ -122,7 +122,7 @@ Partial Friend Class AttchFieldDialog
                     TableGrid.Text(i, 11) = TableGrid.Text(i, 1)
                     If Not bChangeSort Then '如果有排序顺序变化，重新排节点时已经变了
                         ' Nodes are keyed by column 10, not by name.
-                        GroupTree.Nodes.Item(BuildNodeKey(NodeKind.Table, TableGrid.Text(i, 10))).Text = TableGrid.Text(i, 1)
+                        TableTree.Nodes.Item(BuildNodeKey(NodeKind.Table, TableGrid.Text(i, 10))).Text = TableGrid.Text(i, 1)
                     End If
                 End If
             Next
@@ -173,17 +173,17 @@ Partial Friend Class AttchFieldDialog
 
         ' The alias and label color are read only in this mode; otherwise the stored values are
         ' kept.
-        If ShowFieldsRadio.Checked Then
+        If VisibleRadio.Checked Then
             '别名录入
-            strAlias = NameValidator.TrimControlChars(SearchTextBox.Text)
+            strAlias = NameValidator.TrimControlChars(AliasTextBox.Text)
             If strAlias <> "" And _currentTable.Alias <> strAlias Then
                 If Not NameValidator.ValidateObjectName(strAlias, strDataSql) Then
-                    SearchTextBox.Focus()
+                    AliasTextBox.Focus()
                     Err.Raise(-1, , strDataSql)
                 End If
             End If
             _currentTable.Alias = strAlias
-            _currentTable.LabelColor = FilterTextBox.BackColor.ToArgb
+            _currentTable.LabelColor = LabelColorBox.BackColor.ToArgb
         End If
 
         ' _rtTables is keyed by name, so the table is removed under its old name and added again
@@ -199,17 +199,17 @@ Partial Friend Class AttchFieldDialog
 
         _currentTable.SheetId = SheetCombo.ItemData
         _currentTable.SheetName = SheetCombo.Text
-        _currentTable.Hidden = ShowTablesRadio.Checked
-        _currentTable.ShowType = IIf(ShowSelectedRadio.Checked, CESEnum_CrossTabShowType.etsHeader, CESEnum_CrossTabShowType.etsStatistic)
-        _currentTable.StatisticPos = IIf(ScopeCurrentRadio.Checked, CESEnum_StatisticPos.etspLeft, CESEnum_StatisticPos.etspTop)
-        ' Both boxes or neither give no statistic; only ShowSystemCheck gives average, only
-        ' SelectAllCheck gives sum.
-        If ShowSystemCheck.Checked AndAlso SelectAllCheck.Checked Then
+        _currentTable.Hidden = HiddenRadio.Checked
+        _currentTable.ShowType = IIf(ByDataCountRadio.Checked, CESEnum_CrossTabShowType.etsHeader, CESEnum_CrossTabShowType.etsStatistic)
+        _currentTable.StatisticPos = IIf(StatisticAboveRadio.Checked, CESEnum_StatisticPos.etspLeft, CESEnum_StatisticPos.etspTop)
+        ' Both boxes or neither give no statistic; only SumCheck gives average, only
+        ' AverageCheck gives sum.
+        If SumCheck.Checked AndAlso AverageCheck.Checked Then
             _currentTable.StatisticType = CESEnum_StatisticType.etstNone
-        ElseIf Not ShowSystemCheck.Checked AndAlso Not SelectAllCheck.Checked Then
+        ElseIf Not SumCheck.Checked AndAlso Not AverageCheck.Checked Then
             _currentTable.StatisticType = CESEnum_StatisticType.etstNone
         Else
-            If ShowSystemCheck.Checked Then
+            If SumCheck.Checked Then
                 _currentTable.StatisticType = CESEnum_StatisticType.etstAvg
             Else
                 _currentTable.StatisticType = CESEnum_StatisticType.etstSum
@@ -219,12 +219,12 @@ Partial Friend Class AttchFieldDialog
         ' A disabled box leaves the stored value unchanged.
         If ExtDownCheckBox.Enabled Then _currentTable.ExtDownward = ExtDownCheckBox.Checked
         If ExtRightCheckBox.Enabled Then _currentTable.ExtRightward = ExtRightCheckBox.Checked
-        If OptionsGroup.Visible And IncludeAttachCheck.Checked Then '是否必填项
+        If RequiredGroup.Visible And RequiredCheck.Checked Then '是否必填项
             _currentTable.Required = True
         Else
             _currentTable.Required = False
         End If
-        _currentTable.NotSaveEmptyVal = MatchCaseCheck.Checked
+        _currentTable.NotSaveEmptyVal = NotSaveEmptyValCheck.Checked
         tESM = New FieldStore
         tESM.Connect(SessionContext.ConnState, "", "")
 
@@ -233,9 +233,9 @@ Partial Friend Class AttchFieldDialog
         _hasUnsavedChanges = False
 
         If bRename Then
-            GroupTree.CurrentNode.Text = strName
+            TableTree.CurrentNode.Text = strName
             _currentNode.SelectedName = strName
-            Me.TitleLabel2.Text = FormatTableCaption((strName))
+            Me.TableNameLabel.Text = FormatTableCaption((strName))
             _isDirty = True
         End If
         LoadTableRows()

@@ -25,7 +25,7 @@ Partial Friend Class AttchFieldDialog
         Dim Rf, Cf, Rt, Tc As Integer
         Dim ii As Integer
 
-        GroupTree.Focus()
+        TableTree.Focus()
 
         If _currentTable Is Nothing Then
             ErrorControl.EchoMsg(DpiScaler.LocalizeText("R35957"))
@@ -422,9 +422,9 @@ StepCtn1:
                         ' number change reloads the whole tree below.
                         If Not blnNoChanged Then
                             If FieldGrid.Text(ii, 31) <> "0" Then
-                                GroupTree.GetNode(BuildNodeKey(NodeKind.AttchFld, FieldGrid.Text(ii, 22))).Text = FieldGrid.Text(ii, 2)
+                                TableTree.GetNode(BuildNodeKey(NodeKind.AttchFld, FieldGrid.Text(ii, 22))).Text = FieldGrid.Text(ii, 2)
                             Else
-                                GroupTree.GetNode(BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, 22))).Text = FieldGrid.Text(ii, 2)
+                                TableTree.GetNode(BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, 22))).Text = FieldGrid.Text(ii, 2)
                             End If
                         End If
                         If _currentNode.NodeKey = BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, 22)) Then
@@ -440,7 +440,7 @@ StepCtn1:
             If blnNoChanged Then
                 '重新加载当前表的字段
                 Call RefreshTableFields(_currentTable, True)
-                GroupTree.SelectedNode = GroupTree.GetNode(_currentNode.NodeKey)
+                TableTree.SelectedNode = TableTree.GetNode(_currentNode.NodeKey)
             End If
 
             If blnNoChanged OrElse blnChangeTrace Then
@@ -545,7 +545,7 @@ StepCtn1:
     ''' <summary>
     ''' Errors from opening the field editor are shown here and go no further.
     ''' </summary>
-    Private Sub OnNodeSelectedError(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupTree.DoubleClick
+    Private Sub OnNodeSelectedError(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TableTree.DoubleClick
         On Error GoTo DoubleClick_Error
         If _currentNode.Kind = NodeKind.Field Then
             Call EditField(_currentNode.SelectedName, 0, False)

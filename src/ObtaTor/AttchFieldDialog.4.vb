@@ -30,7 +30,7 @@ Partial Friend Class AttchFieldDialog
 
 #Region "右键菜单点击事件"
 
-    Private Sub OnTreeNodeClick(sender As Object, e As TreeViewEventArgs) Handles GroupTree.AfterSelect
+    Private Sub OnTreeNodeClick(sender As Object, e As TreeViewEventArgs) Handles TableTree.AfterSelect
         Dim nodeType As NodeKind
         Dim strHasFlg As String = ""
 
@@ -63,7 +63,7 @@ Partial Friend Class AttchFieldDialog
             Dim intTabpageIdx As Integer = -1
             If nodeType = NodeKind.Tables Then
                 intTabpageIdx = 2
-                Me.TargetBox.Reset()
+                Me.TableSearchBox.Reset()
 
             ElseIf nodeType = NodeKind.Table Then
                 intTabpageIdx = 0
@@ -71,7 +71,7 @@ Partial Friend Class AttchFieldDialog
             ElseIf nodeType = NodeKind.FieldsFolder Then
                 intTabpageIdx = 1
                 strNodeText = e.Node.Parent.Text
-                Me.SourceBox.Reset()
+                Me.FieldSearchBox.Reset()
 
             ElseIf nodeType = NodeKind.Field Then
                 ' A field node sits two levels below its table node and an attached field three,
@@ -85,7 +85,7 @@ Partial Friend Class AttchFieldDialog
             ElseIf nodeType = NodeKind.AttchFlds Then
                 intTabpageIdx = 1
                 strNodeText = e.Node.Parent.Parent.Text
-                Me.SourceBox.Reset()
+                Me.FieldSearchBox.Reset()
             ElseIf nodeType = NodeKind.AttchFld Then
                 strNodeText = e.Node.Parent.Parent.Parent.Text
                 If Me.MainTabs.SelectedIndex <> 1 Then
@@ -182,19 +182,19 @@ Partial Friend Class AttchFieldDialog
 
             ' The array is refilled with the grid context menu items, so the same menu string
             ' drives both menus.
-            lstTreeStrip(0) = Me.SortAscMenuItem
-            lstTreeStrip(1) = Me.SortDescMenuItem
-            lstTreeStrip(2) = Me.HideColumnMenuItem
-            lstTreeStrip(3) = Me.ShowColumnMenuItem
-            lstTreeStrip(4) = Me.FreezeColumnMenuItem
-            lstTreeStrip(5) = Me.UnfreezeColumnMenuItem
-            lstTreeStrip(6) = Me.FilterMenuItem
-            lstTreeStrip(7) = Me.ClearFilterMenuItem
-            lstTreeStrip(8) = Me.CopyMenuItem
-            lstTreeStrip(9) = Me.PasteMenuItem
+            lstTreeStrip(0) = Me.TreeMenuItem0
+            lstTreeStrip(1) = Me.TreeMenuItem1
+            lstTreeStrip(2) = Me.TreeMenuItem2
+            lstTreeStrip(3) = Me.TreeMenuItem3
+            lstTreeStrip(4) = Me.TreeMenuItem4
+            lstTreeStrip(5) = Me.TreeMenuItem5
+            lstTreeStrip(6) = Me.TreeMenuItem6
+            lstTreeStrip(7) = Me.TreeMenuItem7
+            lstTreeStrip(8) = Me.TreeMenuItem8
+            lstTreeStrip(9) = Me.TreeMenuItem9
 
             '更新访问状态
-            ControlHelper.SetMenuItems(strMenuText, lstTreeStrip, Me.ContextMenu.Items.Count)
+            ControlHelper.SetMenuItems(strMenuText, lstTreeStrip, Me.TreeMenu.Items.Count)
 
             '表结构设计面板
             Dim strAtttm_AccessOrder As String = Me._columnTypes(_currentNode.Kind)
@@ -468,7 +468,7 @@ Partial Friend Class AttchFieldDialog
         Else
             strImageKey = GetNodeTypeName(inNodeType)
         End If
-        Me.GroupTree.AddNode(BuildNodeKey(inNodeType, ineSprtK), inText, inParentKey, strImageKey, strImageKey, False, inChecked, False, -1)
+        Me.TableTree.AddNode(BuildNodeKey(inNodeType, ineSprtK), inText, inParentKey, strImageKey, strImageKey, False, inChecked, False, -1)
     End Sub
 
     ''' <summary>
@@ -639,7 +639,7 @@ Partial Friend Class AttchFieldDialog
 
         '删除节点
         Me._currentTable = Nothing
-        Me.GroupTree.Remove(BuildNodeKey(NodeKind.Table, intRepeatID))
+        Me.TableTree.Remove(BuildNodeKey(NodeKind.Table, intRepeatID))
 
         If Me._rtTables.Count = 0 Then
             Me.TableGrid.RowCount = 0
@@ -710,7 +710,7 @@ ErrHandler:
                     Me._currentTable.AttchFields.Remove(esattField)
 
                     'Remove NodeKey 
-                    Me.GroupTree.Remove(BuildNodeKey(NodeKind.AttchFld, iItem))
+                    Me.TableTree.Remove(BuildNodeKey(NodeKind.AttchFld, iItem))
 
                     If esattField.BindRtfId <> 0 Then
                         ' Tracking is off so clearing column 32 of the bound row does not mark the
@@ -741,11 +741,11 @@ ErrHandler:
                 End If
 
                 ' The attached-fields folder key uses the suffix "<table id>_ATTCH".
-                Dim esNode As TreeNode = Me.GroupTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH"))
+                Dim esNode As TreeNode = Me.TableTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH"))
 
                 '树中附加字段子节点的数目与实体类中附加字段的数目不一致，则重新生成结构树的附加字段子节点
                 If (Not esNode Is Nothing) AndAlso (Not Me._currentTable.AttchFields.Count = esNode.Nodes.Count) Then
-                    Me.GroupTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH")).Nodes.Clear()
+                    Me.TableTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH")).Nodes.Clear()
                     Dim strPrefix As String = BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH")
                     For Each attchfld As ESAttchField In Me._currentTable.AttchFields
                         AddTreeNode(NodeKind.AttchFld, attchfld.Id, attchfld.Name, strPrefix, "", False)
@@ -756,7 +756,7 @@ ErrHandler:
             Me._isDirty = True
 
             '删除节点
-            Me.GroupTree.Remove(BuildNodeKey(NodeKind.Field, iItem))
+            Me.TableTree.Remove(BuildNodeKey(NodeKind.Field, iItem))
 
             ' Clears the grid when no fields remain. Otherwise only the first row whose column 22
             ' equals the id is removed.
@@ -797,14 +797,14 @@ ErrHandler:
     Private Sub SelectTreeNode2(Optional ByVal strkey As String = "")
         Dim esNode As TreeNode
         If strkey = "" Then
-            esNode = Me.GroupTree.CurrentNode
+            esNode = Me.TableTree.CurrentNode
         Else
             ' An empty key means the current node. A key that is not found leaves the selection
             ' unchanged.
-            esNode = Me.GroupTree.GetNode(strkey)
+            esNode = Me.TableTree.GetNode(strkey)
         End If
         If esNode Is Nothing = False Then
-            Me.GroupTree.SelectedNode = esNode
+            Me.TableTree.SelectedNode = esNode
             esNode.Expand()
         End If
     End Sub
@@ -817,7 +817,7 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Sub OnDescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTextBox.TextChanged
+    Private Sub OnDescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AliasTextBox.TextChanged
         MarkDirty()
     End Sub
 
@@ -835,7 +835,7 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Overloads Sub OnSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IncludeAttachCheck.CheckedChanged
+    Private Overloads Sub OnSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RequiredCheck.CheckedChanged
         MarkDirty()
     End Sub
 
@@ -843,67 +843,67 @@ ErrHandler:
         RefreshGridState()
     End Sub
 
-    Private Sub OnAddRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
-        Me.ResultGrid.RowCount = Me.ResultGrid.RowCount + 1
-        Me.ResultGrid.SetRow(Me.ResultGrid.RowCount - 1, 0, 1)
+    Private Sub OnAddRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddRowButton.Click
+        Me.GroupGrid.RowCount = Me.GroupGrid.RowCount + 1
+        Me.GroupGrid.SetRow(Me.GroupGrid.RowCount - 1, 0, 1)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnRemoveRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearButton.Click
+    Private Sub OnRemoveRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveRowButton.Click
         ' The last row is reset instead of removed, so this button never empties the grid. That
         ' path does not mark the form dirty.
-        If Me.ResultGrid.RowCount = 1 Then
-            Me.ResultGrid.SetRow(0, 0, 1)
-            Me.ClearButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 Then
+            Me.GroupGrid.SetRow(0, 0, 1)
+            Me.RemoveRowButton.Enabled = False
             Exit Sub
         End If
-        Me.ResultGrid.Rows.Remove(Me.ResultGrid.CurrentRow)
+        Me.GroupGrid.Rows.Remove(Me.GroupGrid.CurrentRow)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnMoveUpClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllButton.Click
-        ' Bound to SelectAllButton and moves the current row up.
-        Me.ResultGrid.UpRow(-1)
+    Private Sub OnMoveUpClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveUpButton.Click
+        ' Bound to MoveUpButton and moves the current row up.
+        Me.GroupGrid.UpRow(-1)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnMoveDownClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        ' Bound to CancelButton and moves the current row down.
-        Me.ResultGrid.DownRow(-1)
+    Private Sub OnMoveDownClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveDownButton.Click
+        ' Bound to MoveDownButton and moves the current row down.
+        Me.GroupGrid.DownRow(-1)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnGridCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ResultGrid.CellEndEdit
+    Private Sub OnGridCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles GroupGrid.CellEndEdit
         MarkDirty()
         UpdateGridButtons()
     End Sub
 
     Private Sub UpdateGridButtons()
         ' Clear is disabled only for a single row holding "0" in column 1 and "1" in column 2.
-        If Me.ResultGrid.RowCount = 1 And Me.ResultGrid.Text(0, 1) = "0" And Me.ResultGrid.Text(0, 2) = "1" Then
-            Me.ClearButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 And Me.GroupGrid.Text(0, 1) = "0" And Me.GroupGrid.Text(0, 2) = "1" Then
+            Me.RemoveRowButton.Enabled = False
         Else
-            Me.ClearButton.Enabled = True
+            Me.RemoveRowButton.Enabled = True
         End If
         ' Up is disabled on the first row and down on the last row. Both are disabled when only
         ' one row exists.
-        If Me.ResultGrid.RowCount = 1 Or Me.ResultGrid.CurrentRowIndex = 0 Then
-            Me.SelectAllButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 Or Me.GroupGrid.CurrentRowIndex = 0 Then
+            Me.MoveUpButton.Enabled = False
         Else
-            Me.SelectAllButton.Enabled = True
+            Me.MoveUpButton.Enabled = True
         End If
-        If Me.ResultGrid.RowCount = 1 Or Me.ResultGrid.RowCount = 0 Or Me.ResultGrid.CurrentRowIndex = Me.ResultGrid.RowCount - 1 Then
-            Me.CancelButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 Or Me.GroupGrid.RowCount = 0 Or Me.GroupGrid.CurrentRowIndex = Me.GroupGrid.RowCount - 1 Then
+            Me.MoveDownButton.Enabled = False
         Else
-            Me.CancelButton.Enabled = True
+            Me.MoveDownButton.Enabled = True
         End If
     End Sub
 
-    Private Sub OnGridRowChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResultGrid.SelectionChanged
+    Private Sub OnGridRowChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupGrid.SelectionChanged
         UpdateGridButtons()
     End Sub
 

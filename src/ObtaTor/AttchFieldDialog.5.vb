@@ -149,11 +149,11 @@ Partial Friend Class AttchFieldDialog
             _orderFieldIds(j) = id : _columnIndexes(j) = ordType - 1
         Next
         _currentTable.SysFldOrd = sys
-        For r As Integer = 0 To ResultGrid.RowCount - 1
-            Dim id As Integer = CInt(Val(ResultGrid.Text(r, 1)))
+        For r As Integer = 0 To GroupGrid.RowCount - 1
+            Dim id As Integer = CInt(Val(GroupGrid.Text(r, 1)))
             If id > 0 AndAlso _currentTable.Fields.ContainsId(id) Then
                 _currentTable.Fields.ItemById(id).GrpNo = r + 1
-                _currentTable.Fields.ItemById(id).GrpOrdType = CInt(Val(ResultGrid.Text(r, 2)))
+                _currentTable.Fields.ItemById(id).GrpOrdType = CInt(Val(GroupGrid.Text(r, 2)))
             End If
         Next
         Dim m As New FieldStore
@@ -247,7 +247,7 @@ Partial Friend Class AttchFieldDialog
         Try
             Select Case e.ClickedItem.Name
                 Case "back"
-                    If GroupTree.SelectedNode IsNot Nothing AndAlso GroupTree.SelectedNode.Parent IsNot Nothing Then GroupTree.SelectedNode = GroupTree.SelectedNode.Parent
+                    If TableTree.SelectedNode IsNot Nothing AndAlso TableTree.SelectedNode.Parent IsNot Nothing Then TableTree.SelectedNode = TableTree.SelectedNode.Parent
                 Case "flds"
                     Dim t As ESRtTable = GetSelectedTable()
                     If t IsNot Nothing Then SelectTreeNode2(BuildNodeKey(NodeKind.FieldsFolder, t.Id))

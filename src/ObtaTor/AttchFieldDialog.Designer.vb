@@ -5,13 +5,13 @@ Partial Class AttchFieldDialog
     Private WithEvents FieldGrid As ControlLibrary.MyGrid
     Private WithEvents FieldsTab As System.Windows.Forms.TabPage
     Private WithEvents TableGrid As ControlLibrary.MyGrid
-    Private WithEvents TitleLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents OrderTab As System.Windows.Forms.TabPage
+    Private WithEvents AllTablesLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents TablesTab As System.Windows.Forms.TabPage
     Private WithEvents Divider2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents OrderTypeIcon1 As System.Windows.Forms.PictureBox
-    Private WithEvents OrderNoCaption1 As MetroFramework.Controls.MetroLabel
-    Private WithEvents OrdersPanel As System.Windows.Forms.Panel
-    Private WithEvents OrdersTab As System.Windows.Forms.TabPage
+    Private WithEvents GroupIcon As System.Windows.Forms.PictureBox
+    Private WithEvents GroupCaption As MetroFramework.Controls.MetroLabel
+    Private WithEvents GroupPanel As System.Windows.Forms.Panel
+    Private WithEvents GroupTab As System.Windows.Forms.TabPage
     Private WithEvents OrderNoCombo1 As ControlLibrary.MyNoEditCbo
     Private WithEvents OrderTypeCombo1 As ControlLibrary.MyNoEditCbo
     Private WithEvents OrderNoCombo2 As ControlLibrary.MyNoEditCbo
@@ -22,12 +22,12 @@ Partial Class AttchFieldDialog
     Private WithEvents FieldLabel0 As MetroFramework.Controls.MetroLabel
     Private WithEvents FieldLabel1 As MetroFramework.Controls.MetroLabel
     Private WithEvents FieldLabel2 As MetroFramework.Controls.MetroLabel
-    Private WithEvents OrderTypeIcon0 As System.Windows.Forms.PictureBox
-    Private WithEvents OrderNoCaption0 As MetroFramework.Controls.MetroLabel
-    Private WithEvents GroupPanel As System.Windows.Forms.Panel
-    Private WithEvents GroupTab As System.Windows.Forms.TabPage
+    Private WithEvents OrderIcon As System.Windows.Forms.PictureBox
+    Private WithEvents OrderCaption As MetroFramework.Controls.MetroLabel
+    Private WithEvents OrderPanel As System.Windows.Forms.Panel
+    Private WithEvents OrderTab As System.Windows.Forms.TabPage
     Private WithEvents MainTabs As System.Windows.Forms.TabControl
-    Private WithEvents GroupTree As ControlLibrary.MyNewTree
+    Private WithEvents TableTree As ControlLibrary.MyNewTree
     Private WithEvents TreeIcons As System.Windows.Forms.ImageList
     Private WithEvents LogoImage As System.Windows.Forms.PictureBox
     Private WithEvents GroupNoCombo As ControlLibrary.MyNoEditCbo
