@@ -302,7 +302,7 @@ Partial Friend Class AttchFieldDialog
 
 #End Region
 
-	Private Sub OnGridMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TableTree.MouseUp
+	Private Sub OnTreeMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TableTree.MouseUp
 		On Error GoTo L0
 		'当右键点击时, 不改变树节点的选择状态
 		If e.Button = MouseButtons.Right Then

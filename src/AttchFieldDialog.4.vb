@@ -294,7 +294,7 @@ Partial Friend Class AttchFieldDialog
                                     Continue For
                             End Select
 
-                            OnFieldGridCellValueChanged(FieldGrid, New DataGridViewCellEventArgs(DestCol, k))
+                            OnFieldGridCellContentClick(FieldGrid, New DataGridViewCellEventArgs(DestCol, k))
                         End If
                     Next
                 End If
@@ -434,7 +434,7 @@ Partial Friend Class AttchFieldDialog
 
 #Region "dgn-event"
 
-    Private Sub OnStatisticCheckChanged(sender As System.Object, e As System.EventArgs) Handles StatisticBelowRadio.CheckedChanged
+    Private Sub OnStatisticBelowChanged(sender As System.Object, e As System.EventArgs) Handles StatisticBelowRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         ' Checking marks the dialog dirty only when the stored position is 0. The dependent checks
         ' follow this box either way.
@@ -445,7 +445,7 @@ Partial Friend Class AttchFieldDialog
         AverageCheck.Enabled = sender.Checked
     End Sub
 
-    Private Sub OnSecondStatisticChanged(ByVal sender As Object, ByVal e As EventArgs) Handles StatisticAboveRadio.CheckedChanged
+    Private Sub OnStatisticAboveChanged(ByVal sender As Object, ByVal e As EventArgs) Handles StatisticAboveRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         If Not sender.Checked Then Exit Sub
         ' The dialog is marked dirty only when this box is checked while the stored position is 1.
@@ -454,13 +454,13 @@ Partial Friend Class AttchFieldDialog
         End If
     End Sub
 
-    Private Sub OnReloadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SumCheck.CheckedChanged
+    Private Sub OnSumChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SumCheck.CheckedChanged
         ' Events raised while the dialog is still loading must not mark it dirty.
         If Not _changeTrackingEnabled Then Exit Sub
         MarkDirty()
     End Sub
 
-    Private Sub OnReloadRequested(ByVal sender As Object, ByVal e As EventArgs) Handles AverageCheck.CheckedChanged
+    Private Sub OnAverageChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AverageCheck.CheckedChanged
         If Not _changeTrackingEnabled Then Exit Sub  '未初始化完毕不执行
         MarkDirty()
     End Sub
@@ -557,7 +557,7 @@ Partial Friend Class AttchFieldDialog
         End If
     End Sub
 
-    Private Sub OnEditorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NotSaveEmptyValCheck.CheckedChanged
+    Private Sub OnNotSaveEmptyValChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NotSaveEmptyValCheck.CheckedChanged
         MarkDirty()
     End Sub
 

@@ -190,19 +190,19 @@ Partial Friend Class AttchFieldDialog
 
     End Sub
 
-    Private Sub OnOptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderNoCombo1.SelectedIndexChanged, OrderNoCombo2.SelectedIndexChanged, OrderNoCombo3.SelectedIndexChanged
+    Private Sub OnOrderNoChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderNoCombo1.SelectedIndexChanged, OrderNoCombo2.SelectedIndexChanged, OrderNoCombo3.SelectedIndexChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderTypeCombo1.SelectedIndexChanged, OrderTypeCombo2.SelectedIndexChanged, OrderTypeCombo3.SelectedIndexChanged
+    Private Sub OnOrderTypeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OrderTypeCombo1.SelectedIndexChanged, OrderTypeCombo2.SelectedIndexChanged, OrderTypeCombo3.SelectedIndexChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnCheckChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtDownCheckBox.CheckStateChanged
+    Private Sub OnExtDownChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtDownCheckBox.CheckStateChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnScopeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtRightCheckBox.CheckStateChanged
+    Private Sub OnExtRightChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExtRightCheckBox.CheckStateChanged
         MarkDirty()
     End Sub
 

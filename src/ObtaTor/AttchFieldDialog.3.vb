@@ -545,7 +545,7 @@ StepCtn1:
     ''' <summary>
     ''' Errors from opening the field editor are shown here and go no further.
     ''' </summary>
-    Private Sub OnNodeSelectedError(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TableTree.DoubleClick
+    Private Sub OnTreeDoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TableTree.DoubleClick
         On Error GoTo DoubleClick_Error
         If _currentNode.Kind = NodeKind.Field Then
             Call EditField(_currentNode.SelectedName, 0, False)

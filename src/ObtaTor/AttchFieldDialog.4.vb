@@ -817,7 +817,7 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Sub OnDescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AliasTextBox.TextChanged
+    Private Sub OnAliasChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AliasTextBox.TextChanged
         MarkDirty()
     End Sub
 
@@ -827,7 +827,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub OnCellClick(ByVal sender As System.Object, ByVal e As DataGridViewCellEventArgs) Handles FieldGrid.CellEndEdit
+    Private Sub OnFieldCellEndEdit(ByVal sender As System.Object, ByVal e As DataGridViewCellEventArgs) Handles FieldGrid.CellEndEdit
 
     End Sub
 
@@ -835,11 +835,11 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Overloads Sub OnSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RequiredCheck.CheckedChanged
+    Private Sub OnRequiredChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RequiredCheck.CheckedChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnGridRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FieldGrid.SelectionChanged
+    Private Sub OnFieldGridSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FieldGrid.SelectionChanged
         RefreshGridState()
     End Sub
 
@@ -877,7 +877,7 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Sub OnGridCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles GroupGrid.CellEndEdit
+    Private Sub OnGroupGridCellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles GroupGrid.CellEndEdit
         MarkDirty()
         UpdateGridButtons()
     End Sub
@@ -903,7 +903,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub OnGridRowChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupGrid.SelectionChanged
+    Private Sub OnGroupGridSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupGrid.SelectionChanged
         UpdateGridButtons()
     End Sub
 

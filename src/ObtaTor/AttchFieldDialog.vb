@@ -123,7 +123,7 @@ Partial Friend Class AttchFieldDialog
     ''' This handles CellContentClick, which fires before a checkbox edit is committed, so
     ''' EditedFormattedValue is read to get the state the user just clicked to.
     ''' </summary>
-    Private Sub OnFieldGridCellValueChanged(ByVal Sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles FieldGrid.CellContentClick
+    Private Sub OnFieldGridCellContentClick(ByVal Sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles FieldGrid.CellContentClick
         If FieldGrid.RowCount = 0 Then Exit Sub
         ' When column 1 is checked, column 6 is forced on and locked. Column 7 is editable only
         ' while column 6 is checked and column 1 is not.
@@ -491,7 +491,7 @@ Eh:
         End If
     End Sub
 
-    Private Sub OnGridCellCheckBoxClick(ByVal Sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TableGrid.CellValueChanged
+    Private Sub OnTableGridCellValueChanged(ByVal Sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TableGrid.CellValueChanged
         If TableGrid.RowCount = 0 Then Exit Sub
         MarkDirty()
     End Sub
