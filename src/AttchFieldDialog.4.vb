@@ -99,12 +99,12 @@ Partial Friend Class AttchFieldDialog
     Private Function SaveTableFields() As Boolean
         SessionContext.Esm.refreshTmpTable(_currentName, False)
 
-        Dim cef1 As cESParams
-        Dim cef2 As cESParams
+        Dim setParams As cESParams
+        Dim whereParams As cESParams
         Dim tmpId As Integer
         Dim dba2 As IDBAccessor=DBHelper.CreateDba2Local(SessionContext.ConnState.db,"")
-        cef1=New cESParams
-        cef2=New cESParams
+        setParams=New cESParams
+        whereParams=New cESParams
 
         ' All fields of every table are updated inside one transaction, keyed by this template
         ' name and the field id. The transaction is committed only after the last row.
@@ -115,18 +115,18 @@ Partial Friend Class AttchFieldDialog
             oldTab=_rtTables.Item(i-1)
             For j As Integer = 1 To oldTab.Fields.Count
                 fld=oldTab.Fields.Item(j - 1)
-                cef1.Clear()
-                DBHelper.SetCol(cef1, "rf", fld.Rf, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "rt", fld.Rt, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "cf", fld.Cf, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "ct", fld.Ct, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "DataRng", fld.DataRng, ESDataTypes.xlString, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "FldName", fld.Name, ESDataTypes.xlString, False, Nothing, False, -1)
+                setParams.Clear()
+                DBHelper.SetCol(setParams, "rf", fld.Rf, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "rt", fld.Rt, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "cf", fld.Cf, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "ct", fld.Ct, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "DataRng", fld.DataRng, ESDataTypes.xlString, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "FldName", fld.Name, ESDataTypes.xlString, False, Nothing, False, -1)
                 tmpId=fld.Id
-                cef2.Clear()
-                DBHelper.SetCol(cef2, "RtId", _currentName, ESDataTypes.xlString, False, Nothing, False, -1)
-                DBHelper.SetCol(cef2, "RtfId", tmpId, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                dba2.UpdateTable("es_v_rtfs", cef1, cef2, Nothing, Nothing, Nothing)
+                whereParams.Clear()
+                DBHelper.SetCol(whereParams, "RtId", _currentName, ESDataTypes.xlString, False, Nothing, False, -1)
+                DBHelper.SetCol(whereParams, "RtfId", tmpId, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                dba2.UpdateTable("es_v_rtfs", setParams, whereParams, Nothing, Nothing, Nothing)
             Next
         Next
 
