@@ -70,7 +70,7 @@ Partial Friend Class AttchFieldDialog
         ' The name in column 24 of the current row is kept so the same field can be reselected
         ' after the grid is rebuilt.
         If Me.FieldGrid.CurrentRowIndex >= 0 Then
-            d = Me.FieldGrid.Text(Me.FieldGrid.CurrentRowIndex, 24)
+            d = Me.FieldGrid.Text(Me.FieldGrid.CurrentRowIndex, FieldColumn.OldName)
         End If
 
         c = _currentTable.AllFldIds
@@ -97,7 +97,7 @@ Partial Friend Class AttchFieldDialog
             Me.TableTree.Focus()
             Me.FieldGrid.SelectedRow(0)
         Else
-            Me.FieldGrid.SelectedRow(Me.FieldGrid.FindRow(24, d, 0))
+            Me.FieldGrid.SelectedRow(Me.FieldGrid.FindRow(FieldColumn.OldName, d, 0))
         End If
 
         Me.FieldGrid.RowHeadersWidth = 40
@@ -123,25 +123,25 @@ L1:
         For i As Integer = Me.FieldGrid.RowCount - 1 To 0 Step -1
             a = New FieldKeyFilter(a)
 
-            a._fieldKey = Me.FieldGrid.Text(i, 22)
+            a._fieldKey = Me.FieldGrid.Text(i, FieldColumn.FldId)
 
             ' Column 31 is 0 for ordinary field rows, since FillFieldRow writes 0 there. Attach
             ' rows hold their attach type in it.
-            If Me.FieldGrid.Text(i, 31) = 0 Then
-                Me.FieldGrid.CellReadonly(i, 17) = False
-                Me.FieldGrid.CellReadonly(i, 32) = True
-                Me.FieldGrid.Text(i, 32) = ""
+            If Me.FieldGrid.Text(i, FieldColumn.AttchType) = 0 Then
+                Me.FieldGrid.CellReadonly(i, FieldColumn.IsVirtual) = False
+                Me.FieldGrid.CellReadonly(i, FieldColumn.Attch) = True
+                Me.FieldGrid.Text(i, FieldColumn.Attch) = ""
 
                 ' A checked column 17 that matches an attach field by MatchesBindRtfKey makes the
                 ' row show that expression. Column 17 is then locked and column 32 becomes
                 ' editable.
-                If Me.FieldGrid.Text(i, 17) = "True" Then
+                If Me.FieldGrid.Text(i, FieldColumn.IsVirtual) = "True" Then
                     c = d.Find(AddressOf a.MatchesBindRtfKey)
 
                     If c IsNot Nothing Then
-                        Me.FieldGrid.CellReadonly(i, 17) = True
-                        Me.FieldGrid.CellReadonly(i, 32) = False
-                        Me.FieldGrid.Text(i, 32) = c.AttchExpr
+                        Me.FieldGrid.CellReadonly(i, FieldColumn.IsVirtual) = True
+                        Me.FieldGrid.CellReadonly(i, FieldColumn.Attch) = False
+                        Me.FieldGrid.Text(i, FieldColumn.Attch) = c.AttchExpr
                     End If
                 End If
             Else
@@ -177,24 +177,24 @@ L1:
         Dim h As ESAttchField = c.AttchFields.Find(AddressOf g.MatchesWantedId)
 
         With Me.FieldGrid
-            .Text(b, 2) = h.Name
-            .Text(b, 22) = h.Id
-            .Text(b, 24) = h.Name
-            .Text(b, 31) = h.AttchType
-            .Text(b, 32) = h.AttchExpr
-            .Text(b, 30) = ParseNumeralClass(h.DataFormat)
-            .Text(b, 21) = GetLinkText(h.LinkType, h.FldLinks)
+            .Text(b, FieldColumn.FldName) = h.Name
+            .Text(b, FieldColumn.FldId) = h.Id
+            .Text(b, FieldColumn.OldName) = h.Name
+            .Text(b, FieldColumn.AttchType) = h.AttchType
+            .Text(b, FieldColumn.Attch) = h.AttchExpr
+            .Text(b, FieldColumn.DataFormat) = ParseNumeralClass(h.DataFormat)
+            .Text(b, FieldColumn.Link) = GetLinkText(h.LinkType, h.FldLinks)
         End With
 
         Dim j As Boolean
 
         ' Of columns 1 to 30, only 2, 21 and 30 stay editable on attach rows. Columns 31 and 32
         ' are left as they are.
-        For i As Integer = 1 To 30
+        For i As Integer = FieldColumn.Pk To FieldColumn.DataFormat
             j = False
 
             Select Case i
-                Case 2, 21, 30
+                Case FieldColumn.FldName, FieldColumn.Link, FieldColumn.DataFormat
                     j = True
             End Select
 
@@ -230,19 +230,19 @@ L1:
             i += 1
 
             Me.FieldGrid.Rows.Insert(i, 1)
-            Me.FieldGrid.Text(i, 2) = e.Name
-            Me.FieldGrid.Text(i, 21) = GetLinkText(e.LinkType, e.FldLinks)
-            Me.FieldGrid.Text(i, 30) = ParseNumeralClass(e.DataFormat)
-            Me.FieldGrid.Text(i, 22) = e.Id
-            Me.FieldGrid.Text(i, 24) = e.Name
-            Me.FieldGrid.Text(i, 31) = e.AttchType
-            Me.FieldGrid.Text(i, 32) = e.AttchExpr
+            Me.FieldGrid.Text(i, FieldColumn.FldName) = e.Name
+            Me.FieldGrid.Text(i, FieldColumn.Link) = GetLinkText(e.LinkType, e.FldLinks)
+            Me.FieldGrid.Text(i, FieldColumn.DataFormat) = ParseNumeralClass(e.DataFormat)
+            Me.FieldGrid.Text(i, FieldColumn.FldId) = e.Id
+            Me.FieldGrid.Text(i, FieldColumn.OldName) = e.Name
+            Me.FieldGrid.Text(i, FieldColumn.AttchType) = e.AttchType
+            Me.FieldGrid.Text(i, FieldColumn.Attch) = e.AttchExpr
 
-            For j As Integer = 1 To 30
+            For j As Integer = FieldColumn.Pk To FieldColumn.DataFormat
                 Dim k As Boolean = False
 
                 Select Case j
-                    Case 2, 21, 30
+                    Case FieldColumn.FldName, FieldColumn.Link, FieldColumn.DataFormat
                         k = True
                 End Select
 
@@ -255,7 +255,7 @@ L1:
     Private Function ValidateRequiredRows() As Boolean
         For i As Integer = 0 To Me.FieldGrid.RowCount - 1
             ' Only ordinary field rows are checked here. An empty grid passes.
-            If Me.FieldGrid.Text(i, 31) = "0" AndAlso Not Me.FieldGrid.Checked(i) Then
+            If Me.FieldGrid.Text(i, FieldColumn.AttchType) = "0" AndAlso Not Me.FieldGrid.Checked(i) Then
                 Return False
             End If
         Next
@@ -337,33 +337,33 @@ L1:
                 e = True
             End If
 
-            Me.FieldGrid.CellReadonly(b, 13) = e
+            Me.FieldGrid.CellReadonly(b, FieldColumn.IsMerge) = e
 
             ' This reads the value SetRow just wrote to column 13, so it must follow SetRow.
-            Me.FieldGrid.CellReadonly(b, 15) = Not CBool(Me.FieldGrid.EditedFormattedValue(b, 13))
-            Me.FieldGrid.CellReadonly(b, 7) = Not (.NotNull AndAlso Not .IsPk)
-            Me.FieldGrid.CellReadonly(b, 19) = Not (.BaseType = CESEnum_BaseType.FillDate Or .BaseType = CESEnum_BaseType.FillDateTime)
-            Me.FieldGrid.CellReadonly(b, 20) = Not .DataEncrypt
-            Me.FieldGrid.CellReadonly(b, 32) = True
+            Me.FieldGrid.CellReadonly(b, FieldColumn.MergeDependFldName) = Not CBool(Me.FieldGrid.EditedFormattedValue(b, FieldColumn.IsMerge))
+            Me.FieldGrid.CellReadonly(b, FieldColumn.NotNullCond) = Not (.NotNull AndAlso Not .IsPk)
+            Me.FieldGrid.CellReadonly(b, FieldColumn.DataEncrypt) = Not (.BaseType = CESEnum_BaseType.FillDate Or .BaseType = CESEnum_BaseType.FillDateTime)
+            Me.FieldGrid.CellReadonly(b, FieldColumn.DataDecrypt) = Not .DataEncrypt
+            Me.FieldGrid.CellReadonly(b, FieldColumn.Attch) = True
 
             If c.IsIdentity Then
-                Me.FieldGrid.CellReadonly(b, 4) = True
+                Me.FieldGrid.CellReadonly(b, FieldColumn.DataType) = True
             End If
 
             ' Column 9 is locked only for 其他. For fingerprint input it keeps its earlier state.
             If .BaseType = CESEnum_BaseType.其他 Or .InputFingerPrint Then
-                Me.FieldGrid.CellReadonly(b, 8) = True
-                Me.FieldGrid.CellReadonly(b, 12) = True
-                Me.FieldGrid.CellReadonly(b, 16) = True
+                Me.FieldGrid.CellReadonly(b, FieldColumn.NoEdit) = True
+                Me.FieldGrid.CellReadonly(b, FieldColumn.NoClear) = True
+                Me.FieldGrid.CellReadonly(b, FieldColumn.Special) = True
 
                 If .BaseType = CESEnum_BaseType.其他 Then
-                    Me.FieldGrid.CellReadonly(b, 9) = True
+                    Me.FieldGrid.CellReadonly(b, FieldColumn.Hidden) = True
                 End If
             Else
-                Me.FieldGrid.CellReadonly(b, 9) = False
-                Me.FieldGrid.CellReadonly(b, 8) = False
-                Me.FieldGrid.CellReadonly(b, 12) = False
-                Me.FieldGrid.CellReadonly(b, 16) = e
+                Me.FieldGrid.CellReadonly(b, FieldColumn.Hidden) = False
+                Me.FieldGrid.CellReadonly(b, FieldColumn.NoEdit) = False
+                Me.FieldGrid.CellReadonly(b, FieldColumn.NoClear) = False
+                Me.FieldGrid.CellReadonly(b, FieldColumn.Special) = e
             End If
 
             ' OrdNo is a 1-based sort slot, and only three slots exist. OrdType 1 or 2 is stored
@@ -374,7 +374,7 @@ L1:
             End If
 
             If c.IsPk Then
-                Me.FieldGrid.CellReadonly(b, 6) = True
+                Me.FieldGrid.CellReadonly(b, FieldColumn.NotNull) = True
             End If
         End With
     End Sub
@@ -573,10 +573,10 @@ L1:
         Dim c As Integer = Me.TableGrid.CurrentRowIndex
 
         ' Column 10 holds the table id. Reselecting the current row is skipped.
-        If Me.TableGrid.Text(c, 10) = CStr(b) Then Exit Sub
+        If Me.TableGrid.Text(c, TableColumn.TableId) = CStr(b) Then Exit Sub
 
         For i As Integer = 0 To Me.TableGrid.RowCount - 1
-            If Me.TableGrid.Text(i, 10) = CStr(b) Then
+            If Me.TableGrid.Text(i, TableColumn.TableId) = CStr(b) Then
                 Me.TableGrid.SelectedRow(i)
                 Exit For
             End If
@@ -590,7 +590,7 @@ L1:
 
         Dim d As Integer = Me.FieldGrid.CurrentRowIndex
 
-        If Me.FieldGrid.Text(d, 22) = CStr(c._numericId) Then Exit Sub
+        If Me.FieldGrid.Text(d, FieldColumn.FldId) = CStr(c._numericId) Then Exit Sub
 
         Dim e As ESAttchField = _currentTable.AttchFields.FirstOrDefault(AddressOf c.MatchesNumericId)
 
@@ -600,7 +600,7 @@ L1:
         End If
 
         For i As Integer = 0 To Me.FieldGrid.RowCount - 1
-            If Me.FieldGrid.Text(i, 22) = CStr(c._numericId) Then
+            If Me.FieldGrid.Text(i, FieldColumn.FldId) = CStr(c._numericId) Then
                 Me.FieldGrid.SelectedRow(i)
                 Exit For
             End If

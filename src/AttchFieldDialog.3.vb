@@ -77,7 +77,7 @@ Partial Friend Class AttchFieldDialog
 			.AddCol(DpiScaler.LocalizeText("R21337", "表达式"), 120, MyGrid.CESEnum_GridColEditStyle.ceeButton, , , , , False)
 
 			If Not b.InLinkServer Then
-				.SetDropDown(4, _domainItems)
+				.SetDropDown(FieldColumn.DataType, _domainItems)
 			End If
 
 		End With
@@ -156,7 +156,7 @@ Partial Friend Class AttchFieldDialog
 			For lRow = 0 To Me.FieldGrid.RowCount - 1
 				' Each row must hold a numeric id in column 22, because CDbl throws on an empty or
 				' non-numeric cell.
-				If CDbl(Me.FieldGrid.Text(lRow, 22)) = dsp.Id Then
+				If CDbl(Me.FieldGrid.Text(lRow, FieldColumn.FldId)) = dsp.Id Then
 					Me.FillFieldRow(lRow, dsp)
 					Exit For
 				End If
@@ -204,12 +204,12 @@ Partial Friend Class AttchFieldDialog
 				For lRow As Integer = 0 To Me.FieldGrid.RowCount - 1
 					' Rows are matched by id, not by name, because the name may have just changed
 					' in the dialog.
-					If CDbl(Me.FieldGrid.Text(lRow, 22)) = aField.Id Then
-						Me.FieldGrid.Text(lRow, 2) = aField.Name
+					If CDbl(Me.FieldGrid.Text(lRow, FieldColumn.FldId)) = aField.Id Then
+						Me.FieldGrid.Text(lRow, FieldColumn.FldName) = aField.Name
 						' The old-name column gets the new name too, so it matches the current
 						' name after this save.
-						Me.FieldGrid.Text(lRow, 24) = aField.Name
-						Me.FieldGrid.Text(lRow, 32) = aField.AttchExpr
+						Me.FieldGrid.Text(lRow, FieldColumn.OldName) = aField.Name
+						Me.FieldGrid.Text(lRow, FieldColumn.Attch) = aField.AttchExpr
 						Exit For
 					End If
 				Next lRow
@@ -268,7 +268,7 @@ Partial Friend Class AttchFieldDialog
 
 		' Column 31 decides the lookup. Any value other than "0" matches on the field id, and "0"
 		' matches on the bound field id. The result is Nothing when no field matches.
-		Dim attchCheck As Boolean = (Me.FieldGrid.Text(rowFilter.RowIndex, 31) <> "0")
+		Dim attchCheck As Boolean = (Me.FieldGrid.Text(rowFilter.RowIndex, FieldColumn.AttchType) <> "0")
 
 		'查找 ESAttchField 对象
 		Dim aField As ESAttchField

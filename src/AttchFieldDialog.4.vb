@@ -515,9 +515,7 @@ Partial Friend Class AttchFieldDialog
             For Each a As String In tmps
                 tmp = a
 
-                ' The literal column indexes match FieldColumn: 1 is Pk, 13 is IsMerge, 6 is
-                ' NotNull and 19 is DataEncrypt.
-                If e.ColumnIndex = 1 Then
+                If e.ColumnIndex = FieldColumn.Pk Then
                     ' A key field is forced non-null and its NotNull cell is locked. NotNullCond
                     ' stays editable only for a non-null field that is not a key.
                     If e.CheckState = True Then
@@ -525,13 +523,13 @@ Partial Friend Class AttchFieldDialog
                     End If
                     FieldGrid.CellReadonly(tmp, FieldColumn.NotNull) = e.CheckState
                     FieldGrid.CellReadonly(tmp, FieldColumn.NotNullCond) = Not (CBool(FieldGrid.EditedFormattedValue(tmp, FieldColumn.NotNull)) AndAlso Not e.CheckState)
-                ElseIf e.ColumnIndex = 13 Then
+                ElseIf e.ColumnIndex = FieldColumn.IsMerge Then
                     If e.CheckState = False Then
                         FieldGrid.Text(tmp, FieldColumn.MergeDependFld) = ""
                         FieldGrid.Text(tmp, FieldColumn.MergeDependFldName) = ""
                     End If
                     FieldGrid.CellReadonly(tmp, FieldColumn.MergeDependFldName) = Not e.CheckState
-                ElseIf e.ColumnIndex = 6 Then
+                ElseIf e.ColumnIndex = FieldColumn.NotNull Then
                     If e.CheckState = False Then
                         If (String.IsNullOrEmpty(FieldGrid.Text(tmp, FieldColumn.NotNullCond)) = False) Then
                             fldname = FieldGrid.Text(tmp, FieldColumn.OldName)
@@ -545,13 +543,13 @@ Partial Friend Class AttchFieldDialog
                         FieldGrid.Text(tmp, FieldColumn.NotNullCond) = ""
                     End If
                     FieldGrid.CellReadonly(tmp, FieldColumn.NotNullCond) = Not (e.CheckState AndAlso Not CBool(FieldGrid.EditedFormattedValue(tmp, FieldColumn.Pk)))
-                ElseIf e.ColumnIndex = 19 Then
+                ElseIf e.ColumnIndex = FieldColumn.DataEncrypt Then
                     ' Decryption is cleared when encryption is turned off, and its cell stays
                     ' editable only while encryption is on.
                     If e.CheckState = False Then
                         FieldGrid.Text(tmp, FieldColumn.DataDecrypt) = False
                     End If
-                    FieldGrid.CellReadonly(tmp, FieldColumn.DataDecrypt) = Not (e.CheckState AndAlso Not FieldGrid.CellReadonly(tmp, 19))
+                    FieldGrid.CellReadonly(tmp, FieldColumn.DataDecrypt) = Not (e.CheckState AndAlso Not FieldGrid.CellReadonly(tmp, FieldColumn.DataEncrypt))
                 End If
             Next
         End If

@@ -36,9 +36,9 @@ Partial Friend Class AttchFieldDialog
         ' A raise in a later row leaves earlier rows' table objects already changed, while
         ' _rtTables keeps the old collection.
         For i = il To iu
-            strName = NameValidator.StripSpecialChars(TableGrid.Text(i, 1), "") '字段中文名
-            TableGrid.Text(i, 1) = strName
-            strDataSql = TableGrid.Text(i, 11)
+            strName = NameValidator.StripSpecialChars(TableGrid.Text(i, TableColumn.TableName), "") '字段中文名
+            TableGrid.Text(i, TableColumn.TableName) = strName
+            strDataSql = TableGrid.Text(i, TableColumn.OldTabName)
             If strName = "" Then
                 Err.Raise(-1, , DpiScaler.LocalizeText("R35725"))
             End If
@@ -69,8 +69,8 @@ Partial Friend Class AttchFieldDialog
                 bRename = True
             End If
             PubFunc.AppItemToList(strName, strNewNames, ",", False)
-            strAlias = PubFunc.ClearSpecChar(TableGrid.Text(i, 8))
-            TableGrid.Text(i, 8) = strAlias
+            strAlias = PubFunc.ClearSpecChar(TableGrid.Text(i, TableColumn.AliasName))
+            TableGrid.Text(i, TableColumn.AliasName) = strAlias
             ' Alias is validated only when non-empty and changed; an empty alias clears it.
             If strAlias <> "" And strAlias <> tRtTable.Alias Then
                 strDataSql = ""
@@ -82,11 +82,11 @@ Partial Friend Class AttchFieldDialog
             ' Tables in a linked server keep their RealName.
             If Not tRtTable.InLinkServer Then tRtTable.RealName = strName
             tRtTable.Alias = strAlias
-            tRtTable.Hidden = TableGrid.CheckedCell(i, 7)
-            tRtTable.ExtDownward = TableGrid.CheckedCell(i, 5)
-            tRtTable.ExtRightward = TableGrid.CheckedCell(i, 6)
-            tRtTable.Hidden = TableGrid.CheckedCell(i, 7)
-            tRtTable.Required = TableGrid.CheckedCell(i, 9)
+            tRtTable.Hidden = TableGrid.CheckedCell(i, TableColumn.Hidden)
+            tRtTable.ExtDownward = TableGrid.CheckedCell(i, TableColumn.ExtDown)
+            tRtTable.ExtRightward = TableGrid.CheckedCell(i, TableColumn.ExtRight)
+            tRtTable.Hidden = TableGrid.CheckedCell(i, TableColumn.Hidden)
+            tRtTable.Required = TableGrid.CheckedCell(i, TableColumn.Required)
             ' Num becomes the zero-based row index, so moving a row changes the saved order.
             If tRtTable.Num <> i Then
                 tRtTable.Num = i
@@ -117,12 +117,12 @@ Partial Friend Class AttchFieldDialog
         End If
         If bRename Then
             For i = il To TableGrid.RowCount - 1
-                If TableGrid.Text(i, 11) <> TableGrid.Text(i, 1) Then
+                If TableGrid.Text(i, TableColumn.OldTabName) <> TableGrid.Text(i, TableColumn.TableName) Then
                     ' Column 11 takes the saved name so the next save compares against it.
-                    TableGrid.Text(i, 11) = TableGrid.Text(i, 1)
+                    TableGrid.Text(i, TableColumn.OldTabName) = TableGrid.Text(i, TableColumn.TableName)
                     If Not bChangeSort Then '如果有排序顺序变化，重新排节点时已经变了
                         ' Nodes are keyed by column 10, not by name.
-                        TableTree.Nodes.Item(BuildNodeKey(NodeKind.Table, TableGrid.Text(i, 10))).Text = TableGrid.Text(i, 1)
+                        TableTree.Nodes.Item(BuildNodeKey(NodeKind.Table, TableGrid.Text(i, TableColumn.TableId))).Text = TableGrid.Text(i, TableColumn.TableName)
                     End If
                 End If
             Next

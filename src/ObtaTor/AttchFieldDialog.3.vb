@@ -72,17 +72,17 @@ Partial Friend Class AttchFieldDialog
         For ii = 0 To rowCount - 1
             ' A value other than "0" in column 31 marks an attachment row. Only its name is
             ' checked.
-            If FieldGrid.Text(ii, 31) <> "0" Then
+            If FieldGrid.Text(ii, FieldColumn.AttchType) <> "0" Then
                 '附件字段
                 Dim tAttchField As ESAttchField
-                tAttchField = _currentTable.AttchFields.Find(Function(a) a.Id = CInt(FieldGrid.Text(ii, 22)))
+                tAttchField = _currentTable.AttchFields.Find(Function(a) a.Id = CInt(FieldGrid.Text(ii, FieldColumn.FldId)))
                 ' An attachment bound to an ordinary field is not validated here. SaveAttachFields
                 ' copies its No from the bound field.
                 If tAttchField.BindRtfId <> 0 Then
 
                 Else
-                    strFldName = NameValidator.StripSpecialChars(FieldGrid.Text(ii, 2), "")
-                    FieldGrid.Text(ii, 2) = strFldName
+                    strFldName = NameValidator.StripSpecialChars(FieldGrid.Text(ii, FieldColumn.FldName), "")
+                    FieldGrid.Text(ii, FieldColumn.FldName) = strFldName
 
                     '检查附件字段名称是否重复
                     If PubFunc.ItemExists(strFldName, middleNotNullFldNameStr, ",") Then
@@ -93,7 +93,7 @@ Partial Friend Class AttchFieldDialog
 
                     ' Rejects a name that also appears in column 26 (the alias column) of a
                     ' different row.
-                    intRow = FieldGrid.FindRow(26, strFldName, 0)
+                    intRow = FieldGrid.FindRow(FieldColumn.AliasName, strFldName, 0)
                     If intRow > 0 And intRow <> ii Then
                         FieldGrid.CurrentCell = FieldGrid.Rows.Item(ii).Cells(DpiScaler.LocalizeText("R35963"))
                         FieldGrid.Focus()
@@ -115,13 +115,13 @@ Partial Friend Class AttchFieldDialog
                 End If
             Else
                 '保存字段
-                oldFldName = FieldGrid.Text(ii, 24)
+                oldFldName = FieldGrid.Text(ii, FieldColumn.OldName)
                 ' Ordinary fields are keyed by "F" plus the id in column 22; id 12 gives "F12".
-                strVirtFldCod = "F" & FieldGrid.Text(ii, 22)
+                strVirtFldCod = "F" & FieldGrid.Text(ii, FieldColumn.FldId)
                 tOldField = _currentTable.Fields.Item(strVirtFldCod)
                 With tOldField
-                    strFldName = NameValidator.StripSpecialChars(FieldGrid.Text(ii, 2), "")
-                    FieldGrid.Text(ii, 2) = strFldName
+                    strFldName = NameValidator.StripSpecialChars(FieldGrid.Text(ii, FieldColumn.FldName), "")
+                    FieldGrid.Text(ii, FieldColumn.FldName) = strFldName
                     If strFldName = "" Then
                         FieldGrid.CurrentCell = FieldGrid.Rows.Item(ii).Cells(DpiScaler.LocalizeText("R35963"))
                         FieldGrid.Focus()
@@ -133,7 +133,7 @@ Partial Friend Class AttchFieldDialog
                             Err.Raise(-1, , ErrorControl.ErrMsg(25673, strFldName, _currentTable.Name))
                         End If
 
-                        intRow = FieldGrid.FindRow(26, strFldName, 0)
+                        intRow = FieldGrid.FindRow(FieldColumn.AliasName, strFldName, 0)
                         If intRow > 0 And intRow <> ii Then
                             FieldGrid.CurrentCell = FieldGrid.Rows.Item(ii).Cells(DpiScaler.LocalizeText("R35963"))
                             FieldGrid.Focus()
@@ -173,7 +173,7 @@ Partial Friend Class AttchFieldDialog
                         End If
                     End If
 
-                    If CDbl(FieldGrid.Text(ii, 31)) <> 0 Then
+                    If CDbl(FieldGrid.Text(ii, FieldColumn.AttchType)) <> 0 Then
                         If .No <> ii Then
                             .No = ii
                             blnNoChanged = True
@@ -182,9 +182,9 @@ Partial Friend Class AttchFieldDialog
                         GoTo StepCtn1
                     End If
 
-                    .IsPk = IIf(FieldGrid.Text(ii, 1) = "True", True, False)
+                    .IsPk = IIf(FieldGrid.Text(ii, FieldColumn.Pk) = "True", True, False)
                     '检查数据区域是否变更
-                    strDataRng = UCase(FieldGrid.Text(ii, 3))
+                    strDataRng = UCase(FieldGrid.Text(ii, FieldColumn.Rng))
                     ' Ranges are compared in upper case. Only a changed range is parsed; its
                     ' bounds go to Rf, Cf, Rt and Ct. An invalid range stops the save with the
                     ' parser's message in validCellRng.
@@ -203,7 +203,7 @@ Partial Friend Class AttchFieldDialog
                     End If
                     '检查数据类型是否变更
                     If Not _currentTable.InLinkServer Then
-                        strDtype = FieldGrid.Text(ii, 4)
+                        strDtype = FieldGrid.Text(ii, FieldColumn.DataType)
                         If .DataType <> strDtype Then
                             .DataType = strDtype
 
@@ -220,20 +220,20 @@ Partial Friend Class AttchFieldDialog
                             strInnerFlds = ""
                         End If
                     End If
-                    .NotNull = IIf(FieldGrid.Text(ii, 6) = "True", True, False)
+                    .NotNull = IIf(FieldGrid.Text(ii, FieldColumn.NotNull) = "True", True, False)
                     ' Clearing Not Null also discards its condition and spec.
                     If Not .NotNull Then
                         .NotNullCond.Cond = ""
                         .NotNullCond.Spec = ""
                     End If
-                    .Locked = IIf(FieldGrid.Text(ii, 8) = "True", True, False)
-                    .Hidden = IIf(FieldGrid.Text(ii, 9) = "True", True, False)
-                    .IsFindFld = IIf(FieldGrid.Text(ii, 10) = "True", True, False)
-                    .NoClear = IIf(FieldGrid.Text(ii, 12) = "True", True, False)
-                    .IsMerge = IIf(FieldGrid.Text(ii, 13) = "True", True, False)
+                    .Locked = IIf(FieldGrid.Text(ii, FieldColumn.NoEdit) = "True", True, False)
+                    .Hidden = IIf(FieldGrid.Text(ii, FieldColumn.Hidden) = "True", True, False)
+                    .IsFindFld = IIf(FieldGrid.Text(ii, FieldColumn.IsFindFld) = "True", True, False)
+                    .NoClear = IIf(FieldGrid.Text(ii, FieldColumn.NoClear) = "True", True, False)
+                    .IsMerge = IIf(FieldGrid.Text(ii, FieldColumn.IsMerge) = "True", True, False)
 
                     strMsg = ""
-                    strAliasTb = NameValidator.TrimControlChars(FieldGrid.Text(ii, 26))
+                    strAliasTb = NameValidator.TrimControlChars(FieldGrid.Text(ii, FieldColumn.AliasName))
                     ' An empty alias skips validation and is stored as empty. An unchanged alias
                     ' is still added to strAliasTbs, so a later changed alias that repeats it is
                     ' rejected.
@@ -265,18 +265,18 @@ Partial Friend Class AttchFieldDialog
                     End If
 
                     .Alias = strAliasTb
-                    .Prompt = FieldGrid.Text(ii, 27)
-                    .FillPrompt = FieldGrid.Text(ii, 28)
+                    .Prompt = FieldGrid.Text(ii, FieldColumn.Prompt)
+                    .FillPrompt = FieldGrid.Text(ii, FieldColumn.FillPrompt)
                     ' An empty cell or "0" in column 14 means no merge dependency.
-                    If FieldGrid.Text(ii, 14) = "" Or FieldGrid.Text(ii, 14) = "0" Then
+                    If FieldGrid.Text(ii, FieldColumn.MergeDependFld) = "" Or FieldGrid.Text(ii, FieldColumn.MergeDependFld) = "0" Then
                         .MergeDependFld = 0
                     Else
-                        .MergeDependFld = CInt(FieldGrid.Text(ii, 14))
+                        .MergeDependFld = CInt(FieldGrid.Text(ii, FieldColumn.MergeDependFld))
                     End If
-                    .FldSpecial = IIf(FieldGrid.Text(ii, 16) = "True", True, False)
-                    .IsVirtual = IIf(FieldGrid.Text(ii, 17) = "True", True, False)
-                    .DateAutoPopup = IIf(FieldGrid.Text(ii, 18) = "True", True, False)
-                    .InputFingerPrint = (FieldGrid.Text(ii, 29) = "True")
+                    .FldSpecial = IIf(FieldGrid.Text(ii, FieldColumn.Special) = "True", True, False)
+                    .IsVirtual = IIf(FieldGrid.Text(ii, FieldColumn.IsVirtual) = "True", True, False)
+                    .DateAutoPopup = IIf(FieldGrid.Text(ii, FieldColumn.DateAutoPopup) = "True", True, False)
+                    .InputFingerPrint = (FieldGrid.Text(ii, FieldColumn.InputFinger) = "True")
                     '检查编号变更
                     If .No <> ii Then
                         .No = ii
@@ -284,13 +284,13 @@ Partial Friend Class AttchFieldDialog
                     End If
                     ' LinkType is reset only when column 21 is empty; otherwise the stored value
                     ' stays.
-                    If FieldGrid.Text(ii, 21) = "" Then
+                    If FieldGrid.Text(ii, FieldColumn.Link) = "" Then
                         .LinkType = CType(0, Enum_LinkType)
                     End If
                     .DtName = _currentTable.Name
 
-                    .DataEncrypt = IIf(FieldGrid.Text(ii, 19) = "True", True, False)
-                    .DataDecrypt = IIf(FieldGrid.Text(ii, 20) = "True", True, False)
+                    .DataEncrypt = IIf(FieldGrid.Text(ii, FieldColumn.DataEncrypt) = "True", True, False)
+                    .DataDecrypt = IIf(FieldGrid.Text(ii, FieldColumn.DataDecrypt) = "True", True, False)
 
                     '新勾选加密存储的字段需要提示
                     If .DataEncrypt AndAlso Not .DataEncrypt_0 Then
@@ -417,22 +417,22 @@ StepCtn1:
 
             If blnChangeTrace Then
                 For ii = 0 To FieldGrid.RowCount - 1
-                    If FieldGrid.Text(ii, 2) <> FieldGrid.Text(ii, 24) Then
+                    If FieldGrid.Text(ii, FieldColumn.FldName) <> FieldGrid.Text(ii, FieldColumn.OldName) Then
                         ' Tree nodes are renamed one by one only when no field numbers changed. A
                         ' number change reloads the whole tree below.
                         If Not blnNoChanged Then
-                            If FieldGrid.Text(ii, 31) <> "0" Then
-                                TableTree.GetNode(BuildNodeKey(NodeKind.AttchFld, FieldGrid.Text(ii, 22))).Text = FieldGrid.Text(ii, 2)
+                            If FieldGrid.Text(ii, FieldColumn.AttchType) <> "0" Then
+                                TableTree.GetNode(BuildNodeKey(NodeKind.AttchFld, FieldGrid.Text(ii, FieldColumn.FldId))).Text = FieldGrid.Text(ii, FieldColumn.FldName)
                             Else
-                                TableTree.GetNode(BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, 22))).Text = FieldGrid.Text(ii, 2)
+                                TableTree.GetNode(BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, FieldColumn.FldId))).Text = FieldGrid.Text(ii, FieldColumn.FldName)
                             End If
                         End If
-                        If _currentNode.NodeKey = BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, 22)) Then
-                            _currentNode.SelectedName = FieldGrid.Text(ii, 2)
+                        If _currentNode.NodeKey = BuildNodeKey(NodeKind.Field, FieldGrid.Text(ii, FieldColumn.FldId)) Then
+                            _currentNode.SelectedName = FieldGrid.Text(ii, FieldColumn.FldName)
                         End If
                         ' Column 24 now holds the saved name, so the next save compares against
                         ' it.
-                        FieldGrid.Text(ii, 24) = FieldGrid.Text(ii, 2)
+                        FieldGrid.Text(ii, FieldColumn.OldName) = FieldGrid.Text(ii, FieldColumn.FldName)
                     End If
                 Next
             End If
@@ -469,11 +469,11 @@ StepCtn1:
         End If
 
         For i As Integer = 0 To FieldGrid.RowCount - 1
-            If FieldGrid.Text(i, 31) <> "0" Then
-                Dim attchFieldId As Integer = CInt(FieldGrid.Text(i, 22))
+            If FieldGrid.Text(i, FieldColumn.AttchType) <> "0" Then
+                Dim attchFieldId As Integer = CInt(FieldGrid.Text(i, FieldColumn.FldId))
                 Dim tAttchField As ESAttchField = _currentTable.AttchFields.Find(Function(a) a.Id = attchFieldId)
                 tAttchField.No = i
-                tAttchField.Name = FieldGrid.Text(i, 2)
+                tAttchField.Name = FieldGrid.Text(i, FieldColumn.FldName)
             End If
         Next
 

@@ -212,14 +212,14 @@ Partial Friend Class AttchFieldDialog
                         ' Rows whose column 31 is not 0 are skipped. For the rest, the domain
                         ' named in column 4 must exist in _dataDomains, otherwise the field name
                         ' in column 2 goes into the warning.
-                        If Me.FieldGrid.Text(intIdx3, 31) = 0 Then
+                        If Me.FieldGrid.Text(intIdx3, FieldColumn.AttchType) = 0 Then
 
-                            lstDomains = Me._dataDomains.Item(Me.FieldGrid.Text(intIdx3, 4))
+                            lstDomains = Me._dataDomains.Item(Me.FieldGrid.Text(intIdx3, FieldColumn.DataType))
 
                             '不是引用域，没有建立连接到域的机制
                             If lstDomains Is Nothing Then
                                 '检查
-                                PubFunc.AppItemToList(Me.FieldGrid.Text(intIdx3, 2), strInValidItems, ",", False)
+                                PubFunc.AppItemToList(Me.FieldGrid.Text(intIdx3, FieldColumn.FldName), strInValidItems, ",", False)
                             End If
 
                         End If
@@ -417,7 +417,7 @@ Partial Friend Class AttchFieldDialog
             '绑定只有一个时，禁用“链接”，“属性”
             If Me.MainTabs.SelectedIndex = 1 Then
                 ' A row whose column 31 is not 0 disables link and refInfo.
-                blnTmp = .Text(.CurrentRowIndex, 31) <> 0.ToString
+                blnTmp = .Text(.CurrentRowIndex, FieldColumn.AttchType) <> 0.ToString
                 Me.MainToolStrip.Items("link").Enabled = Not blnTmp
                 Me.MainToolStrip.Items("refInfo").Enabled = Not blnTmp
             End If
@@ -571,8 +571,8 @@ Partial Friend Class AttchFieldDialog
 
                         ' Column 22 holds the field id and column 24 its name. The names are
                         ' joined only for the confirmation message.
-                        intRowIdxs.Add(Me.FieldGrid.Text(intIdx0, 22))
-                        strFlds.Add(Me.FieldGrid.Text(intIdx0, 24))
+                        intRowIdxs.Add(Me.FieldGrid.Text(intIdx0, FieldColumn.FldId))
+                        strFlds.Add(Me.FieldGrid.Text(intIdx0, FieldColumn.OldName))
                     End If
                 Next
                 DeleteFields(String.Join(",", strFlds.ToArray), intRowIdxs.ToArray)
@@ -584,7 +584,7 @@ Partial Friend Class AttchFieldDialog
                 If intRowIdx2 < 0 Then
                     intRowIdx2 = 0
                 End If
-                DeleteFields(Me.FieldGrid.Text(intRowIdx2, 24), Me.FieldGrid.Text(intRowIdx2, 22))
+                DeleteFields(Me.FieldGrid.Text(intRowIdx2, FieldColumn.OldName), Me.FieldGrid.Text(intRowIdx2, FieldColumn.FldId))
             End If
         Else
             '删除表
@@ -648,7 +648,7 @@ Partial Friend Class AttchFieldDialog
             For intIdx As Integer = 0 To Me.TableGrid.RowCount - 1
                 ' Column 10 of TableGrid holds the table id. Only the first matching row is
                 ' removed.
-                If Me.TableGrid.Text(intIdx, 10) = intRepeatID Then
+                If Me.TableGrid.Text(intIdx, TableColumn.TableId) = intRepeatID Then
                     Me.TableGrid.Rows.RemoveAt(intIdx)
 
                     Exit For
@@ -717,11 +717,11 @@ ErrHandler:
                         ' form dirty. Column 32 becomes read-only and column 17 editable again.
                         Me._changeTrackingEnabled = False
                         For intIdx As Integer = 0 To Me.FieldGrid.RowCount - 1
-                            If Me.FieldGrid.Text(intIdx, 22) = esattField.BindRtfId Then
-                                Me.FieldGrid.Text(intIdx, 32) = ""
+                            If Me.FieldGrid.Text(intIdx, FieldColumn.FldId) = esattField.BindRtfId Then
+                                Me.FieldGrid.Text(intIdx, FieldColumn.Attch) = ""
 
-                                Me.FieldGrid.CellReadonly(intIdx, 32) = True
-                                Me.FieldGrid.CellReadonly(intIdx, 17) = False
+                                Me.FieldGrid.CellReadonly(intIdx, FieldColumn.Attch) = True
+                                Me.FieldGrid.CellReadonly(intIdx, FieldColumn.IsVirtual) = False
                                 Exit For
                             End If
                         Next
@@ -764,7 +764,7 @@ ErrHandler:
                 Me.FieldGrid.RowCount = 0
             Else
                 For intIdx As Integer = 0 To Me.FieldGrid.RowCount - 1
-                    If Me.FieldGrid.Text(intIdx, 22) = iItem Then
+                    If Me.FieldGrid.Text(intIdx, FieldColumn.FldId) = iItem Then
                         Me.FieldGrid.Rows.RemoveAt(intIdx)
 
                         Exit For
@@ -915,32 +915,32 @@ ErrHandler:
         ' Column 4 holds the domain name, which must exist in _dataDomains. Columns 13 and 16 are
         ' editable only for Decimal, Int16, Double, Int32 and Int64; for other types they are
         ' locked and set to False.
-        If inCol = 4 Then
+        If inCol = FieldColumn.DataType Then
             ApplyDataDomain(inRow, inText)
             If Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Decimal OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Int16 OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Double OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Int32 OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Int64 Then
-                Me.FieldGrid.CellReadonly(inRow, 13) = False
-                Me.FieldGrid.CellReadonly(inRow, 16) = False
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.IsMerge) = False
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.Special) = False
             Else
-                Me.FieldGrid.CellReadonly(inRow, 13) = True
-                Me.FieldGrid.Text(inRow, 13) = CStr(False)
-                Me.FieldGrid.CellReadonly(inRow, 16) = True
-                Me.FieldGrid.Text(inRow, 16) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.IsMerge) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.IsMerge) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.Special) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.Special) = CStr(False)
             End If
             ' Column 18 is set True only for Int32 and False otherwise. It is never locked.
             If Me._dataDomains.Item(inText).BaseType <> CESEnum_BaseType.Int32 Then
-                Me.FieldGrid.Text(inRow, 18) = CStr(False)
+                Me.FieldGrid.Text(inRow, FieldColumn.DateAutoPopup) = CStr(False)
             Else
-                Me.FieldGrid.Text(inRow, 18) = CStr(True)
+                Me.FieldGrid.Text(inRow, FieldColumn.DateAutoPopup) = CStr(True)
             End If
             ' Columns 19 and 20 are reset and locked unless the type is Decimal or Double. In that
             ' case only column 19 is unlocked and column 20 keeps its state.
             If Me._dataDomains.Item(inText).BaseType <> CESEnum_BaseType.Decimal AndAlso Me._dataDomains.Item(inText).BaseType <> CESEnum_BaseType.Double Then
-                Me.FieldGrid.Text(inRow, 19) = CStr(False)
-                Me.FieldGrid.CellReadonly(inRow, 19) = True
-                Me.FieldGrid.Text(inRow, 20) = CStr(False)
-                Me.FieldGrid.CellReadonly(inRow, 20) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.DataEncrypt) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.DataEncrypt) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.DataDecrypt) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.DataDecrypt) = True
             Else
-                Me.FieldGrid.CellReadonly(inRow, 19) = False
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.DataEncrypt) = False
             End If
         End If
     End Sub

@@ -46,11 +46,11 @@ Partial Friend Class AttchFieldDialog
         Public Owner2 As AttchFieldDialog
 
         Public Function MatchesRowFieldId(ByVal a As ESAttchField) As Boolean
-            Return CStr(a.Id) = Owner2.FieldGrid.Text(RowIndex, 22)
+            Return CStr(a.Id) = Owner2.FieldGrid.Text(RowIndex, FieldColumn.FldId)
         End Function
 
         Public Function MatchesRowBindRtfId(ByVal a As ESAttchField) As Boolean
-            Return CStr(a.BindRtfId) = Owner2.FieldGrid.Text(RowIndex, 22)
+            Return CStr(a.BindRtfId) = Owner2.FieldGrid.Text(RowIndex, FieldColumn.FldId)
         End Function
     End Class
 
@@ -79,11 +79,11 @@ Partial Friend Class AttchFieldDialog
     End Function
 
     Private Function MatchesCurrentRowId(ByVal a As ESAttchField) As Boolean
-        Return CStr(a.Id) = FieldGrid.Text(FieldGrid.CurrentRowIndex, 22)
+        Return CStr(a.Id) = FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.FldId)
     End Function
 
     Private Function MatchesCurrentBindRtfId(ByVal a As ESAttchField) As Boolean
-        Return CStr(a.BindRtfId) = FieldGrid.Text(FieldGrid.CurrentRowIndex, 22)
+        Return CStr(a.BindRtfId) = FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.FldId)
     End Function
 
 #End Region
@@ -109,7 +109,7 @@ Partial Friend Class AttchFieldDialog
     ''' <summary>The table of the table list's current row on the list page, else the open table.</summary>
     Private Function GetSelectedTable() As ESRtTable
         If MainTabs.SelectedIndex = 2 AndAlso TableGrid.RowCount > 0 AndAlso TableGrid.CurrentRowIndex >= 0 Then
-            Return _rtTables.ItemById(CInt(Val(TableGrid.Text(TableGrid.CurrentRowIndex, 10))))
+            Return _rtTables.ItemById(CInt(Val(TableGrid.Text(TableGrid.CurrentRowIndex, TableColumn.TableId))))
         End If
         Return _currentTable
     End Function
@@ -168,22 +168,22 @@ Partial Friend Class AttchFieldDialog
 
     ''' <summary>The field of the grid's current row (Nothing on an attached-field row).</summary>
     Private Function CurrentRowField() As ESRtField
-        If FieldGrid.CurrentRowIndex < 0 OrElse FieldGrid.Text(FieldGrid.CurrentRowIndex, 31) <> "0" Then Return Nothing
-        Return _currentTable.Fields.ItemById(CInt(Val(FieldGrid.Text(FieldGrid.CurrentRowIndex, 22))))
+        If FieldGrid.CurrentRowIndex < 0 OrElse FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.AttchType) <> "0" Then Return Nothing
+        Return _currentTable.Fields.ItemById(CInt(Val(FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.FldId))))
     End Function
 
     ''' <summary>Edits the hyperlink of the current row's field (column 21).</summary>
     Private Sub RefreshFieldLink()
         Dim row As Integer = FieldGrid.CurrentRowIndex
         If row < 0 Then Exit Sub
-        Dim id As Integer = CInt(Val(FieldGrid.Text(row, 22)))
+        Dim id As Integer = CInt(Val(FieldGrid.Text(row, FieldColumn.FldId)))
         If Not ReportDialogHelpers.ShowTableSettingsDialog(_currentTable, id) Then Exit Sub
         Dim f As ESRtField = _currentTable.Fields.ItemById(id)
         If f IsNot Nothing Then
-            FieldGrid.Text(row, 21) = GetLinkText(f.LinkType, f.FldLinks)
+            FieldGrid.Text(row, FieldColumn.Link) = GetLinkText(f.LinkType, f.FldLinks)
         Else
             Dim a As ESAttchField = _currentTable.AttchFields.Find(Function(x) x.Id = id)
-            If a IsNot Nothing Then FieldGrid.Text(row, 21) = GetLinkText(a.LinkType, a.FldLinks)
+            If a IsNot Nothing Then FieldGrid.Text(row, FieldColumn.Link) = GetLinkText(a.LinkType, a.FldLinks)
         End If
     End Sub
 
@@ -191,10 +191,10 @@ Partial Friend Class AttchFieldDialog
     Private Sub EditFieldDataFormat()
         Dim row As Integer = FieldGrid.CurrentRowIndex
         If row < 0 Then Exit Sub
-        Dim id As Integer = CInt(Val(FieldGrid.Text(row, 22)))
+        Dim id As Integer = CInt(Val(FieldGrid.Text(row, FieldColumn.FldId)))
         Dim fmtType As CellFormats.CellDataType
         Dim dlg As New DataFormatDialog
-        If FieldGrid.Text(row, 31) <> "0" Then
+        If FieldGrid.Text(row, FieldColumn.AttchType) <> "0" Then
             Dim a As ESAttchField = _currentTable.AttchFields.Find(Function(x) x.Id = id)
             If a Is Nothing Then Exit Sub
             Dim tmp As New ESRtField With {.Id = a.Id, .Name = a.Name, .DataFormat = a.DataFormat, .DFApplyToStdList = a.DFApplyToStdList}
@@ -208,7 +208,7 @@ Partial Friend Class AttchFieldDialog
             If f Is Nothing Then Exit Sub
             If dlg.ShowEditor(f, fmtType, CESEnum_DataFormat_Usefor.RtFields, f.BaseType) <> DialogResult.OK Then Exit Sub
         End If
-        FieldGrid.Text(row, 30) = ParseNumeralClass(If(FieldGrid.Text(row, 31) <> "0", _currentTable.AttchFields.Find(Function(x) x.Id = id).DataFormat, _currentTable.Fields.ItemById(id).DataFormat))
+        FieldGrid.Text(row, FieldColumn.DataFormat) = ParseNumeralClass(If(FieldGrid.Text(row, FieldColumn.AttchType) <> "0", _currentTable.AttchFields.Find(Function(x) x.Id = id).DataFormat, _currentTable.Fields.ItemById(id).DataFormat))
     End Sub
 
     ''' <summary>Edits the not-null condition of the current row's field (column 7); the dialog hands the expression editor the field's template.</summary>
@@ -216,7 +216,7 @@ Partial Friend Class AttchFieldDialog
         Dim f As ESRtField = CurrentRowField()
         If f Is Nothing Then Exit Sub
         If New NotNullCondDialog().ShowForField(f, f.RtId) = DialogResult.OK Then
-            FieldGrid.Text(FieldGrid.CurrentRowIndex, 7) = f.NotNullCond.Cond
+            FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.NotNullCond) = f.NotNullCond.Cond
         End If
     End Sub
 
@@ -225,16 +225,16 @@ Partial Friend Class AttchFieldDialog
         Dim f As ESRtField = CurrentRowField()
         If f Is Nothing Then Exit Sub
         If ReportDialogHelpers.ShowFieldOverlapDialog(_currentTable, _rtTables, f) Then
-            FieldGrid.Text(FieldGrid.CurrentRowIndex, 11) = f.StdName
-            FieldGrid.Text(FieldGrid.CurrentRowIndex, 25) = f.StdId
+            FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.StdName) = f.StdName
+            FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.StdId) = f.StdId
         End If
     End Sub
 
     ''' <summary>The fill field picked in the search grid goes into columns 14 (id) and 15 (name).</summary>
     Private Sub CopyRowNames(ByVal grid As ControlLibrary.MyGrid)
         If grid.CurrentRowIndex < 0 OrElse FieldGrid.CurrentRowIndex < 0 Then Exit Sub
-        FieldGrid.Text(FieldGrid.CurrentRowIndex, 14) = grid.Text(grid.CurrentRowIndex, 2)
-        FieldGrid.Text(FieldGrid.CurrentRowIndex, 15) = grid.Text(grid.CurrentRowIndex, 1)
+        FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.MergeDependFld) = grid.Text(grid.CurrentRowIndex, 2)
+        FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.MergeDependFldName) = grid.Text(grid.CurrentRowIndex, 1)
         MarkDirty()
     End Sub
 
@@ -253,7 +253,7 @@ Partial Friend Class AttchFieldDialog
                     If t IsNot Nothing Then SelectTreeNode2(BuildNodeKey(NodeKind.FieldsFolder, t.Id))
                 Case "prop"
                     If MainTabs.SelectedIndex = 1 AndAlso FieldGrid.CurrentRowIndex >= 0 Then
-                        EditField(FieldGrid.Text(FieldGrid.CurrentRowIndex, 24), 0, FieldGrid.Text(FieldGrid.CurrentRowIndex, 31) <> "0")
+                        EditField(FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.OldName), 0, FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.AttchType) <> "0")
                     ElseIf GetSelectedTable() IsNot Nothing Then
                         SelectTreeNode2(BuildNodeKey(NodeKind.Table, GetSelectedTable().Id))
                     End If
@@ -275,7 +275,7 @@ Partial Friend Class AttchFieldDialog
                     Dim t As ESRtTable = GetSelectedTable()
                     If t Is Nothing Then Exit Sub
                     Dim code As String = t.Name
-                    If MainTabs.SelectedIndex = 1 AndAlso FieldGrid.CurrentRowIndex >= 0 Then code &= "." & FieldGrid.Text(FieldGrid.CurrentRowIndex, 24)
+                    If MainTabs.SelectedIndex = 1 AndAlso FieldGrid.CurrentRowIndex >= 0 Then code &= "." & FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.OldName)
                     ReportDialogHelpers.ShowNoticeDialog(code, True, code)
                 Case "delete" : DeleteSelected()
                 Case "create", "unCreate"

@@ -28,7 +28,7 @@ Partial Friend Class AttchFieldDialog
             .AddCol("oldName", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.esLabel, ControlLibrary.MyGrid.CESEnum_GridColDataType.esString, System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
 
             .RowCount = 0
-            .Columns.Item(.ColumnIndex(3)).ReadOnly = True
+            .Columns.Item(.ColumnIndex(TableColumn.Created)).ReadOnly = True
         End With
 
         LoadTableRows()
@@ -41,7 +41,7 @@ Partial Friend Class AttchFieldDialog
         rc = _rtTables.Count
         ' The selected row's column 10 is read before the rows are reset so the same table can be
         ' selected again after reloading.
-        If TableGrid.CurrentRowIndex >= 0 Then s = TableGrid.Text(TableGrid.CurrentRowIndex, 10)
+        If TableGrid.CurrentRowIndex >= 0 Then s = TableGrid.Text(TableGrid.CurrentRowIndex, TableColumn.TableId)
         TableGrid.RowCount = rc
         For i = 0 To rc - 1
             With _rtTables.Item(i)
@@ -50,17 +50,17 @@ Partial Friend Class AttchFieldDialog
                 TableGrid.SetRow(i, .Name, .SheetName, .Created, DpiScaler.LocalizeText("R" & CStr(35981 + .Style - 1)), .ExtDownward, .ExtRightward, .Hidden, .Alias, .Required, .Id, .Name)
                 ' Columns 5 and 6 are locked by table style; a close table locks both and also has
                 ' column 9 forced to False and locked.
-                TableGrid.CellReadonly(i, 5) = .Style = CESEnum_TabStyle.esCloseTable Or .Style = CESEnum_TabStyle.esRowHead
-                TableGrid.CellReadonly(i, 6) = .Style = CESEnum_TabStyle.esCloseTable Or .Style = CESEnum_TabStyle.esColHead
+                TableGrid.CellReadonly(i, TableColumn.ExtDown) = .Style = CESEnum_TabStyle.esCloseTable Or .Style = CESEnum_TabStyle.esRowHead
+                TableGrid.CellReadonly(i, TableColumn.ExtRight) = .Style = CESEnum_TabStyle.esCloseTable Or .Style = CESEnum_TabStyle.esColHead
                 If .Style = CESEnum_TabStyle.esCloseTable Then
-                    TableGrid.Text(i, 9) = CStr(False)
-                    TableGrid.CellReadonly(i, 9) = True
+                    TableGrid.Text(i, TableColumn.Required) = CStr(False)
+                    TableGrid.CellReadonly(i, TableColumn.Required) = True
                 End If
             End With
         Next
         TableGrid.AutoResizeColumns()
         If s <> "" Then
-            TableGrid.SelectedRow(TableGrid.FindRow(10, s, 0))
+            TableGrid.SelectedRow(TableGrid.FindRow(TableColumn.TableId, s, 0))
         ElseIf _currentTable Is Nothing And _rtTables.Count > 0 Then
             TableGrid.SelectedRow(0)
         End If
@@ -74,7 +74,7 @@ Partial Friend Class AttchFieldDialog
         r = TableGrid.CurrentRowIndex
         If r = -1 Then Return ""
 
-        GetCurrentTableName = TableGrid.Text(r, 10)
+        GetCurrentTableName = TableGrid.Text(r, TableColumn.TableId)
     End Function
     ''' <summary>
     ''' On close, a Yes to the save prompt saves; a No discards nothing and does not run
@@ -127,33 +127,33 @@ Partial Friend Class AttchFieldDialog
         If FieldGrid.RowCount = 0 Then Exit Sub
         ' When column 1 is checked, column 6 is forced on and locked. Column 7 is editable only
         ' while column 6 is checked and column 1 is not.
-        If e.ColumnIndex = FieldGrid.ColumnIndex(1) Then
-            If CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 1)) Then
-                FieldGrid.Text(e.RowIndex, 6) = CStr(True)
+        If e.ColumnIndex = FieldGrid.ColumnIndex(FieldColumn.Pk) Then
+            If CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.Pk)) Then
+                FieldGrid.Text(e.RowIndex, FieldColumn.NotNull) = CStr(True)
             End If
-            FieldGrid.CellReadonly(e.RowIndex, 6) = CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 1))
-            FieldGrid.CellReadonly(e.RowIndex, 7) = Not (CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 6)) AndAlso Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 1)))
+            FieldGrid.CellReadonly(e.RowIndex, FieldColumn.NotNull) = CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.Pk))
+            FieldGrid.CellReadonly(e.RowIndex, FieldColumn.NotNullCond) = Not (CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.NotNull)) AndAlso Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.Pk)))
         End If
 
         ' Unchecking column 13 empties columns 14 and 15; column 15 stays locked until column 13
         ' is checked again.
-        If e.ColumnIndex = FieldGrid.ColumnIndex(13) Then
-            If Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 13)) Then
-                FieldGrid.Text(e.RowIndex, 14) = ""
-                FieldGrid.Text(e.RowIndex, 15) = ""
+        If e.ColumnIndex = FieldGrid.ColumnIndex(FieldColumn.IsMerge) Then
+            If Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.IsMerge)) Then
+                FieldGrid.Text(e.RowIndex, FieldColumn.MergeDependFld) = ""
+                FieldGrid.Text(e.RowIndex, FieldColumn.MergeDependFldName) = ""
             End If
-            FieldGrid.CellReadonly(e.RowIndex, 15) = Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 13))
+            FieldGrid.CellReadonly(e.RowIndex, FieldColumn.MergeDependFldName) = Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.IsMerge))
         End If
 
 
         ' Unchecking column 6 removes a stored required condition right away through the
         ' repository, not at save time; the field is looked up by the key in column 24.
-        If e.ColumnIndex = FieldGrid.ColumnIndex(6) Then
-            If Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 6)) Then
-                If Not String.IsNullOrEmpty(FieldGrid.Text(e.RowIndex, 7)) Then
+        If e.ColumnIndex = FieldGrid.ColumnIndex(FieldColumn.NotNull) Then
+            If Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.NotNull)) Then
+                If Not String.IsNullOrEmpty(FieldGrid.Text(e.RowIndex, FieldColumn.NotNullCond)) Then
                     Dim fld As ESRtField, s As String
 
-                    s = FieldGrid.Text(e.RowIndex, 24)
+                    s = FieldGrid.Text(e.RowIndex, FieldColumn.OldName)
                     fld = _currentTable.Fields.Item(s)
                     If Not _fieldRepo.RemoveNotNullCond(fld) Then
                         EchoError(_fieldRepo.ErrNumber, _fieldRepo.ErrDescription, "grdFld Click", True, 0)
@@ -161,16 +161,16 @@ Partial Friend Class AttchFieldDialog
                         Exit Sub
                     End If
                 End If
-                FieldGrid.Text(e.RowIndex, 7) = ""
+                FieldGrid.Text(e.RowIndex, FieldColumn.NotNullCond) = ""
             End If
-            FieldGrid.CellReadonly(e.RowIndex, 7) = Not (CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 6)) AndAlso Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 1)))
+            FieldGrid.CellReadonly(e.RowIndex, FieldColumn.NotNullCond) = Not (CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.NotNull)) AndAlso Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.Pk)))
         End If
         ' Unchecking column 19 resets column 20 to False and locks it.
-        If e.ColumnIndex = FieldGrid.ColumnIndex(19) Then
-            If Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 19)) Then
-                FieldGrid.Text(e.RowIndex, 20) = CStr(False)
+        If e.ColumnIndex = FieldGrid.ColumnIndex(FieldColumn.DataEncrypt) Then
+            If Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.DataEncrypt)) Then
+                FieldGrid.Text(e.RowIndex, FieldColumn.DataDecrypt) = CStr(False)
             End If
-            FieldGrid.CellReadonly(e.RowIndex, 20) = Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, 19))
+            FieldGrid.CellReadonly(e.RowIndex, FieldColumn.DataDecrypt) = Not CBool(FieldGrid.EditedFormattedValue(e.RowIndex, FieldColumn.DataEncrypt))
         End If
 
         ' Clicks on locked cells never mark the form dirty; RealColumnIndex maps the grid column
@@ -230,9 +230,9 @@ Eh:
         Dim hasAttch As Boolean
         ' Column 31 holds "0" for a row without an attached field; any other text counts as having
         ' one.
-        hasAttch = Not (FieldGrid.Text(row, 31) = "0")
+        hasAttch = Not (FieldGrid.Text(row, FieldColumn.AttchType) = "0")
 
-        If col = 32 Then
+        If col = FieldColumn.Attch Then
             Dim f As ESAttchField
 
             If hasAttch Then
@@ -248,21 +248,21 @@ Eh:
             _changeTrackingEnabled = False
             EditAttchField(f)
             _changeTrackingEnabled = True
-        ElseIf col = 21 Then
+        ElseIf col = FieldColumn.Link Then
             RefreshFieldLink()
-        ElseIf col = 30 Then
+        ElseIf col = FieldColumn.DataFormat Then
             EditFieldDataFormat()
         End If
     End Sub
     Private Sub ClearAttachmentCell(ByVal row As Integer, ByVal col As Integer)
         Dim hasAttch As Boolean, fl As ESAttchField, fr As ESAttchFieldRepo
-        hasAttch = Not (FieldGrid.Text(row, 31) = "0")
+        hasAttch = Not (FieldGrid.Text(row, FieldColumn.AttchType) = "0")
 
         fl = CType(FindAttchFieldAtRow(row), ESAttchField)
 
-        If col = 32 Then
+        If col = FieldColumn.Attch Then
             If hasAttch Then
-                If MessageBox.Show(ErrMsg(35979, New Object() {FieldGrid.Text(row, 24)}), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
+                If MessageBox.Show(ErrMsg(35979, New Object() {FieldGrid.Text(row, FieldColumn.OldName)}), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
             Else
                 If MessageBox.Show(DpiScaler.LocalizeText("R21340", "是否解除绑定附加字段?"), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
             End If
@@ -275,13 +275,13 @@ Eh:
                 FieldGrid.CellReadonly(row, col) = True
             End If
             SyncAttachFields(_currentTable)
-        ElseIf col = 21 Then
+        ElseIf col = FieldColumn.Link Then
             If fl.LinkType = Enum_LinkType.esNoLink Then Exit Sub
             fr = New ESAttchFieldRepo
             fr.Connect(SessionContext.ConnState, "", "")
             If Not fr.RemoveLink(fl) Then Err.Raise(fr.ErrNumber, , fr.ErrDescription)
             FieldGrid.Text(row, col) = ""
-        ElseIf col = 30 Then
+        ElseIf col = FieldColumn.DataFormat Then
             If MessageBox.Show(DpiScaler.LocalizeText("21316", "是否清除数据格式?"), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
             fr = New ESAttchFieldRepo
             fr.Connect(SessionContext.ConnState, "", "")
@@ -297,7 +297,7 @@ Eh:
         If FieldGrid.RowCount = 0 Then Exit Sub
         ' Rows that carry an attached field, and column 32 on any row, are cleared through
         ' ClearAttachmentCell instead.
-        If FieldGrid.Text(row, 31) <> "0" OrElse col = 32 Then
+        If FieldGrid.Text(row, FieldColumn.AttchType) <> "0" OrElse col = FieldColumn.Attch Then
             ClearAttachmentCell(row, col)
             Exit Sub
         End If
@@ -305,13 +305,13 @@ Eh:
         ' Confirmation is asked only when the cell has content; an empty cell is cleared without a
         ' prompt.
         If FieldGrid.Text(row, col) <> "" Then
-            If col = 21 Then
+            If col = FieldColumn.Link Then
                 If MessageBox.Show(DpiScaler.LocalizeText("21314", "是否清除链接?"), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
-            ElseIf col = 11 Then
+            ElseIf col = FieldColumn.StdName Then
                 If MessageBox.Show(DpiScaler.LocalizeText("21315", "是否清除数据规范?"), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
-            ElseIf col = 30 Then
+            ElseIf col = FieldColumn.DataFormat Then
                 If MessageBox.Show(DpiScaler.LocalizeText("21316", "是否清除数据格式?"), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
-            ElseIf col = 7 Then
+            ElseIf col = FieldColumn.NotNullCond Then
                 If MessageBox.Show(DpiScaler.LocalizeText("R21325", "是否清除必填条件?"), DpiScaler.LocalizeText("R14", "提示"), MessageBoxButtons.OKCancel) = DialogResult.Cancel Then Exit Sub
             End If
         End If
@@ -320,28 +320,28 @@ Eh:
         ' and in the error handler.
         _changeTrackingEnabled = False
 
-        fn = FieldGrid.Text(row, 24)
+        fn = FieldGrid.Text(row, FieldColumn.OldName)
         r = _currentTable.Fields.Item(fn)
-        If col = 11 Then
+        If col = FieldColumn.StdName Then
             ' Column 25 is emptied along with column 11, even when the field has no standard to
             ' remove.
-            FieldGrid.Text(row, 25) = ""
+            FieldGrid.Text(row, FieldColumn.StdId) = ""
             If r.StdType = CESEnum_StdType.esNoStd Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveStds(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
-        ElseIf col = 21 Then
+        ElseIf col = FieldColumn.Link Then
             If r.LinkType = Enum_LinkType.esNoLink Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveLink(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
-        ElseIf col = 30 Then
+        ElseIf col = FieldColumn.DataFormat Then
             If r.DataFormat = "" Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveDataFormat(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
-        ElseIf col = 7 Then
+        ElseIf col = FieldColumn.NotNullCond Then
             If r.NotNullCond.Cond = "" Then _changeTrackingEnabled = True : Exit Sub
             If Not _fieldRepo.RemoveNotNullCond(r) Then Err.Raise(_fieldRepo.ErrNumber, , _fieldRepo.ErrDescription)
-        ElseIf col = 15 Then
+        ElseIf col = FieldColumn.MergeDependFldName Then
             ' For column 15, tracking is switched on before column 14 is emptied, so that change
             ' counts as an edit.
             _changeTrackingEnabled = True
-            FieldGrid.Text(row, 14) = ""
+            FieldGrid.Text(row, FieldColumn.MergeDependFld) = ""
         End If
 
         FieldGrid.Text(row, col) = ""
@@ -356,8 +356,8 @@ Eh:
     Private Sub OnFieldGridPopup(ByVal Sender As System.Object, ByVal e As ControlLibrary.BtnPopupEventArgs) Handles FieldGrid.popup
         Try
             If FieldGrid.RowCount = 0 Then Exit Sub
-            Dim hasAttch As Boolean = Not (FieldGrid.Text(FieldGrid.CurrentRowIndex, 31) = "0")
-            If hasAttch OrElse e.ColumnIndex = 32 Then
+            Dim hasAttch As Boolean = Not (FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.AttchType) = "0")
+            If hasAttch OrElse e.ColumnIndex = FieldColumn.Attch Then
                 HandleAttachmentPopup(e.RowIndex, e.ColumnIndex)
             Else
                 ' Pending changes are offered for saving before any editor opens, with answeryes
@@ -367,15 +367,15 @@ Eh:
                 ' Popup columns map to operations: 11 data specification, 21 link, 30 data format,
                 ' 7 required condition, 15 fill field. Column 0 is ignored and any other column
                 ' shows a message.
-                If e.ColumnIndex = 11 Then
+                If e.ColumnIndex = FieldColumn.StdName Then
                     op = 1
-                ElseIf e.ColumnIndex = 21 Then
+                ElseIf e.ColumnIndex = FieldColumn.Link Then
                     op = 2
-                ElseIf e.ColumnIndex = 30 Then
+                ElseIf e.ColumnIndex = FieldColumn.DataFormat Then
                     op = 3
-                ElseIf e.ColumnIndex = 7 Then
+                ElseIf e.ColumnIndex = FieldColumn.NotNullCond Then
                     op = 4
-                ElseIf e.ColumnIndex = 15 Then
+                ElseIf e.ColumnIndex = FieldColumn.MergeDependFldName Then
                     op = 5
                 ElseIf e.ColumnIndex = 0 Then
                     Exit Sub
@@ -407,33 +407,33 @@ Eh:
                     frm.ShowAndReturn(dt, "", False)
                 Else
                     ' A row with column 29 set cannot get a data specification.
-                    If CBool(FieldGrid.Text(e.RowIndex, 29)) Then
+                    If CBool(FieldGrid.Text(e.RowIndex, FieldColumn.InputFinger)) Then
                         EchoMsg(DpiScaler.LocalizeText("R21300"))
                         Exit Sub
                     End If
                     ' Column 23 may hold the base type as a number or as its enum name, so both
                     ' forms are tested.
-                    If IsNumeric(FieldGrid.Text(e.RowIndex, 23)) Then
+                    If IsNumeric(FieldGrid.Text(e.RowIndex, FieldColumn.BaseType)) Then
                         ' Picture items accept a data specification only when they are 2D barcode,
                         ' signature or OCR; link items never do, nor do items whose domain is not
                         ' on the master location.
-                        If (CDbl(FieldGrid.Text(e.RowIndex, 23)) = CESEnum_BaseType.esBaseTypePic AndAlso _
-                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).Is2dBarcode AndAlso _
-                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).IsSignature AndAlso _
-                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).IsOCR) OrElse _
-                            CDbl(FieldGrid.Text(e.RowIndex, 23)) = CESEnum_BaseType.esBaseTypeLink OrElse _
-                            Not (_dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)) Is Nothing OrElse _
-                                 _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).LocType = CESEnum_LocType.esLoc_Master) Then
+                        If (CDbl(FieldGrid.Text(e.RowIndex, FieldColumn.BaseType)) = CESEnum_BaseType.esBaseTypePic AndAlso _
+                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).Is2dBarcode AndAlso _
+                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).IsSignature AndAlso _
+                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).IsOCR) OrElse _
+                            CDbl(FieldGrid.Text(e.RowIndex, FieldColumn.BaseType)) = CESEnum_BaseType.esBaseTypeLink OrElse _
+                            Not (_dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)) Is Nothing OrElse _
+                                 _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).LocType = CESEnum_LocType.esLoc_Master) Then
                             EchoMsg(DpiScaler.LocalizeText("R21308", "此数据项不允许设置数据规范。"))
                             Exit Sub
                         End If
-                    ElseIf (FieldGrid.Text(e.RowIndex, 23) = "esBaseTypePic" AndAlso _
-                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).Is2dBarcode AndAlso _
-                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).IsSignature AndAlso _
-                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).IsOCR) OrElse _
-                            FieldGrid.Text(e.RowIndex, 23) = "esBaseTypeLink" OrElse _
-                            Not (_dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)) Is Nothing OrElse _
-                                 _dataDomains.Item(FieldGrid.Text(e.RowIndex, 4)).LocType = CESEnum_LocType.esLoc_Master) Then
+                    ElseIf (FieldGrid.Text(e.RowIndex, FieldColumn.BaseType) = "esBaseTypePic" AndAlso _
+                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).Is2dBarcode AndAlso _
+                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).IsSignature AndAlso _
+                            Not _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).IsOCR) OrElse _
+                            FieldGrid.Text(e.RowIndex, FieldColumn.BaseType) = "esBaseTypeLink" OrElse _
+                            Not (_dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)) Is Nothing OrElse _
+                                 _dataDomains.Item(FieldGrid.Text(e.RowIndex, FieldColumn.DataType)).LocType = CESEnum_LocType.esLoc_Master) Then
                         EchoMsg(DpiScaler.LocalizeText("R21308", "此数据项不允许设置数据规范。"))
                         Exit Sub
                     End If
@@ -453,32 +453,32 @@ Eh:
         Dim dm As ESDataDomain
         dm = _dataDomains.Item(dm_code)
         If dm Is Nothing Then
-            FieldGrid.Text(rowIndex, 23) = CStr(0)
-            FieldGrid.Text(rowIndex, 5) = ""
+            FieldGrid.Text(rowIndex, FieldColumn.BaseType) = CStr(0)
+            FieldGrid.Text(rowIndex, FieldColumn.InnerType) = ""
         Else
-            FieldGrid.Text(rowIndex, 23) = CStr(CInt(dm.BaseType))
-            FieldGrid.Text(rowIndex, 5) = dm.InnerType
+            FieldGrid.Text(rowIndex, FieldColumn.BaseType) = CStr(CInt(dm.BaseType))
+            FieldGrid.Text(rowIndex, FieldColumn.InnerType) = dm.InnerType
         End If
         ' An auto domain forces column 9 on and columns 8, 12 and 16 off, all locked. Otherwise
         ' column 9 is reset and the four columns unlocked, while 8, 12 and 16 keep their values.
         ' Column 29 is always reset.
         If dm IsNot Nothing AndAlso dm.BaseType = CESEnum_BaseType.esBaseTypeAuto Then
-            FieldGrid.Value(rowIndex, 9) = True
-            FieldGrid.CellReadonly(rowIndex, 9) = True
-            FieldGrid.Value(rowIndex, 8) = False
-            FieldGrid.CellReadonly(rowIndex, 8) = True
-            FieldGrid.Value(rowIndex, 12) = False
-            FieldGrid.CellReadonly(rowIndex, 12) = True
-            FieldGrid.Value(rowIndex, 16) = False
-            FieldGrid.CellReadonly(rowIndex, 16) = True
-            FieldGrid.Value(rowIndex, 29) = False
+            FieldGrid.Value(rowIndex, FieldColumn.Hidden) = True
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.Hidden) = True
+            FieldGrid.Value(rowIndex, FieldColumn.NoEdit) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.NoEdit) = True
+            FieldGrid.Value(rowIndex, FieldColumn.NoClear) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.NoClear) = True
+            FieldGrid.Value(rowIndex, FieldColumn.Special) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.Special) = True
+            FieldGrid.Value(rowIndex, FieldColumn.InputFinger) = False
         Else
-            FieldGrid.Value(rowIndex, 9) = False
-            FieldGrid.CellReadonly(rowIndex, 9) = False
-            FieldGrid.CellReadonly(rowIndex, 8) = False
-            FieldGrid.CellReadonly(rowIndex, 12) = False
-            FieldGrid.CellReadonly(rowIndex, 16) = False
-            FieldGrid.Value(rowIndex, 29) = False
+            FieldGrid.Value(rowIndex, FieldColumn.Hidden) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.Hidden) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.NoEdit) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.NoClear) = False
+            FieldGrid.CellReadonly(rowIndex, FieldColumn.Special) = False
+            FieldGrid.Value(rowIndex, FieldColumn.InputFinger) = False
         End If
     End Sub
     Private Sub OnTableGridCellClick(ByVal Sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TableGrid.CellContentClick
