@@ -562,7 +562,7 @@ Partial Friend Class AttchFieldDialog
 
     Private Sub QueueSelectField(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' BeginInvoke defers the selection until the form has finished showing.
-        Me.BeginInvoke(New VoidHandler(Sub()
+        Me.BeginInvoke(New MethodInvoker(Sub()
                                            If _currentIndex > 0 Then
                                                Dim node As TreeNode
                                                Dim key As String = BuildNodeKey(NodeKind.Field, _currentIndex.ToString())

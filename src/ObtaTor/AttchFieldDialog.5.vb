@@ -64,8 +64,6 @@ Partial Friend Class AttchFieldDialog
         End Sub
     End Class
 
-    Private Delegate Sub VoidHandler()
-
     Private Shared Function GetNumber(ByVal a As ESAttchField) As Integer
         Return a.No
     End Function
