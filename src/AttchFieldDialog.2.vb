@@ -52,7 +52,7 @@ Partial Friend Class AttchFieldDialog
             ' before LoadFields, because FillFieldRow writes into them. LoadSortCombos must then
             ' run after LoadFields.
             ReDim _orderFieldIds(2)
-            ReDim _columnIndexes(2)
+            ReDim _orderTypeIndexes(2)
             ConfigureGridColumns(b)
             LoadFields(b)
             LoadSortCombos(b)
@@ -370,7 +370,7 @@ L1:
             ' as 0 or 1, which is the order-type combo index (for example, OrdType 2 → 1).
             If .OrdNo > 0 Then
                 _orderFieldIds(.OrdNo - 1) = .Id
-                _columnIndexes(.OrdNo - 1) = .OrdType - 1
+                _orderTypeIndexes(.OrdNo - 1) = .OrdType - 1
             End If
 
             If c.IsPk Then
@@ -412,7 +412,7 @@ L1:
 
                 ' Any nonzero column index selects the second order type. Slots with negative or
                 ' zero ids keep the blank selection.
-                If _columnIndexes(i) > 0 Then
+                If _orderTypeIndexes(i) > 0 Then
                     c(i).SelectedIndex = 1
                 End If
             End If
@@ -481,7 +481,7 @@ L1:
                     _orderFieldIds(h(0) - 1) = -3
                 End If
 
-                _columnIndexes(h(0) - 1) = h(1) - 1
+                _orderTypeIndexes(h(0) - 1) = h(1) - 1
             Next
 
         End If
@@ -502,7 +502,7 @@ L1:
 
                 If _orderFieldIds(j) = f.Id Then
                     d(j).SelectedIndex = d(j).Items.Count - 1
-                    e(j).SelectedIndex = _columnIndexes(j)
+                    e(j).SelectedIndex = _orderTypeIndexes(j)
                 End If
             Next
 
@@ -512,21 +512,21 @@ L1:
 
             If _orderFieldIds(j) = -1 Then
                 d(j).SelectedIndex = d(j).Items.Count - 1
-                e(j).SelectedIndex = _columnIndexes(j)
+                e(j).SelectedIndex = _orderTypeIndexes(j)
             End If
 
             d(j).Items.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R5424", "最后修改时间"), -2))
 
             If _orderFieldIds(j) = -2 Then
                 d(j).SelectedIndex = d(j).Items.Count - 1
-                e(j).SelectedIndex = _columnIndexes(j)
+                e(j).SelectedIndex = _orderTypeIndexes(j)
             End If
 
             d(j).Items.Add(New ControlLibrary.CboItem(DpiScaler.LocalizeText("R5423", "打印时间"), -3))
 
             If _orderFieldIds(j) = -3 Then
                 d(j).SelectedIndex = d(j).Items.Count - 1
-                e(j).SelectedIndex = _columnIndexes(j)
+                e(j).SelectedIndex = _orderTypeIndexes(j)
             End If
         Next
     End Sub

@@ -183,7 +183,7 @@ Partial Friend Class AttchFieldDialog
 			Me._isDirty = Me._isDirty Or daForm._dataRangeChanged Or daForm._nameChanged
 			' This is set after every accepted edit, even without a rename, so the group tree is
 			' refreshed when the next new table is created.
-			Me._deleteCollected = True
+			Me._templateChanged = True
 		End If
 		daForm = Nothing
 	End Sub
@@ -264,7 +264,7 @@ Partial Friend Class AttchFieldDialog
 	Private Function FindAttchFieldAtRow(ByVal lRow As Integer) As Object
 		Dim rowFilter As New GridRowFilter
 		rowFilter.RowIndex = lRow
-		rowFilter.Owner2 = Me
+		rowFilter.Dialog = Me
 
 		' Column 31 decides the lookup. Any value other than "0" matches on the field id, and "0"
 		' matches on the bound field id. The result is Nothing when no field matches.

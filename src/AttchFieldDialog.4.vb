@@ -97,7 +97,7 @@ Partial Friend Class AttchFieldDialog
     End Structure
 
     Private Function SaveTableFields() As Boolean
-        SessionContext.Esm.refreshTmpTable(_currentName, False)
+        SessionContext.Esm.refreshTmpTable(_rtId, False)
 
         Dim setParams As cESParams
         Dim whereParams As cESParams
@@ -124,7 +124,7 @@ Partial Friend Class AttchFieldDialog
                 DBHelper.SetCol(setParams, "FldName", fld.Name, ESDataTypes.xlString, False, Nothing, False, -1)
                 tmpId=fld.Id
                 whereParams.Clear()
-                DBHelper.SetCol(whereParams, "RtId", _currentName, ESDataTypes.xlString, False, Nothing, False, -1)
+                DBHelper.SetCol(whereParams, "RtId", _rtId, ESDataTypes.xlString, False, Nothing, False, -1)
                 DBHelper.SetCol(whereParams, "RtfId", tmpId, ESDataTypes.xlNumber, False, Nothing, False, -1)
                 dba2.UpdateTable("es_v_rtfs", setParams, whereParams, Nothing, Nothing, Nothing)
             Next
@@ -177,7 +177,7 @@ Partial Friend Class AttchFieldDialog
         ' RefreshIndexSpec takes the separators in the reverse order from GetSysVar; keep them as
         ' written.
         exp.GetSysVar(RowSep,ColSep)
-        rp.RefreshIndexSpec(_currentName, ColSep, RowSep)
+        rp.RefreshIndexSpec(_rtId, ColSep, RowSep)
 
     End Sub
 
@@ -563,14 +563,14 @@ Partial Friend Class AttchFieldDialog
     Private Sub QueueSelectField(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' BeginInvoke defers the selection until the form has finished showing.
         Me.BeginInvoke(New MethodInvoker(Sub()
-                                           If _currentIndex > 0 Then
+                                           If _toRtfId > 0 Then
                                                Dim node As TreeNode
-                                               Dim key As String = BuildNodeKey(NodeKind.Field, _currentIndex.ToString())
+                                               Dim key As String = BuildNodeKey(NodeKind.Field, _toRtfId.ToString())
                                                node = TableTree.GetNode(key)
                                                TableTree.SelectedNode = node
                                                ' The index is reset before EditField so the initial
                                                ' selection happens only once.
-                                               _currentIndex = 0
+                                               _toRtfId = 0
                                                EditField(node.Text, 0, False)
                                            End If
                                        End Sub))

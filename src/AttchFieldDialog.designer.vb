@@ -38,13 +38,13 @@ Partial Friend Class AttchFieldDialog
     Private WithEvents Label1 As MetroFramework.Controls.MetroLabel
     Private WithEvents TabPage0 As System.Windows.Forms.TabPage
 
-    Private _currentName As String
-    Private _currentIndex As Integer
+    Private _rtId As String
+    Private _toRtfId As Integer
     Private _isDirty As Boolean
-    Private _currentAlias As String
+    Private _deleteIds As String
     Private Const MaxItemCount As Integer = 500
-    Private _columnNames(7) As String
-    Private _columnTypes(7) As String
+    Private _nodeMenuTexts(7) As String
+    Private _nodeToolbarItems(7) As String
     Private _currentNode As FormState
     Private _dataDomains As New ESDataDomains()
     Private _rtTables As New ESRtTables()
@@ -54,8 +54,8 @@ Partial Friend Class AttchFieldDialog
     Private _hasUnsavedChanges As Boolean
     Private _changeTrackingEnabled As Boolean
     Private _orderFieldIds(2) As Integer
-    Private _columnIndexes(2) As Integer
-    Private _deleteCollected As Boolean
+    Private _orderTypeIndexes(2) As Integer
+    Private _templateChanged As Boolean
     Private _domainItems As New System.Collections.ArrayList()
     Private _comboHelper As ControlLibrary.MyCbo
 

@@ -68,16 +68,16 @@ Partial Friend Class AttchFieldDialog
 
 #Region "处理中"
 
-    Public Function ShowAndReturnSelection(ByVal rtName As String, ByRef aliasText As String, ByRef changed As Boolean, Optional ByVal index As Integer = 0) As System.Windows.Forms.DialogResult
-        ' OnFormLoad reads _currentName while the dialog is being shown, so both fields must be
+    Public Function ShowAndReturnSelection(ByVal rtId As String, ByRef deleteIds As String, ByRef tabRngChanged As Boolean, Optional ByVal toRtfId As Integer = 0) As System.Windows.Forms.DialogResult
+        ' OnFormLoad reads _rtId while the dialog is being shown, so both fields must be
         ' set before ShowAndReturn.
-        _currentName = rtName
-        _currentIndex = index
+        _rtId = rtId
+        _toRtfId = toRtfId
         Dim result As System.Windows.Forms.DialogResult = MyBase.ShowAndReturn()
         ' These are read only after ShowAndReturn returns, so they hold the state the dialog was
         ' left in.
-        changed = _isDirty
-        aliasText = _currentAlias
+        tabRngChanged = _isDirty
+        deleteIds = _deleteIds
         ' The base dialog's result is passed back, so callers can tell confirm from cancel.
         Return result
     End Function
@@ -85,7 +85,7 @@ Partial Friend Class AttchFieldDialog
     Private Sub LoadTables()
         '加载表
         _tableRepo.Connect(SessionContext.ConnState, "", "")
-        _rtTables = _tableRepo.GetAll(_currentName, True, False, False, True)
+        _rtTables = _tableRepo.GetAll(_rtId, True, False, False, True)
         If _rtTables Is Nothing Then
             ErrorControl.EchoError(_tableRepo.ErrNumber, _tableRepo.ErrDescription, "getTables", True, 0)
         End If
@@ -211,7 +211,7 @@ Partial Friend Class AttchFieldDialog
             ' Finally re-enables redraw, so a failed load does not leave the panel frozen.
             ControlHelper.RedrawHelper.DisableRedraw(Me.MainSplit.Panel2)
 
-            SettingXmlHelper.LoadFormSettingsXml(Me, _currentName, 0)
+            SettingXmlHelper.LoadFormSettingsXml(Me, _rtId, 0)
 
             '调整数据表名称
             Dim r As Integer
@@ -240,7 +240,7 @@ Partial Friend Class AttchFieldDialog
             InitializeGridColumns()
             ' Node 0 is the "all tables" node, because AddTableNodes clears the tree and adds it
             ' first.
-            SelectTreeNode2(TableTree.Nodes(0).Name)
+            SelectTreeNode(TableTree.Nodes(0).Name)
             BindGrids()
             ' This is reached only if every loading step above succeeded; if any of them throws,
             ' the flag is not set here.
@@ -262,7 +262,7 @@ Partial Friend Class AttchFieldDialog
         Dim repo As New cTmpRepo
         repo.Connect(SessionContext.ConnState, "", "")
 
-        tmp.RtId = _currentName
+        tmp.RtId = _rtId
         If Not repo.GetSheets(tmp) Then
             ' This throws, so OnFormLoad's Catch reports it and the tree and grid steps after
             ' LoadSheets are skipped.

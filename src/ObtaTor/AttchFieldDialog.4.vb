@@ -158,10 +158,10 @@ Partial Friend Class AttchFieldDialog
             lstTreeStrip(8) = Me.TreePopupItem8
             lstTreeStrip(9) = Me.TreePopupItem9
 
-            ' _columnNames is indexed by node kind and holds a comma-separated list of menu texts.
+            ' _nodeMenuTexts is indexed by node kind and holds a comma-separated list of menu texts.
             ' Replacing ",text," drops one entry, which works only for entries with a comma on
             ' both sides.
-            Dim strMenuText As String = Me._columnNames(_currentNode.Kind)
+            Dim strMenuText As String = Me._nodeMenuTexts(_currentNode.Kind)
             If nodeType = NodeKind.Table Then
                 If Not Me.MainToolStrip.Items("create").Enabled Then
                     strMenuText = Replace(strMenuText, "," & DpiScaler.LocalizeText("R35907") & ",", ",")
@@ -197,7 +197,7 @@ Partial Friend Class AttchFieldDialog
             ControlHelper.SetMenuItems(strMenuText, lstTreeStrip, Me.TreeMenu.Items.Count)
 
             '表结构设计面板
-            Dim strAtttm_AccessOrder As String = Me._columnTypes(_currentNode.Kind)
+            Dim strAtttm_AccessOrder As String = Me._nodeToolbarItems(_currentNode.Kind)
 
             Call SetToolbarState(strAtttm_AccessOrder, Me.MainToolStrip)
 
@@ -281,7 +281,7 @@ Partial Friend Class AttchFieldDialog
 
         Next
         ' These run after the string is applied and override it for up, down, create, unCreate,
-        ' link, delete, refInfo and prop. For those items the flags in _columnTypes only set a
+        ' link, delete, refInfo and prop. For those items the flags in _nodeToolbarItems only set a
         ' starting value.
         Call RefreshGridState()
         Call UpdateTableToolbar()
@@ -524,26 +524,26 @@ Partial Friend Class AttchFieldDialog
     Private Sub InitToolbarData()
 
         ' Indexes must match NodeKind values, since both arrays are read with _currentNode.Kind.
-        ' _columnNames(0) is not set here.
-        Me._columnNames(1) = DpiScaler.LocalizeText("R35975")
-        Me._columnNames(2) = DpiScaler.LocalizeText("R35976")
-        Me._columnNames(3) = DpiScaler.LocalizeText("R35977")
+        ' _nodeMenuTexts(0) is not set here.
+        Me._nodeMenuTexts(1) = DpiScaler.LocalizeText("R35975")
+        Me._nodeMenuTexts(2) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(3) = DpiScaler.LocalizeText("R35977")
 
-        Me._columnNames(4) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(4) = DpiScaler.LocalizeText("R35976")
 
-        Me._columnNames(5) = DpiScaler.LocalizeText("R35976")
-        Me._columnNames(6) = DpiScaler.LocalizeText("R35976")
-        Me._columnNames(7) = DpiScaler.LocalizeText("R21338", "属性,-,删除,-,帮助")
+        Me._nodeMenuTexts(5) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(6) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(7) = DpiScaler.LocalizeText("R21338", "属性,-,删除,-,帮助")
 
         ' Keys must be MainToolStrip item names, and ":0" starts an item disabled.
-        Me._columnTypes(0) = "back:0,save:0,prop,flds,up,down,refInfo,delete,create:0,unCreate:0"
-        Me._columnTypes(1) = "back,save:0,flds,refInfo,delete,create:0,unCreate:0"
-        Me._columnTypes(2) = "back,save:0,prop,link,up,down,refInfo,delete,attch"
-        Me._columnTypes(3) = "back,save:0,prop,link,up,down,refInfo,delete"
-        Me._columnTypes(4) = "back,save:0"
-        Me._columnTypes(5) = "back,save:0"
-        Me._columnTypes(6) = "back,save:0,prop,up,down,delete,attch"
-        Me._columnTypes(7) = "back,save:0,prop,up,down,delete"
+        Me._nodeToolbarItems(0) = "back:0,save:0,prop,flds,up,down,refInfo,delete,create:0,unCreate:0"
+        Me._nodeToolbarItems(1) = "back,save:0,flds,refInfo,delete,create:0,unCreate:0"
+        Me._nodeToolbarItems(2) = "back,save:0,prop,link,up,down,refInfo,delete,attch"
+        Me._nodeToolbarItems(3) = "back,save:0,prop,link,up,down,refInfo,delete"
+        Me._nodeToolbarItems(4) = "back,save:0"
+        Me._nodeToolbarItems(5) = "back,save:0"
+        Me._nodeToolbarItems(6) = "back,save:0,prop,up,down,delete,attch"
+        Me._nodeToolbarItems(7) = "back,save:0,prop,up,down,delete"
 
     End Sub
 
@@ -591,14 +591,14 @@ Partial Friend Class AttchFieldDialog
             Dim esTbl2 As ESRtTable = GetSelectedTable()
             Dim intRepeatID As Integer
             intRepeatID = esTbl2.Id
-            ' The id goes into _currentAlias only when the table was actually deleted.
+            ' The id goes into _deleteIds only when the table was actually deleted.
             If DeleteTable(esTbl2.Name) Then
-                Call PubFunc.AppItemToList(intRepeatID, _currentAlias, ",", False)
+                Call PubFunc.AppItemToList(intRepeatID, _deleteIds, ",", False)
             End If
         End If
 
         ' Set even when the user answered No or nothing was deleted.
-        _deleteCollected = True
+        _templateChanged = True
     End Sub
 
     ''' <summary>
@@ -658,7 +658,7 @@ Partial Friend Class AttchFieldDialog
 
         ' The Integer 0 becomes the suffix "0", so this selects "N<kind>_0" and not the bare
         ' "N<kind>" key.
-        SelectTreeNode2(BuildNodeKey(NodeKind.Tables, 0))
+        SelectTreeNode(BuildNodeKey(NodeKind.Tables, 0))
         Exit Function
 ErrHandler:
         Call ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, "deleteTable", True, 0)
@@ -772,7 +772,7 @@ ErrHandler:
                 Next
             End If
 
-            SelectTreeNode2(BuildNodeKey(NodeKind.FieldsFolder, Me._currentTable.Id))
+            SelectTreeNode(BuildNodeKey(NodeKind.FieldsFolder, Me._currentTable.Id))
 
             ' Tracking is off while the sort and group combos are rebuilt, so refilling them does
             ' not mark the form dirty.
@@ -794,7 +794,7 @@ ErrHandler:
     ''' </summary>
     ''' <param name="strkey"></param>
     ''' <remarks></remarks>
-    Private Sub SelectTreeNode2(Optional ByVal strkey As String = "")
+    Private Sub SelectTreeNode(Optional ByVal strkey As String = "")
         Dim esNode As TreeNode
         If strkey = "" Then
             esNode = Me.TableTree.CurrentNode

@@ -43,14 +43,14 @@ Partial Friend Class AttchFieldDialog
     ''' <summary>Matches attached fields against a row of the owner's field grid.</summary>
     Private Class GridRowFilter
         Public RowIndex As Integer
-        Public Owner2 As AttchFieldDialog
+        Public Dialog As AttchFieldDialog
 
         Public Function MatchesRowFieldId(ByVal a As ESAttchField) As Boolean
-            Return CStr(a.Id) = Owner2.FieldGrid.Text(RowIndex, FieldColumn.FldId)
+            Return CStr(a.Id) = Dialog.FieldGrid.Text(RowIndex, FieldColumn.FldId)
         End Function
 
         Public Function MatchesRowBindRtfId(ByVal a As ESAttchField) As Boolean
-            Return CStr(a.BindRtfId) = Owner2.FieldGrid.Text(RowIndex, FieldColumn.FldId)
+            Return CStr(a.BindRtfId) = Dialog.FieldGrid.Text(RowIndex, FieldColumn.FldId)
         End Function
     End Class
 
@@ -144,7 +144,7 @@ Partial Friend Class AttchFieldDialog
             ElseIf id < 0 Then
                 PubFunc.AppItemToList((j + 1) & ":" & ordType & ":" & Choose(-id, "filldate", "lstfilldate", "printtime"), sys, ",", False)
             End If
-            _orderFieldIds(j) = id : _columnIndexes(j) = ordType - 1
+            _orderFieldIds(j) = id : _orderTypeIndexes(j) = ordType - 1
         Next
         _currentTable.SysFldOrd = sys
         For r As Integer = 0 To GroupGrid.RowCount - 1
@@ -248,12 +248,12 @@ Partial Friend Class AttchFieldDialog
                     If TableTree.SelectedNode IsNot Nothing AndAlso TableTree.SelectedNode.Parent IsNot Nothing Then TableTree.SelectedNode = TableTree.SelectedNode.Parent
                 Case "flds"
                     Dim t As ESRtTable = GetSelectedTable()
-                    If t IsNot Nothing Then SelectTreeNode2(BuildNodeKey(NodeKind.FieldsFolder, t.Id))
+                    If t IsNot Nothing Then SelectTreeNode(BuildNodeKey(NodeKind.FieldsFolder, t.Id))
                 Case "prop"
                     If MainTabs.SelectedIndex = 1 AndAlso FieldGrid.CurrentRowIndex >= 0 Then
                         EditField(FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.OldName), 0, FieldGrid.Text(FieldGrid.CurrentRowIndex, FieldColumn.AttchType) <> "0")
                     ElseIf GetSelectedTable() IsNot Nothing Then
-                        SelectTreeNode2(BuildNodeKey(NodeKind.Table, GetSelectedTable().Id))
+                        SelectTreeNode(BuildNodeKey(NodeKind.Table, GetSelectedTable().Id))
                     End If
                 Case "link" : RefreshFieldLink()
                 Case "up", "down"

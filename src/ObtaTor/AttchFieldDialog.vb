@@ -88,20 +88,20 @@ Partial Friend Class AttchFieldDialog
             ConfirmSaveChanges(False)
 
             Dim tmpRepo As New cTmpRepo
-            ' _deleteCollected is set only after a clear in the field grid succeeds; then the
+            ' _templateChanged is set only after a clear in the field grid succeeds; then the
             ' template version goes up once on close, not once per clear.
-            If _deleteCollected Then
+            If _templateChanged Then
                 tmpRepo.Connect(SessionContext.ConnState, "", "")
                 ' If the version cannot be raised, the close is cancelled and the dialog stays
                 ' open, so the form settings below are not saved either.
-                If Not tmpRepo.IncrementVer(_currentName) Then
+                If Not tmpRepo.IncrementVer(_rtId) Then
                     EchoError(tmpRepo.ErrNumber, tmpRepo.ErrDescription, Me.Text, True, 0)
                     e.Cancel = True
                     Exit Sub
                 End If
             End If
 
-            ObtaTor.SettingXmlHelper.SaveFormSettingsXml(Me, _currentName, 0)
+            ObtaTor.SettingXmlHelper.SaveFormSettingsXml(Me, _rtId, 0)
         Catch ex As Exception
             EchoError(ex, -1, "", 0)
         End Try
@@ -347,7 +347,7 @@ Eh:
         FieldGrid.Text(row, col) = ""
 
         _changeTrackingEnabled = True
-        _deleteCollected = True
+        _templateChanged = True
         Exit Sub
 Eh:
         _changeTrackingEnabled = True
