@@ -101,7 +101,6 @@ Partial Friend Class AttchFieldDialog
 
         Dim setParams As cESParams
         Dim whereParams As cESParams
-        Dim tmpId As Integer
         Dim dba2 As IDBAccessor=DBHelper.CreateDba2Local(SessionContext.ConnState.db,"")
         setParams=New cESParams
         whereParams=New cESParams
@@ -122,10 +121,9 @@ Partial Friend Class AttchFieldDialog
                 DBHelper.SetCol(setParams, "ct", fld.Ct, ESDataTypes.xlNumber, False, Nothing, False, -1)
                 DBHelper.SetCol(setParams, "DataRng", fld.DataRng, ESDataTypes.xlString, False, Nothing, False, -1)
                 DBHelper.SetCol(setParams, "FldName", fld.Name, ESDataTypes.xlString, False, Nothing, False, -1)
-                tmpId=fld.Id
                 whereParams.Clear()
                 DBHelper.SetCol(whereParams, "RtId", _rtId, ESDataTypes.xlString, False, Nothing, False, -1)
-                DBHelper.SetCol(whereParams, "RtfId", tmpId, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(whereParams, "RtfId", fld.Id, ESDataTypes.xlNumber, False, Nothing, False, -1)
                 dba2.UpdateTable("es_v_rtfs", setParams, whereParams, Nothing, Nothing, Nothing)
             Next
         Next
@@ -149,13 +147,11 @@ Partial Friend Class AttchFieldDialog
         Dim cl As CellFormats.CellDataType
         Dim clNd As XmlElement
         Dim doc As XmlDocument
-        Dim ret As String =""
         doc=New XmlDocument
         doc.LoadXml(value)
         clNd=doc.SelectSingleNode("root/numeral")
         cl=clNd.GetAttribute("class")
-        ret=CellFormats.GetCellTypeText(cl)
-        Return ret
+        Return CellFormats.GetCellTypeText(cl)
     End Function
 
     Private Sub RefreshTableSpec(NewTable As ESRtTable)
