@@ -32,7 +32,7 @@ Partial Friend Class AttchFieldDialog
 
     Private Sub OnTreeNodeClick(sender As Object, e As TreeViewEventArgs) Handles TableTree.AfterSelect
         Dim nodeType As NodeKind
-        Dim strHasFlg As String = ""
+        Dim strKeySuffix As String = ""
 
         Dim blnReflash_dg As Boolean = False
         Dim strTempNodeText As String = ""
@@ -52,10 +52,10 @@ Partial Friend Class AttchFieldDialog
             strTempNodeText = e.Node.Text
 
             '获取树节点的ESBaseObj的ID
-            ParseNodeKey(e.Node.Name, nodeType, strHasFlg)
+            ParseNodeKey(e.Node.Name, nodeType, strKeySuffix)
             _currentNode.Kind = nodeType
             _currentNode.NodeKey = e.Node.Name
-            _currentNode.SelectedKey = strHasFlg
+            _currentNode.SelectedKey = strKeySuffix
             _currentNode.SelectedName = strTempNodeText
 
             '对应不同状态的按钮
@@ -140,7 +140,7 @@ Partial Friend Class AttchFieldDialog
             If nodeType = NodeKind.Field OrElse nodeType = NodeKind.AttchFld Then
                 ' For field and attached-field nodes the key suffix is the numeric field id. A
                 ' non-numeric suffix throws and is reported by the Catch.
-                SelectRowByRtfId(CInt(strHasFlg))
+                SelectRowByRtfId(CInt(strKeySuffix))
             End If
 
             '结构树右键菜单
@@ -197,9 +197,9 @@ Partial Friend Class AttchFieldDialog
             ControlHelper.SetMenuItems(strMenuText, lstTreeStrip, Me.TreeMenu.Items.Count)
 
             '表结构设计面板
-            Dim strAtttm_AccessOrder As String = Me._nodeToolbarItems(_currentNode.Kind)
+            Dim strToolbarItems As String = Me._nodeToolbarItems(_currentNode.Kind)
 
-            Call SetToolbarState(strAtttm_AccessOrder, Me.MainToolStrip)
+            Call SetToolbarState(strToolbarItems, Me.MainToolStrip)
 
             Dim strInValidItems As String = ""
             If nodeType = NodeKind.FieldsFolder Then
@@ -461,31 +461,31 @@ Partial Friend Class AttchFieldDialog
     ''' 添加树节点
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub AddTreeNode(ByVal inNodeType As NodeKind, Optional ByVal ineSprtK As String = "", Optional ByVal inText As String = "", Optional ByVal inParentKey As String = "", Optional ByVal inImageKey As String = "", Optional ByVal inChecked As Boolean = False)
+    Private Sub AddTreeNode(ByVal inNodeType As NodeKind, Optional ByVal inKeySuffix As String = "", Optional ByVal inText As String = "", Optional ByVal inParentKey As String = "", Optional ByVal inImageKey As String = "", Optional ByVal inChecked As Boolean = False)
         Dim strImageKey As String
         If inImageKey <> "" Then
             strImageKey = inImageKey
         Else
             strImageKey = GetNodeTypeName(inNodeType)
         End If
-        Me.TableTree.AddNode(BuildNodeKey(inNodeType, ineSprtK), inText, inParentKey, strImageKey, strImageKey, False, inChecked, False, -1)
+        Me.TableTree.AddNode(BuildNodeKey(inNodeType, inKeySuffix), inText, inParentKey, strImageKey, strImageKey, False, inChecked, False, -1)
     End Sub
 
     ''' <summary>
     ''' 生成树节点的关键字
     ''' </summary>
     ''' <param name="inNodeType">节点类型</param>
-    ''' <param name="ineSprtK">节点关键字的后缀</param>
+    ''' <param name="inKeySuffix">节点关键字的后缀</param>
     ''' <returns>返回N+节点类型+分隔符+后缀</returns>
     ''' <remarks></remarks>
-    Private Function BuildNodeKey(ByVal inNodeType As NodeKind, Optional ByVal ineSprtK As String = "") As String
+    Private Function BuildNodeKey(ByVal inNodeType As NodeKind, Optional ByVal inKeySuffix As String = "") As String
         Dim strNodeName As String
         ' Keys have the form "N" + numeric kind + optional "_" + suffix. Kind 3 with suffix "12"
         ' gives "N3_12", and an empty suffix gives "N3". ParseNodeKey reverses this, so the two
         ' must change together.
         strNodeName = "N" & CStr(inNodeType)
-        If ineSprtK <> "" Then
-            strNodeName &= "_" & ineSprtK
+        If inKeySuffix <> "" Then
+            strNodeName &= "_" & inKeySuffix
         End If
         BuildNodeKey = strNodeName
     End Function
@@ -494,11 +494,11 @@ Partial Friend Class AttchFieldDialog
     ''' <summary>
     ''' 解析节点关键字,获取节点类型与后缀
     ''' </summary>
-    ''' <param name="indeNodeKey">节点关键字</param>
+    ''' <param name="inNodeKey">节点关键字</param>
     ''' <param name="outTreeNodeType">节点类型</param>
-    ''' <param name="outstrHasFlg">节点关键字的后缀</param>
+    ''' <param name="outKeySuffix">节点关键字的后缀</param>
     ''' <remarks></remarks>
-    Private Sub ParseNodeKey(ByVal indeNodeKey As String, ByRef outTreeNodeType As NodeKind, ByRef outstrHasFlg As String)
+    Private Sub ParseNodeKey(ByVal inNodeKey As String, ByRef outTreeNodeType As NodeKind, ByRef outKeySuffix As String)
 
         Dim intIdxtemp As Integer
         Dim strPrefix As String
@@ -506,14 +506,14 @@ Partial Friend Class AttchFieldDialog
         ' Splits at the first underscore only, so a suffix may itself contain underscores:
         ' "N6_12_ATTCH" gives kind 6 and suffix "12_ATTCH". The prefix must be "N" followed by
         ' digits, or CInt throws.
-        intIdxtemp = InStr(1, indeNodeKey, "_")
+        intIdxtemp = InStr(1, inNodeKey, "_")
         If intIdxtemp > 0 Then
-            strPrefix = Mid(indeNodeKey, 1, intIdxtemp - 1)
-            outstrHasFlg = Mid(indeNodeKey, intIdxtemp + 1)
+            strPrefix = Mid(inNodeKey, 1, intIdxtemp - 1)
+            outKeySuffix = Mid(inNodeKey, intIdxtemp + 1)
 
         Else
-            strPrefix = indeNodeKey
-            outstrHasFlg = ""
+            strPrefix = inNodeKey
+            outKeySuffix = ""
         End If
 
         '取枚举值
