@@ -30,9 +30,9 @@ Partial Friend Class AttchFieldDialog
 
 #Region "右键菜单点击事件"
 
-    Private Sub OnTreeNodeClick(sender As Object, e As TreeViewEventArgs) Handles GroupTree.AfterSelect
+    Private Sub OnTreeNodeClick(sender As Object, e As TreeViewEventArgs) Handles TableTree.AfterSelect
         Dim nodeType As NodeKind
-        Dim strHasFlg As String = ""
+        Dim strKeySuffix As String = ""
 
         Dim blnReflash_dg As Boolean = False
         Dim strTempNodeText As String = ""
@@ -52,10 +52,10 @@ Partial Friend Class AttchFieldDialog
             strTempNodeText = e.Node.Text
 
             '获取树节点的ESBaseObj的ID
-            ParseNodeKey(e.Node.Name, nodeType, strHasFlg)
+            ParseNodeKey(e.Node.Name, nodeType, strKeySuffix)
             _currentNode.Kind = nodeType
             _currentNode.NodeKey = e.Node.Name
-            _currentNode.SelectedKey = strHasFlg
+            _currentNode.SelectedKey = strKeySuffix
             _currentNode.SelectedName = strTempNodeText
 
             '对应不同状态的按钮
@@ -63,7 +63,7 @@ Partial Friend Class AttchFieldDialog
             Dim intTabpageIdx As Integer = -1
             If nodeType = NodeKind.Tables Then
                 intTabpageIdx = 2
-                Me.TargetBox.Reset()
+                Me.TableSearchBox.Reset()
 
             ElseIf nodeType = NodeKind.Table Then
                 intTabpageIdx = 0
@@ -71,7 +71,7 @@ Partial Friend Class AttchFieldDialog
             ElseIf nodeType = NodeKind.FieldsFolder Then
                 intTabpageIdx = 1
                 strNodeText = e.Node.Parent.Text
-                Me.SourceBox.Reset()
+                Me.FieldSearchBox.Reset()
 
             ElseIf nodeType = NodeKind.Field Then
                 ' A field node sits two levels below its table node and an attached field three,
@@ -85,7 +85,7 @@ Partial Friend Class AttchFieldDialog
             ElseIf nodeType = NodeKind.AttchFlds Then
                 intTabpageIdx = 1
                 strNodeText = e.Node.Parent.Parent.Text
-                Me.SourceBox.Reset()
+                Me.FieldSearchBox.Reset()
             ElseIf nodeType = NodeKind.AttchFld Then
                 strNodeText = e.Node.Parent.Parent.Parent.Text
                 If Me.MainTabs.SelectedIndex <> 1 Then
@@ -140,7 +140,7 @@ Partial Friend Class AttchFieldDialog
             If nodeType = NodeKind.Field OrElse nodeType = NodeKind.AttchFld Then
                 ' For field and attached-field nodes the key suffix is the numeric field id. A
                 ' non-numeric suffix throws and is reported by the Catch.
-                SelectRowByRtfId(CInt(strHasFlg))
+                SelectRowByRtfId(CInt(strKeySuffix))
             End If
 
             '结构树右键菜单
@@ -158,10 +158,10 @@ Partial Friend Class AttchFieldDialog
             lstTreeStrip(8) = Me.TreePopupItem8
             lstTreeStrip(9) = Me.TreePopupItem9
 
-            ' _columnNames is indexed by node kind and holds a comma-separated list of menu texts.
+            ' _nodeMenuTexts is indexed by node kind and holds a comma-separated list of menu texts.
             ' Replacing ",text," drops one entry, which works only for entries with a comma on
             ' both sides.
-            Dim strMenuText As String = Me._columnNames(_currentNode.Kind)
+            Dim strMenuText As String = Me._nodeMenuTexts(_currentNode.Kind)
             If nodeType = NodeKind.Table Then
                 If Not Me.MainToolStrip.Items("create").Enabled Then
                     strMenuText = Replace(strMenuText, "," & DpiScaler.LocalizeText("R35907") & ",", ",")
@@ -182,24 +182,24 @@ Partial Friend Class AttchFieldDialog
 
             ' The array is refilled with the grid context menu items, so the same menu string
             ' drives both menus.
-            lstTreeStrip(0) = Me.SortAscMenuItem
-            lstTreeStrip(1) = Me.SortDescMenuItem
-            lstTreeStrip(2) = Me.HideColumnMenuItem
-            lstTreeStrip(3) = Me.ShowColumnMenuItem
-            lstTreeStrip(4) = Me.FreezeColumnMenuItem
-            lstTreeStrip(5) = Me.UnfreezeColumnMenuItem
-            lstTreeStrip(6) = Me.FilterMenuItem
-            lstTreeStrip(7) = Me.ClearFilterMenuItem
-            lstTreeStrip(8) = Me.CopyMenuItem
-            lstTreeStrip(9) = Me.PasteMenuItem
+            lstTreeStrip(0) = Me.TreeMenuItem0
+            lstTreeStrip(1) = Me.TreeMenuItem1
+            lstTreeStrip(2) = Me.TreeMenuItem2
+            lstTreeStrip(3) = Me.TreeMenuItem3
+            lstTreeStrip(4) = Me.TreeMenuItem4
+            lstTreeStrip(5) = Me.TreeMenuItem5
+            lstTreeStrip(6) = Me.TreeMenuItem6
+            lstTreeStrip(7) = Me.TreeMenuItem7
+            lstTreeStrip(8) = Me.TreeMenuItem8
+            lstTreeStrip(9) = Me.TreeMenuItem9
 
             '更新访问状态
-            ControlHelper.SetMenuItems(strMenuText, lstTreeStrip, Me.ContextMenu.Items.Count)
+            ControlHelper.SetMenuItems(strMenuText, lstTreeStrip, Me.TreeMenu.Items.Count)
 
             '表结构设计面板
-            Dim strAtttm_AccessOrder As String = Me._columnTypes(_currentNode.Kind)
+            Dim strToolbarItems As String = Me._nodeToolbarItems(_currentNode.Kind)
 
-            Call SetToolbarState(strAtttm_AccessOrder, Me.MainToolStrip)
+            Call SetToolbarState(strToolbarItems, Me.MainToolStrip)
 
             Dim strInValidItems As String = ""
             If nodeType = NodeKind.FieldsFolder Then
@@ -212,14 +212,14 @@ Partial Friend Class AttchFieldDialog
                         ' Rows whose column 31 is not 0 are skipped. For the rest, the domain
                         ' named in column 4 must exist in _dataDomains, otherwise the field name
                         ' in column 2 goes into the warning.
-                        If Me.FieldGrid.Text(intIdx3, 31) = 0 Then
+                        If Me.FieldGrid.Text(intIdx3, FieldColumn.AttchType) = 0 Then
 
-                            lstDomains = Me._dataDomains.Item(Me.FieldGrid.Text(intIdx3, 4))
+                            lstDomains = Me._dataDomains.Item(Me.FieldGrid.Text(intIdx3, FieldColumn.DataType))
 
                             '不是引用域，没有建立连接到域的机制
                             If lstDomains Is Nothing Then
                                 '检查
-                                PubFunc.AppItemToList(Me.FieldGrid.Text(intIdx3, 2), strInValidItems, ",", False)
+                                PubFunc.AppItemToList(Me.FieldGrid.Text(intIdx3, FieldColumn.FldName), strInValidItems, ",", False)
                             End If
 
                         End If
@@ -281,7 +281,7 @@ Partial Friend Class AttchFieldDialog
 
         Next
         ' These run after the string is applied and override it for up, down, create, unCreate,
-        ' link, delete, refInfo and prop. For those items the flags in _columnTypes only set a
+        ' link, delete, refInfo and prop. For those items the flags in _nodeToolbarItems only set a
         ' starting value.
         Call RefreshGridState()
         Call UpdateTableToolbar()
@@ -417,7 +417,7 @@ Partial Friend Class AttchFieldDialog
             '绑定只有一个时，禁用“链接”，“属性”
             If Me.MainTabs.SelectedIndex = 1 Then
                 ' A row whose column 31 is not 0 disables link and refInfo.
-                blnTmp = .Text(.CurrentRowIndex, 31) <> 0.ToString
+                blnTmp = .Text(.CurrentRowIndex, FieldColumn.AttchType) <> 0.ToString
                 Me.MainToolStrip.Items("link").Enabled = Not blnTmp
                 Me.MainToolStrip.Items("refInfo").Enabled = Not blnTmp
             End If
@@ -461,31 +461,31 @@ Partial Friend Class AttchFieldDialog
     ''' 添加树节点
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub AddTreeNode(ByVal inNodeType As NodeKind, Optional ByVal ineSprtK As String = "", Optional ByVal inText As String = "", Optional ByVal inParentKey As String = "", Optional ByVal inImageKey As String = "", Optional ByVal inChecked As Boolean = False)
+    Private Sub AddTreeNode(ByVal inNodeType As NodeKind, Optional ByVal inKeySuffix As String = "", Optional ByVal inText As String = "", Optional ByVal inParentKey As String = "", Optional ByVal inImageKey As String = "", Optional ByVal inChecked As Boolean = False)
         Dim strImageKey As String
         If inImageKey <> "" Then
             strImageKey = inImageKey
         Else
             strImageKey = GetNodeTypeName(inNodeType)
         End If
-        Me.GroupTree.AddNode(BuildNodeKey(inNodeType, ineSprtK), inText, inParentKey, strImageKey, strImageKey, False, inChecked, False, -1)
+        Me.TableTree.AddNode(BuildNodeKey(inNodeType, inKeySuffix), inText, inParentKey, strImageKey, strImageKey, False, inChecked, False, -1)
     End Sub
 
     ''' <summary>
     ''' 生成树节点的关键字
     ''' </summary>
     ''' <param name="inNodeType">节点类型</param>
-    ''' <param name="ineSprtK">节点关键字的后缀</param>
+    ''' <param name="inKeySuffix">节点关键字的后缀</param>
     ''' <returns>返回N+节点类型+分隔符+后缀</returns>
     ''' <remarks></remarks>
-    Private Function BuildNodeKey(ByVal inNodeType As NodeKind, Optional ByVal ineSprtK As String = "") As String
+    Private Function BuildNodeKey(ByVal inNodeType As NodeKind, Optional ByVal inKeySuffix As String = "") As String
         Dim strNodeName As String
         ' Keys have the form "N" + numeric kind + optional "_" + suffix. Kind 3 with suffix "12"
         ' gives "N3_12", and an empty suffix gives "N3". ParseNodeKey reverses this, so the two
         ' must change together.
         strNodeName = "N" & CStr(inNodeType)
-        If ineSprtK <> "" Then
-            strNodeName &= "_" & ineSprtK
+        If inKeySuffix <> "" Then
+            strNodeName &= "_" & inKeySuffix
         End If
         BuildNodeKey = strNodeName
     End Function
@@ -494,11 +494,11 @@ Partial Friend Class AttchFieldDialog
     ''' <summary>
     ''' 解析节点关键字,获取节点类型与后缀
     ''' </summary>
-    ''' <param name="indeNodeKey">节点关键字</param>
+    ''' <param name="inNodeKey">节点关键字</param>
     ''' <param name="outTreeNodeType">节点类型</param>
-    ''' <param name="outstrHasFlg">节点关键字的后缀</param>
+    ''' <param name="outKeySuffix">节点关键字的后缀</param>
     ''' <remarks></remarks>
-    Private Sub ParseNodeKey(ByVal indeNodeKey As String, ByRef outTreeNodeType As NodeKind, ByRef outstrHasFlg As String)
+    Private Sub ParseNodeKey(ByVal inNodeKey As String, ByRef outTreeNodeType As NodeKind, ByRef outKeySuffix As String)
 
         Dim intIdxtemp As Integer
         Dim strPrefix As String
@@ -506,14 +506,14 @@ Partial Friend Class AttchFieldDialog
         ' Splits at the first underscore only, so a suffix may itself contain underscores:
         ' "N6_12_ATTCH" gives kind 6 and suffix "12_ATTCH". The prefix must be "N" followed by
         ' digits, or CInt throws.
-        intIdxtemp = InStr(1, indeNodeKey, "_")
+        intIdxtemp = InStr(1, inNodeKey, "_")
         If intIdxtemp > 0 Then
-            strPrefix = Mid(indeNodeKey, 1, intIdxtemp - 1)
-            outstrHasFlg = Mid(indeNodeKey, intIdxtemp + 1)
+            strPrefix = Mid(inNodeKey, 1, intIdxtemp - 1)
+            outKeySuffix = Mid(inNodeKey, intIdxtemp + 1)
 
         Else
-            strPrefix = indeNodeKey
-            outstrHasFlg = ""
+            strPrefix = inNodeKey
+            outKeySuffix = ""
         End If
 
         '取枚举值
@@ -524,26 +524,26 @@ Partial Friend Class AttchFieldDialog
     Private Sub InitToolbarData()
 
         ' Indexes must match NodeKind values, since both arrays are read with _currentNode.Kind.
-        ' _columnNames(0) is not set here.
-        Me._columnNames(1) = DpiScaler.LocalizeText("R35975")
-        Me._columnNames(2) = DpiScaler.LocalizeText("R35976")
-        Me._columnNames(3) = DpiScaler.LocalizeText("R35977")
+        ' _nodeMenuTexts(0) is not set here.
+        Me._nodeMenuTexts(1) = DpiScaler.LocalizeText("R35975")
+        Me._nodeMenuTexts(2) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(3) = DpiScaler.LocalizeText("R35977")
 
-        Me._columnNames(4) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(4) = DpiScaler.LocalizeText("R35976")
 
-        Me._columnNames(5) = DpiScaler.LocalizeText("R35976")
-        Me._columnNames(6) = DpiScaler.LocalizeText("R35976")
-        Me._columnNames(7) = DpiScaler.LocalizeText("R21338", "属性,-,删除,-,帮助")
+        Me._nodeMenuTexts(5) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(6) = DpiScaler.LocalizeText("R35976")
+        Me._nodeMenuTexts(7) = DpiScaler.LocalizeText("R21338", "属性,-,删除,-,帮助")
 
         ' Keys must be MainToolStrip item names, and ":0" starts an item disabled.
-        Me._columnTypes(0) = "back:0,save:0,prop,flds,up,down,refInfo,delete,create:0,unCreate:0"
-        Me._columnTypes(1) = "back,save:0,flds,refInfo,delete,create:0,unCreate:0"
-        Me._columnTypes(2) = "back,save:0,prop,link,up,down,refInfo,delete,attch"
-        Me._columnTypes(3) = "back,save:0,prop,link,up,down,refInfo,delete"
-        Me._columnTypes(4) = "back,save:0"
-        Me._columnTypes(5) = "back,save:0"
-        Me._columnTypes(6) = "back,save:0,prop,up,down,delete,attch"
-        Me._columnTypes(7) = "back,save:0,prop,up,down,delete"
+        Me._nodeToolbarItems(0) = "back:0,save:0,prop,flds,up,down,refInfo,delete,create:0,unCreate:0"
+        Me._nodeToolbarItems(1) = "back,save:0,flds,refInfo,delete,create:0,unCreate:0"
+        Me._nodeToolbarItems(2) = "back,save:0,prop,link,up,down,refInfo,delete,attch"
+        Me._nodeToolbarItems(3) = "back,save:0,prop,link,up,down,refInfo,delete"
+        Me._nodeToolbarItems(4) = "back,save:0"
+        Me._nodeToolbarItems(5) = "back,save:0"
+        Me._nodeToolbarItems(6) = "back,save:0,prop,up,down,delete,attch"
+        Me._nodeToolbarItems(7) = "back,save:0,prop,up,down,delete"
 
     End Sub
 
@@ -571,8 +571,8 @@ Partial Friend Class AttchFieldDialog
 
                         ' Column 22 holds the field id and column 24 its name. The names are
                         ' joined only for the confirmation message.
-                        intRowIdxs.Add(Me.FieldGrid.Text(intIdx0, 22))
-                        strFlds.Add(Me.FieldGrid.Text(intIdx0, 24))
+                        intRowIdxs.Add(Me.FieldGrid.Text(intIdx0, FieldColumn.FldId))
+                        strFlds.Add(Me.FieldGrid.Text(intIdx0, FieldColumn.OldName))
                     End If
                 Next
                 DeleteFields(String.Join(",", strFlds.ToArray), intRowIdxs.ToArray)
@@ -584,21 +584,21 @@ Partial Friend Class AttchFieldDialog
                 If intRowIdx2 < 0 Then
                     intRowIdx2 = 0
                 End If
-                DeleteFields(Me.FieldGrid.Text(intRowIdx2, 24), Me.FieldGrid.Text(intRowIdx2, 22))
+                DeleteFields(Me.FieldGrid.Text(intRowIdx2, FieldColumn.OldName), Me.FieldGrid.Text(intRowIdx2, FieldColumn.FldId))
             End If
         Else
             '删除表
             Dim esTbl2 As ESRtTable = GetSelectedTable()
             Dim intRepeatID As Integer
             intRepeatID = esTbl2.Id
-            ' The id goes into _currentAlias only when the table was actually deleted.
+            ' The id goes into _deleteIds only when the table was actually deleted.
             If DeleteTable(esTbl2.Name) Then
-                Call PubFunc.AppItemToList(intRepeatID, _currentAlias, ",", False)
+                Call PubFunc.AppItemToList(intRepeatID, _deleteIds, ",", False)
             End If
         End If
 
         ' Set even when the user answered No or nothing was deleted.
-        _deleteCollected = True
+        _templateChanged = True
     End Sub
 
     ''' <summary>
@@ -639,7 +639,7 @@ Partial Friend Class AttchFieldDialog
 
         '删除节点
         Me._currentTable = Nothing
-        Me.GroupTree.Remove(BuildNodeKey(NodeKind.Table, intRepeatID))
+        Me.TableTree.Remove(BuildNodeKey(NodeKind.Table, intRepeatID))
 
         If Me._rtTables.Count = 0 Then
             Me.TableGrid.RowCount = 0
@@ -648,7 +648,7 @@ Partial Friend Class AttchFieldDialog
             For intIdx As Integer = 0 To Me.TableGrid.RowCount - 1
                 ' Column 10 of TableGrid holds the table id. Only the first matching row is
                 ' removed.
-                If Me.TableGrid.Text(intIdx, 10) = intRepeatID Then
+                If Me.TableGrid.Text(intIdx, TableColumn.TableId) = intRepeatID Then
                     Me.TableGrid.Rows.RemoveAt(intIdx)
 
                     Exit For
@@ -658,7 +658,7 @@ Partial Friend Class AttchFieldDialog
 
         ' The Integer 0 becomes the suffix "0", so this selects "N<kind>_0" and not the bare
         ' "N<kind>" key.
-        SelectTreeNode2(BuildNodeKey(NodeKind.Tables, 0))
+        SelectTreeNode(BuildNodeKey(NodeKind.Tables, 0))
         Exit Function
 ErrHandler:
         Call ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, "deleteTable", True, 0)
@@ -710,18 +710,18 @@ ErrHandler:
                     Me._currentTable.AttchFields.Remove(esattField)
 
                     'Remove NodeKey 
-                    Me.GroupTree.Remove(BuildNodeKey(NodeKind.AttchFld, iItem))
+                    Me.TableTree.Remove(BuildNodeKey(NodeKind.AttchFld, iItem))
 
                     If esattField.BindRtfId <> 0 Then
                         ' Tracking is off so clearing column 32 of the bound row does not mark the
                         ' form dirty. Column 32 becomes read-only and column 17 editable again.
                         Me._changeTrackingEnabled = False
                         For intIdx As Integer = 0 To Me.FieldGrid.RowCount - 1
-                            If Me.FieldGrid.Text(intIdx, 22) = esattField.BindRtfId Then
-                                Me.FieldGrid.Text(intIdx, 32) = ""
+                            If Me.FieldGrid.Text(intIdx, FieldColumn.FldId) = esattField.BindRtfId Then
+                                Me.FieldGrid.Text(intIdx, FieldColumn.Attch) = ""
 
-                                Me.FieldGrid.CellReadonly(intIdx, 32) = True
-                                Me.FieldGrid.CellReadonly(intIdx, 17) = False
+                                Me.FieldGrid.CellReadonly(intIdx, FieldColumn.Attch) = True
+                                Me.FieldGrid.CellReadonly(intIdx, FieldColumn.IsVirtual) = False
                                 Exit For
                             End If
                         Next
@@ -741,11 +741,11 @@ ErrHandler:
                 End If
 
                 ' The attached-fields folder key uses the suffix "<table id>_ATTCH".
-                Dim esNode As TreeNode = Me.GroupTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH"))
+                Dim esNode As TreeNode = Me.TableTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH"))
 
                 '树中附加字段子节点的数目与实体类中附加字段的数目不一致，则重新生成结构树的附加字段子节点
                 If (Not esNode Is Nothing) AndAlso (Not Me._currentTable.AttchFields.Count = esNode.Nodes.Count) Then
-                    Me.GroupTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH")).Nodes.Clear()
+                    Me.TableTree.GetNode(BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH")).Nodes.Clear()
                     Dim strPrefix As String = BuildNodeKey(NodeKind.AttchFlds, Me._currentTable.Id & "_ATTCH")
                     For Each attchfld As ESAttchField In Me._currentTable.AttchFields
                         AddTreeNode(NodeKind.AttchFld, attchfld.Id, attchfld.Name, strPrefix, "", False)
@@ -756,7 +756,7 @@ ErrHandler:
             Me._isDirty = True
 
             '删除节点
-            Me.GroupTree.Remove(BuildNodeKey(NodeKind.Field, iItem))
+            Me.TableTree.Remove(BuildNodeKey(NodeKind.Field, iItem))
 
             ' Clears the grid when no fields remain. Otherwise only the first row whose column 22
             ' equals the id is removed.
@@ -764,7 +764,7 @@ ErrHandler:
                 Me.FieldGrid.RowCount = 0
             Else
                 For intIdx As Integer = 0 To Me.FieldGrid.RowCount - 1
-                    If Me.FieldGrid.Text(intIdx, 22) = iItem Then
+                    If Me.FieldGrid.Text(intIdx, FieldColumn.FldId) = iItem Then
                         Me.FieldGrid.Rows.RemoveAt(intIdx)
 
                         Exit For
@@ -772,7 +772,7 @@ ErrHandler:
                 Next
             End If
 
-            SelectTreeNode2(BuildNodeKey(NodeKind.FieldsFolder, Me._currentTable.Id))
+            SelectTreeNode(BuildNodeKey(NodeKind.FieldsFolder, Me._currentTable.Id))
 
             ' Tracking is off while the sort and group combos are rebuilt, so refilling them does
             ' not mark the form dirty.
@@ -794,17 +794,17 @@ ErrHandler:
     ''' </summary>
     ''' <param name="strkey"></param>
     ''' <remarks></remarks>
-    Private Sub SelectTreeNode2(Optional ByVal strkey As String = "")
+    Private Sub SelectTreeNode(Optional ByVal strkey As String = "")
         Dim esNode As TreeNode
         If strkey = "" Then
-            esNode = Me.GroupTree.CurrentNode
+            esNode = Me.TableTree.CurrentNode
         Else
             ' An empty key means the current node. A key that is not found leaves the selection
             ' unchanged.
-            esNode = Me.GroupTree.GetNode(strkey)
+            esNode = Me.TableTree.GetNode(strkey)
         End If
         If esNode Is Nothing = False Then
-            Me.GroupTree.SelectedNode = esNode
+            Me.TableTree.SelectedNode = esNode
             esNode.Expand()
         End If
     End Sub
@@ -817,7 +817,7 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Sub OnDescriptionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles SearchTextBox.TextChanged
+    Private Sub OnAliasChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AliasTextBox.TextChanged
         MarkDirty()
     End Sub
 
@@ -827,7 +827,7 @@ ErrHandler:
         End If
     End Sub
 
-    Private Sub OnCellClick(ByVal sender As System.Object, ByVal e As DataGridViewCellEventArgs) Handles FieldGrid.CellEndEdit
+    Private Sub OnFieldCellEndEdit(ByVal sender As System.Object, ByVal e As DataGridViewCellEventArgs) Handles FieldGrid.CellEndEdit
 
     End Sub
 
@@ -835,75 +835,75 @@ ErrHandler:
         MarkDirty()
     End Sub
 
-    Private Overloads Sub OnSizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles IncludeAttachCheck.CheckedChanged
+    Private Sub OnRequiredChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RequiredCheck.CheckedChanged
         MarkDirty()
     End Sub
 
-    Private Sub OnGridRefresh(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FieldGrid.SelectionChanged
+    Private Sub OnFieldGridSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FieldGrid.SelectionChanged
         RefreshGridState()
     End Sub
 
-    Private Sub OnAddRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
-        Me.ResultGrid.RowCount = Me.ResultGrid.RowCount + 1
-        Me.ResultGrid.SetRow(Me.ResultGrid.RowCount - 1, 0, 1)
+    Private Sub OnAddRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddRowButton.Click
+        Me.GroupGrid.RowCount = Me.GroupGrid.RowCount + 1
+        Me.GroupGrid.SetRow(Me.GroupGrid.RowCount - 1, 0, 1)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnRemoveRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ClearButton.Click
+    Private Sub OnRemoveRowClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveRowButton.Click
         ' The last row is reset instead of removed, so this button never empties the grid. That
         ' path does not mark the form dirty.
-        If Me.ResultGrid.RowCount = 1 Then
-            Me.ResultGrid.SetRow(0, 0, 1)
-            Me.ClearButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 Then
+            Me.GroupGrid.SetRow(0, 0, 1)
+            Me.RemoveRowButton.Enabled = False
             Exit Sub
         End If
-        Me.ResultGrid.Rows.Remove(Me.ResultGrid.CurrentRow)
+        Me.GroupGrid.Rows.Remove(Me.GroupGrid.CurrentRow)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnMoveUpClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles SelectAllButton.Click
-        ' Bound to SelectAllButton and moves the current row up.
-        Me.ResultGrid.UpRow(-1)
+    Private Sub OnMoveUpClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveUpButton.Click
+        ' Bound to MoveUpButton and moves the current row up.
+        Me.GroupGrid.UpRow(-1)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnMoveDownClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click
-        ' Bound to CancelButton and moves the current row down.
-        Me.ResultGrid.DownRow(-1)
+    Private Sub OnMoveDownClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles MoveDownButton.Click
+        ' Bound to MoveDownButton and moves the current row down.
+        Me.GroupGrid.DownRow(-1)
         UpdateGridButtons()
         MarkDirty()
     End Sub
 
-    Private Sub OnGridCellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles ResultGrid.CellEndEdit
+    Private Sub OnGroupGridCellEndEdit(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles GroupGrid.CellEndEdit
         MarkDirty()
         UpdateGridButtons()
     End Sub
 
     Private Sub UpdateGridButtons()
         ' Clear is disabled only for a single row holding "0" in column 1 and "1" in column 2.
-        If Me.ResultGrid.RowCount = 1 And Me.ResultGrid.Text(0, 1) = "0" And Me.ResultGrid.Text(0, 2) = "1" Then
-            Me.ClearButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 And Me.GroupGrid.Text(0, 1) = "0" And Me.GroupGrid.Text(0, 2) = "1" Then
+            Me.RemoveRowButton.Enabled = False
         Else
-            Me.ClearButton.Enabled = True
+            Me.RemoveRowButton.Enabled = True
         End If
         ' Up is disabled on the first row and down on the last row. Both are disabled when only
         ' one row exists.
-        If Me.ResultGrid.RowCount = 1 Or Me.ResultGrid.CurrentRowIndex = 0 Then
-            Me.SelectAllButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 Or Me.GroupGrid.CurrentRowIndex = 0 Then
+            Me.MoveUpButton.Enabled = False
         Else
-            Me.SelectAllButton.Enabled = True
+            Me.MoveUpButton.Enabled = True
         End If
-        If Me.ResultGrid.RowCount = 1 Or Me.ResultGrid.RowCount = 0 Or Me.ResultGrid.CurrentRowIndex = Me.ResultGrid.RowCount - 1 Then
-            Me.CancelButton.Enabled = False
+        If Me.GroupGrid.RowCount = 1 Or Me.GroupGrid.RowCount = 0 Or Me.GroupGrid.CurrentRowIndex = Me.GroupGrid.RowCount - 1 Then
+            Me.MoveDownButton.Enabled = False
         Else
-            Me.CancelButton.Enabled = True
+            Me.MoveDownButton.Enabled = True
         End If
     End Sub
 
-    Private Sub OnGridRowChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResultGrid.SelectionChanged
+    Private Sub OnGroupGridSelectionChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupGrid.SelectionChanged
         UpdateGridButtons()
     End Sub
 
@@ -915,32 +915,32 @@ ErrHandler:
         ' Column 4 holds the domain name, which must exist in _dataDomains. Columns 13 and 16 are
         ' editable only for Decimal, Int16, Double, Int32 and Int64; for other types they are
         ' locked and set to False.
-        If inCol = 4 Then
+        If inCol = FieldColumn.DataType Then
             ApplyDataDomain(inRow, inText)
             If Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Decimal OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Int16 OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Double OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Int32 OrElse Me._dataDomains.Item(inText).BaseType = CESEnum_BaseType.Int64 Then
-                Me.FieldGrid.CellReadonly(inRow, 13) = False
-                Me.FieldGrid.CellReadonly(inRow, 16) = False
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.IsMerge) = False
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.Special) = False
             Else
-                Me.FieldGrid.CellReadonly(inRow, 13) = True
-                Me.FieldGrid.Text(inRow, 13) = CStr(False)
-                Me.FieldGrid.CellReadonly(inRow, 16) = True
-                Me.FieldGrid.Text(inRow, 16) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.IsMerge) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.IsMerge) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.Special) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.Special) = CStr(False)
             End If
             ' Column 18 is set True only for Int32 and False otherwise. It is never locked.
             If Me._dataDomains.Item(inText).BaseType <> CESEnum_BaseType.Int32 Then
-                Me.FieldGrid.Text(inRow, 18) = CStr(False)
+                Me.FieldGrid.Text(inRow, FieldColumn.DateAutoPopup) = CStr(False)
             Else
-                Me.FieldGrid.Text(inRow, 18) = CStr(True)
+                Me.FieldGrid.Text(inRow, FieldColumn.DateAutoPopup) = CStr(True)
             End If
             ' Columns 19 and 20 are reset and locked unless the type is Decimal or Double. In that
             ' case only column 19 is unlocked and column 20 keeps its state.
             If Me._dataDomains.Item(inText).BaseType <> CESEnum_BaseType.Decimal AndAlso Me._dataDomains.Item(inText).BaseType <> CESEnum_BaseType.Double Then
-                Me.FieldGrid.Text(inRow, 19) = CStr(False)
-                Me.FieldGrid.CellReadonly(inRow, 19) = True
-                Me.FieldGrid.Text(inRow, 20) = CStr(False)
-                Me.FieldGrid.CellReadonly(inRow, 20) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.DataEncrypt) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.DataEncrypt) = True
+                Me.FieldGrid.Text(inRow, FieldColumn.DataDecrypt) = CStr(False)
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.DataDecrypt) = True
             Else
-                Me.FieldGrid.CellReadonly(inRow, 19) = False
+                Me.FieldGrid.CellReadonly(inRow, FieldColumn.DataEncrypt) = False
             End If
         End If
     End Sub

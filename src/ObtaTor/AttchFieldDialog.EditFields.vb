@@ -77,7 +77,7 @@ Partial Friend Class AttchFieldDialog
 			.AddCol(DpiScaler.LocalizeText("R21337", "表达式"), 120, MyGrid.CESEnum_GridColEditStyle.ceeButton, , , , , False)
 
 			If Not b.InLinkServer Then
-				.SetDropDown(4, _domainItems)
+				.SetDropDown(FieldColumn.DataType, _domainItems)
 			End If
 
 		End With
@@ -126,7 +126,7 @@ Partial Friend Class AttchFieldDialog
 	Private Sub EditField(ByVal sQueryPK As String, Optional ByRef firstIndex As Integer = 0, Optional ByVal bIsAttchField As Boolean = False)
 		Dim sPK As String = sQueryPK
 
-		Me.GroupTree.Focus()
+		Me.TableTree.Focus()
 		Me.FieldGrid.Focus()
 
 		'是附件字段
@@ -156,7 +156,7 @@ Partial Friend Class AttchFieldDialog
 			For lRow = 0 To Me.FieldGrid.RowCount - 1
 				' Each row must hold a numeric id in column 22, because CDbl throws on an empty or
 				' non-numeric cell.
-				If CDbl(Me.FieldGrid.Text(lRow, 22)) = dsp.Id Then
+				If CDbl(Me.FieldGrid.Text(lRow, FieldColumn.FldId)) = dsp.Id Then
 					Me.FillFieldRow(lRow, dsp)
 					Exit For
 				End If
@@ -166,7 +166,7 @@ Partial Friend Class AttchFieldDialog
 			If daForm._nameChanged Then
 				' Node keys are built from kind and id, so a rename changes only the node text,
 				' not its key.
-				Me.GroupTree.GetNode(BuildNodeKey(NodeKind.Field, dsp.Id)).Text = dsp.Name
+				Me.TableTree.GetNode(BuildNodeKey(NodeKind.Field, dsp.Id)).Text = dsp.Name
 				If Me._currentNode.NodeKey = BuildNodeKey(NodeKind.Field, dsp.Id) Then
 					Me._currentNode.SelectedName = dsp.Name
 				End If
@@ -183,7 +183,7 @@ Partial Friend Class AttchFieldDialog
 			Me._isDirty = Me._isDirty Or daForm._dataRangeChanged Or daForm._nameChanged
 			' This is set after every accepted edit, even without a rename, so the group tree is
 			' refreshed when the next new table is created.
-			Me._deleteCollected = True
+			Me._templateChanged = True
 		End If
 		daForm = Nothing
 	End Sub
@@ -204,12 +204,12 @@ Partial Friend Class AttchFieldDialog
 				For lRow As Integer = 0 To Me.FieldGrid.RowCount - 1
 					' Rows are matched by id, not by name, because the name may have just changed
 					' in the dialog.
-					If CDbl(Me.FieldGrid.Text(lRow, 22)) = aField.Id Then
-						Me.FieldGrid.Text(lRow, 2) = aField.Name
+					If CDbl(Me.FieldGrid.Text(lRow, FieldColumn.FldId)) = aField.Id Then
+						Me.FieldGrid.Text(lRow, FieldColumn.FldName) = aField.Name
 						' The old-name column gets the new name too, so it matches the current
 						' name after this save.
-						Me.FieldGrid.Text(lRow, 24) = aField.Name
-						Me.FieldGrid.Text(lRow, 32) = aField.AttchExpr
+						Me.FieldGrid.Text(lRow, FieldColumn.OldName) = aField.Name
+						Me.FieldGrid.Text(lRow, FieldColumn.Attch) = aField.AttchExpr
 						Exit For
 					End If
 				Next lRow
@@ -264,11 +264,11 @@ Partial Friend Class AttchFieldDialog
 	Private Function FindAttchFieldAtRow(ByVal lRow As Integer) As Object
 		Dim rowFilter As New GridRowFilter
 		rowFilter.RowIndex = lRow
-		rowFilter.Owner2 = Me
+		rowFilter.Dialog = Me
 
 		' Column 31 decides the lookup. Any value other than "0" matches on the field id, and "0"
 		' matches on the bound field id. The result is Nothing when no field matches.
-		Dim attchCheck As Boolean = (Me.FieldGrid.Text(rowFilter.RowIndex, 31) <> "0")
+		Dim attchCheck As Boolean = (Me.FieldGrid.Text(rowFilter.RowIndex, FieldColumn.AttchType) <> "0")
 
 		'查找 ESAttchField 对象
 		Dim aField As ESAttchField
@@ -297,12 +297,12 @@ Partial Friend Class AttchFieldDialog
 		End If
 
 		Me._currentTable.AttchFields.Remove(aAttchField)
-		Me.GroupTree.Remove(BuildNodeKey(NodeKind.AttchFld, aAttchField.Id))
+		Me.TableTree.Remove(BuildNodeKey(NodeKind.AttchFld, aAttchField.Id))
 	End Sub
 
 #End Region
 
-	Private Sub OnGridMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles GroupTree.MouseUp
+	Private Sub OnTreeMouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TableTree.MouseUp
 		On Error GoTo L0
 		'当右键点击时, 不改变树节点的选择状态
 		If e.Button = MouseButtons.Right Then

@@ -97,14 +97,13 @@ Partial Friend Class AttchFieldDialog
     End Structure
 
     Private Function SaveTableFields() As Boolean
-        SessionContext.Esm.refreshTmpTable(_currentName, False)
+        SessionContext.Esm.refreshTmpTable(_rtId, False)
 
-        Dim cef1 As cESParams
-        Dim cef2 As cESParams
-        Dim tmpId As Integer
+        Dim setParams As cESParams
+        Dim whereParams As cESParams
         Dim dba2 As IDBAccessor=DBHelper.CreateDba2Local(SessionContext.ConnState.db,"")
-        cef1=New cESParams
-        cef2=New cESParams
+        setParams=New cESParams
+        whereParams=New cESParams
 
         ' All fields of every table are updated inside one transaction, keyed by this template
         ' name and the field id. The transaction is committed only after the last row.
@@ -115,18 +114,17 @@ Partial Friend Class AttchFieldDialog
             oldTab=_rtTables.Item(i-1)
             For j As Integer = 1 To oldTab.Fields.Count
                 fld=oldTab.Fields.Item(j - 1)
-                cef1.Clear()
-                DBHelper.SetCol(cef1, "rf", fld.Rf, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "rt", fld.Rt, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "cf", fld.Cf, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "ct", fld.Ct, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "DataRng", fld.DataRng, ESDataTypes.xlString, False, Nothing, False, -1)
-                DBHelper.SetCol(cef1, "FldName", fld.Name, ESDataTypes.xlString, False, Nothing, False, -1)
-                tmpId=fld.Id
-                cef2.Clear()
-                DBHelper.SetCol(cef2, "RtId", _currentName, ESDataTypes.xlString, False, Nothing, False, -1)
-                DBHelper.SetCol(cef2, "RtfId", tmpId, ESDataTypes.xlNumber, False, Nothing, False, -1)
-                dba2.UpdateTable("es_v_rtfs", cef1, cef2, Nothing, Nothing, Nothing)
+                setParams.Clear()
+                DBHelper.SetCol(setParams, "rf", fld.Rf, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "rt", fld.Rt, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "cf", fld.Cf, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "ct", fld.Ct, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "DataRng", fld.DataRng, ESDataTypes.xlString, False, Nothing, False, -1)
+                DBHelper.SetCol(setParams, "FldName", fld.Name, ESDataTypes.xlString, False, Nothing, False, -1)
+                whereParams.Clear()
+                DBHelper.SetCol(whereParams, "RtId", _rtId, ESDataTypes.xlString, False, Nothing, False, -1)
+                DBHelper.SetCol(whereParams, "RtfId", fld.Id, ESDataTypes.xlNumber, False, Nothing, False, -1)
+                dba2.UpdateTable("es_v_rtfs", setParams, whereParams, Nothing, Nothing, Nothing)
             Next
         Next
 
@@ -137,8 +135,8 @@ Partial Friend Class AttchFieldDialog
 
 
     Private Sub BindGrids()
-        SourceBox.Grid=FieldGrid
-        TargetBox.Grid=TableGrid
+        FieldSearchBox.Grid=FieldGrid
+        TableSearchBox.Grid=TableGrid
     End Sub
 
 
@@ -149,13 +147,11 @@ Partial Friend Class AttchFieldDialog
         Dim cl As CellFormats.CellDataType
         Dim clNd As XmlElement
         Dim doc As XmlDocument
-        Dim ret As String =""
         doc=New XmlDocument
         doc.LoadXml(value)
         clNd=doc.SelectSingleNode("root/numeral")
         cl=clNd.GetAttribute("class")
-        ret=CellFormats.GetCellTypeText(cl)
-        Return ret
+        Return CellFormats.GetCellTypeText(cl)
     End Function
 
     Private Sub RefreshTableSpec(NewTable As ESRtTable)
@@ -177,12 +173,12 @@ Partial Friend Class AttchFieldDialog
         ' RefreshIndexSpec takes the separators in the reverse order from GetSysVar; keep them as
         ' written.
         exp.GetSysVar(RowSep,ColSep)
-        rp.RefreshIndexSpec(_currentName, ColSep, RowSep)
+        rp.RefreshIndexSpec(_rtId, ColSep, RowSep)
 
     End Sub
 
-    Private Sub OnMultiSelectChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowHiddenCheck.CheckedChanged
-        FieldGrid.ChkMultiSelect=ShowHiddenCheck.Checked
+    Private Sub OnMultiSelectChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MultiSelectCheck.CheckedChanged
+        FieldGrid.ChkMultiSelect=MultiSelectCheck.Checked
         ' Turning multi-select off refreshes the grid and the toolbar; turning it on needs nothing
         ' more here.
         If FieldGrid.ChkMultiSelect Then
@@ -294,7 +290,7 @@ Partial Friend Class AttchFieldDialog
                                     Continue For
                             End Select
 
-                            OnFieldGridCellValueChanged(FieldGrid, New DataGridViewCellEventArgs(DestCol, k))
+                            OnFieldGridCellContentClick(FieldGrid, New DataGridViewCellEventArgs(DestCol, k))
                         End If
                     Next
                 End If
@@ -434,18 +430,18 @@ Partial Friend Class AttchFieldDialog
 
 #Region "dgn-event"
 
-    Private Sub OnStatisticCheckChanged(sender As System.Object, e As System.EventArgs) Handles ScopeAllRadio.CheckedChanged
+    Private Sub OnStatisticBelowChanged(sender As System.Object, e As System.EventArgs) Handles StatisticBelowRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         ' Checking marks the dialog dirty only when the stored position is 0. The dependent checks
         ' follow this box either way.
         If sender.Checked AndAlso _currentTable.StatisticPos = 0 Then
             MarkDirty()
         End If
-        ShowSystemCheck.Enabled=sender.Checked
-        SelectAllCheck.Enabled = sender.Checked
+        SumCheck.Enabled=sender.Checked
+        AverageCheck.Enabled = sender.Checked
     End Sub
 
-    Private Sub OnSecondStatisticChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ScopeCurrentRadio.CheckedChanged
+    Private Sub OnStatisticAboveChanged(ByVal sender As Object, ByVal e As EventArgs) Handles StatisticAboveRadio.CheckedChanged
         If _currentTable Is Nothing Then Exit Sub
         If Not sender.Checked Then Exit Sub
         ' The dialog is marked dirty only when this box is checked while the stored position is 1.
@@ -454,31 +450,31 @@ Partial Friend Class AttchFieldDialog
         End If
     End Sub
 
-    Private Sub OnReloadChanged(ByVal sender As Object, ByVal e As EventArgs) Handles ShowSystemCheck.CheckedChanged
+    Private Sub OnSumChanged(ByVal sender As Object, ByVal e As EventArgs) Handles SumCheck.CheckedChanged
         ' Events raised while the dialog is still loading must not mark it dirty.
         If Not _changeTrackingEnabled Then Exit Sub
         MarkDirty()
     End Sub
 
-    Private Sub OnReloadRequested(ByVal sender As Object, ByVal e As EventArgs) Handles SelectAllCheck.CheckedChanged
+    Private Sub OnAverageChanged(ByVal sender As Object, ByVal e As EventArgs) Handles AverageCheck.CheckedChanged
         If Not _changeTrackingEnabled Then Exit Sub  '未初始化完毕不执行
         MarkDirty()
     End Sub
 
-    Private Sub PickBackColor(ByVal sender As Object, ByVal e As EventArgs) Handles FilterTextBox.Click
+    Private Sub PickBackColor(ByVal sender As Object, ByVal e As EventArgs) Handles LabelColorBox.Click
         Dim dlg As ColorDialog=ColorPicker
         If dlg.ShowDialog()= Windows.Forms.DialogResult.OK Then
             If dlg.Color= Color.Black Then
                 dlg.Color= Color.White
             End If
-            FilterTextBox.BackColor=dlg.Color
+            LabelColorBox.BackColor=dlg.Color
             MarkDirty()
         End If
         dlg=Nothing
-        ShowFieldsRadio.Focus()  '使聚焦到一个不可操作的位置
+        VisibleRadio.Focus()  '使聚焦到一个不可操作的位置
     End Sub
 
-    Private Sub OpenComputeDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ExportMenuItem.Click
+    Private Sub OpenComputeDialog(ByVal sender As Object, ByVal e As EventArgs) Handles AddComputeFieldItem.Click
         Try
             Dim tmp As New frmDgn_AttchFldCompute
             ' On OK the attached fields are resynced from the table. Any error is shown and not
@@ -491,7 +487,7 @@ Partial Friend Class AttchFieldDialog
         End Try
     End Sub
 
-    Private Sub OpenJoinDialog(ByVal sender As Object, ByVal e As EventArgs) Handles ExportAllMenuItem.Click
+    Private Sub OpenJoinDialog(ByVal sender As Object, ByVal e As EventArgs) Handles AddJoinFieldItem.Click
         Try
             Dim tmp As New frmDgn_AttchFldJoin
             If tmp.ShowAndReturn(_currentTable, Nothing)= Windows.Forms.DialogResult.OK Then
@@ -515,9 +511,7 @@ Partial Friend Class AttchFieldDialog
             For Each a As String In tmps
                 tmp = a
 
-                ' The literal column indexes match FieldColumn: 1 is Pk, 13 is IsMerge, 6 is
-                ' NotNull and 19 is DataEncrypt.
-                If e.ColumnIndex = 1 Then
+                If e.ColumnIndex = FieldColumn.Pk Then
                     ' A key field is forced non-null and its NotNull cell is locked. NotNullCond
                     ' stays editable only for a non-null field that is not a key.
                     If e.CheckState = True Then
@@ -525,13 +519,13 @@ Partial Friend Class AttchFieldDialog
                     End If
                     FieldGrid.CellReadonly(tmp, FieldColumn.NotNull) = e.CheckState
                     FieldGrid.CellReadonly(tmp, FieldColumn.NotNullCond) = Not (CBool(FieldGrid.EditedFormattedValue(tmp, FieldColumn.NotNull)) AndAlso Not e.CheckState)
-                ElseIf e.ColumnIndex = 13 Then
+                ElseIf e.ColumnIndex = FieldColumn.IsMerge Then
                     If e.CheckState = False Then
                         FieldGrid.Text(tmp, FieldColumn.MergeDependFld) = ""
                         FieldGrid.Text(tmp, FieldColumn.MergeDependFldName) = ""
                     End If
                     FieldGrid.CellReadonly(tmp, FieldColumn.MergeDependFldName) = Not e.CheckState
-                ElseIf e.ColumnIndex = 6 Then
+                ElseIf e.ColumnIndex = FieldColumn.NotNull Then
                     If e.CheckState = False Then
                         If (String.IsNullOrEmpty(FieldGrid.Text(tmp, FieldColumn.NotNullCond)) = False) Then
                             fldname = FieldGrid.Text(tmp, FieldColumn.OldName)
@@ -545,34 +539,34 @@ Partial Friend Class AttchFieldDialog
                         FieldGrid.Text(tmp, FieldColumn.NotNullCond) = ""
                     End If
                     FieldGrid.CellReadonly(tmp, FieldColumn.NotNullCond) = Not (e.CheckState AndAlso Not CBool(FieldGrid.EditedFormattedValue(tmp, FieldColumn.Pk)))
-                ElseIf e.ColumnIndex = 19 Then
+                ElseIf e.ColumnIndex = FieldColumn.DataEncrypt Then
                     ' Decryption is cleared when encryption is turned off, and its cell stays
                     ' editable only while encryption is on.
                     If e.CheckState = False Then
                         FieldGrid.Text(tmp, FieldColumn.DataDecrypt) = False
                     End If
-                    FieldGrid.CellReadonly(tmp, FieldColumn.DataDecrypt) = Not (e.CheckState AndAlso Not FieldGrid.CellReadonly(tmp, 19))
+                    FieldGrid.CellReadonly(tmp, FieldColumn.DataDecrypt) = Not (e.CheckState AndAlso Not FieldGrid.CellReadonly(tmp, FieldColumn.DataEncrypt))
                 End If
             Next
         End If
     End Sub
 
-    Private Sub OnEditorChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MatchCaseCheck.CheckedChanged
+    Private Sub OnNotSaveEmptyValChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NotSaveEmptyValCheck.CheckedChanged
         MarkDirty()
     End Sub
 
 
     Private Sub QueueSelectField(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' BeginInvoke defers the selection until the form has finished showing.
-        Me.BeginInvoke(New VoidHandler(Sub()
-                                           If _currentIndex > 0 Then
+        Me.BeginInvoke(New MethodInvoker(Sub()
+                                           If _toRtfId > 0 Then
                                                Dim node As TreeNode
-                                               Dim key As String = BuildNodeKey(NodeKind.Field, _currentIndex.ToString())
-                                               node = GroupTree.GetNode(key)
-                                               GroupTree.SelectedNode = node
+                                               Dim key As String = BuildNodeKey(NodeKind.Field, _toRtfId.ToString())
+                                               node = TableTree.GetNode(key)
+                                               TableTree.SelectedNode = node
                                                ' The index is reset before EditField so the initial
                                                ' selection happens only once.
-                                               _currentIndex = 0
+                                               _toRtfId = 0
                                                EditField(node.Text, 0, False)
                                            End If
                                        End Sub))
