@@ -65,7 +65,7 @@ Friend Class SaveTemplateDialog
     Private Sub cboProtect_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboProtect.SelectedIndexChanged
         ' Deferred with BeginInvoke so the grid update runs after the combo has finished its own
         ' change handling.
-        Me.BeginInvoke(New PubDelegate.dl_0(AddressOf _cboProtect_SelectedIndexChanged))
+        Me.BeginInvoke(New MethodInvoker(AddressOf _cboProtect_SelectedIndexChanged))
     End Sub
 
     Private Sub _cboProtect_SelectedIndexChanged()

@@ -57,7 +57,7 @@ Public Class frmRun_PopFiles
         End If
         ' BeginInvoke runs the Add click after Load returns, so the file picker opens over a
         ' dialog that is already shown.
-        If x_isAdd Then Me.BeginInvoke(New VoidHandler(Sub() AddButton.PerformClick()))
+        If x_isAdd Then Me.BeginInvoke(New MethodInvoker(Sub() AddButton.PerformClick()))
         UpdateGridBtnStatus()
     End Sub
 
