@@ -335,7 +335,7 @@ Public Class FieldJobTests
         Dim rtId As String = FieldTests.NewTemplate()
         Dim t As ESRtTable = FieldTests.NewTable(rtId, "S" & rtId)
         Dim ids As String = CStr(t.Fields(0).Id), names As String = "", msgs As New List(Of String)
-        Using FieldTests.Drive("HelperFormEighteen", msgs,
+        Using FieldTests.Drive("FieldPickerDialog", msgs,
                     Sub(f) CType(FieldTests.Member(f, "FieldTree"), ControlLibrary.MyNewTree).GetNode(CStr(t.Fields(1).Id)).Checked = True,
                     Sub(f) Press(f, "OkButton"))
             Assert.True(CMControl.ShowSelFlds(rtId, "字段", ids, names, False, True))

@@ -54,7 +54,7 @@ Public Class PrintSetupTests
     Private Shared Function AddPageSum(ByVal rtId As String, ByRef exp As String, ByVal fldId As Integer) As String
         Dim conv As String = "", frm As New PrintExpressionForm
         FilterDialogTests.OnForm(Function(f) f Is frm, Sub(f)
-                                                          FilterDialogTests.OnForm(Function(x) TypeOf x Is ObtaTor.HelperFormEighteen, Sub(x)
+                                                          FilterDialogTests.OnForm(Function(x) TypeOf x Is ObtaTor.FieldPickerDialog, Sub(x)
                                                                                                                                  Dim tree As ControlLibrary.MyNewTree = CType(FieldTests.Member(x, "FieldTree"), ControlLibrary.MyNewTree)
                                                                                                                                  tree.CurrentNode = tree.GetNode(CStr(fldId))
                                                                                                                                  CType(FieldTests.Member(x, "OkButton"), Button).PerformClick()

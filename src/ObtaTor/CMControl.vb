@@ -513,7 +513,7 @@ Public Class CMControl
     Public Shared Function ShowSelFlds(ByVal rtId As String, ByVal caption As String, ByRef fldIds As String, ByRef fldNames As String _
                                        , Optional DetailNumOnly As Boolean = False, Optional ByVal MultiSel As Boolean = True) As Boolean
 
-        Dim frm As New HelperFormEighteen
+        Dim frm As New FieldPickerDialog
 
         ShowSelFlds = (frm.ShowAndReturn(rtId, caption, fldIds, fldNames, DetailNumOnly, MultiSel) = DialogResult.OK)
         frm = Nothing

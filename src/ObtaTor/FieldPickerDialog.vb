@@ -6,7 +6,7 @@ Namespace ObtaTor
 ''' the tree shows them and the callers show and read them) go back as comma lists; DetailNumOnly
 ''' keeps the numeric fields of the tables that are not simple.
 ''' </summary>
-Friend Class HelperFormEighteen
+Friend Class FieldPickerDialog
     Inherits BaseDialogForm
 
     Friend WithEvents FieldTree As New ControlLibrary.MyNewTree
