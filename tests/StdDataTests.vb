@@ -293,7 +293,7 @@ Public Class StdDataTests
         Dim no As String = "", line As String = ""
         WhenShown(frm, Sub(f)
                            f.GetType().GetField("FilePath", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, img)
-                           CType(M(f, "RecognizeButtonView"), Button).PerformClick()
+                           CType(M(f, "RecognizeButton"), Button).PerformClick()
                            no = CStr(CType(M(f, "MainResultGrid"), ControlLibrary.MyGrid).Rows(0).Cells(1).Value)
                            line = CStr(CType(M(f, "DetailResultGrid"), ControlLibrary.MyGrid).Rows(0).Cells(1).Value)
                            f.Close()

@@ -34,9 +34,9 @@ Partial Class frmRun_PopOcr
         Me.SelectFileLabel = New System.Windows.Forms.Label()
         Me.FilePathBox = New System.Windows.Forms.TextBox()
         Me.BrowseButton = New System.Windows.Forms.Button()
-        Me.NoticeLabelView = New System.Windows.Forms.Label()
+        Me.NoticeLabel = New System.Windows.Forms.Label()
         Me.InvoiceFileChooser = New System.Windows.Forms.OpenFileDialog()
-        Me.RecognizeButtonView = New System.Windows.Forms.Button()
+        Me.RecognizeButton = New System.Windows.Forms.Button()
         Me.tab = New System.Windows.Forms.TabControl()
         Me.MainTab = New System.Windows.Forms.TabPage()
         Me.MainResultGrid = New ControlLibrary.MyGrid()
@@ -79,32 +79,32 @@ Partial Class frmRun_PopOcr
         Me.BrowseButton.Text = "浏览"
         Me.BrowseButton.UseVisualStyleBackColor = True
         '
-        'NoticeLabelView
+        'NoticeLabel
         '
-        Me.NoticeLabelView.AutoSize = True
-        Me.NoticeLabelView.ForeColor = System.Drawing.Color.Red
-        Me.NoticeLabelView.Location = New System.Drawing.Point(26, 162)
-        Me.NoticeLabelView.Margin = New System.Windows.Forms.Padding(16, 0, 16, 0)
-        Me.NoticeLabelView.Name = "Label2"
-        Me.NoticeLabelView.Size = New System.Drawing.Size(574, 24)
-        Me.NoticeLabelView.TabIndex = 5
-        Me.NoticeLabelView.Tag = "R85201"
-        Me.NoticeLabelView.Text = "注意：测试云服务API需要消耗腾讯云中对应的资源。"
+        Me.NoticeLabel.AutoSize = True
+        Me.NoticeLabel.ForeColor = System.Drawing.Color.Red
+        Me.NoticeLabel.Location = New System.Drawing.Point(26, 162)
+        Me.NoticeLabel.Margin = New System.Windows.Forms.Padding(16, 0, 16, 0)
+        Me.NoticeLabel.Name = "Label2"
+        Me.NoticeLabel.Size = New System.Drawing.Size(574, 24)
+        Me.NoticeLabel.TabIndex = 5
+        Me.NoticeLabel.Tag = "R85201"
+        Me.NoticeLabel.Text = "注意：测试云服务API需要消耗腾讯云中对应的资源。"
         '
         'InvoiceFileChooser
         '
         Me.InvoiceFileChooser.FileName = "openFile"
         '
-        'RecognizeButtonView
+        'RecognizeButton
         '
-        Me.RecognizeButtonView.Location = New System.Drawing.Point(789, 152)
-        Me.RecognizeButtonView.Margin = New System.Windows.Forms.Padding(16)
-        Me.RecognizeButtonView.Name = "btnTest"
-        Me.RecognizeButtonView.Size = New System.Drawing.Size(221, 44)
-        Me.RecognizeButtonView.TabIndex = 7
-        Me.RecognizeButtonView.Tag = "R85204"
-        Me.RecognizeButtonView.Text = "识别"
-        Me.RecognizeButtonView.UseVisualStyleBackColor = True
+        Me.RecognizeButton.Location = New System.Drawing.Point(789, 152)
+        Me.RecognizeButton.Margin = New System.Windows.Forms.Padding(16)
+        Me.RecognizeButton.Name = "btnTest"
+        Me.RecognizeButton.Size = New System.Drawing.Size(221, 44)
+        Me.RecognizeButton.TabIndex = 7
+        Me.RecognizeButton.Tag = "R85204"
+        Me.RecognizeButton.Text = "识别"
+        Me.RecognizeButton.UseVisualStyleBackColor = True
         '
         'tab
         '
@@ -247,8 +247,8 @@ Partial Class frmRun_PopOcr
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(1038, 720)
         Me.Controls.Add(Me.tab)
-        Me.Controls.Add(Me.RecognizeButtonView)
-        Me.Controls.Add(Me.NoticeLabelView)
+        Me.Controls.Add(Me.RecognizeButton)
+        Me.Controls.Add(Me.NoticeLabel)
         Me.Controls.Add(Me.BrowseButton)
         Me.Controls.Add(Me.FilePathBox)
         Me.Controls.Add(Me.SelectFileLabel)
@@ -271,9 +271,9 @@ Partial Class frmRun_PopOcr
     Friend WithEvents SelectFileLabel As System.Windows.Forms.Label 'R85200
     Friend WithEvents FilePathBox As System.Windows.Forms.TextBox
     Friend WithEvents BrowseButton As System.Windows.Forms.Button
-    Friend WithEvents NoticeLabelView As System.Windows.Forms.Label 'R85201
+    Friend WithEvents NoticeLabel As System.Windows.Forms.Label 'R85201
     Friend WithEvents InvoiceFileChooser As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents RecognizeButtonView As System.Windows.Forms.Button 'R85204
+    Friend WithEvents RecognizeButton As System.Windows.Forms.Button 'R85204
     '输出用到的注册
     Friend WithEvents MainTab As System.Windows.Forms.TabPage '单项返回内容 'R85205
     Friend WithEvents DetailTab As System.Windows.Forms.TabPage '明细返回内容 'R85206

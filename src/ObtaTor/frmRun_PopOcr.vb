@@ -35,7 +35,7 @@ Public Class frmRun_PopOcr
         End If
     End Sub
 
-    Private Sub btnTest_Click(sender As Object, e As EventArgs) Handles RecognizeButtonView.Click
+    Private Sub RecognizeButton_Click(sender As Object, e As EventArgs) Handles RecognizeButton.Click
         ' A VB string that is Nothing equals "", so this also stops the test when Load failed
         ' before the credentials were read.
         If tencentCloudKey = "" Or tencentCloudId = "" Then
