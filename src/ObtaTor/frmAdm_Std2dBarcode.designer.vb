@@ -103,11 +103,11 @@ Partial Class frmAdm_Std2dBarcode
         Me.cboErrorCorrectionLevel = New ControlLibrary.MyNoEditCbo()
         Me.lbl = New MetroFramework.Controls.MetroLabel()
         Me.grpTextStyle = New ControlLibrary.MyGroupBox(Me.components)
-        Me.Label212 = New MetroFramework.Controls.MetroLabel()
+        Me.FontNameLabel = New MetroFramework.Controls.MetroLabel()
         Me.BtnSelFont = New MetroFramework.Controls.MetroButton()
         Me.TxtFontName = New MetroFramework.Controls.MetroTextBox()
         Me.FontSize2 = New System.Windows.Forms.NumericUpDown()
-        Me.Label202 = New MetroFramework.Controls.MetroLabel()
+        Me.FontSizeLabel = New MetroFramework.Controls.MetroLabel()
         Me.chkPureBarcode = New MetroFramework.Controls.MetroCheckBox()
         Me.lblClass = New MetroFramework.Controls.MetroLabel()
         Me.txtClass = New MetroFramework.Controls.MetroTextBox()
@@ -1078,11 +1078,11 @@ Partial Class frmAdm_Std2dBarcode
         '
         Me.grpTextStyle.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.grpTextStyle.Controls.Add(Me.Label212)
+        Me.grpTextStyle.Controls.Add(Me.FontNameLabel)
         Me.grpTextStyle.Controls.Add(Me.BtnSelFont)
         Me.grpTextStyle.Controls.Add(Me.TxtFontName)
         Me.grpTextStyle.Controls.Add(Me.FontSize2)
-        Me.grpTextStyle.Controls.Add(Me.Label202)
+        Me.grpTextStyle.Controls.Add(Me.FontSizeLabel)
         Me.grpTextStyle.Enabled = False
         Me.grpTextStyle.Font = New System.Drawing.Font("微软雅黑", 14.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(134, Byte))
         Me.grpTextStyle.Location = New System.Drawing.Point(33, 49)
@@ -1093,16 +1093,16 @@ Partial Class frmAdm_Std2dBarcode
         Me.grpTextStyle.Tag = "59540"
         Me.grpTextStyle.Text = "字体"
         '
-        'Label212
+        'FontNameLabel
         '
-        Me.Label212.AutoSize = True
-        Me.Label212.BackColor = System.Drawing.Color.Transparent
-        Me.Label212.Location = New System.Drawing.Point(17, 22)
-        Me.Label212.Name = "Label21"
-        Me.Label212.Size = New System.Drawing.Size(79, 20)
-        Me.Label212.TabIndex = 39
-        Me.Label212.Tag = "59538"
-        Me.Label212.Text = "字体名称："
+        Me.FontNameLabel.AutoSize = True
+        Me.FontNameLabel.BackColor = System.Drawing.Color.Transparent
+        Me.FontNameLabel.Location = New System.Drawing.Point(17, 22)
+        Me.FontNameLabel.Name = "Label21"
+        Me.FontNameLabel.Size = New System.Drawing.Size(79, 20)
+        Me.FontNameLabel.TabIndex = 39
+        Me.FontNameLabel.Tag = "59538"
+        Me.FontNameLabel.Text = "字体名称："
         '
         'BtnSelFont
         '
@@ -1159,16 +1159,16 @@ Partial Class frmAdm_Std2dBarcode
         Me.FontSize2.TabIndex = 38
         Me.FontSize2.Value = New Decimal(New Integer() {9, 0, 0, 0})
         '
-        'Label202
+        'FontSizeLabel
         '
-        Me.Label202.AutoSize = True
-        Me.Label202.BackColor = System.Drawing.Color.Transparent
-        Me.Label202.Location = New System.Drawing.Point(207, 22)
-        Me.Label202.Name = "Label20"
-        Me.Label202.Size = New System.Drawing.Size(79, 20)
-        Me.Label202.TabIndex = 40
-        Me.Label202.Tag = "59539"
-        Me.Label202.Text = "字体大小："
+        Me.FontSizeLabel.AutoSize = True
+        Me.FontSizeLabel.BackColor = System.Drawing.Color.Transparent
+        Me.FontSizeLabel.Location = New System.Drawing.Point(207, 22)
+        Me.FontSizeLabel.Name = "Label20"
+        Me.FontSizeLabel.Size = New System.Drawing.Size(79, 20)
+        Me.FontSizeLabel.TabIndex = 40
+        Me.FontSizeLabel.Tag = "59539"
+        Me.FontSizeLabel.Text = "字体大小："
         '
         'chkPureBarcode
         '
@@ -1346,9 +1346,9 @@ Partial Class frmAdm_Std2dBarcode
     Private WithEvents chkPureBarcode As MetroFramework.Controls.MetroCheckBox
     Friend WithEvents BtnSelFont As MetroFramework.Controls.MetroButton
     Friend WithEvents FontSize2 As System.Windows.Forms.NumericUpDown
-    Friend WithEvents Label202 As MetroFramework.Controls.MetroLabel
+    Friend WithEvents FontSizeLabel As MetroFramework.Controls.MetroLabel
     Friend WithEvents TxtFontName As MetroFramework.Controls.MetroTextBox
-    Friend WithEvents Label212 As MetroFramework.Controls.MetroLabel
+    Friend WithEvents FontNameLabel As MetroFramework.Controls.MetroLabel
     Private WithEvents grpTextStyle As ControlLibrary.MyGroupBox
     Private WithEvents cboErrorCorrectionLevel As ControlLibrary.MyNoEditCbo
     Private WithEvents lbl As MetroFramework.Controls.MetroLabel
