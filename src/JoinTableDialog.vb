@@ -365,8 +365,8 @@ EH:
     On Error GoTo EH
     Dim iRowIndex As Integer
     Dim jRowIndex As Integer
-    Dim t1ft2f As String
-    Dim t2ft1f As String
+    Dim keyI As String
+    Dim keyJ As String
     CheckFrom = False
     ' A minTableCount of 0 turns this check off.
     If allowMinTableCount <> 0 AndAlso Me.grdYtables.RowCount < allowMinTableCount Then
@@ -392,10 +392,10 @@ EH:
         ' The key is F1.F2 OP T1.T2, e.g. "id.aid=A.B". Option Compare Text makes the test
         ' case-insensitive. The same join written with sides swapped gives "aid.id=B.A", a
         ' different key, so it counts as a separate join.
-        t1ft2f = grd.Text(iRowIndex, JoinColumn.GrdColF1) & "." & grd.Text(iRowIndex, JoinColumn.GrdColF2) & grd.Text(iRowIndex, JoinColumn.GrdColOP) & grd.Text(iRowIndex, JoinColumn.GrdColT1) & "." & grd.Text(iRowIndex, JoinColumn.GrdColT2)
+        keyI = grd.Text(iRowIndex, JoinColumn.GrdColF1) & "." & grd.Text(iRowIndex, JoinColumn.GrdColF2) & grd.Text(iRowIndex, JoinColumn.GrdColOP) & grd.Text(iRowIndex, JoinColumn.GrdColT1) & "." & grd.Text(iRowIndex, JoinColumn.GrdColT2)
         For jRowIndex = iRowIndex + 1 To .RowCount - 1
-          t2ft1f = grd.Text(jRowIndex, JoinColumn.GrdColF1) & "." & grd.Text(jRowIndex, JoinColumn.GrdColF2) & grd.Text(jRowIndex, JoinColumn.GrdColOP) & grd.Text(jRowIndex, JoinColumn.GrdColT1) & "." & grd.Text(jRowIndex, JoinColumn.GrdColT2)
-          If t1ft2f = t2ft1f Then
+          keyJ = grd.Text(jRowIndex, JoinColumn.GrdColF1) & "." & grd.Text(jRowIndex, JoinColumn.GrdColF2) & grd.Text(jRowIndex, JoinColumn.GrdColOP) & grd.Text(jRowIndex, JoinColumn.GrdColT1) & "." & grd.Text(jRowIndex, JoinColumn.GrdColT2)
+          If keyI = keyJ Then
             Err.Raise(36822, , DpiScaler.LocalizeText("R36822"))
           End If
         Next

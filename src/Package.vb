@@ -193,17 +193,17 @@ Friend Module RuleFormulaHelper
         ' the rows from there. With no selection, i is still 0.
         indx = i
         '初始化允许公式执行的任务网格，再填未被选择的任务
-        Dim blbo As Boolean
-        blbo = True
+        Dim notSelected As Boolean
+        notSelected = True
         Dim n As Integer
         n = tasks.Count
         For i = 0 To tasks.Count - 1
             Dim w As CLDBCommon.cWfTask
             w = tasks.Item(i)
             If Len(selectedTasks) > 0 Then
-                blbo = Not ObtaTor.PubFunc.ItemExists(w.TName, selectedTasks, ",")
+                notSelected = Not ObtaTor.PubFunc.ItemExists(w.TName, selectedTasks, ",")
             End If
-            If blbo = True Then
+            If notSelected = True Then
                 indx = indx + 1
                 grid.SetRow(indx - 1, w.TName, w.TId)
                 ' This stops once every row in RowCount has been filled.

@@ -148,34 +148,34 @@ L1:
     ''' </summary>
     Public Function ShowTaskDialog(ByRef taskTo As cWfTask, ByVal canAttch As Boolean, Optional vDesc As String = "", Optional Istemp As Boolean = False) As Boolean
         '存放返回值
-        Dim vratu As Boolean
+        Dim isOk As Boolean
         If (taskTo.TType < 3) Then
             '常规任务
             Dim frmObj As New WorkflowTaskDialog
-            vratu = (frmObj.ShowForTask(taskTo, canAttch, vDesc) = System.Windows.Forms.DialogResult.OK)
+            isOk = (frmObj.ShowForTask(taskTo, canAttch, vDesc) = System.Windows.Forms.DialogResult.OK)
             frmObj = Nothing
         ElseIf (taskTo.TType = 3) Then
             '任务模板，涉及下一环节应该按照环节的类型匹配
             Dim frmPro As New WfJointDialog
-            vratu = (frmPro.ShowJointEditor(taskTo, canAttch, vDesc, Istemp) = System.Windows.Forms.DialogResult.OK)
+            isOk = (frmPro.ShowJointEditor(taskTo, canAttch, vDesc, Istemp) = System.Windows.Forms.DialogResult.OK)
             frmPro = Nothing
         Else
             Dim frmTemp As New TaskNameDialog
-            vratu = (frmTemp.ShowForTask(taskTo, canAttch, vDesc) = System.Windows.Forms.DialogResult.OK)
+            isOk = (frmTemp.ShowForTask(taskTo, canAttch, vDesc) = System.Windows.Forms.DialogResult.OK)
             frmTemp = Nothing
         End If
-        Return vratu
+        Return isOk
     End Function
 
     ''' <summary>
     ''' Returns True only on DialogResult.OK. Link and fclr are passed by reference to the editor.
     ''' </summary>
     Public Function ShowLinkDialog(ByRef Link As cWfLink, ByVal wiId As String, ByVal bNextSTModel As Boolean, ByVal iMode As Integer, ByRef fclr As System.Drawing.Color) As Boolean
-        Dim vratu As Boolean
+        Dim isOk As Boolean
         Dim frm As New WorkflowLinkDialog
-        vratu = (frm.ShowEditor(Link, wiId, bNextSTModel, iMode, fclr) = System.Windows.Forms.DialogResult.OK)
+        isOk = (frm.ShowEditor(Link, wiId, bNextSTModel, iMode, fclr) = System.Windows.Forms.DialogResult.OK)
         frm = Nothing
-        Return vratu
+        Return isOk
     End Function
 
     Public Sub ShowNoticeDialog(wiDesc As String, bRead As Boolean, dlDate As String)

@@ -484,11 +484,11 @@ Public Class frmAdm_WebApi
     End Sub
 
     Private Sub OpenFileMyThread()
-        Dim fletr As New OpenFileDialog
-        fletr.Filter = "(*.txt)|*.txt"
-        fletr.CheckFileExists = True
-        If fletr.ShowDialog() = DialogResult.OK Then
-            m_OpenFilePath = fletr.FileName
+        Dim openDialog As New OpenFileDialog
+        openDialog.Filter = "(*.txt)|*.txt"
+        openDialog.CheckFileExists = True
+        If openDialog.ShowDialog() = DialogResult.OK Then
+            m_OpenFilePath = openDialog.FileName
         Else
             m_OpenFilePath = ""
         End If

@@ -336,14 +336,14 @@ ErrL:
 
             ElseIf intStyle = 6 Then 'Shape为椭圆形时
                 ft = New Font("宋体", 10)
-                Dim rea1 As Rectangle, rea2 As Rectangle, ib1 As Integer, ib2 As Integer
+                Dim outerRect As Rectangle, innerRect As Rectangle, ib1 As Integer, ib2 As Integer
                 ib1 = 10 : ib2 = 7
-                rea1 = New Rectangle(optCenter.X - ib1, optCenter.Y - ib1, 2 * ib1, 2 * ib1)
-                rea2 = New Rectangle(optCenter.X - ib2, optCenter.Y - ib2, 2 * ib2, 2 * ib2)
-                g.FillEllipse(Brushes.White, rea1)
-                g.DrawEllipse(pn, rea1) '画外圈
-                g.FillEllipse(Brushes.White, rea2)
-                g.DrawEllipse(pn, rea2) '画内圈
+                outerRect = New Rectangle(optCenter.X - ib1, optCenter.Y - ib1, 2 * ib1, 2 * ib1)
+                innerRect = New Rectangle(optCenter.X - ib2, optCenter.Y - ib2, 2 * ib2, 2 * ib2)
+                g.FillEllipse(Brushes.White, outerRect)
+                g.DrawEllipse(pn, outerRect) '画外圈
+                g.FillEllipse(Brushes.White, innerRect)
+                g.DrawEllipse(pn, innerRect) '画内圈
                 g.DrawString(strText, ft, Brushes.Blue, New Rectangle(optCenter.X - sngFWidth / 2, optCenter.Y - sngFHeight / 2, sngFWidth, sngFHeight))
 
             ElseIf intStyle = 4 Then  '是直角三角形

@@ -671,9 +671,9 @@ Public Class SettingXmlHelper
         Select Case nodeType
             Case "Tmp", "Todo", "Done"
                 For Each it As XmlElement In nodes
-                    Dim nodsn As XmlNodeList = it.SelectNodes("Table")
+                    Dim tableNodes As XmlNodeList = it.SelectNodes("Table")
 
-                    For Each sub1 As XmlElement In nodsn
+                    For Each sub1 As XmlElement In tableNodes
                         t = sub1.GetAttribute("rttId")
                         key = CStr(t) + "/" + nodeType
 

@@ -262,7 +262,7 @@ ERR_PROC:
         Dim iItems As Integer
         Dim i As Integer
         Dim j As Integer
-        Dim zom As Integer
+        Dim area As Integer
         Dim oS As CShape
         Dim sKeyTo As String
         Dim sKeyFrom As String
@@ -281,8 +281,8 @@ ERR_PROC:
         ' lets the line hit test below run.
         If _sShapeKey <> "" Then
             Dim ot As CShape = TryCast(Shapes(_sShapeKey), CShape)
-            zom = 0
-            If ot.CheckOnArea(iX, iY, zom) = True Then
+            area = 0
+            If ot.CheckOnArea(iX, iY, area) = True Then
                 sKeyFrom = _sShapeKey
             End If
         End If
@@ -375,8 +375,8 @@ ERR_PROC:
                 ' hit.
                 For i = iItems To 1 Step -1
                     Dim ot As CShape = TryCast(Shapes(i), CShape)
-                    zom = 0
-                    If ot.CheckOnArea(iX, iY, zom) = True Then
+                    area = 0
+                    If ot.CheckOnArea(iX, iY, area) = True Then
                         ' A held shape plus a non-right click makes a route in route mode. Outside
                         ' route mode the click ends here and leaves the selection as it is, for
                         ' example when Ctrl is held.

@@ -582,11 +582,11 @@ Public Partial Class frmDgn_AttchFldJoin
         Dim joini As Xml.XmlElement = joinDoci.CreateElement("joins")
 
         For iRow As Integer = 0 To grdJoin.RowCount - 1
-            Dim leqi As Xml.XmlElement = joinDoci.CreateElement("join")
-            leqi.SetAttribute("left", rtCdDb.Name & "." & grdJoin.Text(iRow, CInt(CESEnum_Col.JoinFldName)))
-            leqi.SetAttribute("op", "=")
-            leqi.SetAttribute("right", grdJoin.Text(iRow, CInt(CESEnum_Col.TabName)) & "." & grdJoin.Text(iRow, CInt(CESEnum_Col.FldName)))
-            joini.AppendChild(leqi)
+            Dim joinElement As Xml.XmlElement = joinDoci.CreateElement("join")
+            joinElement.SetAttribute("left", rtCdDb.Name & "." & grdJoin.Text(iRow, CInt(CESEnum_Col.JoinFldName)))
+            joinElement.SetAttribute("op", "=")
+            joinElement.SetAttribute("right", grdJoin.Text(iRow, CInt(CESEnum_Col.TabName)) & "." & grdJoin.Text(iRow, CInt(CESEnum_Col.FldName)))
+            joini.AppendChild(joinElement)
         Next
 
         Dim strJoinCondi As String = joini.OuterXml

@@ -288,12 +288,12 @@ Partial Public Class frmDgn_Exp
         ' FirstChild advances each pass and the loop ends when the source is empty.
         mXmlDoc.LoadXml(strXML)
         If Not (mXmlDoc.DocumentElement Is Nothing) Then
-            Dim blmXML As XmlElement
-            blmXML = mXmlDoc.DocumentElement
+            Dim root As XmlElement
+            root = mXmlDoc.DocumentElement
             Dim count As Integer
-            count = blmXML.ChildNodes.Count
-            While blmXML.HasChildNodes
-                mOptionsRoot.AppendChild(blmXML.FirstChild)
+            count = root.ChildNodes.Count
+            While root.HasChildNodes
+                mOptionsRoot.AppendChild(root.FirstChild)
             End While
         End If
         DoAddTypes()

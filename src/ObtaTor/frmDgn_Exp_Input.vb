@@ -67,9 +67,9 @@ Public Class frmDgn_Exp_Input
 			Return False
 		End If
 
-		Dim esg As String = ""
-		If Not ValidFunc.Valid_ObjName(mName, esg) Then
-			ErrorControl.EchoError(-1, esg, "", True, 0)
+		Dim errMsg As String = ""
+		If Not ValidFunc.Valid_ObjName(mName, errMsg) Then
+			ErrorControl.EchoError(-1, errMsg, "", True, 0)
 			Return False
 		End If
 

@@ -40,13 +40,13 @@ Public Class frmDgn_SelectViewClass
 
     Private Sub FillTree()
         Try
-            Dim vbz As Boolean
+            Dim isShown As Boolean
             Dim cls As New ESViewClass
             Dim c As Integer
 
             cls = TemplateService.GetViewClass()
             For c = 0 To cls.Count - 1
-                vbz = True  '暂定显示
+                isShown = True  '暂定显示
 
                 With cls.Item(c) '得到完整路径
 
@@ -56,11 +56,11 @@ Public Class frmDgn_SelectViewClass
                         If InStr("," & .FullName & ",", _
                                 "," & _Namespace & ",", _
                                 CompareMethod.Text) >= 1 Then
-                            vbz = False
+                            isShown = False
                         End If
                     End If
 
-                    If vbz Then '输出
+                    If isShown Then '输出
                         ' A SuperId of 0 marks a root category, so it gets no parent key.
                         ViewTree.AddNode(.Id, .Name, IIf((.SuperId = 0), "", .SuperId), "", "", True, False, False, -1)
                     End If

@@ -221,12 +221,12 @@ Public Class frmDgn_WaterMarkingSetting
         Next i
         '加载实体表
         If Not String.IsNullOrEmpty(strRtName) Then
-            Dim rting As ESRtTableRepo
-            rting = New ESRtTableRepo
-            rting.Connect(SessionContext.ConnState)
-            objRTs = rting.GetAll(strRtName)
+            Dim tableRepo As ESRtTableRepo
+            tableRepo = New ESRtTableRepo
+            tableRepo.Connect(SessionContext.ConnState)
+            objRTs = tableRepo.GetAll(strRtName)
             If objRTs Is Nothing Then
-                EchoError(rting.ErrNumber, rting.ErrDescription)
+                EchoError(tableRepo.ErrNumber, tableRepo.ErrDescription)
                 objRTs = New ESRtTables
                 Return
             End If

@@ -203,13 +203,13 @@ Public Class frmRun_PopFiles
                 If Not System.Text.RegularExpressions.Regex.IsMatch(filePath, "\(\d+\)(\.zip)?$") AndAlso Not System.Text.RegularExpressions.Regex.IsMatch(filePath, "\\\d+\.zip$") Then Throw New Exception("")
                 sourceFd.ExtractZip(filePath, x_save_path, "/*")
             Catch ex As Exception
-                Dim mezipf = ZipFile.Create(filePath & ".zip")
-                mezipf.BeginUpdate()
+                Dim archive = ZipFile.Create(filePath & ".zip")
+                archive.BeginUpdate()
                 ' The entry is stored without an "L<digits>_" prefix, so "L12_report.pdf" becomes
                 ' "report.pdf". zpath then points at the new "<filePath>.zip".
-                mezipf.Add(filePath, Regex.Replace(Path.GetFileName(filePath), "^L(\d+_)", ""))
-                mezipf.CommitUpdate()
-                mezipf.Close()
+                archive.Add(filePath, Regex.Replace(Path.GetFileName(filePath), "^L(\d+_)", ""))
+                archive.CommitUpdate()
+                archive.Close()
 
                 zpath = filePath & ".zip"
                 sourceFd.ExtractZip(zpath, x_save_path, "/*")

@@ -51,7 +51,7 @@ Public Class frmRun_PopSign
     Private Sub frmRun_PopSign_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'get user sign from DB  sign table by userId
-        Dim ess As New ESSignatures
+        Dim signatures As New ESSignatures
         If Not useSignPad Then
             SignButton.Enabled = False
         End If
@@ -90,10 +90,10 @@ Public Class frmRun_PopSign
 
         With sh
             .Connect(SessionContext.ConnState, "", "")
-            ess = .GetUserSign(SessionContext.ConnState.loginInfo.userId)
+            signatures = .GetUserSign(SessionContext.ConnState.loginInfo.userId)
         End With
 
-        For Each es As ESSignature In ess
+        For Each es As ESSignature In signatures
             If es.SignatureFilePath = "" Then Continue For
 
             Try
