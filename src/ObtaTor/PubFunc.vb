@@ -662,8 +662,7 @@ L0:
 				' missing files and read errors give "".
 				Dim bin(sourceStream.Length - 1) As Byte
 				sourceStream.Read(bin, 0, bin.Length)
-				Dim strBase64 As String = Convert.ToBase64String(bin)
-				Return strBase64
+				Return Convert.ToBase64String(bin)
 			End Using
 		Catch ex As Exception
 			Return ""

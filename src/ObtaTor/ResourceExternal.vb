@@ -11,8 +11,7 @@ Public Class ResourceExternal
     Private Shared m_oRm As New ResourceManager(GetType(ResourceExternal).Namespace + ".res", GetType(ResourceExternal).Assembly)
 
     Friend Shared Function LoadResString(name As String) As String
-        Dim s As String = LoadResString(name, "")
-        Return s
+        Return LoadResString(name, "")
     End Function
 
     Friend Shared Function LoadResString(name As String, defaultText As String) As String

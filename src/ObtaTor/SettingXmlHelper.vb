@@ -842,8 +842,7 @@ Public Class SettingXmlHelper
             Dim xmlAppUserNode As XmlElement = GetServerAppUserElement(root, False)
             If xmlAppUserNode Is Nothing Then Return Nothing
 
-            Dim ele As XmlNode = xmlAppUserNode.SelectSingleNode("rt[@id='" + rtId + "']/DataFilter")
-            Return ele
+            Return xmlAppUserNode.SelectSingleNode("rt[@id='" + rtId + "']/DataFilter")
         Catch ex As System.Exception
             Return Nothing
         End Try
