@@ -341,9 +341,9 @@ L2:
 
     Private Sub frmDgn_TmpSave_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         System.Windows.Forms.Application.UseWaitCursor = False
-        ' &H20 is WM_SETCURSOR. Sending it makes the cleared wait cursor take effect without
+        ' Sending WM_SETCURSOR makes the cleared wait cursor take effect without
         ' waiting for a mouse move.
-        NativeMethods.SendMessage(Me.Handle, &H20, Me.Handle, CType(&H1, IntPtr))
+        NativeMethods.SendMessage(Me.Handle, NativeMethods.WM_SETCURSOR, Me.Handle, CType(&H1, IntPtr))
     End Sub
 
     Private Function GridSupportXlFileFormat() As Boolean

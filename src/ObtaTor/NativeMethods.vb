@@ -4,9 +4,9 @@ Namespace ObtaTor
     ''' work wherever WinForms runs. A handle that is not one of this process's controls is ignored.
     ''' </summary>
     Friend NotInheritable Class NativeMethods
-        Private Const WM_SETCURSOR As Integer = &H20
-        Private Const WM_NCLBUTTONDOWN As Integer = &HA1
-        Private Const HTCAPTION As Integer = 2
+        Friend Const WM_SETCURSOR As Integer = &H20
+        Friend Const WM_NCLBUTTONDOWN As Integer = &HA1
+        Friend Const HTCAPTION As Integer = 2
         Private Const WS_MAXIMIZE As Integer = &H1000000
         Private Const WS_VISIBLE As Integer = &H10000000
         Private Const WS_MINIMIZE As Integer = &H20000000

@@ -359,7 +359,7 @@ lbl_Err:
     Private Sub Form_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Shown
         ' UseWaitCursor applies to the whole application, not only this form.
         Application.UseWaitCursor = False
-        NativeMethods.SendMessage(Me.Handle, 32, Me.Handle, New IntPtr(1))
+        NativeMethods.SendMessage(Me.Handle, NativeMethods.WM_SETCURSOR, Me.Handle, New IntPtr(1))
     End Sub
 
 End Class

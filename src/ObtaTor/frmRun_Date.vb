@@ -123,7 +123,7 @@ Public Class frmRun_Date
         If e.Button = System.Windows.Forms.MouseButtons.Left Then
             Dim lngReturnValue As Integer = NativeMethods.ReleaseCapture()
             'Call API function to move form
-            Dim l As Integer = NativeMethods.SendMessage(Me.Handle.ToInt32(), 161, 2, 0)
+            Dim l As Integer = NativeMethods.SendMessage(Me.Handle.ToInt32(), NativeMethods.WM_NCLBUTTONDOWN, NativeMethods.HTCAPTION, 0)
         ElseIf e.Button = System.Windows.Forms.MouseButtons.Right Then
             Me.cmdCancel_Click(Me.cmdCancel, New System.EventArgs())
         End If
