@@ -26,7 +26,7 @@ Namespace CLDBCommon
                 Using rs As IESRecordset = Query(TableSql & " where t.RtId = ? order by t.OrdNo, t.RttId", CInt(Val(rtId)))
                     Do While Not rs.eof
                         Dim t As ESRtTable = ReadTable(rs)
-                        If flt Is Nothing OrElse ((flt.SheetId < 0 OrElse t.SheetId = flt.SheetId) AndAlso (flt.Style = 0 OrElse t.Style = flt.Style) AndAlso (Not flt.CreatedOnly OrElse t.Created)) Then tabs.Add(t)
+                        If flt Is Nothing OrElse ((flt.SheetId < 0 OrElse t.SheetId = flt.SheetId) AndAlso (flt.Style = CESEnum_TabStyle.Not_Na OrElse t.Style = flt.Style) AndAlso (Not flt.CreatedOnly OrElse t.Created)) Then tabs.Add(t)
                         rs.MoveNext()
                     Loop
                 End Using

@@ -448,7 +448,7 @@ ErrH:
         Dim dtName As String
         If rtId <> "" Then
             tblRepo.Connect(SessionContext.ConnState, "", "")
-            filter.Style = 1
+            filter.Style = CESEnum_TabStyle.simple
             filter.RtId = rtId
             tmpList = tblRepo.GetAll(filter, True, False, False)
             If tmpList Is Nothing Then Err.Raise(tblRepo.ErrNumber, , tblRepo.ErrDescription)
