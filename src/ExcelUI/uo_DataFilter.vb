@@ -655,7 +655,7 @@ exithere:
 				RemoveHandler mCbo.SelectedIndexChanged, AddressOf mCbo_SelectedIndexChanged
 			End If
 			If CInt(grd.Text(FilterColumn.DataType)) = CESEnum_BaseType.CS_DATETIME Then
-				If CType(op, Integer) >= CType(CESEnum_CompOp.CS_Equal, Integer) And CType(op, Integer) <= CType(CESEnum_CompOp.CS_Less_Eq, Integer) Then
+				If op >= CESEnum_CompOp.CS_Equal And op <= CESEnum_CompOp.CS_Less_Eq Then
 					mCbo = New DataGridViewComboBoxEditingControl
 					pnl.Controls.Add(mCbo)
 					mCbo.Tag = "date"
@@ -697,7 +697,7 @@ exithere:
 			Dim pnl As Panel = cbo.Parent
 			pnl.Controls.Clear()
 			If CInt(grd.Text(FilterColumn.DataType)) = CESEnum_BaseType.CS_DATETIME AndAlso _
-			(CType(op, Integer) >= CType(CESEnum_CompOp.CS_Equal, Integer) And grd.Text(FilterColumn.ItemData) = "0" Or op = CESEnum_CompOp.CS_Between_Equal) Then
+			(op >= CESEnum_CompOp.CS_Equal And grd.Text(FilterColumn.ItemData) = "0" Or op = CESEnum_CompOp.CS_Between_Equal) Then
 				mCboDate = New ControlLibrary.DataGridViewCalendarEditingControl
 				pnl.Controls.Add(mCboDate)
 				mCboDate.EditingControlDataGridView = sender
@@ -836,7 +836,7 @@ exithere:
 		grd.CellReadonly(rowIndex, FilterColumn.V1) = False
 		grd.CellReadonly(rowIndex, FilterColumn.V2) = True
 		If dataType = CESEnum_BaseType.CS_DATETIME Then
-			If CType(op, Integer) >= CType(CESEnum_CompOp.CS_Equal, Integer) And CType(op, Integer) <= CType(CESEnum_CompOp.CS_Less_Eq, Integer) Then		'各种时间定义
+			If op >= CESEnum_CompOp.CS_Equal And op <= CESEnum_CompOp.CS_Less_Eq Then		'各种时间定义
 				grd.Text(rowIndex, FilterColumn.V2) = ""
 				' An empty ItemData marks a newly added field. It gets period 1, whose text is
 				' resource 27523.
@@ -861,7 +861,7 @@ exithere:
 				grd.CellReadonly(rowIndex, FilterColumn.V1) = True
 			End If
 		Else
-			If CType(op, Integer) >= CType(CESEnum_CompOp.CS_Equal, Integer) And CType(op, Integer) <= CType(CESEnum_CompOp.CS_Less_Eq, Integer) Then
+			If op >= CESEnum_CompOp.CS_Equal And op <= CESEnum_CompOp.CS_Less_Eq Then
 				grd.Text(rowIndex, FilterColumn.V2) = ""
 			ElseIf op = CESEnum_CompOp.CS_Between_Equal Then
 				grd.CellReadonly(rowIndex, FilterColumn.V2) = False
