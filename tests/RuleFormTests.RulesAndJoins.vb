@@ -1,11 +1,7 @@
 Imports CLDBCommon
 Imports ClESRule
 
-''' <summary>
-''' The rule jobs through CMControl (SelectRules, ShowForm_RuleInput) and the join dialog. Out of the test
-''' build (Tests.vbproj) until RuleSelectForm, RuleInputForm and CMControl are in the library's build and
-''' JoinTableDialog.resx holds a real imlTreeIcons.ImageStream (its designer names two images).
-''' </summary>
+''' <summary>The rule jobs through CMControl (SelectRules, ShowForm_RuleInput) and the join dialog.</summary>
 Partial Public Class RuleFormTests
     Private Shared Function NewRule(ByVal rtId As String, ByVal name As String, ByVal type As Enum_RuleType, ByVal op As String, ByVal order As Integer, Optional ByVal vba As Boolean = False) As cRuleBase
         Dim r As cRuleBase = If(cRuleBase.IsQueryType(type), New cRuleQry With {.Dts = "x"}, New cRuleBase)
