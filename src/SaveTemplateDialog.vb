@@ -65,7 +65,7 @@ Friend Class SaveTemplateDialog
     Private Sub cboProtect_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboProtect.SelectedIndexChanged
         ' Deferred with BeginInvoke so the grid update runs after the combo has finished its own
         ' change handling.
-        Me.BeginInvoke(New PubDelegate.dl_0(AddressOf _cboProtect_SelectedIndexChanged))
+        Me.BeginInvoke(New MethodInvoker(AddressOf _cboProtect_SelectedIndexChanged))
     End Sub
 
     Private Sub _cboProtect_SelectedIndexChanged()
@@ -341,9 +341,9 @@ L2:
 
     Private Sub frmDgn_TmpSave_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         System.Windows.Forms.Application.UseWaitCursor = False
-        ' &H20 is WM_SETCURSOR. Sending it makes the cleared wait cursor take effect without
+        ' Sending WM_SETCURSOR makes the cleared wait cursor take effect without
         ' waiting for a mouse move.
-        NativeMethods.SendMessage(Me.Handle, &H20, Me.Handle, CType(&H1, IntPtr))
+        NativeMethods.SendMessage(Me.Handle, NativeMethods.WM_SETCURSOR, Me.Handle, CType(&H1, IntPtr))
     End Sub
 
     Private Function GridSupportXlFileFormat() As Boolean

@@ -671,9 +671,9 @@ Public Class SettingXmlHelper
         Select Case nodeType
             Case "Tmp", "Todo", "Done"
                 For Each it As XmlElement In nodes
-                    Dim nodsn As XmlNodeList = it.SelectNodes("Table")
+                    Dim tableNodes As XmlNodeList = it.SelectNodes("Table")
 
-                    For Each sub1 As XmlElement In nodsn
+                    For Each sub1 As XmlElement In tableNodes
                         t = sub1.GetAttribute("rttId")
                         key = CStr(t) + "/" + nodeType
 
@@ -842,8 +842,7 @@ Public Class SettingXmlHelper
             Dim xmlAppUserNode As XmlElement = GetServerAppUserElement(root, False)
             If xmlAppUserNode Is Nothing Then Return Nothing
 
-            Dim ele As XmlNode = xmlAppUserNode.SelectSingleNode("rt[@id='" + rtId + "']/DataFilter")
-            Return ele
+            Return xmlAppUserNode.SelectSingleNode("rt[@id='" + rtId + "']/DataFilter")
         Catch ex As System.Exception
             Return Nothing
         End Try
