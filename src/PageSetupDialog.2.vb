@@ -168,10 +168,10 @@ SUB_ERR:
             Dim pnl As Windows.Forms.Panel = TryCast(_activeTextBox.Parent, Windows.Forms.Panel)
             pnl.Controls.Clear()
 
-            pnl.Controls.Add(ConfirmButton)
-            ConfirmButton.Dock = Windows.Forms.DockStyle.Right
-            ConfirmButton.Visible = True
-            ConfirmButton.BringToFront()
+            pnl.Controls.Add(BulbButton)
+            BulbButton.Dock = Windows.Forms.DockStyle.Right
+            BulbButton.Visible = True
+            BulbButton.BringToFront()
 
             pnl.Controls.Add(_activeTextBox)
             _activeTextBox.BorderStyle = Windows.Forms.BorderStyle.Fixed3D
@@ -189,12 +189,12 @@ SUB_ERR:
     End Function
     Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEndEdit
         If e.ColumnIndex = Grid.ColumnIndex(1) Then
-            Dim pnl As Windows.Forms.Panel = ConfirmButton.Parent
-            ConfirmButton.Visible = False
+            Dim pnl As Windows.Forms.Panel = BulbButton.Parent
+            BulbButton.Visible = False
             ' The typed text is copied into the cell, and the button is detached from the editing
             ' panel before the reference is dropped.
             Grid.Text(e.RowIndex, 1) = _activeTextBox.Text
-            pnl.Controls.Remove(ConfirmButton)
+            pnl.Controls.Remove(BulbButton)
             _activeTextBox = Nothing
         ElseIf e.ColumnIndex = Grid.ColumnIndex(2) Then
             If Not _cellComboEditor Is Nothing Then
@@ -344,9 +344,9 @@ SUB_ERR:
         If _isChanged OrElse _printState.Index <> 0 OrElse _printState.Title <> "" Then
             SaveSettings(node)
         End If
-        SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(CustomTextRadio.Checked, CustomValueBox.Text, "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(27), CustomMessageBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(28), CustomNumberBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(ZoomType0Radio.Checked, ZoomBox.Text, "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(27), FitWideBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(28), FitTallBox.Text)
 
         SetPropElement(node, i1, PrinterForms.PropertyNames(0), HeaderBox.Text)
         SetPropElement(node, i1, PrinterForms.PropertyNames(1), FooterBox.Text)
@@ -379,13 +379,13 @@ SUB_ERR:
 
         If NoWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "0")
-        ElseIf TextWatermarkRadio.Checked Then
+        ElseIf CustomWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "1")
-        ElseIf ImageWatermarkRadio.Checked Then
+        ElseIf SystemWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "2")
         End If
 
-        If TextWatermarkRadio.Checked AndAlso Not _waterMark Is Nothing Then
+        If CustomWatermarkRadio.Checked AndAlso Not _waterMark Is Nothing Then
             Dim xmlDoc = node.OwnerDocument
             Dim wmDoc As New XmlDocument
             wmDoc.LoadXml(_waterMark.ToXml(False))
@@ -461,7 +461,7 @@ SUB_ERR:
             .SetAttribute("DisplayValue", s3)
         End With
     End Sub
-    Private Sub OnSelectCellClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
+    Private Sub OnSelectCellClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BulbButton.Click
         On Error GoTo SUB_ERR
         ' -1 matches neither page target, so ApplyCellSelectorResult sends the picked range to the
         ' current grid row.

@@ -8,20 +8,6 @@ Partial Friend Class PageSetupDialog
     Inherits ObtaTor.BaseDialogForm
 
     Private WithEvents ImageList As System.Windows.Forms.ImageList
-    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents DefaultTextRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents CustomTextRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents TopLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents MiddleLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents BottomLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents CustomValueBox As MetroFramework.Controls.MetroTextBox
-    Friend WithEvents CustomNumberBox As MetroFramework.Controls.MetroTextBox
-    Friend WithEvents CustomMessageBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ConfirmButton As System.Windows.Forms.Button
-    Friend WithEvents SelectButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents TextWatermarkRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents ImageWatermarkRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents WatermarkButton As MetroFramework.Controls.MetroButton
 
     Public Function ShowModal(ByVal Tmodule As String, ByVal tshname As String, ByVal Rtfile As String, ByVal Prtrg As Integer, ByVal RngsTable As XmlElement, ByVal RtProps As XmlElement, ByRef fPageStyleModified As Boolean) As DialogResult
         Me._expressionContext = Tmodule
@@ -280,9 +266,9 @@ ErrorHandler:
                 Case "0"
                     Me.NoWatermarkRadio.Checked = True
                 Case "1"
-                    Me.TextWatermarkRadio.Checked = True
+                    Me.CustomWatermarkRadio.Checked = True
                 Case "2"
-                    Me.ImageWatermarkRadio.Checked = True
+                    Me.SystemWatermarkRadio.Checked = True
                 Case Else
                     Me.NoWatermarkRadio.Checked = True
             End Select
@@ -290,7 +276,7 @@ ErrorHandler:
             Me.NoWatermarkRadio.Checked = True
         End If
 
-        Call OnPaperSourceCheckedChanged(Me.TextWatermarkRadio, New System.EventArgs)
+        Call OnPaperSourceCheckedChanged(Me.CustomWatermarkRadio, New System.EventArgs)
 
         wmnode = Me._headerXml.SelectSingleNode("RT/Sheet[@sh='" & Me._defaultCopies & "']/WaterMarking")
         If Not wmnode Is Nothing Then
@@ -419,19 +405,19 @@ ErrorHandler:
         ' A nonzero scale means custom scaling with both boxes at 1. Zero switches to the stored
         ' horizontal and vertical counts, where "False" means blank.
         If i <> 0 Then
-            Me.CustomTextRadio.Checked = True
-            Me.CustomMessageBox.Text = 1
-            Me.CustomNumberBox.Text = 1
-            Me.CustomValueBox.Text = i
+            Me.ZoomType0Radio.Checked = True
+            Me.FitWideBox.Text = 1
+            Me.FitTallBox.Text = 1
+            Me.ZoomBox.Text = i
         Else
-            Me.DefaultTextRadio.Checked = True
-            Me.CustomMessageBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
-            If CustomMessageBox.Text = "False" Then
-                Me.CustomMessageBox.Text = ""
+            Me.ZoomType1Radio.Checked = True
+            Me.FitWideBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
+            If FitWideBox.Text = "False" Then
+                Me.FitWideBox.Text = ""
             End If
-            Me.CustomNumberBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
-            If CustomNumberBox.Text = "False" Then
-                Me.CustomNumberBox.Text = ""
+            Me.FitTallBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
+            If FitTallBox.Text = "False" Then
+                Me.FitTallBox.Text = ""
             End If
         End If
     End Sub

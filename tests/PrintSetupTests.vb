@@ -107,7 +107,7 @@ Public Class PrintSetupTests
                                 CType(Ctl(f, "MarginLeftBox"), TextBox).Text = "3.5"
                                 CType(Ctl(f, "HeaderBox"), TextBox).Text = "1:2"
                                 CType(Ctl(f, "RefreshHeightCheckBox"), CheckBox).Checked = True
-                                CType(Ctl(f, "TextWatermarkRadio"), RadioButton).Checked = True
+                                CType(Ctl(f, "CustomWatermarkRadio"), RadioButton).Checked = True
                                 CType(Ctl(f, "OkButton"), Button).PerformClick()
                             End Sub, root, changed)
         Assert.Equal(DialogResult.OK, r)

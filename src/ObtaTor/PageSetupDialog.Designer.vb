@@ -14,15 +14,15 @@ Partial Friend Class PageSetupDialog
         Me.OkButton = New MetroFramework.Controls.MetroButton
         Me.SettingsTabs = New System.Windows.Forms.TabControl
         Me.GeneralTab = New System.Windows.Forms.TabPage
-        Me.OptionsGroup = New System.Windows.Forms.GroupBox
-        Me.CustomNumberBox = New MetroFramework.Controls.MetroTextBox
-        Me.CustomMessageBox = New MetroFramework.Controls.MetroTextBox
-        Me.CustomValueBox = New MetroFramework.Controls.MetroTextBox
-        Me.DefaultTextRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.CustomTextRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.TopLabel = New MetroFramework.Controls.MetroLabel
-        Me.MiddleLabel = New MetroFramework.Controls.MetroLabel
-        Me.BottomLabel = New MetroFramework.Controls.MetroLabel
+        Me.ZoomGroup = New System.Windows.Forms.GroupBox
+        Me.FitTallBox = New MetroFramework.Controls.MetroTextBox
+        Me.FitWideBox = New MetroFramework.Controls.MetroTextBox
+        Me.ZoomBox = New MetroFramework.Controls.MetroTextBox
+        Me.ZoomType1Radio = New MetroFramework.Controls.MetroRadioButton
+        Me.ZoomType0Radio = New MetroFramework.Controls.MetroRadioButton
+        Me.FitTallCaption = New MetroFramework.Controls.MetroLabel
+        Me.FitWideCaption = New MetroFramework.Controls.MetroLabel
+        Me.ZoomPercentCaption = New MetroFramework.Controls.MetroLabel
         Me.PaperHeightCaption = New MetroFramework.Controls.MetroLabel
         Me.PaperSizeGroup = New System.Windows.Forms.GroupBox
         Me.PaperHeightBox = New MetroFramework.Controls.MetroTextBox
@@ -86,10 +86,10 @@ Partial Friend Class PageSetupDialog
         Me.NotPrintAreaCombo = New ControlLibrary.MyNoEditCbo
         Me.NotPrintFieldsTextBox = New MetroFramework.Controls.MetroTextBox
         Me.AdvancedTab = New System.Windows.Forms.TabPage
-        Me.TextWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.ImageWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
+        Me.CustomWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
+        Me.SystemWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
         Me.NoWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.SelectButton = New MetroFramework.Controls.MetroButton
+        Me.WaterMarkSettingButton = New MetroFramework.Controls.MetroButton
         Me.LayoutGroup = New System.Windows.Forms.GroupBox
         Me.WebFooterTextBox = New MetroFramework.Controls.MetroTextBox
         Me.WebHeaderTextBox = New MetroFramework.Controls.MetroTextBox
@@ -98,11 +98,11 @@ Partial Friend Class PageSetupDialog
         Me.ScopeGroup = New System.Windows.Forms.GroupBox
         Me.RefreshHeightCheckBox = New MetroFramework.Controls.MetroCheckBox
         Me.ImageList = New System.Windows.Forms.ImageList(Me._components)
-        Me.ConfirmButton = New System.Windows.Forms.Button
-        Me.WatermarkButton = New MetroFramework.Controls.MetroButton
+        Me.BulbButton = New System.Windows.Forms.Button
+        Me.PreviewButton = New MetroFramework.Controls.MetroButton
         Me.SettingsTabs.SuspendLayout()
         Me.GeneralTab.SuspendLayout()
-        Me.OptionsGroup.SuspendLayout()
+        Me.ZoomGroup.SuspendLayout()
         Me.PaperSizeGroup.SuspendLayout()
         Me.MarginsGroup.SuspendLayout()
         Me.ColorOptionsGroup.SuspendLayout()
@@ -167,7 +167,7 @@ Partial Friend Class PageSetupDialog
         'GeneralTab
         '
         Me.GeneralTab.BackColor = System.Drawing.SystemColors.Window
-        Me.GeneralTab.Controls.Add(Me.OptionsGroup)
+        Me.GeneralTab.Controls.Add(Me.ZoomGroup)
         Me.GeneralTab.Controls.Add(Me.PaperHeightCaption)
         Me.GeneralTab.Controls.Add(Me.PaperSizeGroup)
         Me.GeneralTab.Controls.Add(Me.MarginsGroup)
@@ -183,178 +183,178 @@ Partial Friend Class PageSetupDialog
         Me.GeneralTab.Tag = "R33001"
         Me.GeneralTab.Text = "Page"
         '
-        'OptionsGroup
+        'ZoomGroup
         '
-        Me.OptionsGroup.Controls.Add(Me.CustomNumberBox)
-        Me.OptionsGroup.Controls.Add(Me.CustomMessageBox)
-        Me.OptionsGroup.Controls.Add(Me.CustomValueBox)
-        Me.OptionsGroup.Controls.Add(Me.DefaultTextRadio)
-        Me.OptionsGroup.Controls.Add(Me.CustomTextRadio)
-        Me.OptionsGroup.Controls.Add(Me.TopLabel)
-        Me.OptionsGroup.Controls.Add(Me.MiddleLabel)
-        Me.OptionsGroup.Controls.Add(Me.BottomLabel)
-        Me.OptionsGroup.Enabled = False
-        Me.OptionsGroup.Location = New System.Drawing.Point(12, 215)
-        Me.OptionsGroup.Name = "frmZoom"
-        Me.OptionsGroup.Size = New System.Drawing.Size(437, 80)
-        Me.OptionsGroup.TabIndex = 65
-        Me.OptionsGroup.TabStop = False
-        Me.OptionsGroup.Tag = "33077"
-        Me.OptionsGroup.Text = "zoom"
+        Me.ZoomGroup.Controls.Add(Me.FitTallBox)
+        Me.ZoomGroup.Controls.Add(Me.FitWideBox)
+        Me.ZoomGroup.Controls.Add(Me.ZoomBox)
+        Me.ZoomGroup.Controls.Add(Me.ZoomType1Radio)
+        Me.ZoomGroup.Controls.Add(Me.ZoomType0Radio)
+        Me.ZoomGroup.Controls.Add(Me.FitTallCaption)
+        Me.ZoomGroup.Controls.Add(Me.FitWideCaption)
+        Me.ZoomGroup.Controls.Add(Me.ZoomPercentCaption)
+        Me.ZoomGroup.Enabled = False
+        Me.ZoomGroup.Location = New System.Drawing.Point(12, 215)
+        Me.ZoomGroup.Name = "frmZoom"
+        Me.ZoomGroup.Size = New System.Drawing.Size(437, 80)
+        Me.ZoomGroup.TabIndex = 65
+        Me.ZoomGroup.TabStop = False
+        Me.ZoomGroup.Tag = "33077"
+        Me.ZoomGroup.Text = "zoom"
         '
-        'CustomNumberBox
-        '
-        '
-        '
-        '
-        Me.CustomNumberBox.CustomButton.Image = Nothing
-        Me.CustomNumberBox.CustomButton.Location = New System.Drawing.Point(33, 1)
-        Me.CustomNumberBox.CustomButton.Name = ""
-        Me.CustomNumberBox.CustomButton.Size = New System.Drawing.Size(19, 19)
-        Me.CustomNumberBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.CustomNumberBox.CustomButton.TabIndex = 1
-        Me.CustomNumberBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.CustomNumberBox.CustomButton.UseSelectable = True
-        Me.CustomNumberBox.CustomButton.Visible = False
-        Me.CustomNumberBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.CustomNumberBox.Lines = New String(-1) {}
-        Me.CustomNumberBox.Location = New System.Drawing.Point(248, 47)
-        Me.CustomNumberBox.MaxLength = 32767
-        Me.CustomNumberBox.Name = "txtFitToPagesTall"
-        Me.CustomNumberBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.CustomNumberBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.CustomNumberBox.SelectedText = ""
-        Me.CustomNumberBox.SelectionLength = 0
-        Me.CustomNumberBox.SelectionStart = 0
-        Me.CustomNumberBox.ShortcutsEnabled = True
-        Me.CustomNumberBox.Size = New System.Drawing.Size(53, 21)
-        Me.CustomNumberBox.TabIndex = 12
-        Me.CustomNumberBox.UseSelectable = True
-        Me.CustomNumberBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.CustomNumberBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.CustomNumberBox.WordWrap = True
-        '
-        'CustomMessageBox
+        'FitTallBox
         '
         '
         '
         '
-        Me.CustomMessageBox.CustomButton.Image = Nothing
-        Me.CustomMessageBox.CustomButton.Location = New System.Drawing.Point(33, 1)
-        Me.CustomMessageBox.CustomButton.Name = ""
-        Me.CustomMessageBox.CustomButton.Size = New System.Drawing.Size(19, 19)
-        Me.CustomMessageBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.CustomMessageBox.CustomButton.TabIndex = 1
-        Me.CustomMessageBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.CustomMessageBox.CustomButton.UseSelectable = True
-        Me.CustomMessageBox.CustomButton.Visible = False
-        Me.CustomMessageBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.CustomMessageBox.Lines = New String(-1) {}
-        Me.CustomMessageBox.Location = New System.Drawing.Point(121, 47)
-        Me.CustomMessageBox.MaxLength = 32767
-        Me.CustomMessageBox.Name = "txtFitToPagesWide"
-        Me.CustomMessageBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.CustomMessageBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.CustomMessageBox.SelectedText = ""
-        Me.CustomMessageBox.SelectionLength = 0
-        Me.CustomMessageBox.SelectionStart = 0
-        Me.CustomMessageBox.ShortcutsEnabled = True
-        Me.CustomMessageBox.Size = New System.Drawing.Size(53, 21)
-        Me.CustomMessageBox.TabIndex = 11
-        Me.CustomMessageBox.UseSelectable = True
-        Me.CustomMessageBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.CustomMessageBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.CustomMessageBox.WordWrap = True
+        Me.FitTallBox.CustomButton.Image = Nothing
+        Me.FitTallBox.CustomButton.Location = New System.Drawing.Point(33, 1)
+        Me.FitTallBox.CustomButton.Name = ""
+        Me.FitTallBox.CustomButton.Size = New System.Drawing.Size(19, 19)
+        Me.FitTallBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.FitTallBox.CustomButton.TabIndex = 1
+        Me.FitTallBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.FitTallBox.CustomButton.UseSelectable = True
+        Me.FitTallBox.CustomButton.Visible = False
+        Me.FitTallBox.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.FitTallBox.Lines = New String(-1) {}
+        Me.FitTallBox.Location = New System.Drawing.Point(248, 47)
+        Me.FitTallBox.MaxLength = 32767
+        Me.FitTallBox.Name = "txtFitToPagesTall"
+        Me.FitTallBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.FitTallBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.FitTallBox.SelectedText = ""
+        Me.FitTallBox.SelectionLength = 0
+        Me.FitTallBox.SelectionStart = 0
+        Me.FitTallBox.ShortcutsEnabled = True
+        Me.FitTallBox.Size = New System.Drawing.Size(53, 21)
+        Me.FitTallBox.TabIndex = 12
+        Me.FitTallBox.UseSelectable = True
+        Me.FitTallBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.FitTallBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.FitTallBox.WordWrap = True
         '
-        'CustomValueBox
-        '
-        '
+        'FitWideBox
         '
         '
-        Me.CustomValueBox.CustomButton.Image = Nothing
-        Me.CustomValueBox.CustomButton.Location = New System.Drawing.Point(33, 1)
-        Me.CustomValueBox.CustomButton.Name = ""
-        Me.CustomValueBox.CustomButton.Size = New System.Drawing.Size(19, 19)
-        Me.CustomValueBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.CustomValueBox.CustomButton.TabIndex = 1
-        Me.CustomValueBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.CustomValueBox.CustomButton.UseSelectable = True
-        Me.CustomValueBox.CustomButton.Visible = False
-        Me.CustomValueBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.CustomValueBox.Lines = New String() {"100"}
-        Me.CustomValueBox.Location = New System.Drawing.Point(121, 20)
-        Me.CustomValueBox.MaxLength = 32767
-        Me.CustomValueBox.Name = "txtZoom"
-        Me.CustomValueBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.CustomValueBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.CustomValueBox.SelectedText = ""
-        Me.CustomValueBox.SelectionLength = 0
-        Me.CustomValueBox.SelectionStart = 0
-        Me.CustomValueBox.ShortcutsEnabled = True
-        Me.CustomValueBox.Size = New System.Drawing.Size(53, 21)
-        Me.CustomValueBox.TabIndex = 10
-        Me.CustomValueBox.Text = "100"
-        Me.CustomValueBox.UseSelectable = True
-        Me.CustomValueBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.CustomValueBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.CustomValueBox.WordWrap = True
         '
-        'DefaultTextRadio
         '
-        Me.DefaultTextRadio.AutoSize = True
-        Me.DefaultTextRadio.Location = New System.Drawing.Point(8, 49)
-        Me.DefaultTextRadio.Name = "optZoomType1"
-        Me.DefaultTextRadio.Size = New System.Drawing.Size(63, 17)
-        Me.DefaultTextRadio.TabIndex = 9
-        Me.DefaultTextRadio.Tag = "33080"
-        Me.DefaultTextRadio.Text = "调整为:"
-        Me.DefaultTextRadio.UseSelectable = True
+        Me.FitWideBox.CustomButton.Image = Nothing
+        Me.FitWideBox.CustomButton.Location = New System.Drawing.Point(33, 1)
+        Me.FitWideBox.CustomButton.Name = ""
+        Me.FitWideBox.CustomButton.Size = New System.Drawing.Size(19, 19)
+        Me.FitWideBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.FitWideBox.CustomButton.TabIndex = 1
+        Me.FitWideBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.FitWideBox.CustomButton.UseSelectable = True
+        Me.FitWideBox.CustomButton.Visible = False
+        Me.FitWideBox.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.FitWideBox.Lines = New String(-1) {}
+        Me.FitWideBox.Location = New System.Drawing.Point(121, 47)
+        Me.FitWideBox.MaxLength = 32767
+        Me.FitWideBox.Name = "txtFitToPagesWide"
+        Me.FitWideBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.FitWideBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.FitWideBox.SelectedText = ""
+        Me.FitWideBox.SelectionLength = 0
+        Me.FitWideBox.SelectionStart = 0
+        Me.FitWideBox.ShortcutsEnabled = True
+        Me.FitWideBox.Size = New System.Drawing.Size(53, 21)
+        Me.FitWideBox.TabIndex = 11
+        Me.FitWideBox.UseSelectable = True
+        Me.FitWideBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.FitWideBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.FitWideBox.WordWrap = True
         '
-        'CustomTextRadio
+        'ZoomBox
         '
-        Me.CustomTextRadio.AutoSize = True
-        Me.CustomTextRadio.Checked = True
-        Me.CustomTextRadio.Location = New System.Drawing.Point(8, 22)
-        Me.CustomTextRadio.Name = "optZoomType0"
-        Me.CustomTextRadio.Size = New System.Drawing.Size(84, 17)
-        Me.CustomTextRadio.TabIndex = 8
-        Me.CustomTextRadio.TabStop = True
-        Me.CustomTextRadio.Tag = "33078"
-        Me.CustomTextRadio.Text = "缩放比例："
-        Me.CustomTextRadio.UseSelectable = True
         '
-        'TopLabel
         '
-        Me.TopLabel.AutoSize = True
-        Me.TopLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.TopLabel.Location = New System.Drawing.Point(307, 49)
-        Me.TopLabel.Name = "Label19"
-        Me.TopLabel.Size = New System.Drawing.Size(32, 17)
-        Me.TopLabel.TabIndex = 7
-        Me.TopLabel.Tag = "33082"
-        Me.TopLabel.Text = "页高"
         '
-        'MiddleLabel
+        Me.ZoomBox.CustomButton.Image = Nothing
+        Me.ZoomBox.CustomButton.Location = New System.Drawing.Point(33, 1)
+        Me.ZoomBox.CustomButton.Name = ""
+        Me.ZoomBox.CustomButton.Size = New System.Drawing.Size(19, 19)
+        Me.ZoomBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.ZoomBox.CustomButton.TabIndex = 1
+        Me.ZoomBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.ZoomBox.CustomButton.UseSelectable = True
+        Me.ZoomBox.CustomButton.Visible = False
+        Me.ZoomBox.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.ZoomBox.Lines = New String() {"100"}
+        Me.ZoomBox.Location = New System.Drawing.Point(121, 20)
+        Me.ZoomBox.MaxLength = 32767
+        Me.ZoomBox.Name = "txtZoom"
+        Me.ZoomBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.ZoomBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.ZoomBox.SelectedText = ""
+        Me.ZoomBox.SelectionLength = 0
+        Me.ZoomBox.SelectionStart = 0
+        Me.ZoomBox.ShortcutsEnabled = True
+        Me.ZoomBox.Size = New System.Drawing.Size(53, 21)
+        Me.ZoomBox.TabIndex = 10
+        Me.ZoomBox.Text = "100"
+        Me.ZoomBox.UseSelectable = True
+        Me.ZoomBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.ZoomBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.ZoomBox.WordWrap = True
         '
-        Me.MiddleLabel.AutoSize = True
-        Me.MiddleLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.MiddleLabel.Location = New System.Drawing.Point(178, 49)
-        Me.MiddleLabel.Name = "Label12"
-        Me.MiddleLabel.Size = New System.Drawing.Size(32, 17)
-        Me.MiddleLabel.TabIndex = 5
-        Me.MiddleLabel.Tag = "33081"
-        Me.MiddleLabel.Text = "页宽"
+        'ZoomType1Radio
         '
-        'BottomLabel
+        Me.ZoomType1Radio.AutoSize = True
+        Me.ZoomType1Radio.Location = New System.Drawing.Point(8, 49)
+        Me.ZoomType1Radio.Name = "optZoomType1"
+        Me.ZoomType1Radio.Size = New System.Drawing.Size(63, 17)
+        Me.ZoomType1Radio.TabIndex = 9
+        Me.ZoomType1Radio.Tag = "33080"
+        Me.ZoomType1Radio.Text = "调整为:"
+        Me.ZoomType1Radio.UseSelectable = True
         '
-        Me.BottomLabel.AutoSize = True
-        Me.BottomLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.BottomLabel.Location = New System.Drawing.Point(178, 22)
-        Me.BottomLabel.Name = "Label11"
-        Me.BottomLabel.Size = New System.Drawing.Size(67, 17)
-        Me.BottomLabel.TabIndex = 3
-        Me.BottomLabel.Tag = "33079"
-        Me.BottomLabel.Text = "%正常尺寸"
+        'ZoomType0Radio
+        '
+        Me.ZoomType0Radio.AutoSize = True
+        Me.ZoomType0Radio.Checked = True
+        Me.ZoomType0Radio.Location = New System.Drawing.Point(8, 22)
+        Me.ZoomType0Radio.Name = "optZoomType0"
+        Me.ZoomType0Radio.Size = New System.Drawing.Size(84, 17)
+        Me.ZoomType0Radio.TabIndex = 8
+        Me.ZoomType0Radio.TabStop = True
+        Me.ZoomType0Radio.Tag = "33078"
+        Me.ZoomType0Radio.Text = "缩放比例："
+        Me.ZoomType0Radio.UseSelectable = True
+        '
+        'FitTallCaption
+        '
+        Me.FitTallCaption.AutoSize = True
+        Me.FitTallCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.FitTallCaption.Location = New System.Drawing.Point(307, 49)
+        Me.FitTallCaption.Name = "Label19"
+        Me.FitTallCaption.Size = New System.Drawing.Size(32, 17)
+        Me.FitTallCaption.TabIndex = 7
+        Me.FitTallCaption.Tag = "33082"
+        Me.FitTallCaption.Text = "页高"
+        '
+        'FitWideCaption
+        '
+        Me.FitWideCaption.AutoSize = True
+        Me.FitWideCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.FitWideCaption.Location = New System.Drawing.Point(178, 49)
+        Me.FitWideCaption.Name = "Label12"
+        Me.FitWideCaption.Size = New System.Drawing.Size(32, 17)
+        Me.FitWideCaption.TabIndex = 5
+        Me.FitWideCaption.Tag = "33081"
+        Me.FitWideCaption.Text = "页宽"
+        '
+        'ZoomPercentCaption
+        '
+        Me.ZoomPercentCaption.AutoSize = True
+        Me.ZoomPercentCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.ZoomPercentCaption.Location = New System.Drawing.Point(178, 22)
+        Me.ZoomPercentCaption.Name = "Label11"
+        Me.ZoomPercentCaption.Size = New System.Drawing.Size(67, 17)
+        Me.ZoomPercentCaption.TabIndex = 3
+        Me.ZoomPercentCaption.Tag = "33079"
+        Me.ZoomPercentCaption.Text = "%正常尺寸"
         '
         'PaperHeightCaption
         '
@@ -1464,10 +1464,10 @@ Partial Friend Class PageSetupDialog
         'AdvancedTab
         '
         Me.AdvancedTab.BackColor = System.Drawing.SystemColors.Window
-        Me.AdvancedTab.Controls.Add(Me.TextWatermarkRadio)
-        Me.AdvancedTab.Controls.Add(Me.ImageWatermarkRadio)
+        Me.AdvancedTab.Controls.Add(Me.CustomWatermarkRadio)
+        Me.AdvancedTab.Controls.Add(Me.SystemWatermarkRadio)
         Me.AdvancedTab.Controls.Add(Me.NoWatermarkRadio)
-        Me.AdvancedTab.Controls.Add(Me.SelectButton)
+        Me.AdvancedTab.Controls.Add(Me.WaterMarkSettingButton)
         Me.AdvancedTab.Controls.Add(Me.LayoutGroup)
         Me.AdvancedTab.Controls.Add(Me.ScopeGroup)
         Me.AdvancedTab.Location = New System.Drawing.Point(4, 22)
@@ -1477,27 +1477,27 @@ Partial Friend Class PageSetupDialog
         Me.AdvancedTab.Tag = "R33028"
         Me.AdvancedTab.Text = "Advanced"
         '
-        'TextWatermarkRadio
+        'CustomWatermarkRadio
         '
-        Me.TextWatermarkRadio.AutoSize = True
-        Me.TextWatermarkRadio.Location = New System.Drawing.Point(185, 229)
-        Me.TextWatermarkRadio.Name = "optCustomWaterMarking"
-        Me.TextWatermarkRadio.Size = New System.Drawing.Size(84, 17)
-        Me.TextWatermarkRadio.TabIndex = 70
-        Me.TextWatermarkRadio.Tag = "59126"
-        Me.TextWatermarkRadio.Text = "自定义水印"
-        Me.TextWatermarkRadio.UseSelectable = True
+        Me.CustomWatermarkRadio.AutoSize = True
+        Me.CustomWatermarkRadio.Location = New System.Drawing.Point(185, 229)
+        Me.CustomWatermarkRadio.Name = "optCustomWaterMarking"
+        Me.CustomWatermarkRadio.Size = New System.Drawing.Size(84, 17)
+        Me.CustomWatermarkRadio.TabIndex = 70
+        Me.CustomWatermarkRadio.Tag = "59126"
+        Me.CustomWatermarkRadio.Text = "自定义水印"
+        Me.CustomWatermarkRadio.UseSelectable = True
         '
-        'ImageWatermarkRadio
+        'SystemWatermarkRadio
         '
-        Me.ImageWatermarkRadio.AutoSize = True
-        Me.ImageWatermarkRadio.Location = New System.Drawing.Point(108, 229)
-        Me.ImageWatermarkRadio.Name = "optSysWaterMarking"
-        Me.ImageWatermarkRadio.Size = New System.Drawing.Size(72, 17)
-        Me.ImageWatermarkRadio.TabIndex = 69
-        Me.ImageWatermarkRadio.Tag = "59125"
-        Me.ImageWatermarkRadio.Text = "系统水印"
-        Me.ImageWatermarkRadio.UseSelectable = True
+        Me.SystemWatermarkRadio.AutoSize = True
+        Me.SystemWatermarkRadio.Location = New System.Drawing.Point(108, 229)
+        Me.SystemWatermarkRadio.Name = "optSysWaterMarking"
+        Me.SystemWatermarkRadio.Size = New System.Drawing.Size(72, 17)
+        Me.SystemWatermarkRadio.TabIndex = 69
+        Me.SystemWatermarkRadio.Tag = "59125"
+        Me.SystemWatermarkRadio.Text = "系统水印"
+        Me.SystemWatermarkRadio.UseSelectable = True
         '
         'NoWatermarkRadio
         '
@@ -1512,15 +1512,15 @@ Partial Friend Class PageSetupDialog
         Me.NoWatermarkRadio.Text = "不使用水印"
         Me.NoWatermarkRadio.UseSelectable = True
         '
-        'SelectButton
+        'WaterMarkSettingButton
         '
-        Me.SelectButton.Location = New System.Drawing.Point(307, 229)
-        Me.SelectButton.Name = "btnWaterMarkingSetting"
-        Me.SelectButton.Size = New System.Drawing.Size(75, 23)
-        Me.SelectButton.TabIndex = 67
-        Me.SelectButton.Tag = "R62813"
-        Me.SelectButton.Text = "自定义水印"
-        Me.SelectButton.UseSelectable = True
+        Me.WaterMarkSettingButton.Location = New System.Drawing.Point(307, 229)
+        Me.WaterMarkSettingButton.Name = "btnWaterMarkingSetting"
+        Me.WaterMarkSettingButton.Size = New System.Drawing.Size(75, 23)
+        Me.WaterMarkSettingButton.TabIndex = 67
+        Me.WaterMarkSettingButton.Tag = "R62813"
+        Me.WaterMarkSettingButton.Text = "自定义水印"
+        Me.WaterMarkSettingButton.UseSelectable = True
         '
         'LayoutGroup
         '
@@ -1665,32 +1665,32 @@ Partial Friend Class PageSetupDialog
         Me.ImageList.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList.Images.SetKeyName(0, "delete")
         '
-        'ConfirmButton
+        'BulbButton
         '
-        Me.ConfirmButton.BackColor = System.Drawing.SystemColors.Control
-        Me.ConfirmButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ConfirmButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ConfirmButton.Image = CType(resources.GetObject("PictureBulb.Image"), System.Drawing.Image)
-        Me.ConfirmButton.Location = New System.Drawing.Point(142, 388)
-        Me.ConfirmButton.Name = "PictureBulb"
-        Me.ConfirmButton.Size = New System.Drawing.Size(21, 21)
-        Me.ConfirmButton.TabIndex = 60
-        Me.ConfirmButton.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.ConfirmButton.UseVisualStyleBackColor = False
-        Me.ConfirmButton.Visible = False
+        Me.BulbButton.BackColor = System.Drawing.SystemColors.Control
+        Me.BulbButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.BulbButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.BulbButton.Image = CType(resources.GetObject("PictureBulb.Image"), System.Drawing.Image)
+        Me.BulbButton.Location = New System.Drawing.Point(142, 388)
+        Me.BulbButton.Name = "PictureBulb"
+        Me.BulbButton.Size = New System.Drawing.Size(21, 21)
+        Me.BulbButton.TabIndex = 60
+        Me.BulbButton.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.BulbButton.UseVisualStyleBackColor = False
+        Me.BulbButton.Visible = False
         '
-        'WatermarkButton
+        'PreviewButton
         '
-        Me.WatermarkButton.BackColor = System.Drawing.SystemColors.Control
-        Me.WatermarkButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.WatermarkButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.WatermarkButton.Location = New System.Drawing.Point(242, 384)
-        Me.WatermarkButton.Name = "btnPreview"
-        Me.WatermarkButton.Size = New System.Drawing.Size(75, 25)
-        Me.WatermarkButton.TabIndex = 1
-        Me.WatermarkButton.Tag = "62602"
-        Me.WatermarkButton.Text = "预览"
-        Me.WatermarkButton.UseSelectable = True
+        Me.PreviewButton.BackColor = System.Drawing.SystemColors.Control
+        Me.PreviewButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PreviewButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PreviewButton.Location = New System.Drawing.Point(242, 384)
+        Me.PreviewButton.Name = "btnPreview"
+        Me.PreviewButton.Size = New System.Drawing.Size(75, 25)
+        Me.PreviewButton.TabIndex = 1
+        Me.PreviewButton.Tag = "62602"
+        Me.PreviewButton.Text = "预览"
+        Me.PreviewButton.UseSelectable = True
         '
         'PageSetupDialog
         '
@@ -1698,8 +1698,8 @@ Partial Friend Class PageSetupDialog
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(498, 428)
-        Me.Controls.Add(Me.ConfirmButton)
-        Me.Controls.Add(Me.WatermarkButton)
+        Me.Controls.Add(Me.BulbButton)
+        Me.Controls.Add(Me.PreviewButton)
         Me.Controls.Add(Me.CancelButton)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.SettingsTabs)
@@ -1713,8 +1713,8 @@ Partial Friend Class PageSetupDialog
         Me.SettingsTabs.ResumeLayout(False)
         Me.GeneralTab.ResumeLayout(False)
         Me.GeneralTab.PerformLayout()
-        Me.OptionsGroup.ResumeLayout(False)
-        Me.OptionsGroup.PerformLayout()
+        Me.ZoomGroup.ResumeLayout(False)
+        Me.ZoomGroup.PerformLayout()
         Me.PaperSizeGroup.ResumeLayout(False)
         Me.PaperSizeGroup.PerformLayout()
         Me.MarginsGroup.ResumeLayout(False)

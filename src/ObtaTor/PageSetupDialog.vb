@@ -55,7 +55,7 @@ L0:
     End Sub
 
 
-    Private Sub OnEditWaterMarkClick(b As Object, c As EventArgs) Handles SelectButton.Click
+    Private Sub OnEditWaterMarkClick(b As Object, c As EventArgs) Handles WaterMarkSettingButton.Click
         Dim eDgn As frmDgn_WaterMarkingSetting
         Dim a As New ESWaterMarking
         ' An existing watermark is passed to the editor as is; a fresh one is kept only when the
@@ -66,13 +66,13 @@ L0:
 
     End Sub
 
-    Private Sub OnPaperSourceCheckedChanged(b As Object, c As EventArgs) Handles TextWatermarkRadio.Click, ImageWatermarkRadio.Click, NoWatermarkRadio.Click
+    Private Sub OnPaperSourceCheckedChanged(b As Object, c As EventArgs) Handles CustomWatermarkRadio.Click, SystemWatermarkRadio.Click, NoWatermarkRadio.Click
         ' Only a text watermark has settings to edit.
-        Me.SelectButton.Enabled = Me.TextWatermarkRadio.Checked
+        Me.WaterMarkSettingButton.Enabled = Me.CustomWatermarkRadio.Checked
     End Sub
 
 
-    Private Sub OnConfirmClick(b As Object, c As EventArgs) Handles WatermarkButton.Click
+    Private Sub OnConfirmClick(b As Object, c As EventArgs) Handles PreviewButton.Click
 
         If (Not ValidateAndSave()) Then Exit Sub
 
