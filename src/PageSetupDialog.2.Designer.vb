@@ -8,15 +8,15 @@ Partial Class PageSetupDialog
 	Private WithEvents PrintFieldsTextBox As System.Windows.Forms.RichTextBox
 	Private WithEvents PrintFieldsGroup As System.Windows.Forms.GroupBox
 	Private WithEvents InvoiceTab As System.Windows.Forms.TabPage
-	Private WithEvents TotalsLabel As MetroFramework.Controls.MetroLabel
+	Private WithEvents NotPrintFieldsCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents SelectNotPrintFieldsButton As MetroFramework.Controls.MetroButton
 	Private WithEvents NotPrintAreaCombo As ControlLibrary.MyNoEditCbo
 	Private WithEvents NotPrintFieldsTextBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents HiddenFieldsTab As System.Windows.Forms.TabPage
 	Private WithEvents WebFooterTextBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents WebHeaderTextBox As MetroFramework.Controls.MetroTextBox
-	Private WithEvents WebHeaderLabel As MetroFramework.Controls.MetroLabel
 	Private WithEvents WebFooterLabel As MetroFramework.Controls.MetroLabel
+	Private WithEvents WebHeaderLabel As MetroFramework.Controls.MetroLabel
 	Private WithEvents LayoutGroup As System.Windows.Forms.GroupBox
     Private WithEvents RefreshHeightCheckBox As MetroFramework.Controls.MetroCheckBox
     Private WithEvents ScopeGroup As System.Windows.Forms.GroupBox

@@ -23,36 +23,36 @@ Partial Friend Class PageSetupDialog
 	Private _components As System.ComponentModel.IContainer
 	Private Shadows WithEvents CancelButton As MetroFramework.Controls.MetroButton
 	Private WithEvents OkButton As MetroFramework.Controls.MetroButton
-	Private WithEvents PaperHeightCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents PaperSizeCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents PaperHeightBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents PaperWidthBox As MetroFramework.Controls.MetroTextBox
+	Private WithEvents PaperHeightCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents PaperWidthCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents PaperSizeCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents PaperSizeGroup As System.Windows.Forms.GroupBox
 	Private WithEvents PortraitRadio As MetroFramework.Controls.MetroRadioButton
 	Private WithEvents LandscapeRadio As MetroFramework.Controls.MetroRadioButton
-	Private WithEvents MarginsGroup As System.Windows.Forms.GroupBox
+	Private WithEvents OrientationGroup As System.Windows.Forms.GroupBox
 	Private WithEvents MarginBottomBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents MarginRightBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents MarginLeftBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents MarginTopBox As MetroFramework.Controls.MetroTextBox
-	Private WithEvents MarginBottomCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents MarginRightCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents MarginLeftCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents MarginTopCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents ColorOptionsGroup As System.Windows.Forms.GroupBox
+	Private WithEvents MarginBottomCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents MarginLeftCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents MarginRightCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents MarginsGroup As System.Windows.Forms.GroupBox
 	Private WithEvents IgnoreColorCheck As MetroFramework.Controls.MetroCheckBox
-	Private WithEvents OrientationGroup As System.Windows.Forms.GroupBox
-	Private WithEvents InchRadio As MetroFramework.Controls.MetroRadioButton
+	Private WithEvents PrintGroup As System.Windows.Forms.GroupBox
 	Private WithEvents CentimeterRadio As MetroFramework.Controls.MetroRadioButton
+	Private WithEvents InchRadio As MetroFramework.Controls.MetroRadioButton
 	Private WithEvents PointRadio As MetroFramework.Controls.MetroRadioButton
 	Private WithEvents UnitGroup As System.Windows.Forms.GroupBox
 	Private WithEvents SelectPaperButton As MetroFramework.Controls.MetroButton
 	Private WithEvents PaperSizeBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents GeneralTab As System.Windows.Forms.TabPage
-	Private WithEvents HeaderCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents FooterRowsCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents FooterLabel As MetroFramework.Controls.MetroLabel
-	Private WithEvents TitleCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents HeaderRowsCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderLabel As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderTextCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents FooterTextCaption As MetroFramework.Controls.MetroLabel

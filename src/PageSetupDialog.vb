@@ -463,8 +463,8 @@ ErrorHandler:
         Me.PaperWidthBox.Text = Format(Me._printState.Width / 100, "######0.00")
         Me.PaperHeightBox.Text = Format(Me._printState.Alignment / 100, "######0.00")
 
-        ' Inch is selected whatever DataType was loaded.
-        Me.InchRadio.Checked = True
+        ' Centimeters are selected whatever DataType was loaded.
+        Me.CentimeterRadio.Checked = True
     End Sub
 
     ''' <summary>

@@ -23,29 +23,29 @@ Partial Friend Class PageSetupDialog
         Me.FitTallCaption = New MetroFramework.Controls.MetroLabel
         Me.FitWideCaption = New MetroFramework.Controls.MetroLabel
         Me.ZoomPercentCaption = New MetroFramework.Controls.MetroLabel
-        Me.PaperHeightCaption = New MetroFramework.Controls.MetroLabel
+        Me.PaperSizeCaption = New MetroFramework.Controls.MetroLabel
         Me.PaperSizeGroup = New System.Windows.Forms.GroupBox
         Me.PaperHeightBox = New MetroFramework.Controls.MetroTextBox
         Me.PaperWidthBox = New MetroFramework.Controls.MetroTextBox
+        Me.PaperHeightCaption = New MetroFramework.Controls.MetroLabel
         Me.PaperWidthCaption = New MetroFramework.Controls.MetroLabel
-        Me.PaperSizeCaption = New MetroFramework.Controls.MetroLabel
-        Me.MarginsGroup = New System.Windows.Forms.GroupBox
+        Me.OrientationGroup = New System.Windows.Forms.GroupBox
         Me.PortraitRadio = New MetroFramework.Controls.MetroRadioButton
         Me.LandscapeRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.ColorOptionsGroup = New System.Windows.Forms.GroupBox
+        Me.MarginsGroup = New System.Windows.Forms.GroupBox
         Me.MarginBottomBox = New MetroFramework.Controls.MetroTextBox
         Me.MarginRightBox = New MetroFramework.Controls.MetroTextBox
         Me.MarginLeftBox = New MetroFramework.Controls.MetroTextBox
         Me.MarginTopBox = New MetroFramework.Controls.MetroTextBox
-        Me.MarginBottomCaption = New MetroFramework.Controls.MetroLabel
-        Me.MarginRightCaption = New MetroFramework.Controls.MetroLabel
-        Me.MarginLeftCaption = New MetroFramework.Controls.MetroLabel
         Me.MarginTopCaption = New MetroFramework.Controls.MetroLabel
-        Me.OrientationGroup = New System.Windows.Forms.GroupBox
+        Me.MarginBottomCaption = New MetroFramework.Controls.MetroLabel
+        Me.MarginLeftCaption = New MetroFramework.Controls.MetroLabel
+        Me.MarginRightCaption = New MetroFramework.Controls.MetroLabel
+        Me.PrintGroup = New System.Windows.Forms.GroupBox
         Me.IgnoreColorCheck = New MetroFramework.Controls.MetroCheckBox
         Me.UnitGroup = New System.Windows.Forms.GroupBox
-        Me.InchRadio = New MetroFramework.Controls.MetroRadioButton
         Me.CentimeterRadio = New MetroFramework.Controls.MetroRadioButton
+        Me.InchRadio = New MetroFramework.Controls.MetroRadioButton
         Me.PointRadio = New MetroFramework.Controls.MetroRadioButton
         Me.SelectPaperButton = New MetroFramework.Controls.MetroButton
         Me.PaperSizeBox = New MetroFramework.Controls.MetroTextBox
@@ -54,9 +54,9 @@ Partial Friend Class PageSetupDialog
         Me.FooterBox = New MetroFramework.Controls.MetroTextBox
         Me.HeaderCellSelector = New System.Windows.Forms.Button
         Me.HeaderBox = New MetroFramework.Controls.MetroTextBox
-        Me.HeaderCaption = New MetroFramework.Controls.MetroLabel
+        Me.FooterRowsCaption = New MetroFramework.Controls.MetroLabel
         Me.FooterLabel = New MetroFramework.Controls.MetroLabel
-        Me.TitleCaption = New MetroFramework.Controls.MetroLabel
+        Me.HeaderRowsCaption = New MetroFramework.Controls.MetroLabel
         Me.HeaderLabel = New MetroFramework.Controls.MetroLabel
         Me.HeaderTextCaption = New MetroFramework.Controls.MetroLabel
         Me.FooterTextCaption = New MetroFramework.Controls.MetroLabel
@@ -81,7 +81,7 @@ Partial Friend Class PageSetupDialog
         Me.SelectRangeButton = New MetroFramework.Controls.MetroButton
         Me.PrintFieldsTextBox = New System.Windows.Forms.RichTextBox
         Me.HiddenFieldsTab = New System.Windows.Forms.TabPage
-        Me.TotalsLabel = New MetroFramework.Controls.MetroLabel
+        Me.NotPrintFieldsCaption = New MetroFramework.Controls.MetroLabel
         Me.SelectNotPrintFieldsButton = New MetroFramework.Controls.MetroButton
         Me.NotPrintAreaCombo = New ControlLibrary.MyNoEditCbo
         Me.NotPrintFieldsTextBox = New MetroFramework.Controls.MetroTextBox
@@ -93,8 +93,8 @@ Partial Friend Class PageSetupDialog
         Me.LayoutGroup = New System.Windows.Forms.GroupBox
         Me.WebFooterTextBox = New MetroFramework.Controls.MetroTextBox
         Me.WebHeaderTextBox = New MetroFramework.Controls.MetroTextBox
-        Me.WebHeaderLabel = New MetroFramework.Controls.MetroLabel
         Me.WebFooterLabel = New MetroFramework.Controls.MetroLabel
+        Me.WebHeaderLabel = New MetroFramework.Controls.MetroLabel
         Me.ScopeGroup = New System.Windows.Forms.GroupBox
         Me.RefreshHeightCheckBox = New MetroFramework.Controls.MetroCheckBox
         Me.ImageList = New System.Windows.Forms.ImageList(Me._components)
@@ -104,9 +104,9 @@ Partial Friend Class PageSetupDialog
         Me.GeneralTab.SuspendLayout()
         Me.ZoomGroup.SuspendLayout()
         Me.PaperSizeGroup.SuspendLayout()
-        Me.MarginsGroup.SuspendLayout()
-        Me.ColorOptionsGroup.SuspendLayout()
         Me.OrientationGroup.SuspendLayout()
+        Me.MarginsGroup.SuspendLayout()
+        Me.PrintGroup.SuspendLayout()
         Me.UnitGroup.SuspendLayout()
         Me.HeaderAndFooterTab.SuspendLayout()
         Me.HeaderPicturePanel.SuspendLayout()
@@ -168,11 +168,11 @@ Partial Friend Class PageSetupDialog
         '
         Me.GeneralTab.BackColor = System.Drawing.SystemColors.Window
         Me.GeneralTab.Controls.Add(Me.ZoomGroup)
-        Me.GeneralTab.Controls.Add(Me.PaperHeightCaption)
+        Me.GeneralTab.Controls.Add(Me.PaperSizeCaption)
         Me.GeneralTab.Controls.Add(Me.PaperSizeGroup)
-        Me.GeneralTab.Controls.Add(Me.MarginsGroup)
-        Me.GeneralTab.Controls.Add(Me.ColorOptionsGroup)
         Me.GeneralTab.Controls.Add(Me.OrientationGroup)
+        Me.GeneralTab.Controls.Add(Me.MarginsGroup)
+        Me.GeneralTab.Controls.Add(Me.PrintGroup)
         Me.GeneralTab.Controls.Add(Me.UnitGroup)
         Me.GeneralTab.Controls.Add(Me.SelectPaperButton)
         Me.GeneralTab.Controls.Add(Me.PaperSizeBox)
@@ -356,27 +356,27 @@ Partial Friend Class PageSetupDialog
         Me.ZoomPercentCaption.Tag = "33079"
         Me.ZoomPercentCaption.Text = "%正常尺寸"
         '
-        'PaperHeightCaption
+        'PaperSizeCaption
         '
-        Me.PaperHeightCaption.AutoSize = True
-        Me.PaperHeightCaption.BackColor = System.Drawing.Color.Transparent
-        Me.PaperHeightCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PaperHeightCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.PaperHeightCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PaperHeightCaption.Location = New System.Drawing.Point(13, 103)
-        Me.PaperHeightCaption.Name = "Label7"
-        Me.PaperHeightCaption.Size = New System.Drawing.Size(68, 17)
-        Me.PaperHeightCaption.TabIndex = 37
-        Me.PaperHeightCaption.Tag = "33035"
-        Me.PaperHeightCaption.Text = "纸张大小："
+        Me.PaperSizeCaption.AutoSize = True
+        Me.PaperSizeCaption.BackColor = System.Drawing.Color.Transparent
+        Me.PaperSizeCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PaperSizeCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.PaperSizeCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PaperSizeCaption.Location = New System.Drawing.Point(13, 103)
+        Me.PaperSizeCaption.Name = "Label7"
+        Me.PaperSizeCaption.Size = New System.Drawing.Size(68, 17)
+        Me.PaperSizeCaption.TabIndex = 37
+        Me.PaperSizeCaption.Tag = "33035"
+        Me.PaperSizeCaption.Text = "纸张大小："
         '
         'PaperSizeGroup
         '
         Me.PaperSizeGroup.BackColor = System.Drawing.Color.Transparent
         Me.PaperSizeGroup.Controls.Add(Me.PaperHeightBox)
         Me.PaperSizeGroup.Controls.Add(Me.PaperWidthBox)
+        Me.PaperSizeGroup.Controls.Add(Me.PaperHeightCaption)
         Me.PaperSizeGroup.Controls.Add(Me.PaperWidthCaption)
-        Me.PaperSizeGroup.Controls.Add(Me.PaperSizeCaption)
         Me.PaperSizeGroup.Enabled = False
         Me.PaperSizeGroup.ForeColor = System.Drawing.SystemColors.ControlText
         Me.PaperSizeGroup.Location = New System.Drawing.Point(12, 128)
@@ -457,6 +457,20 @@ Partial Friend Class PageSetupDialog
         Me.PaperWidthBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.PaperWidthBox.WordWrap = True
         '
+        'PaperHeightCaption
+        '
+        Me.PaperHeightCaption.AutoSize = True
+        Me.PaperHeightCaption.BackColor = System.Drawing.Color.Transparent
+        Me.PaperHeightCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PaperHeightCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.PaperHeightCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PaperHeightCaption.Location = New System.Drawing.Point(14, 51)
+        Me.PaperHeightCaption.Name = "Label9"
+        Me.PaperHeightCaption.Size = New System.Drawing.Size(44, 17)
+        Me.PaperHeightCaption.TabIndex = 40
+        Me.PaperHeightCaption.Tag = "33038"
+        Me.PaperHeightCaption.Text = "高度："
+        '
         'PaperWidthCaption
         '
         Me.PaperWidthCaption.AutoSize = True
@@ -464,40 +478,26 @@ Partial Friend Class PageSetupDialog
         Me.PaperWidthCaption.Cursor = System.Windows.Forms.Cursors.Default
         Me.PaperWidthCaption.FontSize = MetroFramework.MetroLabelSize.Small
         Me.PaperWidthCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PaperWidthCaption.Location = New System.Drawing.Point(14, 51)
-        Me.PaperWidthCaption.Name = "Label9"
+        Me.PaperWidthCaption.Location = New System.Drawing.Point(14, 23)
+        Me.PaperWidthCaption.Name = "Label8"
         Me.PaperWidthCaption.Size = New System.Drawing.Size(44, 17)
-        Me.PaperWidthCaption.TabIndex = 40
-        Me.PaperWidthCaption.Tag = "33038"
-        Me.PaperWidthCaption.Text = "高度："
+        Me.PaperWidthCaption.TabIndex = 38
+        Me.PaperWidthCaption.Tag = "33037"
+        Me.PaperWidthCaption.Text = "宽度："
         '
-        'PaperSizeCaption
+        'OrientationGroup
         '
-        Me.PaperSizeCaption.AutoSize = True
-        Me.PaperSizeCaption.BackColor = System.Drawing.Color.Transparent
-        Me.PaperSizeCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PaperSizeCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.PaperSizeCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PaperSizeCaption.Location = New System.Drawing.Point(14, 23)
-        Me.PaperSizeCaption.Name = "Label8"
-        Me.PaperSizeCaption.Size = New System.Drawing.Size(44, 17)
-        Me.PaperSizeCaption.TabIndex = 38
-        Me.PaperSizeCaption.Tag = "33037"
-        Me.PaperSizeCaption.Text = "宽度："
-        '
-        'MarginsGroup
-        '
-        Me.MarginsGroup.BackColor = System.Drawing.Color.Transparent
-        Me.MarginsGroup.Controls.Add(Me.PortraitRadio)
-        Me.MarginsGroup.Controls.Add(Me.LandscapeRadio)
-        Me.MarginsGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginsGroup.Location = New System.Drawing.Point(12, 13)
-        Me.MarginsGroup.Name = "Frame5"
-        Me.MarginsGroup.Size = New System.Drawing.Size(91, 75)
-        Me.MarginsGroup.TabIndex = 23
-        Me.MarginsGroup.TabStop = False
-        Me.MarginsGroup.Tag = "33062"
-        Me.MarginsGroup.Text = "方向"
+        Me.OrientationGroup.BackColor = System.Drawing.Color.Transparent
+        Me.OrientationGroup.Controls.Add(Me.PortraitRadio)
+        Me.OrientationGroup.Controls.Add(Me.LandscapeRadio)
+        Me.OrientationGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.OrientationGroup.Location = New System.Drawing.Point(12, 13)
+        Me.OrientationGroup.Name = "Frame5"
+        Me.OrientationGroup.Size = New System.Drawing.Size(91, 75)
+        Me.OrientationGroup.TabIndex = 23
+        Me.OrientationGroup.TabStop = False
+        Me.OrientationGroup.Tag = "33062"
+        Me.OrientationGroup.Text = "方向"
         '
         'PortraitRadio
         '
@@ -528,25 +528,25 @@ Partial Friend Class PageSetupDialog
         Me.LandscapeRadio.Text = "横向"
         Me.LandscapeRadio.UseSelectable = True
         '
-        'ColorOptionsGroup
+        'MarginsGroup
         '
-        Me.ColorOptionsGroup.BackColor = System.Drawing.Color.Transparent
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginBottomBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginRightBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginLeftBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginTopBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginBottomCaption)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginRightCaption)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginLeftCaption)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginTopCaption)
-        Me.ColorOptionsGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ColorOptionsGroup.Location = New System.Drawing.Point(109, 13)
-        Me.ColorOptionsGroup.Name = "Frame6"
-        Me.ColorOptionsGroup.Size = New System.Drawing.Size(211, 75)
-        Me.ColorOptionsGroup.TabIndex = 26
-        Me.ColorOptionsGroup.TabStop = False
-        Me.ColorOptionsGroup.Tag = "33027"
-        Me.ColorOptionsGroup.Text = "页边距 (厘米)"
+        Me.MarginsGroup.BackColor = System.Drawing.Color.Transparent
+        Me.MarginsGroup.Controls.Add(Me.MarginBottomBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginRightBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginLeftBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginTopBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginTopCaption)
+        Me.MarginsGroup.Controls.Add(Me.MarginBottomCaption)
+        Me.MarginsGroup.Controls.Add(Me.MarginLeftCaption)
+        Me.MarginsGroup.Controls.Add(Me.MarginRightCaption)
+        Me.MarginsGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MarginsGroup.Location = New System.Drawing.Point(109, 13)
+        Me.MarginsGroup.Name = "Frame6"
+        Me.MarginsGroup.Size = New System.Drawing.Size(211, 75)
+        Me.MarginsGroup.TabIndex = 26
+        Me.MarginsGroup.TabStop = False
+        Me.MarginsGroup.Tag = "33027"
+        Me.MarginsGroup.Text = "页边距 (厘米)"
         '
         'MarginBottomBox
         '
@@ -688,6 +688,20 @@ Partial Friend Class PageSetupDialog
         Me.MarginTopBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.MarginTopBox.WordWrap = True
         '
+        'MarginTopCaption
+        '
+        Me.MarginTopCaption.AutoSize = True
+        Me.MarginTopCaption.BackColor = System.Drawing.Color.Transparent
+        Me.MarginTopCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MarginTopCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MarginTopCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MarginTopCaption.Location = New System.Drawing.Point(6, 50)
+        Me.MarginTopCaption.Name = "Label17"
+        Me.MarginTopCaption.Size = New System.Drawing.Size(34, 17)
+        Me.MarginTopCaption.TabIndex = 34
+        Me.MarginTopCaption.Tag = "33067"
+        Me.MarginTopCaption.Text = "Top:"
+        '
         'MarginBottomCaption
         '
         Me.MarginBottomCaption.AutoSize = True
@@ -695,26 +709,12 @@ Partial Friend Class PageSetupDialog
         Me.MarginBottomCaption.Cursor = System.Windows.Forms.Cursors.Default
         Me.MarginBottomCaption.FontSize = MetroFramework.MetroLabelSize.Small
         Me.MarginBottomCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginBottomCaption.Location = New System.Drawing.Point(6, 50)
-        Me.MarginBottomCaption.Name = "Label17"
-        Me.MarginBottomCaption.Size = New System.Drawing.Size(34, 17)
-        Me.MarginBottomCaption.TabIndex = 34
-        Me.MarginBottomCaption.Tag = "33067"
-        Me.MarginBottomCaption.Text = "Top:"
-        '
-        'MarginRightCaption
-        '
-        Me.MarginRightCaption.AutoSize = True
-        Me.MarginRightCaption.BackColor = System.Drawing.Color.Transparent
-        Me.MarginRightCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.MarginRightCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.MarginRightCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginRightCaption.Location = New System.Drawing.Point(96, 50)
-        Me.MarginRightCaption.Name = "Label18"
-        Me.MarginRightCaption.Size = New System.Drawing.Size(54, 17)
-        Me.MarginRightCaption.TabIndex = 33
-        Me.MarginRightCaption.Tag = "33068"
-        Me.MarginRightCaption.Text = "Bottom:"
+        Me.MarginBottomCaption.Location = New System.Drawing.Point(96, 50)
+        Me.MarginBottomCaption.Name = "Label18"
+        Me.MarginBottomCaption.Size = New System.Drawing.Size(54, 17)
+        Me.MarginBottomCaption.TabIndex = 33
+        Me.MarginBottomCaption.Tag = "33068"
+        Me.MarginBottomCaption.Text = "Bottom:"
         '
         'MarginLeftCaption
         '
@@ -730,32 +730,32 @@ Partial Friend Class PageSetupDialog
         Me.MarginLeftCaption.Tag = "33065"
         Me.MarginLeftCaption.Text = "Left:"
         '
-        'MarginTopCaption
+        'MarginRightCaption
         '
-        Me.MarginTopCaption.AutoSize = True
-        Me.MarginTopCaption.BackColor = System.Drawing.Color.Transparent
-        Me.MarginTopCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.MarginTopCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.MarginTopCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginTopCaption.Location = New System.Drawing.Point(96, 24)
-        Me.MarginTopCaption.Name = "Label16"
-        Me.MarginTopCaption.Size = New System.Drawing.Size(41, 17)
-        Me.MarginTopCaption.TabIndex = 31
-        Me.MarginTopCaption.Tag = "33066"
-        Me.MarginTopCaption.Text = "Right:"
+        Me.MarginRightCaption.AutoSize = True
+        Me.MarginRightCaption.BackColor = System.Drawing.Color.Transparent
+        Me.MarginRightCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MarginRightCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MarginRightCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MarginRightCaption.Location = New System.Drawing.Point(96, 24)
+        Me.MarginRightCaption.Name = "Label16"
+        Me.MarginRightCaption.Size = New System.Drawing.Size(41, 17)
+        Me.MarginRightCaption.TabIndex = 31
+        Me.MarginRightCaption.Tag = "33066"
+        Me.MarginRightCaption.Text = "Right:"
         '
-        'OrientationGroup
+        'PrintGroup
         '
-        Me.OrientationGroup.BackColor = System.Drawing.Color.Transparent
-        Me.OrientationGroup.Controls.Add(Me.IgnoreColorCheck)
-        Me.OrientationGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.OrientationGroup.Location = New System.Drawing.Point(326, 13)
-        Me.OrientationGroup.Name = "Frame1"
-        Me.OrientationGroup.Size = New System.Drawing.Size(123, 75)
-        Me.OrientationGroup.TabIndex = 35
-        Me.OrientationGroup.TabStop = False
-        Me.OrientationGroup.Tag = "33034"
-        Me.OrientationGroup.Text = "打印"
+        Me.PrintGroup.BackColor = System.Drawing.Color.Transparent
+        Me.PrintGroup.Controls.Add(Me.IgnoreColorCheck)
+        Me.PrintGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PrintGroup.Location = New System.Drawing.Point(326, 13)
+        Me.PrintGroup.Name = "Frame1"
+        Me.PrintGroup.Size = New System.Drawing.Size(123, 75)
+        Me.PrintGroup.TabIndex = 35
+        Me.PrintGroup.TabStop = False
+        Me.PrintGroup.Tag = "33034"
+        Me.PrintGroup.Text = "打印"
         '
         'IgnoreColorCheck
         '
@@ -775,8 +775,8 @@ Partial Friend Class PageSetupDialog
         'UnitGroup
         '
         Me.UnitGroup.BackColor = System.Drawing.Color.Transparent
-        Me.UnitGroup.Controls.Add(Me.InchRadio)
         Me.UnitGroup.Controls.Add(Me.CentimeterRadio)
+        Me.UnitGroup.Controls.Add(Me.InchRadio)
         Me.UnitGroup.Controls.Add(Me.PointRadio)
         Me.UnitGroup.Enabled = False
         Me.UnitGroup.ForeColor = System.Drawing.SystemColors.ControlText
@@ -788,34 +788,34 @@ Partial Friend Class PageSetupDialog
         Me.UnitGroup.Tag = "33039"
         Me.UnitGroup.Text = "单位"
         '
-        'InchRadio
-        '
-        Me.InchRadio.BackColor = System.Drawing.Color.Transparent
-        Me.InchRadio.Checked = True
-        Me.InchRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.InchRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.InchRadio.Location = New System.Drawing.Point(12, 14)
-        Me.InchRadio.Name = "_optUnit_0"
-        Me.InchRadio.Size = New System.Drawing.Size(113, 19)
-        Me.InchRadio.TabIndex = 45
-        Me.InchRadio.TabStop = True
-        Me.InchRadio.Tag = "33040"
-        Me.InchRadio.Text = "厘米"
-        Me.InchRadio.UseSelectable = True
-        '
         'CentimeterRadio
         '
         Me.CentimeterRadio.BackColor = System.Drawing.Color.Transparent
+        Me.CentimeterRadio.Checked = True
         Me.CentimeterRadio.Cursor = System.Windows.Forms.Cursors.Default
         Me.CentimeterRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CentimeterRadio.Location = New System.Drawing.Point(12, 34)
-        Me.CentimeterRadio.Name = "_optUnit_1"
+        Me.CentimeterRadio.Location = New System.Drawing.Point(12, 14)
+        Me.CentimeterRadio.Name = "_optUnit_0"
         Me.CentimeterRadio.Size = New System.Drawing.Size(113, 19)
-        Me.CentimeterRadio.TabIndex = 44
+        Me.CentimeterRadio.TabIndex = 45
         Me.CentimeterRadio.TabStop = True
-        Me.CentimeterRadio.Tag = "33041"
-        Me.CentimeterRadio.Text = "英寸"
+        Me.CentimeterRadio.Tag = "33040"
+        Me.CentimeterRadio.Text = "厘米"
         Me.CentimeterRadio.UseSelectable = True
+        '
+        'InchRadio
+        '
+        Me.InchRadio.BackColor = System.Drawing.Color.Transparent
+        Me.InchRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.InchRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.InchRadio.Location = New System.Drawing.Point(12, 34)
+        Me.InchRadio.Name = "_optUnit_1"
+        Me.InchRadio.Size = New System.Drawing.Size(113, 19)
+        Me.InchRadio.TabIndex = 44
+        Me.InchRadio.TabStop = True
+        Me.InchRadio.Tag = "33041"
+        Me.InchRadio.Text = "英寸"
+        Me.InchRadio.UseSelectable = True
         '
         'PointRadio
         '
@@ -887,9 +887,9 @@ Partial Friend Class PageSetupDialog
         Me.HeaderAndFooterTab.Controls.Add(Me.FooterBox)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderCellSelector)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderBox)
-        Me.HeaderAndFooterTab.Controls.Add(Me.HeaderCaption)
+        Me.HeaderAndFooterTab.Controls.Add(Me.FooterRowsCaption)
         Me.HeaderAndFooterTab.Controls.Add(Me.FooterLabel)
-        Me.HeaderAndFooterTab.Controls.Add(Me.TitleCaption)
+        Me.HeaderAndFooterTab.Controls.Add(Me.HeaderRowsCaption)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderLabel)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderTextCaption)
         Me.HeaderAndFooterTab.Controls.Add(Me.FooterTextCaption)
@@ -1002,18 +1002,18 @@ Partial Friend Class PageSetupDialog
         Me.HeaderBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.HeaderBox.WordWrap = True
         '
-        'HeaderCaption
+        'FooterRowsCaption
         '
-        Me.HeaderCaption.AutoSize = True
-        Me.HeaderCaption.BackColor = System.Drawing.Color.Transparent
-        Me.HeaderCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.HeaderCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.HeaderCaption.Location = New System.Drawing.Point(4, 172)
-        Me.HeaderCaption.Name = "Label2"
-        Me.HeaderCaption.Size = New System.Drawing.Size(97, 20)
-        Me.HeaderCaption.TabIndex = 6
-        Me.HeaderCaption.Tag = "33010"
-        Me.HeaderCaption.Text = "Footer row(s)"
+        Me.FooterRowsCaption.AutoSize = True
+        Me.FooterRowsCaption.BackColor = System.Drawing.Color.Transparent
+        Me.FooterRowsCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FooterRowsCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.FooterRowsCaption.Location = New System.Drawing.Point(4, 172)
+        Me.FooterRowsCaption.Name = "Label2"
+        Me.FooterRowsCaption.Size = New System.Drawing.Size(97, 20)
+        Me.FooterRowsCaption.TabIndex = 6
+        Me.FooterRowsCaption.Tag = "33010"
+        Me.FooterRowsCaption.Text = "Footer row(s)"
         '
         'FooterLabel
         '
@@ -1030,18 +1030,18 @@ Partial Friend Class PageSetupDialog
         Me.FooterLabel.UseCustomForeColor = True
         Me.FooterLabel.WrapToLine = True
         '
-        'TitleCaption
+        'HeaderRowsCaption
         '
-        Me.TitleCaption.AutoSize = True
-        Me.TitleCaption.BackColor = System.Drawing.Color.Transparent
-        Me.TitleCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TitleCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TitleCaption.Location = New System.Drawing.Point(2, 54)
-        Me.TitleCaption.Name = "Label3"
-        Me.TitleCaption.Size = New System.Drawing.Size(106, 20)
-        Me.TitleCaption.TabIndex = 15
-        Me.TitleCaption.Tag = "33011"
-        Me.TitleCaption.Text = "Header row(s):"
+        Me.HeaderRowsCaption.AutoSize = True
+        Me.HeaderRowsCaption.BackColor = System.Drawing.Color.Transparent
+        Me.HeaderRowsCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.HeaderRowsCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.HeaderRowsCaption.Location = New System.Drawing.Point(2, 54)
+        Me.HeaderRowsCaption.Name = "Label3"
+        Me.HeaderRowsCaption.Size = New System.Drawing.Size(106, 20)
+        Me.HeaderRowsCaption.TabIndex = 15
+        Me.HeaderRowsCaption.Tag = "33011"
+        Me.HeaderRowsCaption.Text = "Header row(s):"
         '
         'HeaderLabel
         '
@@ -1372,7 +1372,7 @@ Partial Friend Class PageSetupDialog
         'HiddenFieldsTab
         '
         Me.HiddenFieldsTab.BackColor = System.Drawing.SystemColors.Window
-        Me.HiddenFieldsTab.Controls.Add(Me.TotalsLabel)
+        Me.HiddenFieldsTab.Controls.Add(Me.NotPrintFieldsCaption)
         Me.HiddenFieldsTab.Controls.Add(Me.SelectNotPrintFieldsButton)
         Me.HiddenFieldsTab.Controls.Add(Me.NotPrintAreaCombo)
         Me.HiddenFieldsTab.Controls.Add(Me.NotPrintFieldsTextBox)
@@ -1383,18 +1383,18 @@ Partial Friend Class PageSetupDialog
         Me.HiddenFieldsTab.Tag = "R33056"
         Me.HiddenFieldsTab.Text = "Hidden Fields"
         '
-        'TotalsLabel
+        'NotPrintFieldsCaption
         '
-        Me.TotalsLabel.AutoSize = True
-        Me.TotalsLabel.BackColor = System.Drawing.Color.Transparent
-        Me.TotalsLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TotalsLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TotalsLabel.Location = New System.Drawing.Point(7, 13)
-        Me.TotalsLabel.Name = "Label5"
-        Me.TotalsLabel.Size = New System.Drawing.Size(82, 20)
-        Me.TotalsLabel.TabIndex = 53
-        Me.TotalsLabel.Tag = "33059"
-        Me.TotalsLabel.Text = "不打印字段:"
+        Me.NotPrintFieldsCaption.AutoSize = True
+        Me.NotPrintFieldsCaption.BackColor = System.Drawing.Color.Transparent
+        Me.NotPrintFieldsCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.NotPrintFieldsCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.NotPrintFieldsCaption.Location = New System.Drawing.Point(7, 13)
+        Me.NotPrintFieldsCaption.Name = "Label5"
+        Me.NotPrintFieldsCaption.Size = New System.Drawing.Size(82, 20)
+        Me.NotPrintFieldsCaption.TabIndex = 53
+        Me.NotPrintFieldsCaption.Tag = "33059"
+        Me.NotPrintFieldsCaption.Text = "不打印字段:"
         '
         'SelectNotPrintFieldsButton
         '
@@ -1527,8 +1527,8 @@ Partial Friend Class PageSetupDialog
         Me.LayoutGroup.BackColor = System.Drawing.Color.Transparent
         Me.LayoutGroup.Controls.Add(Me.WebFooterTextBox)
         Me.LayoutGroup.Controls.Add(Me.WebHeaderTextBox)
-        Me.LayoutGroup.Controls.Add(Me.WebHeaderLabel)
         Me.LayoutGroup.Controls.Add(Me.WebFooterLabel)
+        Me.LayoutGroup.Controls.Add(Me.WebHeaderLabel)
         Me.LayoutGroup.ForeColor = System.Drawing.SystemColors.ControlText
         Me.LayoutGroup.Location = New System.Drawing.Point(7, 17)
         Me.LayoutGroup.Name = "Frame4"
@@ -1606,31 +1606,31 @@ Partial Friend Class PageSetupDialog
         Me.WebHeaderTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.WebHeaderTextBox.WordWrap = True
         '
-        'WebHeaderLabel
-        '
-        Me.WebHeaderLabel.AutoSize = True
-        Me.WebHeaderLabel.BackColor = System.Drawing.Color.Transparent
-        Me.WebHeaderLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.WebHeaderLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.WebHeaderLabel.Location = New System.Drawing.Point(12, 74)
-        Me.WebHeaderLabel.Name = "Label14"
-        Me.WebHeaderLabel.Size = New System.Drawing.Size(51, 20)
-        Me.WebHeaderLabel.TabIndex = 58
-        Me.WebHeaderLabel.Tag = "33047"
-        Me.WebHeaderLabel.Text = "页脚："
-        '
         'WebFooterLabel
         '
         Me.WebFooterLabel.AutoSize = True
         Me.WebFooterLabel.BackColor = System.Drawing.Color.Transparent
         Me.WebFooterLabel.Cursor = System.Windows.Forms.Cursors.Default
         Me.WebFooterLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.WebFooterLabel.Location = New System.Drawing.Point(12, 22)
-        Me.WebFooterLabel.Name = "Label13"
+        Me.WebFooterLabel.Location = New System.Drawing.Point(12, 74)
+        Me.WebFooterLabel.Name = "Label14"
         Me.WebFooterLabel.Size = New System.Drawing.Size(51, 20)
-        Me.WebFooterLabel.TabIndex = 57
-        Me.WebFooterLabel.Tag = "33046"
-        Me.WebFooterLabel.Text = "页眉："
+        Me.WebFooterLabel.TabIndex = 58
+        Me.WebFooterLabel.Tag = "33047"
+        Me.WebFooterLabel.Text = "页脚："
+        '
+        'WebHeaderLabel
+        '
+        Me.WebHeaderLabel.AutoSize = True
+        Me.WebHeaderLabel.BackColor = System.Drawing.Color.Transparent
+        Me.WebHeaderLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.WebHeaderLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.WebHeaderLabel.Location = New System.Drawing.Point(12, 22)
+        Me.WebHeaderLabel.Name = "Label13"
+        Me.WebHeaderLabel.Size = New System.Drawing.Size(51, 20)
+        Me.WebHeaderLabel.TabIndex = 57
+        Me.WebHeaderLabel.Tag = "33046"
+        Me.WebHeaderLabel.Text = "页眉："
         '
         'ScopeGroup
         '
@@ -1717,10 +1717,10 @@ Partial Friend Class PageSetupDialog
         Me.ZoomGroup.PerformLayout()
         Me.PaperSizeGroup.ResumeLayout(False)
         Me.PaperSizeGroup.PerformLayout()
-        Me.MarginsGroup.ResumeLayout(False)
-        Me.ColorOptionsGroup.ResumeLayout(False)
-        Me.ColorOptionsGroup.PerformLayout()
         Me.OrientationGroup.ResumeLayout(False)
+        Me.MarginsGroup.ResumeLayout(False)
+        Me.MarginsGroup.PerformLayout()
+        Me.PrintGroup.ResumeLayout(False)
         Me.UnitGroup.ResumeLayout(False)
         Me.HeaderAndFooterTab.ResumeLayout(False)
         Me.HeaderAndFooterTab.PerformLayout()
