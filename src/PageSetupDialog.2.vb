@@ -342,7 +342,7 @@ SUB_ERR:
         ' The paper is written where the sheet has one or the user chose one: a sheet without
         ' paper gets no PaperSize 0 and no 0 x 0 size.
         If _isChanged OrElse _printState.Index <> 0 OrElse _printState.Title <> "" Then
-            SaveSettings(node)
+            SavePaperSettings(node)
         End If
         SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(ZoomType0Radio.Checked, ZoomBox.Text, "0"))
         SetPropElement(node, i1, PrinterForms.PropertyNames(27), FitWideBox.Text)
@@ -407,7 +407,7 @@ SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Resume SUB_EXIT
     End Function
-    Private Function ValidateMarginInputs() As Boolean
+    Private Function ValidatePaperSize() As Boolean
         If PaperWidthBox.Text = "" Then
             MsgBox(DpiScaler.LocalizeText(33049), , DpiScaler.LocalizeText(14))
             SettingsTabs.SelectedIndex = 0

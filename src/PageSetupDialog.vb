@@ -61,7 +61,7 @@ Partial Friend Class PageSetupDialog
         Return False
     End Function
 
-    Private Sub UpdateWatermarkFields(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotPrintAreaCombo.SelectedIndexChanged
+    Private Sub OnNotPrintAreaChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotPrintAreaCombo.SelectedIndexChanged
         ' Any item other than ItemData 0 discards the chosen field ids and names.
         If CInt(NotPrintAreaCombo.ItemData) = 0 Then
             Me.SelectNotPrintFieldsButton.Enabled = True
@@ -72,7 +72,7 @@ Partial Friend Class PageSetupDialog
         End If
     End Sub
 
-    Private Sub ToggleFooterTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles OverprintCheckBox.CheckStateChanged
+    Private Sub OnOverprintChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OverprintCheckBox.CheckStateChanged
         ' Checked enables the field group and disables tab 4. Unchecked does the reverse.
         ' Indeterminate disables both.
         Me.PrintFieldsGroup.Enabled = Me.OverprintCheckBox.CheckState = CheckState.Checked
@@ -105,7 +105,7 @@ Partial Friend Class PageSetupDialog
         Me._printState.Width = PrinterForms.PaperSizes(Me._printState.Index - 1).WidthMm
 
 
-        Me.RefreshPreview()
+        Me.ShowPaperSettings()
 ExitHandler:
         Exit Sub
 ErrorHandler:
@@ -132,7 +132,7 @@ ErrorHandler:
             Me._selectedUnit = pvalue
         End If
     End Sub
-    Private Sub ApplyFooter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FooterCellSelector.Click
+    Private Sub PickFooterRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FooterCellSelector.Click
         On Error GoTo ErrorHandler
         Me._currentPageTarget = PrinterForms.PropertyName.ePageFooter
         Me.OpenCellSelector(Me.BuildPageText(Me.FooterBox.Text))
@@ -140,7 +140,7 @@ ErrorHandler:
 ErrorHandler:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
-    Private Sub ApplyHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeaderCellSelector.Click
+    Private Sub PickHeaderRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeaderCellSelector.Click
         On Error GoTo ErrorHandler
         Me._currentPageTarget = PrinterForms.PropertyName.ePageHeader
         Me.OpenCellSelector(Me.BuildPageText(Me.HeaderBox.Text))
@@ -240,9 +240,9 @@ ErrorHandler:
 
         ' These run after loading so that enabled states match the loaded values, not the designer
         ' defaults.
-        Call Me.UpdateWatermarkFields(Me.NotPrintAreaCombo, New System.EventArgs())
+        Call Me.OnNotPrintAreaChanged(Me.NotPrintAreaCombo, New System.EventArgs())
 
-        Call Me.ToggleFooterTab(Me.OverprintCheckBox, New System.EventArgs())
+        Call Me.OnOverprintChanged(Me.OverprintCheckBox, New System.EventArgs())
 
         ' Row index 0 or 1 opens tab 1. Anything else opens tab 0.
         Select Case Me._selectedRowIndex
@@ -276,7 +276,7 @@ ErrorHandler:
             Me.NoWatermarkRadio.Checked = True
         End If
 
-        Call OnPaperSourceCheckedChanged(Me.CustomWatermarkRadio, New System.EventArgs)
+        Call OnWatermarkTypeClick(Me.CustomWatermarkRadio, New System.EventArgs)
 
         wmnode = Me._headerXml.SelectSingleNode("RT/Sheet[@sh='" & Me._defaultCopies & "']/WaterMarking")
         If Not wmnode Is Nothing Then
@@ -340,7 +340,7 @@ ErrorHandler:
 
         '设置纸张
         Me.LoadPaperSettings()
-        Me.RefreshPreview()
+        Me.ShowPaperSettings()
 
         '页眉页脚
         Me.HeaderBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageHeader, "", "", "")
@@ -391,7 +391,7 @@ ErrorHandler:
         If IsNumeric(strOverPrint) Then
             If strOverPrint = "0" Then
                 ' The index must change before the field lists are assigned, because setting it
-                ' raises UpdateWatermarkFields, which can clear _selectedUnit and the text box.
+                ' raises OnNotPrintAreaChanged, which can clear _selectedUnit and the text box.
                 Me.NotPrintAreaCombo.SelectedIndex = 1
                 Me._selectedUnit = fids
                 Me.NotPrintFieldsTextBox.Text = disnms
@@ -445,7 +445,7 @@ ErrorHandler:
         Me.SelectPaperButton.Enabled = PrinterForms.FormCount > 0
     End Sub
 
-    Private Sub SaveSettings(ByRef propsXml As XmlElement)
+    Private Sub SavePaperSettings(ByRef propsXml As XmlElement)
         Dim propIndex As Integer = 0
         ' Property slots 14, 23, 17, 16 and 15 receive type, name, unit, height (Alignment) and
         ' width.
@@ -456,7 +456,7 @@ ErrorHandler:
         Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(15), CStr(Me._printState.Width), "", "")
     End Sub
 
-    Private Sub RefreshPreview()
+    Private Sub ShowPaperSettings()
         Me.PaperSizeBox.Text = Me._printState.Title
 
         ' Stored sizes are in hundredths: 21000 shows as "210.00".

@@ -66,17 +66,17 @@ L0:
 
     End Sub
 
-    Private Sub OnPaperSourceCheckedChanged(b As Object, c As EventArgs) Handles CustomWatermarkRadio.Click, SystemWatermarkRadio.Click, NoWatermarkRadio.Click
+    Private Sub OnWatermarkTypeClick(b As Object, c As EventArgs) Handles CustomWatermarkRadio.Click, SystemWatermarkRadio.Click, NoWatermarkRadio.Click
         ' Only a text watermark has settings to edit.
         Me.WaterMarkSettingButton.Enabled = Me.CustomWatermarkRadio.Checked
     End Sub
 
 
-    Private Sub OnConfirmClick(b As Object, c As EventArgs) Handles PreviewButton.Click
+    Private Sub OnPreviewClick(b As Object, c As EventArgs) Handles PreviewButton.Click
 
         If (Not ValidateAndSave()) Then Exit Sub
 
-        ' Confirming closes with Retry rather than OK, so callers must test for Retry.
+        ' Preview closes with Retry rather than OK, so callers must test for Retry.
         Me.DialogResult = DialogResult.Retry
         Me.Close()
 
