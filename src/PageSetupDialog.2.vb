@@ -11,7 +11,7 @@ Partial Friend Class PageSetupDialog
         Dim lst As XmlNodeList
         Dim node As XmlElement
 
-        lst = _footerXml.SelectNodes("Prop[@PropType=1]")
+        lst = _sheetNode.SelectNodes("Prop[@PropType=1]")
         If lst.Count > 0 Then
             Grid.RowCount = lst.Count
 
@@ -249,8 +249,8 @@ SUB_ERR:
             ' The rebuilt element replaces the matching RT/Sheet entry only after validation and
             ' CommitPropertiesToSheet have succeeded. If no entry matches, ParentNode throws, the
             ' Catch reports it, and the function returns False.
-            node = _headerXml.SelectSingleNode("RT/Sheet[@sh='" & _defaultCopies & "']")
-            node.ParentNode.ReplaceChild(_footerXml, node)
+            node = _propRoot.SelectSingleNode("RT/Sheet[@sh='" & _sheetNo & "']")
+            node.ParentNode.ReplaceChild(_sheetNode, node)
             Return True
         Catch ex As Exception
             ObtaTor.ErrorControl.EchoError(-1, ex.Message, Me.Text, True, 0)
@@ -277,16 +277,16 @@ SUB_ERR:
             If Not IsNumeric(.Text) Then .Text = 0
             If .Text < 0 Then .Text = 0
         End With
-        ' An indeterminate check state skips both the paper-name and the non-print-unit checks.
+        ' An indeterminate check state skips both the print-field and the not-print-field checks.
         If OverprintCheckBox.CheckState = CheckState.Checked Then
-            If Len(_selectedPaperName) = 0 Then
+            If Len(_printFieldIds) = 0 Then
                 SettingsTabs.SelectedIndex = 3
                 ObtaTor.ErrorControl.EchoMsg(DpiScaler.LocalizeText("R33053"), DpiScaler.LocalizeText("R14"))
                 Exit Function
             End If
         ElseIf OverprintCheckBox.CheckState = CheckState.Unchecked Then
             If NotPrintAreaCombo.ItemData = PrinterForms.PrintRangeSelection.Specific Then
-                If _selectedUnit = "" Then
+                If _notPrintFieldIds = "" Then
                     SettingsTabs.SelectedIndex = 4
                     ObtaTor.ErrorControl.EchoMsg(DpiScaler.LocalizeText("R33060"), DpiScaler.LocalizeText("R14"))
                     Exit Function
@@ -319,7 +319,7 @@ SUB_ERR:
         ' CloneNode(False) copies the sheet element's attributes but none of its children. Every
         ' Prop and any WaterMarking child must be written again below, or it is lost from the
         ' saved sheet.
-        node = _footerXml.CloneNode(False)
+        node = _sheetNode.CloneNode(False)
         i1 = 0
         If PortraitRadio.Checked Then
             str1 = "1"
@@ -341,7 +341,7 @@ SUB_ERR:
 
         ' The paper is written where the sheet has one or the user chose one: a sheet without
         ' paper gets no PaperSize 0 and no 0 x 0 size.
-        If _isChanged OrElse _printState.Index <> 0 OrElse _printState.Title <> "" Then
+        If _isChanged OrElse _paper.Index <> 0 OrElse _paper.Title <> "" Then
             SavePaperSettings(node)
         End If
         SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(ZoomType0Radio.Checked, ZoomBox.Text, "0"))
@@ -354,11 +354,11 @@ SUB_ERR:
         SetPropElement(node, i1, PrinterForms.PropertyNames(25), IIf(ReportFooterFixedCheck.Checked, "1", "0"))
         SetPropElement(node, i1, PrinterForms.PropertyNames(5), WebHeaderTextBox.Text)
         SetPropElement(node, i1, PrinterForms.PropertyNames(6), WebFooterTextBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(18), IIf(OverprintCheckBox.Checked, "1", "0"), _selectedPaperName, PrintFieldsTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(18), IIf(OverprintCheckBox.Checked, "1", "0"), _printFieldIds, PrintFieldsTextBox.Text)
         If OverprintCheckBox.CheckState = CheckState.Unchecked Then
-            SetPropElement(node, i1, PrinterForms.PropertyNames(20), NotPrintAreaCombo.ItemData, _selectedUnit, NotPrintFieldsTextBox.Text)
+            SetPropElement(node, i1, PrinterForms.PropertyNames(20), NotPrintAreaCombo.ItemData, _notPrintFieldIds, NotPrintFieldsTextBox.Text)
         Else
-            ' With overprint on, the non-print combo, unit and fields are ignored and fixed values
+            ' With overprint on, the non-print combo, field ids and names are ignored and fixed values
             ' are written instead.
             SetPropElement(node, i1, PrinterForms.PropertyNames(20), "2", "", "")
         End If
@@ -397,9 +397,9 @@ SUB_ERR:
             End If
         End If
 
-        ' _footerXml is replaced only on success. On error the Resume path returns False and
+        ' _sheetNode is replaced only on success. On error the Resume path returns False and
         ' leaves the previous node in place.
-        _footerXml = node
+        _sheetNode = node
         CommitPropertiesToSheet = True
 SUB_EXIT:
         Exit Function

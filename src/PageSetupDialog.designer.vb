@@ -102,22 +102,22 @@ Partial Friend Class PageSetupDialog
 	Friend WithEvents PreviewButton As MetroFramework.Controls.MetroButton
 #End Region
 	Private _expressionContext As String = ""
-	Private _defaultCopies As String = "1"
-	Private _selectedRowIndex As Integer = -1
-	Private _headerXml As System.Xml.XmlElement
-	Private _footerXml As System.Xml.XmlElement
+	Private _sheetNo As String = "1"
+	Private _which As Integer = -1
+	Private _propRoot As System.Xml.XmlElement
+	Private _sheetNode As System.Xml.XmlElement
 	Private _cellSelectorPrefix As String = "Sheet1"
 	Private _isChanged As Boolean
 	Private Const _defaultMarginValue As Integer = 30
 	Private Const _maximumMarginValue As Integer = 42
 	Private _currentPageTarget As PrinterForms.PropertyName
-	Private _selectedPaperName As String
-	Private _selectedUnit As String
+	Private _printFieldIds As String
+	Private _notPrintFieldIds As String
 	Private _cellComboEditor As System.Windows.Forms.DataGridViewComboBoxEditingControl
 	Private _comboItems As ArrayList = New ArrayList()
 	Private _waterMark As ESWaterMarking
 	Private _activeTextBox As System.Windows.Forms.TextBox
 	Private _cellFormatter As PrintExpressionForm = New PrintExpressionForm()
-	Private _printState As ColumnInfo = Nothing
+	Private _paper As ColumnInfo = Nothing
 End Class
 End Namespace

@@ -12,10 +12,10 @@ Partial Friend Class PageSetupDialog
     Public Function ShowModal(ByVal Tmodule As String, ByVal tshname As String, ByVal Rtfile As String, ByVal Prtrg As Integer, ByVal RngsTable As XmlElement, ByVal RtProps As XmlElement, ByRef fPageStyleModified As Boolean) As DialogResult
         Me._expressionContext = Tmodule
         Me._cellSelectorPrefix = tshname
-        Me._defaultCopies = Rtfile
-        Me._selectedRowIndex = Prtrg
-        Me._headerXml = RngsTable
-        Me._footerXml = RtProps
+        Me._sheetNo = Rtfile
+        Me._which = Prtrg
+        Me._propRoot = RngsTable
+        Me._sheetNode = RtProps
         Me.Show()
         ' Show is modeless, so this polls every 50 ms and pumps messages until Close disposes the
         ' form. Only then does ShowModal return.
@@ -67,7 +67,7 @@ Partial Friend Class PageSetupDialog
             Me.SelectNotPrintFieldsButton.Enabled = True
         Else
             Me.SelectNotPrintFieldsButton.Enabled = False
-            Me._selectedUnit = ""
+            Me._notPrintFieldIds = ""
             Me.NotPrintFieldsTextBox.Text = ""
         End If
     End Sub
@@ -86,23 +86,23 @@ Partial Friend Class PageSetupDialog
     Private Sub ChoosePrintPaper(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectPaperButton.Click
         On Error GoTo ErrorHandler
         '选择纸张
-        Dim retPaperType As Integer = Me._printState.Index
-        Dim retPaperOrientation As String = Me._printState.Title
+        Dim retPaperType As Integer = Me._paper.Index
+        Dim retPaperOrientation As String = Me._paper.Title
 
         ' Cancelling the chooser leaves the paper state untouched.
         If CMControl.ShowPrintPaper(retPaperOrientation, retPaperType) = False Then Exit Sub
         ' This is overwritten, not combined, with its earlier value, and it compares only the
         ' paper type index.
-        Me._isChanged = (Me._printState.Index <> retPaperType)
-        Me._printState.Index = retPaperType
-        Me._printState.Title = retPaperOrientation
+        Me._isChanged = (Me._paper.Index <> retPaperType)
+        Me._paper.Index = retPaperType
+        Me._paper.Title = retPaperOrientation
 
 
         ' PaperSizes is zero-based but Index is one-based. An Index of 0 fails here and goes to
-        ' ErrorHandler. Alignment receives the paper height.
-        Me._printState.Alignment = PrinterForms.PaperSizes(Me._printState.Index - 1).HeightMm
+        ' ErrorHandler.
+        Me._paper.Height = PrinterForms.PaperSizes(Me._paper.Index - 1).HeightMm
 
-        Me._printState.Width = PrinterForms.PaperSizes(Me._printState.Index - 1).WidthMm
+        Me._paper.Width = PrinterForms.PaperSizes(Me._paper.Index - 1).WidthMm
 
 
         Me.ShowPaperSettings()
@@ -113,23 +113,23 @@ ErrorHandler:
         Resume ExitHandler
     End Sub
     Private Sub SelectPrintFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectRangeButton.Click
-        Dim pvalue As String = Me._selectedPaperName
+        Dim pvalue As String = Me._printFieldIds
         Dim reVal As String = ""
         Dim prptTitle As String = DpiScaler.LocalizeText("R33086")
-        ' _selectedPaperName holds the overprint field ids and the text box holds their display
+        ' _printFieldIds holds the overprint field ids and the text box holds their display
         ' names. Both change only on confirm.
         If CMControl.ShowSelFlds(_expressionContext, prptTitle, pvalue, reVal, False, True) = True Then
             Me.PrintFieldsTextBox.Text = reVal
-            Me._selectedPaperName = pvalue
+            Me._printFieldIds = pvalue
         End If
     End Sub
     Private Sub SelectNoPrintFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectNotPrintFieldsButton.Click
-        Dim pvalue As String = Me._selectedUnit
+        Dim pvalue As String = Me._notPrintFieldIds
         Dim reVal As String = ""
         Dim prptTitle As String = DpiScaler.LocalizeText("R33087")
         If CMControl.ShowSelFlds(_expressionContext, prptTitle, pvalue, reVal, False, True) = True Then
             Me.NotPrintFieldsTextBox.Text = reVal
-            Me._selectedUnit = pvalue
+            Me._notPrintFieldIds = pvalue
         End If
     End Sub
     Private Sub PickFooterRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FooterCellSelector.Click
@@ -245,7 +245,7 @@ ErrorHandler:
         Call Me.OnOverprintChanged(Me.OverprintCheckBox, New System.EventArgs())
 
         ' Row index 0 or 1 opens tab 1. Anything else opens tab 0.
-        Select Case Me._selectedRowIndex
+        Select Case Me._which
 
             Case 0
                 Me.SettingsTabs.SelectedIndex = 1
@@ -258,7 +258,7 @@ ErrorHandler:
         End Select
 
         '显示是否全文加水印的设置
-        bpsnode = Me._headerXml.SelectSingleNode("RT/Sheet[@sh='" & Me._defaultCopies & "']/Prop[@PropName='watermarkingenabled']")
+        bpsnode = Me._propRoot.SelectSingleNode("RT/Sheet[@sh='" & Me._sheetNo & "']/Prop[@PropName='watermarkingenabled']")
         If Not bpsnode Is Nothing Then
             ' 0, 1 and 2 select none, text and image. A missing node or any other value falls back
             ' to none.
@@ -278,7 +278,7 @@ ErrorHandler:
 
         Call OnWatermarkTypeClick(Me.CustomWatermarkRadio, New System.EventArgs)
 
-        wmnode = Me._headerXml.SelectSingleNode("RT/Sheet[@sh='" & Me._defaultCopies & "']/WaterMarking")
+        wmnode = Me._propRoot.SelectSingleNode("RT/Sheet[@sh='" & Me._sheetNo & "']/WaterMarking")
         If Not wmnode Is Nothing Then
             ' _waterMark is replaced only when a node exists. Otherwise it keeps its current
             ' value.
@@ -297,7 +297,7 @@ ErrorHandler:
     Private Sub LoadSheetXml()
         ' Without properties, every control keeps its designer default and the combo stays at
         ' index 0.
-        If Me._footerXml Is Nothing Then Exit Sub
+        If Me._sheetNode Is Nothing Then Exit Sub
         Dim idt1, ifld1 As Integer
         Dim tblRepos As ESRtTableRepo
         Dim parr As Object
@@ -309,7 +309,7 @@ ErrorHandler:
 
 
         '页面打印方向
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eOrientation, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eOrientation, "", "", "")
         ' Only "2" means landscape. Missing or any other value means portrait.
         If res = "2" Then
             Me.LandscapeRadio.Checked = True
@@ -321,7 +321,7 @@ ErrorHandler:
 
 
         '页边距
-        margins = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eMargin, "", "", "")
+        margins = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eMargin, "", "", "")
         If Len(margins) > 0 Then
             ' The value is pipe-separated points, indexed by MarginSide. Fewer than four parts
             ' throws here.
@@ -333,7 +333,7 @@ ErrorHandler:
 
         End If
 
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eIgnoreColor, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eIgnoreColor, "", "", "")
         ' 0 is Unchecked, 1 Checked, 2 Indeterminate. A non-numeric value leaves the box
         ' unchanged.
         If IsNumeric(res) Then Me.IgnoreColorCheck.CheckState = CType(res, System.Windows.Forms.CheckState)
@@ -343,17 +343,17 @@ ErrorHandler:
         Me.ShowPaperSettings()
 
         '页眉页脚
-        Me.HeaderBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageHeader, "", "", "")
-        Me.FooterBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageFooter, "", "", "")
-        Me.FooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFooterFixed, "", "", "0")
-        Me.ReportFooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eRptFooterFixed, "", "", "0")
+        Me.HeaderBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePageHeader, "", "", "")
+        Me.FooterBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePageFooter, "", "", "")
+        Me.FooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eFooterFixed, "", "", "0")
+        Me.ReportFooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eRptFooterFixed, "", "", "0")
 
         Me.LoadGridRows()
 
-        Me.WebHeaderTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eWebPageHeader, "", "", "")
-        Me.WebFooterTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eWebPageFooter, "", "", "")
+        Me.WebHeaderTextBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eWebPageHeader, "", "", "")
+        Me.WebFooterTextBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eWebPageFooter, "", "", "")
 
-        Dim strOverPrint As String = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eOverprint, fids, disnms, "")
+        Dim strOverPrint As String = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eOverprint, fids, disnms, "")
 
         tblRepos = New ESRtTableRepo()
         tblRepos.Connect(SessionContext.ConnState, "", "")
@@ -373,13 +373,13 @@ ErrorHandler:
         If IsNumeric(strOverPrint) Then
             Me.OverprintCheckBox.CheckState = CType(CShort(strOverPrint), System.Windows.Forms.CheckState)
             If CDbl(strOverPrint) = 1 Then
-                Me._selectedPaperName = fids
+                Me._printFieldIds = fids
                 Me.PrintFieldsTextBox.Text = disnms
             End If
         End If
 
         '不打印行列
-        strOverPrint = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eNotPrint_rngType, fids, disnms, "")
+        strOverPrint = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eNotPrint_rngType, fids, disnms, "")
         For idt1 = 0 To tblColl.Count - 1
             For ifld1 = 0 To tblColl.Item(idt1).Fields.Count - 1
                 If tblColl.Item(idt1).Fields.Item(ifld1).NoPrint = True Then
@@ -391,17 +391,17 @@ ErrorHandler:
         If IsNumeric(strOverPrint) Then
             If strOverPrint = "0" Then
                 ' The index must change before the field lists are assigned, because setting it
-                ' raises OnNotPrintAreaChanged, which can clear _selectedUnit and the text box.
+                ' raises OnNotPrintAreaChanged, which can clear _notPrintFieldIds and the text box.
                 Me.NotPrintAreaCombo.SelectedIndex = 1
-                Me._selectedUnit = fids
+                Me._notPrintFieldIds = fids
                 Me.NotPrintFieldsTextBox.Text = disnms
             End If
         End If
-        Me.RefreshHeightCheckBox.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eRefreshHeight, "", "", "0")
+        Me.RefreshHeightCheckBox.CheckState = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eRefreshHeight, "", "", "0")
         Dim i As Integer = 100
         ' A missing value defaults to 100, giving custom scale 100. A non-numeric stored value
         ' throws on the Integer conversion.
-        i = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eZoom, "", "", "100")
+        i = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eZoom, "", "", "100")
         ' A nonzero scale means custom scaling with both boxes at 1. Zero switches to the stored
         ' horizontal and vertical counts, where "False" means blank.
         If i <> 0 Then
@@ -411,11 +411,11 @@ ErrorHandler:
             Me.ZoomBox.Text = i
         Else
             Me.ZoomType1Radio.Checked = True
-            Me.FitWideBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
+            Me.FitWideBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
             If FitWideBox.Text = "False" Then
                 Me.FitWideBox.Text = ""
             End If
-            Me.FitTallBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
+            Me.FitTallBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
             If FitTallBox.Text = "False" Then
                 Me.FitTallBox.Text = ""
             End If
@@ -427,18 +427,18 @@ ErrorHandler:
         Dim res As String
 
         '设置纸张类型
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperNo, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperNo, "", "", "")
         ' Only numeric values overwrite the paper state. Title is always replaced, even by an
         ' empty string.
-        If IsNumeric(res) Then Me._printState.Index = CInt(res)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperName, "", "", "")
-        Me._printState.Title = res
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperSizeUnit, "", "", "")
-        If IsNumeric(res) Then Me._printState.DataType = CType(CShort(res), PrinterForms.MeasurementUnit)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperWidth, "", "", "")
-        If IsNumeric(res) Then Me._printState.Width = CInt(res)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperHeight, "", "", "")
-        If IsNumeric(res) Then Me._printState.Alignment = CInt(res)
+        If IsNumeric(res) Then Me._paper.Index = CInt(res)
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperName, "", "", "")
+        Me._paper.Title = res
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperSizeUnit, "", "", "")
+        If IsNumeric(res) Then Me._paper.DataType = CType(CShort(res), PrinterForms.MeasurementUnit)
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperWidth, "", "", "")
+        If IsNumeric(res) Then Me._paper.Width = CInt(res)
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperHeight, "", "", "")
+        If IsNumeric(res) Then Me._paper.Height = CInt(res)
 
         ' The chooser needs at least one loaded form, otherwise its PaperSizes lookup has nothing
         ' to index.
@@ -447,21 +447,21 @@ ErrorHandler:
 
     Private Sub SavePaperSettings(ByRef propsXml As XmlElement)
         Dim propIndex As Integer = 0
-        ' Property slots 14, 23, 17, 16 and 15 receive type, name, unit, height (Alignment) and
+        ' Property slots 14, 23, 17, 16 and 15 receive type, name, unit, height and
         ' width.
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(14), CStr(Me._printState.Index), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(23), Me._printState.Title, "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(17), CStr(CInt(Me._printState.DataType)), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(16), CStr(Me._printState.Alignment), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(15), CStr(Me._printState.Width), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(14), CStr(Me._paper.Index), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(23), Me._paper.Title, "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(17), CStr(CInt(Me._paper.DataType)), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(16), CStr(Me._paper.Height), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(15), CStr(Me._paper.Width), "", "")
     End Sub
 
     Private Sub ShowPaperSettings()
-        Me.PaperSizeBox.Text = Me._printState.Title
+        Me.PaperSizeBox.Text = Me._paper.Title
 
         ' Stored sizes are in hundredths: 21000 shows as "210.00".
-        Me.PaperWidthBox.Text = Format(Me._printState.Width / 100, "######0.00")
-        Me.PaperHeightBox.Text = Format(Me._printState.Alignment / 100, "######0.00")
+        Me.PaperWidthBox.Text = Format(Me._paper.Width / 100, "######0.00")
+        Me.PaperHeightBox.Text = Format(Me._paper.Height / 100, "######0.00")
 
         ' Centimeters are selected whatever DataType was loaded.
         Me.CentimeterRadio.Checked = True

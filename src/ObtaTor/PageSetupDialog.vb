@@ -19,7 +19,7 @@ Partial Friend Class PageSetupDialog
         Dim Title As String
         Dim DataType As PrinterForms.MeasurementUnit
         Dim Width As Integer
-        Dim Alignment As Integer
+        Dim Height As Integer
     End Structure
 
     Private Enum DisplayMode As Integer
