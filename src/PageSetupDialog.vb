@@ -156,8 +156,8 @@ ErrorHandler:
     Private Function BuildPageText(ByVal Rng As String) As String
         Dim DestRng As String
         Dim rngarr() As String
-        Dim intrp As Integer = InStr(1, Rng, ":", CompareMethod.Text)
-        If intrp > 0 Then
+        Dim colonPos As Integer = InStr(1, Rng, ":", CompareMethod.Text)
+        If colonPos > 0 Then
             rngarr = Microsoft.VisualBasic.Split(Rng, ":", , CompareMethod.Text)
         Else
             ReDim rngarr(2)

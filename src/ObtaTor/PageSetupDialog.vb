@@ -27,25 +27,25 @@ Partial Friend Class PageSetupDialog
         Exp = 1
     End Enum
 
-    Private Sub OnGridCellValidating(b As Object, c As DataGridViewCellValidatingEventArgs) Handles Grid.CellValidating
-        Dim ReturnValue As Integer
-        Dim cen As Integer
-        Dim esColumn = Grid.RealColumnIndex(c.ColumnIndex)
+    Private Sub OnGridCellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles Grid.CellValidating
+        Dim row As Integer
+        Dim col As Integer
+        Dim column = Grid.RealColumnIndex(e.ColumnIndex)
         ' Only the address column is checked; edits in every other column pass through
         ' unvalidated.
-        If (esColumn <> GridColumn.Address) Then
+        If (column <> GridColumn.Address) Then
             Exit Sub
         End If
 
         On Error GoTo L0
-        Dim eXls = CStr(c.FormattedValue)
+        Dim address = CStr(e.FormattedValue)
         ' An empty address is accepted, so the cell can be cleared.
-        If String.IsNullOrEmpty(eXls) Then Exit Sub
+        If String.IsNullOrEmpty(address) Then Exit Sub
 
-        Dim ResultString As String = ""
-        If (Not CellAddressHelper.TryParseCell(eXls, ReturnValue, cen, ResultString)) Then
+        Dim errText As String = ""
+        If (Not CellAddressHelper.TryParseCell(address, row, col, errText)) Then
             ' Cancelling keeps focus in the cell until the user types an address that parses.
-            c.Cancel = True
+            e.Cancel = True
             PrintVarLabel.Text = DpiScaler.LocalizeText(33030)
         End If
         Exit Sub
@@ -55,24 +55,24 @@ L0:
     End Sub
 
 
-    Private Sub OnEditWaterMarkClick(b As Object, c As EventArgs) Handles WaterMarkSettingButton.Click
-        Dim eDgn As frmDgn_WaterMarkingSetting
-        Dim a As New ESWaterMarking
+    Private Sub OnEditWaterMarkClick(sender As Object, e As EventArgs) Handles WaterMarkSettingButton.Click
+        Dim editor As frmDgn_WaterMarkingSetting
+        Dim mark As New ESWaterMarking
         ' An existing watermark is passed to the editor as is; a fresh one is kept only when the
         ' editor returns OK.
-        If (_waterMark IsNot Nothing) Then a = _waterMark
-        eDgn = New frmDgn_WaterMarkingSetting
-        If eDgn.ShowAndReturn(a, _expressionContext, True) = DialogResult.OK Then _waterMark = a
+        If (_waterMark IsNot Nothing) Then mark = _waterMark
+        editor = New frmDgn_WaterMarkingSetting
+        If editor.ShowAndReturn(mark, _expressionContext, True) = DialogResult.OK Then _waterMark = mark
 
     End Sub
 
-    Private Sub OnWatermarkTypeClick(b As Object, c As EventArgs) Handles CustomWatermarkRadio.Click, SystemWatermarkRadio.Click, NoWatermarkRadio.Click
+    Private Sub OnWatermarkTypeClick(sender As Object, e As EventArgs) Handles CustomWatermarkRadio.Click, SystemWatermarkRadio.Click, NoWatermarkRadio.Click
         ' Only a text watermark has settings to edit.
         Me.WaterMarkSettingButton.Enabled = Me.CustomWatermarkRadio.Checked
     End Sub
 
 
-    Private Sub OnPreviewClick(b As Object, c As EventArgs) Handles PreviewButton.Click
+    Private Sub OnPreviewClick(sender As Object, e As EventArgs) Handles PreviewButton.Click
 
         If (Not ValidateAndSave()) Then Exit Sub
 
