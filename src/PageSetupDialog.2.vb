@@ -17,19 +17,19 @@ Partial Friend Class PageSetupDialog
 
             Dim index As Integer = 0
             For Each node In lst
-                Grid.Text(index, 1) = node.GetAttribute("PropValue2")
-                Grid.Text(index, 5) = node.GetAttribute("PropValue1")
-                Grid.Text(index, 4) = node.GetAttribute("DisplayValue")
+                Grid.Text(index, GridColumn.Address) = node.GetAttribute("PropValue2")
+                Grid.Text(index, GridColumn.ExpType) = node.GetAttribute("PropValue1")
+                Grid.Text(index, GridColumn.Exp) = node.GetAttribute("DisplayValue")
 
                 ' Column 4 holds the stored form. For type "0" it is converted to display form for
                 ' column 2 using the expression context; other types are shown as stored.
-                If Grid.Text(index, 5) = "0" Then
+                If Grid.Text(index, GridColumn.ExpType) = "0" Then
                     _cellFormatter.TableName = _expressionContext
-                    Grid.Text(index, 2) = _cellFormatter.ToDisplayExpression(Grid.Text(index, 4))
+                    Grid.Text(index, GridColumn.Display) = _cellFormatter.ToDisplayExpression(Grid.Text(index, GridColumn.Exp))
                 Else
-                    Grid.Text(index, 2) = Grid.Text(index, 4)
+                    Grid.Text(index, GridColumn.Display) = Grid.Text(index, GridColumn.Exp)
                 End If
-                Grid.ImageValue(index, 3) = ImageList.Images("delete")
+                Grid.ImageValue(index, GridColumn.Delete) = ImageList.Images("delete")
 
                 index += 1
             Next
@@ -87,7 +87,7 @@ Partial Friend Class PageSetupDialog
             Dim rowIndex As Integer
             rowIndex = Grid.CurrentRowIndex
             _activeTextBox.Text = exp
-            Grid.Text(rowIndex, 1) = exp
+            Grid.Text(rowIndex, GridColumn.Address) = exp
             If Not HasEmptyRow() Then
                 AddRow()
             End If
@@ -106,7 +106,7 @@ SUB_ERR:
     Private Sub HandleDeleteRowClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         Dim colIndex As Integer
         colIndex = Grid.RealColumnIndex(e.ColumnIndex)
-        If colIndex = 3 AndAlso e.RowIndex >= 0 Then
+        If colIndex = GridColumn.Delete AndAlso e.RowIndex >= 0 Then
             Grid.Rows.RemoveAt(e.RowIndex)
             ' Deleting a row can remove the only blank row, so one is added back.
             If Not HasEmptyRow() Then
@@ -118,26 +118,26 @@ SUB_ERR:
         On Error GoTo SUB_ERR
         ' The current column 2 expression is read before the text box is overwritten, so
         ' ShowPrintExp starts from the existing expression.
-        Dim proc As String = Grid.Text(Grid.CurrentRowIndex, 2)
+        Dim proc As String = Grid.Text(Grid.CurrentRowIndex, GridColumn.Display)
         Dim expType As Integer = _cellComboEditor.SelectedValue
 
         _activeTextBox.Text = _cellComboEditor.Text
-        Grid.Text(Grid.CurrentRowIndex, 5) = expType
-        Grid.Text(Grid.CurrentRowIndex, 4) = _cellComboEditor.Text
+        Grid.Text(Grid.CurrentRowIndex, GridColumn.ExpType) = expType
+        Grid.Text(Grid.CurrentRowIndex, GridColumn.Exp) = _cellComboEditor.Text
         ' For type 0 the text box gets proc and column 4 gets showContent as ShowPrintExp leaves
         ' them. For other types both columns hold the combo text.
         If expType = 0 Then
             Dim showContent As String = ""
             ShowPrintExp(_expressionContext, proc, showContent)
             _activeTextBox.Text = proc
-            Grid.Text(Grid.CurrentRowIndex, 4) = showContent
+            Grid.Text(Grid.CurrentRowIndex, GridColumn.Exp) = showContent
         End If
         Exit Sub
 SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
     Private Sub OnEditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles Grid.EditingControlShowing
-        If Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(2) Then
+        If Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(GridColumn.Display) Then
             _activeTextBox = TryCast(e.Control, Windows.Forms.TextBox)
             Dim pnl As Windows.Forms.Panel = TryCast(_activeTextBox.Parent, Windows.Forms.Panel)
             pnl.Controls.Clear()
@@ -150,7 +150,7 @@ SUB_ERR:
             _cellComboEditor.DataSource = _comboItems
             _cellComboEditor.DisplayMember = "text"
             _cellComboEditor.ValueMember = "item"
-            _cellComboEditor.SelectedIndex = FindComboIndex(Grid.Text(Grid.CurrentRowIndex, 5))
+            _cellComboEditor.SelectedIndex = FindComboIndex(Grid.Text(Grid.CurrentRowIndex, GridColumn.ExpType))
             _cellComboEditor.Dock = Windows.Forms.DockStyle.Fill
 
             _cellComboEditor.BringToFront()
@@ -163,7 +163,7 @@ SUB_ERR:
             _activeTextBox.BorderStyle = Windows.Forms.BorderStyle.Fixed3D
             _activeTextBox.Dock = Windows.Forms.DockStyle.Fill
 
-        ElseIf Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(1) Then
+        ElseIf Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(GridColumn.Address) Then
             _activeTextBox = TryCast(e.Control, Windows.Forms.TextBox)
             Dim pnl As Windows.Forms.Panel = TryCast(_activeTextBox.Parent, Windows.Forms.Panel)
             pnl.Controls.Clear()
@@ -188,19 +188,19 @@ SUB_ERR:
         Return -1
     End Function
     Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEndEdit
-        If e.ColumnIndex = Grid.ColumnIndex(1) Then
+        If e.ColumnIndex = Grid.ColumnIndex(GridColumn.Address) Then
             Dim pnl As Windows.Forms.Panel = BulbButton.Parent
             BulbButton.Visible = False
             ' The typed text is copied into the cell, and the button is detached from the editing
             ' panel before the reference is dropped.
-            Grid.Text(e.RowIndex, 1) = _activeTextBox.Text
+            Grid.Text(e.RowIndex, GridColumn.Address) = _activeTextBox.Text
             pnl.Controls.Remove(BulbButton)
             _activeTextBox = Nothing
-        ElseIf e.ColumnIndex = Grid.ColumnIndex(2) Then
+        ElseIf e.ColumnIndex = Grid.ColumnIndex(GridColumn.Display) Then
             If Not _cellComboEditor Is Nothing Then
                 RemoveHandler _cellComboEditor.SelectedIndexChanged, AddressOf OnComboSelectionChanged
                 Dim pnl As Windows.Forms.Panel = _cellComboEditor.Parent
-                Grid.Text(e.RowIndex, 2) = _activeTextBox.Text
+                Grid.Text(e.RowIndex, GridColumn.Display) = _activeTextBox.Text
                 pnl.Controls.Remove(_cellComboEditor)
                 _cellComboEditor = Nothing
                 _activeTextBox = Nothing
@@ -210,9 +210,9 @@ SUB_ERR:
 
     Private Sub UpdateHelpLabel(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEnter
         Select Case Grid.RealColumnIndex(e.ColumnIndex)
-            Case 1
+            Case GridColumn.Address
                 PrintVarLabel.Text = DpiScaler.LocalizeText(33008)
-            Case 2
+            Case GridColumn.Display
                 PrintVarLabel.Text = DpiScaler.LocalizeText(33031)
         End Select
     End Sub
@@ -365,12 +365,12 @@ SUB_ERR:
 
         i3 = Grid.RowCount - 1
         For i2 = 0 To i3
-            If Not Grid.Text(i2, 1) = "" Then
-                If Not Grid.Text(i2, 5) = "" Then
+            If Not Grid.Text(i2, GridColumn.Address) = "" Then
+                If Not Grid.Text(i2, GridColumn.ExpType) = "" Then
                     ' Grid rows are saved as PropType 1 with the row index as PropName. A row is
                     ' skipped when its column 1 or its type in column 5 is empty. LoadGridRows
                     ' reads these rows back by PropType in document order.
-                    SetPropElement(node, 1, i2, Grid.Text(i2, 5), Grid.Text(i2, 1), Grid.Text(i2, 4))
+                    SetPropElement(node, 1, i2, Grid.Text(i2, GridColumn.ExpType), Grid.Text(i2, GridColumn.Address), Grid.Text(i2, GridColumn.Exp))
                 End If
             End If
         Next
@@ -466,7 +466,7 @@ SUB_ERR:
         ' -1 matches neither page target, so ApplyCellSelectorResult sends the picked range to the
         ' current grid row.
         _currentPageTarget = -1
-        OpenCellSelector(_cellSelectorPrefix & "!" & Grid.Text(1))
+        OpenCellSelector(_cellSelectorPrefix & "!" & Grid.Text(GridColumn.Address))
         Exit Sub
 SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)

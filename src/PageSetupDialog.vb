@@ -36,7 +36,7 @@ Partial Friend Class PageSetupDialog
 
         ' A lone row whose column 1 is empty is reused rather than appending a second one.
         If Grid.RowCount = 1 Then
-            If Me.Grid.Text(0, 1) = "" Then
+            If Me.Grid.Text(0, GridColumn.Address) = "" Then
                 Me.Grid.SelectedRow(0)
             Else
                 Me.Grid.RowCount = Me.Grid.RowCount + 1
@@ -46,7 +46,7 @@ Partial Friend Class PageSetupDialog
             Me.Grid.RowCount = Me.Grid.RowCount + 1
             Me.Grid.SelectedRow(Me.Grid.RowCount - 1)
         End If
-        Me.Grid.ImageValue(Me.Grid.CurrentRowIndex, 3) = Me.ImageList.Images("delete")
+        Me.Grid.ImageValue(Me.Grid.CurrentRowIndex, GridColumn.Delete) = Me.ImageList.Images("delete")
     End Sub
 
     '判断grouplevels有效行,返回有效行存在标识
@@ -54,7 +54,7 @@ Partial Friend Class PageSetupDialog
         Dim iRowId As Integer
         ' Row 0 is never checked. A row counts as empty only when both columns 1 and 2 are blank.
         For iRowId = 1 To Me.Grid.RowCount - 1
-            If Me.Grid.Text(iRowId, 1) = "" And Me.Grid.Text(iRowId, 2) = "" Then
+            If Me.Grid.Text(iRowId, GridColumn.Address) = "" And Me.Grid.Text(iRowId, GridColumn.Display) = "" Then
                 Return True
             End If
         Next
