@@ -327,7 +327,7 @@ SUB_ERR:
             str1 = "2"
         End If
 
-        SetPropElement(node, i1, PrinterForms.PropertyNames(3), str1)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eOrientation), str1)
         ReDim s(3)
         s(0) = CmToPoints(MarginLeftBox.Text)
         s(1) = CmToPoints(MarginTopBox.Text)
@@ -335,32 +335,32 @@ SUB_ERR:
         s(3) = CmToPoints(MarginBottomBox.Text)
         ' The four margins are saved in the fixed order left|top|right|bottom.
         str1 = Join(s, "|")
-        SetPropElement(node, i1, PrinterForms.PropertyNames(2), str1)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eMargin), str1)
         str1 = IIf(IgnoreColorCheck.Checked, "1", "0")
-        SetPropElement(node, i1, PrinterForms.PropertyNames(7), str1)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eIgnoreColor), str1)
 
         ' The paper is written where the sheet has one or the user chose one: a sheet without
         ' paper gets no PaperSize 0 and no 0 x 0 size.
         If _isChanged OrElse _paper.Index <> 0 OrElse _paper.Title <> "" Then
             SavePaperSettings(node)
         End If
-        SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(ZoomType0Radio.Checked, ZoomBox.Text, "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(27), FitWideBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(28), FitTallBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eZoom), IIf(ZoomType0Radio.Checked, ZoomBox.Text, "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eFitToPagesWide), FitWideBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eFitToPagesTall), FitTallBox.Text)
 
-        SetPropElement(node, i1, PrinterForms.PropertyNames(0), HeaderBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(1), FooterBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(24), IIf(FooterFixedCheck.Checked, "1", "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(25), IIf(ReportFooterFixedCheck.Checked, "1", "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(5), WebHeaderTextBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(6), WebFooterTextBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(18), IIf(OverprintCheckBox.Checked, "1", "0"), _printFieldIds, PrintFieldsTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePageHeader), HeaderBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePageFooter), FooterBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eFooterFixed), IIf(FooterFixedCheck.Checked, "1", "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eRptFooterFixed), IIf(ReportFooterFixedCheck.Checked, "1", "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eWebPageHeader), WebHeaderTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eWebPageFooter), WebFooterTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eOverprint), IIf(OverprintCheckBox.Checked, "1", "0"), _printFieldIds, PrintFieldsTextBox.Text)
         If OverprintCheckBox.CheckState = CheckState.Unchecked Then
-            SetPropElement(node, i1, PrinterForms.PropertyNames(20), NotPrintAreaCombo.ItemData, _notPrintFieldIds, NotPrintFieldsTextBox.Text)
+            SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eNotPrint_rngType), NotPrintAreaCombo.ItemData, _notPrintFieldIds, NotPrintFieldsTextBox.Text)
         Else
             ' With overprint on, the non-print combo, field ids and names are ignored and fixed values
             ' are written instead.
-            SetPropElement(node, i1, PrinterForms.PropertyNames(20), "2", "", "")
+            SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eNotPrint_rngType), "2", "", "")
         End If
 
         i3 = Grid.RowCount - 1
@@ -375,7 +375,7 @@ SUB_ERR:
             End If
         Next
 
-        SetPropElement(node, i1, PrinterForms.PropertyNames(26), IIf(RefreshHeightCheckBox.Checked, "1", "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eRefreshHeight), IIf(RefreshHeightCheckBox.Checked, "1", "0"))
 
         If NoWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "0")

@@ -449,11 +449,11 @@ ErrorHandler:
         Dim propIndex As Integer = 0
         ' Property slots 14, 23, 17, 16 and 15 receive type, name, unit, height and
         ' width.
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(14), CStr(Me._paper.Index), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(23), Me._paper.Title, "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(17), CStr(CInt(Me._paper.DataType)), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(16), CStr(Me._paper.Height), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(15), CStr(Me._paper.Width), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperNo), CStr(Me._paper.Index), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperName), Me._paper.Title, "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperSizeUnit), CStr(CInt(Me._paper.DataType)), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperHeight), CStr(Me._paper.Height), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperWidth), CStr(Me._paper.Width), "", "")
     End Sub
 
     Private Sub ShowPaperSettings()
