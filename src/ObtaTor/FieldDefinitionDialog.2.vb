@@ -20,8 +20,7 @@ Partial Friend Class FieldDefinitionDialog
     Private WithEvents CancelButton As MetroFramework.Controls.MetroButton
     Private WithEvents NextButton As MetroFramework.Controls.MetroButton
     Private WithEvents PreviousButton As MetroFramework.Controls.MetroButton
-    Private WithEvents SecondLineLabel As MetroFramework.Controls.MetroLabel
-    Private WithEvents SecondLabel As MetroFramework.Controls.MetroLabel
+    Private WithEvents DividerLine As MetroFramework.Controls.MetroLabel
     Private WithEvents NameButton As MetroFramework.Controls.MetroButton
     Private WithEvents StyleButton As MetroFramework.Controls.MetroButton
     Private WithEvents ToDownCheck As MetroFramework.Controls.MetroCheckBox

@@ -13,7 +13,7 @@ Partial Friend Class FieldDefinitionDialog
 		Dim DataGridViewCellStyle4 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
 		Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
 		Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FieldDefinitionDialog))
-		Me.SecondLabel = New MetroFramework.Controls.MetroLabel()
+		Me.Label2Hint = New MetroFramework.Controls.MetroLabel()
 		Me.NameButton = New MetroFramework.Controls.MetroButton()
 		Me.StyleButton = New MetroFramework.Controls.MetroButton()
 		Me.ToDownCheck = New MetroFramework.Controls.MetroCheckBox()
@@ -27,7 +27,7 @@ Partial Friend Class FieldDefinitionDialog
 		Me.CancelButton = New MetroFramework.Controls.MetroButton()
 		Me.NextButton = New MetroFramework.Controls.MetroButton()
 		Me.PreviousButton = New MetroFramework.Controls.MetroButton()
-		Me.SecondLineLabel = New MetroFramework.Controls.MetroLabel()
+		Me.DividerLine = New MetroFramework.Controls.MetroLabel()
 		Me.PreviewPicture0 = New System.Windows.Forms.PictureBox()
 		Me.Label4Hint = New MetroFramework.Controls.MetroLabel()
 		Me.CellsBox0 = New MetroFramework.Controls.MetroTextBox()
@@ -97,12 +97,12 @@ Partial Friend Class FieldDefinitionDialog
 		Me.StyleGroup.SuspendLayout()
 		Me.SuspendLayout()
 		'
-		'SecondLabel
+		'Label2Hint
 		'
-		Me.SecondLabel.Location = New System.Drawing.Point(0, 23)
-		Me.SecondLabel.Name = "Label2"
-		Me.SecondLabel.Size = New System.Drawing.Size(100, 23)
-		Me.SecondLabel.TabIndex = 0
+		Me.Label2Hint.Location = New System.Drawing.Point(0, 23)
+		Me.Label2Hint.Name = "Label2"
+		Me.Label2Hint.Size = New System.Drawing.Size(100, 23)
+		Me.Label2Hint.TabIndex = 0
 		'
 		'NameButton
 		'
@@ -295,15 +295,15 @@ Partial Friend Class FieldDefinitionDialog
 		Me.PreviousButton.Text = "<上一步"
 		Me.PreviousButton.UseSelectable = True
 		'
-		'SecondLineLabel
+		'DividerLine
 		'
-		Me.SecondLineLabel.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
+		Me.DividerLine.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
 			Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-		Me.SecondLineLabel.BackColor = System.Drawing.SystemColors.ScrollBar
-		Me.SecondLineLabel.Location = New System.Drawing.Point(8, 327)
-		Me.SecondLineLabel.Name = "Line2"
-		Me.SecondLineLabel.Size = New System.Drawing.Size(563, 1)
-		Me.SecondLineLabel.TabIndex = 33
+		Me.DividerLine.BackColor = System.Drawing.SystemColors.ScrollBar
+		Me.DividerLine.Location = New System.Drawing.Point(8, 327)
+		Me.DividerLine.Name = "Line2"
+		Me.DividerLine.Size = New System.Drawing.Size(563, 1)
+		Me.DividerLine.TabIndex = 33
 		'
 		'PreviewPicture0
 		'
@@ -1286,7 +1286,7 @@ Partial Friend Class FieldDefinitionDialog
 		Me.Controls.Add(Me.CancelButton)
 		Me.Controls.Add(Me.NextButton)
 		Me.Controls.Add(Me.PreviousButton)
-		Me.Controls.Add(Me.SecondLineLabel)
+		Me.Controls.Add(Me.DividerLine)
 		Me.Controls.Add(Me.PicturePanel)
 		Me.Controls.Add(Me.PreviewPicture1)
 		Me.Controls.Add(Me.PreviewPicture0)
