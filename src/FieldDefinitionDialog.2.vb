@@ -602,7 +602,7 @@ errHand:
         ' Column 0 holds the row check boxes.
         If (e.ColumnIndex = 0) Then     '只有位于第一列时才应用
 
-            Me.UpdateDeleteButton()
+            Me.UpdateSetDataTypeButton()
 
         End If
     End Sub
@@ -611,12 +611,12 @@ errHand:
     Private Sub OnHeaderCheckChanged(ByVal sender As Object, ByVal e As DataGridViewCheckBoxHeaderEventArgs) Handles Grid.CheckBoxHeaderClicked
         If (e.ColumnIndex = 0) Then     '只有位于第一列时才应用
 
-            Me.UpdateDeleteButton()
+            Me.UpdateSetDataTypeButton()
 
         End If
     End Sub
 
-    Private Sub UpdateDeleteButton()
+    Private Sub UpdateSetDataTypeButton()
         Dim b As Boolean = False
         ' The button is enabled as soon as any row is checked. Scanning stops at the first one
         ' found.

@@ -506,15 +506,15 @@ LocErr:
         End If
     End Sub
 
-    Private Sub OnModeOneChecked(sender As Object, e As EventArgs) Handles NewOption.Click
+    Private Sub OnNewOptionClick(sender As Object, e As EventArgs) Handles NewOption.Click
         ApplyMode(0)
     End Sub
 
-    Private Sub OnModeTwoChecked(sender As Object, e As EventArgs) Handles AddOption.Click
+    Private Sub OnAddOptionClick(sender As Object, e As EventArgs) Handles AddOption.Click
         ApplyMode(1)
     End Sub
 
-    Private Sub OnModeThreeChecked(sender As Object, e As EventArgs) Handles MapOption.Click
+    Private Sub OnMapOptionClick(sender As Object, e As EventArgs) Handles MapOption.Click
         ApplyMode(2)
     End Sub
 

@@ -160,7 +160,7 @@ local_err:
 	End Sub
 
 
-	Private Sub ValidateNumericInput(sender As Object, e As EventArgs) Handles SelTableButton.Click
+	Private Sub SelectMapTable(sender As Object, e As EventArgs) Handles SelTableButton.Click
 		On Error GoTo local_err
 
 		Dim strRef As String = ""
@@ -180,7 +180,7 @@ local_err:
 		ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
 	End Sub
 
-	Private Sub LoadTabStyle(sender As Object, e As EventArgs) Handles RtTabCombo.SelectedIndexChanged
+	Private Sub LoadRtTable(sender As Object, e As EventArgs) Handles RtTabCombo.SelectedIndexChanged
 		On Error GoTo local_err
 
         _currentRtTable = _rtTables.Item(RtTabCombo.Text)
@@ -475,7 +475,7 @@ local_err:
         LoadTablesForStyle(_tabStyle)
 	End Sub
 
-	Private Sub FillEmptyNames(sender As Object, e As EventArgs) Handles SetDataTypeButton.Click
+	Private Sub ApplyDataType(sender As Object, e As EventArgs) Handles SetDataTypeButton.Click
         Dim iRows As Integer, i As Integer
 
 		Dim strFldName As String = DataTypeCombo.Text
