@@ -326,9 +326,9 @@ errHand:
             .SheetId = _sheetId
             .Name = Me.TableNameBox.Text
             .Style = _tabStyle
-            ' Extension flags are set only when _hasChanges is False; otherwise the table keeps
+            ' Extension flags are set only when _isSimple is False; otherwise the table keeps
             ' its defaults.
-            If Not _hasChanges Then
+            If Not _isSimple Then
                 If _tabStyle = ObtaTor.CESEnum_TabStyle.byRow Then
                     .ExtDownward = Me.ToDownCheck0.Checked
                 ElseIf _tabStyle = ObtaTor.CESEnum_TabStyle.byCol Then

@@ -35,14 +35,14 @@ Partial Friend Class FieldDefinitionDialog
 		_rtId = sRtId
 		_baseName = sRtCaption
 		_sheetXml = sRptName
-		_hasChanges = bModify
+		_isSimple = bModify
 		MyBase.ShowAndReturn()
 
 		Select Case Me.DialogResult
 		Case System.Windows.Forms.DialogResult.OK
-			' iSheetId gets the id that CommitChanges stored in _rowCount, which is the positive
+			' iSheetId gets the id that CommitChanges stored in _definedTableId, which is the positive
 			' result of create, add or map.
-			iSheetId = _rowCount
+			iSheetId = _definedTableId
 		End Select
 
 		ShowMapDialog = Me.DialogResult
@@ -64,7 +64,7 @@ Partial Friend Class FieldDefinitionDialog
 		' Only a positive result raises the template version and closes the dialog. SaveMap
 		' returns 0 when it fails, so the dialog stays open.
 		If iRet > 0 Then
-			_rowCount = iRet
+			_definedTableId = iRet
 			oRtRefRepo.Connect(SessionContext.ConnState, "", "")
 			If Not oRtRefRepo.IncrementVer(_rtId) Then
                 ErrorControl.EchoError(oRtRefRepo.ErrNumber, oRtRefRepo.ErrDescription, Me.Text, True, 0)
@@ -86,9 +86,9 @@ Partial Friend Class FieldDefinitionDialog
 				.SheetId = _sheetId
 				.Name = TableNameBox.Text
                 .Style = _tabStyle
-                ' Growth flags are copied only when not modifying. In that mode _tabStyle is
+                ' Growth flags are copied only when not simple. For a simple table _tabStyle is
                 ' simple, set on load, and none of these branches would apply.
-                If Not _hasChanges Then
+                If Not _isSimple Then
                     If _tabStyle = CESEnum_TabStyle.byRow Then
                         .ExtDownward = ToDownCheck0.Checked
                     ElseIf _tabStyle = CESEnum_TabStyle.byCol Then
@@ -311,7 +311,7 @@ local_err:
 
 	Private Sub GoNext(sender As Object, e As EventArgs) Handles NextButton.Click
 		On Error GoTo local_err
-		If _isLoaded Then
+		If _atFinalStep Then
 			CommitChanges()
 			Exit Sub
 		End If
@@ -339,8 +339,8 @@ local_err:
 	Private Sub GoPrevious(sender As Object, e As EventArgs) Handles PreviousButton.Click
 		If _pageIndex = 2 Then
 			' Page 2 can be reached from page 0 or page 1. Back therefore returns to the start
-			' page, _colCount, and not to page 1.
-			_pageIndex = _colCount
+			' page, _firstPage, and not to page 1.
+			_pageIndex = _firstPage
 		Else
 			_pageIndex = _pageIndex - 1
 		End If
@@ -350,7 +350,7 @@ local_err:
         NextButton.Enabled = True
 		' The dialog leaves the final step, so the next Next click moves forward again instead of
 		' committing.
-		_isLoaded = False
+		_atFinalStep = False
 	End Sub
 
 	Private Sub ResetPanelBorders()
@@ -391,13 +391,13 @@ local_err:
             NextButton.Text = DpiScaler.LocalizeText("R9")
             ' On the final step Next changes to its finish text, and the next click commits
             ' through GoNext.
-            _isLoaded = True
+            _atFinalStep = True
         Else
             NextButton.Text = DpiScaler.LocalizeText("R31")
         End If
 
-        ' The start page (_colCount) is the first step, so Previous is disabled there.
-        PreviousButton.Enabled = (_pageIndex > _colCount)
+        ' The start page (_firstPage) is the first step, so Previous is disabled there.
+        PreviousButton.Enabled = (_pageIndex > _firstPage)
 
         Me.Refresh()
 
@@ -419,7 +419,7 @@ local_err:
 	Private Sub UpdateTitle(ByVal iStep As Integer)
 		' Pages 0 and 1 are both the first step, so the title shows step 1 for page 0.
 		If iStep = 0 Then iStep = 1
-		If _hasChanges Then
+		If _isSimple Then
 			Me.Text = ErrorControl.ErrMsg(35700, iStep)
 		Else
 			Me.Text = ErrorControl.ErrMsg(35730, iStep)
@@ -505,17 +505,17 @@ local_err:
 		DataTypePanel.BorderStyle = System.Windows.Forms.BorderStyle.None
 
 		Call ResetPanelBorders()
-		' When modifying, the dialog starts at page 0 with a simple table. Otherwise it starts at
+		' For a simple table the dialog starts at page 0 with the simple style. Otherwise it starts at
 		' page 1 with row style picked by default.
-		If _hasChanges Then
-			_colCount = 0
+		If _isSimple Then
+			_firstPage = 0
 			_tabStyle = CESEnum_TabStyle.simple
 			TableNameBox.Text = _baseName & DpiScaler.LocalizeText("R35715")
 		Else
-			_colCount = 1
+			_firstPage = 1
 			TableNameBox.Text = _baseName & DpiScaler.LocalizeText("R35729")
 		End If
-		_pageIndex = _colCount
+		_pageIndex = _firstPage
 
 		ShowCurrentStep()
 		Call InterpretCells(0)
@@ -525,8 +525,8 @@ local_err:
 		' option was already checked.
 		NewOption.Checked = False
 		NewOption.Checked = True
-		If _hasChanges Then
-            ' The default direction when modifying is NameButton1, which is "left".
+		If _isSimple Then
+            ' The default direction for a simple table is NameButton1, which is "left".
             SetDirectionName(NameButton1, New System.EventArgs)
             LoadTablesForStyle(CESEnum_TabStyle.simple)
         Else

@@ -84,7 +84,7 @@ Partial Friend Class FieldDefinitionDialog
 
 	Private Const _styleCount As Short = 4
 	Private _pageIndex As Integer
-	Private _isLoaded As Boolean
+	Private _atFinalStep As Boolean
 	''' <summary>
 	''' 0 is the initial id until one is assigned.
 	''' </summary>
@@ -92,9 +92,9 @@ Partial Friend Class FieldDefinitionDialog
 	Private _sheetXml As String
 	Private _rtId As String
 	Private _baseName As String
-	Private _hasChanges As Boolean
-	Private _rowCount As Integer
-	Private _colCount As Integer
+	Private _isSimple As Boolean
+	Private _definedTableId As Integer
+	Private _firstPage As Integer
 	Private _sheetId As Integer
 
 	''' <summary>
