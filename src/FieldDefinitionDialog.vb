@@ -43,8 +43,8 @@ Partial Friend Class FieldDefinitionDialog
         End With
         ' Column 4 gets the domain list only in the other layout. With bForCross it is copied from
         ' the picked field, and SetColumnsForMode(True) makes it read-only.
-        If Not bForCross Then Grid.SetDropDown(4, _domainNames)
-        Grid.SetDropDown(8, _baseTypeNames)  '数据列可选的数据域
+        If Not bForCross Then Grid.SetDropDown(GridColumn.DataType, _domainNames)
+        Grid.SetDropDown(GridColumn.Std, _baseTypeNames)  '数据列可选的数据域
     End Sub
 
     ''' <summary>
@@ -117,8 +117,8 @@ LocErr:
             Else
                 sFldName = NameValidator.StripSpecialChars(otXMLE_Fld.GetAttribute(sBaseFldSet), "")
             End If
-            Grid.Text(nRowIdx + b, 1) = sAddress
-            Grid.Text(nRowIdx + b, 2) = sFldName
+            Grid.Text(nRowIdx + b, GridColumn.Rng) = sAddress
+            Grid.Text(nRowIdx + b, GridColumn.Name) = sFldName
             ' FillFieldForRow must follow this. In map mode it overwrites the guessed columns 4, 5
             ' and 9 with the matched database field.
             FillDomainForRow(nRowIdx + b)
@@ -139,11 +139,11 @@ LocErr:
         ' to domain 0. Example: pattern "date,time" matches "StartTime".
         If Me._dataDomains.Count = 0 Then Exit Sub
         '取字段名
-        Dim sFldName As String = Grid.Text(nRow, 2)
+        Dim sFldName As String = Grid.Text(nRow, GridColumn.Name)
         If sFldName = "" Then Exit Sub
 
         '已知名称放入第二列来创建域
-        Dim sDataDomain As String = Grid.Text(nRow, 4)
+        Dim sDataDomain As String = Grid.Text(nRow, GridColumn.DataType)
         ' A domain already in column 4 is kept, so only blank rows are guessed.
         If sDataDomain <> "" Then
             Exit Sub
@@ -174,9 +174,9 @@ LocErr:
             otDomain = Me._dataDomains.Item(0)
         End If
 
-        Grid.Text(nRow, 4) = otDomain.Name '数据域名
-        Grid.Text(nRow, 9) = CInt(otDomain.BaseType)
-        Grid.Text(nRow, 5) = otDomain.InnerType
+        Grid.Text(nRow, GridColumn.DataType) = otDomain.Name '数据域名
+        Grid.Text(nRow, GridColumn.BaseType) = CInt(otDomain.BaseType)
+        Grid.Text(nRow, GridColumn.InnerType) = otDomain.InnerType
     End Sub
 
 
@@ -197,11 +197,11 @@ LocErr:
                 ' Option Compare Text makes this name match case-insensitive. Only the first
                 ' matching field is used.
                 If oField.Name = sRealName Then
-                    Grid.Text(nRow, 11) = oField.RealName
-                    Grid.Text(nRow, 3) = oField.Name
-                    Grid.Text(nRow, 4) = oField.DataType
-                    Grid.Text(nRow, 5) = oField.InnerType
-                    Grid.Text(nRow, 9) = CInt(oField.BaseType)
+                    Grid.Text(nRow, GridColumn.RealName) = oField.RealName
+                    Grid.Text(nRow, GridColumn.MapFld) = oField.Name
+                    Grid.Text(nRow, GridColumn.DataType) = oField.DataType
+                    Grid.Text(nRow, GridColumn.InnerType) = oField.InnerType
+                    Grid.Text(nRow, GridColumn.BaseType) = CInt(oField.BaseType)
                     Exit Sub
                 End If
                 oField = Nothing
@@ -230,13 +230,13 @@ LocErr:
             Dim nRow As Integer = CInt(nRowIdx + b)
             ' Head mark 1 marks a row-direction field, as for the row headers in FillCrossRows.
             If _tabStyle = ObtaTor.CESEnum_TabStyle.cross Then
-                Grid.Text(nRow, 12) = 1
+                Grid.Text(nRow, GridColumn.Headmark) = 1
             End If
             If Not _currentRtTable Is Nothing AndAlso _currentRtTable.Style = CESEnum_TabStyle.overShortTable_Columns Then
-                Grid.Text(nRow, 12) = 1
+                Grid.Text(nRow, GridColumn.Headmark) = 1
             End If
-            Grid.Text(nRow, 1) = sCellAdrees
-            Grid.Text(nRow, 2) = sFld
+            Grid.Text(nRow, GridColumn.Rng) = sCellAdrees
+            Grid.Text(nRow, GridColumn.Name) = sFld
             FillDomainForRow(nRow)
             FillFieldForRow(nRow, sFld)
 
@@ -265,13 +265,13 @@ LocErr:
 
             Dim nRow As Integer = CInt(nRowIdx + 1 + b)
             If _tabStyle = ObtaTor.CESEnum_TabStyle.cross Then
-                Grid.Text(nRow - 1, 12) = 2
+                Grid.Text(nRow - 1, GridColumn.Headmark) = 2
             End If
             If Not _currentRtTable Is Nothing AndAlso _currentRtTable.Style = CESEnum_TabStyle.overShortTable_Columns Then
-                Grid.Text(nRow - 1, 12) = 2
+                Grid.Text(nRow - 1, GridColumn.Headmark) = 2
             End If
-            Grid.Text(nRow - 1, 1) = sAddress
-            Grid.Text(nRow - 1, 2) = sName
+            Grid.Text(nRow - 1, GridColumn.Rng) = sAddress
+            Grid.Text(nRow - 1, GridColumn.Name) = sName
             FillDomainForRow(nRow - 1)
             FillFieldForRow(nRow - 1, sName)
         Next
@@ -312,9 +312,9 @@ LocErr:
             nCol = nC1 - nMax + nRow - 1
             sAdr = CellAddressHelper.FormatRange(nR1, nCol, nR2, nCol)
             ibk = ibk + 1
-            Grid.Text(ibk, 1) = sAdr
-            Grid.Text(ibk, 2) = DpiScaler.LocalizeText("R35738") & nRow
-            Grid.Text(ibk, 12) = 1
+            Grid.Text(ibk, GridColumn.Rng) = sAdr
+            Grid.Text(ibk, GridColumn.Name) = DpiScaler.LocalizeText("R35738") & nRow
+            Grid.Text(ibk, GridColumn.Headmark) = 1
             FillDomainForRow(ibk)
         Next
         ' Column headers: nMax is iRows capped at the nR1 - 1 rows above the data. Example: nR1 4
@@ -330,17 +330,17 @@ LocErr:
             nRow = nR1 - nMax + nCol - 1
             sAdr = CellAddressHelper.FormatRange(nRow, nColTmp, nRow, nC2)
             ibk = ibk + 1
-            Grid.Text(ibk, 1) = sAdr
-            Grid.Text(ibk, 2) = DpiScaler.LocalizeText("R35739") & nCol
-            Grid.Text(ibk, 12) = 2
+            Grid.Text(ibk, GridColumn.Rng) = sAdr
+            Grid.Text(ibk, GridColumn.Name) = DpiScaler.LocalizeText("R35739") & nCol
+            Grid.Text(ibk, GridColumn.Headmark) = 2
             FillDomainForRow(ibk)
         Next
         '记住数字顺序所在的Cells
         Grid.RowCount = Grid.RowCount + 1
         ibk = ibk + 1
-        Grid.Text(ibk, 1) = otXMLE_Fld.GetAttribute("rng")
-        Grid.Text(ibk, 2) = DpiScaler.LocalizeText("R35740")
-        Grid.Text(ibk, 12) = 0
+        Grid.Text(ibk, GridColumn.Rng) = otXMLE_Fld.GetAttribute("rng")
+        Grid.Text(ibk, GridColumn.Name) = DpiScaler.LocalizeText("R35740")
+        Grid.Text(ibk, GridColumn.Headmark) = 0
         FillDomainForRow(ibk)
 
 
@@ -465,21 +465,21 @@ LocErr:
         On Error GoTo LocErr
 
         Select Case nCol
-            Case 3
+            Case GridColumn.MapFld
                 If Me._dbTable IsNot Nothing Then
                     ' vv, the value chosen in column 3, is the key into _dbTable.Fields.
                     Dim otFld As Object = Me._dbTable.Fields.Item(vv)
-                    Grid.Text(nRow, 2) = otFld.Name '字段名
-                    Grid.Text(nRow, 11) = otFld.RealName '字段真实名
-                    Grid.Text(nRow, 4) = otFld.DataType '字段类型
-                    Grid.Text(nRow, 5) = otFld.InnerType  '字段实现类型
-                    Grid.Text(nRow, 9) = otFld.BaseType
+                    Grid.Text(nRow, GridColumn.Name) = otFld.Name '字段名
+                    Grid.Text(nRow, GridColumn.RealName) = otFld.RealName '字段真实名
+                    Grid.Text(nRow, GridColumn.DataType) = otFld.DataType '字段类型
+                    Grid.Text(nRow, GridColumn.InnerType) = otFld.InnerType  '字段实现类型
+                    Grid.Text(nRow, GridColumn.BaseType) = otFld.BaseType
                     otFld = Nothing
                 End If
                 ' Runs after the copy, so columns 9 and 5 end up taken from the domain named by
                 ' the field's DataType. When that lookup gives Nothing they become 0 and "".
                 RefreshCellDomain(nRow)
-            Case 4
+            Case GridColumn.DataType
                 RefreshCellDomain(nRow)
         End Select
         Exit Sub
@@ -488,7 +488,7 @@ LocErr:
     End Sub
 
     Private Sub RefreshCellDomain(ByVal nRow As Integer)
-        Dim sDomainName As String = Grid.EditedFormattedValue(nRow, 4)
+        Dim sDomainName As String = Grid.EditedFormattedValue(nRow, GridColumn.DataType)
 
         If sDomainName = "" Then
             Exit Sub
@@ -498,11 +498,11 @@ LocErr:
         ' An unknown domain resets the base type to 0 and clears the inner type rather than
         ' keeping the old values.
         If otDomain Is Nothing Then
-            Grid.Text(nRow, 9) = 0 '基本字段类型
-            Grid.Text(nRow, 5) = ""
+            Grid.Text(nRow, GridColumn.BaseType) = 0 '基本字段类型
+            Grid.Text(nRow, GridColumn.InnerType) = ""
         Else
-            Grid.Text(nRow, 9) = CInt(otDomain.BaseType) '基本字段类型
-            Grid.Text(nRow, 5) = otDomain.InnerType '分组 这里分组是指具体数据类型组：如varchar2,number等
+            Grid.Text(nRow, GridColumn.BaseType) = CInt(otDomain.BaseType) '基本字段类型
+            Grid.Text(nRow, GridColumn.InnerType) = otDomain.InnerType '分组 这里分组是指具体数据类型组：如varchar2,number等
         End If
     End Sub
 
@@ -540,17 +540,17 @@ LocErr:
         If bNewTable Then
             ' True is passed for map mode by both callers. Column 3 is then shown for picking a
             ' database field, and columns 2 and 4 lock because they are copied from that field.
-            Grid.Columns(Grid.ColumnIndex(3)).Width = 120
-            Grid.Columns(Grid.ColumnIndex(3)).Visible = True
+            Grid.Columns(Grid.ColumnIndex(GridColumn.MapFld)).Width = 120
+            Grid.Columns(Grid.ColumnIndex(GridColumn.MapFld)).Visible = True
 
-            Grid.Columns(Grid.ColumnIndex(2)).ReadOnly = True
-            Grid.Columns(Grid.ColumnIndex(4)).ReadOnly = True
+            Grid.Columns(Grid.ColumnIndex(GridColumn.Name)).ReadOnly = True
+            Grid.Columns(Grid.ColumnIndex(GridColumn.DataType)).ReadOnly = True
         Else
-            Grid.Columns(Grid.ColumnIndex(3)).Width = 0
-            Grid.Columns(Grid.ColumnIndex(3)).Visible = False
+            Grid.Columns(Grid.ColumnIndex(GridColumn.MapFld)).Width = 0
+            Grid.Columns(Grid.ColumnIndex(GridColumn.MapFld)).Visible = False
 
-            Grid.Columns(Grid.ColumnIndex(2)).ReadOnly = False
-            Grid.Columns(Grid.ColumnIndex(4)).ReadOnly = False
+            Grid.Columns(Grid.ColumnIndex(GridColumn.Name)).ReadOnly = False
+            Grid.Columns(Grid.ColumnIndex(GridColumn.DataType)).ReadOnly = False
         End If
     End Sub
     Private Sub OnRadioChanged(sender As Object, e As EventArgs) Handles AddOption.CheckedChanged, MapOption.CheckedChanged, NewOption.CheckedChanged
@@ -599,20 +599,20 @@ LocErr:
 
                     otFld = Me._currentRtTable.Fields.Item(idx)
                     With otFld
-                        Grid.Text(idx, 1) = .DataRng
-                        Grid.Text(idx, 2) = .Name
-                        Grid.Text(idx, 3) = .Name
-                        Grid.Text(idx, 4) = .DataType
+                        Grid.Text(idx, GridColumn.Rng) = .DataRng
+                        Grid.Text(idx, GridColumn.Name) = .Name
+                        Grid.Text(idx, GridColumn.MapFld) = .Name
+                        Grid.Text(idx, GridColumn.DataType) = .DataType
 
-                        Grid.Text(idx, 6) = .NotNull
+                        Grid.Text(idx, GridColumn.NotNull) = .NotNull
                         ' A standard id is shown only when the field has exactly one standard.
                         If .FldStdList.Count = 1 Then
-                            Grid.Text(idx, 8) = .FldStdList.Item(0).StdId
+                            Grid.Text(idx, GridColumn.Std) = .FldStdList.Item(0).StdId
                         End If
-                        Grid.Text(idx, 10) = .Id
-                        Grid.Text(idx, 12) = .HeadMark
-                        Grid.Text(idx, 5) = .InnerType
-                        Grid.Text(idx, 9) = CInt(.BaseType)
+                        Grid.Text(idx, GridColumn.RtfId) = .Id
+                        Grid.Text(idx, GridColumn.Headmark) = .HeadMark
+                        Grid.Text(idx, GridColumn.InnerType) = .InnerType
+                        Grid.Text(idx, GridColumn.BaseType) = CInt(.BaseType)
                     End With
                     otFld = Nothing
                     Grid.Rows(idx).ReadOnly = True

@@ -143,7 +143,7 @@ local_err:
 		NameButton3.BackColor = Me.BackColor
 		NameButton4.BackColor = Me.BackColor
 
-		sender.backcolor = System.Drawing.ColorTranslator.FromOle(&HFFFF00)
+		sender.backcolor = System.Drawing.ColorTranslator.FromOle(_highlightColor)
 
 		Select Case iDir
 			Case 1
@@ -265,7 +265,7 @@ local_err:
         Next
 
 		' Column 3 of the grid offers the field names of the chosen database table.
-		Grid.SetDropDown(3, arr)
+		Grid.SetDropDown(GridColumn.MapFld, arr)
 
 		Exit Sub
 local_err:
@@ -431,7 +431,7 @@ local_err:
 		StyleButton1.BackColor = Me.BackColor
 		StyleButton2.BackColor = Me.BackColor
 
-		sender.backcolor = System.Drawing.ColorTranslator.FromOle(&HFFFF00)
+		sender.backcolor = System.Drawing.ColorTranslator.FromOle(_highlightColor)
 
 		' Every style control is reset first, so only the controls for the chosen style end up
 		' enabled. Each style starts with its growth directions checked.
@@ -490,8 +490,8 @@ local_err:
 		For i = 0 To iRows - 1
             ' Only checked rows whose column 10 is empty get the combo text in column 4. Each
             ' changed row then has its domain refreshed.
-            If Len(Grid.Text(i, 10)) = 0 AndAlso Grid.Checked(i) Then
-                    Grid.Text(i, 4) = strFldName
+            If Len(Grid.Text(i, GridColumn.RtfId)) = 0 AndAlso Grid.Checked(i) Then
+                    Grid.Text(i, GridColumn.DataType) = strFldName
                     RefreshCellDomain(i)
 			End If
 		Next
