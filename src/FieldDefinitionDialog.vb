@@ -44,7 +44,7 @@ Partial Friend Class FieldDefinitionDialog
         ' Column 4 gets the domain list only in the other layout. With bForCross it is copied from
         ' the picked field, and SetColumnsForMode(True) makes it read-only.
         If Not bForCross Then Grid.SetDropDown(GridColumn.DataType, _domainNames)
-        Grid.SetDropDown(GridColumn.Std, _baseTypeNames)  '数据列可选的数据域
+        Grid.SetDropDown(GridColumn.Std, _standardNames)  '数据列可选的数据域
     End Sub
 
     ''' <summary>

@@ -520,7 +520,7 @@ local_err:
 		ShowCurrentStep()
 		Call InterpretCells(0)
 		_domainNames = LoadDataDomains()
-		_baseTypeNames = LoadStandards()
+		_standardNames = LoadStandards()
 		' Unchecking first makes sure that checking again raises CheckedChanged even when the
 		' option was already checked.
 		NewOption.Checked = False

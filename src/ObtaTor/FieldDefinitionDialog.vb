@@ -121,7 +121,7 @@ Partial Friend Class FieldDefinitionDialog
 	''' The ArrayList holds Object items, so every read needs a cast to the element type.
 	''' </summary>
 	Private _domainNames As New System.Collections.ArrayList
-	Private _baseTypeNames As New System.Collections.ArrayList
+	Private _standardNames As New System.Collections.ArrayList
 
 	''' <summary>
 	''' The minimum row count starts at 0 until it is set.
