@@ -531,20 +531,20 @@ errHand:
 
     '显示标准列表
     Private Function LoadStandards() As ArrayList
-        Dim DomainsList As ArrayList = New ArrayList
+        Dim standardsList As ArrayList = New ArrayList
         Me._fillStandards = TemplateService.LoadStds(CESEnum_StdType.All, False, 0, "", "")
         Dim i As Integer
-        Dim iDomainCount As Integer = Me._fillStandards.Count
-        If iDomainCount > 0 Then
+        Dim iStdCount As Integer = Me._fillStandards.Count
+        If iStdCount > 0 Then
             '添加一个空的
-            DomainsList.Add(New CboItem(" ", 0))
-            For i = 0 To iDomainCount - 1
+            standardsList.Add(New CboItem(" ", 0))
+            For i = 0 To iStdCount - 1
                 With Me._fillStandards.Item(i)
-                    DomainsList.Add(New CboItem(.Name, .Id))
+                    standardsList.Add(New CboItem(.Name, .Id))
                 End With
             Next
         End If
-        Return DomainsList
+        Return standardsList
     End Function
 
 #Region " up down 行"

@@ -478,10 +478,10 @@ local_err:
 	Private Sub ApplyDataType(sender As Object, e As EventArgs) Handles SetDataTypeButton.Click
         Dim iRows As Integer, i As Integer
 
-		Dim strFldName As String = DataTypeCombo.Text
+		Dim strDataType As String = DataTypeCombo.Text
 
-		' With no text in the combo, no names are filled.
-		If strFldName = "" Then
+		' With no text in the combo, no data type is set.
+		If strDataType = "" Then
 			Exit Sub
 		End If
 
@@ -491,7 +491,7 @@ local_err:
             ' Only checked rows whose column 10 is empty get the combo text in column 4. Each
             ' changed row then has its domain refreshed.
             If Len(Grid.Text(i, GridColumn.RtfId)) = 0 AndAlso Grid.Checked(i) Then
-                    Grid.Text(i, GridColumn.DataType) = strFldName
+                    Grid.Text(i, GridColumn.DataType) = strDataType
                     RefreshCellDomain(i)
 			End If
 		Next
