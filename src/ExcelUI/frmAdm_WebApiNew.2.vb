@@ -60,10 +60,9 @@ Namespace ObtaTor
         End Enum
 
         ''' <summary>
-        ''' This handles value changes, not clicks. A new data type is copied to every other checked
-        ''' row, which gives a bulk edit.
+        ''' A new data type is copied to every other checked row, which gives a bulk edit.
         ''' </summary>
-        Private Sub OnBodyGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles RequestGrid.CellValueChanged
+        Private Sub OnBodyGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles RequestGrid.CellValueChanged
             If e.ColumnIndex = ParamGridColumn.DataType Then
                 Dim ls_content = RequestGrid.Text(e.RowIndex, ParamGridColumn.DataType)
                 For i = 0 To RequestGrid.RowCount - 1
@@ -107,7 +106,7 @@ Namespace ObtaTor
             End If
 
         End Sub
-        Private Sub OnResponseGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles ResponseGrid.CellValueChanged
+        Private Sub OnResponseGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles ResponseGrid.CellValueChanged
             If e.ColumnIndex = ResponseGridColumn.DataType Then
                 Dim ls_content = ResponseGrid.Text(e.RowIndex, ResponseGridColumn.DataType)
                 For i = 0 To ResponseGrid.RowCount - 1
@@ -196,7 +195,7 @@ Namespace ObtaTor
                     BuildDocumentText()
             End Select
         End Sub
-        Private Sub OnMainTabChanged(sender As Object, e As EventArgs) Handles RequestTabs.SelectedIndexChanged
+        Private Sub OnRequestTabChanged(sender As Object, e As EventArgs) Handles RequestTabs.SelectedIndexChanged
             If RequestTabs.SelectedTab Is RequestParamPage Then
                 _currentStep = ApiSection.Request_Param
             ElseIf RequestTabs.SelectedTab Is RequestHeadersPage Then
@@ -206,7 +205,7 @@ Namespace ObtaTor
             End If
         End Sub
 
-        Private Sub OnSubTabChanged(sender As Object, e As EventArgs) Handles ResponseTabs.SelectedIndexChanged
+        Private Sub OnResponseTabChanged(sender As Object, e As EventArgs) Handles ResponseTabs.SelectedIndexChanged
             If ResponseTabs.SelectedTab Is ResponseJsonPage Then
                 _currentStep = ApiSection.Response_Json
             Else
@@ -355,7 +354,7 @@ Namespace ObtaTor
             Return as1 & as_v
         End Function
 
-        Private Sub OnHeaderGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles RequestHeadersGrid.CellValueChanged
+        Private Sub OnHeaderGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles RequestHeadersGrid.CellValueChanged
             If e.ColumnIndex = ParamGridColumn.DataType Then
                 Dim ls_content = RequestHeadersGrid.Text(e.RowIndex, ParamGridColumn.DataType)
                 For i = 0 To RequestHeadersGrid.RowCount - 1
@@ -391,7 +390,7 @@ Namespace ObtaTor
             Next
         End Sub
 
-        Private Sub OnQueryGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles RequestQueryGrid.CellValueChanged
+        Private Sub OnQueryGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles RequestQueryGrid.CellValueChanged
             If e.ColumnIndex = ParamGridColumn.DataType Then
                 Dim ls_content = RequestQueryGrid.Text(e.RowIndex, ParamGridColumn.DataType)
                 For i = 0 To RequestQueryGrid.RowCount - 1
