@@ -338,16 +338,16 @@ Namespace ObtaTor
                 Return ""
             End If
 
-            Dim ldom1 As New Xml.XmlDocument
+            Dim filterDoc As New Xml.XmlDocument
             ' External resources referenced by the XML are not resolved.
-            ldom1.XmlResolver = Nothing
+            filterDoc.XmlResolver = Nothing
             ' Malformed XML throws here and nothing in this method catches it.
-            ldom1.LoadXml(astr_filterstring)
-            Dim lele = ldom1.DocumentElement
+            filterDoc.LoadXml(astr_filterstring)
+            Dim filterRoot = filterDoc.DocumentElement
 
             ' Only the root's op and v attributes are read; op defaults to 1 and v to empty.
-            Dim al_op = CType(PubFunc.getNodeAttr(lele, "op", "1"), CESEnum_CompOp)
-            Dim as_v = PubFunc.getNodeAttr(lele, "v", "")
+            Dim al_op = CType(PubFunc.getNodeAttr(filterRoot, "op", "1"), CESEnum_CompOp)
+            Dim as_v = PubFunc.getNodeAttr(filterRoot, "v", "")
             Dim as1 = DataFilterFunc.CompareOpText(al_op)
 
             ' Operator text and value are joined with no separator.
