@@ -143,7 +143,7 @@ Namespace ObtaTor
                 End If
             Else
                 If e.ColumnIndex = ResponseGridColumn.FldPath AndAlso Not _isLoading Then
-                    _lastRequestValue = True
+                    _responseRequired = True
                 End If
             End If
         End Sub
@@ -486,7 +486,7 @@ Namespace ObtaTor
             For i = ResponseGrid.RowCount - 1 To 0 Step -1
                 If ResponseGrid.Checked(i) Then
                     If ResponseGrid.Text(i, ResponseGridColumn.Manual) = 0 Then
-                        _lastRequestValue = True
+                        _responseRequired = True
                     End If
                     ResponseGrid.Rows.RemoveAt(i)
                 End If
@@ -506,7 +506,7 @@ Namespace ObtaTor
                     Return False
                 End If
             Else
-                If _lastRequestValue = True OrElse HasRequiredRow(False) Then
+                If _responseRequired = True OrElse HasRequiredRow(False) Then
                     '需要确认
                 Else
                     Return False
@@ -523,7 +523,7 @@ Namespace ObtaTor
         Private Function CheckRequiredFlags(ByRef ab_isBody As Boolean, ByRef ab_isRp As Boolean) As Boolean
 
             ab_isBody = _bodyRequired = True OrElse HasRequiredRow(True)
-            ab_isRp = _lastRequestValue = True OrElse HasRequiredRow(False)
+            ab_isRp = _responseRequired = True OrElse HasRequiredRow(False)
 
             Return False
         End Function

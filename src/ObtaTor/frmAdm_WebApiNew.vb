@@ -69,7 +69,7 @@ Partial Public Class frmAdm_WebApiNew
     Dim _className As String
     Dim _addNewFlag As Boolean
     Private _isBusy As Boolean
-    Private _lastRequestValue As Object = False
+    Private _responseRequired As Object = False
     Private _bodyRequired As Object = False
     Dim _dataDomains As ESDataDomains
 
