@@ -585,35 +585,35 @@ Partial Public Class frmAdm_WebApiNew
         End If
 
         Select Case _currentStep
-            Case 1
+            Case ApiSection.Request_Param
                 Me.WizardBar.PreTab()
-                _currentStep = 0
-            Case 2
+                _currentStep = ApiSection.Base
+            Case ApiSection.Request_Query
                 Me.RequestTabs.SelectedTab = Me.RequestParamPage
-                _currentStep = 1
-            Case 3
+                _currentStep = ApiSection.Request_Param
+            Case ApiSection.Request_Headers
                 Me.RequestTabs.SelectedTab = Me.RequestQueryPage '请求参数
-                _currentStep = 2
+                _currentStep = ApiSection.Request_Query
             ' Leaving the response page lands on whichever request tab is selected, so the step
             ' number is derived from that tab.
-            Case 4
+            Case ApiSection.Response_Json
                 Me.WizardBar.PreTab()
                 If Me.RequestTabs.SelectedTab Is Me.RequestParamPage Then
-                    _currentStep = 1
+                    _currentStep = ApiSection.Request_Param
                 ElseIf Me.RequestTabs.SelectedTab Is Me.RequestHeadersPage Then
-                    _currentStep = 3
+                    _currentStep = ApiSection.Request_Headers
                 Else
-                    _currentStep = 2
+                    _currentStep = ApiSection.Request_Query
                 End If
-            Case 5
+            Case ApiSection.Response_Param
                 Me.ResponseTabs.SelectedTab = Me.ResponseJsonPage '响应数据格式
-                _currentStep = 4
-            Case 6
+                _currentStep = ApiSection.Response_Json
+            Case ApiSection.Def
                 Me.WizardBar.PreTab()
                 If Me.ResponseTabs.SelectedTab Is Me.ResponseJsonPage Then
-                    _currentStep = 4
+                    _currentStep = ApiSection.Response_Json
                 Else
-                    _currentStep = 5 '响应数据解析
+                    _currentStep = ApiSection.Response_Param '响应数据解析
                 End If
         End Select
 
@@ -623,7 +623,7 @@ Partial Public Class frmAdm_WebApiNew
     Private Sub GoToNextStep() Handles WizardBar.nextClick
         ' Steps 1 and 5 show the JSON-derived grids, so the tab paths are refreshed before they
         ' are validated.
-        If (_currentStep = 1 OrElse _currentStep = 5) Then
+        If (_currentStep = ApiSection.Request_Param OrElse _currentStep = ApiSection.Response_Param) Then
             Me.RefreshTabsFromGrids()
         End If
         If Not Me.ValidateInput(_currentStep) Then
@@ -632,36 +632,36 @@ Partial Public Class frmAdm_WebApiNew
 
         With Me
             Select Case _currentStep
-                Case 0
+                Case ApiSection.Base
                     Me.WizardBar.NextTab()
                     If Me.RequestTabs.SelectedTab Is Me.RequestParamPage Then
-                        _currentStep = 1
+                        _currentStep = ApiSection.Request_Param
                     ElseIf Me.RequestTabs.SelectedTab Is Me.RequestHeadersPage Then
-                        _currentStep = 3
+                        _currentStep = ApiSection.Request_Headers
                     Else
-                        _currentStep = 2
+                        _currentStep = ApiSection.Request_Query
                     End If
-                Case 1
-                    _currentStep = 2
+                Case ApiSection.Request_Param
+                    _currentStep = ApiSection.Request_Query
                     Me.RequestTabs.SelectedTab = .RequestQueryPage
-                Case 2
-                    _currentStep = 3
+                Case ApiSection.Request_Query
+                    _currentStep = ApiSection.Request_Headers
                     Me.RequestTabs.SelectedTab = .RequestHeadersPage
-                Case 3
+                Case ApiSection.Request_Headers
                     Me.WizardBar.NextTab()
                     If Me.ResponseTabs.SelectedTab Is Me.ResponseJsonPage Then
-                        _currentStep = 4
+                        _currentStep = ApiSection.Response_Json
                     Else
-                        _currentStep = 5
+                        _currentStep = ApiSection.Response_Param
                     End If
-                Case 4
-                    _currentStep = 5
+                Case ApiSection.Response_Json
+                    _currentStep = ApiSection.Response_Param
                     Me.ResponseTabs.SelectedTab = .ResponseParamPage
                 ' The final step regenerates the document text from the current definition each
                 ' time it is entered.
-                Case 5
+                Case ApiSection.Response_Param
                     Me.WizardBar.NextTab()
-                    _currentStep = 6
+                    _currentStep = ApiSection.Def
                     Me.BuildDocumentText()
             End Select
 
