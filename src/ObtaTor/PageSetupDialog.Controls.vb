@@ -65,8 +65,8 @@ Partial Friend Class PageSetupDialog
 	Private WithEvents HeaderLineOne As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderLineZero As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderPicturePanel As System.Windows.Forms.Panel
-	Private WithEvents HeaderLineTwo As MetroFramework.Controls.MetroLabel
-	Private WithEvents HeaderLineThree As MetroFramework.Controls.MetroLabel
+	Private WithEvents FooterLineTwo As MetroFramework.Controls.MetroLabel
+	Private WithEvents FooterLineThree As MetroFramework.Controls.MetroLabel
 	Private WithEvents FooterPicturePanel As System.Windows.Forms.Panel
 	Private WithEvents HeaderCellSelector As System.Windows.Forms.Button
 	Private WithEvents FooterCellSelector As System.Windows.Forms.Button

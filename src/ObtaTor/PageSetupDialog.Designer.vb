@@ -68,8 +68,8 @@ Partial Friend Class PageSetupDialog
         Me.HeaderLineOne = New MetroFramework.Controls.MetroLabel
         Me.HeaderLineZero = New MetroFramework.Controls.MetroLabel
         Me.FooterPicturePanel = New System.Windows.Forms.Panel
-        Me.HeaderLineTwo = New MetroFramework.Controls.MetroLabel
-        Me.HeaderLineThree = New MetroFramework.Controls.MetroLabel
+        Me.FooterLineTwo = New MetroFramework.Controls.MetroLabel
+        Me.FooterLineThree = New MetroFramework.Controls.MetroLabel
         Me.FooterFixedCheck = New MetroFramework.Controls.MetroCheckBox
         Me.ReportFooterFixedCheck = New MetroFramework.Controls.MetroCheckBox
         Me.ExpressionTab = New System.Windows.Forms.TabPage
@@ -90,12 +90,12 @@ Partial Friend Class PageSetupDialog
         Me.SystemWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
         Me.NoWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
         Me.WaterMarkSettingButton = New MetroFramework.Controls.MetroButton
-        Me.LayoutGroup = New System.Windows.Forms.GroupBox
+        Me.WebPrintGroup = New System.Windows.Forms.GroupBox
         Me.WebFooterTextBox = New MetroFramework.Controls.MetroTextBox
         Me.WebHeaderTextBox = New MetroFramework.Controls.MetroTextBox
         Me.WebFooterLabel = New MetroFramework.Controls.MetroLabel
         Me.WebHeaderLabel = New MetroFramework.Controls.MetroLabel
-        Me.ScopeGroup = New System.Windows.Forms.GroupBox
+        Me.ClientOptionsGroup = New System.Windows.Forms.GroupBox
         Me.RefreshHeightCheckBox = New MetroFramework.Controls.MetroCheckBox
         Me.ImageList = New System.Windows.Forms.ImageList(Me._components)
         Me.BulbButton = New System.Windows.Forms.Button
@@ -117,8 +117,8 @@ Partial Friend Class PageSetupDialog
         Me.PrintFieldsGroup.SuspendLayout()
         Me.HiddenFieldsTab.SuspendLayout()
         Me.AdvancedTab.SuspendLayout()
-        Me.LayoutGroup.SuspendLayout()
-        Me.ScopeGroup.SuspendLayout()
+        Me.WebPrintGroup.SuspendLayout()
+        Me.ClientOptionsGroup.SuspendLayout()
         Me.SuspendLayout()
         '
         'CancelButton
@@ -1174,8 +1174,8 @@ Partial Friend Class PageSetupDialog
         'FooterPicturePanel
         '
         Me.FooterPicturePanel.BackColor = System.Drawing.Color.Transparent
-        Me.FooterPicturePanel.Controls.Add(Me.HeaderLineTwo)
-        Me.FooterPicturePanel.Controls.Add(Me.HeaderLineThree)
+        Me.FooterPicturePanel.Controls.Add(Me.FooterLineTwo)
+        Me.FooterPicturePanel.Controls.Add(Me.FooterLineThree)
         Me.FooterPicturePanel.Cursor = System.Windows.Forms.Cursors.Default
         Me.FooterPicturePanel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FooterPicturePanel.Location = New System.Drawing.Point(72, 116)
@@ -1184,21 +1184,21 @@ Partial Friend Class PageSetupDialog
         Me.FooterPicturePanel.TabIndex = 20
         Me.FooterPicturePanel.TabStop = True
         '
-        'HeaderLineTwo
+        'FooterLineTwo
         '
-        Me.HeaderLineTwo.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.HeaderLineTwo.Location = New System.Drawing.Point(20, 4)
-        Me.HeaderLineTwo.Name = "_Line1_2"
-        Me.HeaderLineTwo.Size = New System.Drawing.Size(780, 1)
-        Me.HeaderLineTwo.TabIndex = 0
+        Me.FooterLineTwo.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.FooterLineTwo.Location = New System.Drawing.Point(20, 4)
+        Me.FooterLineTwo.Name = "_Line1_2"
+        Me.FooterLineTwo.Size = New System.Drawing.Size(780, 1)
+        Me.FooterLineTwo.TabIndex = 0
         '
-        'HeaderLineThree
+        'FooterLineThree
         '
-        Me.HeaderLineThree.BackColor = System.Drawing.Color.White
-        Me.HeaderLineThree.Location = New System.Drawing.Point(20, 5)
-        Me.HeaderLineThree.Name = "_Line1_3"
-        Me.HeaderLineThree.Size = New System.Drawing.Size(780, 1)
-        Me.HeaderLineThree.TabIndex = 1
+        Me.FooterLineThree.BackColor = System.Drawing.Color.White
+        Me.FooterLineThree.Location = New System.Drawing.Point(20, 5)
+        Me.FooterLineThree.Name = "_Line1_3"
+        Me.FooterLineThree.Size = New System.Drawing.Size(780, 1)
+        Me.FooterLineThree.TabIndex = 1
         '
         'FooterFixedCheck
         '
@@ -1468,8 +1468,8 @@ Partial Friend Class PageSetupDialog
         Me.AdvancedTab.Controls.Add(Me.SystemWatermarkRadio)
         Me.AdvancedTab.Controls.Add(Me.NoWatermarkRadio)
         Me.AdvancedTab.Controls.Add(Me.WaterMarkSettingButton)
-        Me.AdvancedTab.Controls.Add(Me.LayoutGroup)
-        Me.AdvancedTab.Controls.Add(Me.ScopeGroup)
+        Me.AdvancedTab.Controls.Add(Me.WebPrintGroup)
+        Me.AdvancedTab.Controls.Add(Me.ClientOptionsGroup)
         Me.AdvancedTab.Location = New System.Drawing.Point(4, 22)
         Me.AdvancedTab.Name = "Advanced"
         Me.AdvancedTab.Size = New System.Drawing.Size(463, 309)
@@ -1522,21 +1522,21 @@ Partial Friend Class PageSetupDialog
         Me.WaterMarkSettingButton.Text = "自定义水印"
         Me.WaterMarkSettingButton.UseSelectable = True
         '
-        'LayoutGroup
+        'WebPrintGroup
         '
-        Me.LayoutGroup.BackColor = System.Drawing.Color.Transparent
-        Me.LayoutGroup.Controls.Add(Me.WebFooterTextBox)
-        Me.LayoutGroup.Controls.Add(Me.WebHeaderTextBox)
-        Me.LayoutGroup.Controls.Add(Me.WebFooterLabel)
-        Me.LayoutGroup.Controls.Add(Me.WebHeaderLabel)
-        Me.LayoutGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.LayoutGroup.Location = New System.Drawing.Point(7, 17)
-        Me.LayoutGroup.Name = "Frame4"
-        Me.LayoutGroup.Size = New System.Drawing.Size(421, 135)
-        Me.LayoutGroup.TabIndex = 54
-        Me.LayoutGroup.TabStop = False
-        Me.LayoutGroup.Tag = "33045"
-        Me.LayoutGroup.Text = "使用IE浏览器打印时使用以下设置："
+        Me.WebPrintGroup.BackColor = System.Drawing.Color.Transparent
+        Me.WebPrintGroup.Controls.Add(Me.WebFooterTextBox)
+        Me.WebPrintGroup.Controls.Add(Me.WebHeaderTextBox)
+        Me.WebPrintGroup.Controls.Add(Me.WebFooterLabel)
+        Me.WebPrintGroup.Controls.Add(Me.WebHeaderLabel)
+        Me.WebPrintGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.WebPrintGroup.Location = New System.Drawing.Point(7, 17)
+        Me.WebPrintGroup.Name = "Frame4"
+        Me.WebPrintGroup.Size = New System.Drawing.Size(421, 135)
+        Me.WebPrintGroup.TabIndex = 54
+        Me.WebPrintGroup.TabStop = False
+        Me.WebPrintGroup.Tag = "33045"
+        Me.WebPrintGroup.Text = "使用IE浏览器打印时使用以下设置："
         '
         'WebFooterTextBox
         '
@@ -1632,18 +1632,18 @@ Partial Friend Class PageSetupDialog
         Me.WebHeaderLabel.Tag = "33046"
         Me.WebHeaderLabel.Text = "页眉："
         '
-        'ScopeGroup
+        'ClientOptionsGroup
         '
-        Me.ScopeGroup.BackColor = System.Drawing.Color.Transparent
-        Me.ScopeGroup.Controls.Add(Me.RefreshHeightCheckBox)
-        Me.ScopeGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ScopeGroup.Location = New System.Drawing.Point(7, 158)
-        Me.ScopeGroup.Name = "Frame2"
-        Me.ScopeGroup.Size = New System.Drawing.Size(421, 55)
-        Me.ScopeGroup.TabIndex = 66
-        Me.ScopeGroup.TabStop = False
-        Me.ScopeGroup.Tag = "33075"
-        Me.ScopeGroup.Text = "客户端扩展属性："
+        Me.ClientOptionsGroup.BackColor = System.Drawing.Color.Transparent
+        Me.ClientOptionsGroup.Controls.Add(Me.RefreshHeightCheckBox)
+        Me.ClientOptionsGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ClientOptionsGroup.Location = New System.Drawing.Point(7, 158)
+        Me.ClientOptionsGroup.Name = "Frame2"
+        Me.ClientOptionsGroup.Size = New System.Drawing.Size(421, 55)
+        Me.ClientOptionsGroup.TabIndex = 66
+        Me.ClientOptionsGroup.TabStop = False
+        Me.ClientOptionsGroup.Tag = "33075"
+        Me.ClientOptionsGroup.Text = "客户端扩展属性："
         '
         'RefreshHeightCheckBox
         '
@@ -1735,10 +1735,10 @@ Partial Friend Class PageSetupDialog
         Me.HiddenFieldsTab.PerformLayout()
         Me.AdvancedTab.ResumeLayout(False)
         Me.AdvancedTab.PerformLayout()
-        Me.LayoutGroup.ResumeLayout(False)
-        Me.LayoutGroup.PerformLayout()
-        Me.ScopeGroup.ResumeLayout(False)
-        Me.ScopeGroup.PerformLayout()
+        Me.WebPrintGroup.ResumeLayout(False)
+        Me.WebPrintGroup.PerformLayout()
+        Me.ClientOptionsGroup.ResumeLayout(False)
+        Me.ClientOptionsGroup.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub

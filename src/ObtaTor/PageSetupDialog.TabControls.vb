@@ -17,9 +17,9 @@ Partial Class PageSetupDialog
 	Private WithEvents WebHeaderTextBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents WebFooterLabel As MetroFramework.Controls.MetroLabel
 	Private WithEvents WebHeaderLabel As MetroFramework.Controls.MetroLabel
-	Private WithEvents LayoutGroup As System.Windows.Forms.GroupBox
+	Private WithEvents WebPrintGroup As System.Windows.Forms.GroupBox
     Private WithEvents RefreshHeightCheckBox As MetroFramework.Controls.MetroCheckBox
-    Private WithEvents ScopeGroup As System.Windows.Forms.GroupBox
+    Private WithEvents ClientOptionsGroup As System.Windows.Forms.GroupBox
     Private WithEvents AdvancedTab As System.Windows.Forms.TabPage
     Private WithEvents SettingsTabs As System.Windows.Forms.TabControl
 End Class
