@@ -61,7 +61,7 @@ Partial Public Class frmAdm_WebApiNew
             ' Columns count from 1 here, as LoadSuccessCodeItems reads the table name with Text(i,
             ' 1), so 4 is the type column. Adding or moving a column ahead of it means changing
             ' this index in all four grids.
-            .SetDropDown(4, _cboItems)
+            .SetDropDown(ParamGridColumn.DataType, _cboItems)
 
             .ChkMultiSelect = True
         End With
@@ -83,7 +83,7 @@ Partial Public Class frmAdm_WebApiNew
             .AddCol("IgnoreQuotation", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.geReadOnly, ControlLibrary.MyGrid.CESEnum_GridColDataType.geString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
 
             .RowCount = 0
-            .SetDropDown(4, _cboItems)
+            .SetDropDown(ParamGridColumn.DataType, _cboItems)
 
             .ChkMultiSelect = True
         End With
@@ -103,7 +103,7 @@ Partial Public Class frmAdm_WebApiNew
             .AddCol("IgnoreQuotation", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.geReadOnly, ControlLibrary.MyGrid.CESEnum_GridColDataType.geString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
 
             .RowCount = 0
-            .SetDropDown(4, _cboItems)
+            .SetDropDown(ParamGridColumn.DataType, _cboItems)
 
             .ChkMultiSelect = True
         End With
@@ -127,7 +127,7 @@ Partial Public Class frmAdm_WebApiNew
             .AddCol("DtId", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.geReadOnly, ControlLibrary.MyGrid.CESEnum_GridColDataType.geString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .AddCol("Manual", 0, ControlLibrary.MyGrid.CESEnum_GridColEditStyle.geReadOnly, ControlLibrary.MyGrid.CESEnum_GridColDataType.geString, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             .RowCount = 0
-            .SetDropDown(4, _cboItems)
+            .SetDropDown(ResponseGridColumn.DataType, _cboItems)
 
             .ChkMultiSelect = True
         End With
@@ -281,7 +281,7 @@ Partial Public Class frmAdm_WebApiNew
         '增加可选项
         Dim i = 0
         While i <= Me.ResponseGrid.RowCount - 1
-            Dim tabName As String = Me.ResponseGrid.Text(i, 1)
+            Dim tabName As String = Me.ResponseGrid.Text(i, ResponseGridColumn.TabName)
             If String.IsNullOrEmpty(tabName) = False Then
                 ' strValue keeps the names already added as a comma-separated list. Each table
                 ' name is therefore added once, even though it repeats on every field row.

@@ -454,7 +454,7 @@ Namespace ObtaTor
             ' Insert after the current row, or at 0 when the grid is empty.
             Dim li_seq As Integer = IIf(RequestGrid.RowCount = 0, 0, RequestGrid.CurrentRowIndex + 1)
             ' RowCount is read before the insert. Manual = 1 marks the row as added by hand.
-            RequestGrid.Rows.Insert(li_seq, False, IIf(RequestGrid.RowCount > 1, RequestGrid.Text(RequestGrid.CurrentRowIndex, 1), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", 0, 0, 0, "", 1)
+            RequestGrid.Rows.Insert(li_seq, False, IIf(RequestGrid.RowCount > 1, RequestGrid.Text(RequestGrid.CurrentRowIndex, ParamGridColumn.TabName), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", 0, 0, 0, "", 1)
             RequestGrid.SelectedRow(li_seq)
             _isLoading = False
         End Sub
@@ -477,7 +477,7 @@ Namespace ObtaTor
         Private Sub OnAddResponseClick(sender As Object, e As EventArgs) Handles AddParamRespRowButton.Click
             _isLoading = True
             Dim li_seq As Integer = IIf(ResponseGrid.RowCount = 0, 0, ResponseGrid.CurrentRowIndex + 1)
-            ResponseGrid.Rows.Insert(li_seq, False, IIf(ResponseGrid.RowCount > 1, ResponseGrid.Text(ResponseGrid.CurrentRowIndex, 1), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", "", 0, 0, 0, "", 0, 1)
+            ResponseGrid.Rows.Insert(li_seq, False, IIf(ResponseGrid.RowCount > 1, ResponseGrid.Text(ResponseGrid.CurrentRowIndex, ResponseGridColumn.TabName), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", "", 0, 0, 0, "", 0, 1)
             ResponseGrid.SelectedRow(li_seq)
             _isLoading = False
         End Sub

@@ -66,11 +66,11 @@ Partial Public Class frmAdm_WebApiNew
         Dim fldNameForRequestParamAlias As New List(Of String)
         If ([step] = CType(-1, frmAdm_WebApiNew.ApiSection) OrElse [step] = frmAdm_WebApiNew.ApiSection.Request_Param) Then
             For i As Integer = 0 To RequestGrid.RowCount - 1
-                Dim tabName As String = RequestGrid.Text(i, 1)
-                Dim fldPath As String = RequestGrid.Text(i, 9)
-                Dim fldName As String = RequestGrid.Text(i, 3)
-                Dim fldAlias As String = RequestGrid.Text(i, 2)
-                Dim defaultVal As String = RequestGrid.Text(i, 5)
+                Dim tabName As String = RequestGrid.Text(i, ParamGridColumn.TabName)
+                Dim fldPath As String = RequestGrid.Text(i, ParamGridColumn.TabPath)
+                Dim fldName As String = RequestGrid.Text(i, ParamGridColumn.FldName)
+                Dim fldAlias As String = RequestGrid.Text(i, ParamGridColumn.FldPath)
+                Dim defaultVal As String = RequestGrid.Text(i, ParamGridColumn.DefaultVal)
 
                 If String.IsNullOrEmpty(tabName) Then
                     ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85638", "请输入子集名称"), "", True, 0)
@@ -134,11 +134,11 @@ Partial Public Class frmAdm_WebApiNew
             For i As Integer = 0 To RequestHeadersGrid.RowCount - 1
                 ' Headers and query rows all belong to one fixed tab built in
                 ' BuildFieldsFromGrids, so their subset name is not checked here.
-                Dim tabName As String = RequestHeadersGrid.Text(i, 1)
-                Dim fldPath As String = RequestHeadersGrid.Text(i, 9)
-                Dim fldName As String = RequestHeadersGrid.Text(i, 3)
-                Dim fldAlias As String = RequestHeadersGrid.Text(i, 2)
-                Dim defaultVal As String = RequestHeadersGrid.Text(i, 5)
+                Dim tabName As String = RequestHeadersGrid.Text(i, ParamGridColumn.TabName)
+                Dim fldPath As String = RequestHeadersGrid.Text(i, ParamGridColumn.TabPath)
+                Dim fldName As String = RequestHeadersGrid.Text(i, ParamGridColumn.FldName)
+                Dim fldAlias As String = RequestHeadersGrid.Text(i, ParamGridColumn.FldPath)
+                Dim defaultVal As String = RequestHeadersGrid.Text(i, ParamGridColumn.DefaultVal)
 
                 If String.IsNullOrEmpty(fldName) Then
                     ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
@@ -172,11 +172,11 @@ Partial Public Class frmAdm_WebApiNew
         fldNameForRequestParamAlias = New List(Of String)
         If ([step] = CType(-1, frmAdm_WebApiNew.ApiSection) OrElse [step] = frmAdm_WebApiNew.ApiSection.Request_Query) Then
             For i As Integer = 0 To RequestQueryGrid.RowCount - 1
-                Dim tabName As String = RequestQueryGrid.Text(i, 1)
-                Dim fldPath As String = RequestQueryGrid.Text(i, 9)
-                Dim fldName As String = RequestQueryGrid.Text(i, 3)
-                Dim fldAlias As String = RequestQueryGrid.Text(i, 2)
-                Dim defaultVal As String = RequestQueryGrid.Text(i, 5)
+                Dim tabName As String = RequestQueryGrid.Text(i, ParamGridColumn.TabName)
+                Dim fldPath As String = RequestQueryGrid.Text(i, ParamGridColumn.TabPath)
+                Dim fldName As String = RequestQueryGrid.Text(i, ParamGridColumn.FldName)
+                Dim fldAlias As String = RequestQueryGrid.Text(i, ParamGridColumn.FldPath)
+                Dim defaultVal As String = RequestQueryGrid.Text(i, ParamGridColumn.DefaultVal)
 
                 If String.IsNullOrEmpty(fldName) Then
                     ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85639", "请输入参数显示名"), "", True, 0)
@@ -211,13 +211,13 @@ Partial Public Class frmAdm_WebApiNew
         If ([step] = CType(-1, frmAdm_WebApiNew.ApiSection) OrElse [step] = frmAdm_WebApiNew.ApiSection.Response_Param) Then
             Dim hasSucceCodeFld As Boolean = False
             For i As Integer = 0 To ResponseGrid.RowCount - 1
-                Dim tabName As String = ResponseGrid.Text(i, 1)
+                Dim tabName As String = ResponseGrid.Text(i, ResponseGridColumn.TabName)
                 ' Response rows keep their tab path in column 10, while request grids use column
                 ' 9.
-                Dim fldPath As String = ResponseGrid.Text(i, 10)
-                Dim fldName As String = ResponseGrid.Text(i, 3)
-                Dim fldAlias As String = ResponseGrid.Text(i, 2)
-                Dim succeCode As String = ResponseGrid.Text(i, 5)
+                Dim fldPath As String = ResponseGrid.Text(i, ResponseGridColumn.TabPath)
+                Dim fldName As String = ResponseGrid.Text(i, ResponseGridColumn.FldName)
+                Dim fldAlias As String = ResponseGrid.Text(i, ResponseGridColumn.FldPath)
+                Dim succeCode As String = ResponseGrid.Text(i, ResponseGridColumn.SuccCode)
 
                 If String.IsNullOrEmpty(tabName) Then
                     ErrorControl.EchoError(-1, DpiScaler.LocalizeText("85638", "请输入子集名称"), "", True, 0)
@@ -348,15 +348,15 @@ Partial Public Class frmAdm_WebApiNew
             Dim lst As New List(Of String)
             If (isRequestDataSourceModified) Then
                 For i As Integer = 0 To Me.RequestGrid.RowCount - 1
-                    lst.Add(Me.RequestGrid.Text(i, 2))
+                    lst.Add(Me.RequestGrid.Text(i, ParamGridColumn.FldPath))
                 Next
                 If Me._currentApi.RefreshJson(lst, True) Then
                     If (isRequestDataSourceModified) Then
                         For i As Integer = 0 To Me.RequestGrid.RowCount - 1
-                            Dim tab As ESWebApiTab = Me._currentApi.RequestTabs.GetTabByFldPath(Me.RequestGrid.Text(i, 2))
-                            Me.RequestGrid.Text(i, 9) = tab.TabPath
-                            Me.RequestGrid.Text(i, 8) = CInt(tab.TabType)
-                            Me.RequestGrid.Text(i, 10) = 0
+                            Dim tab As ESWebApiTab = Me._currentApi.RequestTabs.GetTabByFldPath(Me.RequestGrid.Text(i, ParamGridColumn.FldPath))
+                            Me.RequestGrid.Text(i, ParamGridColumn.TabPath) = tab.TabPath
+                            Me.RequestGrid.Text(i, ParamGridColumn.TabType) = CInt(tab.TabType)
+                            Me.RequestGrid.Text(i, ParamGridColumn.Manual) = 0
                         Next
                     End If
                 End If
@@ -364,15 +364,15 @@ Partial Public Class frmAdm_WebApiNew
             lst = New List(Of String)
             If (isResponseDataSourceModified) Then
                 For i As Integer = 0 To Me.ResponseGrid.RowCount - 1
-                    lst.Add(Me.ResponseGrid.Text(i, 2))
+                    lst.Add(Me.ResponseGrid.Text(i, ResponseGridColumn.FldPath))
                 Next
                 If Me._currentApi.RefreshJson(lst, False) Then
                     If (isResponseDataSourceModified) Then
                         For i As Integer = 0 To Me.ResponseGrid.RowCount - 1
-                            Dim tab As ESWebApiTab = Me._currentApi.ResponseTabs.GetTabByFldPath(Me.ResponseGrid.Text(i, 2))
-                            Me.ResponseGrid.Text(i, 10) = tab.TabPath
-                            Me.ResponseGrid.Text(i, 9) = CInt(tab.TabType)
-                            Me.ResponseGrid.Text(i, 12) = 0
+                            Dim tab As ESWebApiTab = Me._currentApi.ResponseTabs.GetTabByFldPath(Me.ResponseGrid.Text(i, ResponseGridColumn.FldPath))
+                            Me.ResponseGrid.Text(i, ResponseGridColumn.TabPath) = tab.TabPath
+                            Me.ResponseGrid.Text(i, ResponseGridColumn.TabType) = CInt(tab.TabType)
+                            Me.ResponseGrid.Text(i, ResponseGridColumn.Manual) = 0
                         Next
                     End If
                 End If
@@ -395,20 +395,20 @@ Partial Public Class frmAdm_WebApiNew
         Dim proRowCount As Integer = Me.RequestGrid.RowCount
         If proRowCount > 0 Then
             For i As Integer = 0 To proRowCount - 1
-                tab = Me._currentApi.RequestTabs.GetTabByPath(Me.RequestGrid.Text(i, 9))
-                tab.TabName = PubFunc.ClearSpecChar(Me.RequestGrid.Text(i, 1))
-                fld = tab.Flds.GetFldByPath(Me.RequestGrid.Text(i, 2))
-                dataType = Me._dataDomains.Item(Me.RequestGrid.Text(i, 4))
-                fld.DataType = Me.RequestGrid.Text(i, 4)
+                tab = Me._currentApi.RequestTabs.GetTabByPath(Me.RequestGrid.Text(i, ParamGridColumn.TabPath))
+                tab.TabName = PubFunc.ClearSpecChar(Me.RequestGrid.Text(i, ParamGridColumn.TabName))
+                fld = tab.Flds.GetFldByPath(Me.RequestGrid.Text(i, ParamGridColumn.FldPath))
+                dataType = Me._dataDomains.Item(Me.RequestGrid.Text(i, ParamGridColumn.DataType))
+                fld.DataType = Me.RequestGrid.Text(i, ParamGridColumn.DataType)
                 fld.BaseType = dataType.BaseType
                 fld.InnerType = dataType.InnerType
                 fld.L = dataType.DataLen
-                fld.DefaultVal = Me.RequestGrid.Text(i, 5)
-                fld.FldName = PubFunc.ClearSpecChar(Me.RequestGrid.Text(i, 3))
+                fld.DefaultVal = Me.RequestGrid.Text(i, ParamGridColumn.DefaultVal)
+                fld.FldName = PubFunc.ClearSpecChar(Me.RequestGrid.Text(i, ParamGridColumn.FldName))
 
                 ' Column 11 must hold text that CBool accepts, otherwise the save fails through
                 ' the Catch.
-                fld.IgnoreQuotation = CBool(Me.RequestGrid.Text(i, 11))
+                fld.IgnoreQuotation = CBool(Me.RequestGrid.Text(i, ParamGridColumn.IgnoreQuotation))
 
             Next
         End If
@@ -432,28 +432,28 @@ Partial Public Class frmAdm_WebApiNew
                 If Not oldFlds Is Nothing Then
                     For Each oldFld As ESWebApiFld In oldFlds
                         ' Matching an old field by path ignores case under Option Compare Text.
-                        If oldFld.FldPath = Me.RequestHeadersGrid.Text(i, 2) Then
+                        If oldFld.FldPath = Me.RequestHeadersGrid.Text(i, ParamGridColumn.FldPath) Then
                             fld = oldFld
                             Exit For
                         End If
                     Next
                 End If
                 If fld Is Nothing Then
-                    fld = New ESWebApiFld(Me.RequestHeadersGrid.Text(i, 2))
+                    fld = New ESWebApiFld(Me.RequestHeadersGrid.Text(i, ParamGridColumn.FldPath))
                 End If
                 ' CInt throws on an empty or non-numeric id cell. The Catch in SaveWebApi reports
                 ' that error.
-                fld.ApiFId = CInt(Me.RequestHeadersGrid.Text(i, 7))
-                fld.ApiTId = CInt(Me.RequestHeadersGrid.Text(i, 6))
+                fld.ApiFId = CInt(Me.RequestHeadersGrid.Text(i, ParamGridColumn.ApiFId))
+                fld.ApiTId = CInt(Me.RequestHeadersGrid.Text(i, ParamGridColumn.ApiTId))
                 tab.Flds.Add(fld)
 
-                dataType = Me._dataDomains.Item(Me.RequestHeadersGrid.Text(i, 4))
-                fld.DataType = Me.RequestHeadersGrid.Text(i, 4)
+                dataType = Me._dataDomains.Item(Me.RequestHeadersGrid.Text(i, ParamGridColumn.DataType))
+                fld.DataType = Me.RequestHeadersGrid.Text(i, ParamGridColumn.DataType)
                 fld.BaseType = dataType.BaseType
                 fld.InnerType = dataType.InnerType
                 fld.L = dataType.DataLen
-                fld.DefaultVal = Me.RequestHeadersGrid.Text(i, 5)
-                fld.FldName = PubFunc.ClearSpecChar(Me.RequestHeadersGrid.Text(i, 3))
+                fld.DefaultVal = Me.RequestHeadersGrid.Text(i, ParamGridColumn.DefaultVal)
+                fld.FldName = PubFunc.ClearSpecChar(Me.RequestHeadersGrid.Text(i, ParamGridColumn.FldName))
             Next
         Else
             Me._currentApi.RequestHeaders = Nothing
@@ -477,26 +477,26 @@ Partial Public Class frmAdm_WebApiNew
                 fld = Nothing
                 If Not oldFlds Is Nothing Then
                     For Each oldFld As ESWebApiFld In oldFlds
-                        If oldFld.FldPath = Me.RequestQueryGrid.Text(i, 2) Then
+                        If oldFld.FldPath = Me.RequestQueryGrid.Text(i, ParamGridColumn.FldPath) Then
                             fld = oldFld
                             Exit For
                         End If
                     Next
                 End If
                 If fld Is Nothing Then
-                    fld = New ESWebApiFld(Me.RequestQueryGrid.Text(i, 2))
+                    fld = New ESWebApiFld(Me.RequestQueryGrid.Text(i, ParamGridColumn.FldPath))
                 End If
-                fld.ApiFId = CInt(Me.RequestQueryGrid.Text(i, 7))
-                fld.ApiTId = CInt(Me.RequestQueryGrid.Text(i, 6))
+                fld.ApiFId = CInt(Me.RequestQueryGrid.Text(i, ParamGridColumn.ApiFId))
+                fld.ApiTId = CInt(Me.RequestQueryGrid.Text(i, ParamGridColumn.ApiTId))
                 tab.Flds.Add(fld)
 
-                dataType = Me._dataDomains.Item(Me.RequestQueryGrid.Text(i, 4))
-                fld.DataType = Me.RequestQueryGrid.Text(i, 4)
+                dataType = Me._dataDomains.Item(Me.RequestQueryGrid.Text(i, ParamGridColumn.DataType))
+                fld.DataType = Me.RequestQueryGrid.Text(i, ParamGridColumn.DataType)
                 fld.BaseType = dataType.BaseType
                 fld.InnerType = dataType.InnerType
                 fld.L = dataType.DataLen
-                fld.DefaultVal = Me.RequestQueryGrid.Text(i, 5)
-                fld.FldName = PubFunc.ClearSpecChar(Me.RequestQueryGrid.Text(i, 3))
+                fld.DefaultVal = Me.RequestQueryGrid.Text(i, ParamGridColumn.DefaultVal)
+                fld.FldName = PubFunc.ClearSpecChar(Me.RequestQueryGrid.Text(i, ParamGridColumn.FldName))
             Next
         Else
             Me._currentApi.RequestQueryParams = Nothing
@@ -557,19 +557,19 @@ Partial Public Class frmAdm_WebApiNew
         If proRowCount > 0 Then
             For i As Integer = 0 To proRowCount - 1
 
-                tab = Me._currentApi.ResponseTabs.GetTabByPath(Me.ResponseGrid.Text(i, 10))
-                tab.TabName = PubFunc.ClearSpecChar(Me.ResponseGrid.Text(i, 1))
+                tab = Me._currentApi.ResponseTabs.GetTabByPath(Me.ResponseGrid.Text(i, ResponseGridColumn.TabPath))
+                tab.TabName = PubFunc.ClearSpecChar(Me.ResponseGrid.Text(i, ResponseGridColumn.TabName))
                 ' The response tab's DtId comes from column 11 of the same row, so every row of
                 ' one subset should carry the same value.
-                tab.DtId = CInt(Me.ResponseGrid.Text(i, 11))
-                fld = tab.Flds.GetFldByPath(Me.ResponseGrid.Text(i, 2))
-                dataType = Me._dataDomains.Item(Me.ResponseGrid.Text(i, 4))
-                fld.DataType = Me.ResponseGrid.Text(i, 4)
+                tab.DtId = CInt(Me.ResponseGrid.Text(i, ResponseGridColumn.DtId))
+                fld = tab.Flds.GetFldByPath(Me.ResponseGrid.Text(i, ResponseGridColumn.FldPath))
+                dataType = Me._dataDomains.Item(Me.ResponseGrid.Text(i, ResponseGridColumn.DataType))
+                fld.DataType = Me.ResponseGrid.Text(i, ResponseGridColumn.DataType)
                 fld.BaseType = dataType.BaseType
                 fld.InnerType = dataType.InnerType
                 fld.L = dataType.DataLen
-                fld.FldName = PubFunc.ClearSpecChar(Me.ResponseGrid.Text(i, 3))
-                fld.SuccCode = Me.ResponseGrid.Text(i, 5)
+                fld.FldName = PubFunc.ClearSpecChar(Me.ResponseGrid.Text(i, ResponseGridColumn.FldName))
+                fld.SuccCode = Me.ResponseGrid.Text(i, ResponseGridColumn.SuccCode)
             Next
         End If
     End Sub
