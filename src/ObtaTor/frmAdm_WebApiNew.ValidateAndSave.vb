@@ -67,7 +67,7 @@ Partial Public Class frmAdm_WebApiNew
         If ([step] = CType(-1, frmAdm_WebApiNew.ApiSection) OrElse [step] = frmAdm_WebApiNew.ApiSection.Request_Param) Then
             For i As Integer = 0 To RequestGrid.RowCount - 1
                 Dim tabName As String = RequestGrid.Text(i, ParamGridColumn.TabName)
-                Dim fldPath As String = RequestGrid.Text(i, ParamGridColumn.TabPath)
+                Dim tabPath As String = RequestGrid.Text(i, ParamGridColumn.TabPath)
                 Dim fldName As String = RequestGrid.Text(i, ParamGridColumn.FldName)
                 Dim fldAlias As String = RequestGrid.Text(i, ParamGridColumn.FldPath)
                 Dim defaultVal As String = RequestGrid.Text(i, ParamGridColumn.DefaultVal)
@@ -86,13 +86,13 @@ Partial Public Class frmAdm_WebApiNew
                 ' path, that is, fields of one subset. The same name on two different paths is a
                 ' duplicate. Under Option Compare Text the <> here ignores case, while the
                 ' dictionary key lookup does not.
-                If flds.ContainsKey(tabName) AndAlso flds.Item(tabName) <> fldPath Then
+                If flds.ContainsKey(tabName) AndAlso flds.Item(tabName) <> tabPath Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {tabName}), "", True, 0)
                     Return False
                 End If
 
                 If Not flds.ContainsKey(tabName) Then
-                    flds.Add(tabName, fldPath)
+                    flds.Add(tabName, tabPath)
                 End If
 
                 If String.IsNullOrEmpty(fldName) Then
@@ -106,17 +106,17 @@ Partial Public Class frmAdm_WebApiNew
                 End If
                 ' Uniqueness is scoped per path by keying on path & name. For example, "data" with
                 ' "id" gives "dataid", so the same display name is allowed under different paths.
-                If fldNamesForRequestParams.Contains(fldPath & fldName) Then
+                If fldNamesForRequestParams.Contains(tabPath & fldName) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
-                fldNamesForRequestParams.Add(fldPath & fldName)
+                fldNamesForRequestParams.Add(tabPath & fldName)
 
-                If fldNameForRequestParamAlias.Contains(fldPath & fldAlias) Then
+                If fldNameForRequestParamAlias.Contains(tabPath & fldAlias) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
                     Return False
                 End If
-                fldNameForRequestParamAlias.Add(fldPath & fldAlias)
+                fldNameForRequestParamAlias.Add(tabPath & fldAlias)
 
                 If defaultVal.Length > 200 Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
@@ -135,7 +135,7 @@ Partial Public Class frmAdm_WebApiNew
                 ' Headers and query rows all belong to one fixed tab built in
                 ' BuildFieldsFromGrids, so their subset name is not checked here.
                 Dim tabName As String = RequestHeadersGrid.Text(i, ParamGridColumn.TabName)
-                Dim fldPath As String = RequestHeadersGrid.Text(i, ParamGridColumn.TabPath)
+                Dim tabPath As String = RequestHeadersGrid.Text(i, ParamGridColumn.TabPath)
                 Dim fldName As String = RequestHeadersGrid.Text(i, ParamGridColumn.FldName)
                 Dim fldAlias As String = RequestHeadersGrid.Text(i, ParamGridColumn.FldPath)
                 Dim defaultVal As String = RequestHeadersGrid.Text(i, ParamGridColumn.DefaultVal)
@@ -149,17 +149,17 @@ Partial Public Class frmAdm_WebApiNew
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
-                If fldNamesForRequestParams.Contains(fldPath & fldName) Then
+                If fldNamesForRequestParams.Contains(tabPath & fldName) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
-                fldNamesForRequestParams.Add(fldPath & fldName)
+                fldNamesForRequestParams.Add(tabPath & fldName)
 
-                If fldNameForRequestParamAlias.Contains(fldPath & fldAlias) Then
+                If fldNameForRequestParamAlias.Contains(tabPath & fldAlias) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
                     Return False
                 End If
-                fldNameForRequestParamAlias.Add(fldPath & fldAlias)
+                fldNameForRequestParamAlias.Add(tabPath & fldAlias)
 
                 If defaultVal.Length > 200 Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
@@ -173,7 +173,7 @@ Partial Public Class frmAdm_WebApiNew
         If ([step] = CType(-1, frmAdm_WebApiNew.ApiSection) OrElse [step] = frmAdm_WebApiNew.ApiSection.Request_Query) Then
             For i As Integer = 0 To RequestQueryGrid.RowCount - 1
                 Dim tabName As String = RequestQueryGrid.Text(i, ParamGridColumn.TabName)
-                Dim fldPath As String = RequestQueryGrid.Text(i, ParamGridColumn.TabPath)
+                Dim tabPath As String = RequestQueryGrid.Text(i, ParamGridColumn.TabPath)
                 Dim fldName As String = RequestQueryGrid.Text(i, ParamGridColumn.FldName)
                 Dim fldAlias As String = RequestQueryGrid.Text(i, ParamGridColumn.FldPath)
                 Dim defaultVal As String = RequestQueryGrid.Text(i, ParamGridColumn.DefaultVal)
@@ -187,17 +187,17 @@ Partial Public Class frmAdm_WebApiNew
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
-                If fldNamesForRequestParams.Contains(fldPath & fldName) Then
+                If fldNamesForRequestParams.Contains(tabPath & fldName) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
-                fldNamesForRequestParams.Add(fldPath & fldName)
+                fldNamesForRequestParams.Add(tabPath & fldName)
 
-                If fldNameForRequestParamAlias.Contains(fldPath & fldAlias) Then
+                If fldNameForRequestParamAlias.Contains(tabPath & fldAlias) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldAlias}), "", True, 0)
                     Return False
                 End If
-                fldNameForRequestParamAlias.Add(fldPath & fldAlias)
+                fldNameForRequestParamAlias.Add(tabPath & fldAlias)
 
                 If defaultVal.Length > 200 Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85628", "默认值 @ 的长度不能大于 @"), New Object() {defaultVal, 200}), "", True, 0)
@@ -214,7 +214,7 @@ Partial Public Class frmAdm_WebApiNew
                 Dim tabName As String = ResponseGrid.Text(i, ResponseGridColumn.TabName)
                 ' Response rows keep their tab path in column 10, while request grids use column
                 ' 9.
-                Dim fldPath As String = ResponseGrid.Text(i, ResponseGridColumn.TabPath)
+                Dim tabPath As String = ResponseGrid.Text(i, ResponseGridColumn.TabPath)
                 Dim fldName As String = ResponseGrid.Text(i, ResponseGridColumn.FldName)
                 Dim fldAlias As String = ResponseGrid.Text(i, ResponseGridColumn.FldPath)
                 Dim succeCode As String = ResponseGrid.Text(i, ResponseGridColumn.SuccCode)
@@ -229,13 +229,13 @@ Partial Public Class frmAdm_WebApiNew
                     Return False
                 End If
 
-                If flds.ContainsKey(tabName) AndAlso flds.Item(tabName) <> fldPath Then
+                If flds.ContainsKey(tabName) AndAlso flds.Item(tabName) <> tabPath Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {tabName}), "", True, 0)
                     Return False
                 End If
 
                 If Not flds.ContainsKey(tabName) Then
-                    flds.Add(tabName, fldPath)
+                    flds.Add(tabName, tabPath)
                 End If
 
                 If String.IsNullOrEmpty(fldName) Then
@@ -247,11 +247,11 @@ Partial Public Class frmAdm_WebApiNew
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85626", "名称 @ 的长度不能大于 @"), New Object() {fldName, 100}), "", True, 0)
                     Return False
                 End If
-                If fldNames.Contains(fldPath & fldName) Then
+                If fldNames.Contains(tabPath & fldName) Then
                     ErrorControl.EchoError(-1, DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("85627", "名称 @ 重复"), New Object() {fldName}), "", True, 0)
                     Return False
                 End If
-                fldNames.Add(fldPath & fldName)
+                fldNames.Add(tabPath & fldName)
 
                 ' At most one response field may carry a success condition. The first non-empty
                 ' one sets the flag, and any later one fails.
