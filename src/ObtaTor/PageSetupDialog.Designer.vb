@@ -14,38 +14,38 @@ Partial Friend Class PageSetupDialog
         Me.OkButton = New MetroFramework.Controls.MetroButton
         Me.SettingsTabs = New System.Windows.Forms.TabControl
         Me.GeneralTab = New System.Windows.Forms.TabPage
-        Me.OptionsGroup = New System.Windows.Forms.GroupBox
-        Me.CustomNumberBox = New MetroFramework.Controls.MetroTextBox
-        Me.CustomMessageBox = New MetroFramework.Controls.MetroTextBox
-        Me.CustomValueBox = New MetroFramework.Controls.MetroTextBox
-        Me.DefaultTextRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.CustomTextRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.TopLabel = New MetroFramework.Controls.MetroLabel
-        Me.MiddleLabel = New MetroFramework.Controls.MetroLabel
-        Me.BottomLabel = New MetroFramework.Controls.MetroLabel
-        Me.PaperHeightCaption = New MetroFramework.Controls.MetroLabel
+        Me.ZoomGroup = New System.Windows.Forms.GroupBox
+        Me.FitTallBox = New MetroFramework.Controls.MetroTextBox
+        Me.FitWideBox = New MetroFramework.Controls.MetroTextBox
+        Me.ZoomBox = New MetroFramework.Controls.MetroTextBox
+        Me.ZoomType1Radio = New MetroFramework.Controls.MetroRadioButton
+        Me.ZoomType0Radio = New MetroFramework.Controls.MetroRadioButton
+        Me.FitTallCaption = New MetroFramework.Controls.MetroLabel
+        Me.FitWideCaption = New MetroFramework.Controls.MetroLabel
+        Me.ZoomPercentCaption = New MetroFramework.Controls.MetroLabel
+        Me.PaperSizeCaption = New MetroFramework.Controls.MetroLabel
         Me.PaperSizeGroup = New System.Windows.Forms.GroupBox
         Me.PaperHeightBox = New MetroFramework.Controls.MetroTextBox
         Me.PaperWidthBox = New MetroFramework.Controls.MetroTextBox
+        Me.PaperHeightCaption = New MetroFramework.Controls.MetroLabel
         Me.PaperWidthCaption = New MetroFramework.Controls.MetroLabel
-        Me.PaperSizeCaption = New MetroFramework.Controls.MetroLabel
-        Me.MarginsGroup = New System.Windows.Forms.GroupBox
+        Me.OrientationGroup = New System.Windows.Forms.GroupBox
         Me.PortraitRadio = New MetroFramework.Controls.MetroRadioButton
         Me.LandscapeRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.ColorOptionsGroup = New System.Windows.Forms.GroupBox
+        Me.MarginsGroup = New System.Windows.Forms.GroupBox
         Me.MarginBottomBox = New MetroFramework.Controls.MetroTextBox
         Me.MarginRightBox = New MetroFramework.Controls.MetroTextBox
         Me.MarginLeftBox = New MetroFramework.Controls.MetroTextBox
         Me.MarginTopBox = New MetroFramework.Controls.MetroTextBox
-        Me.MarginBottomCaption = New MetroFramework.Controls.MetroLabel
-        Me.MarginRightCaption = New MetroFramework.Controls.MetroLabel
-        Me.MarginLeftCaption = New MetroFramework.Controls.MetroLabel
         Me.MarginTopCaption = New MetroFramework.Controls.MetroLabel
-        Me.OrientationGroup = New System.Windows.Forms.GroupBox
+        Me.MarginBottomCaption = New MetroFramework.Controls.MetroLabel
+        Me.MarginLeftCaption = New MetroFramework.Controls.MetroLabel
+        Me.MarginRightCaption = New MetroFramework.Controls.MetroLabel
+        Me.PrintGroup = New System.Windows.Forms.GroupBox
         Me.IgnoreColorCheck = New MetroFramework.Controls.MetroCheckBox
         Me.UnitGroup = New System.Windows.Forms.GroupBox
-        Me.InchRadio = New MetroFramework.Controls.MetroRadioButton
         Me.CentimeterRadio = New MetroFramework.Controls.MetroRadioButton
+        Me.InchRadio = New MetroFramework.Controls.MetroRadioButton
         Me.PointRadio = New MetroFramework.Controls.MetroRadioButton
         Me.SelectPaperButton = New MetroFramework.Controls.MetroButton
         Me.PaperSizeBox = New MetroFramework.Controls.MetroTextBox
@@ -54,9 +54,9 @@ Partial Friend Class PageSetupDialog
         Me.FooterBox = New MetroFramework.Controls.MetroTextBox
         Me.HeaderCellSelector = New System.Windows.Forms.Button
         Me.HeaderBox = New MetroFramework.Controls.MetroTextBox
-        Me.HeaderCaption = New MetroFramework.Controls.MetroLabel
+        Me.FooterRowsCaption = New MetroFramework.Controls.MetroLabel
         Me.FooterLabel = New MetroFramework.Controls.MetroLabel
-        Me.TitleCaption = New MetroFramework.Controls.MetroLabel
+        Me.HeaderRowsCaption = New MetroFramework.Controls.MetroLabel
         Me.HeaderLabel = New MetroFramework.Controls.MetroLabel
         Me.HeaderTextCaption = New MetroFramework.Controls.MetroLabel
         Me.FooterTextCaption = New MetroFramework.Controls.MetroLabel
@@ -68,8 +68,8 @@ Partial Friend Class PageSetupDialog
         Me.HeaderLineOne = New MetroFramework.Controls.MetroLabel
         Me.HeaderLineZero = New MetroFramework.Controls.MetroLabel
         Me.FooterPicturePanel = New System.Windows.Forms.Panel
-        Me.HeaderLineTwo = New MetroFramework.Controls.MetroLabel
-        Me.HeaderLineThree = New MetroFramework.Controls.MetroLabel
+        Me.FooterLineTwo = New MetroFramework.Controls.MetroLabel
+        Me.FooterLineThree = New MetroFramework.Controls.MetroLabel
         Me.FooterFixedCheck = New MetroFramework.Controls.MetroCheckBox
         Me.ReportFooterFixedCheck = New MetroFramework.Controls.MetroCheckBox
         Me.ExpressionTab = New System.Windows.Forms.TabPage
@@ -81,32 +81,32 @@ Partial Friend Class PageSetupDialog
         Me.SelectRangeButton = New MetroFramework.Controls.MetroButton
         Me.PrintFieldsTextBox = New System.Windows.Forms.RichTextBox
         Me.HiddenFieldsTab = New System.Windows.Forms.TabPage
-        Me.TotalsLabel = New MetroFramework.Controls.MetroLabel
+        Me.NotPrintFieldsCaption = New MetroFramework.Controls.MetroLabel
         Me.SelectNotPrintFieldsButton = New MetroFramework.Controls.MetroButton
         Me.NotPrintAreaCombo = New ControlLibrary.MyNoEditCbo
         Me.NotPrintFieldsTextBox = New MetroFramework.Controls.MetroTextBox
         Me.AdvancedTab = New System.Windows.Forms.TabPage
-        Me.TextWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.ImageWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
+        Me.CustomWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
+        Me.SystemWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
         Me.NoWatermarkRadio = New MetroFramework.Controls.MetroRadioButton
-        Me.SelectButton = New MetroFramework.Controls.MetroButton
-        Me.LayoutGroup = New System.Windows.Forms.GroupBox
+        Me.WaterMarkSettingButton = New MetroFramework.Controls.MetroButton
+        Me.WebPrintGroup = New System.Windows.Forms.GroupBox
         Me.WebFooterTextBox = New MetroFramework.Controls.MetroTextBox
         Me.WebHeaderTextBox = New MetroFramework.Controls.MetroTextBox
-        Me.WebHeaderLabel = New MetroFramework.Controls.MetroLabel
         Me.WebFooterLabel = New MetroFramework.Controls.MetroLabel
-        Me.ScopeGroup = New System.Windows.Forms.GroupBox
+        Me.WebHeaderLabel = New MetroFramework.Controls.MetroLabel
+        Me.ClientOptionsGroup = New System.Windows.Forms.GroupBox
         Me.RefreshHeightCheckBox = New MetroFramework.Controls.MetroCheckBox
         Me.ImageList = New System.Windows.Forms.ImageList(Me._components)
-        Me.ConfirmButton = New System.Windows.Forms.Button
-        Me.WatermarkButton = New MetroFramework.Controls.MetroButton
+        Me.BulbButton = New System.Windows.Forms.Button
+        Me.PreviewButton = New MetroFramework.Controls.MetroButton
         Me.SettingsTabs.SuspendLayout()
         Me.GeneralTab.SuspendLayout()
-        Me.OptionsGroup.SuspendLayout()
+        Me.ZoomGroup.SuspendLayout()
         Me.PaperSizeGroup.SuspendLayout()
-        Me.MarginsGroup.SuspendLayout()
-        Me.ColorOptionsGroup.SuspendLayout()
         Me.OrientationGroup.SuspendLayout()
+        Me.MarginsGroup.SuspendLayout()
+        Me.PrintGroup.SuspendLayout()
         Me.UnitGroup.SuspendLayout()
         Me.HeaderAndFooterTab.SuspendLayout()
         Me.HeaderPicturePanel.SuspendLayout()
@@ -117,8 +117,8 @@ Partial Friend Class PageSetupDialog
         Me.PrintFieldsGroup.SuspendLayout()
         Me.HiddenFieldsTab.SuspendLayout()
         Me.AdvancedTab.SuspendLayout()
-        Me.LayoutGroup.SuspendLayout()
-        Me.ScopeGroup.SuspendLayout()
+        Me.WebPrintGroup.SuspendLayout()
+        Me.ClientOptionsGroup.SuspendLayout()
         Me.SuspendLayout()
         '
         'CancelButton
@@ -167,12 +167,12 @@ Partial Friend Class PageSetupDialog
         'GeneralTab
         '
         Me.GeneralTab.BackColor = System.Drawing.SystemColors.Window
-        Me.GeneralTab.Controls.Add(Me.OptionsGroup)
-        Me.GeneralTab.Controls.Add(Me.PaperHeightCaption)
+        Me.GeneralTab.Controls.Add(Me.ZoomGroup)
+        Me.GeneralTab.Controls.Add(Me.PaperSizeCaption)
         Me.GeneralTab.Controls.Add(Me.PaperSizeGroup)
-        Me.GeneralTab.Controls.Add(Me.MarginsGroup)
-        Me.GeneralTab.Controls.Add(Me.ColorOptionsGroup)
         Me.GeneralTab.Controls.Add(Me.OrientationGroup)
+        Me.GeneralTab.Controls.Add(Me.MarginsGroup)
+        Me.GeneralTab.Controls.Add(Me.PrintGroup)
         Me.GeneralTab.Controls.Add(Me.UnitGroup)
         Me.GeneralTab.Controls.Add(Me.SelectPaperButton)
         Me.GeneralTab.Controls.Add(Me.PaperSizeBox)
@@ -183,200 +183,200 @@ Partial Friend Class PageSetupDialog
         Me.GeneralTab.Tag = "R33001"
         Me.GeneralTab.Text = "Page"
         '
-        'OptionsGroup
+        'ZoomGroup
         '
-        Me.OptionsGroup.Controls.Add(Me.CustomNumberBox)
-        Me.OptionsGroup.Controls.Add(Me.CustomMessageBox)
-        Me.OptionsGroup.Controls.Add(Me.CustomValueBox)
-        Me.OptionsGroup.Controls.Add(Me.DefaultTextRadio)
-        Me.OptionsGroup.Controls.Add(Me.CustomTextRadio)
-        Me.OptionsGroup.Controls.Add(Me.TopLabel)
-        Me.OptionsGroup.Controls.Add(Me.MiddleLabel)
-        Me.OptionsGroup.Controls.Add(Me.BottomLabel)
-        Me.OptionsGroup.Enabled = False
-        Me.OptionsGroup.Location = New System.Drawing.Point(12, 215)
-        Me.OptionsGroup.Name = "frmZoom"
-        Me.OptionsGroup.Size = New System.Drawing.Size(437, 80)
-        Me.OptionsGroup.TabIndex = 65
-        Me.OptionsGroup.TabStop = False
-        Me.OptionsGroup.Tag = "33077"
-        Me.OptionsGroup.Text = "zoom"
+        Me.ZoomGroup.Controls.Add(Me.FitTallBox)
+        Me.ZoomGroup.Controls.Add(Me.FitWideBox)
+        Me.ZoomGroup.Controls.Add(Me.ZoomBox)
+        Me.ZoomGroup.Controls.Add(Me.ZoomType1Radio)
+        Me.ZoomGroup.Controls.Add(Me.ZoomType0Radio)
+        Me.ZoomGroup.Controls.Add(Me.FitTallCaption)
+        Me.ZoomGroup.Controls.Add(Me.FitWideCaption)
+        Me.ZoomGroup.Controls.Add(Me.ZoomPercentCaption)
+        Me.ZoomGroup.Enabled = False
+        Me.ZoomGroup.Location = New System.Drawing.Point(12, 215)
+        Me.ZoomGroup.Name = "frmZoom"
+        Me.ZoomGroup.Size = New System.Drawing.Size(437, 80)
+        Me.ZoomGroup.TabIndex = 65
+        Me.ZoomGroup.TabStop = False
+        Me.ZoomGroup.Tag = "33077"
+        Me.ZoomGroup.Text = "zoom"
         '
-        'CustomNumberBox
-        '
-        '
-        '
-        '
-        Me.CustomNumberBox.CustomButton.Image = Nothing
-        Me.CustomNumberBox.CustomButton.Location = New System.Drawing.Point(33, 1)
-        Me.CustomNumberBox.CustomButton.Name = ""
-        Me.CustomNumberBox.CustomButton.Size = New System.Drawing.Size(19, 19)
-        Me.CustomNumberBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.CustomNumberBox.CustomButton.TabIndex = 1
-        Me.CustomNumberBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.CustomNumberBox.CustomButton.UseSelectable = True
-        Me.CustomNumberBox.CustomButton.Visible = False
-        Me.CustomNumberBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.CustomNumberBox.Lines = New String(-1) {}
-        Me.CustomNumberBox.Location = New System.Drawing.Point(248, 47)
-        Me.CustomNumberBox.MaxLength = 32767
-        Me.CustomNumberBox.Name = "txtFitToPagesTall"
-        Me.CustomNumberBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.CustomNumberBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.CustomNumberBox.SelectedText = ""
-        Me.CustomNumberBox.SelectionLength = 0
-        Me.CustomNumberBox.SelectionStart = 0
-        Me.CustomNumberBox.ShortcutsEnabled = True
-        Me.CustomNumberBox.Size = New System.Drawing.Size(53, 21)
-        Me.CustomNumberBox.TabIndex = 12
-        Me.CustomNumberBox.UseSelectable = True
-        Me.CustomNumberBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.CustomNumberBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.CustomNumberBox.WordWrap = True
-        '
-        'CustomMessageBox
+        'FitTallBox
         '
         '
         '
         '
-        Me.CustomMessageBox.CustomButton.Image = Nothing
-        Me.CustomMessageBox.CustomButton.Location = New System.Drawing.Point(33, 1)
-        Me.CustomMessageBox.CustomButton.Name = ""
-        Me.CustomMessageBox.CustomButton.Size = New System.Drawing.Size(19, 19)
-        Me.CustomMessageBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.CustomMessageBox.CustomButton.TabIndex = 1
-        Me.CustomMessageBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.CustomMessageBox.CustomButton.UseSelectable = True
-        Me.CustomMessageBox.CustomButton.Visible = False
-        Me.CustomMessageBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.CustomMessageBox.Lines = New String(-1) {}
-        Me.CustomMessageBox.Location = New System.Drawing.Point(121, 47)
-        Me.CustomMessageBox.MaxLength = 32767
-        Me.CustomMessageBox.Name = "txtFitToPagesWide"
-        Me.CustomMessageBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.CustomMessageBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.CustomMessageBox.SelectedText = ""
-        Me.CustomMessageBox.SelectionLength = 0
-        Me.CustomMessageBox.SelectionStart = 0
-        Me.CustomMessageBox.ShortcutsEnabled = True
-        Me.CustomMessageBox.Size = New System.Drawing.Size(53, 21)
-        Me.CustomMessageBox.TabIndex = 11
-        Me.CustomMessageBox.UseSelectable = True
-        Me.CustomMessageBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.CustomMessageBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.CustomMessageBox.WordWrap = True
+        Me.FitTallBox.CustomButton.Image = Nothing
+        Me.FitTallBox.CustomButton.Location = New System.Drawing.Point(33, 1)
+        Me.FitTallBox.CustomButton.Name = ""
+        Me.FitTallBox.CustomButton.Size = New System.Drawing.Size(19, 19)
+        Me.FitTallBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.FitTallBox.CustomButton.TabIndex = 1
+        Me.FitTallBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.FitTallBox.CustomButton.UseSelectable = True
+        Me.FitTallBox.CustomButton.Visible = False
+        Me.FitTallBox.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.FitTallBox.Lines = New String(-1) {}
+        Me.FitTallBox.Location = New System.Drawing.Point(248, 47)
+        Me.FitTallBox.MaxLength = 32767
+        Me.FitTallBox.Name = "txtFitToPagesTall"
+        Me.FitTallBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.FitTallBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.FitTallBox.SelectedText = ""
+        Me.FitTallBox.SelectionLength = 0
+        Me.FitTallBox.SelectionStart = 0
+        Me.FitTallBox.ShortcutsEnabled = True
+        Me.FitTallBox.Size = New System.Drawing.Size(53, 21)
+        Me.FitTallBox.TabIndex = 12
+        Me.FitTallBox.UseSelectable = True
+        Me.FitTallBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.FitTallBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.FitTallBox.WordWrap = True
         '
-        'CustomValueBox
-        '
-        '
+        'FitWideBox
         '
         '
-        Me.CustomValueBox.CustomButton.Image = Nothing
-        Me.CustomValueBox.CustomButton.Location = New System.Drawing.Point(33, 1)
-        Me.CustomValueBox.CustomButton.Name = ""
-        Me.CustomValueBox.CustomButton.Size = New System.Drawing.Size(19, 19)
-        Me.CustomValueBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
-        Me.CustomValueBox.CustomButton.TabIndex = 1
-        Me.CustomValueBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
-        Me.CustomValueBox.CustomButton.UseSelectable = True
-        Me.CustomValueBox.CustomButton.Visible = False
-        Me.CustomValueBox.FontSize = MetroFramework.MetroTextBoxSize.Small
-        Me.CustomValueBox.Lines = New String() {"100"}
-        Me.CustomValueBox.Location = New System.Drawing.Point(121, 20)
-        Me.CustomValueBox.MaxLength = 32767
-        Me.CustomValueBox.Name = "txtZoom"
-        Me.CustomValueBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
-        Me.CustomValueBox.ScrollBars = System.Windows.Forms.ScrollBars.None
-        Me.CustomValueBox.SelectedText = ""
-        Me.CustomValueBox.SelectionLength = 0
-        Me.CustomValueBox.SelectionStart = 0
-        Me.CustomValueBox.ShortcutsEnabled = True
-        Me.CustomValueBox.Size = New System.Drawing.Size(53, 21)
-        Me.CustomValueBox.TabIndex = 10
-        Me.CustomValueBox.Text = "100"
-        Me.CustomValueBox.UseSelectable = True
-        Me.CustomValueBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
-        Me.CustomValueBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
-        Me.CustomValueBox.WordWrap = True
         '
-        'DefaultTextRadio
         '
-        Me.DefaultTextRadio.AutoSize = True
-        Me.DefaultTextRadio.Location = New System.Drawing.Point(8, 49)
-        Me.DefaultTextRadio.Name = "optZoomType1"
-        Me.DefaultTextRadio.Size = New System.Drawing.Size(63, 17)
-        Me.DefaultTextRadio.TabIndex = 9
-        Me.DefaultTextRadio.Tag = "33080"
-        Me.DefaultTextRadio.Text = "调整为:"
-        Me.DefaultTextRadio.UseSelectable = True
+        Me.FitWideBox.CustomButton.Image = Nothing
+        Me.FitWideBox.CustomButton.Location = New System.Drawing.Point(33, 1)
+        Me.FitWideBox.CustomButton.Name = ""
+        Me.FitWideBox.CustomButton.Size = New System.Drawing.Size(19, 19)
+        Me.FitWideBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.FitWideBox.CustomButton.TabIndex = 1
+        Me.FitWideBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.FitWideBox.CustomButton.UseSelectable = True
+        Me.FitWideBox.CustomButton.Visible = False
+        Me.FitWideBox.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.FitWideBox.Lines = New String(-1) {}
+        Me.FitWideBox.Location = New System.Drawing.Point(121, 47)
+        Me.FitWideBox.MaxLength = 32767
+        Me.FitWideBox.Name = "txtFitToPagesWide"
+        Me.FitWideBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.FitWideBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.FitWideBox.SelectedText = ""
+        Me.FitWideBox.SelectionLength = 0
+        Me.FitWideBox.SelectionStart = 0
+        Me.FitWideBox.ShortcutsEnabled = True
+        Me.FitWideBox.Size = New System.Drawing.Size(53, 21)
+        Me.FitWideBox.TabIndex = 11
+        Me.FitWideBox.UseSelectable = True
+        Me.FitWideBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.FitWideBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.FitWideBox.WordWrap = True
         '
-        'CustomTextRadio
+        'ZoomBox
         '
-        Me.CustomTextRadio.AutoSize = True
-        Me.CustomTextRadio.Checked = True
-        Me.CustomTextRadio.Location = New System.Drawing.Point(8, 22)
-        Me.CustomTextRadio.Name = "optZoomType0"
-        Me.CustomTextRadio.Size = New System.Drawing.Size(84, 17)
-        Me.CustomTextRadio.TabIndex = 8
-        Me.CustomTextRadio.TabStop = True
-        Me.CustomTextRadio.Tag = "33078"
-        Me.CustomTextRadio.Text = "缩放比例："
-        Me.CustomTextRadio.UseSelectable = True
         '
-        'TopLabel
         '
-        Me.TopLabel.AutoSize = True
-        Me.TopLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.TopLabel.Location = New System.Drawing.Point(307, 49)
-        Me.TopLabel.Name = "Label19"
-        Me.TopLabel.Size = New System.Drawing.Size(32, 17)
-        Me.TopLabel.TabIndex = 7
-        Me.TopLabel.Tag = "33082"
-        Me.TopLabel.Text = "页高"
         '
-        'MiddleLabel
+        Me.ZoomBox.CustomButton.Image = Nothing
+        Me.ZoomBox.CustomButton.Location = New System.Drawing.Point(33, 1)
+        Me.ZoomBox.CustomButton.Name = ""
+        Me.ZoomBox.CustomButton.Size = New System.Drawing.Size(19, 19)
+        Me.ZoomBox.CustomButton.Style = MetroFramework.MetroColorStyle.Blue
+        Me.ZoomBox.CustomButton.TabIndex = 1
+        Me.ZoomBox.CustomButton.Theme = MetroFramework.MetroThemeStyle.Light
+        Me.ZoomBox.CustomButton.UseSelectable = True
+        Me.ZoomBox.CustomButton.Visible = False
+        Me.ZoomBox.FontSize = MetroFramework.MetroTextBoxSize.Small
+        Me.ZoomBox.Lines = New String() {"100"}
+        Me.ZoomBox.Location = New System.Drawing.Point(121, 20)
+        Me.ZoomBox.MaxLength = 32767
+        Me.ZoomBox.Name = "txtZoom"
+        Me.ZoomBox.PasswordChar = Global.Microsoft.VisualBasic.ChrW(0)
+        Me.ZoomBox.ScrollBars = System.Windows.Forms.ScrollBars.None
+        Me.ZoomBox.SelectedText = ""
+        Me.ZoomBox.SelectionLength = 0
+        Me.ZoomBox.SelectionStart = 0
+        Me.ZoomBox.ShortcutsEnabled = True
+        Me.ZoomBox.Size = New System.Drawing.Size(53, 21)
+        Me.ZoomBox.TabIndex = 10
+        Me.ZoomBox.Text = "100"
+        Me.ZoomBox.UseSelectable = True
+        Me.ZoomBox.WaterMarkColor = System.Drawing.Color.FromArgb(CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(109, Byte), Integer))
+        Me.ZoomBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
+        Me.ZoomBox.WordWrap = True
         '
-        Me.MiddleLabel.AutoSize = True
-        Me.MiddleLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.MiddleLabel.Location = New System.Drawing.Point(178, 49)
-        Me.MiddleLabel.Name = "Label12"
-        Me.MiddleLabel.Size = New System.Drawing.Size(32, 17)
-        Me.MiddleLabel.TabIndex = 5
-        Me.MiddleLabel.Tag = "33081"
-        Me.MiddleLabel.Text = "页宽"
+        'ZoomType1Radio
         '
-        'BottomLabel
+        Me.ZoomType1Radio.AutoSize = True
+        Me.ZoomType1Radio.Location = New System.Drawing.Point(8, 49)
+        Me.ZoomType1Radio.Name = "optZoomType1"
+        Me.ZoomType1Radio.Size = New System.Drawing.Size(63, 17)
+        Me.ZoomType1Radio.TabIndex = 9
+        Me.ZoomType1Radio.Tag = "33080"
+        Me.ZoomType1Radio.Text = "调整为:"
+        Me.ZoomType1Radio.UseSelectable = True
         '
-        Me.BottomLabel.AutoSize = True
-        Me.BottomLabel.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.BottomLabel.Location = New System.Drawing.Point(178, 22)
-        Me.BottomLabel.Name = "Label11"
-        Me.BottomLabel.Size = New System.Drawing.Size(67, 17)
-        Me.BottomLabel.TabIndex = 3
-        Me.BottomLabel.Tag = "33079"
-        Me.BottomLabel.Text = "%正常尺寸"
+        'ZoomType0Radio
         '
-        'PaperHeightCaption
+        Me.ZoomType0Radio.AutoSize = True
+        Me.ZoomType0Radio.Checked = True
+        Me.ZoomType0Radio.Location = New System.Drawing.Point(8, 22)
+        Me.ZoomType0Radio.Name = "optZoomType0"
+        Me.ZoomType0Radio.Size = New System.Drawing.Size(84, 17)
+        Me.ZoomType0Radio.TabIndex = 8
+        Me.ZoomType0Radio.TabStop = True
+        Me.ZoomType0Radio.Tag = "33078"
+        Me.ZoomType0Radio.Text = "缩放比例："
+        Me.ZoomType0Radio.UseSelectable = True
         '
-        Me.PaperHeightCaption.AutoSize = True
-        Me.PaperHeightCaption.BackColor = System.Drawing.Color.Transparent
-        Me.PaperHeightCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PaperHeightCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.PaperHeightCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PaperHeightCaption.Location = New System.Drawing.Point(13, 103)
-        Me.PaperHeightCaption.Name = "Label7"
-        Me.PaperHeightCaption.Size = New System.Drawing.Size(68, 17)
-        Me.PaperHeightCaption.TabIndex = 37
-        Me.PaperHeightCaption.Tag = "33035"
-        Me.PaperHeightCaption.Text = "纸张大小："
+        'FitTallCaption
+        '
+        Me.FitTallCaption.AutoSize = True
+        Me.FitTallCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.FitTallCaption.Location = New System.Drawing.Point(307, 49)
+        Me.FitTallCaption.Name = "Label19"
+        Me.FitTallCaption.Size = New System.Drawing.Size(32, 17)
+        Me.FitTallCaption.TabIndex = 7
+        Me.FitTallCaption.Tag = "33082"
+        Me.FitTallCaption.Text = "页高"
+        '
+        'FitWideCaption
+        '
+        Me.FitWideCaption.AutoSize = True
+        Me.FitWideCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.FitWideCaption.Location = New System.Drawing.Point(178, 49)
+        Me.FitWideCaption.Name = "Label12"
+        Me.FitWideCaption.Size = New System.Drawing.Size(32, 17)
+        Me.FitWideCaption.TabIndex = 5
+        Me.FitWideCaption.Tag = "33081"
+        Me.FitWideCaption.Text = "页宽"
+        '
+        'ZoomPercentCaption
+        '
+        Me.ZoomPercentCaption.AutoSize = True
+        Me.ZoomPercentCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.ZoomPercentCaption.Location = New System.Drawing.Point(178, 22)
+        Me.ZoomPercentCaption.Name = "Label11"
+        Me.ZoomPercentCaption.Size = New System.Drawing.Size(67, 17)
+        Me.ZoomPercentCaption.TabIndex = 3
+        Me.ZoomPercentCaption.Tag = "33079"
+        Me.ZoomPercentCaption.Text = "%正常尺寸"
+        '
+        'PaperSizeCaption
+        '
+        Me.PaperSizeCaption.AutoSize = True
+        Me.PaperSizeCaption.BackColor = System.Drawing.Color.Transparent
+        Me.PaperSizeCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PaperSizeCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.PaperSizeCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PaperSizeCaption.Location = New System.Drawing.Point(13, 103)
+        Me.PaperSizeCaption.Name = "Label7"
+        Me.PaperSizeCaption.Size = New System.Drawing.Size(68, 17)
+        Me.PaperSizeCaption.TabIndex = 37
+        Me.PaperSizeCaption.Tag = "33035"
+        Me.PaperSizeCaption.Text = "纸张大小："
         '
         'PaperSizeGroup
         '
         Me.PaperSizeGroup.BackColor = System.Drawing.Color.Transparent
         Me.PaperSizeGroup.Controls.Add(Me.PaperHeightBox)
         Me.PaperSizeGroup.Controls.Add(Me.PaperWidthBox)
+        Me.PaperSizeGroup.Controls.Add(Me.PaperHeightCaption)
         Me.PaperSizeGroup.Controls.Add(Me.PaperWidthCaption)
-        Me.PaperSizeGroup.Controls.Add(Me.PaperSizeCaption)
         Me.PaperSizeGroup.Enabled = False
         Me.PaperSizeGroup.ForeColor = System.Drawing.SystemColors.ControlText
         Me.PaperSizeGroup.Location = New System.Drawing.Point(12, 128)
@@ -457,6 +457,20 @@ Partial Friend Class PageSetupDialog
         Me.PaperWidthBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.PaperWidthBox.WordWrap = True
         '
+        'PaperHeightCaption
+        '
+        Me.PaperHeightCaption.AutoSize = True
+        Me.PaperHeightCaption.BackColor = System.Drawing.Color.Transparent
+        Me.PaperHeightCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PaperHeightCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.PaperHeightCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PaperHeightCaption.Location = New System.Drawing.Point(14, 51)
+        Me.PaperHeightCaption.Name = "Label9"
+        Me.PaperHeightCaption.Size = New System.Drawing.Size(44, 17)
+        Me.PaperHeightCaption.TabIndex = 40
+        Me.PaperHeightCaption.Tag = "33038"
+        Me.PaperHeightCaption.Text = "高度："
+        '
         'PaperWidthCaption
         '
         Me.PaperWidthCaption.AutoSize = True
@@ -464,40 +478,26 @@ Partial Friend Class PageSetupDialog
         Me.PaperWidthCaption.Cursor = System.Windows.Forms.Cursors.Default
         Me.PaperWidthCaption.FontSize = MetroFramework.MetroLabelSize.Small
         Me.PaperWidthCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PaperWidthCaption.Location = New System.Drawing.Point(14, 51)
-        Me.PaperWidthCaption.Name = "Label9"
+        Me.PaperWidthCaption.Location = New System.Drawing.Point(14, 23)
+        Me.PaperWidthCaption.Name = "Label8"
         Me.PaperWidthCaption.Size = New System.Drawing.Size(44, 17)
-        Me.PaperWidthCaption.TabIndex = 40
-        Me.PaperWidthCaption.Tag = "33038"
-        Me.PaperWidthCaption.Text = "高度："
+        Me.PaperWidthCaption.TabIndex = 38
+        Me.PaperWidthCaption.Tag = "33037"
+        Me.PaperWidthCaption.Text = "宽度："
         '
-        'PaperSizeCaption
+        'OrientationGroup
         '
-        Me.PaperSizeCaption.AutoSize = True
-        Me.PaperSizeCaption.BackColor = System.Drawing.Color.Transparent
-        Me.PaperSizeCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.PaperSizeCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.PaperSizeCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.PaperSizeCaption.Location = New System.Drawing.Point(14, 23)
-        Me.PaperSizeCaption.Name = "Label8"
-        Me.PaperSizeCaption.Size = New System.Drawing.Size(44, 17)
-        Me.PaperSizeCaption.TabIndex = 38
-        Me.PaperSizeCaption.Tag = "33037"
-        Me.PaperSizeCaption.Text = "宽度："
-        '
-        'MarginsGroup
-        '
-        Me.MarginsGroup.BackColor = System.Drawing.Color.Transparent
-        Me.MarginsGroup.Controls.Add(Me.PortraitRadio)
-        Me.MarginsGroup.Controls.Add(Me.LandscapeRadio)
-        Me.MarginsGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginsGroup.Location = New System.Drawing.Point(12, 13)
-        Me.MarginsGroup.Name = "Frame5"
-        Me.MarginsGroup.Size = New System.Drawing.Size(91, 75)
-        Me.MarginsGroup.TabIndex = 23
-        Me.MarginsGroup.TabStop = False
-        Me.MarginsGroup.Tag = "33062"
-        Me.MarginsGroup.Text = "方向"
+        Me.OrientationGroup.BackColor = System.Drawing.Color.Transparent
+        Me.OrientationGroup.Controls.Add(Me.PortraitRadio)
+        Me.OrientationGroup.Controls.Add(Me.LandscapeRadio)
+        Me.OrientationGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.OrientationGroup.Location = New System.Drawing.Point(12, 13)
+        Me.OrientationGroup.Name = "Frame5"
+        Me.OrientationGroup.Size = New System.Drawing.Size(91, 75)
+        Me.OrientationGroup.TabIndex = 23
+        Me.OrientationGroup.TabStop = False
+        Me.OrientationGroup.Tag = "33062"
+        Me.OrientationGroup.Text = "方向"
         '
         'PortraitRadio
         '
@@ -528,25 +528,25 @@ Partial Friend Class PageSetupDialog
         Me.LandscapeRadio.Text = "横向"
         Me.LandscapeRadio.UseSelectable = True
         '
-        'ColorOptionsGroup
+        'MarginsGroup
         '
-        Me.ColorOptionsGroup.BackColor = System.Drawing.Color.Transparent
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginBottomBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginRightBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginLeftBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginTopBox)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginBottomCaption)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginRightCaption)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginLeftCaption)
-        Me.ColorOptionsGroup.Controls.Add(Me.MarginTopCaption)
-        Me.ColorOptionsGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ColorOptionsGroup.Location = New System.Drawing.Point(109, 13)
-        Me.ColorOptionsGroup.Name = "Frame6"
-        Me.ColorOptionsGroup.Size = New System.Drawing.Size(211, 75)
-        Me.ColorOptionsGroup.TabIndex = 26
-        Me.ColorOptionsGroup.TabStop = False
-        Me.ColorOptionsGroup.Tag = "33027"
-        Me.ColorOptionsGroup.Text = "页边距 (厘米)"
+        Me.MarginsGroup.BackColor = System.Drawing.Color.Transparent
+        Me.MarginsGroup.Controls.Add(Me.MarginBottomBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginRightBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginLeftBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginTopBox)
+        Me.MarginsGroup.Controls.Add(Me.MarginTopCaption)
+        Me.MarginsGroup.Controls.Add(Me.MarginBottomCaption)
+        Me.MarginsGroup.Controls.Add(Me.MarginLeftCaption)
+        Me.MarginsGroup.Controls.Add(Me.MarginRightCaption)
+        Me.MarginsGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MarginsGroup.Location = New System.Drawing.Point(109, 13)
+        Me.MarginsGroup.Name = "Frame6"
+        Me.MarginsGroup.Size = New System.Drawing.Size(211, 75)
+        Me.MarginsGroup.TabIndex = 26
+        Me.MarginsGroup.TabStop = False
+        Me.MarginsGroup.Tag = "33027"
+        Me.MarginsGroup.Text = "页边距 (厘米)"
         '
         'MarginBottomBox
         '
@@ -688,6 +688,20 @@ Partial Friend Class PageSetupDialog
         Me.MarginTopBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.MarginTopBox.WordWrap = True
         '
+        'MarginTopCaption
+        '
+        Me.MarginTopCaption.AutoSize = True
+        Me.MarginTopCaption.BackColor = System.Drawing.Color.Transparent
+        Me.MarginTopCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MarginTopCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MarginTopCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MarginTopCaption.Location = New System.Drawing.Point(6, 50)
+        Me.MarginTopCaption.Name = "Label17"
+        Me.MarginTopCaption.Size = New System.Drawing.Size(34, 17)
+        Me.MarginTopCaption.TabIndex = 34
+        Me.MarginTopCaption.Tag = "33067"
+        Me.MarginTopCaption.Text = "Top:"
+        '
         'MarginBottomCaption
         '
         Me.MarginBottomCaption.AutoSize = True
@@ -695,26 +709,12 @@ Partial Friend Class PageSetupDialog
         Me.MarginBottomCaption.Cursor = System.Windows.Forms.Cursors.Default
         Me.MarginBottomCaption.FontSize = MetroFramework.MetroLabelSize.Small
         Me.MarginBottomCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginBottomCaption.Location = New System.Drawing.Point(6, 50)
-        Me.MarginBottomCaption.Name = "Label17"
-        Me.MarginBottomCaption.Size = New System.Drawing.Size(34, 17)
-        Me.MarginBottomCaption.TabIndex = 34
-        Me.MarginBottomCaption.Tag = "33067"
-        Me.MarginBottomCaption.Text = "Top:"
-        '
-        'MarginRightCaption
-        '
-        Me.MarginRightCaption.AutoSize = True
-        Me.MarginRightCaption.BackColor = System.Drawing.Color.Transparent
-        Me.MarginRightCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.MarginRightCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.MarginRightCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginRightCaption.Location = New System.Drawing.Point(96, 50)
-        Me.MarginRightCaption.Name = "Label18"
-        Me.MarginRightCaption.Size = New System.Drawing.Size(54, 17)
-        Me.MarginRightCaption.TabIndex = 33
-        Me.MarginRightCaption.Tag = "33068"
-        Me.MarginRightCaption.Text = "Bottom:"
+        Me.MarginBottomCaption.Location = New System.Drawing.Point(96, 50)
+        Me.MarginBottomCaption.Name = "Label18"
+        Me.MarginBottomCaption.Size = New System.Drawing.Size(54, 17)
+        Me.MarginBottomCaption.TabIndex = 33
+        Me.MarginBottomCaption.Tag = "33068"
+        Me.MarginBottomCaption.Text = "Bottom:"
         '
         'MarginLeftCaption
         '
@@ -730,32 +730,32 @@ Partial Friend Class PageSetupDialog
         Me.MarginLeftCaption.Tag = "33065"
         Me.MarginLeftCaption.Text = "Left:"
         '
-        'MarginTopCaption
+        'MarginRightCaption
         '
-        Me.MarginTopCaption.AutoSize = True
-        Me.MarginTopCaption.BackColor = System.Drawing.Color.Transparent
-        Me.MarginTopCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.MarginTopCaption.FontSize = MetroFramework.MetroLabelSize.Small
-        Me.MarginTopCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.MarginTopCaption.Location = New System.Drawing.Point(96, 24)
-        Me.MarginTopCaption.Name = "Label16"
-        Me.MarginTopCaption.Size = New System.Drawing.Size(41, 17)
-        Me.MarginTopCaption.TabIndex = 31
-        Me.MarginTopCaption.Tag = "33066"
-        Me.MarginTopCaption.Text = "Right:"
+        Me.MarginRightCaption.AutoSize = True
+        Me.MarginRightCaption.BackColor = System.Drawing.Color.Transparent
+        Me.MarginRightCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.MarginRightCaption.FontSize = MetroFramework.MetroLabelSize.Small
+        Me.MarginRightCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.MarginRightCaption.Location = New System.Drawing.Point(96, 24)
+        Me.MarginRightCaption.Name = "Label16"
+        Me.MarginRightCaption.Size = New System.Drawing.Size(41, 17)
+        Me.MarginRightCaption.TabIndex = 31
+        Me.MarginRightCaption.Tag = "33066"
+        Me.MarginRightCaption.Text = "Right:"
         '
-        'OrientationGroup
+        'PrintGroup
         '
-        Me.OrientationGroup.BackColor = System.Drawing.Color.Transparent
-        Me.OrientationGroup.Controls.Add(Me.IgnoreColorCheck)
-        Me.OrientationGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.OrientationGroup.Location = New System.Drawing.Point(326, 13)
-        Me.OrientationGroup.Name = "Frame1"
-        Me.OrientationGroup.Size = New System.Drawing.Size(123, 75)
-        Me.OrientationGroup.TabIndex = 35
-        Me.OrientationGroup.TabStop = False
-        Me.OrientationGroup.Tag = "33034"
-        Me.OrientationGroup.Text = "打印"
+        Me.PrintGroup.BackColor = System.Drawing.Color.Transparent
+        Me.PrintGroup.Controls.Add(Me.IgnoreColorCheck)
+        Me.PrintGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PrintGroup.Location = New System.Drawing.Point(326, 13)
+        Me.PrintGroup.Name = "Frame1"
+        Me.PrintGroup.Size = New System.Drawing.Size(123, 75)
+        Me.PrintGroup.TabIndex = 35
+        Me.PrintGroup.TabStop = False
+        Me.PrintGroup.Tag = "33034"
+        Me.PrintGroup.Text = "打印"
         '
         'IgnoreColorCheck
         '
@@ -775,8 +775,8 @@ Partial Friend Class PageSetupDialog
         'UnitGroup
         '
         Me.UnitGroup.BackColor = System.Drawing.Color.Transparent
-        Me.UnitGroup.Controls.Add(Me.InchRadio)
         Me.UnitGroup.Controls.Add(Me.CentimeterRadio)
+        Me.UnitGroup.Controls.Add(Me.InchRadio)
         Me.UnitGroup.Controls.Add(Me.PointRadio)
         Me.UnitGroup.Enabled = False
         Me.UnitGroup.ForeColor = System.Drawing.SystemColors.ControlText
@@ -788,34 +788,34 @@ Partial Friend Class PageSetupDialog
         Me.UnitGroup.Tag = "33039"
         Me.UnitGroup.Text = "单位"
         '
-        'InchRadio
-        '
-        Me.InchRadio.BackColor = System.Drawing.Color.Transparent
-        Me.InchRadio.Checked = True
-        Me.InchRadio.Cursor = System.Windows.Forms.Cursors.Default
-        Me.InchRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.InchRadio.Location = New System.Drawing.Point(12, 14)
-        Me.InchRadio.Name = "_optUnit_0"
-        Me.InchRadio.Size = New System.Drawing.Size(113, 19)
-        Me.InchRadio.TabIndex = 45
-        Me.InchRadio.TabStop = True
-        Me.InchRadio.Tag = "33040"
-        Me.InchRadio.Text = "厘米"
-        Me.InchRadio.UseSelectable = True
-        '
         'CentimeterRadio
         '
         Me.CentimeterRadio.BackColor = System.Drawing.Color.Transparent
+        Me.CentimeterRadio.Checked = True
         Me.CentimeterRadio.Cursor = System.Windows.Forms.Cursors.Default
         Me.CentimeterRadio.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.CentimeterRadio.Location = New System.Drawing.Point(12, 34)
-        Me.CentimeterRadio.Name = "_optUnit_1"
+        Me.CentimeterRadio.Location = New System.Drawing.Point(12, 14)
+        Me.CentimeterRadio.Name = "_optUnit_0"
         Me.CentimeterRadio.Size = New System.Drawing.Size(113, 19)
-        Me.CentimeterRadio.TabIndex = 44
+        Me.CentimeterRadio.TabIndex = 45
         Me.CentimeterRadio.TabStop = True
-        Me.CentimeterRadio.Tag = "33041"
-        Me.CentimeterRadio.Text = "英寸"
+        Me.CentimeterRadio.Tag = "33040"
+        Me.CentimeterRadio.Text = "厘米"
         Me.CentimeterRadio.UseSelectable = True
+        '
+        'InchRadio
+        '
+        Me.InchRadio.BackColor = System.Drawing.Color.Transparent
+        Me.InchRadio.Cursor = System.Windows.Forms.Cursors.Default
+        Me.InchRadio.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.InchRadio.Location = New System.Drawing.Point(12, 34)
+        Me.InchRadio.Name = "_optUnit_1"
+        Me.InchRadio.Size = New System.Drawing.Size(113, 19)
+        Me.InchRadio.TabIndex = 44
+        Me.InchRadio.TabStop = True
+        Me.InchRadio.Tag = "33041"
+        Me.InchRadio.Text = "英寸"
+        Me.InchRadio.UseSelectable = True
         '
         'PointRadio
         '
@@ -887,9 +887,9 @@ Partial Friend Class PageSetupDialog
         Me.HeaderAndFooterTab.Controls.Add(Me.FooterBox)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderCellSelector)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderBox)
-        Me.HeaderAndFooterTab.Controls.Add(Me.HeaderCaption)
+        Me.HeaderAndFooterTab.Controls.Add(Me.FooterRowsCaption)
         Me.HeaderAndFooterTab.Controls.Add(Me.FooterLabel)
-        Me.HeaderAndFooterTab.Controls.Add(Me.TitleCaption)
+        Me.HeaderAndFooterTab.Controls.Add(Me.HeaderRowsCaption)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderLabel)
         Me.HeaderAndFooterTab.Controls.Add(Me.HeaderTextCaption)
         Me.HeaderAndFooterTab.Controls.Add(Me.FooterTextCaption)
@@ -1002,18 +1002,18 @@ Partial Friend Class PageSetupDialog
         Me.HeaderBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.HeaderBox.WordWrap = True
         '
-        'HeaderCaption
+        'FooterRowsCaption
         '
-        Me.HeaderCaption.AutoSize = True
-        Me.HeaderCaption.BackColor = System.Drawing.Color.Transparent
-        Me.HeaderCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.HeaderCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.HeaderCaption.Location = New System.Drawing.Point(4, 172)
-        Me.HeaderCaption.Name = "Label2"
-        Me.HeaderCaption.Size = New System.Drawing.Size(97, 20)
-        Me.HeaderCaption.TabIndex = 6
-        Me.HeaderCaption.Tag = "33010"
-        Me.HeaderCaption.Text = "Footer row(s)"
+        Me.FooterRowsCaption.AutoSize = True
+        Me.FooterRowsCaption.BackColor = System.Drawing.Color.Transparent
+        Me.FooterRowsCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FooterRowsCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.FooterRowsCaption.Location = New System.Drawing.Point(4, 172)
+        Me.FooterRowsCaption.Name = "Label2"
+        Me.FooterRowsCaption.Size = New System.Drawing.Size(97, 20)
+        Me.FooterRowsCaption.TabIndex = 6
+        Me.FooterRowsCaption.Tag = "33010"
+        Me.FooterRowsCaption.Text = "Footer row(s)"
         '
         'FooterLabel
         '
@@ -1030,18 +1030,18 @@ Partial Friend Class PageSetupDialog
         Me.FooterLabel.UseCustomForeColor = True
         Me.FooterLabel.WrapToLine = True
         '
-        'TitleCaption
+        'HeaderRowsCaption
         '
-        Me.TitleCaption.AutoSize = True
-        Me.TitleCaption.BackColor = System.Drawing.Color.Transparent
-        Me.TitleCaption.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TitleCaption.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TitleCaption.Location = New System.Drawing.Point(2, 54)
-        Me.TitleCaption.Name = "Label3"
-        Me.TitleCaption.Size = New System.Drawing.Size(106, 20)
-        Me.TitleCaption.TabIndex = 15
-        Me.TitleCaption.Tag = "33011"
-        Me.TitleCaption.Text = "Header row(s):"
+        Me.HeaderRowsCaption.AutoSize = True
+        Me.HeaderRowsCaption.BackColor = System.Drawing.Color.Transparent
+        Me.HeaderRowsCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.HeaderRowsCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.HeaderRowsCaption.Location = New System.Drawing.Point(2, 54)
+        Me.HeaderRowsCaption.Name = "Label3"
+        Me.HeaderRowsCaption.Size = New System.Drawing.Size(106, 20)
+        Me.HeaderRowsCaption.TabIndex = 15
+        Me.HeaderRowsCaption.Tag = "33011"
+        Me.HeaderRowsCaption.Text = "Header row(s):"
         '
         'HeaderLabel
         '
@@ -1174,8 +1174,8 @@ Partial Friend Class PageSetupDialog
         'FooterPicturePanel
         '
         Me.FooterPicturePanel.BackColor = System.Drawing.Color.Transparent
-        Me.FooterPicturePanel.Controls.Add(Me.HeaderLineTwo)
-        Me.FooterPicturePanel.Controls.Add(Me.HeaderLineThree)
+        Me.FooterPicturePanel.Controls.Add(Me.FooterLineTwo)
+        Me.FooterPicturePanel.Controls.Add(Me.FooterLineThree)
         Me.FooterPicturePanel.Cursor = System.Windows.Forms.Cursors.Default
         Me.FooterPicturePanel.ForeColor = System.Drawing.SystemColors.ControlText
         Me.FooterPicturePanel.Location = New System.Drawing.Point(72, 116)
@@ -1184,21 +1184,21 @@ Partial Friend Class PageSetupDialog
         Me.FooterPicturePanel.TabIndex = 20
         Me.FooterPicturePanel.TabStop = True
         '
-        'HeaderLineTwo
+        'FooterLineTwo
         '
-        Me.HeaderLineTwo.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
-        Me.HeaderLineTwo.Location = New System.Drawing.Point(20, 4)
-        Me.HeaderLineTwo.Name = "_Line1_2"
-        Me.HeaderLineTwo.Size = New System.Drawing.Size(780, 1)
-        Me.HeaderLineTwo.TabIndex = 0
+        Me.FooterLineTwo.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer), CType(CType(128, Byte), Integer))
+        Me.FooterLineTwo.Location = New System.Drawing.Point(20, 4)
+        Me.FooterLineTwo.Name = "_Line1_2"
+        Me.FooterLineTwo.Size = New System.Drawing.Size(780, 1)
+        Me.FooterLineTwo.TabIndex = 0
         '
-        'HeaderLineThree
+        'FooterLineThree
         '
-        Me.HeaderLineThree.BackColor = System.Drawing.Color.White
-        Me.HeaderLineThree.Location = New System.Drawing.Point(20, 5)
-        Me.HeaderLineThree.Name = "_Line1_3"
-        Me.HeaderLineThree.Size = New System.Drawing.Size(780, 1)
-        Me.HeaderLineThree.TabIndex = 1
+        Me.FooterLineThree.BackColor = System.Drawing.Color.White
+        Me.FooterLineThree.Location = New System.Drawing.Point(20, 5)
+        Me.FooterLineThree.Name = "_Line1_3"
+        Me.FooterLineThree.Size = New System.Drawing.Size(780, 1)
+        Me.FooterLineThree.TabIndex = 1
         '
         'FooterFixedCheck
         '
@@ -1372,7 +1372,7 @@ Partial Friend Class PageSetupDialog
         'HiddenFieldsTab
         '
         Me.HiddenFieldsTab.BackColor = System.Drawing.SystemColors.Window
-        Me.HiddenFieldsTab.Controls.Add(Me.TotalsLabel)
+        Me.HiddenFieldsTab.Controls.Add(Me.NotPrintFieldsCaption)
         Me.HiddenFieldsTab.Controls.Add(Me.SelectNotPrintFieldsButton)
         Me.HiddenFieldsTab.Controls.Add(Me.NotPrintAreaCombo)
         Me.HiddenFieldsTab.Controls.Add(Me.NotPrintFieldsTextBox)
@@ -1383,18 +1383,18 @@ Partial Friend Class PageSetupDialog
         Me.HiddenFieldsTab.Tag = "R33056"
         Me.HiddenFieldsTab.Text = "Hidden Fields"
         '
-        'TotalsLabel
+        'NotPrintFieldsCaption
         '
-        Me.TotalsLabel.AutoSize = True
-        Me.TotalsLabel.BackColor = System.Drawing.Color.Transparent
-        Me.TotalsLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.TotalsLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.TotalsLabel.Location = New System.Drawing.Point(7, 13)
-        Me.TotalsLabel.Name = "Label5"
-        Me.TotalsLabel.Size = New System.Drawing.Size(82, 20)
-        Me.TotalsLabel.TabIndex = 53
-        Me.TotalsLabel.Tag = "33059"
-        Me.TotalsLabel.Text = "不打印字段:"
+        Me.NotPrintFieldsCaption.AutoSize = True
+        Me.NotPrintFieldsCaption.BackColor = System.Drawing.Color.Transparent
+        Me.NotPrintFieldsCaption.Cursor = System.Windows.Forms.Cursors.Default
+        Me.NotPrintFieldsCaption.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.NotPrintFieldsCaption.Location = New System.Drawing.Point(7, 13)
+        Me.NotPrintFieldsCaption.Name = "Label5"
+        Me.NotPrintFieldsCaption.Size = New System.Drawing.Size(82, 20)
+        Me.NotPrintFieldsCaption.TabIndex = 53
+        Me.NotPrintFieldsCaption.Tag = "33059"
+        Me.NotPrintFieldsCaption.Text = "不打印字段:"
         '
         'SelectNotPrintFieldsButton
         '
@@ -1464,12 +1464,12 @@ Partial Friend Class PageSetupDialog
         'AdvancedTab
         '
         Me.AdvancedTab.BackColor = System.Drawing.SystemColors.Window
-        Me.AdvancedTab.Controls.Add(Me.TextWatermarkRadio)
-        Me.AdvancedTab.Controls.Add(Me.ImageWatermarkRadio)
+        Me.AdvancedTab.Controls.Add(Me.CustomWatermarkRadio)
+        Me.AdvancedTab.Controls.Add(Me.SystemWatermarkRadio)
         Me.AdvancedTab.Controls.Add(Me.NoWatermarkRadio)
-        Me.AdvancedTab.Controls.Add(Me.SelectButton)
-        Me.AdvancedTab.Controls.Add(Me.LayoutGroup)
-        Me.AdvancedTab.Controls.Add(Me.ScopeGroup)
+        Me.AdvancedTab.Controls.Add(Me.WaterMarkSettingButton)
+        Me.AdvancedTab.Controls.Add(Me.WebPrintGroup)
+        Me.AdvancedTab.Controls.Add(Me.ClientOptionsGroup)
         Me.AdvancedTab.Location = New System.Drawing.Point(4, 22)
         Me.AdvancedTab.Name = "Advanced"
         Me.AdvancedTab.Size = New System.Drawing.Size(463, 309)
@@ -1477,27 +1477,27 @@ Partial Friend Class PageSetupDialog
         Me.AdvancedTab.Tag = "R33028"
         Me.AdvancedTab.Text = "Advanced"
         '
-        'TextWatermarkRadio
+        'CustomWatermarkRadio
         '
-        Me.TextWatermarkRadio.AutoSize = True
-        Me.TextWatermarkRadio.Location = New System.Drawing.Point(185, 229)
-        Me.TextWatermarkRadio.Name = "optCustomWaterMarking"
-        Me.TextWatermarkRadio.Size = New System.Drawing.Size(84, 17)
-        Me.TextWatermarkRadio.TabIndex = 70
-        Me.TextWatermarkRadio.Tag = "59126"
-        Me.TextWatermarkRadio.Text = "自定义水印"
-        Me.TextWatermarkRadio.UseSelectable = True
+        Me.CustomWatermarkRadio.AutoSize = True
+        Me.CustomWatermarkRadio.Location = New System.Drawing.Point(185, 229)
+        Me.CustomWatermarkRadio.Name = "optCustomWaterMarking"
+        Me.CustomWatermarkRadio.Size = New System.Drawing.Size(84, 17)
+        Me.CustomWatermarkRadio.TabIndex = 70
+        Me.CustomWatermarkRadio.Tag = "59126"
+        Me.CustomWatermarkRadio.Text = "自定义水印"
+        Me.CustomWatermarkRadio.UseSelectable = True
         '
-        'ImageWatermarkRadio
+        'SystemWatermarkRadio
         '
-        Me.ImageWatermarkRadio.AutoSize = True
-        Me.ImageWatermarkRadio.Location = New System.Drawing.Point(108, 229)
-        Me.ImageWatermarkRadio.Name = "optSysWaterMarking"
-        Me.ImageWatermarkRadio.Size = New System.Drawing.Size(72, 17)
-        Me.ImageWatermarkRadio.TabIndex = 69
-        Me.ImageWatermarkRadio.Tag = "59125"
-        Me.ImageWatermarkRadio.Text = "系统水印"
-        Me.ImageWatermarkRadio.UseSelectable = True
+        Me.SystemWatermarkRadio.AutoSize = True
+        Me.SystemWatermarkRadio.Location = New System.Drawing.Point(108, 229)
+        Me.SystemWatermarkRadio.Name = "optSysWaterMarking"
+        Me.SystemWatermarkRadio.Size = New System.Drawing.Size(72, 17)
+        Me.SystemWatermarkRadio.TabIndex = 69
+        Me.SystemWatermarkRadio.Tag = "59125"
+        Me.SystemWatermarkRadio.Text = "系统水印"
+        Me.SystemWatermarkRadio.UseSelectable = True
         '
         'NoWatermarkRadio
         '
@@ -1512,31 +1512,31 @@ Partial Friend Class PageSetupDialog
         Me.NoWatermarkRadio.Text = "不使用水印"
         Me.NoWatermarkRadio.UseSelectable = True
         '
-        'SelectButton
+        'WaterMarkSettingButton
         '
-        Me.SelectButton.Location = New System.Drawing.Point(307, 229)
-        Me.SelectButton.Name = "btnWaterMarkingSetting"
-        Me.SelectButton.Size = New System.Drawing.Size(75, 23)
-        Me.SelectButton.TabIndex = 67
-        Me.SelectButton.Tag = "R62813"
-        Me.SelectButton.Text = "自定义水印"
-        Me.SelectButton.UseSelectable = True
+        Me.WaterMarkSettingButton.Location = New System.Drawing.Point(307, 229)
+        Me.WaterMarkSettingButton.Name = "btnWaterMarkingSetting"
+        Me.WaterMarkSettingButton.Size = New System.Drawing.Size(75, 23)
+        Me.WaterMarkSettingButton.TabIndex = 67
+        Me.WaterMarkSettingButton.Tag = "R62813"
+        Me.WaterMarkSettingButton.Text = "自定义水印"
+        Me.WaterMarkSettingButton.UseSelectable = True
         '
-        'LayoutGroup
+        'WebPrintGroup
         '
-        Me.LayoutGroup.BackColor = System.Drawing.Color.Transparent
-        Me.LayoutGroup.Controls.Add(Me.WebFooterTextBox)
-        Me.LayoutGroup.Controls.Add(Me.WebHeaderTextBox)
-        Me.LayoutGroup.Controls.Add(Me.WebHeaderLabel)
-        Me.LayoutGroup.Controls.Add(Me.WebFooterLabel)
-        Me.LayoutGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.LayoutGroup.Location = New System.Drawing.Point(7, 17)
-        Me.LayoutGroup.Name = "Frame4"
-        Me.LayoutGroup.Size = New System.Drawing.Size(421, 135)
-        Me.LayoutGroup.TabIndex = 54
-        Me.LayoutGroup.TabStop = False
-        Me.LayoutGroup.Tag = "33045"
-        Me.LayoutGroup.Text = "使用IE浏览器打印时使用以下设置："
+        Me.WebPrintGroup.BackColor = System.Drawing.Color.Transparent
+        Me.WebPrintGroup.Controls.Add(Me.WebFooterTextBox)
+        Me.WebPrintGroup.Controls.Add(Me.WebHeaderTextBox)
+        Me.WebPrintGroup.Controls.Add(Me.WebFooterLabel)
+        Me.WebPrintGroup.Controls.Add(Me.WebHeaderLabel)
+        Me.WebPrintGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.WebPrintGroup.Location = New System.Drawing.Point(7, 17)
+        Me.WebPrintGroup.Name = "Frame4"
+        Me.WebPrintGroup.Size = New System.Drawing.Size(421, 135)
+        Me.WebPrintGroup.TabIndex = 54
+        Me.WebPrintGroup.TabStop = False
+        Me.WebPrintGroup.Tag = "33045"
+        Me.WebPrintGroup.Text = "使用IE浏览器打印时使用以下设置："
         '
         'WebFooterTextBox
         '
@@ -1606,44 +1606,44 @@ Partial Friend Class PageSetupDialog
         Me.WebHeaderTextBox.WaterMarkFont = New System.Drawing.Font("微软雅黑", 12.0!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Pixel)
         Me.WebHeaderTextBox.WordWrap = True
         '
-        'WebHeaderLabel
-        '
-        Me.WebHeaderLabel.AutoSize = True
-        Me.WebHeaderLabel.BackColor = System.Drawing.Color.Transparent
-        Me.WebHeaderLabel.Cursor = System.Windows.Forms.Cursors.Default
-        Me.WebHeaderLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.WebHeaderLabel.Location = New System.Drawing.Point(12, 74)
-        Me.WebHeaderLabel.Name = "Label14"
-        Me.WebHeaderLabel.Size = New System.Drawing.Size(51, 20)
-        Me.WebHeaderLabel.TabIndex = 58
-        Me.WebHeaderLabel.Tag = "33047"
-        Me.WebHeaderLabel.Text = "页脚："
-        '
         'WebFooterLabel
         '
         Me.WebFooterLabel.AutoSize = True
         Me.WebFooterLabel.BackColor = System.Drawing.Color.Transparent
         Me.WebFooterLabel.Cursor = System.Windows.Forms.Cursors.Default
         Me.WebFooterLabel.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.WebFooterLabel.Location = New System.Drawing.Point(12, 22)
-        Me.WebFooterLabel.Name = "Label13"
+        Me.WebFooterLabel.Location = New System.Drawing.Point(12, 74)
+        Me.WebFooterLabel.Name = "Label14"
         Me.WebFooterLabel.Size = New System.Drawing.Size(51, 20)
-        Me.WebFooterLabel.TabIndex = 57
-        Me.WebFooterLabel.Tag = "33046"
-        Me.WebFooterLabel.Text = "页眉："
+        Me.WebFooterLabel.TabIndex = 58
+        Me.WebFooterLabel.Tag = "33047"
+        Me.WebFooterLabel.Text = "页脚："
         '
-        'ScopeGroup
+        'WebHeaderLabel
         '
-        Me.ScopeGroup.BackColor = System.Drawing.Color.Transparent
-        Me.ScopeGroup.Controls.Add(Me.RefreshHeightCheckBox)
-        Me.ScopeGroup.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ScopeGroup.Location = New System.Drawing.Point(7, 158)
-        Me.ScopeGroup.Name = "Frame2"
-        Me.ScopeGroup.Size = New System.Drawing.Size(421, 55)
-        Me.ScopeGroup.TabIndex = 66
-        Me.ScopeGroup.TabStop = False
-        Me.ScopeGroup.Tag = "33075"
-        Me.ScopeGroup.Text = "客户端扩展属性："
+        Me.WebHeaderLabel.AutoSize = True
+        Me.WebHeaderLabel.BackColor = System.Drawing.Color.Transparent
+        Me.WebHeaderLabel.Cursor = System.Windows.Forms.Cursors.Default
+        Me.WebHeaderLabel.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.WebHeaderLabel.Location = New System.Drawing.Point(12, 22)
+        Me.WebHeaderLabel.Name = "Label13"
+        Me.WebHeaderLabel.Size = New System.Drawing.Size(51, 20)
+        Me.WebHeaderLabel.TabIndex = 57
+        Me.WebHeaderLabel.Tag = "33046"
+        Me.WebHeaderLabel.Text = "页眉："
+        '
+        'ClientOptionsGroup
+        '
+        Me.ClientOptionsGroup.BackColor = System.Drawing.Color.Transparent
+        Me.ClientOptionsGroup.Controls.Add(Me.RefreshHeightCheckBox)
+        Me.ClientOptionsGroup.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ClientOptionsGroup.Location = New System.Drawing.Point(7, 158)
+        Me.ClientOptionsGroup.Name = "Frame2"
+        Me.ClientOptionsGroup.Size = New System.Drawing.Size(421, 55)
+        Me.ClientOptionsGroup.TabIndex = 66
+        Me.ClientOptionsGroup.TabStop = False
+        Me.ClientOptionsGroup.Tag = "33075"
+        Me.ClientOptionsGroup.Text = "客户端扩展属性："
         '
         'RefreshHeightCheckBox
         '
@@ -1665,32 +1665,32 @@ Partial Friend Class PageSetupDialog
         Me.ImageList.TransparentColor = System.Drawing.Color.Transparent
         Me.ImageList.Images.SetKeyName(0, "delete")
         '
-        'ConfirmButton
+        'BulbButton
         '
-        Me.ConfirmButton.BackColor = System.Drawing.SystemColors.Control
-        Me.ConfirmButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ConfirmButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ConfirmButton.Image = CType(resources.GetObject("PictureBulb.Image"), System.Drawing.Image)
-        Me.ConfirmButton.Location = New System.Drawing.Point(142, 388)
-        Me.ConfirmButton.Name = "PictureBulb"
-        Me.ConfirmButton.Size = New System.Drawing.Size(21, 21)
-        Me.ConfirmButton.TabIndex = 60
-        Me.ConfirmButton.TextAlign = System.Drawing.ContentAlignment.BottomCenter
-        Me.ConfirmButton.UseVisualStyleBackColor = False
-        Me.ConfirmButton.Visible = False
+        Me.BulbButton.BackColor = System.Drawing.SystemColors.Control
+        Me.BulbButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.BulbButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.BulbButton.Image = CType(resources.GetObject("PictureBulb.Image"), System.Drawing.Image)
+        Me.BulbButton.Location = New System.Drawing.Point(142, 388)
+        Me.BulbButton.Name = "PictureBulb"
+        Me.BulbButton.Size = New System.Drawing.Size(21, 21)
+        Me.BulbButton.TabIndex = 60
+        Me.BulbButton.TextAlign = System.Drawing.ContentAlignment.BottomCenter
+        Me.BulbButton.UseVisualStyleBackColor = False
+        Me.BulbButton.Visible = False
         '
-        'WatermarkButton
+        'PreviewButton
         '
-        Me.WatermarkButton.BackColor = System.Drawing.SystemColors.Control
-        Me.WatermarkButton.Cursor = System.Windows.Forms.Cursors.Default
-        Me.WatermarkButton.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.WatermarkButton.Location = New System.Drawing.Point(242, 384)
-        Me.WatermarkButton.Name = "btnPreview"
-        Me.WatermarkButton.Size = New System.Drawing.Size(75, 25)
-        Me.WatermarkButton.TabIndex = 1
-        Me.WatermarkButton.Tag = "62602"
-        Me.WatermarkButton.Text = "预览"
-        Me.WatermarkButton.UseSelectable = True
+        Me.PreviewButton.BackColor = System.Drawing.SystemColors.Control
+        Me.PreviewButton.Cursor = System.Windows.Forms.Cursors.Default
+        Me.PreviewButton.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.PreviewButton.Location = New System.Drawing.Point(242, 384)
+        Me.PreviewButton.Name = "btnPreview"
+        Me.PreviewButton.Size = New System.Drawing.Size(75, 25)
+        Me.PreviewButton.TabIndex = 1
+        Me.PreviewButton.Tag = "62602"
+        Me.PreviewButton.Text = "预览"
+        Me.PreviewButton.UseSelectable = True
         '
         'PageSetupDialog
         '
@@ -1698,8 +1698,8 @@ Partial Friend Class PageSetupDialog
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.SystemColors.Control
         Me.ClientSize = New System.Drawing.Size(498, 428)
-        Me.Controls.Add(Me.ConfirmButton)
-        Me.Controls.Add(Me.WatermarkButton)
+        Me.Controls.Add(Me.BulbButton)
+        Me.Controls.Add(Me.PreviewButton)
         Me.Controls.Add(Me.CancelButton)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.SettingsTabs)
@@ -1713,14 +1713,14 @@ Partial Friend Class PageSetupDialog
         Me.SettingsTabs.ResumeLayout(False)
         Me.GeneralTab.ResumeLayout(False)
         Me.GeneralTab.PerformLayout()
-        Me.OptionsGroup.ResumeLayout(False)
-        Me.OptionsGroup.PerformLayout()
+        Me.ZoomGroup.ResumeLayout(False)
+        Me.ZoomGroup.PerformLayout()
         Me.PaperSizeGroup.ResumeLayout(False)
         Me.PaperSizeGroup.PerformLayout()
-        Me.MarginsGroup.ResumeLayout(False)
-        Me.ColorOptionsGroup.ResumeLayout(False)
-        Me.ColorOptionsGroup.PerformLayout()
         Me.OrientationGroup.ResumeLayout(False)
+        Me.MarginsGroup.ResumeLayout(False)
+        Me.MarginsGroup.PerformLayout()
+        Me.PrintGroup.ResumeLayout(False)
         Me.UnitGroup.ResumeLayout(False)
         Me.HeaderAndFooterTab.ResumeLayout(False)
         Me.HeaderAndFooterTab.PerformLayout()
@@ -1735,10 +1735,10 @@ Partial Friend Class PageSetupDialog
         Me.HiddenFieldsTab.PerformLayout()
         Me.AdvancedTab.ResumeLayout(False)
         Me.AdvancedTab.PerformLayout()
-        Me.LayoutGroup.ResumeLayout(False)
-        Me.LayoutGroup.PerformLayout()
-        Me.ScopeGroup.ResumeLayout(False)
-        Me.ScopeGroup.PerformLayout()
+        Me.WebPrintGroup.ResumeLayout(False)
+        Me.WebPrintGroup.PerformLayout()
+        Me.ClientOptionsGroup.ResumeLayout(False)
+        Me.ClientOptionsGroup.PerformLayout()
         Me.ResumeLayout(False)
 
     End Sub

@@ -60,10 +60,9 @@ Namespace ObtaTor
         End Enum
 
         ''' <summary>
-        ''' This handles value changes, not clicks. A new data type is copied to every other checked
-        ''' row, which gives a bulk edit.
+        ''' A new data type is copied to every other checked row, which gives a bulk edit.
         ''' </summary>
-        Private Sub OnBodyGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles RequestGrid.CellValueChanged
+        Private Sub OnBodyGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles RequestGrid.CellValueChanged
             If e.ColumnIndex = ParamGridColumn.DataType Then
                 Dim ls_content = RequestGrid.Text(e.RowIndex, ParamGridColumn.DataType)
                 For i = 0 To RequestGrid.RowCount - 1
@@ -107,7 +106,7 @@ Namespace ObtaTor
             End If
 
         End Sub
-        Private Sub OnResponseGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles ResponseGrid.CellValueChanged
+        Private Sub OnResponseGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles ResponseGrid.CellValueChanged
             If e.ColumnIndex = ResponseGridColumn.DataType Then
                 Dim ls_content = ResponseGrid.Text(e.RowIndex, ResponseGridColumn.DataType)
                 For i = 0 To ResponseGrid.RowCount - 1
@@ -144,7 +143,7 @@ Namespace ObtaTor
                 End If
             Else
                 If e.ColumnIndex = ResponseGridColumn.FldPath AndAlso Not _isLoading Then
-                    _lastRequestValue = True
+                    _responseRequired = True
                 End If
             End If
         End Sub
@@ -196,7 +195,7 @@ Namespace ObtaTor
                     BuildDocumentText()
             End Select
         End Sub
-        Private Sub OnMainTabChanged(sender As Object, e As EventArgs) Handles RequestTabs.SelectedIndexChanged
+        Private Sub OnRequestTabChanged(sender As Object, e As EventArgs) Handles RequestTabs.SelectedIndexChanged
             If RequestTabs.SelectedTab Is RequestParamPage Then
                 _currentStep = ApiSection.Request_Param
             ElseIf RequestTabs.SelectedTab Is RequestHeadersPage Then
@@ -206,7 +205,7 @@ Namespace ObtaTor
             End If
         End Sub
 
-        Private Sub OnSubTabChanged(sender As Object, e As EventArgs) Handles ResponseTabs.SelectedIndexChanged
+        Private Sub OnResponseTabChanged(sender As Object, e As EventArgs) Handles ResponseTabs.SelectedIndexChanged
             If ResponseTabs.SelectedTab Is ResponseJsonPage Then
                 _currentStep = ApiSection.Response_Json
             Else
@@ -339,23 +338,23 @@ Namespace ObtaTor
                 Return ""
             End If
 
-            Dim ldom1 As New Xml.XmlDocument
+            Dim filterDoc As New Xml.XmlDocument
             ' External resources referenced by the XML are not resolved.
-            ldom1.XmlResolver = Nothing
+            filterDoc.XmlResolver = Nothing
             ' Malformed XML throws here and nothing in this method catches it.
-            ldom1.LoadXml(astr_filterstring)
-            Dim lele = ldom1.DocumentElement
+            filterDoc.LoadXml(astr_filterstring)
+            Dim filterRoot = filterDoc.DocumentElement
 
             ' Only the root's op and v attributes are read; op defaults to 1 and v to empty.
-            Dim al_op = CType(PubFunc.getNodeAttr(lele, "op", "1"), CESEnum_CompOp)
-            Dim as_v = PubFunc.getNodeAttr(lele, "v", "")
+            Dim al_op = CType(PubFunc.getNodeAttr(filterRoot, "op", "1"), CESEnum_CompOp)
+            Dim as_v = PubFunc.getNodeAttr(filterRoot, "v", "")
             Dim as1 = DataFilterFunc.CompareOpText(al_op)
 
             ' Operator text and value are joined with no separator.
             Return as1 & as_v
         End Function
 
-        Private Sub OnHeaderGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles RequestHeadersGrid.CellValueChanged
+        Private Sub OnHeaderGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles RequestHeadersGrid.CellValueChanged
             If e.ColumnIndex = ParamGridColumn.DataType Then
                 Dim ls_content = RequestHeadersGrid.Text(e.RowIndex, ParamGridColumn.DataType)
                 For i = 0 To RequestHeadersGrid.RowCount - 1
@@ -391,7 +390,7 @@ Namespace ObtaTor
             Next
         End Sub
 
-        Private Sub OnQueryGridCellClick(sender As Object, e As DataGridViewCellEventArgs) Handles RequestQueryGrid.CellValueChanged
+        Private Sub OnQueryGridValueChanged(sender As Object, e As DataGridViewCellEventArgs) Handles RequestQueryGrid.CellValueChanged
             If e.ColumnIndex = ParamGridColumn.DataType Then
                 Dim ls_content = RequestQueryGrid.Text(e.RowIndex, ParamGridColumn.DataType)
                 For i = 0 To RequestQueryGrid.RowCount - 1
@@ -455,7 +454,7 @@ Namespace ObtaTor
             ' Insert after the current row, or at 0 when the grid is empty.
             Dim li_seq As Integer = IIf(RequestGrid.RowCount = 0, 0, RequestGrid.CurrentRowIndex + 1)
             ' RowCount is read before the insert. Manual = 1 marks the row as added by hand.
-            RequestGrid.Rows.Insert(li_seq, False, IIf(RequestGrid.RowCount > 1, RequestGrid.Text(RequestGrid.CurrentRowIndex, 1), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", 0, 0, 0, "", 1)
+            RequestGrid.Rows.Insert(li_seq, False, IIf(RequestGrid.RowCount > 1, RequestGrid.Text(RequestGrid.CurrentRowIndex, ParamGridColumn.TabName), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", 0, 0, 0, "", 1)
             RequestGrid.SelectedRow(li_seq)
             _isLoading = False
         End Sub
@@ -478,7 +477,7 @@ Namespace ObtaTor
         Private Sub OnAddResponseClick(sender As Object, e As EventArgs) Handles AddParamRespRowButton.Click
             _isLoading = True
             Dim li_seq As Integer = IIf(ResponseGrid.RowCount = 0, 0, ResponseGrid.CurrentRowIndex + 1)
-            ResponseGrid.Rows.Insert(li_seq, False, IIf(ResponseGrid.RowCount > 1, ResponseGrid.Text(ResponseGrid.CurrentRowIndex, 1), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", "", 0, 0, 0, "", 0, 1)
+            ResponseGrid.Rows.Insert(li_seq, False, IIf(ResponseGrid.RowCount > 1, ResponseGrid.Text(ResponseGrid.CurrentRowIndex, ResponseGridColumn.TabName), ""), "param1", "参数名1", CType(_cboItems(_cboItemIndex), CboItem).Item, "", "", 0, 0, 0, "", 0, 1)
             ResponseGrid.SelectedRow(li_seq)
             _isLoading = False
         End Sub
@@ -487,7 +486,7 @@ Namespace ObtaTor
             For i = ResponseGrid.RowCount - 1 To 0 Step -1
                 If ResponseGrid.Checked(i) Then
                     If ResponseGrid.Text(i, ResponseGridColumn.Manual) = 0 Then
-                        _lastRequestValue = True
+                        _responseRequired = True
                     End If
                     ResponseGrid.Rows.RemoveAt(i)
                 End If
@@ -507,7 +506,7 @@ Namespace ObtaTor
                     Return False
                 End If
             Else
-                If _lastRequestValue = True OrElse HasRequiredRow(False) Then
+                If _responseRequired = True OrElse HasRequiredRow(False) Then
                     '需要确认
                 Else
                     Return False
@@ -524,7 +523,7 @@ Namespace ObtaTor
         Private Function CheckRequiredFlags(ByRef ab_isBody As Boolean, ByRef ab_isRp As Boolean) As Boolean
 
             ab_isBody = _bodyRequired = True OrElse HasRequiredRow(True)
-            ab_isRp = _lastRequestValue = True OrElse HasRequiredRow(False)
+            ab_isRp = _responseRequired = True OrElse HasRequiredRow(False)
 
             Return False
         End Function

@@ -23,36 +23,36 @@ Partial Friend Class PageSetupDialog
 	Private _components As System.ComponentModel.IContainer
 	Private Shadows WithEvents CancelButton As MetroFramework.Controls.MetroButton
 	Private WithEvents OkButton As MetroFramework.Controls.MetroButton
-	Private WithEvents PaperHeightCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents PaperSizeCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents PaperHeightBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents PaperWidthBox As MetroFramework.Controls.MetroTextBox
+	Private WithEvents PaperHeightCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents PaperWidthCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents PaperSizeCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents PaperSizeGroup As System.Windows.Forms.GroupBox
 	Private WithEvents PortraitRadio As MetroFramework.Controls.MetroRadioButton
 	Private WithEvents LandscapeRadio As MetroFramework.Controls.MetroRadioButton
-	Private WithEvents MarginsGroup As System.Windows.Forms.GroupBox
+	Private WithEvents OrientationGroup As System.Windows.Forms.GroupBox
 	Private WithEvents MarginBottomBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents MarginRightBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents MarginLeftBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents MarginTopBox As MetroFramework.Controls.MetroTextBox
-	Private WithEvents MarginBottomCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents MarginRightCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents MarginLeftCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents MarginTopCaption As MetroFramework.Controls.MetroLabel
-	Private WithEvents ColorOptionsGroup As System.Windows.Forms.GroupBox
+	Private WithEvents MarginBottomCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents MarginLeftCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents MarginRightCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents MarginsGroup As System.Windows.Forms.GroupBox
 	Private WithEvents IgnoreColorCheck As MetroFramework.Controls.MetroCheckBox
-	Private WithEvents OrientationGroup As System.Windows.Forms.GroupBox
-	Private WithEvents InchRadio As MetroFramework.Controls.MetroRadioButton
+	Private WithEvents PrintGroup As System.Windows.Forms.GroupBox
 	Private WithEvents CentimeterRadio As MetroFramework.Controls.MetroRadioButton
+	Private WithEvents InchRadio As MetroFramework.Controls.MetroRadioButton
 	Private WithEvents PointRadio As MetroFramework.Controls.MetroRadioButton
 	Private WithEvents UnitGroup As System.Windows.Forms.GroupBox
 	Private WithEvents SelectPaperButton As MetroFramework.Controls.MetroButton
 	Private WithEvents PaperSizeBox As MetroFramework.Controls.MetroTextBox
 	Private WithEvents GeneralTab As System.Windows.Forms.TabPage
-	Private WithEvents HeaderCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents FooterRowsCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents FooterLabel As MetroFramework.Controls.MetroLabel
-	Private WithEvents TitleCaption As MetroFramework.Controls.MetroLabel
+	Private WithEvents HeaderRowsCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderLabel As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderTextCaption As MetroFramework.Controls.MetroLabel
 	Private WithEvents FooterTextCaption As MetroFramework.Controls.MetroLabel
@@ -65,8 +65,8 @@ Partial Friend Class PageSetupDialog
 	Private WithEvents HeaderLineOne As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderLineZero As MetroFramework.Controls.MetroLabel
 	Private WithEvents HeaderPicturePanel As System.Windows.Forms.Panel
-	Private WithEvents HeaderLineTwo As MetroFramework.Controls.MetroLabel
-	Private WithEvents HeaderLineThree As MetroFramework.Controls.MetroLabel
+	Private WithEvents FooterLineTwo As MetroFramework.Controls.MetroLabel
+	Private WithEvents FooterLineThree As MetroFramework.Controls.MetroLabel
 	Private WithEvents FooterPicturePanel As System.Windows.Forms.Panel
 	Private WithEvents HeaderCellSelector As System.Windows.Forms.Button
 	Private WithEvents FooterCellSelector As System.Windows.Forms.Button
@@ -102,22 +102,22 @@ Partial Friend Class PageSetupDialog
 	Friend WithEvents PreviewButton As MetroFramework.Controls.MetroButton
 #End Region
 	Private _expressionContext As String = ""
-	Private _defaultCopies As String = "1"
-	Private _selectedRowIndex As Integer = -1
-	Private _headerXml As System.Xml.XmlElement
-	Private _footerXml As System.Xml.XmlElement
+	Private _sheetNo As String = "1"
+	Private _which As Integer = -1
+	Private _propRoot As System.Xml.XmlElement
+	Private _sheetNode As System.Xml.XmlElement
 	Private _cellSelectorPrefix As String = "Sheet1"
 	Private _isChanged As Boolean
 	Private Const _defaultMarginValue As Integer = 30
 	Private Const _maximumMarginValue As Integer = 42
 	Private _currentPageTarget As PrinterForms.PropertyName
-	Private _selectedPaperName As String
-	Private _selectedUnit As String
+	Private _printFieldIds As String
+	Private _notPrintFieldIds As String
 	Private _cellComboEditor As System.Windows.Forms.DataGridViewComboBoxEditingControl
 	Private _comboItems As ArrayList = New ArrayList()
 	Private _waterMark As ESWaterMarking
 	Private _activeTextBox As System.Windows.Forms.TextBox
 	Private _cellFormatter As PrintExpressionForm = New PrintExpressionForm()
-	Private _printState As ColumnInfo = Nothing
+	Private _paper As ColumnInfo = Nothing
 End Class
 End Namespace

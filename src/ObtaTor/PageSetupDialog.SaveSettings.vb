@@ -11,25 +11,25 @@ Partial Friend Class PageSetupDialog
         Dim lst As XmlNodeList
         Dim node As XmlElement
 
-        lst = _footerXml.SelectNodes("Prop[@PropType=1]")
+        lst = _sheetNode.SelectNodes("Prop[@PropType=1]")
         If lst.Count > 0 Then
             Grid.RowCount = lst.Count
 
             Dim index As Integer = 0
             For Each node In lst
-                Grid.Text(index, 1) = node.GetAttribute("PropValue2")
-                Grid.Text(index, 5) = node.GetAttribute("PropValue1")
-                Grid.Text(index, 4) = node.GetAttribute("DisplayValue")
+                Grid.Text(index, GridColumn.Address) = node.GetAttribute("PropValue2")
+                Grid.Text(index, GridColumn.ExpType) = node.GetAttribute("PropValue1")
+                Grid.Text(index, GridColumn.Exp) = node.GetAttribute("DisplayValue")
 
                 ' Column 4 holds the stored form. For type "0" it is converted to display form for
                 ' column 2 using the expression context; other types are shown as stored.
-                If Grid.Text(index, 5) = "0" Then
+                If Grid.Text(index, GridColumn.ExpType) = "0" Then
                     _cellFormatter.TableName = _expressionContext
-                    Grid.Text(index, 2) = _cellFormatter.ToDisplayExpression(Grid.Text(index, 4))
+                    Grid.Text(index, GridColumn.Display) = _cellFormatter.ToDisplayExpression(Grid.Text(index, GridColumn.Exp))
                 Else
-                    Grid.Text(index, 2) = Grid.Text(index, 4)
+                    Grid.Text(index, GridColumn.Display) = Grid.Text(index, GridColumn.Exp)
                 End If
-                Grid.ImageValue(index, 3) = ImageList.Images("delete")
+                Grid.ImageValue(index, GridColumn.Delete) = ImageList.Images("delete")
 
                 index += 1
             Next
@@ -87,7 +87,7 @@ Partial Friend Class PageSetupDialog
             Dim rowIndex As Integer
             rowIndex = Grid.CurrentRowIndex
             _activeTextBox.Text = exp
-            Grid.Text(rowIndex, 1) = exp
+            Grid.Text(rowIndex, GridColumn.Address) = exp
             If Not HasEmptyRow() Then
                 AddRow()
             End If
@@ -106,7 +106,7 @@ SUB_ERR:
     Private Sub HandleDeleteRowClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellClick
         Dim colIndex As Integer
         colIndex = Grid.RealColumnIndex(e.ColumnIndex)
-        If colIndex = 3 AndAlso e.RowIndex >= 0 Then
+        If colIndex = GridColumn.Delete AndAlso e.RowIndex >= 0 Then
             Grid.Rows.RemoveAt(e.RowIndex)
             ' Deleting a row can remove the only blank row, so one is added back.
             If Not HasEmptyRow() Then
@@ -118,26 +118,26 @@ SUB_ERR:
         On Error GoTo SUB_ERR
         ' The current column 2 expression is read before the text box is overwritten, so
         ' ShowPrintExp starts from the existing expression.
-        Dim proc As String = Grid.Text(Grid.CurrentRowIndex, 2)
+        Dim proc As String = Grid.Text(Grid.CurrentRowIndex, GridColumn.Display)
         Dim expType As Integer = _cellComboEditor.SelectedValue
 
         _activeTextBox.Text = _cellComboEditor.Text
-        Grid.Text(Grid.CurrentRowIndex, 5) = expType
-        Grid.Text(Grid.CurrentRowIndex, 4) = _cellComboEditor.Text
+        Grid.Text(Grid.CurrentRowIndex, GridColumn.ExpType) = expType
+        Grid.Text(Grid.CurrentRowIndex, GridColumn.Exp) = _cellComboEditor.Text
         ' For type 0 the text box gets proc and column 4 gets showContent as ShowPrintExp leaves
         ' them. For other types both columns hold the combo text.
         If expType = 0 Then
             Dim showContent As String = ""
             ShowPrintExp(_expressionContext, proc, showContent)
             _activeTextBox.Text = proc
-            Grid.Text(Grid.CurrentRowIndex, 4) = showContent
+            Grid.Text(Grid.CurrentRowIndex, GridColumn.Exp) = showContent
         End If
         Exit Sub
 SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
     Private Sub OnEditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles Grid.EditingControlShowing
-        If Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(2) Then
+        If Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(GridColumn.Display) Then
             _activeTextBox = TryCast(e.Control, Windows.Forms.TextBox)
             Dim pnl As Windows.Forms.Panel = TryCast(_activeTextBox.Parent, Windows.Forms.Panel)
             pnl.Controls.Clear()
@@ -150,7 +150,7 @@ SUB_ERR:
             _cellComboEditor.DataSource = _comboItems
             _cellComboEditor.DisplayMember = "text"
             _cellComboEditor.ValueMember = "item"
-            _cellComboEditor.SelectedIndex = FindComboIndex(Grid.Text(Grid.CurrentRowIndex, 5))
+            _cellComboEditor.SelectedIndex = FindComboIndex(Grid.Text(Grid.CurrentRowIndex, GridColumn.ExpType))
             _cellComboEditor.Dock = Windows.Forms.DockStyle.Fill
 
             _cellComboEditor.BringToFront()
@@ -163,15 +163,15 @@ SUB_ERR:
             _activeTextBox.BorderStyle = Windows.Forms.BorderStyle.Fixed3D
             _activeTextBox.Dock = Windows.Forms.DockStyle.Fill
 
-        ElseIf Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(1) Then
+        ElseIf Grid.CurrentCell.ColumnIndex = Grid.ColumnIndex(GridColumn.Address) Then
             _activeTextBox = TryCast(e.Control, Windows.Forms.TextBox)
             Dim pnl As Windows.Forms.Panel = TryCast(_activeTextBox.Parent, Windows.Forms.Panel)
             pnl.Controls.Clear()
 
-            pnl.Controls.Add(ConfirmButton)
-            ConfirmButton.Dock = Windows.Forms.DockStyle.Right
-            ConfirmButton.Visible = True
-            ConfirmButton.BringToFront()
+            pnl.Controls.Add(BulbButton)
+            BulbButton.Dock = Windows.Forms.DockStyle.Right
+            BulbButton.Visible = True
+            BulbButton.BringToFront()
 
             pnl.Controls.Add(_activeTextBox)
             _activeTextBox.BorderStyle = Windows.Forms.BorderStyle.Fixed3D
@@ -188,19 +188,19 @@ SUB_ERR:
         Return -1
     End Function
     Private Sub OnCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEndEdit
-        If e.ColumnIndex = Grid.ColumnIndex(1) Then
-            Dim pnl As Windows.Forms.Panel = ConfirmButton.Parent
-            ConfirmButton.Visible = False
+        If e.ColumnIndex = Grid.ColumnIndex(GridColumn.Address) Then
+            Dim pnl As Windows.Forms.Panel = BulbButton.Parent
+            BulbButton.Visible = False
             ' The typed text is copied into the cell, and the button is detached from the editing
             ' panel before the reference is dropped.
-            Grid.Text(e.RowIndex, 1) = _activeTextBox.Text
-            pnl.Controls.Remove(ConfirmButton)
+            Grid.Text(e.RowIndex, GridColumn.Address) = _activeTextBox.Text
+            pnl.Controls.Remove(BulbButton)
             _activeTextBox = Nothing
-        ElseIf e.ColumnIndex = Grid.ColumnIndex(2) Then
+        ElseIf e.ColumnIndex = Grid.ColumnIndex(GridColumn.Display) Then
             If Not _cellComboEditor Is Nothing Then
                 RemoveHandler _cellComboEditor.SelectedIndexChanged, AddressOf OnComboSelectionChanged
                 Dim pnl As Windows.Forms.Panel = _cellComboEditor.Parent
-                Grid.Text(e.RowIndex, 2) = _activeTextBox.Text
+                Grid.Text(e.RowIndex, GridColumn.Display) = _activeTextBox.Text
                 pnl.Controls.Remove(_cellComboEditor)
                 _cellComboEditor = Nothing
                 _activeTextBox = Nothing
@@ -210,9 +210,9 @@ SUB_ERR:
 
     Private Sub UpdateHelpLabel(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Grid.CellEnter
         Select Case Grid.RealColumnIndex(e.ColumnIndex)
-            Case 1
+            Case GridColumn.Address
                 PrintVarLabel.Text = DpiScaler.LocalizeText(33008)
-            Case 2
+            Case GridColumn.Display
                 PrintVarLabel.Text = DpiScaler.LocalizeText(33031)
         End Select
     End Sub
@@ -249,8 +249,8 @@ SUB_ERR:
             ' The rebuilt element replaces the matching RT/Sheet entry only after validation and
             ' CommitPropertiesToSheet have succeeded. If no entry matches, ParentNode throws, the
             ' Catch reports it, and the function returns False.
-            node = _headerXml.SelectSingleNode("RT/Sheet[@sh='" & _defaultCopies & "']")
-            node.ParentNode.ReplaceChild(_footerXml, node)
+            node = _propRoot.SelectSingleNode("RT/Sheet[@sh='" & _sheetNo & "']")
+            node.ParentNode.ReplaceChild(_sheetNode, node)
             Return True
         Catch ex As Exception
             ObtaTor.ErrorControl.EchoError(-1, ex.Message, Me.Text, True, 0)
@@ -277,16 +277,16 @@ SUB_ERR:
             If Not IsNumeric(.Text) Then .Text = 0
             If .Text < 0 Then .Text = 0
         End With
-        ' An indeterminate check state skips both the paper-name and the non-print-unit checks.
+        ' An indeterminate check state skips both the print-field and the not-print-field checks.
         If OverprintCheckBox.CheckState = CheckState.Checked Then
-            If Len(_selectedPaperName) = 0 Then
+            If Len(_printFieldIds) = 0 Then
                 SettingsTabs.SelectedIndex = 3
                 ObtaTor.ErrorControl.EchoMsg(DpiScaler.LocalizeText("R33053"), DpiScaler.LocalizeText("R14"))
                 Exit Function
             End If
         ElseIf OverprintCheckBox.CheckState = CheckState.Unchecked Then
             If NotPrintAreaCombo.ItemData = PrinterForms.PrintRangeSelection.Specific Then
-                If _selectedUnit = "" Then
+                If _notPrintFieldIds = "" Then
                     SettingsTabs.SelectedIndex = 4
                     ObtaTor.ErrorControl.EchoMsg(DpiScaler.LocalizeText("R33060"), DpiScaler.LocalizeText("R14"))
                     Exit Function
@@ -319,7 +319,7 @@ SUB_ERR:
         ' CloneNode(False) copies the sheet element's attributes but none of its children. Every
         ' Prop and any WaterMarking child must be written again below, or it is lost from the
         ' saved sheet.
-        node = _footerXml.CloneNode(False)
+        node = _sheetNode.CloneNode(False)
         i1 = 0
         If PortraitRadio.Checked Then
             str1 = "1"
@@ -327,7 +327,7 @@ SUB_ERR:
             str1 = "2"
         End If
 
-        SetPropElement(node, i1, PrinterForms.PropertyNames(3), str1)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eOrientation), str1)
         ReDim s(3)
         s(0) = CmToPoints(MarginLeftBox.Text)
         s(1) = CmToPoints(MarginTopBox.Text)
@@ -335,57 +335,57 @@ SUB_ERR:
         s(3) = CmToPoints(MarginBottomBox.Text)
         ' The four margins are saved in the fixed order left|top|right|bottom.
         str1 = Join(s, "|")
-        SetPropElement(node, i1, PrinterForms.PropertyNames(2), str1)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eMargin), str1)
         str1 = IIf(IgnoreColorCheck.Checked, "1", "0")
-        SetPropElement(node, i1, PrinterForms.PropertyNames(7), str1)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eIgnoreColor), str1)
 
         ' The paper is written where the sheet has one or the user chose one: a sheet without
         ' paper gets no PaperSize 0 and no 0 x 0 size.
-        If _isChanged OrElse _printState.Index <> 0 OrElse _printState.Title <> "" Then
-            SaveSettings(node)
+        If _isChanged OrElse _paper.Index <> 0 OrElse _paper.Title <> "" Then
+            SavePaperSettings(node)
         End If
-        SetPropElement(node, i1, PrinterForms.PropertyNames(4), IIf(CustomTextRadio.Checked, CustomValueBox.Text, "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(27), CustomMessageBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(28), CustomNumberBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eZoom), IIf(ZoomType0Radio.Checked, ZoomBox.Text, "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eFitToPagesWide), FitWideBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eFitToPagesTall), FitTallBox.Text)
 
-        SetPropElement(node, i1, PrinterForms.PropertyNames(0), HeaderBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(1), FooterBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(24), IIf(FooterFixedCheck.Checked, "1", "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(25), IIf(ReportFooterFixedCheck.Checked, "1", "0"))
-        SetPropElement(node, i1, PrinterForms.PropertyNames(5), WebHeaderTextBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(6), WebFooterTextBox.Text)
-        SetPropElement(node, i1, PrinterForms.PropertyNames(18), IIf(OverprintCheckBox.Checked, "1", "0"), _selectedPaperName, PrintFieldsTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePageHeader), HeaderBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePageFooter), FooterBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eFooterFixed), IIf(FooterFixedCheck.Checked, "1", "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eRptFooterFixed), IIf(ReportFooterFixedCheck.Checked, "1", "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eWebPageHeader), WebHeaderTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eWebPageFooter), WebFooterTextBox.Text)
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eOverprint), IIf(OverprintCheckBox.Checked, "1", "0"), _printFieldIds, PrintFieldsTextBox.Text)
         If OverprintCheckBox.CheckState = CheckState.Unchecked Then
-            SetPropElement(node, i1, PrinterForms.PropertyNames(20), NotPrintAreaCombo.ItemData, _selectedUnit, NotPrintFieldsTextBox.Text)
+            SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eNotPrint_rngType), NotPrintAreaCombo.ItemData, _notPrintFieldIds, NotPrintFieldsTextBox.Text)
         Else
-            ' With overprint on, the non-print combo, unit and fields are ignored and fixed values
+            ' With overprint on, the non-print combo, field ids and names are ignored and fixed values
             ' are written instead.
-            SetPropElement(node, i1, PrinterForms.PropertyNames(20), "2", "", "")
+            SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eNotPrint_rngType), "2", "", "")
         End If
 
         i3 = Grid.RowCount - 1
         For i2 = 0 To i3
-            If Not Grid.Text(i2, 1) = "" Then
-                If Not Grid.Text(i2, 5) = "" Then
+            If Not Grid.Text(i2, GridColumn.Address) = "" Then
+                If Not Grid.Text(i2, GridColumn.ExpType) = "" Then
                     ' Grid rows are saved as PropType 1 with the row index as PropName. A row is
                     ' skipped when its column 1 or its type in column 5 is empty. LoadGridRows
                     ' reads these rows back by PropType in document order.
-                    SetPropElement(node, 1, i2, Grid.Text(i2, 5), Grid.Text(i2, 1), Grid.Text(i2, 4))
+                    SetPropElement(node, 1, i2, Grid.Text(i2, GridColumn.ExpType), Grid.Text(i2, GridColumn.Address), Grid.Text(i2, GridColumn.Exp))
                 End If
             End If
         Next
 
-        SetPropElement(node, i1, PrinterForms.PropertyNames(26), IIf(RefreshHeightCheckBox.Checked, "1", "0"))
+        SetPropElement(node, i1, PrinterForms.PropertyNames(PrinterForms.PropertyName.eRefreshHeight), IIf(RefreshHeightCheckBox.Checked, "1", "0"))
 
         If NoWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "0")
-        ElseIf TextWatermarkRadio.Checked Then
+        ElseIf CustomWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "1")
-        ElseIf ImageWatermarkRadio.Checked Then
+        ElseIf SystemWatermarkRadio.Checked Then
             SetPropElement(node, i1, "watermarkingenabled", "2")
         End If
 
-        If TextWatermarkRadio.Checked AndAlso Not _waterMark Is Nothing Then
+        If CustomWatermarkRadio.Checked AndAlso Not _waterMark Is Nothing Then
             Dim xmlDoc = node.OwnerDocument
             Dim wmDoc As New XmlDocument
             wmDoc.LoadXml(_waterMark.ToXml(False))
@@ -397,9 +397,9 @@ SUB_ERR:
             End If
         End If
 
-        ' _footerXml is replaced only on success. On error the Resume path returns False and
+        ' _sheetNode is replaced only on success. On error the Resume path returns False and
         ' leaves the previous node in place.
-        _footerXml = node
+        _sheetNode = node
         CommitPropertiesToSheet = True
 SUB_EXIT:
         Exit Function
@@ -407,7 +407,7 @@ SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Resume SUB_EXIT
     End Function
-    Private Function ValidateMarginInputs() As Boolean
+    Private Function ValidatePaperSize() As Boolean
         If PaperWidthBox.Text = "" Then
             MsgBox(DpiScaler.LocalizeText(33049), , DpiScaler.LocalizeText(14))
             SettingsTabs.SelectedIndex = 0
@@ -461,12 +461,12 @@ SUB_ERR:
             .SetAttribute("DisplayValue", s3)
         End With
     End Sub
-    Private Sub OnSelectCellClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ConfirmButton.Click
+    Private Sub OnSelectCellClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles BulbButton.Click
         On Error GoTo SUB_ERR
         ' -1 matches neither page target, so ApplyCellSelectorResult sends the picked range to the
         ' current grid row.
         _currentPageTarget = -1
-        OpenCellSelector(_cellSelectorPrefix & "!" & Grid.Text(1))
+        OpenCellSelector(_cellSelectorPrefix & "!" & Grid.Text(GridColumn.Address))
         Exit Sub
 SUB_ERR:
         ObtaTor.ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)

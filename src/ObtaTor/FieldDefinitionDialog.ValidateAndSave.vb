@@ -326,9 +326,9 @@ errHand:
             .SheetId = _sheetId
             .Name = Me.TableNameBox.Text
             .Style = _tabStyle
-            ' Extension flags are set only when _hasChanges is False; otherwise the table keeps
+            ' Extension flags are set only when _isSimple is False; otherwise the table keeps
             ' its defaults.
-            If Not _hasChanges Then
+            If Not _isSimple Then
                 If _tabStyle = ObtaTor.CESEnum_TabStyle.byRow Then
                     .ExtDownward = Me.ToDownCheck0.Checked
                 ElseIf _tabStyle = ObtaTor.CESEnum_TabStyle.byCol Then
@@ -531,20 +531,20 @@ errHand:
 
     '显示标准列表
     Private Function LoadStandards() As ArrayList
-        Dim DomainsList As ArrayList = New ArrayList
+        Dim standardsList As ArrayList = New ArrayList
         Me._fillStandards = TemplateService.LoadStds(CESEnum_StdType.All, False, 0, "", "")
         Dim i As Integer
-        Dim iDomainCount As Integer = Me._fillStandards.Count
-        If iDomainCount > 0 Then
+        Dim iStdCount As Integer = Me._fillStandards.Count
+        If iStdCount > 0 Then
             '添加一个空的
-            DomainsList.Add(New CboItem(" ", 0))
-            For i = 0 To iDomainCount - 1
+            standardsList.Add(New CboItem(" ", 0))
+            For i = 0 To iStdCount - 1
                 With Me._fillStandards.Item(i)
-                    DomainsList.Add(New CboItem(.Name, .Id))
+                    standardsList.Add(New CboItem(.Name, .Id))
                 End With
             Next
         End If
-        Return DomainsList
+        Return standardsList
     End Function
 
 #Region " up down 行"
@@ -602,7 +602,7 @@ errHand:
         ' Column 0 holds the row check boxes.
         If (e.ColumnIndex = 0) Then     '只有位于第一列时才应用
 
-            Me.UpdateDeleteButton()
+            Me.UpdateSetDataTypeButton()
 
         End If
     End Sub
@@ -611,12 +611,12 @@ errHand:
     Private Sub OnHeaderCheckChanged(ByVal sender As Object, ByVal e As DataGridViewCheckBoxHeaderEventArgs) Handles Grid.CheckBoxHeaderClicked
         If (e.ColumnIndex = 0) Then     '只有位于第一列时才应用
 
-            Me.UpdateDeleteButton()
+            Me.UpdateSetDataTypeButton()
 
         End If
     End Sub
 
-    Private Sub UpdateDeleteButton()
+    Private Sub UpdateSetDataTypeButton()
         Dim b As Boolean = False
         ' The button is enabled as soon as any row is checked. Scanning stops at the first one
         ' found.

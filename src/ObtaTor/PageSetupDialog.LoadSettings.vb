@@ -8,28 +8,14 @@ Partial Friend Class PageSetupDialog
     Inherits ObtaTor.BaseDialogForm
 
     Private WithEvents ImageList As System.Windows.Forms.ImageList
-    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
-    Friend WithEvents DefaultTextRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents CustomTextRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents TopLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents MiddleLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents BottomLabel As MetroFramework.Controls.MetroLabel
-    Friend WithEvents CustomValueBox As MetroFramework.Controls.MetroTextBox
-    Friend WithEvents CustomNumberBox As MetroFramework.Controls.MetroTextBox
-    Friend WithEvents CustomMessageBox As MetroFramework.Controls.MetroTextBox
-    Private WithEvents ConfirmButton As System.Windows.Forms.Button
-    Friend WithEvents SelectButton As MetroFramework.Controls.MetroButton
-    Friend WithEvents TextWatermarkRadio As MetroFramework.Controls.MetroRadioButton
-    Friend WithEvents ImageWatermarkRadio As MetroFramework.Controls.MetroRadioButton
-    Private WithEvents WatermarkButton As MetroFramework.Controls.MetroButton
 
     Public Function ShowModal(ByVal Tmodule As String, ByVal tshname As String, ByVal Rtfile As String, ByVal Prtrg As Integer, ByVal RngsTable As XmlElement, ByVal RtProps As XmlElement, ByRef fPageStyleModified As Boolean) As DialogResult
         Me._expressionContext = Tmodule
         Me._cellSelectorPrefix = tshname
-        Me._defaultCopies = Rtfile
-        Me._selectedRowIndex = Prtrg
-        Me._headerXml = RngsTable
-        Me._footerXml = RtProps
+        Me._sheetNo = Rtfile
+        Me._which = Prtrg
+        Me._propRoot = RngsTable
+        Me._sheetNode = RtProps
         Me.Show()
         ' Show is modeless, so this polls every 50 ms and pumps messages until Close disposes the
         ' form. Only then does ShowModal return.
@@ -50,7 +36,7 @@ Partial Friend Class PageSetupDialog
 
         ' A lone row whose column 1 is empty is reused rather than appending a second one.
         If Grid.RowCount = 1 Then
-            If Me.Grid.Text(0, 1) = "" Then
+            If Me.Grid.Text(0, GridColumn.Address) = "" Then
                 Me.Grid.SelectedRow(0)
             Else
                 Me.Grid.RowCount = Me.Grid.RowCount + 1
@@ -60,7 +46,7 @@ Partial Friend Class PageSetupDialog
             Me.Grid.RowCount = Me.Grid.RowCount + 1
             Me.Grid.SelectedRow(Me.Grid.RowCount - 1)
         End If
-        Me.Grid.ImageValue(Me.Grid.CurrentRowIndex, 3) = Me.ImageList.Images("delete")
+        Me.Grid.ImageValue(Me.Grid.CurrentRowIndex, GridColumn.Delete) = Me.ImageList.Images("delete")
     End Sub
 
     '判断grouplevels有效行,返回有效行存在标识
@@ -68,25 +54,25 @@ Partial Friend Class PageSetupDialog
         Dim iRowId As Integer
         ' Row 0 is never checked. A row counts as empty only when both columns 1 and 2 are blank.
         For iRowId = 1 To Me.Grid.RowCount - 1
-            If Me.Grid.Text(iRowId, 1) = "" And Me.Grid.Text(iRowId, 2) = "" Then
+            If Me.Grid.Text(iRowId, GridColumn.Address) = "" And Me.Grid.Text(iRowId, GridColumn.Display) = "" Then
                 Return True
             End If
         Next
         Return False
     End Function
 
-    Private Sub UpdateWatermarkFields(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotPrintAreaCombo.SelectedIndexChanged
+    Private Sub OnNotPrintAreaChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NotPrintAreaCombo.SelectedIndexChanged
         ' Any item other than ItemData 0 discards the chosen field ids and names.
         If CInt(NotPrintAreaCombo.ItemData) = 0 Then
             Me.SelectNotPrintFieldsButton.Enabled = True
         Else
             Me.SelectNotPrintFieldsButton.Enabled = False
-            Me._selectedUnit = ""
+            Me._notPrintFieldIds = ""
             Me.NotPrintFieldsTextBox.Text = ""
         End If
     End Sub
 
-    Private Sub ToggleFooterTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles OverprintCheckBox.CheckStateChanged
+    Private Sub OnOverprintChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles OverprintCheckBox.CheckStateChanged
         ' Checked enables the field group and disables tab 4. Unchecked does the reverse.
         ' Indeterminate disables both.
         Me.PrintFieldsGroup.Enabled = Me.OverprintCheckBox.CheckState = CheckState.Checked
@@ -100,26 +86,26 @@ Partial Friend Class PageSetupDialog
     Private Sub ChoosePrintPaper(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectPaperButton.Click
         On Error GoTo ErrorHandler
         '选择纸张
-        Dim retPaperType As Integer = Me._printState.Index
-        Dim retPaperOrientation As String = Me._printState.Title
+        Dim retPaperType As Integer = Me._paper.Index
+        Dim retPaperOrientation As String = Me._paper.Title
 
         ' Cancelling the chooser leaves the paper state untouched.
         If CMControl.ShowPrintPaper(retPaperOrientation, retPaperType) = False Then Exit Sub
         ' This is overwritten, not combined, with its earlier value, and it compares only the
         ' paper type index.
-        Me._isChanged = (Me._printState.Index <> retPaperType)
-        Me._printState.Index = retPaperType
-        Me._printState.Title = retPaperOrientation
+        Me._isChanged = (Me._paper.Index <> retPaperType)
+        Me._paper.Index = retPaperType
+        Me._paper.Title = retPaperOrientation
 
 
         ' PaperSizes is zero-based but Index is one-based. An Index of 0 fails here and goes to
-        ' ErrorHandler. Alignment receives the paper height.
-        Me._printState.Alignment = PrinterForms.PaperSizes(Me._printState.Index - 1).HeightMm
+        ' ErrorHandler.
+        Me._paper.Height = PrinterForms.PaperSizes(Me._paper.Index - 1).HeightMm
 
-        Me._printState.Width = PrinterForms.PaperSizes(Me._printState.Index - 1).WidthMm
+        Me._paper.Width = PrinterForms.PaperSizes(Me._paper.Index - 1).WidthMm
 
 
-        Me.RefreshPreview()
+        Me.ShowPaperSettings()
 ExitHandler:
         Exit Sub
 ErrorHandler:
@@ -127,26 +113,26 @@ ErrorHandler:
         Resume ExitHandler
     End Sub
     Private Sub SelectPrintFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectRangeButton.Click
-        Dim pvalue As String = Me._selectedPaperName
+        Dim pvalue As String = Me._printFieldIds
         Dim reVal As String = ""
         Dim prptTitle As String = DpiScaler.LocalizeText("R33086")
-        ' _selectedPaperName holds the overprint field ids and the text box holds their display
+        ' _printFieldIds holds the overprint field ids and the text box holds their display
         ' names. Both change only on confirm.
         If CMControl.ShowSelFlds(_expressionContext, prptTitle, pvalue, reVal, False, True) = True Then
             Me.PrintFieldsTextBox.Text = reVal
-            Me._selectedPaperName = pvalue
+            Me._printFieldIds = pvalue
         End If
     End Sub
     Private Sub SelectNoPrintFields(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectNotPrintFieldsButton.Click
-        Dim pvalue As String = Me._selectedUnit
+        Dim pvalue As String = Me._notPrintFieldIds
         Dim reVal As String = ""
         Dim prptTitle As String = DpiScaler.LocalizeText("R33087")
         If CMControl.ShowSelFlds(_expressionContext, prptTitle, pvalue, reVal, False, True) = True Then
             Me.NotPrintFieldsTextBox.Text = reVal
-            Me._selectedUnit = pvalue
+            Me._notPrintFieldIds = pvalue
         End If
     End Sub
-    Private Sub ApplyFooter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FooterCellSelector.Click
+    Private Sub PickFooterRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FooterCellSelector.Click
         On Error GoTo ErrorHandler
         Me._currentPageTarget = PrinterForms.PropertyName.ePageFooter
         Me.OpenCellSelector(Me.BuildPageText(Me.FooterBox.Text))
@@ -154,7 +140,7 @@ ErrorHandler:
 ErrorHandler:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
-    Private Sub ApplyHeader(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeaderCellSelector.Click
+    Private Sub PickHeaderRows(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HeaderCellSelector.Click
         On Error GoTo ErrorHandler
         Me._currentPageTarget = PrinterForms.PropertyName.ePageHeader
         Me.OpenCellSelector(Me.BuildPageText(Me.HeaderBox.Text))
@@ -170,8 +156,8 @@ ErrorHandler:
     Private Function BuildPageText(ByVal Rng As String) As String
         Dim DestRng As String
         Dim rngarr() As String
-        Dim intrp As Integer = InStr(1, Rng, ":", CompareMethod.Text)
-        If intrp > 0 Then
+        Dim colonPos As Integer = InStr(1, Rng, ":", CompareMethod.Text)
+        If colonPos > 0 Then
             rngarr = Microsoft.VisualBasic.Split(Rng, ":", , CompareMethod.Text)
         Else
             ReDim rngarr(2)
@@ -254,12 +240,12 @@ ErrorHandler:
 
         ' These run after loading so that enabled states match the loaded values, not the designer
         ' defaults.
-        Call Me.UpdateWatermarkFields(Me.NotPrintAreaCombo, New System.EventArgs())
+        Call Me.OnNotPrintAreaChanged(Me.NotPrintAreaCombo, New System.EventArgs())
 
-        Call Me.ToggleFooterTab(Me.OverprintCheckBox, New System.EventArgs())
+        Call Me.OnOverprintChanged(Me.OverprintCheckBox, New System.EventArgs())
 
         ' Row index 0 or 1 opens tab 1. Anything else opens tab 0.
-        Select Case Me._selectedRowIndex
+        Select Case Me._which
 
             Case 0
                 Me.SettingsTabs.SelectedIndex = 1
@@ -272,7 +258,7 @@ ErrorHandler:
         End Select
 
         '显示是否全文加水印的设置
-        bpsnode = Me._headerXml.SelectSingleNode("RT/Sheet[@sh='" & Me._defaultCopies & "']/Prop[@PropName='watermarkingenabled']")
+        bpsnode = Me._propRoot.SelectSingleNode("RT/Sheet[@sh='" & Me._sheetNo & "']/Prop[@PropName='watermarkingenabled']")
         If Not bpsnode Is Nothing Then
             ' 0, 1 and 2 select none, text and image. A missing node or any other value falls back
             ' to none.
@@ -280,9 +266,9 @@ ErrorHandler:
                 Case "0"
                     Me.NoWatermarkRadio.Checked = True
                 Case "1"
-                    Me.TextWatermarkRadio.Checked = True
+                    Me.CustomWatermarkRadio.Checked = True
                 Case "2"
-                    Me.ImageWatermarkRadio.Checked = True
+                    Me.SystemWatermarkRadio.Checked = True
                 Case Else
                     Me.NoWatermarkRadio.Checked = True
             End Select
@@ -290,9 +276,9 @@ ErrorHandler:
             Me.NoWatermarkRadio.Checked = True
         End If
 
-        Call OnPaperSourceCheckedChanged(Me.TextWatermarkRadio, New System.EventArgs)
+        Call OnWatermarkTypeClick(Me.CustomWatermarkRadio, New System.EventArgs)
 
-        wmnode = Me._headerXml.SelectSingleNode("RT/Sheet[@sh='" & Me._defaultCopies & "']/WaterMarking")
+        wmnode = Me._propRoot.SelectSingleNode("RT/Sheet[@sh='" & Me._sheetNo & "']/WaterMarking")
         If Not wmnode Is Nothing Then
             ' _waterMark is replaced only when a node exists. Otherwise it keeps its current
             ' value.
@@ -311,7 +297,7 @@ ErrorHandler:
     Private Sub LoadSheetXml()
         ' Without properties, every control keeps its designer default and the combo stays at
         ' index 0.
-        If Me._footerXml Is Nothing Then Exit Sub
+        If Me._sheetNode Is Nothing Then Exit Sub
         Dim idt1, ifld1 As Integer
         Dim tblRepos As ESRtTableRepo
         Dim parr As Object
@@ -323,7 +309,7 @@ ErrorHandler:
 
 
         '页面打印方向
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eOrientation, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eOrientation, "", "", "")
         ' Only "2" means landscape. Missing or any other value means portrait.
         If res = "2" Then
             Me.LandscapeRadio.Checked = True
@@ -335,7 +321,7 @@ ErrorHandler:
 
 
         '页边距
-        margins = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eMargin, "", "", "")
+        margins = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eMargin, "", "", "")
         If Len(margins) > 0 Then
             ' The value is pipe-separated points, indexed by MarginSide. Fewer than four parts
             ' throws here.
@@ -347,27 +333,27 @@ ErrorHandler:
 
         End If
 
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eIgnoreColor, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eIgnoreColor, "", "", "")
         ' 0 is Unchecked, 1 Checked, 2 Indeterminate. A non-numeric value leaves the box
         ' unchanged.
         If IsNumeric(res) Then Me.IgnoreColorCheck.CheckState = CType(res, System.Windows.Forms.CheckState)
 
         '设置纸张
         Me.LoadPaperSettings()
-        Me.RefreshPreview()
+        Me.ShowPaperSettings()
 
         '页眉页脚
-        Me.HeaderBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageHeader, "", "", "")
-        Me.FooterBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePageFooter, "", "", "")
-        Me.FooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFooterFixed, "", "", "0")
-        Me.ReportFooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eRptFooterFixed, "", "", "0")
+        Me.HeaderBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePageHeader, "", "", "")
+        Me.FooterBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePageFooter, "", "", "")
+        Me.FooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eFooterFixed, "", "", "0")
+        Me.ReportFooterFixedCheck.CheckState = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eRptFooterFixed, "", "", "0")
 
         Me.LoadGridRows()
 
-        Me.WebHeaderTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eWebPageHeader, "", "", "")
-        Me.WebFooterTextBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eWebPageFooter, "", "", "")
+        Me.WebHeaderTextBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eWebPageHeader, "", "", "")
+        Me.WebFooterTextBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eWebPageFooter, "", "", "")
 
-        Dim strOverPrint As String = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eOverprint, fids, disnms, "")
+        Dim strOverPrint As String = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eOverprint, fids, disnms, "")
 
         tblRepos = New ESRtTableRepo()
         tblRepos.Connect(SessionContext.ConnState, "", "")
@@ -387,13 +373,13 @@ ErrorHandler:
         If IsNumeric(strOverPrint) Then
             Me.OverprintCheckBox.CheckState = CType(CShort(strOverPrint), System.Windows.Forms.CheckState)
             If CDbl(strOverPrint) = 1 Then
-                Me._selectedPaperName = fids
+                Me._printFieldIds = fids
                 Me.PrintFieldsTextBox.Text = disnms
             End If
         End If
 
         '不打印行列
-        strOverPrint = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eNotPrint_rngType, fids, disnms, "")
+        strOverPrint = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eNotPrint_rngType, fids, disnms, "")
         For idt1 = 0 To tblColl.Count - 1
             For ifld1 = 0 To tblColl.Item(idt1).Fields.Count - 1
                 If tblColl.Item(idt1).Fields.Item(ifld1).NoPrint = True Then
@@ -405,33 +391,33 @@ ErrorHandler:
         If IsNumeric(strOverPrint) Then
             If strOverPrint = "0" Then
                 ' The index must change before the field lists are assigned, because setting it
-                ' raises UpdateWatermarkFields, which can clear _selectedUnit and the text box.
+                ' raises OnNotPrintAreaChanged, which can clear _notPrintFieldIds and the text box.
                 Me.NotPrintAreaCombo.SelectedIndex = 1
-                Me._selectedUnit = fids
+                Me._notPrintFieldIds = fids
                 Me.NotPrintFieldsTextBox.Text = disnms
             End If
         End If
-        Me.RefreshHeightCheckBox.CheckState = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eRefreshHeight, "", "", "0")
+        Me.RefreshHeightCheckBox.CheckState = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eRefreshHeight, "", "", "0")
         Dim i As Integer = 100
         ' A missing value defaults to 100, giving custom scale 100. A non-numeric stored value
         ' throws on the Integer conversion.
-        i = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eZoom, "", "", "100")
+        i = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eZoom, "", "", "100")
         ' A nonzero scale means custom scaling with both boxes at 1. Zero switches to the stored
         ' horizontal and vertical counts, where "False" means blank.
         If i <> 0 Then
-            Me.CustomTextRadio.Checked = True
-            Me.CustomMessageBox.Text = 1
-            Me.CustomNumberBox.Text = 1
-            Me.CustomValueBox.Text = i
+            Me.ZoomType0Radio.Checked = True
+            Me.FitWideBox.Text = 1
+            Me.FitTallBox.Text = 1
+            Me.ZoomBox.Text = i
         Else
-            Me.DefaultTextRadio.Checked = True
-            Me.CustomMessageBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
-            If CustomMessageBox.Text = "False" Then
-                Me.CustomMessageBox.Text = ""
+            Me.ZoomType1Radio.Checked = True
+            Me.FitWideBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eFitToPagesWide, "", "", "")
+            If FitWideBox.Text = "False" Then
+                Me.FitWideBox.Text = ""
             End If
-            Me.CustomNumberBox.Text = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
-            If CustomNumberBox.Text = "False" Then
-                Me.CustomNumberBox.Text = ""
+            Me.FitTallBox.Text = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.eFitToPagesTall, "", "", "")
+            If FitTallBox.Text = "False" Then
+                Me.FitTallBox.Text = ""
             End If
         End If
     End Sub
@@ -441,44 +427,44 @@ ErrorHandler:
         Dim res As String
 
         '设置纸张类型
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperNo, "", "", "")
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperNo, "", "", "")
         ' Only numeric values overwrite the paper state. Title is always replaced, even by an
         ' empty string.
-        If IsNumeric(res) Then Me._printState.Index = CInt(res)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperName, "", "", "")
-        Me._printState.Title = res
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperSizeUnit, "", "", "")
-        If IsNumeric(res) Then Me._printState.DataType = CType(CShort(res), PrinterForms.MeasurementUnit)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperWidth, "", "", "")
-        If IsNumeric(res) Then Me._printState.Width = CInt(res)
-        res = PrinterForms.GetPropertyValue(Me._footerXml, PrinterForms.PropertyName.ePaperHeight, "", "", "")
-        If IsNumeric(res) Then Me._printState.Alignment = CInt(res)
+        If IsNumeric(res) Then Me._paper.Index = CInt(res)
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperName, "", "", "")
+        Me._paper.Title = res
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperSizeUnit, "", "", "")
+        If IsNumeric(res) Then Me._paper.DataType = CType(CShort(res), PrinterForms.MeasurementUnit)
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperWidth, "", "", "")
+        If IsNumeric(res) Then Me._paper.Width = CInt(res)
+        res = PrinterForms.GetPropertyValue(Me._sheetNode, PrinterForms.PropertyName.ePaperHeight, "", "", "")
+        If IsNumeric(res) Then Me._paper.Height = CInt(res)
 
         ' The chooser needs at least one loaded form, otherwise its PaperSizes lookup has nothing
         ' to index.
         Me.SelectPaperButton.Enabled = PrinterForms.FormCount > 0
     End Sub
 
-    Private Sub SaveSettings(ByRef propsXml As XmlElement)
+    Private Sub SavePaperSettings(ByRef propsXml As XmlElement)
         Dim propIndex As Integer = 0
-        ' Property slots 14, 23, 17, 16 and 15 receive type, name, unit, height (Alignment) and
+        ' Property slots 14, 23, 17, 16 and 15 receive type, name, unit, height and
         ' width.
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(14), CStr(Me._printState.Index), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(23), Me._printState.Title, "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(17), CStr(CInt(Me._printState.DataType)), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(16), CStr(Me._printState.Alignment), "", "")
-        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(15), CStr(Me._printState.Width), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperNo), CStr(Me._paper.Index), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperName), Me._paper.Title, "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperSizeUnit), CStr(CInt(Me._paper.DataType)), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperHeight), CStr(Me._paper.Height), "", "")
+        Me.SetPropElement(propsXml, propIndex, PrinterForms.PropertyNames(PrinterForms.PropertyName.ePaperWidth), CStr(Me._paper.Width), "", "")
     End Sub
 
-    Private Sub RefreshPreview()
-        Me.PaperSizeBox.Text = Me._printState.Title
+    Private Sub ShowPaperSettings()
+        Me.PaperSizeBox.Text = Me._paper.Title
 
         ' Stored sizes are in hundredths: 21000 shows as "210.00".
-        Me.PaperWidthBox.Text = Format(Me._printState.Width / 100, "######0.00")
-        Me.PaperHeightBox.Text = Format(Me._printState.Alignment / 100, "######0.00")
+        Me.PaperWidthBox.Text = Format(Me._paper.Width / 100, "######0.00")
+        Me.PaperHeightBox.Text = Format(Me._paper.Height / 100, "######0.00")
 
-        ' Inch is selected whatever DataType was loaded.
-        Me.InchRadio.Checked = True
+        ' Centimeters are selected whatever DataType was loaded.
+        Me.CentimeterRadio.Checked = True
     End Sub
 
     ''' <summary>
