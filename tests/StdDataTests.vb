@@ -107,6 +107,24 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub ListDropdown_LoadsTheNamedListWhenNoneIsGivenAndAppliesTheSpec()
+        TestSession.SignIn()
+        Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}, {"03", "Plum"}})
+        Dim items As String(,) = Nothing, shown As New List(Of String)
+        Dim frm As New frmRun_ListDropdown
+        WhenShown(frm, Sub(f)
+                           Dim g As ControlLibrary.MyGrid = M(f, "grd")
+                           For r As Integer = 0 To g.RowCount - 1 : shown.Add(g.Text(r, 2)) : Next
+                           g.Checked(0) = True
+                           Invoke(f, "OkButton_Click")
+                       End Sub)
+        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "code <> '01'", l.ListFld(1).FldId & "->11", True, "", "", Nothing, items))
+        Check()
+        Assert.Equal({"Pear", "Plum"}, shown)
+        Assert.Equal("Pear", items(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub ListDropdown_ShowsAndReturnsTheRowsOfAListOnAView()
         Dim v As ESDBView = RuleTests.NewView(RuleTests.NewOrders())
         Dim l As New ESStdList With {.Name = "L" & Key()}

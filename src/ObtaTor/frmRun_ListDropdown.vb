@@ -96,11 +96,11 @@ Partial Public Class frmRun_ListDropdown
         m_list = list
         m_isMergeFill = mergeFill
         m_separator = separatorChar
-        If Not m_list_spec = "" Then
+        If Not m_list_spec = "" AndAlso m_list IsNot Nothing Then
             m_list.ExpSpec = m_list_spec
         End If
         m_grp_spec = grpSpec
-        If Not m_grp_spec = "" Then
+        If Not m_grp_spec = "" AndAlso m_list IsNot Nothing Then
             m_list.GrpSpec = m_grp_spec
         End If
         m_conn = conn
@@ -128,6 +128,8 @@ Partial Public Class frmRun_ListDropdown
         If m_list Is Nothing Then
             m_list = m_repo.GetOne(m_stdName)
             If m_list Is Nothing Then Err.Raise(m_repo.ErrNumber, Nothing, m_repo.ErrDescription)
+            m_list.ExpSpec = m_list_spec
+            m_list.GrpSpec = m_grp_spec
         End If
         ' GetDsMaps must run before InitMode, because LoadData passes m_displayed formats into
         ' SetDataSource. AdjustSize must run last, because it measures the loaded rows and
