@@ -3,7 +3,7 @@ Imports CLDBCommon
 
 ''' <summary>
 ''' The filter editor (uo_DataFilter) building its filter XML and reading it back, and the paged
-''' data grid (Uo_PageData) with its sum row; then the operator, bracket and paging rules.
+''' data grid (Uo_PageData) with its sum row and its attachment list; then the operator, bracket and paging rules.
 ''' </summary>
 Public Class FilterTests
     Implements IDisposable
@@ -191,6 +191,36 @@ Public Class FilterTests
         Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
         CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
         Assert.Equal({"0,2"}, popups)
+    End Sub
+
+    <Fact>
+    Public Sub PageData_AttachmentListShowsTheArchivesFilesAndTakesClicks()
+        ' An archive of attachments as Uo_PageData hands it to the file list (a folder entry and a file).
+        Dim dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "pf" & Guid.NewGuid().ToString("N").Substring(0, 8))
+        IO.Directory.CreateDirectory(dir)
+        IO.File.WriteAllText(IO.Path.Combine(dir, "a.txt"), "A")
+        Dim zipPath As String = IO.Path.Combine(dir, "files(1).zip")
+        Dim z As ICSharpCode.SharpZipLib.Zip.ZipFile = ICSharpCode.SharpZipLib.Zip.ZipFile.Create(zipPath)
+        z.BeginUpdate() : z.AddDirectory("sub") : z.Add(IO.Path.Combine(dir, "a.txt"), "a.txt") : z.CommitUpdate() : z.Close()
+        Dim frm As New frmRun_PopFiles, names As New List(Of String), others As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               Dim top As Form = If(Application.OpenForms.Count = 0, frm, Application.OpenForms(Application.OpenForms.Count - 1))
+                               If top IsNot frm Then others.Add(top.GetType().Name) : top.Close()
+                           End Sub
+        AddHandler frm.Shown, Sub()
+                                  Dim g As ControlLibrary.MyGrid = CType(frm.Controls.Find("grd", True)(0), ControlLibrary.MyGrid)
+                                  For r As Integer = 0 To g.RowCount - 1 : names.Add(g.Text(r, 2)) : Next
+                                  TestSession.ClickCell(g, 0, g.ColumnIndex(2))
+                                  Application.DoEvents()
+                                  frm.Close()
+                              End Sub
+        t.Start()
+        frm.ShowAndReturn(zipPath, "", "", False, False, "", False)
+        t.Stop()
+        IO.Directory.Delete(dir, True)
+        Assert.Equal({"a.txt"}, names)
+        Assert.Empty(others)
     End Sub
 
     <Fact>

@@ -158,7 +158,7 @@ Public Class frmRun_PopFiles
             .AddCol("", 100, MyGrid.CESEnum_GridColEditStyle.ESC_PopButton, MyGrid.CESEnum_GridColDataType.ESC_String, DataGridViewContentAlignment.MiddleCenter, -1, DataGridViewColumnSortMode.Automatic, False, True, False, "", DataGridViewImageCellLayout.Normal, False, 0)
             ' Columns(3) is the fourth column added, the pop-button column; grd_CellContentClick1
             ' checks the same index.
-            CType(.Columns(3), DataGridViewLinkColumn).LinkColor = .DefaultCellStyle.ForeColor
+            If TypeOf .Columns(3) Is DataGridViewLinkColumn Then CType(.Columns(3), DataGridViewLinkColumn).LinkColor = .DefaultCellStyle.ForeColor
             .RowCount = 0
             .ChkMultiSelect = x_editable
         End With
@@ -404,8 +404,8 @@ Public Class frmRun_PopFiles
     Private popBtn As DataGridViewPopButtonEditingControl
     Private Sub grd_EditingControlShowing(sender As Object, e As DataGridViewEditingControlShowingEventArgs) Handles FileGrid.EditingControlShowing
         Try
-            popBtn = e.Control
-            popBtn.SinglePopUp = True
+            popBtn = TryCast(e.Control, DataGridViewPopButtonEditingControl)
+            If popBtn IsNot Nothing Then popBtn.SinglePopUp = True
         Catch ex As Exception
             ErrorControl.EchoError(-1, ex.Message, ex.Source, True, 0)
         End Try
