@@ -614,7 +614,8 @@ L1:
 
             ' Application.OpenForms can include the waiting form, which lives on another thread.
             ' Reading its Handle there would fail the cross-thread check, so the check is switched
-            ' off only for this scan.
+            ' off only for this scan and then set back as it was.
+            Dim checkCalls As Boolean = Control.CheckForIllegalCrossThreadCalls
             Control.CheckForIllegalCrossThreadCalls = False
             For Each vForm As Form In Application.OpenForms
                 If vForm.Handle = vHwnd Then
@@ -622,7 +623,7 @@ L1:
                     Exit For
                 End If
             Next
-            Control.CheckForIllegalCrossThreadCalls = True
+            Control.CheckForIllegalCrossThreadCalls = checkCalls
             ' If the waiting form is itself in front, its owner is used, so a new waiting form is
             ' never owned by the one about to be closed.
             If TypeOf vParam.Owner Is frmPub_WaitingMessage Then vParam.Owner = vParam.Owner.Owner

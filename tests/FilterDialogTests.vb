@@ -91,4 +91,25 @@ Public Class FilterDialogTests
         Assert.False(w.Visible)
         Assert.Equal({True}, asked.ToArray())
     End Sub
+
+    ''' <summary>
+    ''' CesControl's waiting box runs on a thread of its own: a message shown meanwhile on the caller's
+    ''' thread opens and closes as without it, and EndWaiting then closes the box.
+    ''' </summary>
+    <Fact>
+    Public Sub WaitingBox_OnItsOwnThreadLetsAMessageShowAndEnds()
+        CesControl.ShowWaiting("Working", 0, True, 3000)
+        Dim w = CType(GetType(CesControl).GetField("frmWaiting", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), frmPub_WaitingMessage)
+        Try
+            OnForm(Function(f) f.GetType().Name.Contains("MessageBox"), Sub(f) f.DialogResult = DialogResult.OK)
+            Assert.Equal(DialogResult.OK, ErrorControl.EchoMsg("Saved"))
+        Finally
+            CesControl.EndWaiting()
+        End Try
+        For i As Integer = 1 To 50
+            If w.IsDisposed Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.True(w.IsDisposed)
+    End Sub
 End Class
