@@ -545,13 +545,16 @@ Namespace ObtaTor
             Public Message As String
             Public ShowTime As Boolean
             Public Owner As System.Windows.Forms.Form
+            Public Ready As New System.Threading.ManualResetEvent(False)
             Public Sub RunWaitingForm()
                 Dim waitForm As New frmPub_WaitingMessage
                 waitForm.Init(Message, Delay, ShowTime, DelayShowTime, Owner)
                 frmWaiting = waitForm
                 ' The form runs its own message loop on this thread, so it keeps painting while
-                ' the calling thread is busy. frmWaiting is set before the loop starts so that
-                ' SetWaitingMsg and EndWaiting can reach it.
+                ' the calling thread is busy. frmWaiting is set before the loop starts, and Ready
+                ' once the form has its handle on this thread, so that SetWaitingMsg and
+                ' EndWaiting reach it from the calling thread.
+                AddHandler waitForm.HandleCreated, Sub() Ready.Set()
                 Application.Run(New ApplicationContext(waitForm))
             End Sub
         End Class
@@ -632,6 +635,7 @@ L1:
             EndWaiting()
             Dim vThrd As New System.Threading.Thread(AddressOf vParam.RunWaitingForm)
             vThrd.Start()
+            vParam.Ready.WaitOne()
             System.Threading.Thread.Sleep(100)
             System.Windows.Forms.Application.DoEvents()
         End Sub
