@@ -545,13 +545,16 @@ Namespace ObtaTor
             Public Message As String
             Public ShowTime As Boolean
             Public Owner As System.Windows.Forms.Form
+            Public Ready As New System.Threading.ManualResetEvent(False)
             Public Sub RunWaitingForm()
                 Dim waitForm As New frmPub_WaitingMessage
                 waitForm.Init(Message, Delay, ShowTime, DelayShowTime, Owner)
                 frmWaiting = waitForm
                 ' The form runs its own message loop on this thread, so it keeps painting while
-                ' the calling thread is busy. frmWaiting is set before the loop starts so that
-                ' SetWaitingMsg and EndWaiting can reach it.
+                ' the calling thread is busy. frmWaiting is set before the loop starts, and Ready
+                ' once the form has its handle on this thread, so that SetWaitingMsg and
+                ' EndWaiting reach it from the calling thread.
+                AddHandler waitForm.HandleCreated, Sub() Ready.Set()
                 Application.Run(New ApplicationContext(waitForm))
             End Sub
         End Class
@@ -614,7 +617,8 @@ L1:
 
             ' Application.OpenForms can include the waiting form, which lives on another thread.
             ' Reading its Handle there would fail the cross-thread check, so the check is switched
-            ' off only for this scan.
+            ' off only for this scan and then set back as it was.
+            Dim checkCalls As Boolean = Control.CheckForIllegalCrossThreadCalls
             Control.CheckForIllegalCrossThreadCalls = False
             For Each vForm As Form In Application.OpenForms
                 If vForm.Handle = vHwnd Then
@@ -622,7 +626,7 @@ L1:
                     Exit For
                 End If
             Next
-            Control.CheckForIllegalCrossThreadCalls = True
+            Control.CheckForIllegalCrossThreadCalls = checkCalls
             ' If the waiting form is itself in front, its owner is used, so a new waiting form is
             ' never owned by the one about to be closed.
             If TypeOf vParam.Owner Is frmPub_WaitingMessage Then vParam.Owner = vParam.Owner.Owner
@@ -631,6 +635,7 @@ L1:
             EndWaiting()
             Dim vThrd As New System.Threading.Thread(AddressOf vParam.RunWaitingForm)
             vThrd.Start()
+            vParam.Ready.WaitOne()
             System.Threading.Thread.Sleep(100)
             System.Windows.Forms.Application.DoEvents()
         End Sub
