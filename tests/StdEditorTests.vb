@@ -173,12 +173,16 @@ Public Class StdEditorTests
                                CType(F(frm, "cmdAdd"), IButtonControl).PerformClick()
                                Dim g As ControlLibrary.MyGrid = F(frm, "grd")
                                g.Text(0, 2) = CStr(fldId) : g.Text(0, 6) = "Code"
+                               ' Paging off after the page size was emptied: the size box is not read.
+                               CType(F(frm, "txtPageSize"), Control).Text = ""
+                               CType(F(frm, "chkByPage"), CheckBox).Checked = False
                            End Sub, Function() frm.ShowAndReturn(res, 0) = DialogResult.OK)
         Dim r As New ESStdListRepo
         r.Connect(SessionContext.ConnState)
         Dim l As ESStdList = r.GetOne(res)
         Assert.Equal({dtId, fldId}, {l.Ds.DtId, l.ListFld(0).FldId})
         Assert.Equal({"L" & tb, "Code"}, {l.Name, l.ListFld(0).DispName})
+        Assert.Equal({True, 50}, {CObj(l.NoPage), CObj(l.PageSize)})
     End Sub
     <Fact>
     Public Sub BarcodeEditor_SavesItsPartsAndReadsThemBack()

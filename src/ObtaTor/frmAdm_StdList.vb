@@ -135,7 +135,7 @@ nextone:
             .RepeatSel = chkRepeatSel.Checked
             ' With paging off the text is not read and 50 is stored. KeyPress and MaxLength keep
             ' the text to at most four digits.
-            .PageSize = IIf(chkByPage.Checked, CInt(Trim(txtPageSize.Text)), 50)
+            .PageSize = If(chkByPage.Checked, CInt(Trim(txtPageSize.Text)), 50)
 
             ' If neither option is checked, the QryType already on mobj is kept.
             If rdoLike.Checked Then
