@@ -103,6 +103,33 @@ Public Class StdEditorTests
     End Sub
 
     <Fact>
+    Public Sub TreeEditor_KeepsPathsApartWhoseTextsJoinAlike()
+        TestSession.SignIn()
+        Dim name As String = "T" & Guid.NewGuid().ToString("N").Substring(0, 6)
+        Dim msgs As New List(Of String), res As String = ""
+        Dim click = Sub(f As Form, btn As String) CType(FieldTests.Member(f, btn), IButtonControl).PerformClick()
+        Dim input = Sub(f As Form, txt As String)
+                        CType(FieldTests.Member(f, "txtContent"), Control).Text = txt
+                        click(f, "cmdOk")
+                    End Sub
+        ' Roots 1 and 11 (each added node is selected), and under them 11 and 1: both paths read "111".
+        Using FieldTests.Drive("frmAdm_StdTree|FrmPubInput", msgs,
+                    Sub(f)
+                        CType(FieldTests.Member(f, "txtStdName"), Control).Text = name
+                        CType(FieldTests.Member(f, "optDs0"), RadioButton).Checked = True
+                        click(f, "cmdAddNode")
+                    End Sub,
+                    Sub(f) input(f, "1"), Sub(f) click(f, "cmdAddSon"), Sub(f) input(f, "11"),
+                    Sub(f) click(f, "cmdAddNode"), Sub(f) input(f, "11"), Sub(f) click(f, "cmdAddSon"), Sub(f) input(f, "1"),
+                    Sub(f) click(f, "btnOK"))
+            Assert.True(New frmAdm_StdTree().ShowAndReturn(res, 0) = DialogResult.OK, String.Join(" | ", msgs))
+        End Using
+        Dim r As New ESStdTreeRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.Equal({"1||1", "11|1|1|11", "11||11", "1|11|11|1"}, r.GetOne(res).ValSet.Select(Function(x) x.Val & "|" & x.Fkey & "|" & x.Key).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub TreeEditor_OffersATablesUsableFieldsForItsGrades()
         TestSession.SignIn()
         Dim tb As String = "tree_t" & Guid.NewGuid().ToString("N").Substring(0, 6)

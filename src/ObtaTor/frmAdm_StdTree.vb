@@ -121,9 +121,9 @@ HasErr:
 
     ''' <summary>
     ''' Flattens the hand-built tree depth first into ValSet, parents before children. A node's Name
-    ''' is "N" followed by the texts on its path, so Mid(.Name, 2) drops the "N". Example: root "A"
-    ''' under child "B" is named "NAB" and saved with key "AB" and parent key "A". ReadSDSrc relies
-    ''' on this to rebuild the tree by putting the "N" back.
+    ''' is "N" followed by the texts on its path joined by "|", so Mid(.Name, 2) drops the "N". Example:
+    ''' child "B" under root "A" is named "NA|B" and saved with key "A|B" and parent key "A". ReadSDSrc
+    ''' relies on this to rebuild the tree by putting the "N" back.
     ''' </summary>
     Private Sub NodeToValSet(ByVal Nodes As System.Windows.Forms.TreeNodeCollection)
         'find son
@@ -391,9 +391,9 @@ HasErr:
         Dim clr As System.Drawing.Color
 
         If Val <> "" Then
-            ' A child's name extends its parent's name with its own text. The duplicate check
+            ' A child's name extends its parent's name with "|" and its own text. The duplicate check
             ' covers only this parent's direct children.
-            Dim id As String = parent.Name & Val
+            Dim id As String = parent.Name & "|" & Val
             Dim pId As String = parent.Name
             If parent.Nodes.Item(id) IsNot Nothing Then
                 ErrorControl.EchoMsg(DpiScaler.LocalizeText("R54352"))
@@ -835,10 +835,10 @@ HasErr:
             Dim k As String
             If nd.Parent Is Nothing Then
                 ' The new name follows the same path rule as when adding: "N" plus the text for a
-                ' root, or the parent's name plus the text for a child.
+                ' root, or the parent's name plus "|" and the text for a child.
                 k = "N" & Val
             Else
-                k = nd.Parent.Name & Val
+                k = nd.Parent.Name & "|" & Val
             End If
             If tvValues.GetNode(k) IsNot Nothing Then
                 ErrorControl.EchoMsg(DpiScaler.LocalizeText("R54353"))
@@ -861,14 +861,14 @@ HasErr:
     ''' <summary>
     ''' Walks the subtree below a renamed node without using a stack. nLevel is the depth below the
     ''' starting node, and the walk stops when it climbs back to 0 so the node's siblings are
-    ''' untouched. Each node's prefix (Name minus Text) is swapped for its parent's current name.
-    ''' Example: after "NA" becomes "NX", child "NAB" with text "B" has prefix "NA" and becomes
-    ''' "NXB".
+    ''' untouched. Each node's prefix (Name minus Text) is swapped for its parent's current name and "|".
+    ''' Example: after "NA" becomes "NX", child "NA|B" with text "B" has prefix "NA|" and becomes
+    ''' "NX|B".
     ''' </summary>
     Private Sub ResetName(ByVal nd As System.Windows.Forms.TreeNode, Optional ByVal nLevel As Integer = 0)
         'reset child node name
         Dim sParent As String, sOtherPart As String
-        sParent = nd.Name
+        sParent = nd.Name & "|"
         If nd.Nodes.Count > 0 Then
             nd = nd.Nodes(0)
             nLevel += 1
