@@ -157,6 +157,8 @@ Public Class FilterTests
         Dim sg As ControlLibrary.MyGrid = CType(Ctl(p, "StatisticGrid"), ControlLibrary.MyGrid)
         Dim amt As Integer = p.dataGrid.Columns("Amt").Index
         Assert.Equal(p.dataGrid.ColumnCount, sg.ColumnCount)
+        ' The copy of the check column has a cell template, which .NET asks of every column a grid takes.
+        Assert.NotNull(sg.Columns(0).CellTemplate)
         Assert.EndsWith("60.5", sg.Columns(amt).HeaderText)
         Assert.Equal("", sg.Columns(amt - 1).HeaderText)
         Assert.Equal("Amt", p.dataGrid.Columns(amt).HeaderText)
@@ -173,6 +175,20 @@ Public Class FilterTests
         TestSession.ClickCell(p.dataGrid, 0, 0)
         TestSession.ClickCell(p.dataGrid, 1, 1)
         Assert.Equal({True, True}, {p.dataGrid.Checked(0), p.dataGrid.Checked(1)})
+    End Sub
+
+    <Fact>
+    Public Sub PageData_LinkCellReportsItsStoredValueBesideTheCheckColumn()
+        Dim p = NewPageData()
+        Dim got As New List(Of String)
+        AddHandler p.CellEnter, Sub(r, c, v, style) If style = CESEnum_PicOrLink.ELink Then got.Add(v)
+        Dim dt As New DataTable
+        dt.Columns.Add("Name") : dt.Columns.Add("Link")
+        dt.Rows.Add("a", "L-100")
+        p.MultiChecked = True
+        p.ShowData(dt, linkCols:="2", linkNos:=New String(,) {{"#1"}})
+        p.dataGrid.CurrentCell = p.dataGrid(p.dataGrid.ColumnIndex(2), 0)
+        Assert.Equal({"L-100"}, got)
     End Sub
 
     <Fact>

@@ -416,7 +416,7 @@ Public Class Uo_PageData
             For Each col As DataGridViewColumn In Me.DetailGrid.Columns
                 Dim statisticCol As DataGridViewColumn
                 If TypeOf col Is DataGridViewCheckBoxColumn Then
-                    statisticCol = New DataGridViewColumn
+                    statisticCol = New DataGridViewTextBoxColumn
                     statisticCol.Width = col.Width
                 Else
                     statisticCol = col.Clone : statisticCol.HeaderCell = New DataGridViewColumnHeaderCell
@@ -813,7 +813,7 @@ Public Class Uo_PageData
 
             If iPicOrLink = CESEnum_PicOrLink.ELink OrElse iPicOrLink = CESEnum_PicOrLink.EMultiLink Then
                 If Not Me.linkNumbers Is Nothing AndAlso cid <> -1 Then
-                    Dim clientRowId As String = DetailGrid.Text(e2.RowIndex, "__clientsysrowid__")    '客户端唯一的行号
+                    Dim clientRowId As String = CStr(DetailGrid.Rows(e2.RowIndex).Cells("__clientsysrowid__").Value)    '客户端唯一的行号
                     Dim iColIdx As String = DetailGrid.RealColumnIndex(e2.ColumnIndex)
                     If Me.linkValues.ContainsKey(clientRowId & "," & iColIdx) AndAlso Not Me.linkValues(clientRowId & "," & iColIdx) Is Nothing Then
                         relNo = Me.linkValues(clientRowId & "," & iColIdx)
@@ -939,9 +939,9 @@ Public Class Uo_PageData
         End If
         Dim picOrLinkVal As String = ""
         If iPicOrLink = CESEnum_PicOrLink.ELink Then
-            Dim cid As Integer = PubFunc.ItemExistsIndex(CStr(e.ColumnIndex + 1), Me.linkColumns, ","c)
+            Dim cid As Integer = PubFunc.ItemExistsIndex(CStr(iRealColIdx), Me.linkColumns, ","c)
             If Not Me.linkNumbers Is Nothing AndAlso cid <> -1 Then
-                Dim clientRowId As String = DetailGrid.Text(e.RowIndex, "__clientsysrowid__")    '客户端唯一的行号
+                Dim clientRowId As String = CStr(DetailGrid.Rows(e.RowIndex).Cells("__clientsysrowid__").Value)    '客户端唯一的行号
                 If Me.linkValues.ContainsKey(clientRowId & "," & iRealColIdx) AndAlso Not Me.linkValues(clientRowId & "," & iRealColIdx) Is Nothing Then
                     picOrLinkVal = Me.linkValues(clientRowId & "," & iRealColIdx)
                 End If
