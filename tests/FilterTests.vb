@@ -200,13 +200,35 @@ Public Class FilterTests
         dt.Columns.Add("Name") : dt.Columns.Add("Doc")
         dt.Rows.Add("a", "")
         p.ShowData(dt, picCols:="2")
-        ' With the check column off the form maps the editor's column number once more (it reports 0,3).
-        p.MultiChecked = True
         ' The form's own pop button over the clicked picture cell (no picture stored) hands the click to the host.
         TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
         Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
         CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
         Assert.Equal({"0,2"}, popups)
+    End Sub
+
+    <Fact>
+    Public Sub PageData_RelatedDocButtonHandsTheHostTheRowNumberColumn()
+        Dim p = NewPageData()
+        Dim opened As New List(Of String)
+        AddHandler p.OpenLinkCase, Sub(r, c, info) opened.Add(r & "," & c)
+        Dim dt As New DataTable
+        dt.Columns.Add("Name") : dt.Columns.Add("Doc") : dt.Columns.Add("_rn")
+        dt.Rows.Add("a", "D-1", "5")
+        p.ShowData(dt, fldLinkCols:="0|2")
+        TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If TypeOf f Is frmPub_EchoError Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
+        CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
+        t.Stop()
+        ' _rn holds the 1-based record number; the host gets it less one.
+        Assert.Equal({"4,2"}, opened)
     End Sub
 
     <Fact>

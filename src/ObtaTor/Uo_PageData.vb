@@ -780,6 +780,8 @@ Public Class Uo_PageData
 
     Private Sub grdDetail_popup(ByVal sender As Object, ByVal e2 As ControlLibrary.BtnPopupEventArgs) Handles DetailGrid.popup
         Try
+            ' The pop button reports the AddCol column number; the lines below take the grid's own index.
+            e2 = New ControlLibrary.BtnPopupEventArgs(e2.RowIndex, DetailGrid.ColumnIndex(e2.ColumnIndex))
             If DetailGrid.DataSource Is Nothing Then Exit Sub
 
             Dim result As String = ""
@@ -878,7 +880,7 @@ Public Class Uo_PageData
                 If DetailGrid.Columns.Contains("_rn") Then
                     ' When a "_rn" column exists, the host receives its value minus one (it holds
                     ' a 1-based number) instead of the grid row index.
-                    rowIndex = CInt(DetailGrid.Text("_rn")) - 1
+                    rowIndex = CInt(DetailGrid.CurrentRow.Cells("_rn").Value) - 1
                 End If
                 RaiseEvent OpenLinkCase(rowIndex, DetailGrid.RealColumnIndex(e2.ColumnIndex), fieldLinkColumns)
             End If
