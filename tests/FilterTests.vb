@@ -157,6 +157,8 @@ Public Class FilterTests
         Dim sg As ControlLibrary.MyGrid = CType(Ctl(p, "StatisticGrid"), ControlLibrary.MyGrid)
         Dim amt As Integer = p.dataGrid.Columns("Amt").Index
         Assert.Equal(p.dataGrid.ColumnCount, sg.ColumnCount)
+        ' The copy of the check column has a cell template, which .NET asks of every column a grid takes.
+        Assert.NotNull(sg.Columns(0).CellTemplate)
         Assert.EndsWith("60.5", sg.Columns(amt).HeaderText)
         Assert.Equal("", sg.Columns(amt - 1).HeaderText)
         Assert.Equal("Amt", p.dataGrid.Columns(amt).HeaderText)
@@ -176,6 +178,20 @@ Public Class FilterTests
     End Sub
 
     <Fact>
+    Public Sub PageData_LinkCellReportsItsStoredValueBesideTheCheckColumn()
+        Dim p = NewPageData()
+        Dim got As New List(Of String)
+        AddHandler p.CellEnter, Sub(r, c, v, style) If style = CESEnum_PicOrLink.ELink Then got.Add(v)
+        Dim dt As New DataTable
+        dt.Columns.Add("Name") : dt.Columns.Add("Link")
+        dt.Rows.Add("a", "L-100")
+        p.MultiChecked = True
+        p.ShowData(dt, linkCols:="2", linkNos:=New String(,) {{"#1"}})
+        p.dataGrid.CurrentCell = p.dataGrid(p.dataGrid.ColumnIndex(2), 0)
+        Assert.Equal({"L-100"}, got)
+    End Sub
+
+    <Fact>
     Public Sub PageData_PictureCellOpensItsPopButtonOnClick()
         Dim p = NewPageData()
         Dim popups As New List(Of String)
@@ -184,8 +200,6 @@ Public Class FilterTests
         dt.Columns.Add("Name") : dt.Columns.Add("Doc")
         dt.Rows.Add("a", "")
         p.ShowData(dt, picCols:="2")
-        ' With the check column off the form maps the editor's column number once more (it reports 0,3).
-        p.MultiChecked = True
         ' The form's own pop button over the clicked picture cell (no picture stored) hands the click to the host.
         TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
         Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
@@ -221,6 +235,30 @@ Public Class FilterTests
         IO.Directory.Delete(dir, True)
         Assert.Equal({"a.txt"}, names)
         Assert.Empty(others)
+    End Sub
+
+    <Fact>
+    Public Sub PageData_RelatedDocButtonHandsTheHostTheRowNumberColumn()
+        Dim p = NewPageData()
+        Dim opened As New List(Of String)
+        AddHandler p.OpenLinkCase, Sub(r, c, info) opened.Add(r & "," & c)
+        Dim dt As New DataTable
+        dt.Columns.Add("Name") : dt.Columns.Add("Doc") : dt.Columns.Add("_rn")
+        dt.Rows.Add("a", "D-1", "5")
+        p.ShowData(dt, fldLinkCols:="0|2")
+        TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If TypeOf f Is frmPub_EchoError Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
+        CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
+        t.Stop()
+        ' _rn holds the 1-based record number; the host gets it less one.
+        Assert.Equal({"4,2"}, opened)
     End Sub
 
     <Fact>
