@@ -88,6 +88,22 @@ Partial Public Class WorkflowTests
     End Sub
 
     <Fact>
+    Public Sub RouteFromBelowToTheLeftTurnsBesideTheStartStub()
+        ' A line from A's bottom (5) to C's left (7), its end then moved to B's left (7); B lies
+        ' up and right of A, so the path leaves the stub below A sideways.
+        Dim g As New Uo_BaseGraphic
+        Dim a As String = g.AddShape(100, 100, 1, "A", ""), b As String = g.AddShape(300, 0, 1, "B", ""), c As String = g.AddShape(300, 400, 1, "C", "")
+        Dim l As CLine = g.Lines(g.AddLine(a, c, 1, Drawing.Color.Black))
+        l.StartPId = 5
+        l.EndPId = 7
+        l.EndKey = b
+        l.EndPId = 7
+        Dim mp() As String = XElement.Parse(l.Xml).Attribute("movePoint").Value.Split(","c)
+        Assert.Equal(g.Shapes(a).GetPoint(5).Y + 10, CSng(Val(mp(1))))
+        g.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub JointEditorCancelledAfterARefusedOkKeepsTheTask()
         TestSession.SignIn()
         Dim rtId As String = NewTemplate()

@@ -645,7 +645,7 @@ ErrorHandler:
                         Case 7
                             mTracker(6).SetPoint(mTracker(7).X - CHK_DIST, mTracker(7).Y)
                             mTracker(2).SetPoint(mTracker(1).X, mTracker(1).Y)
-                            If mTracker(1).X < mTracker(6).X And mTracker(1).Y < mTracker(4).Y Then
+                            If mTracker(1).X < mTracker(6).X And mTracker(1).Y < mTracker(6).Y Then
                                 mTracker(3).SetPoint(mTracker(1).X, mTracker(6).Y)
                             Else
                                 mTracker(3).SetPoint(mTracker(6).X, mTracker(1).Y)
