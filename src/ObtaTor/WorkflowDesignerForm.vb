@@ -1305,9 +1305,9 @@ ERR_PROC:
                     .Relation = oScop.Relation
                 End With
                 If bAdd Then nAuth.Scopes.Add(nScop)
-                nAuth.Roles = oAuth.Roles
 
             Next
+            nAuth.Roles = oAuth.Roles
 
         End If
 
