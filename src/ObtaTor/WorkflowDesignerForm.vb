@@ -1265,6 +1265,7 @@ ERR_PROC:
             Dim nScop As CESType_wftAuthScope = Nothing
             iCount = oAuth.Scopes.Count
             Dim bAdd As Boolean
+            nAuth.LogicAnd = oAuth.LogicAnd
             For i = 0 To iCount - 1
                 bAdd = True
                 oScop = oAuth.Scopes.Item(i)
@@ -1277,6 +1278,8 @@ ERR_PROC:
                         Case CESEnum_wfScopeType.eActor
                             .ActorType = oScop.ActorType
                             .RoleDisp = ""
+                        Case CESEnum_wfScopeType.Users
+                            .UserIds = oScop.UserIds
                         Case CESEnum_wfScopeType.eField
                             ' Only field ids that the new task also has are kept. For example,
                             ' "3,7,9" against fields 3 and 9 gives "3,9". When none match, the
