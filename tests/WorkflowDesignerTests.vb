@@ -21,9 +21,13 @@ Partial Public Class WorkflowTests
         If x2 <> x1 Then ClickAt(designer, x2, y2)
     End Sub
 
+    ''' <summary>The template that the copy-from picker takes.</summary>
+    Private Shared _pickRtId As String
+
     ''' <summary>
     ''' Opens the designer of rtId and runs steps on it one by one; the dialogs they open are
-    ''' confirmed with their own OK buttons (a task given to anyone), messages closed.
+    ''' confirmed with their own OK buttons (a task given to anyone, the copy-from template picked),
+    ''' messages closed.
     ''' </summary>
     Private Shared Sub RunDesigner(ByVal rtId As String, ByVal ParamArray steps() As Action(Of Form))
         Dim frm As New WorkflowDesignerForm
@@ -48,7 +52,13 @@ Partial Public Class WorkflowTests
                                        Press(top, "CmdOk")
                                    ElseIf k = 1 AndAlso (name = "TaskNameDialog" OrElse name = "WorkflowLinkDialog" OrElse name = "WfJointDialog") Then
                                        Press(top, If(name = "TaskNameDialog", "CmdOk", "cmdOk"))
-                                   ElseIf k = 2 AndAlso Not {"WorkflowDesignerForm", "WorkflowTaskDialog", "TaskNameDialog", "WorkflowLinkDialog", "WfJointDialog"}.Contains(name) Then
+                                   ElseIf k = 1 AndAlso name = "frmDgn_TmpSelect" Then
+                                       Dim g As DataGridView = CType(Member(top, "grd"), DataGridView)
+                                       For Each row As DataGridViewRow In g.Rows
+                                           If CStr(row.Cells(g.ColumnCount - 1).Value) = _pickRtId Then g.CurrentCell = row.Cells(0)
+                                       Next
+                                       Press(top, "btnOK")
+                                   ElseIf k = 2 AndAlso Not {"WorkflowDesignerForm", "WorkflowTaskDialog", "TaskNameDialog", "WorkflowLinkDialog", "WfJointDialog", "frmDgn_TmpSelect"}.Contains(name) Then
                                        top.Close()
                                    End If
                                End Sub
@@ -85,6 +95,42 @@ Partial Public Class WorkflowTests
         RunDesigner(rtId, Sub(f) drawn = CType(Member(f, "picGraphic"), Uo_BaseGraphic).Shapes.Count + 10 * CType(Member(f, "picGraphic"), Uo_BaseGraphic).Lines.Count,
                           Sub(f) Press(f, "btnClose"))
         Assert.Equal(23, drawn)
+    End Sub
+
+    <Fact>
+    Public Sub CopyFromKeepsTheExecutorsAndCleansTheNotices()
+        TestSession.SignIn()
+        Dim src As String = NewTemplate(), dst As String = NewTemplate()
+        RunDesigner(src, Sub(f) Tool(f, "btnTask", 80, 80, 80, 80),
+                         Sub(f) Tool(f, "btnTask", 250, 80, 250, 80),
+                         Sub(f) Tool(f, "btnFlow", 80, 72, 250, 72),
+                         Sub(f) Press(f, "btnSave"),
+                         Sub(f) Press(f, "btnClose"))
+        Dim repo As New cWorkflowRepo
+        repo.Connect(SessionContext.ConnState)
+        Dim wf As cWorkflow = repo.GetOne(src)
+        ' Task1: roles and no scopes, a notice naming its own template's field; Task2: users, with
+        ' all conditions to hold.
+        Dim a As cWfTask = wf.FindTask("Task1"), b As cWfTask = wf.FindTask("Task2")
+        Dim fld As CESType_wftFld = a.Flds(0)
+        Dim token As String = "T" & fld.RttId & ".F" & fld.RtfId
+        a.Auth.AuthType = CESEnum_wfAuthType.ByScope
+        a.Auth.Roles.Add(New CESType_wftRole With {.RoleId = 5, .RoleName = "r5"})
+        a.Notices.Add(New CESType_wftNotice With {.NoticeTitle = "到" & token, .NoticeSpec = "见" & token})
+        b.Auth.AuthType = CESEnum_wfAuthType.ByScope
+        b.Auth.LogicAnd = True
+        b.Auth.Scopes.Add(New CESType_wftAuthScope With {.ScopeType = CESEnum_wfScopeType.Users, .UserIds = "3,4"})
+        Assert.True(repo.Save(wf), repo.ErrDescription)
+        _pickRtId = src
+        RunDesigner(dst, Sub(f) Press(f, "CopyFromMenuItem"),
+                         Sub(f) Press(f, "btnSave"),
+                         Sub(f) Press(f, "btnClose"))
+        Dim copied As cWorkflow = repo.GetOne(dst)
+        Dim ca As cWfTask = copied.FindTask("Task1"), cb As cWfTask = copied.FindTask("Task2")
+        Assert.Equal(5, Assert.Single(ca.Auth.Roles).RoleId)
+        Assert.Contains(ca.Notices, Function(n) n.NoticeTitle = "到" AndAlso n.NoticeSpec = "见")
+        Assert.True(cb.Auth.LogicAnd)
+        Assert.Equal("3,4", Assert.Single(cb.Auth.Scopes).UserIds)
     End Sub
 
     <Fact>

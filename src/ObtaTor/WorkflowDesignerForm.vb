@@ -1399,6 +1399,7 @@ ERR_PROC:
             Dim oNoticeTo As New CESType_wftNotice
             oNoticeTo.NoticeType = oNoticeFrom.NoticeType
             oNoticeTo.NoticeTitle = oNoticeFrom.NoticeTitle
+            oNoticeTo.NoticeSpec = oNoticeFrom.NoticeSpec
 
             For iCount = 0 To iCntFromTaskFlds - 1
                 Dim isHaveFld As Boolean = False
@@ -1415,13 +1416,12 @@ ERR_PROC:
                     ' the form "T" RttId ".F" RtfId. For example, RttId 12 and RtfId 345 give
                     ' "T12.F345".
                     Dim FldName As String = "T" & fldFrom.RttId.ToString & ".F" & fldFrom.RtfId.ToString
-                    oNoticeFrom.NoticeSpec = Replace(oNoticeFrom.NoticeSpec, FldName, "")
-                    oNoticeFrom.NoticeTitle = Replace(oNoticeFrom.NoticeTitle, FldName, "")
+                    oNoticeTo.NoticeSpec = Replace(oNoticeTo.NoticeSpec, FldName, "")
+                    oNoticeTo.NoticeTitle = Replace(oNoticeTo.NoticeTitle, FldName, "")
 
                 End If
             Next
 
-            oNoticeTo.NoticeSpec = oNoticeFrom.NoticeSpec
             nDTask.Notices.Add(oNoticeTo)
         Next
     End Sub
