@@ -1265,6 +1265,7 @@ ERR_PROC:
             Dim nScop As CESType_wftAuthScope = Nothing
             iCount = oAuth.Scopes.Count
             Dim bAdd As Boolean
+            nAuth.LogicAnd = oAuth.LogicAnd
             For i = 0 To iCount - 1
                 bAdd = True
                 oScop = oAuth.Scopes.Item(i)
@@ -1277,6 +1278,8 @@ ERR_PROC:
                         Case CESEnum_wfScopeType.eActor
                             .ActorType = oScop.ActorType
                             .RoleDisp = ""
+                        Case CESEnum_wfScopeType.Users
+                            .UserIds = oScop.UserIds
                         Case CESEnum_wfScopeType.eField
                             ' Only field ids that the new task also has are kept. For example,
                             ' "3,7,9" against fields 3 and 9 gives "3,9". When none match, the
@@ -1305,9 +1308,9 @@ ERR_PROC:
                     .Relation = oScop.Relation
                 End With
                 If bAdd Then nAuth.Scopes.Add(nScop)
-                nAuth.Roles = oAuth.Roles
 
             Next
+            nAuth.Roles = oAuth.Roles
 
         End If
 
@@ -1396,6 +1399,7 @@ ERR_PROC:
             Dim oNoticeTo As New CESType_wftNotice
             oNoticeTo.NoticeType = oNoticeFrom.NoticeType
             oNoticeTo.NoticeTitle = oNoticeFrom.NoticeTitle
+            oNoticeTo.NoticeSpec = oNoticeFrom.NoticeSpec
 
             For iCount = 0 To iCntFromTaskFlds - 1
                 Dim isHaveFld As Boolean = False
@@ -1412,13 +1416,12 @@ ERR_PROC:
                     ' the form "T" RttId ".F" RtfId. For example, RttId 12 and RtfId 345 give
                     ' "T12.F345".
                     Dim FldName As String = "T" & fldFrom.RttId.ToString & ".F" & fldFrom.RtfId.ToString
-                    oNoticeFrom.NoticeSpec = Replace(oNoticeFrom.NoticeSpec, FldName, "")
-                    oNoticeFrom.NoticeTitle = Replace(oNoticeFrom.NoticeTitle, FldName, "")
+                    oNoticeTo.NoticeSpec = Replace(oNoticeTo.NoticeSpec, FldName, "")
+                    oNoticeTo.NoticeTitle = Replace(oNoticeTo.NoticeTitle, FldName, "")
 
                 End If
             Next
 
-            oNoticeTo.NoticeSpec = oNoticeFrom.NoticeSpec
             nDTask.Notices.Add(oNoticeTo)
         Next
     End Sub
