@@ -202,6 +202,30 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
+    Public Sub WordSaveAs_StopsAtATableThatCannotBeMade()
+        TestSession.SignIn()
+        Dim rt As ESTmpWord = NewWordTmp("Hello")
+        Dim k As String = rt.RtName.Substring(4)
+        Dim rules As cRuleQryRepo = AddFillRule(rt, FieldTests.NewTable(rt.RtId, "S" & k).Name)
+        Dim frm As New ExcelUI.frmDgn_TmpWordSaveAs
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "txtRepNo"), Control).Text = "X" & k
+                           CType(Ctl(f, "txtRepName"), Control).Text = "Copy" & k
+                           Press(f, "cmdNext")
+                           Press(f, "cmdNext")
+                           ' Another designer takes the new table's name before Finish.
+                           TestSession.Exec("insert into es_dt (DtName, RealName) values (?, ?)", "Copy" & k & "_1", "Copy" & k & "_1")
+                           Press(f, "cmdOK")
+                           f.Close()
+                       End Sub)
+        Dim id As String = rt.RtId
+        Assert.Equal(DialogResult.Cancel, frm.ShowAndReturn(id))
+        Dim repo As New ESTmpWordRepo
+        repo.Connect(SessionContext.ConnState)
+        Assert.Empty(rules.GetAll(New CESType_FilterRule With {.rtIds = repo.GetOne("Copy" & k).RtId}))
+    End Sub
+
+    <Fact>
     Public Sub TmpSaveAs_CopiesTemplate()
         TestSession.SignIn()
         Dim t As cTmp = NewTmp(True)

@@ -118,7 +118,7 @@ Public Class frmDgn_TmpWordSaveAs
             If Not bolExit Then
                 strErrMsg = DpiScaler.LocalizeText("R27223")
                 If MsgBox(strErrMsg, CType(MsgBoxStyle.Question + MsgBoxStyle.YesNo + 0, MsgBoxStyle), strTitle) = MsgBoxResult.Yes Then
-                    ' Keeping bolExit False makes ShowAndReturn return Cancel.
+                    ' Closing without a save makes ShowAndReturn return Cancel.
                     bolExit = False
                     Me.Close()
                 Else
@@ -133,7 +133,7 @@ Public Class frmDgn_TmpWordSaveAs
                 '保存模板，将所有设置的信息保存到模板中
                 Me.Cursor = Cursors.WaitCursor
                 If SaveTmp() Then
-                    Me.Close()
+                    Me.DialogResult = DialogResult.OK
                 End If
             End If
         Catch ex As Exception
@@ -493,8 +493,8 @@ Public Class frmDgn_TmpWordSaveAs
 
             ' SetRtTableProp creates the new tables and fills mstrNewDtNames, the old-to-new name
             ' map. It must run before the table-word and naming-rule rewrites below and before
-            ' SaveRule, which all read that map.
-            Call SetRtTableProp(strTempDir)
+            ' SaveRule, which all read that map. When a table fails, the save stops there.
+            If Not SetRtTableProp(strTempDir) Then Exit Function
 
             clsFtTbWords = New CESType_FilterTable
             clsFtTbWords.rtId = objTmpOri.RtId
@@ -562,7 +562,7 @@ Public Class frmDgn_TmpWordSaveAs
                 SaveRule()
             End If
 
-            ' bolExit True makes ShowAndReturn report OK.
+            ' Returning True makes cmdOK_Click set DialogResult OK, which ShowAndReturn reports.
             bolExit = True
             Return True
 
@@ -688,7 +688,7 @@ Public Class frmDgn_TmpWordSaveAs
         End Try
     End Sub
 
-    Private Sub SetRtTableProp(ByVal strWkDir As String)
+    Private Function SetRtTableProp(ByVal strWkDir As String) As Boolean
         Dim bolCreated As Boolean, intRow As Int32, intRowCnt As Int32
         Dim clsRtTb As ESRtTable, clsRtTbRoot As XmlElement, strName As String, strOldName As String, strTableXml As String
         Dim clsRtTbRepo_Std As ESRtTable, objDOM_Temp As New XmlDocument
@@ -708,7 +708,7 @@ Public Class frmDgn_TmpWordSaveAs
                 strTableXml = ""
                 If Not clsRtTb.ToXml(strTableXml) Then
                     ErrorControl.EchoError(clsRtTb.ErrNumber, clsRtTb.ErrDescription, Me.Text, True, 0)
-                    Exit Sub
+                    Exit Function
                 End If
                 If strTableXml = "" Then Continue For
                 objDOM_Temp.LoadXml(strTableXml)
@@ -725,7 +725,7 @@ Public Class frmDgn_TmpWordSaveAs
                 clsRtTbRepo_Std.RtId = strTmpId
                 If Not clsRtTbRepo.FromXml(clsRtTbRoot, clsRtTbRepo_Std, bolCreated) Then
                     ErrorControl.EchoError(clsRtTbRepo.ErrNumber, clsRtTbRepo.ErrDescription, Me.Text, True, 0)
-                    Exit Sub
+                    Exit Function
                 End If
                 rootTables.AppendChild(clsRtTbRoot)
                 clsRtTbsAdd.Add(clsRtTbRepo_Std)
@@ -738,15 +738,16 @@ Public Class frmDgn_TmpWordSaveAs
                     clsRtTb = clsRtTbsAdd.Item(clsRtTbRoot.GetAttribute("Name"))
                     If Not clsRtTbRepo.FldPropFromSXml(clsRtTbRoot.OuterXml, strWkDir, clsRtTb, "") Then
                         ErrorControl.EchoError(clsRtTbRepo.ErrNumber, clsRtTbRepo.ErrDescription, Me.Text, True, 0)
-                        Exit Sub
+                        Exit Function
                     End If
                 Next
             End If
+            Return True
 
         Catch ex As Exception
             ErrorControl.EchoError(-1, DpiScaler.LocalizeText(27237) & ex.Message, Me.Text, True, 0)
         End Try
-    End Sub
+    End Function
 
     Public Overloads Function ShowAndReturn(ByRef rtId As String) As DialogResult
         Try
@@ -757,8 +758,7 @@ Public Class frmDgn_TmpWordSaveAs
             If objTmpOri Is Nothing Then
                 ErrorControl.EchoError(objTmpRepo.ErrNumber, objTmpRepo.ErrDescription, Me.Text, True, 0)
             End If
-            Me.ShowDialog()
-            If bolExit Then
+            If Me.ShowDialog() = DialogResult.OK Then
                 Return DialogResult.OK
             End If
             Return DialogResult.Cancel
