@@ -225,6 +225,48 @@ Partial Public Class TemplateTests
         Assert.Empty(rules.GetAll(New CESType_FilterRule With {.rtIds = repo.GetOne("Copy" & k).RtId}))
     End Sub
 
+    ''' <summary>Runs frmDgn_TmpSaveAs on t with the new number and the name rtName filled in, then steps.</summary>
+    Private Shared Function TmpSaveAs(ByVal t As cTmp, ByVal rtName As String, ByVal steps As Action(Of Form)) As DialogResult
+        Dim frm As New frmDgn_TmpSaveAs
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "txtRepNo"), Control).Text = "C" & t.RtNo
+                           CType(Ctl(f, "txtRepName"), Control).Text = rtName
+                           steps(f)
+                       End Sub)
+        Dim id As String = t.RtId, newId As String = ""
+        Return frm.ShowAndReturn(id, newId)
+    End Function
+
+    ''' <summary>A template with table S plus its name, filled by a query rule.</summary>
+    Private Shared Function NewTmpWithRule(ByVal rules As cRuleQryRepo) As cTmp
+        Dim t As cTmp = NewTmp(True)
+        Dim tb As String = FieldTests.NewTable(t.RtId, "S" & t.RtName).Name
+        Assert.True(rules.Add(New cRuleQry With {.RtId = t.RtId, .RuleName = "Q", .Op = "0", .Dts = tb,
+            .RuleSpec = "<Rule><Manners DtNameDest=""" & tb & """><Manner FldName=""fB2"" expr=""" & tb & ".fB2""/></Manners></Rule>"}), rules.ErrDescription)
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TmpSaveAs_CopiesTablesAndRulesWithTheirTablesRenamed()
+        TestSession.SignIn()
+        Dim rules As New cRuleQryRepo
+        rules.Connect(SessionContext.ConnState, "", "")
+        Dim t As cTmp = NewTmpWithRule(rules)
+        Dim n As String = "C" & t.RtName
+        Assert.Equal(DialogResult.OK, TmpSaveAs(t, n, Sub(f)
+                                                          Press(f, "cmdNext")
+                                                          Press(f, "cmdNext")
+                                                          Press(f, "cmdOK")
+                                                      End Sub))
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim c As cTmp = r.GetOneByName(n)
+        Assert.Equal({"fB2", "fB3"}, FieldTests.Repo().GetAll(c.RtId).Single(Function(x) x.Name = "S" & n).Fields.Select(Function(x) x.Name).ToArray())
+        Dim got As cRuleQry = rules.GetAll(New CESType_FilterRule With {.rtIds = c.RtId}).Single()
+        Assert.Equal("S" & n, got.Dts)
+        Assert.Contains("<Manners DtNameDest=""S" & n & """><Manner FldName=""fB2"" expr=""S" & n & ".fB2"" /></Manners>", got.RuleSpec)
+    End Sub
+
     <Fact>
     Public Sub TmpSaveAs_CopiesTemplate()
         TestSession.SignIn()

@@ -39,8 +39,9 @@ Namespace CLDBCommon
             End Get
         End Property
 
-        ''' <summary>The name of the database table that holds the data: the real name once created.</summary>
+        ''' <summary>The name of the linked server's table that holds the data (the real name once created); "" for a table of the system database.</summary>
         Public Function DsName(Optional ByVal quoted As Boolean = True) As String
+            If Not InLinkServer Then Return ""
             Dim s As String = If(RealName <> "", RealName, Name)
             Return If(quoted, "`" & s & "`", s)
         End Function

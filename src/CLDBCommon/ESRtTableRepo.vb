@@ -312,10 +312,11 @@ Namespace CLDBCommon
         Friend Shared Function TableToXml(ByVal tab As ESRtTable) As String
             Dim d As New XmlDocument
             Dim e As XmlElement = ESObjXml.ToElement(d, "table", tab)
+            Dim fs As XmlElement = CType(e.AppendChild(d.CreateElement("Fields")), XmlElement)
             For Each f As ESRtField In tab.Fields
                 Dim x As XmlElement = ESObjXml.ToElement(d, "f", f)
                 x.SetAttribute("Props", f.PropsXml())
-                e.AppendChild(x)
+                fs.AppendChild(x)
             Next
             Return e.OuterXml
         End Function
@@ -326,7 +327,7 @@ Namespace CLDBCommon
             ESObjXml.FromElement(node, tb)
             If node.HasAttribute("RealName") AndAlso node.GetAttribute("RealName") <> "" Then tb.Name = node.GetAttribute("RealName")
             tb.RtId = rtId : tb.Id = 0 : tb.DtId = 0 : tb.RealName = "" : tb.Created = False : tb.Fields.Clear()
-            For Each x As XmlElement In node.SelectNodes("f")
+            For Each x As XmlElement In node.SelectNodes("Fields/f")
                 Dim f As New ESRtField
                 f.LoadProps(x.GetAttribute("Props"))
                 ESObjXml.FromElement(x, f)
@@ -341,7 +342,7 @@ Namespace CLDBCommon
             ClearErr()
             Try
                 Dim d As New XmlDocument : d.LoadXml(xml)
-                For Each x As XmlElement In d.DocumentElement.SelectNodes("f")
+                For Each x As XmlElement In d.DocumentElement.SelectNodes("Fields/f")
                     Dim f As ESRtField = tb.Fields.Find(Function(a) a.Name = x.GetAttribute("Name"))
                     If f IsNot Nothing Then
                         Dim id As Integer = f.Id, fid As Integer = f.BaseFldId
