@@ -268,6 +268,32 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
+    Public Sub TmpSaveAs_AFailedSaveIsNotReportedAsDone()
+        TestSession.SignIn()
+        Dim rules As New cRuleQryRepo
+        rules.Connect(SessionContext.ConnState, "", "")
+        Dim t As cTmp = NewTmpWithRule(rules), used As cTmp = NewTmp()
+        ' A name already in use, finished on the first page.
+        Assert.Equal(DialogResult.Cancel, TmpSaveAs(t, used.RtName, Sub(f)
+                                                                        CType(Ctl(f, "chkTable"), CheckBox).CheckState = CheckState.Unchecked
+                                                                        Press(f, "cmdOK")
+                                                                        f.Close()
+                                                                    End Sub))
+        ' A new table whose name another designer takes before Finish: the rules are not copied either.
+        Dim n As String = "C" & t.RtName
+        Assert.Equal(DialogResult.Cancel, TmpSaveAs(t, n, Sub(f)
+                                                              Press(f, "cmdNext")
+                                                              Press(f, "cmdNext")
+                                                              TestSession.Exec("insert into es_dt (DtName, RealName) values (?, ?)", "S" & n, "S" & n)
+                                                              Press(f, "cmdOK")
+                                                              f.Close()
+                                                          End Sub))
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.Empty(rules.GetAll(New CESType_FilterRule With {.rtIds = r.GetOneByName(n).RtId}))
+    End Sub
+
+    <Fact>
     Public Sub TmpSaveAs_CopiesTemplate()
         TestSession.SignIn()
         Dim t As cTmp = NewTmp(True)

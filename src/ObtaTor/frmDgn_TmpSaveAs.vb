@@ -269,11 +269,10 @@ CtlError:
             ' checked here.
             If mintStep = 1 Then If CheckNewTableNames() = False Then Return
             Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
-            SaveAsTemplate()
-            If mblResult = True Then
+            If SaveAsTemplate() = True Then
                 strChangeInfo = DpiScaler.LocalizeText("R27224")
                 ErrorControl.EchoMsg(strChangeInfo)
-                Me.Close()
+                Me.DialogResult = DialogResult.OK
                 Exit Sub
             End If
 
@@ -558,7 +557,7 @@ ctlError:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
     End Sub
 
-    Private Sub SaveAsTemplate()
+    Private Function SaveAsTemplate() As Boolean
         Dim nRow As Integer
         Dim xmlDoc As XmlDocument
         Dim xmlNoderoot As XmlElement
@@ -642,9 +641,9 @@ ctlError:
 
         ' SaveTables must run before the ACL copy below, because it builds mstrNewOldDtNmDf and
         ' rewrites the field ids inside mcTmp.Acl to those of the new tables. SaveTables,
-        ' SaveRules and SaveWorkFlow each report their own errors and return normally, so the
-        ' steps after them still run.
-        If chkTable.Checked = True Then Call SaveTables(strTmplocalPath)
+        ' SaveRules and SaveWorkFlow each report their own errors; a table that fails stops the
+        ' save, while after SaveRules and SaveWorkFlow the steps still run.
+        If chkTable.Checked = True Then If SaveTables(strTmplocalPath) = False Then GoTo CtlExit
         For nRow = 0 To mcTmp.Acl.Count - 1
             aci = mcTmp.Acl.Item(nRow)
             ' The source's AuthId values are not carried into the new list.
@@ -677,6 +676,7 @@ ctlError:
         If mblHaveWorkFlow = True And chkWorkFlow.Checked = True Then SaveWorkFlow()
 
         mblResult = True
+        SaveAsTemplate = True
 
 CtlExit:
         xmlDoc = Nothing
@@ -684,11 +684,11 @@ CtlExit:
         deAcl = Nothing
         aci = Nothing
         acl = Nothing
-        Exit Sub
+        Exit Function
 CtlError:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
         Resume CtlExit
-    End Sub
+    End Function
 
     Private Function SaveWorkFlow() As Boolean
         Dim xmlNoderoot As XmlElement
@@ -1183,7 +1183,7 @@ CtlError:
         Resume CtlExit
     End Sub
 
-    Private Sub SaveTables(strPath1 As String)
+    Private Function SaveTables(strPath1 As String) As Boolean
 
         Dim strStr As String
         Dim TaskSubStr() As String
@@ -1406,6 +1406,7 @@ CtlError:
                 End If
             Next
         End If
+        SaveTables = True
 CtlExit:
         tb = Nothing
         cTable = Nothing
@@ -1418,12 +1419,12 @@ CtlExit:
         rtFl = Nothing
         AuthScope = Nothing
         MoveData = Nothing
-        Exit Sub
+        Exit Function
 
 CtlError:
         ErrorControl.EchoError(Err.Number, DpiScaler.LocalizeText(27237) & Err.Description, Me.Text, True, 0)
         Resume CtlExit
-    End Sub
+    End Function
 
     Private Sub UpdateFieldLinks(ByRef xmlNoderoot As XmlElement)
         Dim xParent As XmlElement
@@ -1464,7 +1465,7 @@ CtlError:
     ''' <summary>
     ''' This is the entry point: it sets input_rtId and loads mcTmp, both of which Load reads, so
     ''' the dialog must be opened through it rather than ShowDialog. rtIdNew receives the new RtId,
-    ''' which stays Nothing unless a save got that far. OK is returned only while mblResult is True.
+    ''' which stays Nothing unless a save got that far. OK is returned only after a save went through.
     ''' </summary>
     Public Overloads Function ShowAndReturn(ByRef rtId As String, ByRef rtIdNew As String) As DialogResult
         On Error GoTo CtlError
@@ -1480,7 +1481,7 @@ CtlError:
 
         rtIdNew = mstrNewRtId
 
-        If mblResult = True Then
+        If Me.DialogResult = DialogResult.OK Then
             ShowAndReturn = DialogResult.OK
         Else
             ShowAndReturn = DialogResult.Cancel
