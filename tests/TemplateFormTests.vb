@@ -268,6 +268,24 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
+    Public Sub TmpSaveAs_TableKeptByNameGoesOnWithItsDataTable()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp(True)
+        Dim tb As ESRtTable = FieldTests.NewTable(t.RtId, "S" & t.RtName)
+        ' A linked server's table keeps its name.
+        TestSession.Exec("update es_rtt set InLinkServer = 1 where RttId = ?", tb.Id)
+        Assert.Equal(DialogResult.OK, TmpSaveAs(t, "C" & t.RtName, Sub(f)
+                                                                       Press(f, "cmdNext")
+                                                                       Press(f, "cmdOK")
+                                                                   End Sub))
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim kept As ESRtTable = FieldTests.Repo().GetAll(r.GetOneByName("C" & t.RtName).RtId).Single()
+        Assert.Equal({tb.Name, CStr(tb.DtId)}, {kept.Name, CStr(kept.DtId)})
+        Assert.Equal(tb.Fields.Select(Function(x) x.BaseFldId).ToArray(), kept.Fields.Select(Function(x) x.BaseFldId).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub TmpSaveAs_AFailedSaveIsNotReportedAsDone()
         TestSession.SignIn()
         Dim rules As New cRuleQryRepo

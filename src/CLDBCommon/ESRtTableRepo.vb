@@ -334,6 +334,11 @@ Namespace CLDBCommon
                 f.Id = 0 : f.BaseFldId = 0
                 tb.Fields.Add(f)
             Next
+            ' A table that keeps its old name (the save-as wizards ignore case) goes on with the database
+            ' table of that name.
+            Dim dtId As Object = Nothing
+            If String.Equals(node.GetAttribute("Name"), node.GetAttribute("OldName"), StringComparison.OrdinalIgnoreCase) Then dtId = Scalar("select DtId from es_dt where DtName = ?", node.GetAttribute("OldName"))
+            If dtId IsNot Nothing Then Return MapToTable(tb, CInt(dtId))
             Return Add(tb, create)
         End Function
 
