@@ -316,6 +316,11 @@ Namespace CLDBCommon
             For Each f As ESRtField In tab.Fields
                 Dim x As XmlElement = ESObjXml.ToElement(d, "f", f)
                 x.SetAttribute("Props", f.PropsXml())
+                ' Its links and standards go in FldLinks and FldStds, where the save-as wizards rename tables.
+                Dim ls As XmlElement = CType(x.AppendChild(d.CreateElement("FldLinks")), XmlElement), ss As XmlElement = CType(x.AppendChild(d.CreateElement("FldStds")), XmlElement)
+                ls.SetAttribute("type", CStr(CInt(f.FldLinks.LinkType)))
+                For Each l As ESRtFldLink In f.FldLinks : ls.AppendChild(ESObjXml.ToElement(d, "i", l)) : Next
+                For Each st As ESRtFldStd In f.FldStdList : ss.AppendChild(ESObjXml.ToElement(d, "i", st)) : Next
                 fs.AppendChild(x)
             Next
             Return e.OuterXml
@@ -352,6 +357,8 @@ Namespace CLDBCommon
                     If f IsNot Nothing Then
                         Dim id As Integer = f.Id, fid As Integer = f.BaseFldId
                         f.LoadProps(x.GetAttribute("Props"))
+                        f.FldLinks.LinkType = CType(ESObjXml.XmlToList(x("FldLinks").OuterXml, f.FldLinks, "type"), Enum_LinkType)
+                        ESObjXml.XmlToList(x("FldStds").OuterXml, f.FldStdList)
                         f.Id = id : f.BaseFldId = fid
                     End If
                 Next
