@@ -202,6 +202,123 @@ Partial Public Class TemplateTests
     End Sub
 
     <Fact>
+    Public Sub WordSaveAs_StopsAtATableThatCannotBeMade()
+        TestSession.SignIn()
+        Dim rt As ESTmpWord = NewWordTmp("Hello")
+        Dim k As String = rt.RtName.Substring(4)
+        Dim rules As cRuleQryRepo = AddFillRule(rt, FieldTests.NewTable(rt.RtId, "S" & k).Name)
+        Dim frm As New ExcelUI.frmDgn_TmpWordSaveAs
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "txtRepNo"), Control).Text = "X" & k
+                           CType(Ctl(f, "txtRepName"), Control).Text = "Copy" & k
+                           Press(f, "cmdNext")
+                           Press(f, "cmdNext")
+                           ' Another designer takes the new table's name before Finish.
+                           TestSession.Exec("insert into es_dt (DtName, RealName) values (?, ?)", "Copy" & k & "_1", "Copy" & k & "_1")
+                           Press(f, "cmdOK")
+                           f.Close()
+                       End Sub)
+        Dim id As String = rt.RtId
+        Assert.Equal(DialogResult.Cancel, frm.ShowAndReturn(id))
+        Dim repo As New ESTmpWordRepo
+        repo.Connect(SessionContext.ConnState)
+        Assert.Empty(rules.GetAll(New CESType_FilterRule With {.rtIds = repo.GetOne("Copy" & k).RtId}))
+    End Sub
+
+    ''' <summary>Runs frmDgn_TmpSaveAs on t with the new number and the name rtName filled in, then steps.</summary>
+    Private Shared Function TmpSaveAs(ByVal t As cTmp, ByVal rtName As String, ByVal steps As Action(Of Form)) As DialogResult
+        Dim frm As New frmDgn_TmpSaveAs
+        WhenShown(frm, Sub(f)
+                           CType(Ctl(f, "txtRepNo"), Control).Text = "C" & t.RtNo
+                           CType(Ctl(f, "txtRepName"), Control).Text = rtName
+                           steps(f)
+                       End Sub)
+        Dim id As String = t.RtId, newId As String = ""
+        Return frm.ShowAndReturn(id, newId)
+    End Function
+
+    ''' <summary>A template with table S plus its name, filled by a query rule.</summary>
+    Private Shared Function NewTmpWithRule(ByVal rules As cRuleQryRepo) As cTmp
+        Dim t As cTmp = NewTmp(True)
+        Dim tb As String = FieldTests.NewTable(t.RtId, "S" & t.RtName).Name
+        Assert.True(rules.Add(New cRuleQry With {.RtId = t.RtId, .RuleName = "Q", .Op = "0", .Dts = tb,
+            .RuleSpec = "<Rule><Manners DtNameDest=""" & tb & """><Manner FldName=""fB2"" expr=""" & tb & ".fB2""/></Manners></Rule>"}), rules.ErrDescription)
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub TmpSaveAs_CopiesTablesAndRulesWithTheirTablesRenamed()
+        TestSession.SignIn()
+        Dim rules As New cRuleQryRepo
+        rules.Connect(SessionContext.ConnState, "", "")
+        Dim t As cTmp = NewTmpWithRule(rules)
+        ' Field fB2 opens a template with its own value and fills from a list filtered on fB3.
+        Dim tb As ESRtTable = FieldTests.Repo().GetAll(t.RtId).Single(), o As String = tb.Name
+        tb.Fields(0).FldLinks.Add(New ESRtFldLink With {.LinkRtName = "R", .LinkPara = o & ".fB2"})
+        tb.Fields(0).FldStdList.Add(New ESRtFldStd With {.StdId = 7, .StdType = CESEnum_StdType.StdList, .StdName = "L", .StdFilter = o & ".fB3 = 'a'"})
+        Assert.True(FieldTests.Repo().UpdateFlds(tb))
+        Dim n As String = "C" & t.RtName
+        Assert.Equal(DialogResult.OK, TmpSaveAs(t, n, Sub(f)
+                                                          Press(f, "cmdNext")
+                                                          Press(f, "cmdNext")
+                                                          Press(f, "cmdOK")
+                                                      End Sub))
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim c As cTmp = r.GetOneByName(n)
+        Dim copied As ESRtTable = FieldTests.Repo().GetAll(c.RtId).Single(Function(x) x.Name = "S" & n)
+        Assert.Equal({"fB2", "fB3"}, copied.Fields.Select(Function(x) x.Name).ToArray())
+        Assert.Equal({"R", "S" & n & ".fB2", "L", "S" & n & ".fB3 = 'a'"}, {copied.Fields(0).FldLinks.Single().LinkRtName, copied.Fields(0).FldLinks.Single().LinkPara, copied.Fields(0).FldStdList.Single().StdName, copied.Fields(0).FldStdList.Single().StdFilter})
+        Dim got As cRuleQry = rules.GetAll(New CESType_FilterRule With {.rtIds = c.RtId}).Single()
+        Assert.Equal("S" & n, got.Dts)
+        Assert.Contains("<Manners DtNameDest=""S" & n & """><Manner FldName=""fB2"" expr=""S" & n & ".fB2"" /></Manners>", got.RuleSpec)
+    End Sub
+
+    <Fact>
+    Public Sub TmpSaveAs_TableKeptByNameGoesOnWithItsDataTable()
+        TestSession.SignIn()
+        Dim t As cTmp = NewTmp(True)
+        Dim tb As ESRtTable = FieldTests.NewTable(t.RtId, "S" & t.RtName)
+        ' A linked server's table keeps its name.
+        TestSession.Exec("update es_rtt set InLinkServer = 1 where RttId = ?", tb.Id)
+        Assert.Equal(DialogResult.OK, TmpSaveAs(t, "C" & t.RtName, Sub(f)
+                                                                       Press(f, "cmdNext")
+                                                                       Press(f, "cmdOK")
+                                                                   End Sub))
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Dim kept As ESRtTable = FieldTests.Repo().GetAll(r.GetOneByName("C" & t.RtName).RtId).Single()
+        Assert.Equal({tb.Name, CStr(tb.DtId)}, {kept.Name, CStr(kept.DtId)})
+        Assert.Equal(tb.Fields.Select(Function(x) x.BaseFldId).ToArray(), kept.Fields.Select(Function(x) x.BaseFldId).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub TmpSaveAs_AFailedSaveIsNotReportedAsDone()
+        TestSession.SignIn()
+        Dim rules As New cRuleQryRepo
+        rules.Connect(SessionContext.ConnState, "", "")
+        Dim t As cTmp = NewTmpWithRule(rules), used As cTmp = NewTmp()
+        ' A name already in use, finished on the first page.
+        Assert.Equal(DialogResult.Cancel, TmpSaveAs(t, used.RtName, Sub(f)
+                                                                        CType(Ctl(f, "chkTable"), CheckBox).CheckState = CheckState.Unchecked
+                                                                        Press(f, "cmdOK")
+                                                                        f.Close()
+                                                                    End Sub))
+        ' A new table whose name another designer takes before Finish: the rules are not copied either.
+        Dim n As String = "C" & t.RtName
+        Assert.Equal(DialogResult.Cancel, TmpSaveAs(t, n, Sub(f)
+                                                              Press(f, "cmdNext")
+                                                              Press(f, "cmdNext")
+                                                              TestSession.Exec("insert into es_dt (DtName, RealName) values (?, ?)", "S" & n, "S" & n)
+                                                              Press(f, "cmdOK")
+                                                              f.Close()
+                                                          End Sub))
+        Dim r As New cTmpRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.Empty(rules.GetAll(New CESType_FilterRule With {.rtIds = r.GetOneByName(n).RtId}))
+    End Sub
+
+    <Fact>
     Public Sub TmpSaveAs_CopiesTemplate()
         TestSession.SignIn()
         Dim t As cTmp = NewTmp(True)

@@ -312,10 +312,16 @@ Namespace CLDBCommon
         Friend Shared Function TableToXml(ByVal tab As ESRtTable) As String
             Dim d As New XmlDocument
             Dim e As XmlElement = ESObjXml.ToElement(d, "table", tab)
+            Dim fs As XmlElement = CType(e.AppendChild(d.CreateElement("Fields")), XmlElement)
             For Each f As ESRtField In tab.Fields
                 Dim x As XmlElement = ESObjXml.ToElement(d, "f", f)
                 x.SetAttribute("Props", f.PropsXml())
-                e.AppendChild(x)
+                ' Its links and standards go in FldLinks and FldStds, where the save-as wizards rename tables.
+                Dim ls As XmlElement = CType(x.AppendChild(d.CreateElement("FldLinks")), XmlElement), ss As XmlElement = CType(x.AppendChild(d.CreateElement("FldStds")), XmlElement)
+                ls.SetAttribute("type", CStr(CInt(f.FldLinks.LinkType)))
+                For Each l As ESRtFldLink In f.FldLinks : ls.AppendChild(ESObjXml.ToElement(d, "i", l)) : Next
+                For Each st As ESRtFldStd In f.FldStdList : ss.AppendChild(ESObjXml.ToElement(d, "i", st)) : Next
+                fs.AppendChild(x)
             Next
             Return e.OuterXml
         End Function
@@ -326,13 +332,18 @@ Namespace CLDBCommon
             ESObjXml.FromElement(node, tb)
             If node.HasAttribute("RealName") AndAlso node.GetAttribute("RealName") <> "" Then tb.Name = node.GetAttribute("RealName")
             tb.RtId = rtId : tb.Id = 0 : tb.DtId = 0 : tb.RealName = "" : tb.Created = False : tb.Fields.Clear()
-            For Each x As XmlElement In node.SelectNodes("f")
+            For Each x As XmlElement In node.SelectNodes("Fields/f")
                 Dim f As New ESRtField
                 f.LoadProps(x.GetAttribute("Props"))
                 ESObjXml.FromElement(x, f)
                 f.Id = 0 : f.BaseFldId = 0
                 tb.Fields.Add(f)
             Next
+            ' A table that keeps its old name (the save-as wizards ignore case) goes on with the database
+            ' table of that name.
+            Dim dtId As Object = Nothing
+            If String.Equals(node.GetAttribute("Name"), node.GetAttribute("OldName"), StringComparison.OrdinalIgnoreCase) Then dtId = Scalar("select DtId from es_dt where DtName = ?", node.GetAttribute("OldName"))
+            If dtId IsNot Nothing Then Return MapToTable(tb, CInt(dtId))
             Return Add(tb, create)
         End Function
 
@@ -341,11 +352,13 @@ Namespace CLDBCommon
             ClearErr()
             Try
                 Dim d As New XmlDocument : d.LoadXml(xml)
-                For Each x As XmlElement In d.DocumentElement.SelectNodes("f")
+                For Each x As XmlElement In d.DocumentElement.SelectNodes("Fields/f")
                     Dim f As ESRtField = tb.Fields.Find(Function(a) a.Name = x.GetAttribute("Name"))
                     If f IsNot Nothing Then
                         Dim id As Integer = f.Id, fid As Integer = f.BaseFldId
                         f.LoadProps(x.GetAttribute("Props"))
+                        f.FldLinks.LinkType = CType(ESObjXml.XmlToList(x("FldLinks").OuterXml, f.FldLinks, "type"), Enum_LinkType)
+                        ESObjXml.XmlToList(x("FldStds").OuterXml, f.FldStdList)
                         f.Id = id : f.BaseFldId = fid
                     End If
                 Next
