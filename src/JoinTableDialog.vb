@@ -158,7 +158,8 @@ Partial Friend Class JoinTableDialog
   Private newFilter As String
 
   Private allDataTables As ESDBTables
-  Private outDataTables As ESDBTables
+  ' The CAX tables: none without a CAD client, so the list stays empty.
+  Private outDataTables As New ESDBTables
   Private tmpMenuIds As String
 
   '菜单按系统分级
@@ -1112,6 +1113,9 @@ EH:
 
     If eDT Is Nothing Then
       eDT = outDataTables.Item(tName)
+    End If
+    If eDT Is Nothing Then
+      Exit Sub
     End If
 
     eField = eDT.Fields

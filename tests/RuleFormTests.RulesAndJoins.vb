@@ -138,6 +138,30 @@ Partial Public Class RuleFormTests
     End Sub
 
     <Fact>
+    Public Sub JoinDialogOpensAJoinOfATableNoLongerAmongTheDataTables()
+        Dim a As String = RuleTests.NewOrders(), gone As String = "gone" & a
+        Dim tables As String = a, n As Integer = 0, boxes As Integer = 0, popupError As String = ""
+        Dim joins As String = "<joins><join left=""" & a & ".Id"" op=""="" right=""" & gone & ".Id"" /></joins>"
+        Dim res As DialogResult = Drive(Function() New JoinTableDialog().ShowJoinDialog(tables, joins),
+                                        Sub(f)
+                                            If Not TypeOf f Is JoinTableDialog Then boxes += 1 : f.Close() : Exit Sub
+                                            n += 1
+                                            If n > 1 Then Exit Sub
+                                            ' The popup of the right field (column 5) lists the fields of the right table.
+                                            Try
+                                                f.GetType().GetMethod("grd_PopUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, New Object() {Nothing, New ControlLibrary.BtnPopupEventArgs(0, 5)})
+                                            Catch ex As Exception
+                                                popupError = ex.GetBaseException().Message
+                                            End Try
+                                            Click(f, "cmdOk")
+                                        End Sub)
+        Assert.Equal(0, boxes)
+        Assert.Equal("", popupError)
+        Assert.Equal(DialogResult.OK, res)
+        Assert.Equal("<joins><join left=""" & a & ".Id"" op=""="" right=""" & gone & ".Id"" leftT=""0"" rightT=""1"" /></joins>", joins)
+    End Sub
+
+    <Fact>
     Public Sub JoinDialogRefusesAJoinWithoutItsLeftTable()
         Dim a As String = RuleTests.NewOrders(), b As String = RuleTests.NewOrders()
         Dim tables As String = a & "," & b, joins As String = "", n As Integer = 0, boxes As Integer = 0
