@@ -207,6 +207,39 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesBindsTwoComputedFieldsToFieldsNotCreated()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "V" & rtId)
+        TestSession.Exec("update es_dtf set IsVirtual = 1 where DtfId in (select DtfId from es_rtf where RttId = ?)", t.Id)
+        Dim msgs As New List(Of String), deleteIds As String = "", changed As Boolean
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
+        ' 计算字段, 绑定到本表上的未创建字段, the field, its formula, 确定
+        Dim bind = Function(fld As ESRtField) Sub(f As Form)
+                                                   CType(FieldTests.Member(f, "rboAttchBind"), RadioButton).Checked = True
+                                                   CType(FieldTests.Member(f, "cboFlds"), ControlLibrary.MyNoEditCbo).ItemData = fld.Id
+                                                   CType(FieldTests.Member(f, "txtExpr"), Control).Text = "1+" & fld.Id
+                                                   Press(f, "cmdOk")
+                                               End Sub
+        Dim add As Action(Of Form) = Sub(f) CType(FieldTests.Member(f, "AddComputeFieldItem"), ToolStripMenuItem).PerformClick()
+        Using FieldTests.Drive("AttchFieldDialog|frmDgn_AttchFldCompute", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    add, bind(t.Fields(0)), add, bind(t.Fields(1)),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Empty(msgs.Where(Function(m) m.Contains("已定义")))
+        Dim bound As New List(Of String)
+        Using rs As IESRecordset = TestSession.Query("select BindRtfId, AttchExpr from es_rt_attch where RttId = ? order by AfId", t.Id)
+            Do While Not rs.eof
+                bound.Add(CStr(rs.fields("BindRtfId")) & "|" & CStr(rs.fields("AttchExpr")))
+                rs.MoveNext()
+            Loop
+        End Using
+        Assert.Equal(t.Fields.Select(Function(x) x.Id & "|1+" & x.Id).ToArray(), bound.ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

@@ -136,7 +136,7 @@ Public Class frmDgn_AttchFldCompute
                 mrtFld.Name = Me.txtName.Text.Trim
                 mrtFld.BindRtfId = 0
             Else
-                ' A bound field keeps an empty name, so the table-wide name check runs only in
+                ' A bound field keeps an empty name, so the name checks below run only in
                 ' new-name mode.
                 mrtFld.Name = ""
                 mrtFld.BindRtfId = Me.cboFlds.ItemData
@@ -152,7 +152,7 @@ Public Class frmDgn_AttchFldCompute
             End If
             ' Under Option Compare Text this comparison ignores case. The Id test skips the field
             ' being edited.
-            If mrtTable.AttchFields.Exists(Function(aft) aft.Name = mrtFld.Name AndAlso aft.Id <> mrtFld.Id) Then
+            If rboAttch.Checked AndAlso mrtTable.AttchFields.Exists(Function(aft) aft.Name = mrtFld.Name AndAlso aft.Id <> mrtFld.Id) Then
                 ErrorControl.EchoMsg(DpiScaler.FormatPlaceholders(DpiScaler.LocalizeText("R25673", "字段名 @ 在数据表 @ 上已定义成其他字段或者别名，请重新输入名称。"),
                            New Object() {mrtFld.Name, mrtTable.Name}))
                 Return
