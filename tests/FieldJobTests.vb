@@ -240,6 +240,36 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub FieldLinkOfAComputedFieldStaysOpenWhenItsSaveFails()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId)
+        Dim a As New ESAttchField With {.RttId = t.Id, .RtId = rtId, .Name = "合计", .AttchType = CESEnum_AttchFldType.AutoCal, .AttchExpr = "1+1"}
+        Dim r As New ESAttchFieldRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Save(a), r.ErrDescription)
+        t.AttchFields.Add(a)
+        Dim msgs As New List(Of String), ok As Boolean, db As String = SessionContext.ConnState.db
+        ' A link to a url, saved while the database refuses the connection; then 取消.
+        Try
+            Using FieldTests.Drive("FieldLinkDialog", msgs,
+                        Sub(f)
+                            CType(FieldTests.Member(f, "cboLinkType"), ControlLibrary.MyNoEditCbo).ItemData = Enum_LinkType.ltUrl
+                            CType(FieldTests.Member(f, "txtUrl"), Control).Text = "http://example.com/"
+                            SessionContext.ConnState.db = "gone" & rtId
+                            Press(f, "cmdOk")
+                        End Sub,
+                        Sub(f) Press(f, "cmdCancel"))
+                ok = ReportDialogHelpers.ShowTableSettingsDialog(t, a.Id)
+            End Using
+        Finally
+            SessionContext.ConnState.db = db
+        End Try
+        Assert.NotEmpty(msgs)
+        Assert.False(ok)
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

@@ -187,6 +187,7 @@ Friend Class FieldLinkDialog
             mESAttchFieldRepo.Connect(SessionContext.ConnState, "", "")
             If Not mESAttchFieldRepo.SaveLink(_aTtchFld) Then
                 ErrorControl.EchoError(mESAttchFieldRepo, 0)
+                Exit Sub
             End If
         End If
 
