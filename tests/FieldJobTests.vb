@@ -269,6 +269,40 @@ Public Class FieldJobTests
         Assert.False(ok)
     End Sub
 
+    ''' <summary>A template with a created table, so every open type of a link to it is offered.</summary>
+    Private Shared Function LinkedTemplate() As ESRtTable
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "K" & rtId)
+        Assert.True(FieldTests.Repo().CreateTable(t))
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub FieldLinkKeepsTheOptionsOfALinkWhileTheTemplatePickerIsOpen()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId), a As ESRtTable = LinkedTemplate()
+        ' The field opens the case of its value in the other template (open type 1), for users with
+        ' the right only, closing the case it is opened from.
+        Dim fld As ESRtField = t.Fields(0)
+        fld.FldLinks.Add(New ESRtFldLink With {.LinkRtId = a.RtId, .LinkRtName = "FT" & a.RtId, .LinkEditMode = 1,
+                                                .LinkPara = a.Fields(0).Id & "=" & fld.Id, .CheckAuth = True, .CloseOriCase = True})
+        fld.FldLinks.LinkType = Enum_LinkType.ltR : fld.LinkType = Enum_LinkType.ltR
+        Dim msgs As New List(Of String), ok As Boolean
+        ' 选择 opened and cancelled, then 确定.
+        Using FieldTests.Drive("FieldLinkDialog|frmDgn_TmpSelect", msgs,
+                    Sub(f) Press(f, "cmdSelTmp"),
+                    Sub(x) Press(x, "btnCancel"),
+                    Sub(f) Press(f, "cmdOk"))
+            ok = ReportDialogHelpers.ShowTableSettingsDialog(t, fld.Id)
+        End Using
+        Assert.True(ok, String.Join(" | ", msgs))
+        Dim r As New ESRtFieldRepo
+        r.Connect(SessionContext.ConnState)
+        Dim l As ESRtFldLink = r.GetOne(fld.Id).FldLinks(0)
+        Assert.Equal("1|True|True", l.LinkEditMode & "|" & l.CheckAuth & "|" & l.CloseOriCase)
+    End Sub
+
     <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()

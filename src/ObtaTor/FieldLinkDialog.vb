@@ -1069,20 +1069,21 @@ ErrH:
     End Sub
 
     Private Sub chkCheckAuth_EnabledChanged(sender As Object, e As EventArgs) Handles CheckAuthCheck.EnabledChanged
-        ' A disabled option is always unchecked, so it is never saved as set.
-        If CheckAuthCheck.Enabled = False Then
+        ' A disabled option is always unchecked, so it is never saved as set. The form itself is
+        ' disabled while a dialog it opens is shown, which leaves the options as they are.
+        If CheckAuthCheck.Enabled = False AndAlso Me.Enabled Then
             CheckAuthCheck.Checked = False
         End If
     End Sub
 
     Private Sub chkIgnoreFill_EnabledChanged(sender As Object, e As EventArgs) Handles chkIgnoreFill.EnabledChanged
-        If chkIgnoreFill.Enabled = False Then
+        If chkIgnoreFill.Enabled = False AndAlso Me.Enabled Then
             chkIgnoreFill.Checked = False
         End If
     End Sub
 
     Private Sub chkCloseOriCase_EnabledChanged(sender As Object, e As EventArgs) Handles chkCloseOriCase.EnabledChanged
-        If chkCloseOriCase.Enabled = False Then
+        If chkCloseOriCase.Enabled = False AndAlso Me.Enabled Then
             chkCloseOriCase.Checked = False
         End If
     End Sub
