@@ -304,6 +304,39 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub FieldLinkShowsTheTemplatesPickedAfterTheLinkTypeChangedWithTheirOwnOptions()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId)
+        Dim a As ESRtTable = LinkedTemplate(), c As ESRtTable = LinkedTemplate(), d As ESRtTable = LinkedTemplate()
+        ' The field opens the case of its value in one template, closing the case it is opened from.
+        Dim fld As ESRtField = t.Fields(0)
+        fld.FldLinks.Add(New ESRtFldLink With {.LinkRtId = a.RtId, .LinkRtName = "FT" & a.RtId, .LinkEditMode = 1,
+                                                .LinkPara = a.Fields(0).Id & "=" & fld.Id, .CloseOriCase = True})
+        fld.FldLinks.LinkType = Enum_LinkType.ltR : fld.LinkType = Enum_LinkType.ltR
+        Dim msgs As New List(Of String), closeOri As Boolean = True
+        ' 按条件链接到模板, 选择 two other templates: the first is shown.
+        Using FieldTests.Drive("FieldLinkDialog|frmDgn_TmpSelect", msgs,
+                    Sub(f)
+                        CType(FieldTests.Member(f, "cboLinkType"), ControlLibrary.MyNoEditCbo).ItemData = Enum_LinkType.ltMixR
+                        Press(f, "cmdSelTmp")
+                    End Sub,
+                    Sub(x)
+                        Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, c.RtId), 0)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, d.RtId), 0)
+                        Press(x, "btnOK")
+                    End Sub,
+                    Sub(f)
+                        closeOri = CType(FieldTests.Member(f, "chkCloseOriCase"), CheckBox).Checked
+                        Press(f, "cmdCancel")
+                    End Sub)
+            ReportDialogHelpers.ShowTableSettingsDialog(t, fld.Id)
+        End Using
+        Assert.False(closeOri, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

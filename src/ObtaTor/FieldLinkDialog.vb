@@ -977,6 +977,7 @@ ErrH:
 
         '切换链接类型后清空模板表格
         TmplGrid.RowCount = 0
+        _currEditRowIndex = -1
         _dictRelated.Clear()
 
         '需要重新调整格式
