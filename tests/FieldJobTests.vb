@@ -337,6 +337,43 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub FieldLinkKeepsTheOptionsOfEachTemplateWhenAnEarlierOneIsNoLongerPicked()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId)
+        Dim a As ESRtTable = LinkedTemplate(), b As ESRtTable = LinkedTemplate(), c As ESRtTable = LinkedTemplate()
+        ' Links by condition to two templates; the second closes the case it is opened from.
+        Dim fld As ESRtField = t.Fields(0)
+        For Each x As ESRtTable In {a, b}
+            fld.FldLinks.Add(New ESRtFldLink With {.LinkRtId = x.RtId, .LinkRtName = "FT" & x.RtId, .LinkEditMode = 1, .OpCond = "1=1",
+                                                    .LinkPara = x.Fields(0).Id & "=" & fld.Id, .CloseOriCase = x Is b})
+        Next
+        fld.FldLinks.LinkType = Enum_LinkType.ltMixR : fld.LinkType = Enum_LinkType.ltMixR
+        Dim msgs As New List(Of String), closeOri As Boolean = True
+        Dim tmpl = Function(f As Form) CType(FieldTests.Member(f, "TmplGrid"), ControlLibrary.MyGrid)
+        ' The second template's row clicked, then 选择: the first unticked, a third ticked; the third's row clicked.
+        Using FieldTests.Drive("FieldLinkDialog|frmDgn_TmpSelect", msgs,
+                    Sub(f)
+                        TestSession.ClickCell(tmpl(f), 1, tmpl(f).ColumnIndex(2))
+                        Press(f, "cmdSelTmp")
+                    End Sub,
+                    Sub(x)
+                        Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, a.RtId), 0)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, c.RtId), 0)
+                        Press(x, "btnOK")
+                    End Sub,
+                    Sub(f) TestSession.ClickCell(tmpl(f), tmpl(f).FindRow(1, c.RtId), tmpl(f).ColumnIndex(2)),
+                    Sub(f)
+                        closeOri = CType(FieldTests.Member(f, "chkCloseOriCase"), CheckBox).Checked
+                        Press(f, "cmdCancel")
+                    End Sub)
+            ReportDialogHelpers.ShowTableSettingsDialog(t, fld.Id)
+        End Using
+        Assert.False(closeOri, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

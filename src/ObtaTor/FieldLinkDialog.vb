@@ -400,6 +400,9 @@ ErrH:
     Private Sub AddFldLinkTos(ByVal strId As String, ByVal strText As String)
         Dim FRes() As String, tmpName() As String
         Dim iMax As Integer, fRow As Integer
+        ' Rows move below, so the row edited until now takes its settings now and none is held.
+        SaveLastTmp()
+        _currEditRowIndex = -1
         '删除不属于选择内容的项
         For i As Integer = TmplGrid.RowCount - 1 To 0 Step -1
             ' Runs backwards so RemoveAt does not shift rows not yet checked. Commas on both sides
@@ -704,7 +707,8 @@ ErrH:
         On Error GoTo ErrH
         If TmplGrid.RowCount = 0 Then Exit Sub
         ' Write the controls back into the row edited until now before they are reloaded for the
-        ' new selection. At this point _currEditRowIndex still points at the old row.
+        ' new selection. At this point _currEditRowIndex still points at the old row (-1 after
+        ' the rows were emptied or picked anew).
         SaveLastTmp()
         grdPara.RowCount = 0
 
