@@ -207,6 +207,173 @@ Public Class FieldJobTests
     End Sub
 
     <Fact>
+    Public Sub ShowTablesBindsTwoComputedFieldsToFieldsNotCreated()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "V" & rtId)
+        TestSession.Exec("update es_dtf set IsVirtual = 1 where DtfId in (select DtfId from es_rtf where RttId = ?)", t.Id)
+        Dim msgs As New List(Of String), deleteIds As String = "", changed As Boolean
+        Dim tree = Function(f As Form) CType(FieldTests.Member(f, "TableTree"), ControlLibrary.MyNewTree)
+        ' 计算字段, 绑定到本表上的未创建字段, the field, its formula, 确定
+        Dim bind = Function(fld As ESRtField) Sub(f As Form)
+                                                   CType(FieldTests.Member(f, "rboAttchBind"), RadioButton).Checked = True
+                                                   CType(FieldTests.Member(f, "cboFlds"), ControlLibrary.MyNoEditCbo).ItemData = fld.Id
+                                                   CType(FieldTests.Member(f, "txtExpr"), Control).Text = "1+" & fld.Id
+                                                   Press(f, "cmdOk")
+                                               End Sub
+        Dim add As Action(Of Form) = Sub(f) CType(FieldTests.Member(f, "AddComputeFieldItem"), ToolStripMenuItem).PerformClick()
+        Using FieldTests.Drive("AttchFieldDialog|frmDgn_AttchFldCompute", msgs,
+                    Sub(f) tree(f).SelectedNode = tree(f).GetNode("N2_" & t.Id),
+                    add, bind(t.Fields(0)), add, bind(t.Fields(1)),
+                    Sub(f) f.Close())
+            CMControl.ShowTables(rtId, deleteIds, changed)
+        End Using
+        Assert.Empty(msgs.Where(Function(m) m.Contains("已定义")))
+        Dim bound As New List(Of String)
+        Using rs As IESRecordset = TestSession.Query("select BindRtfId, AttchExpr from es_rt_attch where RttId = ? order by AfId", t.Id)
+            Do While Not rs.eof
+                bound.Add(CStr(rs.fields("BindRtfId")) & "|" & CStr(rs.fields("AttchExpr")))
+                rs.MoveNext()
+            Loop
+        End Using
+        Assert.Equal(t.Fields.Select(Function(x) x.Id & "|1+" & x.Id).ToArray(), bound.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub FieldLinkOfAComputedFieldStaysOpenWhenItsSaveFails()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId)
+        Dim a As New ESAttchField With {.RttId = t.Id, .RtId = rtId, .Name = "合计", .AttchType = CESEnum_AttchFldType.AutoCal, .AttchExpr = "1+1"}
+        Dim r As New ESAttchFieldRepo
+        r.Connect(SessionContext.ConnState)
+        Assert.True(r.Save(a), r.ErrDescription)
+        t.AttchFields.Add(a)
+        Dim msgs As New List(Of String), ok As Boolean, db As String = SessionContext.ConnState.db
+        ' A link to a url, saved while the database refuses the connection; then 取消.
+        Try
+            Using FieldTests.Drive("FieldLinkDialog", msgs,
+                        Sub(f)
+                            CType(FieldTests.Member(f, "cboLinkType"), ControlLibrary.MyNoEditCbo).ItemData = Enum_LinkType.ltUrl
+                            CType(FieldTests.Member(f, "txtUrl"), Control).Text = "http://example.com/"
+                            SessionContext.ConnState.db = "gone" & rtId
+                            Press(f, "cmdOk")
+                        End Sub,
+                        Sub(f) Press(f, "cmdCancel"))
+                ok = ReportDialogHelpers.ShowTableSettingsDialog(t, a.Id)
+            End Using
+        Finally
+            SessionContext.ConnState.db = db
+        End Try
+        Assert.NotEmpty(msgs)
+        Assert.False(ok)
+    End Sub
+
+    ''' <summary>A template with a created table, so every open type of a link to it is offered.</summary>
+    Private Shared Function LinkedTemplate() As ESRtTable
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "K" & rtId)
+        Assert.True(FieldTests.Repo().CreateTable(t))
+        Return t
+    End Function
+
+    <Fact>
+    Public Sub FieldLinkKeepsTheOptionsOfALinkWhileTheTemplatePickerIsOpen()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId), a As ESRtTable = LinkedTemplate()
+        ' The field opens the case of its value in the other template (open type 1), for users with
+        ' the right only, closing the case it is opened from.
+        Dim fld As ESRtField = t.Fields(0)
+        fld.FldLinks.Add(New ESRtFldLink With {.LinkRtId = a.RtId, .LinkRtName = "FT" & a.RtId, .LinkEditMode = 1,
+                                                .LinkPara = a.Fields(0).Id & "=" & fld.Id, .CheckAuth = True, .CloseOriCase = True})
+        fld.FldLinks.LinkType = Enum_LinkType.ltR : fld.LinkType = Enum_LinkType.ltR
+        Dim msgs As New List(Of String), ok As Boolean
+        ' 选择 opened and cancelled, then 确定.
+        Using FieldTests.Drive("FieldLinkDialog|frmDgn_TmpSelect", msgs,
+                    Sub(f) Press(f, "cmdSelTmp"),
+                    Sub(x) Press(x, "btnCancel"),
+                    Sub(f) Press(f, "cmdOk"))
+            ok = ReportDialogHelpers.ShowTableSettingsDialog(t, fld.Id)
+        End Using
+        Assert.True(ok, String.Join(" | ", msgs))
+        Dim r As New ESRtFieldRepo
+        r.Connect(SessionContext.ConnState)
+        Dim l As ESRtFldLink = r.GetOne(fld.Id).FldLinks(0)
+        Assert.Equal("1|True|True", l.LinkEditMode & "|" & l.CheckAuth & "|" & l.CloseOriCase)
+    End Sub
+
+    <Fact>
+    Public Sub FieldLinkShowsTheTemplatesPickedAfterTheLinkTypeChangedWithTheirOwnOptions()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId)
+        Dim a As ESRtTable = LinkedTemplate(), c As ESRtTable = LinkedTemplate(), d As ESRtTable = LinkedTemplate()
+        ' The field opens the case of its value in one template, closing the case it is opened from.
+        Dim fld As ESRtField = t.Fields(0)
+        fld.FldLinks.Add(New ESRtFldLink With {.LinkRtId = a.RtId, .LinkRtName = "FT" & a.RtId, .LinkEditMode = 1,
+                                                .LinkPara = a.Fields(0).Id & "=" & fld.Id, .CloseOriCase = True})
+        fld.FldLinks.LinkType = Enum_LinkType.ltR : fld.LinkType = Enum_LinkType.ltR
+        Dim msgs As New List(Of String), closeOri As Boolean = True
+        ' 按条件链接到模板, 选择 two other templates: the first is shown.
+        Using FieldTests.Drive("FieldLinkDialog|frmDgn_TmpSelect", msgs,
+                    Sub(f)
+                        CType(FieldTests.Member(f, "cboLinkType"), ControlLibrary.MyNoEditCbo).ItemData = Enum_LinkType.ltMixR
+                        Press(f, "cmdSelTmp")
+                    End Sub,
+                    Sub(x)
+                        Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, c.RtId), 0)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, d.RtId), 0)
+                        Press(x, "btnOK")
+                    End Sub,
+                    Sub(f)
+                        closeOri = CType(FieldTests.Member(f, "chkCloseOriCase"), CheckBox).Checked
+                        Press(f, "cmdCancel")
+                    End Sub)
+            ReportDialogHelpers.ShowTableSettingsDialog(t, fld.Id)
+        End Using
+        Assert.False(closeOri, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
+    Public Sub FieldLinkKeepsTheOptionsOfEachTemplateWhenAnEarlierOneIsNoLongerPicked()
+        TestSession.SignIn()
+        Dim rtId As String = FieldTests.NewTemplate()
+        Dim t As ESRtTable = FieldTests.NewTable(rtId, "L" & rtId)
+        Dim a As ESRtTable = LinkedTemplate(), b As ESRtTable = LinkedTemplate(), c As ESRtTable = LinkedTemplate()
+        ' Links by condition to two templates; the second closes the case it is opened from.
+        Dim fld As ESRtField = t.Fields(0)
+        For Each x As ESRtTable In {a, b}
+            fld.FldLinks.Add(New ESRtFldLink With {.LinkRtId = x.RtId, .LinkRtName = "FT" & x.RtId, .LinkEditMode = 1, .OpCond = "1=1",
+                                                    .LinkPara = x.Fields(0).Id & "=" & fld.Id, .CloseOriCase = x Is b})
+        Next
+        fld.FldLinks.LinkType = Enum_LinkType.ltMixR : fld.LinkType = Enum_LinkType.ltMixR
+        Dim msgs As New List(Of String), closeOri As Boolean = True
+        Dim tmpl = Function(f As Form) CType(FieldTests.Member(f, "TmplGrid"), ControlLibrary.MyGrid)
+        ' The second template's row clicked, then 选择: the first unticked, a third ticked; the third's row clicked.
+        Using FieldTests.Drive("FieldLinkDialog|frmDgn_TmpSelect", msgs,
+                    Sub(f)
+                        TestSession.ClickCell(tmpl(f), 1, tmpl(f).ColumnIndex(2))
+                        Press(f, "cmdSelTmp")
+                    End Sub,
+                    Sub(x)
+                        Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, a.RtId), 0)
+                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, c.RtId), 0)
+                        Press(x, "btnOK")
+                    End Sub,
+                    Sub(f) TestSession.ClickCell(tmpl(f), tmpl(f).FindRow(1, c.RtId), tmpl(f).ColumnIndex(2)),
+                    Sub(f)
+                        closeOri = CType(FieldTests.Member(f, "chkCloseOriCase"), CheckBox).Checked
+                        Press(f, "cmdCancel")
+                    End Sub)
+            ReportDialogHelpers.ShowTableSettingsDialog(t, fld.Id)
+        End Using
+        Assert.False(closeOri, String.Join(" | ", msgs))
+    End Sub
+
+    <Fact>
     Public Sub ShowTablesGoesToFieldsAndBackWithoutChanges()
         TestSession.SignIn()
         Dim rtId As String = FieldTests.NewTemplate()

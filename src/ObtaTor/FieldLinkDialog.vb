@@ -187,6 +187,7 @@ Friend Class FieldLinkDialog
             mESAttchFieldRepo.Connect(SessionContext.ConnState, "", "")
             If Not mESAttchFieldRepo.SaveLink(_aTtchFld) Then
                 ErrorControl.EchoError(mESAttchFieldRepo, 0)
+                Exit Sub
             End If
         End If
 
@@ -399,6 +400,9 @@ ErrH:
     Private Sub AddFldLinkTos(ByVal strId As String, ByVal strText As String)
         Dim FRes() As String, tmpName() As String
         Dim iMax As Integer, fRow As Integer
+        ' Rows move below, so the row edited until now takes its settings now and none is held.
+        SaveLastTmp()
+        _currEditRowIndex = -1
         '删除不属于选择内容的项
         For i As Integer = TmplGrid.RowCount - 1 To 0 Step -1
             ' Runs backwards so RemoveAt does not shift rows not yet checked. Commas on both sides
@@ -703,7 +707,8 @@ ErrH:
         On Error GoTo ErrH
         If TmplGrid.RowCount = 0 Then Exit Sub
         ' Write the controls back into the row edited until now before they are reloaded for the
-        ' new selection. At this point _currEditRowIndex still points at the old row.
+        ' new selection. At this point _currEditRowIndex still points at the old row (-1 after
+        ' the rows were emptied or picked anew).
         SaveLastTmp()
         grdPara.RowCount = 0
 
@@ -976,6 +981,7 @@ ErrH:
 
         '切换链接类型后清空模板表格
         TmplGrid.RowCount = 0
+        _currEditRowIndex = -1
         _dictRelated.Clear()
 
         '需要重新调整格式
@@ -1068,20 +1074,21 @@ ErrH:
     End Sub
 
     Private Sub chkCheckAuth_EnabledChanged(sender As Object, e As EventArgs) Handles CheckAuthCheck.EnabledChanged
-        ' A disabled option is always unchecked, so it is never saved as set.
-        If CheckAuthCheck.Enabled = False Then
+        ' A disabled option is always unchecked, so it is never saved as set. The form itself is
+        ' disabled while a dialog it opens is shown, which leaves the options as they are.
+        If CheckAuthCheck.Enabled = False AndAlso Me.Enabled Then
             CheckAuthCheck.Checked = False
         End If
     End Sub
 
     Private Sub chkIgnoreFill_EnabledChanged(sender As Object, e As EventArgs) Handles chkIgnoreFill.EnabledChanged
-        If chkIgnoreFill.Enabled = False Then
+        If chkIgnoreFill.Enabled = False AndAlso Me.Enabled Then
             chkIgnoreFill.Checked = False
         End If
     End Sub
 
     Private Sub chkCloseOriCase_EnabledChanged(sender As Object, e As EventArgs) Handles chkCloseOriCase.EnabledChanged
-        If chkCloseOriCase.Enabled = False Then
+        If chkCloseOriCase.Enabled = False AndAlso Me.Enabled Then
             chkCloseOriCase.Checked = False
         End If
     End Sub
