@@ -277,6 +277,17 @@ Public Class FieldJobTests
         Return t
     End Function
 
+    ''' <summary>The template picker's step: each template's row clicked (which ticks it), then OK.</summary>
+    Private Shared Function PickTemplates(ByVal ParamArray tabs() As ESRtTable) As Action(Of Form)
+        Return Sub(x)
+                   Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
+                   For Each tb As ESRtTable In tabs
+                       TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, tb.RtId), 0)
+                   Next
+                   Press(x, "btnOK")
+               End Sub
+    End Function
+
     <Fact>
     Public Sub FieldLinkKeepsTheOptionsOfALinkWhileTheTemplatePickerIsOpen()
         TestSession.SignIn()
@@ -321,12 +332,7 @@ Public Class FieldJobTests
                         CType(FieldTests.Member(f, "cboLinkType"), ControlLibrary.MyNoEditCbo).ItemData = Enum_LinkType.ltMixR
                         Press(f, "cmdSelTmp")
                     End Sub,
-                    Sub(x)
-                        Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
-                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, c.RtId), 0)
-                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, d.RtId), 0)
-                        Press(x, "btnOK")
-                    End Sub,
+                    PickTemplates(c, d),
                     Sub(f)
                         closeOri = CType(FieldTests.Member(f, "chkCloseOriCase"), CheckBox).Checked
                         Press(f, "cmdCancel")
@@ -357,12 +363,7 @@ Public Class FieldJobTests
                         TestSession.ClickCell(tmpl(f), 1, tmpl(f).ColumnIndex(2))
                         Press(f, "cmdSelTmp")
                     End Sub,
-                    Sub(x)
-                        Dim g As ControlLibrary.MyGrid = CType(FieldTests.Member(x, "grd"), ControlLibrary.MyGrid)
-                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, a.RtId), 0)
-                        TestSession.ClickCell(g, g.FindRow(g.ColumnCount - 1, c.RtId), 0)
-                        Press(x, "btnOK")
-                    End Sub,
+                    PickTemplates(a, c),
                     Sub(f) TestSession.ClickCell(tmpl(f), tmpl(f).FindRow(1, c.RtId), tmpl(f).ColumnIndex(2)),
                     Sub(f)
                         closeOri = CType(FieldTests.Member(f, "chkCloseOriCase"), CheckBox).Checked

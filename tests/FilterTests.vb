@@ -36,6 +36,18 @@ Public Class FilterTests
         g.Value(row, 5) = CInt(op) : g.Text(row, 6) = v1 : g.Text(row, 7) = v2
     End Sub
 
+    ''' <summary>A started timer that closes each error box the code under test shows.</summary>
+    Private Shared Function ErrorBoxCloser() As Timer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                   If TypeOf f Is frmPub_EchoError Then f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
     Private Shared Function Conds(ByVal xml As String) As Xml.XmlElement
         Dim d As New Xml.XmlDocument
         d.LoadXml(xml)
@@ -94,13 +106,7 @@ Public Class FilterTests
         Assert.Equal({"(||or", "|)|and"}, root.ChildNodes.Cast(Of Xml.XmlElement).Select(Function(c) c.GetAttribute("leftBracket") & "|" & c.GetAttribute("rightBracket") & "|" & c.GetAttribute("logic")).ToArray())
         ' An unmatched bracket is refused (its message box is closed here).
         g.Text(1, 8) = ""
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If TypeOf f Is frmPub_EchoError Then f.Close()
-                               Next
-                           End Sub
-        t.Start()
+        Dim t As Timer = ErrorBoxCloser()
         Dim z As String = ""
         Assert.False(u.BuildFilterXml(z))
         t.Stop()
@@ -141,6 +147,13 @@ Public Class FilterTests
         f.Controls.Add(p) : f.Show() : opened.Add(f)
         Return p
     End Function
+
+    ''' <summary>Clicks the first row's cell of AddCol column col, then the pop button the form lays over it.</summary>
+    Private Shared Sub ClickPopButton(ByVal p As Uo_PageData, ByVal col As Integer)
+        TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(col))
+        Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
+        CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
+    End Sub
 
     <Fact>
     Public Sub PageData_ShowsTableWithSumRow()
@@ -201,9 +214,7 @@ Public Class FilterTests
         dt.Rows.Add("a", "")
         p.ShowData(dt, picCols:="2")
         ' The form's own pop button over the clicked picture cell (no picture stored) hands the click to the host.
-        TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
-        Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
-        CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
+        ClickPopButton(p, 2)
         Assert.Equal({"0,2"}, popups)
     End Sub
 
@@ -246,16 +257,8 @@ Public Class FilterTests
         dt.Columns.Add("Name") : dt.Columns.Add("Doc") : dt.Columns.Add("_rn")
         dt.Rows.Add("a", "D-1", "5")
         p.ShowData(dt, fldLinkCols:="0|2")
-        TestSession.ClickCell(p.dataGrid, 0, p.dataGrid.ColumnIndex(2))
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                   If TypeOf f Is frmPub_EchoError Then f.Close()
-                               Next
-                           End Sub
-        t.Start()
-        Dim pop As Control = p.dataGrid.Controls.OfType(Of Panel)().SelectMany(Function(x) x.Controls.OfType(Of ControlLibrary.DataGridViewPopButtonEditingControl)()).Single()
-        CType(pop.Controls.OfType(Of Button)().Single(Function(b) b.Text = "..."), Button).PerformClick()
+        Dim t As Timer = ErrorBoxCloser()
+        ClickPopButton(p, 2)
         t.Stop()
         ' _rn holds the 1-based record number; the host gets it less one.
         Assert.Equal({"4,2"}, opened)

@@ -172,22 +172,27 @@ Partial Public Class TemplateTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub WordSaveAs_CopiesTemplateFileAndRulesWithTheirTablesRenamed()
-        TestSession.SignIn()
-        Dim rt As ESTmpWord = NewWordTmp("Hello")
-        Dim k As String = rt.RtName.Substring(4)
-        Dim rules As cRuleQryRepo = AddFillRule(rt, FieldTests.NewTable(rt.RtId, "S" & k).Name)
+    ''' <summary>Runs frmDgn_TmpWordSaveAs on rt: number X and name Copy plus k, 下一步 twice, then finish.</summary>
+    Private Shared Function WordSaveAs(ByVal rt As ESTmpWord, ByVal k As String, ByVal finish As Action(Of Form)) As DialogResult
         Dim frm As New ExcelUI.frmDgn_TmpWordSaveAs
         WhenShown(frm, Sub(f)
                            CType(Ctl(f, "txtRepNo"), Control).Text = "X" & k
                            CType(Ctl(f, "txtRepName"), Control).Text = "Copy" & k
                            Press(f, "cmdNext")
                            Press(f, "cmdNext")
-                           Press(f, "cmdOK")
+                           finish(f)
                        End Sub)
         Dim id As String = rt.RtId
-        Assert.Equal(DialogResult.OK, frm.ShowAndReturn(id))
+        Return frm.ShowAndReturn(id)
+    End Function
+
+    <Fact>
+    Public Sub WordSaveAs_CopiesTemplateFileAndRulesWithTheirTablesRenamed()
+        TestSession.SignIn()
+        Dim rt As ESTmpWord = NewWordTmp("Hello")
+        Dim k As String = rt.RtName.Substring(4)
+        Dim rules As cRuleQryRepo = AddFillRule(rt, FieldTests.NewTable(rt.RtId, "S" & k).Name)
+        Assert.Equal(DialogResult.OK, WordSaveAs(rt, k, Sub(f) Press(f, "cmdOK")))
         Dim repo As New ESTmpWordRepo
         repo.Connect(SessionContext.ConnState)
         Dim copy As ESTmpWord = repo.GetOne("Copy" & k)
@@ -207,19 +212,12 @@ Partial Public Class TemplateTests
         Dim rt As ESTmpWord = NewWordTmp("Hello")
         Dim k As String = rt.RtName.Substring(4)
         Dim rules As cRuleQryRepo = AddFillRule(rt, FieldTests.NewTable(rt.RtId, "S" & k).Name)
-        Dim frm As New ExcelUI.frmDgn_TmpWordSaveAs
-        WhenShown(frm, Sub(f)
-                           CType(Ctl(f, "txtRepNo"), Control).Text = "X" & k
-                           CType(Ctl(f, "txtRepName"), Control).Text = "Copy" & k
-                           Press(f, "cmdNext")
-                           Press(f, "cmdNext")
-                           ' Another designer takes the new table's name before Finish.
-                           TestSession.Exec("insert into es_dt (DtName, RealName) values (?, ?)", "Copy" & k & "_1", "Copy" & k & "_1")
-                           Press(f, "cmdOK")
-                           f.Close()
-                       End Sub)
-        Dim id As String = rt.RtId
-        Assert.Equal(DialogResult.Cancel, frm.ShowAndReturn(id))
+        ' Another designer takes the new table's name before Finish.
+        Assert.Equal(DialogResult.Cancel, WordSaveAs(rt, k, Sub(f)
+                                                                TestSession.Exec("insert into es_dt (DtName, RealName) values (?, ?)", "Copy" & k & "_1", "Copy" & k & "_1")
+                                                                Press(f, "cmdOK")
+                                                                f.Close()
+                                                            End Sub))
         Dim repo As New ESTmpWordRepo
         repo.Connect(SessionContext.ConnState)
         Assert.Empty(rules.GetAll(New CESType_FilterRule With {.rtIds = repo.GetOne("Copy" & k).RtId}))
