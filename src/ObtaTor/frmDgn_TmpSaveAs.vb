@@ -1354,47 +1354,48 @@ CtlError:
                 For Each rtDn In rtFm.ChildNodes
                     UpdateFieldLinks(rtDn)
                     nodes = rtDn.SelectSingleNode("FldStds")
-                    If nodes Is Nothing Then Continue For
+                    If Not nodes Is Nothing Then
 
-                    For Each rtFl In nodes.ChildNodes
-                        strOldValue = rtFl.GetAttribute("StdFilter")
-                        If strOldValue <> "" Then
-                            If mstrNewOldDtNmDf <> "" Then
-                                strOldValue = mCESExpresstion.ChangeExpWithNewDtDfNames(mstrNewOldDtNmDf, "", strOldValue)
-                                rtFl.SetAttribute("StdFilter", strOldValue)
-                            End If
-                        End If
-                        strOldValue = rtFl.GetAttribute("opCond")
-                        If strOldValue <> "" Then
-                            If mstrNewOldDtNmDf <> "" Then
-                                strOldValue = mCESExpresstion.ChangeExpWithNewDtDfNames(mstrNewOldDtNmDf, "", strOldValue)
-                                rtFl.SetAttribute("opCond", strOldValue)
-                            End If
-                        End If
-                        AuthScope = rtDn.SelectSingleNode("idParts")
-                        If AuthScope Is Nothing Then Continue For
-
-                        For Each MoveData In AuthScope.ChildNodes
-                            strRtfName = MoveData.GetAttribute("bindRtfName")
-                            If strRtfName <> "" Then
+                        For Each rtFl In nodes.ChildNodes
+                            strOldValue = rtFl.GetAttribute("StdFilter")
+                            If strOldValue <> "" Then
                                 If mstrNewOldDtNmDf <> "" Then
-                                    TaskSubStr = Split(strRtfName, ".")
-                                    dtNameMaps = Split(mstrNewOldDtNmDf, ",")
-                                    For nRow = 0 To UBound(dtNameMaps)
-                                        minfo = Split(dtNameMaps(nRow), ":")
-                                        If TaskSubStr(0) = minfo(0) Then
-                                            ' bindRtfName is "table.field", and the first map pair
-                                            ' whose old name equals the table part wins. Replace
-                                            ' then swaps every occurrence of that name in the
-                                            ' value, ignoring case.
-                                            strRtfName = Replace(strRtfName, TaskSubStr(0), minfo(1), 1, -1, CompareMethod.Text)
-                                            MoveData.SetAttribute("bindRtfName", strRtfName)
-                                            Exit For
-                                        End If
-                                    Next
+                                    strOldValue = mCESExpresstion.ChangeExpWithNewDtDfNames(mstrNewOldDtNmDf, "", strOldValue)
+                                    rtFl.SetAttribute("StdFilter", strOldValue)
+                                End If
+                            End If
+                            strOldValue = rtFl.GetAttribute("opCond")
+                            If strOldValue <> "" Then
+                                If mstrNewOldDtNmDf <> "" Then
+                                    strOldValue = mCESExpresstion.ChangeExpWithNewDtDfNames(mstrNewOldDtNmDf, "", strOldValue)
+                                    rtFl.SetAttribute("opCond", strOldValue)
                                 End If
                             End If
                         Next
+                    End If
+                    AuthScope = rtDn.SelectSingleNode("idParts")
+                    If AuthScope Is Nothing Then Continue For
+
+                    For Each MoveData In AuthScope.ChildNodes
+                        strRtfName = MoveData.GetAttribute("bindRtfName")
+                        If strRtfName <> "" Then
+                            If mstrNewOldDtNmDf <> "" Then
+                                TaskSubStr = Split(strRtfName, ".")
+                                dtNameMaps = Split(mstrNewOldDtNmDf, ",")
+                                For nRow = 0 To UBound(dtNameMaps)
+                                    minfo = Split(dtNameMaps(nRow), ":")
+                                    If TaskSubStr(0) = minfo(0) Then
+                                        ' bindRtfName is "table.field", and the first map pair
+                                        ' whose old name equals the table part wins. Replace
+                                        ' then swaps every occurrence of that name in the
+                                        ' value, ignoring case.
+                                        strRtfName = Replace(strRtfName, TaskSubStr(0), minfo(1), 1, -1, CompareMethod.Text)
+                                        MoveData.SetAttribute("bindRtfName", strRtfName)
+                                        Exit For
+                                    End If
+                                Next
+                            End If
+                        End If
                     Next
                 Next
 
