@@ -250,10 +250,10 @@ Partial Public Class TemplateTests
         Dim rules As New cRuleQryRepo
         rules.Connect(SessionContext.ConnState, "", "")
         Dim t As cTmp = NewTmpWithRule(rules)
-        ' Field fB2 opens a template with its own value and fills from a list filtered on fB3.
+        ' Field fB2 opens a template with its own value and fills from a list filtered on fB3, each under a condition on fB3.
         Dim tb As ESRtTable = FieldTests.Repo().GetAll(t.RtId).Single(), o As String = tb.Name
-        tb.Fields(0).FldLinks.Add(New ESRtFldLink With {.LinkRtName = "R", .LinkPara = o & ".fB2"})
-        tb.Fields(0).FldStdList.Add(New ESRtFldStd With {.StdId = 7, .StdType = CESEnum_StdType.StdList, .StdName = "L", .StdFilter = o & ".fB3 = 'a'"})
+        tb.Fields(0).FldLinks.Add(New ESRtFldLink With {.LinkRtName = "R", .LinkPara = o & ".fB2", .OpCond = o & ".fB3 = 'b'"})
+        tb.Fields(0).FldStdList.Add(New ESRtFldStd With {.StdId = 7, .StdType = CESEnum_StdType.StdList, .StdName = "L", .StdFilter = o & ".fB3 = 'a'", .OpCond = o & ".fB3 = 'c'"})
         Assert.True(FieldTests.Repo().UpdateFlds(tb))
         Dim n As String = "C" & t.RtName
         Assert.Equal(DialogResult.OK, TmpSaveAs(t, n, Sub(f)
@@ -266,7 +266,8 @@ Partial Public Class TemplateTests
         Dim c As cTmp = r.GetOneByName(n)
         Dim copied As ESRtTable = FieldTests.Repo().GetAll(c.RtId).Single(Function(x) x.Name = "S" & n)
         Assert.Equal({"fB2", "fB3"}, copied.Fields.Select(Function(x) x.Name).ToArray())
-        Assert.Equal({"R", "S" & n & ".fB2", "L", "S" & n & ".fB3 = 'a'"}, {copied.Fields(0).FldLinks.Single().LinkRtName, copied.Fields(0).FldLinks.Single().LinkPara, copied.Fields(0).FldStdList.Single().StdName, copied.Fields(0).FldStdList.Single().StdFilter})
+        Dim l As ESRtFldLink = copied.Fields(0).FldLinks.Single(), st As ESRtFldStd = copied.Fields(0).FldStdList.Single()
+        Assert.Equal({"R", "S" & n & ".fB2", "S" & n & ".fB3 = 'b'", "L", "S" & n & ".fB3 = 'a'", "S" & n & ".fB3 = 'c'"}, {l.LinkRtName, l.LinkPara, l.OpCond, st.StdName, st.StdFilter, st.OpCond})
         Dim got As cRuleQry = rules.GetAll(New CESType_FilterRule With {.rtIds = c.RtId}).Single()
         Assert.Equal("S" & n, got.Dts)
         Assert.Contains("<Manners DtNameDest=""S" & n & """><Manner FldName=""fB2"" expr=""S" & n & ".fB2"" /></Manners>", got.RuleSpec)

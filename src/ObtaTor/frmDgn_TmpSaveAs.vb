@@ -1364,11 +1364,11 @@ CtlError:
                                     rtFl.SetAttribute("StdFilter", strOldValue)
                                 End If
                             End If
-                            strOldValue = rtFl.GetAttribute("opCond")
+                            strOldValue = rtFl.GetAttribute("OpCond")
                             If strOldValue <> "" Then
                                 If mstrNewOldDtNmDf <> "" Then
                                     strOldValue = mCESExpresstion.ChangeExpWithNewDtDfNames(mstrNewOldDtNmDf, "", strOldValue)
-                                    rtFl.SetAttribute("opCond", strOldValue)
+                                    rtFl.SetAttribute("OpCond", strOldValue)
                                 End If
                             End If
                         Next
@@ -1454,10 +1454,10 @@ CtlError:
                     nodes.SetAttribute("LinkPara", JoinCond)
                 End If
 
-                linkName = PubFunc.getNodeAttr(nodes, "opCond", "")
+                linkName = PubFunc.getNodeAttr(nodes, "OpCond", "")
                 If Not String.IsNullOrEmpty(linkName) Then
                     linkName = mCESExpresstion.ChangeExpWithNewDtDfNames(mstrNewOldDtNmDf, "", linkName)
-                    nodes.SetAttribute("opCond", linkName)
+                    nodes.SetAttribute("OpCond", linkName)
                 End If
             End If
         Next
