@@ -193,6 +193,38 @@ Public Class StdDataTests
     End Sub
 
     <Fact>
+    Public Sub ListDropdown_FilterMatchesColumnsWhoseNamesHoldSpacesAndNumbers()
+        TestSession.SignIn()
+        Dim tb As String = "std_t" & Key()
+        TestSession.Exec("create table " & tb & " (name varchar(50), price decimal(18,4), doc longblob)")
+        TestSession.Exec("insert into " & tb & " values ('Ann Lee', 12.5, ?), ('Bob Ma', 30, null)", New Byte() {1, 2})
+        TestSession.Exec("insert into es_dt (DtName, RealName, Created) values (?, ?, 1)", tb, tb)
+        Dim l As New ESStdList With {.Name = "L" & Key()}
+        l.Ds.DtId = CInt(TestSession.Dba.LastInsertId)
+        For Each c As String() In {({"name", "Full name"}), ({"price", "Price [net]"}), ({"doc", "Doc"})}
+            TestSession.Exec("insert into es_dtf (DtId, FldName, RealName) values (?, ?, ?)", l.Ds.DtId, c(0), c(0))
+            l.AddListFld(New CESType_ListFld With {.FldId = CInt(TestSession.Dba.LastInsertId), .FldName = c(0), .DispName = c(1)})
+        Next
+        l.ListFld(0).OrdType = CESEnum_OrdType.Asc
+        l = Saved(l)
+        Dim items As String(,) = Nothing, shown As New List(Of Integer)
+        Dim frm As New frmRun_ListDropdown
+        WhenShown(frm, Sub(f)
+                           Dim g As ControlLibrary.MyGrid = M(f, "grd"), t As Control = M(f, "txtFilter")
+                           t.Focus()
+                           TestSession.Type(f, "Lee") : shown.Add(g.RowCount)
+                           t.Text = "" : shown.Add(g.RowCount)
+                           TestSession.Type(f, "30") : shown.Add(g.RowCount)
+                           TestSession.ClickCell(g, 0, 0)
+                       End Sub)
+        Dim res As DialogResult = frm.ShowAndReturn(0, 0, 300, 20, "", "", l.Name, "", "", l.ListFld(0).FldId & "->11", False, "", "", l, items)
+        Check()
+        Assert.Equal(DialogResult.OK, res)
+        Assert.Equal({1, 2, 1}, shown)
+        Assert.Equal("Bob Ma", items(0, 0))
+    End Sub
+
+    <Fact>
     Public Sub ListDropdown_DownAndEnterPickTheRowWithoutEditingIt()
         TestSession.SignIn()
         Dim l As ESStdList = NewList({{"01", "Apple"}, {"02", "Pear"}, {"03", "Plum"}})

@@ -517,8 +517,9 @@ L1:
         Dim txt As String = EscapeLikeValue(txtFilter.Text)
         ' A row matches if any visible column contains the text. With empty text, rows whose
         ' visible columns are all null do not match. With no visible columns the filter is empty
-        ' and all rows show.
-        m_data.RowFilter = String.Join(" or ", visibledStdCols.Select(Function(c) String.Format("{0} like '%{1}%'", c, txt)))
+        ' and all rows show. Column names are bracketed ("\" and "]" escaped), so any display name
+        ' works, and each column is compared as text, so binary (file) columns do not throw.
+        m_data.RowFilter = String.Join(" or ", visibledStdCols.Select(Function(c) String.Format("Convert([{0}], 'System.String') like '%{1}%'", c.Replace("\", "\\").Replace("]", "\]"), txt)))
         txtFilter.Refresh()
         ' Filtering renumbers grid rows, so checks are restored from m_checkedRows. This assumes
         ' grid row i is m_data(i).
