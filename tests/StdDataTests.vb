@@ -24,15 +24,16 @@ Public Class StdDataTests
     End Sub
 
     Private Shared mFailure As Exception
+    Private Shared mClosed As New List(Of String)
 
-    ''' <summary>Runs act once the dialog is up (closing any message it shows first); a failure closes the dialog and Check rethrows it.</summary>
+    ''' <summary>Runs act once the dialog is up (closing any message it shows first, its type name kept in mClosed); a failure closes the dialog and Check rethrows it.</summary>
     Private Shared Sub WhenShown(ByVal frm As Form, ByVal act As Action(Of Form))
         Dim done As Boolean
         Dim t As New Timer With {.Interval = 200}
-        mFailure = Nothing
+        mFailure = Nothing : mClosed.Clear()
         AddHandler t.Tick, Sub()
                                Dim top As Form = If(Application.OpenForms.Count = 0, Nothing, Application.OpenForms(Application.OpenForms.Count - 1))
-                               If top IsNot Nothing AndAlso top IsNot frm Then top.Close() : Exit Sub
+                               If top IsNot Nothing AndAlso top IsNot frm Then mClosed.Add(top.GetType().Name) : top.Close() : Exit Sub
                                If Not frm.Visible Then Exit Sub
                                If done Then t.Stop() : Exit Sub
                                done = True
@@ -213,6 +214,24 @@ Public Class StdDataTests
         Check()
         Assert.False(editing)
         Assert.Equal("Pear", items(0, 0))
+    End Sub
+
+    <Fact>
+    Public Sub ListDropdown_AFailedLoadShowsTheErrorAndLeavesNoMouseHook()
+        TestSession.SignIn()
+        Dim frm As New frmRun_ListDropdown, shown As Boolean, reached As Boolean
+        WhenShown(frm, Sub(f)
+                           shown = True
+                           f.Close()
+                       End Sub)
+        Assert.Equal(DialogResult.Cancel, frm.ShowAndReturn(0, 0, 300, 20, "", "", "L" & Key(), "", "", "", False, "", "", Nothing, Nothing))
+        Check()
+        Assert.Equal({"frmPub_EchoError"}, mClosed)
+        Assert.True(shown)
+        ' A mouse message after the return no longer reaches the popup's hook.
+        AddHandler CType(M(frm, "m_hook"), NativeMethods.MouseHook).MouseEvent, Sub(t, p) reached = True
+        Application.FilterMessage(New Message With {.Msg = &H201})
+        Assert.False(reached)
     End Sub
 
     <Fact>

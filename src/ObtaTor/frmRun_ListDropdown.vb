@@ -77,7 +77,7 @@ Partial Public Class frmRun_ListDropdown
         End If
     End Sub
     ''' <summary>
-    ''' The hook is set before ShowDialog and removed after it returns. selectedItems is written
+    ''' The hook is set before ShowDialog and removed however it ends. selectedItems is written
     ''' only on OK, so on Cancel the caller's array is left as it was.
     ''' </summary>
     Public Overloads Function ShowAndReturn(left As Integer, top As Integer, width As Integer, height As Integer,
@@ -114,15 +114,20 @@ Partial Public Class frmRun_ListDropdown
             Me.Top = top + height
         End If
         Me.Width = width
-        Dim r As DialogResult = ShowDialog()
+        Dim r As DialogResult
+        Try
+            r = ShowDialog()
+        Finally
+            m_hook.Unhook()
+        End Try
         If r = DialogResult.OK Then
             selectedItems = m_selectedItems
         End If
-        m_hook.Unhook()
         Return r
     End Function
 
     Private Sub Form_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+        On Error GoTo errH
         '所有自定义Repository，必须先connect否则使用时解析不到svc地址
         m_repo.Connect(SessionContext.ConnState, "", "")
         If m_list Is Nothing Then
@@ -433,8 +438,8 @@ L1:
         End If
 
         Dim totalRows As Integer
-        ' A Nothing recordset is raised as the repository's error, so Form_Load fails instead of
-        ' showing an empty grid.
+        ' A Nothing recordset is raised as the repository's error, which Form_Load shows before
+        ' the popup opens with an empty grid.
         m_rs = m_repo.Execute(m_list, totalRows, 0, 1, Nothing, Nothing, "", "", CESEnum_OrdType.ESOT_ASC, m_rtId, m_kk, "")
         If m_rs Is Nothing Then Err.Raise(m_repo.ErrNumber, Nothing, m_repo.ErrDescription)
         LoadData()
