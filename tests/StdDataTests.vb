@@ -258,8 +258,9 @@ Public Class StdDataTests
                        End Sub)
         Assert.Equal(DialogResult.Cancel, frm.ShowAndReturn(0, 0, 300, 20, "", "", "L" & Key(), "", "", "", False, "", "", Nothing, Nothing))
         Check()
+        ' The error is shown and the popup closes without showing an empty grid.
         Assert.Equal({"frmPub_EchoError"}, mClosed)
-        Assert.True(shown)
+        Assert.False(shown)
         ' A mouse message after the return no longer reaches the popup's hook.
         AddHandler CType(M(frm, "m_hook"), NativeMethods.MouseHook).MouseEvent, Sub(t, p) reached = True
         Application.FilterMessage(New Message With {.Msg = &H201})

@@ -145,6 +145,7 @@ Partial Public Class frmRun_ListDropdown
         Return
 errH:
         ErrorControl.EchoError(Err.Number, Err.Description, Me.Text, True, 0)
+        Me.DialogResult = DialogResult.Cancel
         Resume L1
 L1:
     End Sub
@@ -438,8 +439,8 @@ L1:
         End If
 
         Dim totalRows As Integer
-        ' A Nothing recordset is raised as the repository's error, which Form_Load shows before
-        ' the popup opens with an empty grid.
+        ' A Nothing recordset is raised as the repository's error, so Form_Load shows it and
+        ' closes the popup instead of showing an empty grid.
         m_rs = m_repo.Execute(m_list, totalRows, 0, 1, Nothing, Nothing, "", "", CESEnum_OrdType.ESOT_ASC, m_rtId, m_kk, "")
         If m_rs Is Nothing Then Err.Raise(m_repo.ErrNumber, Nothing, m_repo.ErrDescription)
         LoadData()
